@@ -1,0 +1,4 @@
+Partial Class fガイドライン01_フェースシート
+    Inherits System.Windows.Forms.Form
+
+End Class

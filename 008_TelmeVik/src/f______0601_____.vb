@@ -1,0 +1,6 @@
+''' <summary>
+''' All controls and their Tag strings are declared in the designer partial.
+''' </summary>
+Public Class fガイドライン0601_基本動作
+
+End Class

@@ -1,0 +1,187 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class fガイドラインN0601_基本動作
+    Inherits System.Windows.Forms.Form
+
+    'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Windows フォーム デザイナーで必要です。
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents btn保存 As System.Windows.Forms.Button
+    Friend WithEvents cmbアセスメント作成日 As System.Windows.Forms.ComboBox
+    Friend WithEvents btn印刷 As System.Windows.Forms.Button
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents My利用者パネル1 As TelmeVik.My利用者パネル
+    Friend WithEvents Label92 As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Myガイドラインボタン1 As TelmeVik.Myガイドラインボタン
+    Friend WithEvents cmb認定調査実施日 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton37 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton38 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox11 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox14 As System.Windows.Forms.GroupBox
+    Friend WithEvents MyToggleList1 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList2 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList23 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList24 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList17 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList18 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList11 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList12 As TelmeVik.MyToggleList
+    Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton41 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton42 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox12 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton43 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton44 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton39 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton40 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox13 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox15 As System.Windows.Forms.GroupBox
+    Friend WithEvents MyToggleList29 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList30 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList31 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList32 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList33 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList34 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList35 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList36 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList37 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList38 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList39 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList40 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList41 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList42 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList43 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList44 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList45 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList46 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList47 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList48 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList49 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList50 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList51 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList52 As TelmeVik.MyToggleList
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox17 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox16 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Panel50 As System.Windows.Forms.Panel
+    Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
+    Friend WithEvents RadioButton71 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton72 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Panel49 As System.Windows.Forms.Panel
+    Friend WithEvents TextBox8 As System.Windows.Forms.TextBox
+    Friend WithEvents RadioButton69 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton70 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Panel48 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButton67 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton68 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Panel47 As System.Windows.Forms.Panel
+    Friend WithEvents CheckBox20 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox15 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox21 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents lbl1_1 As System.Windows.Forms.Label
+    Friend WithEvents lbl1_2 As System.Windows.Forms.Label
+    Friend WithEvents lbl1_13 As System.Windows.Forms.Label
+    Friend WithEvents lbl1_12 As System.Windows.Forms.Label
+    Friend WithEvents lbl1_11 As System.Windows.Forms.Label
+    Friend WithEvents lbl1_8 As System.Windows.Forms.Label
+    Friend WithEvents lbl1_9 As System.Windows.Forms.Label
+    Friend WithEvents lbl1_10 As System.Windows.Forms.Label
+    Friend WithEvents lbl1_7 As System.Windows.Forms.Label
+    Friend WithEvents lbl1_4 As System.Windows.Forms.Label
+    Friend WithEvents lbl1_5 As System.Windows.Forms.Label
+    Friend WithEvents lbl1_6 As System.Windows.Forms.Label
+    Friend WithEvents lbl1_3 As System.Windows.Forms.Label
+    Friend WithEvents chk1_14_4 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk1_14_3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk1_14_2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk1_14_1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk1_14_6 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk1_14_5 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk1_14_7 As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents txt1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+End Class

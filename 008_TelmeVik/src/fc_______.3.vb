@@ -1,0 +1,819 @@
+Partial Public Class fc銀行コード辞書
+    ''' <summary>
+    ''' Returns the branch lookup for bank code 0017. The digits in the method name match the bank
+    ''' code passed as the second argument below. When copying this method for another bank, change
+    ''' both, or branches will be reported under the wrong bank.
+    ''' </summary>
+    Private Function bankListProc0017(ByVal i支店コード As String) As String
+        ' The arguments are positional. First comes the requested branch code, then the bank code,
+        ' the bank's half-width kana name and its kanji name. After that, each branch takes
+        ' exactly three strings: branch code, half-width kana name, kanji name. A missing or extra
+        ' string shifts every later entry, so a code would pair with its neighbour's names. Branch
+        ' codes are three-digit strings with leading zeros kept, and they are listed in ascending
+        ' order. The kanji name is not always a literal reading of the kana. For example, "ﾄﾛ"
+        ' pairs with "土呂出張所", and "ｻｲﾀﾏ" with "さいたま営業部". Suffixes such as 出張所 and 営業部 appear only
+        ' in the kanji column. When adding an entry, copy both forms as they are, rather than
+        ' deriving one from the other.
+        Return bankSub(i支店コード, _
+                       "0017", _
+                       "ｻｲﾀﾏﾘｿﾅ", _
+                       "埼玉りそな", _
+                        "104", _
+                         "ｹﾝﾁﾖｳ", _
+                        "県庁", _
+                        "256", _
+                         "ｳﾗﾜﾁﾕｳｵｳ", _
+                        "浦和中央", _
+                        "257", _
+                         "ｳﾗﾜﾋｶﾞｼｸﾞﾁ", _
+                        "浦和東口", _
+                        "258", _
+                         "ｷﾀｳﾗﾜ", _
+                        "北浦和", _
+                        "326", _
+                         "ﾐﾅﾐｺｼｶﾞﾔ", _
+                        "南越谷", _
+                        "327", _
+                         "ﾋﾀﾞｶ", _
+                        "日高", _
+                        "333", _
+                         "ｲﾅ", _
+                        "伊奈", _
+                        "334", _
+                         "ｶﾜｸﾞﾁﾅﾝﾍﾟｲ", _
+                        "川口南平", _
+                        "335", _
+                         "ﾖﾉ", _
+                        "与野", _
+                        "337", _
+                         "ﾄﾛ", _
+                        "土呂出張所", _
+                        "339", _
+                         "ｾﾝｹﾞﾝﾀﾞｲ", _
+                        "せんげん台", _
+                        "341", _
+                         "ｵｵｲ", _
+                        "大井", _
+                        "342", _
+                         "ｼﾝｶﾞｼ", _
+                        "新河岸出張所", _
+                        "345", _
+                         "ﾐﾅﾐｳﾗﾜ", _
+                        "南浦和", _
+                        "349", _
+                         "ｷﾀｳﾗﾜﾆｼｸﾞﾁ", _
+                        "北浦和西口", _
+                        "353", _
+                         "ﾑｻｼｳﾗﾜ", _
+                        "武蔵浦和", _
+                        "354", _
+                         "ﾗﾝｻﾞﾝ", _
+                        "嵐山出張所", _
+                        "357", _
+                         "ｶﾜｸﾞﾁ", _
+                        "川口", _
+                        "359", _
+                         "ﾊﾄｶﾞﾔ", _
+                        "鳩ケ谷", _
+                        "361", _
+                         "ﾏﾂﾌﾞｼ", _
+                        "松伏出張所", _
+                        "363", _
+                         "ﾜﾗﾋﾞ", _
+                        "蕨", _
+                        "364", _
+                         "ﾄﾀﾞ", _
+                        "戸田", _
+                        "365", _
+                         "ﾆｼｶﾜｸﾞﾁ", _
+                        "西川口", _
+                        "366", _
+                         "ﾜﾗﾋﾞﾋｶﾞｼ", _
+                        "蕨東", _
+                        "368", _
+                         "ﾋｶﾞｼｵｵﾐﾔ", _
+                        "東大宮", _
+                        "369", _
+                         "ｵｵﾐﾔ", _
+                        "大宮", _
+                        "370", _
+                         "ｵｵﾐﾔﾆｼ", _
+                        "大宮西", _
+                        "377", _
+                         "ｱｹﾞｵ", _
+                        "上尾", _
+                        "378", _
+                         "ｵｹｶﾞﾜ", _
+                        "桶川", _
+                        "379", _
+                         "ｷﾀﾓﾄ", _
+                        "北本", _
+                        "380", _
+                         "ｺｳﾉｽ", _
+                        "鴻巣", _
+                        "381", _
+                         "ｲﾜﾂｷ", _
+                        "岩槻", _
+                        "382", _
+                         "ﾊｽﾀﾞ", _
+                        "蓮田", _
+                        "383", _
+                         "ｼﾗｵｶ", _
+                        "白岡", _
+                        "384", _
+                         "ｶﾜｺﾞｴ", _
+                        "川越", _
+                        "385", _
+                         "ｶﾜｺﾞｴﾐﾅﾐ", _
+                        "川越南", _
+                        "386", _
+                         "ﾎﾝｶﾜｺﾞｴ", _
+                        "本川越", _
+                        "387", _
+                         "ｶﾐﾌｸｵｶ", _
+                        "上福岡", _
+                        "388", _
+                         "ｼｷ", _
+                        "志木", _
+                        "389", _
+                         "ｱｻｶ", _
+                        "朝霞", _
+                        "398", _
+                         "ｻｶﾄﾞ", _
+                        "坂戸", _
+                        "404", _
+                         "ﾋｶﾞｼﾏﾂﾔﾏ", _
+                        "東松山", _
+                        "482", _
+                         "ｵｶﾞﾜ", _
+                        "小川", _
+                        "483", _
+                         "ｻﾔﾏ", _
+                        "狭山", _
+                        "484", _
+                         "ﾄｺﾛｻﾞﾜ", _
+                        "所沢", _
+                        "485", _
+                         "ｼﾝﾄｺﾛｻﾞﾜ", _
+                        "新所沢", _
+                        "486", _
+                         "ﾂﾙｾ", _
+                        "鶴瀬", _
+                        "487", _
+                         "ﾜｺｳ", _
+                        "和光", _
+                        "488", _
+                         "ﾆﾂｼﾝ", _
+                        "日進", _
+                        "490", _
+                         "ｶｽﾐｶﾞｾｷ", _
+                        "霞ヶ関", _
+                        "491", _
+                         "ﾆｲｻﾞ", _
+                        "新座", _
+                        "492", _
+                         "ﾐﾔﾊﾗ", _
+                        "宮原", _
+                        "493", _
+                         "ｱｹﾞｵﾆｼｸﾞﾁ", _
+                        "上尾西口", _
+                        "494", _
+                         "ﾊﾝﾉｳ", _
+                        "飯能", _
+                        "497", _
+                         "ｲﾙﾏ", _
+                        "入間", _
+                        "499", _
+                         "ﾂﾙｶﾞｼﾏ", _
+                        "鶴ヶ島", _
+                        "500", _
+                         "ｻｲﾀﾏ", _
+                        "さいたま営業部", _
+                        "502", _
+                         "ｼﾝｻﾔﾏ", _
+                        "新狭山", _
+                        "503", _
+                         "ﾏﾂﾊﾞﾗ", _
+                        "松原", _
+                        "504", _
+                         "ｶｽｶﾍﾞ", _
+                        "春日部", _
+                        "505", _
+                         "ｿｳｶ", _
+                        "草加", _
+                        "506", _
+                         "ｺｼｶﾞﾔ", _
+                        "越谷", _
+                        "507", _
+                         "ﾖｼｶﾜ", _
+                        "吉川", _
+                        "508", _
+                         "ｽｷﾞﾄ", _
+                        "杉戸", _
+                        "509", _
+                         "ｻﾂﾃ", _
+                        "幸手", _
+                        "561", _
+                         "ｸｷ", _
+                        "久喜", _
+                        "562", _
+                         "ｸﾘﾊｼ", _
+                        "栗橋", _
+                        "563", _
+                         "ｼﾖｳﾌﾞ", _
+                        "菖蒲", _
+                        "564", _
+                         "ﾀｹｻﾄ", _
+                        "武里", _
+                        "565", _
+                         "ｷﾞﾖｳﾀﾞ", _
+                        "行田", _
+                        "566", _
+                         "ﾊﾆﾕｳ", _
+                        "羽生", _
+                        "567", _
+                         "ｶｿﾞ", _
+                        "加須", _
+                        "568", _
+                         "ｷｻｲ", _
+                        "騎西", _
+                        "570", _
+                         "ﾌｷｱｹﾞ", _
+                        "吹上", _
+                        "571", _
+                         "ﾋｶﾞｼｲﾜﾂｷ", _
+                        "東岩槻", _
+                        "572", _
+                         "ﾐｻﾄ", _
+                        "三郷", _
+                        "573", _
+                         "ｶｽｶﾍﾞﾆｼｸﾞﾁ", _
+                        "春日部西口", _
+                        "574", _
+                         "ｸﾏｶﾞﾔ", _
+                        "熊谷", _
+                        "575", _
+                         "ｸﾏｶﾞﾔｴｷﾏｴ", _
+                        "熊谷駅前", _
+                        "577", _
+                         "ﾒﾇﾏ", _
+                        "妻沼", _
+                        "578", _
+                         "ﾖﾘｲ", _
+                        "寄居", _
+                        "579", _
+                         "ｺﾀﾞﾏ", _
+                        "児玉", _
+                        "580", _
+                         "ﾌｶﾔ", _
+                        "深谷", _
+                        "581", _
+                         "ｵｶﾍﾞ", _
+                        "岡部", _
+                        "582", _
+                         "ﾎﾝｼﾞﾖｳ", _
+                        "本庄", _
+                        "583", _
+                         "ﾑｻｼﾌｼﾞｻﾜ", _
+                        "武蔵藤沢", _
+                        "584", _
+                         "ﾁﾁﾌﾞ", _
+                        "秩父", _
+                        "585", _
+                         "ﾐﾅﾉ", _
+                        "皆野", _
+                        "586", _
+                         "ｵｶﾞﾉ", _
+                        "小鹿野", _
+                        "589", _
+                         "ｵｺﾞｾﾓﾛﾔﾏ", _
+                        "越生毛呂山", _
+                        "590", _
+                         "ﾔｼｵ", _
+                        "八潮", _
+                        "591", _
+                         "ｷﾀｺｼｶﾞﾔ", _
+                        "北越谷", _
+                        "666", _
+                         "ﾄｺﾛｻﾞﾜﾋｶﾞｼｸﾞﾁ", _
+                        "所沢東口出張所", _
+                        "673", _
+                         "ﾋｶﾞｼｳﾗﾜ", _
+                        "東浦和", _
+                        "674", _
+                         "ﾌｼﾞﾐﾉ", _
+                        "ふじみ野", _
+                        "681", _
+                         "ｻｲﾀﾏｼﾝﾄｼﾝ", _
+                        "さいたま新都心", _
+                        "683", _
+                         "ﾋｶﾞｼｶﾜｸﾞﾁ", _
+                        "東川口", _
+                        "756", _
+                         "ﾄｳｷﾖｳ", _
+                        "東京", _
+                        "788", _
+                         "ｻｼｵｳｷﾞ", _
+                        "指扇", _
+                        "789", _
+                         "ｼﾖｳﾜ", _
+                        "庄和", _
+                        "791", _
+                         "ﾐﾔｼﾛ", _
+                        "宮代", _
+                        "792", _
+                         "ﾐｽﾞﾎﾀﾞｲ", _
+                        "みずほ台", _
+                        "793", _
+                         "ﾅﾅｻﾄ", _
+                        "七里", _
+                        "794", _
+                         "ﾜｼﾉﾐﾔ", _
+                        "鷲宮", _
+                        "795", _
+                         "ｶｺﾞﾊﾗ", _
+                        "籠原", _
+                        "796", _
+                         "ｺﾃｻｼ", _
+                        "小手指", _
+                        "834", _
+                         "ｼﾞﾕｳﾀｸﾛ-ﾝ", _
+                        "住宅ローン", _
+                        "918", _
+                         "ｻｲﾀﾏｴｲﾃｲｴﾑ", _
+                        "埼玉エイティエム", _
+                        "938", _
+                         "ｻｸﾗｿｳ", _
+                        "さくらそう", _
+                        "941", _
+                         "ｼﾗｺﾊﾞﾄ", _
+                        "しらこばと"
+                        )
+    End Function
+    ''' <summary>
+    ''' Returns the branch lookup for bank code 0033. The same branch code can belong to different
+    ''' banks. "834" is a branch here and also in the 0017 list. So a code only identifies a branch
+    ''' together with the bank, which is why each bank has its own list.
+    ''' </summary>
+    Private Function bankListProc0033(ByVal i支店コード As String) As String
+        ' The codes fall into separate runs: 001-005, 601-602, 701-710 and 801-840. Gaps between
+        ' runs are normal, so don't fill them or renumber entries to make the list continuous.
+        ' Throughout these lists, the kana names use no small kana. For example, "ｼﾞﾔﾊﾟﾝﾈﾂﾄ" is
+        ' written with ﾔ and ﾂ, not the small forms. "ﾊｸﾁﾖｳｻﾞ" and "ﾘﾕｳｻﾞ" follow the same rule.
+        ' New kana entries should be written the same way so they match the existing ones.
+        Return bankSub(i支店コード, _
+                       "0033", _
+                       "ｼﾞﾔﾊﾟﾝﾈﾂﾄ", _
+                       "ジャパンネット", _
+                        "001", _
+                         "ﾎﾝﾃﾝ", _
+                        "本店営業部", _
+                        "002", _
+                         "ｽｽﾞﾒ", _
+                        "すずめ", _
+                        "003", _
+                         "ﾊﾔﾌﾞｻ", _
+                        "はやぶさ", _
+                        "004", _
+                         "ﾌｸﾛｳ", _
+                        "ふくろう", _
+                        "005", _
+                         "ｶﾓﾒ", _
+                        "かもめ", _
+                        "601", _
+                         "ﾌﾗﾐﾝｺﾞ", _
+                        "フラミンゴ", _
+                        "602", _
+                         "ﾍﾟﾝｷﾞﾝ", _
+                        "ペンギン", _
+                        "701", _
+                         "ｶｴﾃﾞ", _
+                        "カエデ", _
+                        "702", _
+                         "ﾓﾐｼﾞ", _
+                        "モミジ", _
+                        "703", _
+                         "ｻｸﾗ", _
+                        "サクラ", _
+                        "704", _
+                         "ｳﾒ", _
+                        "ウメ", _
+                        "705", _
+                         "ﾂﾊﾞｷ", _
+                        "ツバキ", _
+                        "706", _
+                         "ｹﾔｷ", _
+                        "ケヤキ", _
+                        "707", _
+                         "ｸｽﾉｷ", _
+                        "クスノキ", _
+                        "708", _
+                         "ﾋｲﾗｷﾞ", _
+                        "ヒイラギ", _
+                        "709", _
+                         "ｼﾗｶﾊﾞ", _
+                        "シラカバ", _
+                        "710", _
+                         "ﾂﾂｼﾞ", _
+                        "ツツジ", _
+                        "801", _
+                         "ｵﾋﾂｼﾞｻﾞ", _
+                        "おひつじ座", _
+                        "802", _
+                         "ｵｳｼｻﾞ", _
+                        "おうし座", _
+                        "803", _
+                         "ﾌﾀｺﾞｻﾞ", _
+                        "ふたご座", _
+                        "804", _
+                         "ｶﾆｻﾞ", _
+                        "かに座", _
+                        "805", _
+                         "ｼｼｻﾞ", _
+                        "しし座", _
+                        "806", _
+                         "ｵﾄﾒｻﾞ", _
+                        "おとめ座", _
+                        "807", _
+                         "ﾃﾝﾋﾞﾝｻﾞ", _
+                        "てんびん座", _
+                        "808", _
+                         "ｻｿﾘｻﾞ", _
+                        "さそり座", _
+                        "809", _
+                         "ﾍﾋﾞﾂｶｲｻﾞ", _
+                        "へびつかい座", _
+                        "810", _
+                         "ｲﾃｻﾞ", _
+                        "いて座", _
+                        "811", _
+                         "ﾔｷﾞｻﾞ", _
+                        "やぎ座", _
+                        "812", _
+                         "ﾐｽﾞｶﾞﾒｻﾞ", _
+                        "みずがめ座", _
+                        "813", _
+                         "ｳｵｻﾞ", _
+                        "うお座", _
+                        "814", _
+                         "ﾘﾕｳｻﾞ", _
+                        "りゅう座", _
+                        "815", _
+                         "ﾊｸﾁﾖｳｻﾞ", _
+                        "はくちょう座", _
+                        "816", _
+                         "ｱﾝﾄﾞﾛﾒﾀﾞｻﾞ", _
+                        "アンドロメダ座", _
+                        "817", _
+                         "ﾎｳｵｳｻﾞ", _
+                        "ほうおう座", _
+                        "818", _
+                         "ｺｸﾞﾏｻﾞ", _
+                        "こぐま座", _
+                        "819", _
+                         "ｺﾄｻﾞ", _
+                        "こと座", _
+                        "820", _
+                         "ﾜｼｻﾞ", _
+                        "わし座", _
+                        "821", _
+                         "ｲﾙｶｻﾞ", _
+                        "いるか座", _
+                        "822", _
+                         "ｳｻｷﾞｻﾞ", _
+                        "うさぎ座", _
+                        "823", _
+                         "ｳｼｶｲｻﾞ", _
+                        "うしかい座", _
+                        "824", _
+                         "ｵｵｶﾐｻﾞ", _
+                        "おおかみ座", _
+                        "825", _
+                         "ｵﾘｵﾝｻﾞ", _
+                        "オリオン座", _
+                        "826", _
+                         "ｶｼｵﾍﾟﾔｻﾞ", _
+                        "カシオペヤ座", _
+                        "827", _
+                         "ｷﾘﾝｻﾞ", _
+                        "きりん座", _
+                        "828", _
+                         "ｸｼﾞﾗｻﾞ", _
+                        "クジラ座", _
+                        "829", _
+                         "ｹﾝﾀｳﾙｽｻﾞ", _
+                        "ケンタウルス座", _
+                        "830", _
+                         "ｺｲﾇｻﾞ", _
+                        "こいぬ座", _
+                        "831", _
+                         "ｻﾝｶｸｻﾞ", _
+                        "さんかく座", _
+                        "832", _
+                         "ｼﾞﾖｳｷﾞｻﾞ", _
+                        "じょうぎ座", _
+                        "833", _
+                         "ﾀﾃｻﾞ", _
+                        "たて座", _
+                        "834", _
+                         "ﾂﾙｻﾞ", _
+                        "つる座", _
+                        "835", _
+                         "ﾄｹｲｻﾞ", _
+                        "とけい座", _
+                        "836", _
+                         "ﾄﾋﾞｳｵｻﾞ", _
+                        "とびうお座", _
+                        "837", _
+                         "ﾊﾄｻﾞ", _
+                        "はと座", _
+                        "838", _
+                         "ﾍﾟｶﾞｽｽｻﾞ", _
+                        "ペガスス座", _
+                        "839", _
+                         "ﾎﾟﾝﾌﾟｻﾞ", _
+                        "ポンプ座", _
+                        "840", _
+                         "ﾔﾏﾈｺｻﾞ", _
+                        "やまねこ座"
+                        )
+    End Function
+    ''' <summary>
+    ''' Returns the branch lookup for bank code 0034. The list starts at 081 rather than 001, and
+    ''' has a gap between 085 and 100. The three-digit string form is still kept, so "081" keeps its
+    ''' leading zero.
+    ''' </summary>
+    Private Function bankListProc0034(ByVal i支店コード As String) As String
+        ' The long vowel in the kana names is the ASCII hyphen "-", not a kana prolonged-sound
+        ' mark. For example, "ﾏ-ｶﾞﾚﾂﾄ" and "ｶ-ﾈ-ｼﾖﾝ" show this, and the bank name "ｿﾆ-" in the
+        ' 0035 list does too. Every kana string in these lists uses the hyphen. An entry typed
+        ' with a different dash character would not be the same string as the others.
+        Return bankSub(i支店コード, _
+                       "0034", _
+                       "ｾﾌﾞﾝ", _
+                       "セブン", _
+                        "081", _
+                         "ﾎｳｼﾞﾝﾀﾞｲｲﾁ", _
+                        "法人営業第一部", _
+                        "082", _
+                         "ﾎｳｼﾞﾝﾀﾞｲﾆ", _
+                        "法人営業第二部", _
+                        "083", _
+                         "ﾎｳｼﾞﾝﾀﾞｲｻﾝ", _
+                        "法人営業第三部", _
+                        "084", _
+                         "ﾎｳｼﾞﾝﾀﾞｲﾖﾝ", _
+                        "法人営業第四部", _
+                        "085", _
+                         "ﾎｳｼﾞﾝﾀﾞｲｺﾞ", _
+                        "法人営業第五部", _
+                        "100", _
+                         "ﾎﾝﾃﾝ", _
+                        "本店", _
+                        "101", _
+                         "ﾏ-ｶﾞﾚﾂﾄ", _
+                        "マーガレット", _
+                        "102", _
+                         "ﾌﾘ-ｼﾞｱ", _
+                        "フリージア", _
+                        "103", _
+                         "ﾊﾟﾝｼﾞ-", _
+                        "パンジー", _
+                        "104", _
+                         "ﾁﾕ-ﾘﾂﾌﾟ", _
+                        "チューリップ", _
+                        "105", _
+                         "ｶ-ﾈ-ｼﾖﾝ", _
+                        "カーネーション", _
+                        "106", _
+                         "ｱｲﾘｽ", _
+                        "アイリス", _
+                        "107", _
+                         "ﾊﾞﾗ", _
+                        "バラ", _
+                        "108", _
+                         "ﾊｲﾋﾞｽｶｽ", _
+                        "ハイビスカス", _
+                        "109", _
+                         "ｻﾙﾋﾞｱ", _
+                        "サルビア", _
+                        "110", _
+                         "ｺｽﾓｽ", _
+                        "コスモス", _
+                        "111", _
+                         "ｶﾄﾚｱ", _
+                        "カトレア", _
+                        "112", _
+                         "ﾎﾟｲﾝｾﾁｱ", _
+                        "ポインセチア"
+                        )
+    End Function
+    ''' <summary>
+    ''' Returns the branch lookup for bank code 0035. This bank has a single branch, so its list is
+    ''' exactly one triple long. That is a valid list: the four leading values plus one code, kana
+    ''' and kanji set.
+    ''' </summary>
+    Private Function bankListProc0035(ByVal i支店コード As String) As String
+        ' With only one triple, the closing parenthesis follows the kanji name directly. The last
+        ' value in any list takes no trailing comma. Adding a branch means putting a comma after
+        ' "本店営業部" before the new triple.
+        Return bankSub(i支店コード, _
+                       "0035", _
+                       "ｿﾆ-", _
+                       "ソニー", _
+                        "001", _
+                         "ﾎﾝﾃﾝ", _
+                        "本店営業部"
+                        )
+    End Function
+    ''' <summary>
+    ''' Returns the branch lookup for bank code 0036. Branch 716 uses the same kana and kanji names
+    ''' as the bank itself ("ﾗｸﾃﾝ" / "楽天"). So a branch name equal to the bank name is valid data,
+    ''' not a duplicate of the header.
+    ''' </summary>
+    Private Function bankListProc0036(ByVal i支店コード As String) As String
+        ' The codes run in groups: 101, 201-217, 251-252, 301, 701-707 and 711-716. Codes 708-710
+        ' are not present. As in the 0034 list, numbered departments show their number only in the
+        ' kana. For example, "ﾎｳｼﾞﾝﾀﾞｲｲﾁ" is paired with "法人第一". Keep that kana spelling when
+        ' extending the series.
+        Return bankSub(i支店コード, _
+                       "0036", _
+                       "ﾗｸﾃﾝ", _
+                       "楽天", _
+                        "101", _
+                         "ﾎﾝﾃﾝ", _
+                        "本店", _
+                        "201", _
+                         "ｼﾞﾔｽﾞ", _
+                        "ジャズ", _
+                        "202", _
+                         "ﾛﾂｸ", _
+                        "ロック", _
+                        "203", _
+                         "ｻﾝﾊﾞ", _
+                        "サンバ", _
+                        "204", _
+                         "ﾜﾙﾂ", _
+                        "ワルツ", _
+                        "205", _
+                         "ｵﾍﾟﾗ", _
+                        "オペラ", _
+                        "206", _
+                         "ﾀﾝｺﾞ", _
+                        "タンゴ", _
+                        "207", _
+                         "ｻﾙｻ", _
+                        "サルサ", _
+                        "208", _
+                         "ﾀﾞﾝｽ", _
+                        "ダンス", _
+                        "209", _
+                         "ﾘｽﾞﾑ", _
+                        "リズム", _
+                        "210", _
+                         "ﾋﾞ-ﾄ", _
+                        "ビート", _
+                        "211", _
+                         "ﾏ-ﾁ", _
+                        "マーチ", _
+                        "212", _
+                         "ﾋﾟｱﾉ", _
+                        "ピアノ", _
+                        "213", _
+                         "ﾄﾞﾗﾑ", _
+                        "ドラム", _
+                        "214", _
+                         "ﾁｴﾛ", _
+                        "チェロ", _
+                        "215", _
+                         "ｿﾅﾀ", _
+                        "ソナタ", _
+                        "216", _
+                         "ｴﾝｶ", _
+                        "エンカ", _
+                        "217", _
+                         "ﾃｸﾉ", _
+                        "テクノ", _
+                        "251", _
+                         "ﾀﾞｲｲﾁｴｲｷﾞﾖｳ", _
+                        "第一営業", _
+                        "252", _
+                         "ﾀﾞｲﾆｴｲｷﾞﾖｳ", _
+                        "第二営業", _
+                        "301", _
+                         "ﾋｶﾘ", _
+                        "ひかり", _
+                        "701", _
+                         "ﾎｳｼﾞﾝﾀﾞｲｲﾁ", _
+                        "法人第一", _
+                        "702", _
+                         "ﾎｳｼﾞﾝﾀﾞｲﾆ", _
+                        "法人第二", _
+                        "703", _
+                         "ﾎｳｼﾞﾝﾀﾞｲｻﾝ", _
+                        "法人第三", _
+                        "704", _
+                         "ﾎｳｼﾞﾝﾀﾞｲﾖﾝ", _
+                        "法人第四", _
+                        "705", _
+                         "ﾎｳｼﾞﾝﾀﾞｲｺﾞ", _
+                        "法人第五", _
+                        "706", _
+                         "ﾎｳｼﾞﾝﾀﾞｲﾛｸ", _
+                        "法人第六", _
+                        "707", _
+                         "ﾗｸﾃﾝｼﾖｳｹﾝ", _
+                        "楽天証券", _
+                        "711", _
+                         "ﾗｸﾃﾝﾀﾞｲｲﾁ", _
+                        "楽天第一", _
+                        "712", _
+                         "ﾗｸﾃﾝﾀﾞｲﾆ", _
+                        "楽天第二", _
+                        "713", _
+                         "ﾗｸﾃﾝﾀﾞｲｻﾝ", _
+                        "楽天第三", _
+                        "714", _
+                         "ﾗｸﾃﾝﾀﾞｲﾖﾝ", _
+                        "楽天第四", _
+                        "715", _
+                         "ﾗｸﾃﾝｲﾁﾊﾞ", _
+                        "楽天市場", _
+                        "716", _
+                         "ﾗｸﾃﾝ", _
+                        "楽天"
+                        )
+    End Function
+    ''' <summary>
+    ''' Returns the branch lookup for bank code 0038. Branch codes here overlap other banks' lists.
+    ''' For example, "101" through "106" also appear under 0034 and 0039. This is another case where
+    ''' the branch code alone does not identify a branch.
+    ''' </summary>
+    Private Function bankListProc0038(ByVal i支店コード As String) As String
+        ' The kanji column holds the display name as written, including full-width Latin letters.
+        ' For example, "住信ＳＢＩネット" pairs with the kana "ｽﾐｼﾝｴｽﾋﾞ-ｱｲﾈﾂﾄ", which spells the letters
+        ' out phonetically. Don't replace the full-width letters with ASCII ones, or the kanji
+        ' name will no longer match the stored form.
+        Return bankSub(i支店コード, _
+                       "0038", _
+                       "ｽﾐｼﾝｴｽﾋﾞ-ｱｲﾈﾂﾄ", _
+                       "住信ＳＢＩネット", _
+                        "101", _
+                         "ｲﾁｺﾞ", _
+                        "イチゴ", _
+                        "102", _
+                         "ﾌﾞﾄﾞｳ", _
+                        "ブドウ", _
+                        "103", _
+                         "ﾐｶﾝ", _
+                        "ミカン", _
+                        "104", _
+                         "ﾚﾓﾝ", _
+                        "レモン", _
+                        "105", _
+                         "ﾘﾝｺﾞ", _
+                        "リンゴ", _
+                        "106", _
+                         "ﾎｳｼﾞﾝﾀﾞｲｲﾁ", _
+                        "法人第一"
+                        )
+    End Function
+    ''' <summary>
+    ''' Returns the branch lookup for bank code 0039. The bank code and the method-name digits must
+    ''' agree here as in every other list.
+    ''' </summary>
+    Private Function bankListProc0039(ByVal i支店コード As String) As String
+        ' The "kanji" column does not have to contain kanji. In this bank the bank name and every
+        ' branch name are in hiragana, for example "あか" and "だいだい", and they are stored that way.
+        ' The codes are 001 followed by 101-107, with no entries between them.
+        Return bankSub(i支店コード, _
+                       "0039", _
+                       "ｼﾞﾌﾞﾝ", _
+                       "じぶん", _
+                        "001", _
+                         "ﾎﾝﾃﾝ", _
+                        "本店", _
+                        "101", _
+                         "ｱｶ", _
+                        "あか", _
+                        "102", _
+                         "ﾀﾞｲﾀﾞｲ", _
+                        "だいだい", _
+                        "103", _
+                         "ｷｲﾛ", _
+                        "きいろ", _
+                        "104", _
+                         "ﾐﾄﾞﾘ", _
+                        "みどり", _
+                        "105", _
+                         "ｱｵ", _
+                        "あお", _
+                        "106", _
+                         "ｱｲｲﾛ", _
+                        "あいいろ", _
+                        "107", _
+                         "ﾑﾗｻｷ", _
+                        "むらさき"
+                        )
+    End Function
+End Class

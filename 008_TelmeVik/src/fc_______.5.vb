@@ -1,0 +1,312 @@
+Partial Public Class fc銀行コード辞書
+
+    ''' <summary>
+    ''' Returns whatever bankSub gives for the branch code and bank 0122's list. The list is a flat
+    ''' array of triples: branch code, half-width kana name, kanji name. Triple k sits at indexes
+    ''' 3k, 3k+1 and 3k+2, and triple 0 describes the bank itself.
+    ''' </summary>
+    Private Function bankListProc0122(ByVal i支店コード As String) As String
+        ' The bound must be exactly 3 × (branches + 1). Here that is 80 branches plus the header,
+        ' so 81 triples and 243 slots. If you add a branch without raising it, the assignment
+        ' throws IndexOutOfRangeException. If you raise it too far, the extra slots stay Nothing
+        ' and are still passed to bankSub.
+        Dim aryBankList(0 To 243 - 1) As String
+        ' The header holds the four-digit bank code, the same digits as in the method name,
+        ' followed by the bank's own names. Branch triples start at index 3.
+        aryBankList(0) = "0122" : aryBankList(1) = "ﾔﾏｶﾞﾀ" : aryBankList(2) = "山形"
+        ' Branch codes are three-digit strings and are unique only within one bank. "101" also
+        ' appears in the 0124 list for a different branch, so each bank needs its own list.
+        aryBankList(3) = "101" : aryBankList(4) = "ﾎﾝﾃﾝ" : aryBankList(5) = "本店営業部"
+        aryBankList(6) = "104" : aryBankList(7) = "ﾔﾏｶﾞﾀｴｷﾏｴ" : aryBankList(8) = "山形駅前"
+        aryBankList(9) = "105" : aryBankList(10) = "ﾐﾂｶﾏﾁ" : aryBankList(11) = "三日町"
+        aryBankList(12) = "106" : aryBankList(13) = "ｽｽﾞｶﾜ" : aryBankList(14) = "鈴川"
+        aryBankList(15) = "107" : aryBankList(16) = "ﾀﾁﾔｶﾞﾜ" : aryBankList(17) = "立谷川"
+        aryBankList(18) = "108" : aryBankList(19) = "ﾐﾅﾐﾔﾏｶﾞﾀ" : aryBankList(20) = "南山形"
+        aryBankList(21) = "109" : aryBankList(22) = "ｶﾐﾉﾔﾏ" : aryBankList(23) = "上山"
+        aryBankList(24) = "111" : aryBankList(25) = "ﾐﾔﾏﾁ" : aryBankList(26) = "宮町"
+        aryBankList(27) = "112" : aryBankList(28) = "ｼﾞﾖｳﾅﾝ" : aryBankList(29) = "城南"
+        aryBankList(30) = "113" : aryBankList(31) = "ｹﾝﾁﾖｳ" : aryBankList(32) = "県庁"
+        aryBankList(33) = "114" : aryBankList(34) = "ﾋｶﾞｼﾊﾗ" : aryBankList(35) = "東原"
+        aryBankList(36) = "115" : aryBankList(37) = "ﾋｶﾞｼﾔﾏｶﾞﾀ" : aryBankList(38) = "東山形"
+        aryBankList(39) = "116" : aryBankList(40) = "ﾏﾐｶﾞｻｷ" : aryBankList(41) = "馬見ヶ崎"
+        aryBankList(42) = "117" : aryBankList(43) = "ﾁﾕｳｵｳｲﾁﾊﾞ" : aryBankList(44) = "中央市場"
+        aryBankList(45) = "118" : aryBankList(46) = "ﾀﾞｲｶﾞｸﾋﾞﾖｳｲﾝﾏｴ" : aryBankList(47) = "大学病院前"
+        aryBankList(48) = "119" : aryBankList(49) = "ﾔﾏｶﾞﾀｼﾔｸｼﾖ" : aryBankList(50) = "山形市役所"
+        ' Half-width kana names here use the ASCII "-" as the long-vowel mark and write small kana
+        ' full-size (ﾁﾖｳ, ｼﾞﾖｳ). Keep that form in new entries so they match the rest of the
+        ' table.
+        aryBankList(51) = "120" : aryBankList(52) = "ﾘﾕｳﾂｳｾﾝﾀ-" : aryBankList(53) = "流通センター"
+        aryBankList(54) = "121" : aryBankList(55) = "ｺﾄﾌﾞｷﾁﾖｳ" : aryBankList(56) = "寿町"
+        aryBankList(57) = "122" : aryBankList(58) = "ﾐﾅﾐﾀﾞﾃ" : aryBankList(59) = "南館"
+        aryBankList(60) = "123" : aryBankList(61) = "ｼﾞﾝﾊﾞ" : aryBankList(62) = "陣場"
+        aryBankList(63) = "124" : aryBankList(64) = "ﾊﾅﾀﾞﾃ" : aryBankList(65) = "花楯"
+        aryBankList(66) = "125" : aryBankList(67) = "ﾆｼﾀ" : aryBankList(68) = "西田"
+        aryBankList(69) = "126" : aryBankList(70) = "ﾐﾅﾐﾖﾝﾊﾞﾝﾁﾖｳ" : aryBankList(71) = "南四番町"
+        aryBankList(72) = "130" : aryBankList(73) = "ﾋｶﾞｼｱｵﾀ" : aryBankList(74) = "東青田"
+        aryBankList(75) = "221" : aryBankList(76) = "ﾖﾈｻﾞﾜ" : aryBankList(77) = "米沢"
+        aryBankList(78) = "222" : aryBankList(79) = "ﾖﾈｻﾞﾜｷﾀ" : aryBankList(80) = "米沢北"
+        aryBankList(81) = "223" : aryBankList(82) = "ﾖﾈｻﾞﾜﾆｼ" : aryBankList(83) = "米沢西"
+        aryBankList(84) = "224" : aryBankList(85) = "ｺﾏﾂ" : aryBankList(86) = "小松"
+        aryBankList(87) = "225" : aryBankList(88) = "ﾐﾔｳﾁ" : aryBankList(89) = "宮内"
+        aryBankList(90) = "226" : aryBankList(91) = "ﾀｶﾊﾀ" : aryBankList(92) = "高畠"
+        aryBankList(93) = "227" : aryBankList(94) = "ｱｶﾕ" : aryBankList(95) = "赤湯"
+        aryBankList(96) = "228" : aryBankList(97) = "ﾅｶﾞｲ" : aryBankList(98) = "長井"
+        aryBankList(99) = "229" : aryBankList(100) = "ｱﾗﾄ" : aryBankList(101) = "荒砥"
+        aryBankList(102) = "230" : aryBankList(103) = "ｵｸﾞﾆ" : aryBankList(104) = "小国"
+        ' The kanji name may carry a suffix such as 出張所 that the kana name leaves out. The two
+        ' names are not readings of each other, so don't derive one from the other.
+        aryBankList(105) = "231" : aryBankList(106) = "ﾖﾈｻﾞﾜｼﾔｸｼﾖ" : aryBankList(107) = "米沢市役所出張所"
+        aryBankList(108) = "232" : aryBankList(109) = "ﾖﾈｻﾞﾜｴｷﾏｴ" : aryBankList(110) = "米沢駅前"
+        aryBankList(111) = "233" : aryBankList(112) = "ﾖﾈｻﾞﾜﾐﾅﾐ" : aryBankList(113) = "米沢南"
+        aryBankList(114) = "235" : aryBankList(115) = "ｶﾅｲｹ" : aryBankList(116) = "金池"
+        aryBankList(117) = "337" : aryBankList(118) = "ｻｶﾞｴ" : aryBankList(119) = "寒河江"
+        aryBankList(120) = "338" : aryBankList(121) = "ﾔﾁ" : aryBankList(122) = "谷地"
+        aryBankList(123) = "339" : aryBankList(124) = "ｱﾃﾗｻﾞﾜ" : aryBankList(125) = "左沢"
+        aryBankList(126) = "341" : aryBankList(127) = "ﾆｼｶﾜ" : aryBankList(128) = "西川"
+        aryBankList(129) = "342" : aryBankList(130) = "ﾔﾏﾉﾍﾞ" : aryBankList(131) = "山辺"
+        aryBankList(132) = "343" : aryBankList(133) = "ﾅｶﾞｻｷ" : aryBankList(134) = "長崎"
+        aryBankList(135) = "344" : aryBankList(136) = "ｻｶﾞｴﾁﾕｳｵｳ" : aryBankList(137) = "寒河江中央"
+        aryBankList(138) = "345" : aryBankList(139) = "ﾐﾔｼﾞﾕｸ" : aryBankList(140) = "宮宿"
+        aryBankList(141) = "450" : aryBankList(142) = "ﾀﾃｵｶ" : aryBankList(143) = "楯岡"
+        aryBankList(144) = "451" : aryBankList(145) = "ｵﾊﾞﾅｻﾞﾜ" : aryBankList(146) = "尾花沢"
+        aryBankList(147) = "452" : aryBankList(148) = "ｵｵｲｼﾀﾞ" : aryBankList(149) = "大石田"
+        aryBankList(150) = "453" : aryBankList(151) = "ﾋｶﾞｼﾈ" : aryBankList(152) = "東根"
+        aryBankList(153) = "454" : aryBankList(154) = "ｼﾞﾝﾏﾁ" : aryBankList(155) = "神町"
+        aryBankList(156) = "455" : aryBankList(157) = "ﾃﾝﾄﾞｳ" : aryBankList(158) = "天童"
+        aryBankList(159) = "456" : aryBankList(160) = "ｼﾝｼﾞﾖｳ" : aryBankList(161) = "新庄"
+        aryBankList(162) = "457" : aryBankList(163) = "ﾏﾑﾛｶﾞﾜ" : aryBankList(164) = "真室川"
+        aryBankList(165) = "458" : aryBankList(166) = "ｵｵｸﾎﾞ" : aryBankList(167) = "大久保"
+        aryBankList(168) = "459" : aryBankList(169) = "ｸﾉﾓﾄ" : aryBankList(170) = "久野本"
+        aryBankList(171) = "460" : aryBankList(172) = "ﾅｶﾞｵｶ" : aryBankList(173) = "長岡"
+        aryBankList(174) = "564" : aryBankList(175) = "ﾂﾙｵｶ" : aryBankList(176) = "鶴岡"
+        aryBankList(177) = "565" : aryBankList(178) = "ﾂﾙｵｶｴｷﾏｴ" : aryBankList(179) = "鶴岡駅前"
+        aryBankList(180) = "566" : aryBankList(181) = "ｻﾝｾﾞ" : aryBankList(182) = "三瀬"
+        aryBankList(183) = "568" : aryBankList(184) = "ｻｶﾀ" : aryBankList(185) = "酒田"
+        aryBankList(186) = "569" : aryBankList(187) = "ｻｶﾀｴｷﾏｴ" : aryBankList(188) = "酒田駅前"
+        aryBankList(189) = "570" : aryBankList(190) = "ｱﾏﾙﾒ" : aryBankList(191) = "余目"
+        aryBankList(192) = "571" : aryBankList(193) = "ｶﾘｶﾜ" : aryBankList(194) = "狩川"
+        aryBankList(195) = "572" : aryBankList(196) = "ﾜｶﾊﾏﾁﾖｳ" : aryBankList(197) = "若浜町"
+        aryBankList(198) = "574" : aryBankList(199) = "ﾐﾄﾞﾘﾏﾁ" : aryBankList(200) = "みどり町"
+        aryBankList(201) = "575" : aryBankList(202) = "ﾌﾐｿﾞﾉ" : aryBankList(203) = "文園"
+        aryBankList(204) = "576" : aryBankList(205) = "ﾐｽﾞﾎ" : aryBankList(206) = "みずほ"
+        aryBankList(207) = "577" : aryBankList(208) = "ﾋｶﾞｼｲｽﾞﾐ" : aryBankList(209) = "東泉"
+        aryBankList(210) = "680" : aryBankList(211) = "ﾄｳｷﾖｳ" : aryBankList(212) = "東京"
+        aryBankList(213) = "681" : aryBankList(214) = "ﾎﾝｼﾞﾖｳ" : aryBankList(215) = "本荘"
+        aryBankList(216) = "683" : aryBankList(217) = "ｾﾝﾀﾞｲ" : aryBankList(218) = "仙台"
+        aryBankList(219) = "686" : aryBankList(220) = "ｺｵﾘﾔﾏ" : aryBankList(221) = "郡山"
+        aryBankList(222) = "688" : aryBankList(223) = "ｳﾂﾉﾐﾔ" : aryBankList(224) = "宇都宮"
+        aryBankList(225) = "689" : aryBankList(226) = "ｵｵﾐﾔ" : aryBankList(227) = "大宮"
+        aryBankList(228) = "690" : aryBankList(229) = "ﾐﾔｷﾞﾉ" : aryBankList(230) = "宮城野"
+        aryBankList(231) = "691" : aryBankList(232) = "ﾅﾝｺｳﾀﾞｲ" : aryBankList(233) = "南光台"
+        aryBankList(234) = "692" : aryBankList(235) = "ｲｽﾞﾐｻﾞｷ" : aryBankList(236) = "泉崎"
+        aryBankList(237) = "693" : aryBankList(238) = "ｲｽﾞﾐﾁﾕｳｵｳ" : aryBankList(239) = "泉中央"
+        ' Last triple: 240 = 3 × 80, so this is triple 80 and fills slot 242, the top of the
+        ' bound.
+        aryBankList(240) = "831" : aryBankList(241) = "ﾃｲｹｲｴ-ﾃｲ-ｴﾑ" : aryBankList(242) = "提携エーテイーエム"
+        ' The array is rebuilt on every call, so no state is kept between calls.
+        Return bankSub(i支店コード, aryBankList)
+    End Function
+
+    ''' <summary>
+    ''' Same layout and lookup as bankListProc0122, for bank 0123. Triple k again occupies indexes
+    ''' 3k to 3k+2.
+    ''' </summary>
+    Private Function bankListProc0123(ByVal i支店コード As String) As String
+        ' 110 branches plus the header give 111 triples, so 3 × 111 = 333 slots. Change this
+        ' together with any added or removed entry.
+        Dim aryBankList(0 To 333 - 1) As String
+        aryBankList(0) = "0123" : aryBankList(1) = "ｲﾜﾃ" : aryBankList(2) = "岩手"
+        ' This bank's codes carry leading zeros ("001", "002"). They are strings, so "001" and "1"
+        ' are different values; keep the padded form when editing.
+        aryBankList(3) = "001" : aryBankList(4) = "ﾎﾝﾃﾝ" : aryBankList(5) = "本店営業部"
+        aryBankList(6) = "002" : aryBankList(7) = "ﾓﾘｵｶｴｷﾏｴ" : aryBankList(8) = "盛岡駅前"
+        aryBankList(9) = "004" : aryBankList(10) = "ｻﾞｲﾓｸﾁﾖｳ" : aryBankList(11) = "材木町"
+        aryBankList(12) = "005" : aryBankList(13) = "ｾﾝﾎﾞｸﾁﾖｳ" : aryBankList(14) = "仙北町"
+        aryBankList(15) = "006" : aryBankList(16) = "ﾎﾝﾁﾖｳ" : aryBankList(17) = "本町"
+        aryBankList(18) = "007" : aryBankList(19) = "ｵｵﾄﾞｵﾘ" : aryBankList(20) = "大通"
+        aryBankList(21) = "008" : aryBankList(22) = "ｿｳﾓﾝ" : aryBankList(23) = "惣門"
+        aryBankList(24) = "009" : aryBankList(25) = "ｹﾝﾁﾖｳ" : aryBankList(26) = "県庁"
+        aryBankList(27) = "010" : aryBankList(28) = "ﾊﾅﾏｷ" : aryBankList(29) = "花巻"
+        aryBankList(30) = "011" : aryBankList(31) = "ｶｼﾞﾏﾁ" : aryBankList(32) = "鍛冶町"
+        aryBankList(33) = "012" : aryBankList(34) = "ｼﾜ" : aryBankList(35) = "紫波"
+        aryBankList(36) = "013" : aryBankList(37) = "ｲｼﾄﾞﾘﾔ" : aryBankList(38) = "石鳥谷"
+        aryBankList(39) = "015" : aryBankList(40) = "ﾂﾁｻﾞﾜ" : aryBankList(41) = "土沢"
+        aryBankList(42) = "016" : aryBankList(43) = "ｷﾀｶﾐ" : aryBankList(44) = "北上"
+        aryBankList(45) = "018" : aryBankList(46) = "ﾄｵﾉ" : aryBankList(47) = "遠野"
+        aryBankList(48) = "019" : aryBankList(49) = "ﾐｽﾞｻﾜ" : aryBankList(50) = "水沢"
+        aryBankList(51) = "021" : aryBankList(52) = "ﾏｴｻﾜ" : aryBankList(53) = "前沢"
+        aryBankList(54) = "022" : aryBankList(55) = "ｶﾈｶﾞｻｷ" : aryBankList(56) = "金ヶ崎"
+        aryBankList(57) = "023" : aryBankList(58) = "ｴｻｼ" : aryBankList(59) = "江刺"
+        aryBankList(60) = "024" : aryBankList(61) = "ｲﾁﾉｾｷ" : aryBankList(62) = "一関"
+        aryBankList(63) = "025" : aryBankList(64) = "ﾔﾏﾉﾒﾁﾖｳ" : aryBankList(65) = "山目町"
+        aryBankList(66) = "027" : aryBankList(67) = "ｾﾝﾏﾔ" : aryBankList(68) = "千厩"
+        aryBankList(69) = "028" : aryBankList(70) = "ｽﾘｻﾜ" : aryBankList(71) = "摺沢"
+        aryBankList(72) = "029" : aryBankList(73) = "ﾌｼﾞｻﾜ" : aryBankList(74) = "藤沢"
+        aryBankList(75) = "031" : aryBankList(76) = "ｻｶﾘ" : aryBankList(77) = "盛"
+        aryBankList(78) = "033" : aryBankList(79) = "ﾀｶﾀﾞ" : aryBankList(80) = "高田"
+        aryBankList(81) = "034" : aryBankList(82) = "ｵｵﾌﾅﾄ" : aryBankList(83) = "大船渡"
+        aryBankList(84) = "035" : aryBankList(85) = "ｾﾀﾏｲ" : aryBankList(86) = "世田米"
+        aryBankList(87) = "036" : aryBankList(88) = "ｶﾏｲｼ" : aryBankList(89) = "釜石"
+        aryBankList(90) = "037" : aryBankList(91) = "ﾊﾏﾕﾘ" : aryBankList(92) = "はまゆり"
+        aryBankList(93) = "038" : aryBankList(94) = "ﾅｶﾂﾞﾏ" : aryBankList(95) = "中妻"
+        aryBankList(96) = "039" : aryBankList(97) = "ｵｵﾂﾞﾁ" : aryBankList(98) = "大槌"
+        aryBankList(99) = "040" : aryBankList(100) = "ﾐﾔｺ" : aryBankList(101) = "宮古"
+        aryBankList(102) = "041" : aryBankList(103) = "ﾐﾔｺﾁﾕｳｵｳ" : aryBankList(104) = "宮古中央"
+        aryBankList(105) = "043" : aryBankList(106) = "ﾔﾏﾀﾞ" : aryBankList(107) = "山田"
+        aryBankList(108) = "044" : aryBankList(109) = "ｲﾜｲｽﾞﾐ" : aryBankList(110) = "岩泉"
+        aryBankList(111) = "045" : aryBankList(112) = "ｸｼﾞﾁﾕｳｵｳ" : aryBankList(113) = "久慈中央"
+        aryBankList(114) = "046" : aryBankList(115) = "ﾉﾀﾞ" : aryBankList(116) = "野田"
+        aryBankList(117) = "047" : aryBankList(118) = "ﾀﾈｲﾁ" : aryBankList(119) = "種市"
+        aryBankList(120) = "048" : aryBankList(121) = "ﾆﾉﾍ" : aryBankList(122) = "二戸"
+        aryBankList(123) = "049" : aryBankList(124) = "ｲﾁﾉﾍ" : aryBankList(125) = "一戸"
+        aryBankList(126) = "050" : aryBankList(127) = "ｼﾞﾖｳﾎﾞｳｼﾞ" : aryBankList(128) = "浄法寺"
+        aryBankList(129) = "051" : aryBankList(130) = "ｶﾙﾏｲ" : aryBankList(131) = "軽米"
+        aryBankList(132) = "053" : aryBankList(133) = "ﾇﾏｸﾅｲ" : aryBankList(134) = "沼宮内"
+        aryBankList(135) = "054" : aryBankList(136) = "ｼｽﾞｸｲｼ" : aryBankList(137) = "雫石"
+        aryBankList(138) = "055" : aryBankList(139) = "ｸｽﾞﾏｷ" : aryBankList(140) = "葛巻"
+        aryBankList(141) = "056" : aryBankList(142) = "ﾀｲﾗﾀﾞﾃ" : aryBankList(143) = "平舘"
+        aryBankList(144) = "057" : aryBankList(145) = "ｺｳﾏ" : aryBankList(146) = "好摩"
+        aryBankList(147) = "058" : aryBankList(148) = "ｱｼﾛ" : aryBankList(149) = "安代"
+        aryBankList(150) = "059" : aryBankList(151) = "ﾊﾁﾉﾍ" : aryBankList(152) = "八戸"
+        aryBankList(153) = "060" : aryBankList(154) = "ﾐﾅﾄ" : aryBankList(155) = "湊"
+        aryBankList(156) = "061" : aryBankList(157) = "ｹｾﾝﾇﾏ" : aryBankList(158) = "気仙沼"
+        aryBankList(159) = "062" : aryBankList(160) = "ｾﾝﾀﾞｲ" : aryBankList(161) = "仙台営業部"
+        aryBankList(162) = "063" : aryBankList(163) = "ﾄｳｷﾖｳ" : aryBankList(164) = "東京営業部"
+        aryBankList(165) = "065" : aryBankList(166) = "ｳｴﾀﾞ" : aryBankList(167) = "上田"
+        aryBankList(168) = "067" : aryBankList(169) = "ｲﾎﾞﾅｲ" : aryBankList(170) = "伊保内"
+        aryBankList(171) = "069" : aryBankList(172) = "ｱｵﾔﾏﾁﾖｳ" : aryBankList(173) = "青山町"
+        aryBankList(174) = "070" : aryBankList(175) = "ﾂｼﾀﾞ" : aryBankList(176) = "津志田"
+        aryBankList(177) = "071" : aryBankList(178) = "ｱｷﾀ" : aryBankList(179) = "秋田"
+        aryBankList(180) = "072" : aryBankList(181) = "ﾈｼﾞﾖｳ" : aryBankList(182) = "根城"
+        aryBankList(183) = "073" : aryBankList(184) = "ｼｵｶﾞﾏ" : aryBankList(185) = "塩釜"
+        aryBankList(186) = "074" : aryBankList(187) = "ﾅｶﾞﾏﾁ" : aryBankList(188) = "長町"
+        aryBankList(189) = "075" : aryBankList(190) = "ﾐﾄﾞﾘｶﾞｵｶ" : aryBankList(191) = "緑が丘"
+        aryBankList(192) = "076" : aryBankList(193) = "ﾁﾔﾊﾞﾀｹ" : aryBankList(194) = "茶畑"
+        aryBankList(195) = "077" : aryBankList(196) = "ｲｼﾉﾏｷ" : aryBankList(197) = "石巻"
+        aryBankList(198) = "078" : aryBankList(199) = "ｱｵﾓﾘ" : aryBankList(200) = "青森"
+        aryBankList(201) = "079" : aryBankList(202) = "ﾔﾏｷﾞｼ" : aryBankList(203) = "山岸"
+        aryBankList(204) = "081" : aryBankList(205) = "ﾘﾕｳﾂｳｾﾝﾀ-" : aryBankList(206) = "流通センター"
+        aryBankList(207) = "082" : aryBankList(208) = "ﾏﾂｿﾞﾉ" : aryBankList(209) = "松園"
+        aryBankList(210) = "083" : aryBankList(211) = "ﾄﾅﾝ" : aryBankList(212) = "都南"
+        aryBankList(213) = "084" : aryBankList(214) = "ﾐﾔｷﾞﾉ" : aryBankList(215) = "宮城野"
+        aryBankList(216) = "085" : aryBankList(217) = "ﾓﾘｵｶｼﾔｸｼﾖ" : aryBankList(218) = "盛岡市役所出張所"
+        aryBankList(219) = "086" : aryBankList(220) = "ｷﾀｶﾐｴｷﾏｴ" : aryBankList(221) = "北上駅前"
+        aryBankList(222) = "087" : aryBankList(223) = "ﾐﾀｹ" : aryBankList(224) = "みたけ"
+        aryBankList(225) = "088" : aryBankList(226) = "ﾃﾝｼﾖｳｼﾞ" : aryBankList(227) = "天昌寺"
+        aryBankList(228) = "092" : aryBankList(229) = "ｲﾁﾉｾｷﾆｼ" : aryBankList(230) = "一関西"
+        aryBankList(231) = "094" : aryBankList(232) = "ﾐﾅﾐｾﾝﾎﾞｸ" : aryBankList(233) = "南仙北"
+        aryBankList(234) = "095" : aryBankList(235) = "ﾊﾗﾅｶ" : aryBankList(236) = "原中"
+        aryBankList(237) = "096" : aryBankList(238) = "ｴﾂﾞﾘｺ" : aryBankList(239) = "江釣子"
+        aryBankList(240) = "099" : aryBankList(241) = "ｷﾀｶﾐﾋｶﾞｼ" : aryBankList(242) = "北上東"
+        aryBankList(243) = "100" : aryBankList(244) = "ﾅｶﾉﾊｼ" : aryBankList(245) = "中ノ橋"
+        ' "104" here is a different branch from "104" in the 0122 list. Codes only mean something
+        ' together with the bank code in slot 0.
+        aryBankList(246) = "104" : aryBankList(247) = "ﾀｶﾏﾂ" : aryBankList(248) = "高松"
+        aryBankList(249) = "105" : aryBankList(250) = "ｽｺﾞ" : aryBankList(251) = "巣子"
+        aryBankList(252) = "107" : aryBankList(253) = "ﾓﾄﾐﾔ" : aryBankList(254) = "本宮"
+        aryBankList(255) = "108" : aryBankList(256) = "ｼﾞﾖｳｾｲ" : aryBankList(257) = "城西"
+        aryBankList(258) = "109" : aryBankList(259) = "ﾄｷﾜﾀﾞｲ" : aryBankList(260) = "常盤台"
+        aryBankList(261) = "110" : aryBankList(262) = "ﾀﾓﾉｷ" : aryBankList(263) = "田面木"
+        aryBankList(264) = "112" : aryBankList(265) = "ﾂｷｶﾞｵｶ" : aryBankList(266) = "月が丘"
+        aryBankList(267) = "113" : aryBankList(268) = "ﾃｼﾛﾓﾘ" : aryBankList(269) = "手代森"
+        aryBankList(270) = "115" : aryBankList(271) = "ｶｶﾞﾉ" : aryBankList(272) = "加賀野"
+        aryBankList(273) = "116" : aryBankList(274) = "ﾊﾅｲｽﾞﾐ" : aryBankList(275) = "花泉"
+        aryBankList(276) = "117" : aryBankList(277) = "ﾊﾅﾏｷｷﾀ" : aryBankList(278) = "花巻北"
+        aryBankList(279) = "118" : aryBankList(280) = "ﾀｷｻﾞﾜ" : aryBankList(281) = "滝沢"
+        aryBankList(282) = "119" : aryBankList(283) = "ﾔﾊﾊﾞ" : aryBankList(284) = "矢巾"
+        aryBankList(285) = "120" : aryBankList(286) = "ﾋﾗｲｽﾞﾐ" : aryBankList(287) = "平泉"
+        aryBankList(288) = "121" : aryBankList(289) = "ﾋﾀｶ" : aryBankList(290) = "日高"
+        aryBankList(291) = "122" : aryBankList(292) = "ｸｼﾞ" : aryBankList(293) = "久慈"
+        aryBankList(294) = "130" : aryBankList(295) = "ｻﾝﾉｾｷ" : aryBankList(296) = "三関"
+        aryBankList(297) = "131" : aryBankList(298) = "ﾊﾅﾏｷﾆｼ" : aryBankList(299) = "花巻西"
+        aryBankList(300) = "132" : aryBankList(301) = "ﾊﾁﾉﾍｴｷﾏｴ" : aryBankList(302) = "八戸駅前"
+        aryBankList(303) = "134" : aryBankList(304) = "ｲｵﾝﾓﾘｵｶ" : aryBankList(305) = "イオン盛岡"
+        aryBankList(306) = "136" : aryBankList(307) = "ｱﾃﾙｲ" : aryBankList(308) = "あてるい"
+        aryBankList(309) = "137" : aryBankList(310) = "ｲｽﾞﾐﾁﾕｳｵｳ" : aryBankList(311) = "泉中央"
+        aryBankList(312) = "138" : aryBankList(313) = "ｼﾞﾕｳｻﾝﾆﾁﾏﾁ" : aryBankList(314) = "十三日町"
+        aryBankList(315) = "139" : aryBankList(316) = "ｲ-ﾊﾄ-ｳﾞ" : aryBankList(317) = "イーハトーヴ"
+        aryBankList(318) = "140" : aryBankList(319) = "ﾐﾀｿﾞﾉ" : aryBankList(320) = "美田園"
+        aryBankList(321) = "141" : aryBankList(322) = "ｵｵｻｷ" : aryBankList(323) = "大崎"
+        ' Codes in the 800s sit after the numbered branches and stand for ATM networks and a
+        ' transfer-only entry, as their names say. The kanji names use full-width ＡＴＭ.
+        aryBankList(324) = "825" : aryBankList(325) = "ｲ-ﾈﾂﾄｴｲﾃｲｴﾑ" : aryBankList(326) = "イーネットＡＴＭ"
+        aryBankList(327) = "826" : aryBankList(328) = "ﾛ-ｿﾝｴｲﾃｲｴﾑ" : aryBankList(329) = "ローソンＡＴＭ"
+        ' Final triple: 330 = 3 × 110, last slot 332 = 333 − 1.
+        aryBankList(330) = "827" : aryBankList(331) = "ﾌﾘｺﾐｾﾝﾖｳ" : aryBankList(332) = "振込専用"
+        Return bankSub(i支店コード, aryBankList)
+    End Function
+
+    ''' <summary>
+    ''' Same layout and lookup as the other two lists, for bank 0124. Triple 0 is the bank, and
+    ''' branches follow from index 3.
+    ''' </summary>
+    Private Function bankListProc0124(ByVal i支店コード As String) As String
+        ' 57 branches plus the header give 58 triples, so 3 × 58 = 174 slots, with the last at
+        ' 173.
+        Dim aryBankList(0 To 174 - 1) As String
+        aryBankList(0) = "0124" : aryBankList(1) = "ﾄｳﾎｸ" : aryBankList(2) = "東北"
+        ' This bank numbers branches in blocks (1xx, 2xx, 3xx, 4xx, 5xx, 601). Gaps inside a block
+        ' are not filled, so a code outside the list is simply absent from it.
+        aryBankList(3) = "101" : aryBankList(4) = "ﾎﾝﾃﾝ" : aryBankList(5) = "本店営業部"
+        aryBankList(6) = "102" : aryBankList(7) = "ﾐﾅﾐｵｵﾄﾞｵﾘ" : aryBankList(8) = "南大通"
+        aryBankList(9) = "103" : aryBankList(10) = "ｵｵﾄﾞｵﾘ" : aryBankList(11) = "大通"
+        aryBankList(12) = "104" : aryBankList(13) = "ﾕｳｶﾞｵｾﾞ" : aryBankList(14) = "夕顔瀬"
+        aryBankList(15) = "105" : aryBankList(16) = "ｼﾜ" : aryBankList(17) = "紫波"
+        aryBankList(18) = "106" : aryBankList(19) = "ｱｵﾔﾏ" : aryBankList(20) = "青山"
+        aryBankList(21) = "107" : aryBankList(22) = "ﾄﾅﾝ" : aryBankList(23) = "都南"
+        aryBankList(24) = "108" : aryBankList(25) = "ﾓﾄﾐﾔ" : aryBankList(26) = "本宮"
+        aryBankList(27) = "109" : aryBankList(28) = "ﾘﾕｳﾂｳｾﾝﾀ-" : aryBankList(29) = "流通センター"
+        aryBankList(30) = "110" : aryBankList(31) = "ｵｵﾀ" : aryBankList(32) = "太田"
+        ' The kana name omits 出張所 even though the kanji name includes it, as with 117 below.
+        aryBankList(33) = "111" : aryBankList(34) = "ﾀｶﾏﾂ" : aryBankList(35) = "高松出張所"
+        aryBankList(36) = "112" : aryBankList(37) = "ｸﾛｲｼﾉ" : aryBankList(38) = "黒石野"
+        aryBankList(39) = "113" : aryBankList(40) = "ﾀｷｻﾞﾜ" : aryBankList(41) = "滝沢"
+        aryBankList(42) = "114" : aryBankList(43) = "ﾐﾀｹ" : aryBankList(44) = "みたけ"
+        aryBankList(45) = "115" : aryBankList(46) = "ｵｵﾀﾞﾃﾁﾖｳ" : aryBankList(47) = "大館町"
+        aryBankList(48) = "116" : aryBankList(49) = "ﾓﾘｵｶｴｷﾏｴ" : aryBankList(50) = "盛岡駅前"
+        aryBankList(51) = "117" : aryBankList(52) = "ﾔﾏｷﾞｼ" : aryBankList(53) = "山岸出張所"
+        aryBankList(54) = "118" : aryBankList(55) = "ﾐﾙﾏｴ" : aryBankList(56) = "見前"
+        aryBankList(57) = "119" : aryBankList(58) = "ﾂｷｶﾞｵｶ" : aryBankList(59) = "月が丘"
+        aryBankList(60) = "120" : aryBankList(61) = "ﾏﾂｿﾞﾉ" : aryBankList(62) = "松園"
+        aryBankList(63) = "121" : aryBankList(64) = "ﾔﾊﾊﾞ" : aryBankList(65) = "矢巾"
+        aryBankList(66) = "122" : aryBankList(67) = "ｾｲﾅﾝﾌﾟﾗｻﾞ" : aryBankList(68) = "盛南プラザ"
+        aryBankList(69) = "180" : aryBankList(70) = "ｱｻｷﾞｼ" : aryBankList(71) = "浅岸"
+        aryBankList(72) = "181" : aryBankList(73) = "ﾁﾔﾊﾞﾀｹ" : aryBankList(74) = "茶畑"
+        aryBankList(75) = "201" : aryBankList(76) = "ﾊﾅﾏｷ" : aryBankList(77) = "花巻"
+        aryBankList(78) = "202" : aryBankList(79) = "ﾄｵﾉ" : aryBankList(80) = "遠野"
+        aryBankList(81) = "203" : aryBankList(82) = "ｷﾀｶﾐ" : aryBankList(83) = "北上"
+        aryBankList(84) = "204" : aryBankList(85) = "ﾐｽﾞｻﾜ" : aryBankList(86) = "水沢"
+        aryBankList(87) = "205" : aryBankList(88) = "ｴｻｼ" : aryBankList(89) = "江刺"
+        aryBankList(90) = "206" : aryBankList(91) = "ｲﾁﾉｾｷ" : aryBankList(92) = "一関"
+        aryBankList(93) = "207" : aryBankList(94) = "ｷﾀﾊﾅﾏｷ" : aryBankList(95) = "北花巻"
+        aryBankList(96) = "208" : aryBankList(97) = "ﾔﾏﾉﾒ" : aryBankList(98) = "山目"
+        aryBankList(99) = "209" : aryBankList(100) = "ﾐﾅﾐﾐｽﾞｻﾜ" : aryBankList(101) = "南水沢"
+        aryBankList(102) = "211" : aryBankList(103) = "ﾋﾗｲｽﾞﾐ" : aryBankList(104) = "平泉"
+        aryBankList(105) = "212" : aryBankList(106) = "ﾄｷﾜﾀﾞｲ" : aryBankList(107) = "ときわ台"
+        aryBankList(108) = "213" : aryBankList(109) = "ﾊﾗﾅｶ" : aryBankList(110) = "原中"
+        aryBankList(111) = "214" : aryBankList(112) = "ﾆｼﾊﾅﾏｷ" : aryBankList(113) = "西花巻"
+        aryBankList(114) = "301" : aryBankList(115) = "ｾﾝﾏﾔ" : aryBankList(116) = "千厩"
+        aryBankList(117) = "302" : aryBankList(118) = "ﾀｶﾀﾞ" : aryBankList(119) = "高田"
+        aryBankList(120) = "303" : aryBankList(121) = "ｵｵﾌﾅﾄ" : aryBankList(122) = "大船渡"
+        aryBankList(123) = "304" : aryBankList(124) = "ｶﾏｲｼ" : aryBankList(125) = "釜石"
+        aryBankList(126) = "305" : aryBankList(127) = "ﾐﾔｺ" : aryBankList(128) = "宮古"
+        aryBankList(129) = "306" : aryBankList(130) = "ﾐﾔﾏﾁ" : aryBankList(131) = "宮町"
+        aryBankList(132) = "401" : aryBankList(133) = "ｸｼﾞ" : aryBankList(134) = "久慈"
+        aryBankList(135) = "402" : aryBankList(136) = "ﾆﾉﾍ" : aryBankList(137) = "二戸"
+        aryBankList(138) = "403" : aryBankList(139) = "ｲﾁﾉﾍ" : aryBankList(140) = "一戸"
+        aryBankList(141) = "404" : aryBankList(142) = "ﾇﾏｸﾅｲ" : aryBankList(143) = "沼宮内"
+        aryBankList(144) = "405" : aryBankList(145) = "ﾀﾈｲﾁ" : aryBankList(146) = "種市"
+        aryBankList(147) = "501" : aryBankList(148) = "ﾊﾁﾉﾍ" : aryBankList(149) = "八戸"
+        aryBankList(150) = "502" : aryBankList(151) = "ﾐﾅﾄ" : aryBankList(152) = "湊"
+        aryBankList(153) = "503" : aryBankList(154) = "ｶﾂﾞﾉ" : aryBankList(155) = "鹿角"
+        aryBankList(156) = "505" : aryBankList(157) = "ｾﾝﾀﾞｲ" : aryBankList(158) = "仙台"
+        aryBankList(159) = "506" : aryBankList(160) = "ｲｼﾉﾏｷ" : aryBankList(161) = "石巻"
+        aryBankList(162) = "509" : aryBankList(163) = "ﾐﾅﾐｹｾﾝﾇﾏ" : aryBankList(164) = "南気仙沼"
+        aryBankList(165) = "510" : aryBankList(166) = "ﾌﾙｶﾜ" : aryBankList(167) = "古川"
+        aryBankList(168) = "511" : aryBankList(169) = "ﾐﾅﾐﾌﾙｶﾜ" : aryBankList(170) = "南古川"
+        ' Last triple: 171 = 3 × 57, filling slots 171 to 173.
+        aryBankList(171) = "601" : aryBankList(172) = "ﾄｳｷﾖｳ" : aryBankList(173) = "東京"
+        Return bankSub(i支店コード, aryBankList)
+    End Function
+
+End Class

@@ -1,0 +1,93 @@
+Partial Public Class rpt訪問看護療養費明細書H26
+    Inherits DataDynamics.ActiveReports.ActiveReport
+
+#Region " ActiveReports デザイナで生成されたコード "
+
+    Private WithEvents Label1 As DataDynamics.ActiveReports.Label
+	Private WithEvents Label2 As DataDynamics.ActiveReports.Label
+	Private WithEvents Label3 As DataDynamics.ActiveReports.Label
+	Private WithEvents Label7 As DataDynamics.ActiveReports.Label
+	Private WithEvents Label8 As DataDynamics.ActiveReports.Label
+	Private WithEvents Label14 As DataDynamics.ActiveReports.Label
+	Private WithEvents Label15 As DataDynamics.ActiveReports.Label
+	Private WithEvents Line3 As DataDynamics.ActiveReports.Line
+	Private WithEvents lbl請求対象年月 As DataDynamics.ActiveReports.Label
+	Private WithEvents Line4 As DataDynamics.ActiveReports.Line
+	Private WithEvents Label23 As DataDynamics.ActiveReports.Label
+	Private WithEvents Label24 As DataDynamics.ActiveReports.Label
+	Private WithEvents Label25 As DataDynamics.ActiveReports.Label
+	Private WithEvents txt被保険者証_記号番号 As DataDynamics.ActiveReports.TextBox
+	Private WithEvents txt訪問看護ステーションの住所及び名称 As DataDynamics.ActiveReports.TextBox
+	Private WithEvents Label6 As DataDynamics.ActiveReports.Label
+	Private WithEvents Label9 As DataDynamics.ActiveReports.Label
+	Private WithEvents Label10 As DataDynamics.ActiveReports.Label
+	Private WithEvents Label11 As DataDynamics.ActiveReports.Label
+	Private WithEvents txt都道府県番号 As DataDynamics.ActiveReports.TextBox
+	Private WithEvents txtステーションコード As DataDynamics.ActiveReports.TextBox
+	Private WithEvents txt氏名 As DataDynamics.ActiveReports.TextBox
+	Private WithEvents Label13 As DataDynamics.ActiveReports.Label
+	Private WithEvents Label18 As DataDynamics.ActiveReports.Label
+	Private WithEvents Label19 As DataDynamics.ActiveReports.Label
+	Private WithEvents Label26 As DataDynamics.ActiveReports.Label
+	Private WithEvents Label27 As DataDynamics.ActiveReports.Label
+	Private WithEvents Label28 As DataDynamics.ActiveReports.Label
+	Private WithEvents Label29 As DataDynamics.ActiveReports.Label
+	Private WithEvents Label30 As DataDynamics.ActiveReports.Label
+	Private WithEvents Label32 As DataDynamics.ActiveReports.Label
+	Private WithEvents txt生年月日 As DataDynamics.ActiveReports.TextBox
+	Private WithEvents Label33 As DataDynamics.ActiveReports.Label
+	Private WithEvents TextBox19 As DataDynamics.ActiveReports.TextBox
+	Private WithEvents Label34 As DataDynamics.ActiveReports.Label
+	Private WithEvents Label35 As DataDynamics.ActiveReports.Label
+	Private WithEvents Label37 As DataDynamics.ActiveReports.Label
+	Private WithEvents Label38 As DataDynamics.ActiveReports.Label
+	Private WithEvents Label39 As DataDynamics.ActiveReports.Label
+	Private WithEvents Label40 As DataDynamics.ActiveReports.Label
+	Private WithEvents Shape31 As DataDynamics.ActiveReports.Shape
+	Private WithEvents txt公費負担者番号_1 As DataDynamics.ActiveReports.TextBox
+	Private WithEvents txt公費負担者番号_2 As DataDynamics.ActiveReports.TextBox
+	Private WithEvents Label16 As DataDynamics.ActiveReports.Label
+	Private WithEvents txt公費負担医療受給者番号_2 As DataDynamics.ActiveReports.TextBox
+	Private WithEvents txt公費負担医療受給者番号_1 As DataDynamics.ActiveReports.TextBox
+	Private WithEvents TextBox27 As DataDynamics.ActiveReports.TextBox
+	Private WithEvents Label41 As DataDynamics.ActiveReports.Label
+    Private WithEvents Line1 As DataDynamics.ActiveReports.Line
+    Private WithEvents Line2 As DataDynamics.ActiveReports.Line
+    Private WithEvents Line5 As DataDynamics.ActiveReports.Line
+    Private WithEvents Line6 As DataDynamics.ActiveReports.Line
+    Private WithEvents Line7 As DataDynamics.ActiveReports.Line
+    Private WithEvents Line8 As DataDynamics.ActiveReports.Line
+    Private WithEvents Line9 As DataDynamics.ActiveReports.Line
+    Private WithEvents Line10 As DataDynamics.ActiveReports.Line
+    Private WithEvents Line11 As DataDynamics.ActiveReports.Line
+    Private WithEvents txt保険_種類 As DataDynamics.ActiveReports.TextBox
+    Private WithEvents Line12 As DataDynamics.ActiveReports.Line
+    Private WithEvents Line13 As DataDynamics.ActiveReports.Line
+    Private WithEvents txt保険_単独併用 As DataDynamics.ActiveReports.TextBox
+    Private WithEvents txt保険_本人家族 As DataDynamics.ActiveReports.TextBox
+    Private WithEvents Line15 As DataDynamics.ActiveReports.Line
+    Private WithEvents Line17 As DataDynamics.ActiveReports.Line
+    Private WithEvents Line18 As DataDynamics.ActiveReports.Line
+    Private WithEvents Line19 As DataDynamics.ActiveReports.Line
+    Private WithEvents Line20 As DataDynamics.ActiveReports.Line
+    Private WithEvents Line21 As DataDynamics.ActiveReports.Line
+    Private WithEvents Line22 As DataDynamics.ActiveReports.Line
+    Private WithEvents Line23 As DataDynamics.ActiveReports.Line
+    Private WithEvents Line24 As DataDynamics.ActiveReports.Line
+    Private WithEvents Line25 As DataDynamics.ActiveReports.Line
+    Private WithEvents Shape1 As DataDynamics.ActiveReports.Shape
+    Private WithEvents Line26 As DataDynamics.ActiveReports.Line
+    Private WithEvents txt保険者番号 As DataDynamics.ActiveReports.TextBox
+    Private WithEvents Line28 As DataDynamics.ActiveReports.Line
+    Private WithEvents Line29 As DataDynamics.ActiveReports.Line
+    Private WithEvents Line27 As DataDynamics.ActiveReports.Line
+    Private WithEvents Line30 As DataDynamics.ActiveReports.Line
+    Private WithEvents Line31 As DataDynamics.ActiveReports.Line
+    Private WithEvents Line32 As DataDynamics.ActiveReports.Line
+    Private WithEvents txt訪問した住所 As DataDynamics.ActiveReports.TextBox
+    Private WithEvents Line33 As DataDynamics.ActiveReports.Line
+    Private WithEvents Line34 As DataDynamics.ActiveReports.Line
+    Private WithEvents Line35 As DataDynamics.ActiveReports.Line
+#End Region
+
+End Class

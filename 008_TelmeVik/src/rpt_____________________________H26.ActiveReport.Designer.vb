@@ -1,0 +1,14 @@
+Partial Public Class rptサービス計画_提供サービス計画書_福祉用具_モニタリング_H26
+    Inherits FcReports.レポート_base
+
+    'ActiveReport はコンポーネント クラスをオーバーライドします。 デザイナー サーフェスからのコンポーネントのクリーン アップをチェックするため、dispose をオーバーライドします。
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    Private WithEvents PageHeader As DataDynamics.ActiveReports.PageHeader
+    Private WithEvents Detail As DataDynamics.ActiveReports.Detail
+    Private WithEvents PageFooter As DataDynamics.ActiveReports.PageFooter
+End Class
