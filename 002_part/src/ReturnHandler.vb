@@ -285,7 +285,11 @@ Public Class ReturnHandler
         End Using
     End Sub
     Public Sub 結合ファイル名の和暦決定()
-
+        ' The merged file is named after the earliest month in era year and month: 201203 gives 2403.
+        Dim ja As New System.Globalization.CultureInfo("ja-JP")
+        ja.DateTimeFormat.Calendar = New System.Globalization.JapaneseCalendar()
+        Dim 最古月 As String = 何月分.Min()
+        Wareki = New DateTime(CInt(Left(最古月, 4)), CInt(Mid(最古月, 5, 2)), 1).ToString("yyMM", ja)
     End Sub
     Public Sub GetHolder()
         Dim i_ As Integer = 0
