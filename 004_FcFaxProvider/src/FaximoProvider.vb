@@ -34,12 +34,12 @@ Public Class FaximoProvider
     ''' <remarks></remarks>
     Public Shared Function TestInternetAccesible(Optional ByVal showMessageOnNG As Boolean = False) As Boolean
         Dim lpdwFlags As Integer
-        Dim result As Boolean = InternetGetConnectedState(lpdwFlags, 0)
+        Dim result As Boolean = System.Net.NetworkInformation.NetworkInterface.GetIsNetworkAvailable()
 
         ' 接続されていれば結果をreturn
         If result Then Return True
 
-        Dim url = "http://www.google.com"
+        Dim url = New Uri(My.Settings.FcFaxProvider_faximoAPIFS_faximoAPIService).GetLeftPart(UriPartial.Authority)
         Dim req = DirectCast(System.Net.HttpWebRequest.Create(url), System.Net.HttpWebRequest)
 
         Try
@@ -364,7 +364,7 @@ Public Class FaximoProvider
 
         ' 呼び出し
         Dim client = CreateFaximoClient(_userId, _password)
-        Dim detailresponse = client.GetSendDetail(lsti)
+        Dim detailresponse = client.GetSendDetail(New faximoAPIFS.IdxList() {lsti})
 
         Dim result As New FaxGetSendDetailResult
 
