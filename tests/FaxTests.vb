@@ -1,0 +1,135 @@
+' 004: fax sending through FaximoProvider against the fax-service stand-in (stubs/FaxService) on a free loopback port.
+Public Class FaxServiceFixture
+    Implements IDisposable
+    Public ReadOnly DataDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "t004_" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly _proc As Process
+
+    Public Sub New()
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        l.Start()
+        Dim port = CType(l.LocalEndpoint, Net.IPEndPoint).Port
+        l.Stop()
+        Dim exe = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(FaxServiceFixture).Assembly.Location), "FaxService.exe")
+        _proc = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" {1} ""{2}""", exe, port, DataDir)) With {.UseShellExecute = False})
+        ' point 004's service URL setting at the stand-in
+        Dim settings = GetType(FcFaxProvider.FaximoProvider).Assembly.GetType("FcFaxProvider.My.MySettings")
+        Dim s = CType(settings.GetProperty("Default").GetValue(Nothing), Configuration.ApplicationSettingsBase)
+        s("FcFaxProvider_faximoAPIFS_faximoAPIService") = String.Format("http://127.0.0.1:{0}/faximoAPI", port)
+        For i = 1 To 100
+            Try
+                Using c As New Net.Sockets.TcpClient("127.0.0.1", port)
+                    Exit For
+                End Using
+            Catch ex As Net.Sockets.SocketException
+                Threading.Thread.Sleep(100)
+            End Try
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Not _proc.HasExited Then _proc.Kill()
+        _proc.WaitForExit()
+        IO.Directory.Delete(DataDir, True)
+    End Sub
+End Class
+
+Public Class FaxTests
+    Implements Xunit.IClassFixture(Of FaxServiceFixture)
+
+    Private ReadOnly _fx As FaxServiceFixture
+    Private ReadOnly _provider As New FcFaxProvider.FaximoProvider("user1", "secret")
+    Private ReadOnly _tag As String = Guid.NewGuid().ToString("N").Substring(0, 8)
+
+    Public Sub New(fx As FaxServiceFixture)
+        _fx = fx
+    End Sub
+
+    ' A PDF of blank A4 pages, as 008 hands its report pages to SendFax.
+    Private Function MakePdf(pages As Integer) As String
+        Dim path = IO.Path.Combine(_fx.DataDir, Guid.NewGuid().ToString("N") & ".pdf")
+        Dim objs As New List(Of String) From {"<</Type/Catalog/Pages 2 0 R>>",
+            String.Format("<</Type/Pages/Count {0}/Kids[{1}]>>", pages, String.Join(" ", Enumerable.Range(3, pages).Select(Function(n) n & " 0 R")))}
+        objs.AddRange(Enumerable.Repeat("<</Type/Page/Parent 2 0 R/MediaBox[0 0 595 842]>>", pages))
+        Dim pdf As New Text.StringBuilder("%PDF-1.4" & vbLf)
+        Dim offsets As New List(Of Integer)
+        For i = 0 To objs.Count - 1
+            offsets.Add(pdf.Length)
+            pdf.AppendFormat("{0} 0 obj{1}endobj" & vbLf, i + 1, objs(i))
+        Next
+        Dim xref = pdf.Length
+        pdf.AppendFormat("xref" & vbLf & "0 {0}" & vbLf & "0000000000 65535 f " & vbLf, objs.Count + 1)
+        offsets.ForEach(Sub(o) pdf.AppendFormat("{0:0000000000} 00000 n " & vbLf, o))
+        pdf.AppendFormat("trailer<</Size {0}/Root 1 0 R>>" & vbLf & "startxref" & vbLf & "{1}" & vbLf & "%%EOF", objs.Count + 1, xref)
+        IO.File.WriteAllText(path, pdf.ToString(), Text.Encoding.ASCII)
+        Return path
+    End Function
+
+    Private Function Send(subject As String, number As String, ParamArray pages As Integer()) As FcFaxProvider.FaxSendResult
+        Dim param As New FcFaxProvider.FaxSendParameter With {.FaxNumbers = {number}, .Subject = subject, .UserKey = "00010002", .RetryCount = 3}
+        For Each p In pages
+            param.AddFile(MakePdf(p), p)
+        Next
+        Return _provider.SendFax(param)
+    End Function
+
+    Private Function ListBy(param As FcFaxProvider.FaxGetSendListParameter) As FcFaxProvider.FaxSendItem()
+        Dim r = _provider.GetSendList(param)
+        Xunit.Assert.True(r.Success, String.Join(",", r.Erros.Values))
+        Return r.Items
+    End Function
+
+    <Xunit.Fact>
+    Public Sub SendFax_over_50_pages_goes_out_in_requests_of_at_most_50()
+        Dim r = Send(_tag & "|同|P", "03-1234-5678", 20, 20, 20)
+        Xunit.Assert.True(r.Success)
+        Xunit.Assert.Equal(2, r.SendKeys.Length)
+        Dim pages = r.SendKeys.Select(Function(k) ListBy(New FcFaxProvider.FaxGetSendListParameter With {.SendKey = k}).Single()).ToList()
+        Xunit.Assert.Equal({40, 20}, pages.Select(Function(i) i.PageCount))
+        Xunit.Assert.All(pages, Sub(i) Xunit.Assert.Equal("0312345678", i.FaxNumber))
+        Xunit.Assert.All(pages, Sub(i) Xunit.Assert.False(i.StatusIsError))
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub SendFax_refuses_a_file_over_50_pages()
+        Xunit.Assert.Throws(Of ArgumentException)(Function() Send(_tag, "0312345678", 51))
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub SendFax_reports_the_services_refusal_of_a_number_with_letters()
+        Dim r = Send(_tag, "03-ABCD", 1)
+        Xunit.Assert.False(r.Success)
+        Xunit.Assert.Equal("送信先FAX番号に数値項目以外が入力されています。", r.Erros("021003"))
+        Xunit.Assert.Empty(r.SendKeys)
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub GetSendList_filters_by_subject_pattern_number_and_period()
+        Send("A" & _tag & "|同|1", "0311112222", 1)
+        Send("A" & _tag & "|同|2", "0333334444", 2)
+        Send("B" & _tag & "|同|3", "0311112222", 1)
+        Dim bySubject = ListBy(New FcFaxProvider.FaxGetSendListParameter With {.SendDateTo = Date.Now, .Subject = "%A" & _tag & "|%"})
+        Xunit.Assert.Equal({"1", "2"}, bySubject.Select(Function(i) i.GetMetaInfo(Nothing, Nothing, "pk")("pk")).OrderBy(Function(s) s))
+        Dim byNumber = ListBy(New FcFaxProvider.FaxGetSendListParameter With {.SendDateFrom = Date.Now.AddMinutes(-5), .Subject = "%" & _tag & "%", .FaxNumber = "0311112222"})
+        Xunit.Assert.Equal({"1", "3"}, byNumber.Select(Function(i) i.Subject.Substring(i.Subject.Length - 1)).OrderBy(Function(s) s))
+        Dim before = ListBy(New FcFaxProvider.FaxGetSendListParameter With {.SendDateTo = Date.Now.AddHours(-1), .Subject = "%" & _tag & "%"})
+        Xunit.Assert.Empty(before)
+        Dim future = _provider.GetSendList(New FcFaxProvider.FaxGetSendListParameter With {.SendDateFrom = Date.Now.AddDays(1)})
+        Xunit.Assert.Equal("検索条件が不正です。（指定期間が不正です）", future.Erros("012002"))
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub Sent_fax_shows_its_image_and_is_resent_to_the_same_number()
+        Dim key = Send(_tag & "|同|R", "0355556666", 1).SendKeys.Single()
+        Dim detail = _provider.GetSendDetails(key, "1")
+        Xunit.Assert.True(detail.Success)
+        Using ms As New IO.MemoryStream(detail.Items.Single().GetFaxImage(RotateFlipType.Rotate180FlipNone)), img = Image.FromStream(ms)
+            Xunit.Assert.Equal(New Size(1728, 2292), img.Size)
+        End Using
+        Dim re = _provider.ReSendFax({New FcFaxProvider.FaxReSendParameter With {.SendKey = key}})
+        Xunit.Assert.True(re.Success)
+        Dim resent = ListBy(New FcFaxProvider.FaxGetSendListParameter With {.SendKey = re.SendKeys.Single()}).Single()
+        Xunit.Assert.True(resent.IsReSend)
+        Xunit.Assert.Equal("0355556666", resent.FaxNumber)
+        Xunit.Assert.Equal(_tag, resent.GetMetaInfo("id")("id"))
+    End Sub
+End Class
