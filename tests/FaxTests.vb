@@ -15,6 +15,8 @@ Public Class FaxServiceFixture
         Dim settings = GetType(FcFaxProvider.FaximoProvider).Assembly.GetType("FcFaxProvider.My.MySettings")
         Dim s = CType(settings.GetProperty("Default").GetValue(Nothing), Configuration.ApplicationSettingsBase)
         s("FcFaxProvider_faximoAPIFS_faximoAPIService") = String.Format("http://127.0.0.1:{0}/faximoAPI", port)
+        s("FaxServerLogRootDir") = IO.Path.Combine(DataDir, "log")
+        FcFaxProvider.FaximoProvider.LogEnabled = True
         For i = 1 To 100
             Try
                 Using c As New Net.Sockets.TcpClient("127.0.0.1", port)
@@ -27,6 +29,7 @@ Public Class FaxServiceFixture
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        FcFaxProvider.FaximoProvider.LogEnabled = False
         If Not _proc.HasExited Then _proc.Kill()
         _proc.WaitForExit()
         IO.Directory.Delete(DataDir, True)
@@ -100,6 +103,8 @@ Public Class FaxTests
         Xunit.Assert.False(r.Success)
         Xunit.Assert.Equal("送信先FAX番号に数値項目以外が入力されています。", r.Erros("021003"))
         Xunit.Assert.Empty(r.SendKeys)
+        Dim log = IO.Directory.GetFiles(IO.Path.Combine(_fx.DataDir, "log"), "*.txt", IO.SearchOption.AllDirectories).Single()
+        Xunit.Assert.Contains("021003:送信先FAX番号に数値項目以外が入力されています。", New IO.StreamReader(New IO.FileStream(log, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)).ReadToEnd())
     End Sub
 
     <Xunit.Fact>

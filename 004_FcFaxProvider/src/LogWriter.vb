@@ -92,7 +92,7 @@ Public Class LogWriter
             sb.AppendLine(String.Format("    処理失敗: {0}件", item.Erros.Count))
             ' エラーリスト
             For Each e In item.Erros
-                sb.AppendLine(String.Format("        {0}:{1}   {2}", e.Key, FaximoClient.GetConnectionErrorDescription(CByte(CInt(e.Key))), e.Value))
+                sb.AppendLine(String.Format("        {0}:{1}   {2}", e.Key, FaximoClient.GetConnectionErrorDescription(e.Key), e.Value))
             Next
         End If
         Return sb.ToString()
