@@ -2421,7 +2421,7 @@ Module RunNew_タブボタン_タブシート
 
         '日常業務_ログインした職員は通所介護のユーザー？
         With mCashManager.Get職員情報(PropRes.LoginUserId)
-            If .Is通所 = True Then
+            If .Is通所系サービスを含むログインユーザ = True Then
                 Return True
             Else
                 Return False

@@ -215,13 +215,13 @@ Module Runサイドボタン
                             'サービス提供モードの施設系サービス用に、ページ制御を行う
                             If fc.Isサービス提供モード Then
                                 ' In サービス提供 mode these two sheets open on page 1 when the
-                                ' logged-in staff record's [True] item is True. Otherwise the page
-                                ' comes from the definition.
+                                ' logged-in staff member works in a day service (通所). Otherwise
+                                ' the page comes from the definition.
                                 If マイナーNo = en.タブシート_番号.実績管理_付帯サービス _
                                 OrElse マイナーNo = en.タブシート_番号.実績管理_加算と表示 Then
                                     Dim 登録情報 As cデータ_ログイン
                                     登録情報 = mCashManager.Get職員情報(PropRes.LoginUserId)
-                                    If 登録情報([True]) = True Then
+                                    If 登録情報.Is通所系サービスを含むログインユーザ(True) = True Then
                                         ページNo = 1
                                     End If
                                 End If
@@ -432,7 +432,7 @@ Module Runサイドボタン
         Dim 職員データ As cデータ_ログイン
         職員データ = mCashManager.Get職員情報(PropRes.LoginUserId)
 
-        If 職員データ([True]) = True Then
+        If 職員データ.Is通所系サービスを含むログインユーザ(True) = True Then
             l.Add(New cサイドボタン_定義( _
                                                         "通所日付別", "通所日付別", "通所日付別", "通所日付別設定画面" _
                                                         , en.タブボタン_番号.日常業務, en.タブシート_番号.日常業務_提供_通所介護日付別設定, 0, &HFF _

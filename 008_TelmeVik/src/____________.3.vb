@@ -17,7 +17,7 @@ Public Class cサービス計画_基本調査票
 
         End Get
     End Property
-    Public Overrides ReadOnly Property 画面_利用者パネル() As Fc.My利用者コントロール.My利用者パネル
+    Public Overrides ReadOnly Property 画面_利用者パネル() As My利用者パネル
         Get
             Return cサービス計画_基本調査票.クライアントForm.My利用者パネル1
         End Get

@@ -89,7 +89,7 @@ Public Class c印刷_日常業務_報告連絡管理
 
     End Sub
 
-    Protected Overrides ReadOnly Property Its印刷方向() As fcReport印刷.en.印刷_方向
+    Protected Overrides ReadOnly Property Its印刷方向() As en.印刷_方向
         Get
             Return en.印刷_方向.たて
         End Get

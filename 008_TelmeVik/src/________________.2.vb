@@ -339,7 +339,7 @@ t_key, fc.d日付関係.西暦YMD(mData.開始日), fc.d日付関係.西暦YMD(m
         End Get
     End Property
 
-    Public Overrides ReadOnly Property 画面_利用者パネル() As frmコントロール.My利用者パネル
+    Public Overrides ReadOnly Property 画面_利用者パネル() As My利用者パネル
         Get
             Return クライアントForm.My利用者パネル1
         End Get

@@ -97,19 +97,19 @@ Public Class cNew吹き出し_月間_22_短期老健
         End Get
     End Property
 
-    Public Overrides ReadOnly Property 画面_dateカレンダー As fc.MyCalendar
+    Public Overrides ReadOnly Property 画面_dateカレンダー As MyCalendar
         Get
             Return クライアントForm.dateカレンダー
         End Get
     End Property
 
-    Public Overrides ReadOnly Property 画面_text開始時間 As fc.myTime
+    Public Overrides ReadOnly Property 画面_text開始時間 As MyTime
         Get
             Return Nothing
         End Get
     End Property
 
-    Public Overrides ReadOnly Property 画面_text終了時間 As fc.myTime
+    Public Overrides ReadOnly Property 画面_text終了時間 As MyTime
         Get
             Return Nothing
         End Get
@@ -121,13 +121,13 @@ Public Class cNew吹き出し_月間_22_短期老健
         End Get
     End Property
 
-    Public Overrides ReadOnly Property 画面_lbl開始日 As fc.My3Dパネル
+    Public Overrides ReadOnly Property 画面_lbl開始日 As My3Dパネル
         Get
             Return クライアントForm.lbl期間_開始日
         End Get
     End Property
 
-    Public Overrides ReadOnly Property 画面_lbl終了日 As fc.My3Dパネル
+    Public Overrides ReadOnly Property 画面_lbl終了日 As My3Dパネル
         Get
             Return クライアントForm.lbl期間_終了日
         End Get

@@ -451,7 +451,7 @@ Public Class cV4_日常業務_外出外泊
     End Sub
 
 
-    Private Sub クライアントForm_カレンダー年月Changing(ByVal sender As Global.MyCalendar, ByRef isCancel As Boolean)
+    Private Sub クライアントForm_カレンダー年月Changing(ByVal sender As MyCalendar, ByRef isCancel As Boolean)
         クライアントForm_Change条件(Nothing, EventArgs.Empty)
     End Sub
 
@@ -576,15 +576,15 @@ Public Class cV4_日常業務_外出外泊
         oショート_空きベッド数 = ショート部屋リスト.Count
     End Sub
 
-    Private Sub クライアントForm_カレンダーpaint直前のリスト(ByVal sender As Global.MyButton, ByVal status As en.ボタン_表示状態, ByRef g3dList As Microsoft.VisualBasic.Collection)
+    Private Sub クライアントForm_カレンダーpaint直前のリスト(ByVal sender As MyButton, ByVal status As en.ボタン_表示状態, ByRef g3dList As Microsoft.VisualBasic.Collection)
 
     End Sub
 
-    Private Sub クライアントForm_カレンダーPainted(ByVal sender As Global.MyButton, ByVal g As System.Drawing.Graphics, ByVal status As en.ボタン_表示状態, ByVal dayValue As System.DateTime)
+    Private Sub クライアントForm_カレンダーPainted(ByVal sender As MyButton, ByVal g As System.Drawing.Graphics, ByVal status As en.ボタン_表示状態, ByVal dayValue As System.DateTime)
 
     End Sub
 
-    Private Sub クライアントForm_カレンダーClick(ByVal sender As Global.MyCalendar, ByVal clickDate As Date, ByVal dayList() As Boolean)
+    Private Sub クライアントForm_カレンダーClick(ByVal sender As MyCalendar, ByVal clickDate As Date, ByVal dayList() As Boolean)
 
     End Sub
 

@@ -181,7 +181,7 @@ Public Class cV4_データ_様式_共通
             ' parsing.
             If "" = w伝送行 Then Continue For
 
-            w行フィールド_リスト = TelmeVik.cCsvFile.MakeCsvToDBFieldList(w伝送行, False)
+            w行フィールド_リスト = cCsvFile.MakeCsvToDBFieldList(w伝送行, False)
 
             ' Column 0 is the record kind. Only kind 2 rows are examined.
             Select Case w行フィールド_リスト(0)    ' CSV区分( "2"のみ処理 )
@@ -244,7 +244,7 @@ Public Class cV4_データ_様式_共通
         For Each w伝送行 In i伝送データ行List
             If "" = w伝送行 Then Continue For
 
-            w行フィールド_リスト = TelmeVik.cCsvFile.MakeCsvToDBFieldList(w伝送行, False)
+            w行フィールド_リスト = cCsvFile.MakeCsvToDBFieldList(w伝送行, False)
 
             Select Case w行フィールド_リスト(0)    ' CSV区分( "2"のみ処理 )
                 Case "0"
@@ -359,7 +359,7 @@ Public Class cV4_データ_様式_共通
 
         For Each w伝送行 In i伝送データ行List
             If "" = w伝送行 Then Continue For
-            w行フィールド_リスト = TelmeVik.cCsvFile.MakeCsvToDBFieldList(w伝送行, False)
+            w行フィールド_リスト = cCsvFile.MakeCsvToDBFieldList(w伝送行, False)
 
             Select Case w行フィールド_リスト(0)    ' CSV区分( "2"のみ処理 )
                 Case "0"
@@ -500,7 +500,7 @@ Public Class cV4_データ_様式_共通
 
         For Each w伝送行 In i伝送データ行List
             If "" = w伝送行 Then Continue For
-            w行フィールド_リスト = TelmeVik.cCsvFile.MakeCsvToDBFieldList(w伝送行, False)
+            w行フィールド_リスト = cCsvFile.MakeCsvToDBFieldList(w伝送行, False)
 
             Select Case w行フィールド_リスト(0)    ' CSV区分( "2"のみ処理 )
                 Case "0"

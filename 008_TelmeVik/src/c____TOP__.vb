@@ -283,7 +283,7 @@ Public Class c利用者_TOP画面
         Me.クライアントForm = Nothing
     End Sub
 
-    Public Overrides Function Getデータ_基本() As FcCommon.cデータ_基本
+    Public Overrides Function Getデータ_基本() As cデータ_基本
         ' This screen has no data object of its own.
         Return Nothing
     End Function
@@ -526,7 +526,7 @@ Public Class c利用者_TOP画面
         '何もしない。
     End Sub
 
-    Public Overrides Function 選択タブとカテゴリ別_共通リスト表示() As FcCommon.Variables.XXリスト表示
+    Public Overrides Function 選択タブとカテゴリ別_共通リスト表示() As en.XXリスト表示
         ' This tab shows no category list, which is why the list handlers below do nothing.
         Return en.XXリスト表示.リスト表示なし
     End Function

@@ -138,7 +138,7 @@ Public Class cサービス計画_TOP画面
     End Sub
 #End Region
 #Region "Get関連"
-    Public Overrides Function Getデータ_基本() As fc.cデータ_基本
+    Public Overrides Function Getデータ_基本() As cデータ_基本
         ' This screen edits no record, so it has no data object.
         Return Nothing
     End Function

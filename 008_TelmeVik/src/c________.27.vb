@@ -217,7 +217,7 @@ Public Class c登録_保険者画面
             ' record.
             ReDim mViewList(-1)
 
-            Dim lst As g1.MyGradSelectList
+            Dim lst As MyGradSelectList
             lst = .lst利用者一覧
             Call lst.ListClear()
             Call lst.Refresh()

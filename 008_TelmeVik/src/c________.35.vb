@@ -22,12 +22,12 @@ Public Class cタブシート_定義
                  ByVal text As String, _
                  Optional ByVal is一覧タブ As Boolean = False, _
                  Optional ByVal pageNo As Integer = 0, _
-                 Optional ByVal iTOP画面_Image_機能説明 As Image = Nothing)
+                 Optional ByVal TOP画面_Image_機能説明 As Image = Nothing)
     Me.MinorNo = minorNo
     Me.PageNo = pageNo
     Me.Text = text
     Me.Is一覧タブ = is一覧タブ
-    Me.TOP画面_Image_機能説明 = iTOP画面_Image_機能説明
+    Me.TOP画面_Image_機能説明 = TOP画面_Image_機能説明
 
   End Sub
 

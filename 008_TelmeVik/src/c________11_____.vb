@@ -746,7 +746,7 @@ Labe_sort:
             End With
         End Sub
 
-        Public Overrides Sub クライアントForm_事業所選択後のデフォルト値を設定(ByRef jjV2 As TelmeVik.cCashJigyosyo)
+        Public Overrides Sub クライアントForm_事業所選択後のデフォルト値を設定(ByRef jjV2 As cCashJigyosyo)
             Me.s_set事業所情報デフォルト値(jjV2.PK_サービス事業者)
 
             Dim sd As c月間スケジュール11_訪問介護

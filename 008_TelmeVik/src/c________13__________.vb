@@ -252,7 +252,7 @@ Public Class c吹き出し_月間_13_訪問看護_定期巡回
         End Get
     End Property
 
-    Public Overrides Function Createサービス種類別スケジュール(ByVal サービス開始日時 As Date, ByVal サービス終了日時 As Date, ByVal jjV2 As FcCache.cCashJigyosyo) As c請求_基本
+    Public Overrides Function Createサービス種類別スケジュール(ByVal サービス開始日時 As Date, ByVal サービス終了日時 As Date, ByVal jjV2 As cCashJigyosyo) As c請求_基本
 
         '請求月単位情報はここで作らなくても、フォームクローズでできるか？
         Dim ss = DirectCast((mData.介護保険情報_スケジュールデータ), c介護保険_13訪問看護_定期巡回)
@@ -337,7 +337,7 @@ Public Class c吹き出し_月間_13_訪問看護_定期巡回
 
     End Sub
 
-    Public Overrides Function 事業所情報_プロパティ_確認(ByRef iキャッシュ_データ As FcCache.cCashJigyosyo, ByRef errItems As List(Of String)) As Boolean
+    Public Overrides Function 事業所情報_プロパティ_確認(ByRef iキャッシュ_データ As cCashJigyosyo, ByRef errItems As List(Of String)) As Boolean
 
         _Assert(iキャッシュ_データ Is Nothing = False, "プロパティ確認：事業所情報がNothing")
 
@@ -812,7 +812,7 @@ Public Class c吹き出し_月間_13_訪問看護_定期巡回
 
     End Sub
 
-    Public Overrides Sub クライアントForm_事業所選択後のデフォルト値を設定(ByRef jjV2 As FcCache.cCashJigyosyo)
+    Public Overrides Sub クライアントForm_事業所選択後のデフォルト値を設定(ByRef jjV2 As cCashJigyosyo)
 
         Dim sc = DirectCast(mData.スケジュールデータ, c月間スケジュール13_訪問看護_定期巡回)
 
@@ -1021,7 +1021,7 @@ Public Class c吹き出し_月間_13_訪問看護_定期巡回
                                 If sc通常._p13看護系_緊急時訪問看護加算_月単位情報_FK_事業所 <> .FK_事業所 Then
 
                                     'すでに、別の事業所で選択済み
-                                    Dim jji As FcCache.cCashJigyosyo
+                                    Dim jji As cCashJigyosyo
                                     jji = mCashManager.Get_サービス事業所情報_PK_Key(sc通常._p13看護系_緊急時訪問看護加算_月単位情報_FK_事業所)
                                     MsgBox("緊急時訪問加算は、同一月内で１ヵ所しか指定できません。" & vbCr & "(指定済み事業所【" & jji.GetKobetuMeisyo(sc通常._intサービス種類) & "】)")
                                     chk.Checked = False
@@ -1052,7 +1052,7 @@ Public Class c吹き出し_月間_13_訪問看護_定期巡回
                                 If String.Empty <> sc通常._p13看護系_特別管理加算_月単位情報_FK_事業所 Then
                                     If sc通常._p13看護系_特別管理加算_月単位情報_FK_事業所 <> sc通常.dbFK_サービス事業所 Then
                                         'すでに、別の事業所で選択済み
-                                        Dim jji As FcCache.cCashJigyosyo
+                                        Dim jji As cCashJigyosyo
                                         jji = mCashManager.Get_サービス事業所情報_PK_Key(sc通常._p13看護系_特別管理加算_月単位情報_FK_事業所)
 
                                         MsgBox("特別管理加算は、同一月内で１ヵ所しか指定できません。" & vbCr & "(指定済み事業所【" & jji.GetKobetuMeisyo(sc通常._intサービス種類) & "】)")
@@ -1641,7 +1641,7 @@ NEX1:
     Public Overrides Sub カテゴリ別共通リスト_Clicking(ByRef isCancel As Boolean)
 
 
-        Dim CLicking事業所 As FcCache.cCashJigyosyo
+        Dim CLicking事業所 As cCashJigyosyo
 
         CLicking事業所 = mCashManager.Get_サービス事業所情報_PK_Key(m事業所リスト.GetClickingされようとしている事業所Key値())
 

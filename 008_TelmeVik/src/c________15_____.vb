@@ -534,7 +534,7 @@ Public Class c吹き出し_月間_15_通所介護
             End If
         End With
     End Sub
-    Public Overrides Sub クライアントForm_事業所選択後のデフォルト値を設定(ByRef jjV2 As TelmeVik.cCashJigyosyo)
+    Public Overrides Sub クライアントForm_事業所選択後のデフォルト値を設定(ByRef jjV2 As cCashJigyosyo)
 
         Dim pn As c月間スケジュール15_通所介護 = CType(mData.スケジュールデータ, c月間スケジュール15_通所介護)
         m施設区分_優先療養型通所介護_デフォルト値 = jjV2.詳細_通所介護_施設区分_優先_療養型通所介護

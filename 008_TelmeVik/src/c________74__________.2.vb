@@ -9,7 +9,7 @@ Public Class c月間スケジュール74_予防認知症通所介護
         ByVal iサービス種類_番号 As Integer, _
         ByVal isErrAssertなし As Boolean, _
         ByVal i更新キー As String, _
-        ByVal iCash事業所情報 As TelmeVik.cCashJigyosyo, _
+        ByVal iCash事業所情報 As cCashJigyosyo, _
         ByVal i公費リスト As System.Collections.Generic.List(Of c請求_公費情報), _
         ByVal i要介護度 As String, _
         ByVal i有無_日常生活上の世話 As String, _

@@ -265,7 +265,7 @@ Public Class c吹き出し_月間_74_予防認知症通所介護
         End Get
     End Property
 
-    Public Overrides Function Createサービス種類別スケジュール(ByVal サービス開始日時 As Date, ByVal サービス終了日時 As Date, ByVal jjV2 As TelmeVik.cCashJigyosyo) As c請求_基本
+    Public Overrides Function Createサービス種類別スケジュール(ByVal サービス開始日時 As Date, ByVal サービス終了日時 As Date, ByVal jjV2 As cCashJigyosyo) As c請求_基本
         Dim sc As c月間スケジュール74_予防認知症通所介護 = Nothing
         Dim スケジュールデータ As c月間スケジュール74_予防認知症通所介護 = mData.スケジュールデータ
         Dim 要介護度 As String
@@ -326,7 +326,7 @@ Public Class c吹き出し_月間_74_予防認知症通所介護
     ''' Flags each add-on that is checked while the provider's matching setting starts with "1". The
     ''' returned list is always a new one. The result is False if any item was added.
     ''' </summary>
-    Public Overrides Function 事業所情報_プロパティ_確認(ByRef iキャッシュ_データ As TelmeVik.cCashJigyosyo, ByRef errItems As System.Collections.Generic.List(Of String)) As Boolean
+    Public Overrides Function 事業所情報_プロパティ_確認(ByRef iキャッシュ_データ As cCashJigyosyo, ByRef errItems As System.Collections.Generic.List(Of String)) As Boolean
         fc._Assert(Not iキャッシュ_データ Is Nothing, "プロパティ確認：事業所情報がNothing")
         errItems = New List(Of String)
         事業所情報_プロパティ_確認 = True

@@ -9,7 +9,7 @@ Public Class c月間スケジュール75_予防小規模多機能
         ByVal iサービス種類_番号 As Integer, _
         ByVal isErrAssertなし As Boolean, _
         ByVal i更新キー As String, _
-        ByVal iCash事業所情報 As TelmeVik.cCashJigyosyo, _
+        ByVal iCash事業所情報 As cCashJigyosyo, _
         ByVal i公費リスト As System.Collections.Generic.List(Of c請求_公費情報), _
         ByVal i要介護度 As String, _
         ByVal iサービス開始_日時 As System.DateTime, _

@@ -56,7 +56,7 @@ Public Class c印刷_日常業務_FAX連絡票
 
     End Sub
 
-    Protected Overrides ReadOnly Property Its印刷方向() As fcReports.cPrinter.en.印刷_方向
+    Protected Overrides ReadOnly Property Its印刷方向() As en.印刷_方向
         Get
             Return en.印刷_方向.たて
         End Get

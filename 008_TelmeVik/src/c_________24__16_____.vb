@@ -97,7 +97,7 @@ Public Class c月間スケジュール16_通所リハ
                     ByVal iサービス種類_番号 As Integer, _
                     ByVal isErrAssertなし As Boolean, _
                     ByVal i更新キー As String, _
-                    ByVal iCash事業所情報 As TelmeVik.cCashJigyosyo, _
+                    ByVal iCash事業所情報 As cCashJigyosyo, _
                     ByVal i公費リスト As List(Of c請求_公費情報), _
                     ByVal iサービス開始_日時 As DateTime, _
                     ByVal iサービス終了_日時 As DateTime, _

@@ -391,8 +391,8 @@ Public Class c予防計画書_基本情報1
         End If
 
     End Sub
-    Private jjV2 As TelmeVik.FcCashManager.cCashJigyosyo
-    Private Houkatsu As TelmeVik.FcCashManager.cCashJigyosyo
+    Private jjV2 As cCashJigyosyo
+    Private Houkatsu As cCashJigyosyo
     Private cr As cCashRiyosya
     Private ch As cCashHokensyo
     Private Sub CreateInfo()

@@ -8,9 +8,9 @@ Public Class cデータ_ガイドラインN0603_認知精神
     ' ''' <summary>
     ' '''  関連データに対する複写内容をセットする　・・・新規作成時　あるいは　複写作成時　新規扱い データに引き渡すパラメータ
     ' ''' </summary>
-    Public Sub SetParamaterTo関連データAt新規作成時(ByVal ParentData As DB.cデータ_基本) Implements Iデータ_計画書系_新規_複写_関連データ有.SetParamaterTo関連データAt新規作成時
+    Public Sub SetParamaterTo関連データAt新規作成時(ByVal ParentData As cデータ_基本) Implements Iデータ_計画書系_新規_複写_関連データ有.SetParamaterTo関連データAt新規作成時
         ' DirectCast throws InvalidCastException when ParentData is not a cデータ_ガイドライン00_基準.
-        With DirectCast(ParentData, DB.cデータ_ガイドライン00_基準)
+        With DirectCast(ParentData, cデータ_ガイドライン00_基準)
             Me.FK_利用者 = .FK_利用者
             Me.氏名 = .氏名
             Me.登録seq番号 = .登録seq番号
@@ -36,19 +36,19 @@ Public Class cデータ_ガイドラインN0603_認知精神
     Public N4_16_幻視幻聴 As String, N4_17_暴言暴行 As String, N4_18_徘徊 As String, N4_19_火の始末 As String, N4_20_不潔行為 As String, N4_21_異食行動 As String
 
 
-    Public Overrides Sub Printガイドライン(ByRef pdList As List(Of 印刷.c印刷_Cell), ByVal printWidth As Short, ByVal grayColor As Color, ByVal arg基準データ As cデータ_ガイドライン00_基準, ByVal argデータ_認定調査 As cデータ_利用者情報_認定調査票)
+    Public Overrides Sub Printガイドライン(ByRef pdList As List(Of c印刷_Cell), ByVal printWidth As Short, ByVal grayColor As Color, ByVal arg基準データ As cデータ_ガイドライン00_基準, ByVal argデータ_認定調査 As cデータ_利用者情報_認定調査票)
 
         ' pdList is ByRef, so the caller's list is replaced with a new one, not appended to.
-        pdList = New List(Of 印刷.c印刷_Cell)
+        pdList = New List(Of c印刷_Cell)
 
         Dim 要介護認定項目欄() As mガイドライン_印刷.cPrint要介護認定項目欄
-        Dim wkCell As New 印刷.c印刷_Cell
-        Dim workCell As 印刷.c印刷_Cell
-        Dim tmpCell As 印刷.c印刷_Cell
+        Dim wkCell As New c印刷_Cell
+        Dim workCell As c印刷_Cell
+        Dim tmpCell As c印刷_Cell
         Dim sentense() As String = New String(0) {}
         Dim w高さ As Integer
 
-        wkCell = New 印刷.c印刷_Cell : pdList.Add(wkCell)
+        wkCell = New c印刷_Cell : pdList.Add(wkCell)
         With wkCell
             .FontName = "ＭＳ ゴシック"
             .Fontsize = 11

@@ -139,7 +139,7 @@ Public Class c提供サービス計画書_TOP
     End Sub
 #End Region
 #Region "Get関連"
-    Public Overrides Function Getデータ_基本() As fc.cデータ_基本
+    Public Overrides Function Getデータ_基本() As cデータ_基本
         ' This screen edits no record, so it has no data object.
         Return Nothing
     End Function

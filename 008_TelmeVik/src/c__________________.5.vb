@@ -283,7 +283,7 @@ Public Class cデータ_居宅療養管理指導計画書_薬学的管理指導�
         With Cell
             .Fontsize = 9
             ' A null creation date prints a blank date to fill in by hand.
-            If fc.mAdo.isNullDate(作成年月日) Then
+            If mAdo.isNullDate(作成年月日) Then
                 .Text1 = "作成年月日　　　年　　月　　日"
             Else
                 .Text1 = "作成年月日　" & fc.d日付関係.和暦YMD(作成年月日)
@@ -319,9 +319,9 @@ Public Class cデータ_居宅療養管理指導計画書_薬学的管理指導�
                 .Text1 = "生年月日"
                 .width = 200
             End With
-            Dim 利用者情報 As cCashRiyosya = fc.mCashManager.Get利用者情報(kd.FK_利用者)
+            Dim 利用者情報 As cCashRiyosya = mCashManager.Get利用者情報(kd.FK_利用者)
             Dim birth As String = "　　　年　月　日 （　）歳"
-            If Not fc.mAdo.isNullDate(利用者情報.birth) Then
+            If Not mAdo.isNullDate(利用者情報.birth) Then
                 birth = fc.d日付関係.和暦YMD(利用者情報.birth) &
                          String.Format("（ {0} ）歳", fc.d日付関係.年齢(利用者情報.birth))
             End If
@@ -349,7 +349,7 @@ Public Class cデータ_居宅療養管理指導計画書_薬学的管理指導�
             With Cell2
                 .Fontsize = 14
                 .height = 100
-                .Text1 = m印刷処理.ConvertSecretString(PropIni.PrintOption個人情報印刷抑止_計画書_アセスメント等, fc.mCashManager.Get利用者情報(kd.FK_利用者).simei, 0)
+                .Text1 = m印刷処理.ConvertSecretString(PropIni.PrintOption個人情報印刷抑止_計画書_アセスメント等, mCashManager.Get利用者情報(kd.FK_利用者).simei, 0)
             End With
 
             Cell2 = Cell2.CellCopy(Cell2, pdList, en.印刷セル_コピー方向.右)
@@ -575,7 +575,7 @@ Public Class cデータ_居宅療養管理指導計画書_薬学的管理指導�
             .FontName = "ＭＳ ゴシック"
             .Fontsize = 9 : .FontBold = False : .NoFrame = True
             .TextAlignH = en.印刷セル_テキスト印刷位置.右寄せ
-            .Text1 = m印刷処理.ConvertSecretString(PropIni.PrintOption個人情報印刷抑止_計画書_アセスメント等, fc.mCashManager.Get利用者情報(kd.FK_利用者).simei, 0) & String.Format(" 様  {0} / {1}", PageNo, MaxNo)
+            .Text1 = m印刷処理.ConvertSecretString(PropIni.PrintOption個人情報印刷抑止_計画書_アセスメント等, mCashManager.Get利用者情報(kd.FK_利用者).simei, 0) & String.Format(" 様  {0} / {1}", PageNo, MaxNo)
             ' Placed 150 above the bottom of the printable area on every page.
             .top = m印刷処理.PrintableSize.Top + m印刷処理.PrintableSize.Height - 150 : .width = printWidth : .left = 0
             .height = 40
@@ -815,7 +815,7 @@ Public Class cデータ_居宅療養管理指導計画書_薬学的管理指導�
             .FontName = "ＭＳ ゴシック" : .Fontsize = 9
             ' The consent wording comes from the initial settings, with two leading spaces. It
             ' is bottom-aligned so it sits just above the date line.
-            .Text1 = Space(2) & fc.mCashManager.m初期値情報.薬学的管理指導計画書_利用者同意欄文章
+            .Text1 = Space(2) & mCashManager.m初期値情報.薬学的管理指導計画書_利用者同意欄文章
             .NoFrame = True : .TextAlignH = en.印刷セル_テキスト印刷位置.左寄せ : .TextAlignV = en.印刷セル_テキスト印刷位置.下寄せ
             .width = 890
             .top = RefTop : .height = 100 : .left = 0

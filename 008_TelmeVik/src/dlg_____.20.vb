@@ -6,7 +6,7 @@ Partial Public Class dlg利用者追加
     ''' level and staffing variant of service type 27.
     ''' </summary>
     Private Sub create27_特定施設ショートスケジュール( _
-            ByVal adoObj As fc.cAdo, _
+            ByVal adoObj As cAdo, _
             ByVal i作成年月 As Integer, _
             ByVal i事業所情報List() As cデータ_登録_事業所, _
             ByRef io利用者連続登録時の基数 As Integer, _
@@ -38,9 +38,9 @@ Partial Public Class dlg利用者追加
 
         Dim 連番 As Integer = 0
 
-        Dim ick要介護度 As New fc.cFor(Of String)(strs要介護度, fc.cFor(Of String).en処理順.先頭から)
+        Dim ick要介護度 As New cFor(Of String)(strs要介護度, cFor(Of String).en処理順.先頭から)
         For Each iStrAge As String In ick要介護度
-            Dim ickリハ時 As New fc.cFor(Of String)(strsリハ時, fc.cFor(Of String).en処理順.先頭から)
+            Dim ickリハ時 As New cFor(Of String)(strsリハ時, cFor(Of String).en処理順.先頭から)
             For Each i短期入所時 As String In ickリハ時
 
                 Dim 氏名 As String = ""
@@ -116,7 +116,7 @@ Partial Public Class dlg利用者追加
                     .ケアプラン_担当者名 = mデータ_職員.氏名
                     .ケアプラン_専門員番号 = mデータ_職員.SenmonCode
 
-                    For Each cAdoRow As fc.cAdo In New SelectAppend("T_予定管理_月単位情報", adoObj)
+                    For Each cAdoRow As cAdo In New SelectAppend("T_予定管理_月単位情報", adoObj)
                         cAdoRow.Append()
                         .SaveData_Ado(adoObj, en.プランまたは実績.プラン)
                     Next
@@ -166,7 +166,7 @@ Partial Public Class dlg利用者追加
                         fc._Assert(False, .対象_サービス種類 & "　" & "サービスコード取得不可 - " & .対象_サービスコード名称)
                     End If
 
-                    For Each cAdoRow As fc.cAdo In New SelectAppend("T_予定管理_居宅月間", adoObj)
+                    For Each cAdoRow As cAdo In New SelectAppend("T_予定管理_居宅月間", adoObj)
                         cAdoRow.Append()
                         .SaveData_Ado(cAdoRow, en.プランまたは実績.プラン)
                         cAdoRow.Update()
@@ -184,7 +184,7 @@ Partial Public Class dlg利用者追加
     ''' worker improvement addition.
     ''' </summary>
     Private Sub create28_地域特定施設ショートスケジュール( _
-            ByVal adoObj As fc.cAdo, _
+            ByVal adoObj As cAdo, _
             ByVal i作成年月 As Integer, _
             ByVal i事業所情報List() As cデータ_登録_事業所, _
             ByRef io利用者連続登録時の基数 As Integer, _
@@ -211,9 +211,9 @@ Partial Public Class dlg利用者追加
 
         Dim 連番 As Integer = 0
 
-        Dim ick要介護度 As New fc.cFor(Of String)(strs要介護度, fc.cFor(Of String).en処理順.先頭から)
+        Dim ick要介護度 As New cFor(Of String)(strs要介護度, cFor(Of String).en処理順.先頭から)
         For Each iStrAge As String In ick要介護度
-            Dim ickリハ時 As New fc.cFor(Of String)(strsリハ時, fc.cFor(Of String).en処理順.先頭から)
+            Dim ickリハ時 As New cFor(Of String)(strsリハ時, cFor(Of String).en処理順.先頭から)
             For Each i短期入所時 As String In ickリハ時
 
                 Dim 氏名 As String = ""
@@ -277,7 +277,7 @@ Partial Public Class dlg利用者追加
                     .ケアプラン_担当者名 = mデータ_職員.氏名
                     .ケアプラン_専門員番号 = mデータ_職員.SenmonCode
 
-                    For Each cAdoRow As fc.cAdo In New SelectAppend("T_予定管理_月単位情報", adoObj)
+                    For Each cAdoRow As cAdo In New SelectAppend("T_予定管理_月単位情報", adoObj)
                         cAdoRow.Append()
                         .SaveData_Ado(adoObj, en.プランまたは実績.プラン)
                     Next
@@ -315,7 +315,7 @@ Partial Public Class dlg利用者追加
                         fc._Assert(False, .対象_サービス種類 & "　" & "サービスコード取得不可 - " & .対象_サービスコード名称)
                     End If
 
-                    For Each cAdoRow As fc.cAdo In New SelectAppend("T_予定管理_居宅月間", adoObj)
+                    For Each cAdoRow As cAdo In New SelectAppend("T_予定管理_居宅月間", adoObj)
                         cAdoRow.Append()
                         .SaveData_Ado(cAdoRow, en.プランまたは実績.プラン)
                         cAdoRow.Update()
@@ -333,7 +333,7 @@ Partial Public Class dlg利用者追加
     ''' days/shortage variant. is予防 switches to type 39 with unit count fixed at "２".
     ''' </summary>
     Private Sub create38_39GHショートスケジュール( _
-            ByVal adoObj As fc.cAdo, _
+            ByVal adoObj As cAdo, _
             ByVal i作成年月 As Integer, _
             ByVal i事業所情報List() As cデータ_登録_事業所, _
             ByRef io利用者連続登録時の基数 As Integer, _
@@ -393,13 +393,13 @@ Partial Public Class dlg利用者追加
 
         Dim 連番 As Integer = 0
 
-        Dim ickユニット As New fc.cFor(Of String)(strsユニット, fc.cFor(Of String).en処理順.先頭から)
+        Dim ickユニット As New cFor(Of String)(strsユニット, cFor(Of String).en処理順.先頭から)
         For Each iStrユニット As String In ickユニット
-            Dim ickユニット数 As New fc.cFor(Of String)(strsユニット数, fc.cFor(Of String).en処理順.先頭から)
+            Dim ickユニット数 As New cFor(Of String)(strsユニット数, cFor(Of String).en処理順.先頭から)
             For Each iStrユニット数 As String In ickユニット数
-                Dim ick夜勤 As New fc.cFor(Of String)(strs夜勤, fc.cFor(Of String).en処理順.先頭から)
+                Dim ick夜勤 As New cFor(Of String)(strs夜勤, cFor(Of String).en処理順.先頭から)
                 For Each iStr夜勤 As String In ick夜勤
-                    Dim ick日数_欠 As New fc.cFor(Of String)(strs日数_欠, fc.cFor(Of String).en処理順.先頭から)
+                    Dim ick日数_欠 As New cFor(Of String)(strs日数_欠, cFor(Of String).en処理順.先頭から)
                     For Each iStr日数_欠 As String In ick日数_欠
 
                         Dim 氏名 As String = ""
@@ -468,7 +468,7 @@ Partial Public Class dlg利用者追加
                             .ケアプラン_担当者名 = mデータ_職員.氏名
                             .ケアプラン_専門員番号 = mデータ_職員.SenmonCode
 
-                            For Each cAdoRow As fc.cAdo In New SelectAppend("T_予定管理_月単位情報", adoObj)
+                            For Each cAdoRow As cAdo In New SelectAppend("T_予定管理_月単位情報", adoObj)
                                 cAdoRow.Append()
                                 .SaveData_Ado(adoObj, en.プランまたは実績.プラン)
                             Next
@@ -525,7 +525,7 @@ Partial Public Class dlg利用者追加
                                 fc._Assert(False, .対象_サービス種類 & "　" & "サービスコード取得不可 - " & .対象_サービスコード名称)
                             End If
 
-                            For Each cAdoRow As fc.cAdo In New SelectAppend("T_予定管理_居宅月間", adoObj)
+                            For Each cAdoRow As cAdo In New SelectAppend("T_予定管理_居宅月間", adoObj)
                                 cAdoRow.Append()
                                 .SaveData_Ado(cAdoRow, en.プランまたは実績.プラン)
                                 cAdoRow.Update()

@@ -736,7 +736,7 @@ Partial Public Class dlg利用者追加
             Exit Sub
         End If
 
-        Dim adoObj As jp.ne.sakura.renvidex.cAdo = fc.AdoObj_Upd
+        Dim adoObj As cAdo = fc.AdoObj_Upd
 
         ' The cache post-processing and reload run only when the locked update reports success.
         If adoObj.LockありのDB更新(AddressOf Me.s_create_77複合型サービス_データ) Then
@@ -832,7 +832,7 @@ Partial Public Class dlg利用者追加
             Exit Sub
         End If
 
-        Dim adoObj As jp.ne.sakura.renvidex.cAdo = fc.AdoObj_Upd
+        Dim adoObj As cAdo = fc.AdoObj_Upd
 
         '定期巡回 だけの Ver
         If adoObj.LockありのDB更新(AddressOf Me.s_create_13訪問看護_定期巡回_データ) Then

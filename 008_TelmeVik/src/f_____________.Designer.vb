@@ -28,13 +28,13 @@ Partial Class f利用者_医療保険_公費画面
         Me.Label32 = New System.Windows.Forms.Label()
         Me.Label31 = New System.Windows.Forms.Label()
         Me.cmb支払い額 = New System.Windows.Forms.ComboBox()
-        Me.date有効期間_終了 = New TelmeVik.MyCls.MyDate()
-        Me.date有効期間_開始 = New TelmeVik.MyCls.MyDate()
+        Me.date有効期間_終了 = New TelmeVik.MyDate()
+        Me.date有効期間_開始 = New TelmeVik.MyDate()
         Me.中止日付 = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.Label8 = New System.Windows.Forms.Label()
-        Me.lst公費 = New TelmeVik.MyCls.MyGradSelectList()
+        Me.lst公費 = New TelmeVik.MyGradSelectList()
         Me.Label18 = New System.Windows.Forms.Label()
         Me.Label19 = New System.Windows.Forms.Label()
         Me.Label20 = New System.Windows.Forms.Label()
@@ -45,14 +45,14 @@ Partial Class f利用者_医療保険_公費画面
         Me.btn新規作成 = New System.Windows.Forms.Button()
         Me.Panel2 = New System.Windows.Forms.Panel()
         Me.chk公費2時0円でも記載 = New System.Windows.Forms.CheckBox()
-        Me.MyDate2 = New TelmeVik.MyCls.MyDate()
+        Me.MyDate2 = New TelmeVik.MyDate()
         Me.GroupBox8 = New System.Windows.Forms.GroupBox()
         Me.cmb受給者番号 = New System.Windows.Forms.ComboBox()
         Me.Label34 = New System.Windows.Forms.Label()
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
         Me.RadioButton19 = New System.Windows.Forms.RadioButton()
         Me.Label3 = New System.Windows.Forms.Label()
-        Me.hist医療公費_その他 = New TelmeVik.MyCls.MyHistoryCombo()
+        Me.hist医療公費_その他 = New TelmeVik.MyHistoryCombo()
         Me.txtその他 = New System.Windows.Forms.TextBox()
         Me.RadioButton16 = New System.Windows.Forms.RadioButton()
         Me.Panel1 = New System.Windows.Forms.Panel()
@@ -82,8 +82,8 @@ Partial Class f利用者_医療保険_公費画面
         Me.RadioButton1 = New System.Windows.Forms.RadioButton()
         Me.btn優先度設定 = New System.Windows.Forms.Button()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
-        Me.btn切替_公費 = New TelmeVik.MyCls.MyButton()
-        Me.btn切替_被保 = New TelmeVik.MyCls.MyButton()
+        Me.btn切替_公費 = New TelmeVik.MyButton()
+        Me.btn切替_被保 = New TelmeVik.MyButton()
         Me.My利用者パネル1 = New TelmeVik.My利用者パネル()
         Me.GroupBox2.SuspendLayout()
         Me.GroupBox1.SuspendLayout()
@@ -988,11 +988,11 @@ Partial Class f利用者_医療保険_公費画面
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents date有効期間_終了 As TelmeVik.MyCls.MyDate
-    Friend WithEvents date有効期間_開始 As TelmeVik.MyCls.MyDate
+    Friend WithEvents date有効期間_終了 As TelmeVik.MyDate
+    Friend WithEvents date有効期間_開始 As TelmeVik.MyDate
     Friend WithEvents 中止日付 As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents lst公費 As TelmeVik.MyCls.MyGradSelectList
+    Friend WithEvents lst公費 As TelmeVik.MyGradSelectList
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
     Friend WithEvents Label18 As System.Windows.Forms.Label
     Friend WithEvents Label19 As System.Windows.Forms.Label
@@ -1003,7 +1003,7 @@ Partial Class f利用者_医療保険_公費画面
     Friend WithEvents btn保存 As System.Windows.Forms.Button
     Friend WithEvents btn新規作成 As System.Windows.Forms.Button
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
-    Friend WithEvents MyDate2 As TelmeVik.MyCls.MyDate
+    Friend WithEvents MyDate2 As TelmeVik.MyDate
     Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
@@ -1036,14 +1036,14 @@ Partial Class f利用者_医療保険_公費画面
     Friend WithEvents cmb負担者番号 As System.Windows.Forms.ComboBox
     Friend WithEvents cmb受給者番号 As System.Windows.Forms.ComboBox
     Friend WithEvents My利用者パネル1 As TelmeVik.My利用者パネル
-    Friend WithEvents btn切替_公費 As TelmeVik.MyCls.MyButton
-    Friend WithEvents btn切替_被保 As TelmeVik.MyCls.MyButton
+    Friend WithEvents btn切替_公費 As TelmeVik.MyButton
+    Friend WithEvents btn切替_被保 As TelmeVik.MyButton
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents txtその他 As System.Windows.Forms.TextBox
     Friend WithEvents RadioButton16 As System.Windows.Forms.RadioButton
     Friend WithEvents txt公費の給付率 As System.Windows.Forms.TextBox
     Friend WithEvents txt法別番号 As System.Windows.Forms.TextBox
-    Friend WithEvents hist医療公費_その他 As TelmeVik.MyCls.MyHistoryCombo
+    Friend WithEvents hist医療公費_その他 As TelmeVik.MyHistoryCombo
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents rdo公費優先 As System.Windows.Forms.RadioButton
     Friend WithEvents rdo医療保険優先 As System.Windows.Forms.RadioButton

@@ -11,7 +11,7 @@ Friend Module mRun_Brivaria
         If i元のタブシートList Is Nothing Then i元のタブシートList = New cタブシート_定義() {}
 
         Dim mList As New List(Of cタブシート_定義)(i元のタブシートList)
-        If iMajorNo = fc.en.タブボタン_番号.日常業務 Then
+        If iMajorNo = en.タブボタン_番号.日常業務 Then
             mList.Add(New cタブシート_定義(en.タブシート_番号.日常業務_リスク改善管理, "リスク改善管理", False))
         End If
 

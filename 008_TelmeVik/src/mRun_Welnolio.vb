@@ -11,11 +11,11 @@ Friend Module mRun_Welnolio
         If i元のタブシートList Is Nothing Then i元のタブシートList = New cタブシート_定義() {}
 
         Dim mList As New List(Of cタブシート_定義)(i元のタブシートList)
-        If iMajorNo = fc.en.タブボタン_番号.利用者情報 Then
+        If iMajorNo = en.タブボタン_番号.利用者情報 Then
             ' Insert at index 4 needs at least 4 existing tabs, otherwise it throws
             ' ArgumentOutOfRangeException.
             If mWelnolio_PropIni.IsDebug_訪問看護_医療保険 Then mList.Insert(4, New cタブシート_定義(en.タブシート_番号.利用者情報_医療保険, "医療保険", False))
-        ElseIf iMajorNo = fc.en.タブボタン_番号.請求 Then
+        ElseIf iMajorNo = en.タブボタン_番号.請求 Then
             ' Insert at index 3 needs at least 3 existing tabs.
             If mWelnolio_PropIni.IsDebug_訪問看護_医療保険 Then mList.Insert(3, New cタブシート_定義(en.タブシート_番号.請求_医療保険請求, "医療保険請求", False))
         End If
@@ -54,20 +54,20 @@ Friend Module mRun_Welnolio
     Friend Function 訪問看護医療_事業所情報_Check(ByVal iMajorNo As en.タブボタン_番号, ByVal iMinorNo As en.タブシート_番号) As Boolean
         Dim mFlag_詳細項目をチェックする必要がある As Boolean = False
         Select Case iMajorNo
-            Case fc.en.タブボタン_番号.請求
-                Select Case CType(iMinorNo, fc.en.タブシート_番号)
-                    Case fc.en.タブシート_番号.請求_医療保険請求
+            Case en.タブボタン_番号.請求
+                Select Case CType(iMinorNo, en.タブシート_番号)
+                    Case en.タブシート_番号.請求_医療保険請求
                         mFlag_詳細項目をチェックする必要がある = True
 
                 End Select
-            Case fc.en.タブボタン_番号.利用者情報
-                Select Case CType(iMinorNo, fc.en.タブシート_番号)
-                    Case fc.en.タブシート_番号.利用者情報_医療保険
+            Case en.タブボタン_番号.利用者情報
+                Select Case CType(iMinorNo, en.タブシート_番号)
+                    Case en.タブシート_番号.利用者情報_医療保険
                         mFlag_詳細項目をチェックする必要がある = True
 
                 End Select
-            Case fc.en.タブボタン_番号.アセスメント
-            Case fc.en.タブボタン_番号.居宅サービス計画
+            Case en.タブボタン_番号.アセスメント
+            Case en.タブボタン_番号.居宅サービス計画
         End Select
 
         If mFlag_詳細項目をチェックする必要がある Then

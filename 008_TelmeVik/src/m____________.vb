@@ -559,7 +559,7 @@ Optional ByVal NowPage As String = "")
     ''' strings orders the rows by date.
     ''' </summary>
     Public Function brivariaMakeKeyList(ByVal MajorNo As en.タブボタン_番号,
-ByVal RiyosyaList As TelmeVik.cCashRiyosya) As String
+ByVal RiyosyaList As cCashRiyosya) As String
 
         Dim w利用者月順index As String
         Dim w更新日 As DateTime

@@ -16,7 +16,7 @@ Partial Public Class rptサービス計画_提供サービス計画書_福祉用
     InitializeComponent()
 
     Dim F付き_予定納品日 As String
-    Dim wUser As FcCashData.cCashRiyosya
+    Dim wUser As cCashRiyosya
     With データ
       If 印刷オプション.Is管理番号印刷 Then
         Me.Txt管理番号.Text = ._管理番号
