@@ -86,7 +86,7 @@ Module Program
             Dim code = CheckNumbers(numbers, "021")
             If numbers.Count = 0 OrElse files.Count = 0 Then code = "001100"
             If code <> OK Then
-                result.Add(New XElement(X + "SendDataResponse", New XElement(X + "accepttime", Now8601()), New XElement(X + "result", code)))
+                result.Add(Accepted(Nothing, code))
                 Continue For
             End If
             Dim idx = NextId()
@@ -109,9 +109,14 @@ Module Program
                     New XElement(X + "resaddress", CStr(sd.Element(X + "resaddress"))), New XElement(X + "subject", CStr(sd.Element(X + "subject"))),
                     New XElement(X + "pagenum", Math.Max(pages, 0)), New XElement(X + "status", status), New XElement(X + "statusdetail", "")))
             Next
-            result.Add(New XElement(X + "SendDataResponse", New XElement(X + "idxcnt", idx), New XElement(X + "accepttime", Now8601()), New XElement(X + "result", OK)))
+            result.Add(Accepted(idx, OK))
         Next
     End Sub
+
+    ''' <summary>Answer to one send or resend item: its new key (none when refused), time and code.</summary>
+    Private Function Accepted(idx As String, code As String) As XElement
+        Return New XElement(X + "SendDataResponse", If(idx Is Nothing, Nothing, New XElement(X + "idxcnt", idx)), New XElement(X + "accepttime", Now8601()), New XElement(X + "result", code))
+    End Function
 
     ' prefix "021" (send) or "024" (resend): the service's codes for bad fax numbers
     Private Function CheckNumbers(numbers As List(Of String), prefix As String) As String
@@ -156,7 +161,7 @@ Module Program
             Dim code = If(rec Is Nothing, "024003", CheckNumbers(New List(Of String) From {number}, "024"))
             If code = OK AndAlso rec.Element(X + "status").Value = "9204" Then code = "024002"
             If code <> OK Then
-                result.Add(New XElement(X + "SendDataResponse", New XElement(X + "accepttime", Now8601()), New XElement(X + "result", code)))
+                result.Add(Accepted(Nothing, code))
                 Continue For
             End If
             Dim oldIdx = rec.Element(X + "idxcnt").Value, idx = NextId()
@@ -169,7 +174,7 @@ Module Program
             rec.Element(X + "subject").Value = String.Format("再送:{0}:{1}", oldIdx, rec.Element(X + "subject").Value)
             rec.Element(X + "status").Value = "5"
             SaveRecord(dir, rec)
-            result.Add(New XElement(X + "SendDataResponse", New XElement(X + "idxcnt", idx), New XElement(X + "accepttime", Now8601()), New XElement(X + "result", OK)))
+            result.Add(Accepted(idx, OK))
         Next
     End Sub
 
