@@ -518,14 +518,14 @@ Public Class MyDate
                         ' The day is clamped to 30 for April, June, September and November. An
                         ' unknown year (-1) formats as two spaces, and year 5 as " 5".
                         ansDateStr = Mid(tmpG & "　　", 1, 2) & _
-                                     " " & Right("  " & Format(_MaxValue(0, _
+                                     " " & Microsoft.VisualBasic.Right("  " & Format(_MaxValue(0, _
                                      ryear), "##"), 2) & "年" & Format(rmonth, "00") & "月30日"
                     End If
                 ElseIf rmonth = 2 Then
                     ' February days above 29 are clamped to 29 here, whatever the year.
                     If error_mark_y > 29 Then
                         ansDateStr = Mid(tmpG & "　　", 1, 2) & _
-                                     " " & Right("  " & Format(_MaxValue(0, _
+                                     " " & Microsoft.VisualBasic.Right("  " & Format(_MaxValue(0, _
                                      ryear), "##"), 2) & "年" & Format(rmonth, "00") & "月29日"
                     End If
                 End If

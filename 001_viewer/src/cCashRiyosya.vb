@@ -269,7 +269,7 @@ Public Class cCashRiyosya
 		If isAllData Then
 			sb.Append(String.Format(" From [{0}] {1} ", "M_利用者_個人", AdoMakeSqlWhere("", True)))
 		Else
-			sb.Append(String.Format(" From [{0}] Where ([レコード更新情報] > '{1}') Or ([レコード削除情報] > '{2}')", "M_利用者_個人", 西暦YMDHMS(bDate), 西暦YMDHMS(bDate)))
+			sb.Append(String.Format(" From [{0}] Where ([レコード更新情報] > '{1}') Or ([レコード削除情報] > '{2}')", "M_利用者_個人", fc.d日付関係.西暦YMDHMS(bDate), fc.d日付関係.西暦YMDHMS(bDate)))
 		End If
 		sb.Append(" Order by [姓_ﾌﾘｶﾞﾅ], [名_ﾌﾘｶﾞﾅ], [PK_利用者]")
 
@@ -307,12 +307,12 @@ Public Class cCashRiyosya
 
 		' Certificates are not loaded when their certified and displayed end dates are both
 		' null or both before this cutoff.
-		Dim tmpDate As Date = 月初(翌年または前年(Nothing, -1))
+		Dim tmpDate As Date = fc.d日付関係.月初(fc.d日付関係.翌年または前年(Nothing, -1))
 
 		'3.保険証情報の最大
 		sqlSb.Append(String.Format("Select * From [{0}] {1} " &
 								   "(([認定の有効期間_終了] Is Not Null And [認定の有効期間_終了] >= '{2}') Or ([表示_有効期間_終了] Is Not Null And [表示_有効期間_終了] >= '{3}')) {4} Order By [FK_利用者], [認定の有効期間_開始] desc, [認定の有効期間_終了] desc", _
-								   "M_利用者情報_被保険者証", AdoMakeSqlWhere("", False), 西暦YMD(tmpDate), 西暦YMD(tmpDate), sqlWhere.Text("FK_利用者", True)))
+								   "M_利用者情報_被保険者証", AdoMakeSqlWhere("", False), fc.d日付関係.西暦YMD(tmpDate), fc.d日付関係.西暦YMD(tmpDate), sqlWhere.Text("FK_利用者", True)))
 
 		' Rows come grouped by FK_利用者, newest start first, and AddHokensyoInf appends them in
 		' that order. GetHokensyoInf relies on this newest-first order.
@@ -351,7 +351,7 @@ Public Class cCashRiyosya
 					' failed search from being used.
 					If 0 < i And tmpJotai Then
 						If riyosyaList(i) IsNot Nothing Then
-							hokensyo1 = riyosyaList(i).GetHokensyoInf(西暦YMD(Nothing), False)
+							hokensyo1 = riyosyaList(i).GetHokensyoInf(fc.d日付関係.西暦YMD(Nothing), False)
 							If hokensyo1 IsNot Nothing Then
 								riyosyaList(i).TajigyosyoColor = hokensyo1.TajigyosyoColor
 							End If
@@ -519,7 +519,7 @@ Public Class cCashRiyosya
 		' The last user seen by the loop is finished here, because no later row changes the
 		' user.
 		If 0 < i And tmpJotai Then
-			hokensyo1 = riyosyaList(i).GetHokensyoInf(西暦YMD(Nothing), False)
+			hokensyo1 = riyosyaList(i).GetHokensyoInf(fc.d日付関係.西暦YMD(Nothing), False)
 			If hokensyo1 IsNot Nothing Then
 				riyosyaList(i).TajigyosyoColor = hokensyo1.TajigyosyoColor
 			End If
@@ -680,20 +680,20 @@ Public Class cCashRiyosya
 		Dim endBi As Date
 
 		If isNullDate(siteiBi) Then
-			siteiBi = 西暦YMD(Nothing)
+			siteiBi = fc.d日付関係.西暦YMD(Nothing)
 		End If
 
 		' With isDay False the certificate is picked as of the last day of siteiBi's month.
 		' With isDay True it is picked as of siteiBi itself.
 		If Not isDay Then
-			tmpBi = 月末(siteiBi)
+			tmpBi = fc.d日付関係.月末(siteiBi)
 		Else
 			tmpBi = siteiBi
 		End If
 
 		Dim hokensyo1 As cCashHokensyo
 		Dim 保険証指定日 As Boolean = False
-		If 西暦YMD(siteiBi) = 西暦YMD(#12/31/2099#) Then     '判定用（保険証指定日）
+		If fc.d日付関係.西暦YMD(siteiBi) = fc.d日付関係.西暦YMD(#12/31/2099#) Then     '判定用（保険証指定日）
 			保険証指定日 = True
 		End If
 
@@ -719,7 +719,7 @@ Public Class cCashRiyosya
 				' as ending on D minus one day, so two overlapping certificates never both
 				' match.
 				If endBi < Me.hokensyoData(juni).syuryoBi Then
-					endBi = DateSerial(Year(endBi), Month(endBi), Day(endBi) - 1)
+					endBi = DateSerial(Year(endBi), Month(endBi), Microsoft.VisualBasic.Day(endBi) - 1)
 				Else
 					endBi = Me.hokensyoData(juni).syuryoBi
 				End If
@@ -729,7 +729,7 @@ Public Class cCashRiyosya
 				' month, and one starting on any day of the month does. With siteiBi at
 				' 2099/12/31 the period is ignored and the first non-placeholder entry is
 				' returned.
-				If 保険証指定日 Or (Me.hokensyoData(juni).kaisiBi <= tmpBi AndAlso tmpBi <= Format(西暦YMD(endBi) & " 23:59:59")) Then               '判定用（保険証 有効期間_開始 <= 指定日）　'                「保険証 有効期間_開始」が「指定日」を超えていてはいけない。
+				If 保険証指定日 Or (Me.hokensyoData(juni).kaisiBi <= tmpBi AndAlso tmpBi <= Format(fc.d日付関係.西暦YMD(endBi) & " 23:59:59")) Then               '判定用（保険証 有効期間_開始 <= 指定日）　'                「保険証 有効期間_開始」が「指定日」を超えていてはいけない。
 					' The result is a fresh copy, so changing it leaves hokensyoData
 					' untouched. The copy carries no PK_Hokensyo and no displayed dates.
 					hokensyo1 = New cCashHokensyo
@@ -766,7 +766,7 @@ Public Class cCashRiyosya
 					' overwrites the one before. When periods overlap tmpBi, slot 3 wins over
 					' 2 and slot 2 over 1.
 					If Not isNullDate(hokensyo1.KyufuSeigen_KaisiBi_1) Then
-						If hokensyo1.KyufuSeigen_KaisiBi_1 <= tmpBi AndAlso tmpBi <= Format(西暦YMD(hokensyo1.KyufuSeigen_SyuryoBi_1) & " 23:59:59") Then               '判定用（給付制限1 有効期間_開始 <= 指定日）　'「給付制限1 有効期間_開始」が「指定日」を超えていてはいけない。
+						If hokensyo1.KyufuSeigen_KaisiBi_1 <= tmpBi AndAlso tmpBi <= Format(fc.d日付関係.西暦YMD(hokensyo1.KyufuSeigen_SyuryoBi_1) & " 23:59:59") Then               '判定用（給付制限1 有効期間_開始 <= 指定日）　'「給付制限1 有効期間_開始」が「指定日」を超えていてはいけない。
 							hokensyo1.SiteiKyufuSeigen_Kubun = Me.hokensyoData(juni).KyufuSeigen_Kubun_1
 							hokensyo1.SiteiKyufuSeigen_KaisiBi = Me.hokensyoData(juni).KyufuSeigen_KaisiBi_1
 							hokensyo1.SiteiKyufuSeigen_SyuryoBi = Me.hokensyoData(juni).KyufuSeigen_SyuryoBi_1
@@ -775,7 +775,7 @@ Public Class cCashRiyosya
 					End If
 
 					If Not isNullDate(hokensyo1.KyufuSeigen_KaisiBi_2) Then
-						If hokensyo1.KyufuSeigen_KaisiBi_2 <= tmpBi AndAlso tmpBi <= Format(西暦YMD(hokensyo1.KyufuSeigen_SyuryoBi_2) & " 23:59:59") Then               '判定用（給付制限2 有効期間_開始 <= 指定日）　'「給付制限2 有効期間_開始」が「指定日」を超えていてはいけない。
+						If hokensyo1.KyufuSeigen_KaisiBi_2 <= tmpBi AndAlso tmpBi <= Format(fc.d日付関係.西暦YMD(hokensyo1.KyufuSeigen_SyuryoBi_2) & " 23:59:59") Then               '判定用（給付制限2 有効期間_開始 <= 指定日）　'「給付制限2 有効期間_開始」が「指定日」を超えていてはいけない。
 							hokensyo1.SiteiKyufuSeigen_Kubun = Me.hokensyoData(juni).KyufuSeigen_Kubun_2
 							hokensyo1.SiteiKyufuSeigen_KaisiBi = Me.hokensyoData(juni).KyufuSeigen_KaisiBi_2
 							hokensyo1.SiteiKyufuSeigen_SyuryoBi = Me.hokensyoData(juni).KyufuSeigen_SyuryoBi_2
@@ -783,7 +783,7 @@ Public Class cCashRiyosya
 						End If
 					End If
 					If Not isNullDate(hokensyo1.KyufuSeigen_KaisiBi_3) Then
-						If hokensyo1.KyufuSeigen_KaisiBi_3 <= tmpBi AndAlso tmpBi <= Format(西暦YMD(hokensyo1.KyufuSeigen_SyuryoBi_3) & " 23:59:59") Then               '判定用（給付制限3 有効期間_開始 <= 指定日）　'「給付制限3 有効期間_開始」が「指定日」を超えていてはいけない。
+						If hokensyo1.KyufuSeigen_KaisiBi_3 <= tmpBi AndAlso tmpBi <= Format(fc.d日付関係.西暦YMD(hokensyo1.KyufuSeigen_SyuryoBi_3) & " 23:59:59") Then               '判定用（給付制限3 有効期間_開始 <= 指定日）　'「給付制限3 有効期間_開始」が「指定日」を超えていてはいけない。
 							hokensyo1.SiteiKyufuSeigen_Kubun = Me.hokensyoData(juni).KyufuSeigen_Kubun_3
 							hokensyo1.SiteiKyufuSeigen_KaisiBi = Me.hokensyoData(juni).KyufuSeigen_KaisiBi_3
 							hokensyo1.SiteiKyufuSeigen_SyuryoBi = Me.hokensyoData(juni).KyufuSeigen_SyuryoBi_3

@@ -46,10 +46,10 @@ Public Class cItemData
         ' Padding to 11 entries lets indexes 0 to 3 be read even from a short tag. Missing parts
         ' are Nothing and pass through Null2String.
         ReDim Preserve ary(10)  '新旧タグの差によって必要な書式が減ったため.
-        itemName = Null2String(ary(0))
+        itemName = fc.s文字関係.Null2String(ary(0))
         ' Lower-cased here, so DispVal, ReadVal and SaveVal can compare against "int", "datetime"
         ' and "varchar" only.
-        itemTyp = Null2String(ary(1)).ToLower()
+        itemTyp = fc.s文字関係.Null2String(ary(1)).ToLower()
         If itemTyp = "" Then
             ' A blank type defaults to datetime for MyCalendar and to varchar for everything else.
             If TypeOf (ctlObj) Is MyCalendar Then
@@ -58,7 +58,7 @@ Public Class cItemData
                 itemTyp = "varchar"
             End If
         End If
-        If Null2String(ary(2)) <> "" Then
+        If fc.s文字関係.Null2String(ary(2)) <> "" Then
             ' A non-numeric length only shows a message. The length stays 0 and the item is still
             ' added.
             If Not IsNumeric(ary(2)) Then
@@ -69,7 +69,7 @@ Public Class cItemData
         Else
             n = 0
         End If
-        itemNum = Null2String(ary(3))
+        itemNum = fc.s文字関係.Null2String(ary(3))
 
 
         item = New cItemData()

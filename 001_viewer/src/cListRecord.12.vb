@@ -304,9 +304,9 @@ Partial Public Class cListRecord
         With Cell1
             ' Without an admission date, the era cell falls back to 更新年月日.
             If (isNullDate(入所年月日) = False) Then
-                .Text1 = Mid(和暦YM(入所年月日), 1, 2)
+                .Text1 = Mid(fc.d日付関係.和暦YM(入所年月日), 1, 2)
             Else
-                .Text1 = Mid(和暦YM(更新年月日), 1, 2)
+                .Text1 = Mid(fc.d日付関係.和暦YM(更新年月日), 1, 2)
             End If
             .width = 100
         End With
@@ -325,7 +325,7 @@ Partial Public Class cListRecord
         Else
             ' Nine characters are taken so each of the nine 50-wide boxes gets one. The blank
             ' template is also nine characters long.
-            wkStr = Mid(和暦YMD(入所年月日), 3, 9)
+            wkStr = Mid(fc.d日付関係.和暦YMD(入所年月日), 3, 9)
         End If
 
         For i = 1 To 9
@@ -388,9 +388,9 @@ Partial Public Class cListRecord
 
         With Cell1
             If (isNullDate(退所年月日) = False) Then
-                .Text1 = Mid(和暦YM(退所年月日), 1, 2)
+                .Text1 = Mid(fc.d日付関係.和暦YM(退所年月日), 1, 2)
             Else
-                .Text1 = Mid(和暦YM(更新年月日), 1, 2)
+                .Text1 = Mid(fc.d日付関係.和暦YM(更新年月日), 1, 2)
             End If
             .width = 100
         End With
@@ -408,7 +408,7 @@ Partial Public Class cListRecord
         If (isNullDate(退所年月日)) Then
             wkStr = "  年  月  日"
         Else
-            wkStr = Mid(和暦YMD(退所年月日), 3, 9)
+            wkStr = Mid(fc.d日付関係.和暦YMD(退所年月日), 3, 9)
         End If
 
         For i = 1 To 9

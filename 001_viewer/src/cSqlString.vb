@@ -32,7 +32,7 @@ Public Class cSqlString
         End If
         mStr.Append(引用符 & 値 & 終端文字)
     End Sub
-    Public Function Text(ByVal DBフィールド名 As String, Optional ByVal isAnd付加 As Boolean = True) As String
+    Public Function Text(Optional ByVal DBフィールド名 As String = "", Optional ByVal isAnd付加 As Boolean = True) As String
         Dim パラメータ(4) As String
         If mStr.Length = 0 Then Return ""
 

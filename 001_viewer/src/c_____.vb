@@ -81,7 +81,7 @@ Public MustInherit Class c画面_基本
         ' Each call appends to both lists again and attaches the handlers again, so a second call
         ' duplicates entries and handlers.
         For Each xCtl As Windows.Forms.Control In aCtlArray
-            Dim xの値 As String = zenlanix.s文字関係.Null2String(xCtl.Tag)
+            Dim xの値 As String = _請求viewer.s文字関係.Null2String(xCtl.Tag)
             AddControl_List(xCtl, xの値, mItemList, mFullItemList)
         Next
         Return mItemList

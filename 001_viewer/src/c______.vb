@@ -319,7 +319,7 @@ Err0:
       viewTagArr = Split(.Tag, ",")
       With .Items
         .Clear()
-        For Each data In dataList
+        For Each data As T In dataList
           Dim view As cデータ_基本 = CType(CType(data, Object), cデータ_基本)
           For i As Integer = 0 To viewTagArr.Length - 1
             Dim isFind As Boolean = False
@@ -370,7 +370,7 @@ Err0:
       comboTagArr = Split(.Tag, ",")
       With .Items
         .Clear()
-        For Each data In dataList
+        For Each data As T In dataList
           Dim view As cデータ_基本 = CType(CType(data, Object), cデータ_基本)
           If view Is Nothing Then Exit For
           Dim workStr As New System.Text.StringBuilder
@@ -410,7 +410,7 @@ Err0:
       comboTagArr = Split(.Tag, ",")
       With .Items
         .Clear()
-        For Each data In dataList
+        For Each data As T In dataList
           Dim view As cデータ_基本 = CType(CType(data, Object), cデータ_基本)
           If view Is Nothing Then Exit For
           Dim workStr As New System.Text.StringBuilder

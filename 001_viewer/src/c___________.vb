@@ -100,7 +100,7 @@ Public Class cデータ_ログイン
     End Function
 
     Public Sub GetAdminInf()
-        Dim xas As cAdo = zenlanix.AdoObj_Seq
+        Dim xas As cAdo = _請求viewer.AdoObj_Seq
 
         ' 事業所のサーバー管理者を求める
         Dim xStr As String = String.Format("Select * From [{0}]{1} [権限_Admin] = '1'", "M_登録情報_職員", mAdo.AdoMakeSqlWhere("", False))
@@ -118,7 +118,7 @@ Public Class cデータ_ログイン
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub LoadData(ByVal key As String)
-        Dim xadoObj As cAdo_FcV2 = zenlanix.AdoObj_FCV2_Seq
+        Dim xadoObj As cAdo_FcV2 = _請求viewer.AdoObj_FCV2_Seq
         Dim xsql As String
         ' Single quotes in key are doubled so the key stays one SQL string literal.
         xsql = String.Format("select * from [{0}] {1} [■職員コード] = '{2}'", "M_登録情報_職員", mAdo.AdoMakeSqlWhere("", False), Replace(key, "'", "''"))
@@ -247,7 +247,7 @@ Public Class cデータ_ログイン
             Dim xsvc() As String
             ' The 11-comma prefix puts the first list entry at index 11, matching the service
             ' codes in use. Example: "1,,1" sets IsKengenService(11) and (13) True and (12) False.
-            xsvc = Split(zenlanix.s文字関係.RepeatString(11, ",") & .GetString("権限_サービス種類リスト"), ",")
+            xsvc = Split(_請求viewer.s文字関係.RepeatString(11, ",") & .GetString("権限_サービス種類リスト"), ",")
             ' Pads or cuts the array to 0..99 to match IsKengenService. Padded slots are Nothing,
             ' which compares equal to "" and so reads as False. Entries beyond index 99 are
             ' dropped.

@@ -604,6 +604,59 @@ Public Class en
         End Enum
 
 #End Region
+#Region "印刷セル_枠太さ"
+        ''' <summary>
+        ''' Frame or line width in pixels, as c印刷_Cell.FrameBold takes it.
+        ''' </summary>
+        Public Enum 印刷セル_枠太さ
+            項目間 = 1
+            サービス項目コード = 1
+            右縦 = 2
+        End Enum
+#End Region
+#Region "事業所電算処理番号規定_個別名称"
+        ''' <summary>
+        ''' Service kind numbers, the index of an office's TantoService.
+        ''' </summary>
+        Public Enum 事業所電算処理番号規定_個別名称
+            居宅支援事業 = 43
+            介護予防支援事業 = 46
+        End Enum
+#End Region
+#Region "交換情報識別番号"
+        ''' <summary>
+        ''' 交換情報識別番号 of the statement forms, by service (the codes of m共通情報.num識別番号).
+        ''' </summary>
+        Public Enum enum交換情報識別番号
+            訪問介護 = 7131
+            予防訪問介護 = 7132
+            短期入所 = 7143
+            予防短期入所 = 7144
+            老健短期入所 = 7155
+            予防老健短期入所 = 7156
+            認知症対応型共同生活介護 = 7171
+            予防認知症対応型共同生活介護 = 7172
+            特定施設入居者生活介護 = 7173
+            予防特定施設入居者生活介護 = 7174
+            短期利用認知症対応型共同生活介護 = 7175
+            予防短期利用認知症対応型共同生活介護 = 7176
+            特定施設入居者生活介護短期利用 = 7177
+            介護福祉サービス = 7183
+            介護保健施設サービス = 7194
+            介護保健施設サービス特別療養費 = 7195
+        End Enum
+        ''' <summary>
+        ''' 交換情報識別番号 of the forms 二～四 (Kyufu) and their 介護予防 forms (Code), for the lists.
+        ''' </summary>
+        Public Enum en交換情報識別番号
+            訪問通所Kyufu = 7131
+            訪問通所Code = 7132
+            短期入所生活介護Kyufu = 7143
+            短期入所生活介護Code = 7144
+            短期入所療養介護Kyufu = 7155
+            短期入所療養介護Code = 7156
+        End Enum
+#End Region
 
 #Region "フィールド名_変換モード"
         Public Enum フィールド名_変換モード

@@ -241,6 +241,22 @@ Module m印刷処理
 
 
     ''' <summary>
+    ''' Sets the paper orientation (and the printer, when a name is given) and takes the printable area
+    ''' of the page into PrintableSize, in tenths of a millimetre from the paper's corner.
+    ''' </summary>
+    Public Sub InitPrintInfo(ByVal pd As PrintDocument, ByVal 方向 As en.印刷_方向, ByVal printerName As String)
+        If printerName <> "" Then pd.PrinterSettings.PrinterName = printerName
+        pd.DefaultPageSettings.Landscape = (方向 = en.印刷_方向.よこ)
+        Dim area As RectangleF = pd.DefaultPageSettings.PrintableArea
+        If pd.DefaultPageSettings.Landscape <> (area.Width > area.Height) Then
+            area = New RectangleF(area.Y, area.X, area.Height, area.Width)
+        End If
+        With fc.gグラフィック関係
+            PrintableSize = New Rectangle(.Inch2Mili(area.X), .Inch2Mili(area.Y), .Inch2Mili(area.Width), .Inch2Mili(area.Height))
+        End With
+    End Sub
+
+    ''' <summary>
     ''' PrintPage handler: draws one page per call and drives paging through HasMorePages.
     ''' </summary>
     Public Sub PrintMain(ByVal pd As PrintDocument, ByVal e As PrintPageEventArgs)

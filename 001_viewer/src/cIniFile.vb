@@ -256,7 +256,7 @@ Public Class cIniFile
             If pSectionName.ToUpper() = CType(secitem, cIniFile.secData).sectionName.ToUpper() Then
                 For Each itm In CType(secitem, cIniFile.secData).itemList
                     If pKeyWord.ToUpper() = CType(itm, cIniFile.itemData).keyword.ToUpper() Then
-                        Return fc.ToInt(CType(itm, cIniFile.itemData).operand, False)
+                        Return fc.ToInt(CType(itm, cIniFile.itemData).operand)
                     End If
                 Next
             End If
