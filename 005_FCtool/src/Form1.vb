@@ -80,21 +80,76 @@ Public Class Form1
     Private mIsメール通知 As Boolean
 
 #Region "API"
-    ' WritePrivateProfileString API 関数の宣言
-    Declare Function WritePrivateProfileString Lib "KERNEL32.DLL" Alias "WritePrivateProfileStringA" (ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
+    ' The kernel32 ini and error functions and the user32 window calls, done in managed code as Mono
+    ' has no Windows DLLs. Ini files are read and written as Shift-JIS like the ANSI functions did.
+    Private Shared iniエラー As Integer
+    Private Shared ReadOnly iniEnc As System.Text.Encoding = System.Text.Encoding.GetEncoding("Shift_JIS")
 
-    ' GetPrivateProfileString API 関数の宣言
-    Declare Function GetPrivateProfileString Lib "KERNEL32.DLL" Alias "GetPrivateProfileStringA" (ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As String, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
-    
-    ' エラーコードを取得する API 関数の宣言
-    Public Declare Function GetLastError Lib "KERNEL32.DLL" () As Integer
-    
-    ' エラーコードをメッセージに変換する API 関数の宣言
-    Public Declare Function FormatMessage Lib "KERNEL32.DLL" Alias "FormatMessageA" (ByVal dwFlags As Integer, ByRef lpSource As IntPtr, ByVal dwMessageId As Integer, ByVal dwLanguageId As Integer, ByVal lpBuffer As System.Text.StringBuilder, ByVal nSize As Integer, ByRef Arguments As IntPtr) As Integer
+    ' Index of the key's line in the section, or -1; 末尾 gets the section's last non-blank line (-1 when no section).
+    Private Shared Function iniの行(lines As List(Of String), app As String, key As String, ByRef 末尾 As Integer) As Integer
+        Dim inSec As Boolean = False
+        末尾 = -1
+        For i As Integer = 0 To lines.Count - 1
+            Dim t As String = lines(i).Trim()
+            If t.StartsWith("[") Then
+                inSec = String.Equals(t.TrimStart("["c).TrimEnd("]"c).Trim(), app, StringComparison.OrdinalIgnoreCase)
+                If inSec Then 末尾 = i
+            ElseIf inSec AndAlso t <> "" Then
+                末尾 = i
+                If t.Contains("=") AndAlso String.Equals(t.Split("="c)(0).Trim(), key, StringComparison.OrdinalIgnoreCase) Then Return i
+            End If
+        Next
+        Return -1
+    End Function
 
+    Private Shared Function iniの内容(lpFileName As String) As List(Of String)
+        iniエラー = If(System.IO.File.Exists(lpFileName), 0, 2)
+        Return New List(Of String)(If(iniエラー = 0, System.IO.File.ReadAllLines(lpFileName, iniEnc), New String() {}))
+    End Function
 
-    Public Declare Function GetDesktopWindow Lib "user32.dll" Alias "GetDesktopWindow" () As Integer
-    Public Declare Function SetForegroundWindow Lib "user32.dll" Alias "SetForegroundWindow" (ByVal hWnd As IntPtr) As Boolean
+    Shared Function WritePrivateProfileString(ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
+        Dim lines As List(Of String) = iniの内容(lpFileName)
+        Dim 末尾 As Integer
+        Dim i As Integer = iniの行(lines, lpAppName, lpKeyName, 末尾)
+        If i >= 0 Then
+            lines(i) = lpKeyName & "=" & lpString
+        Else
+            If 末尾 < 0 Then lines.Add("[" & lpAppName & "]") : 末尾 = lines.Count - 1
+            lines.Insert(末尾 + 1, lpKeyName & "=" & lpString)
+        End If
+        System.IO.File.WriteAllLines(lpFileName, lines, iniEnc)
+        iniエラー = 0
+        Return 1
+    End Function
+
+    Shared Function GetPrivateProfileString(ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByRef lpReturnedString As String, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
+        Dim lines As List(Of String) = iniの内容(lpFileName)
+        Dim 末尾 As Integer
+        Dim i As Integer = iniの行(lines, lpAppName, lpKeyName, 末尾)
+        Dim v As String = Strings.Left(If(i < 0, lpDefault, lines(i).Substring(lines(i).IndexOf("="c) + 1).Trim()), nSize - 1)
+        lpReturnedString = v & vbNullChar
+        Return v.Length
+    End Function
+
+    Public Shared Function GetLastError() As Integer
+        Return iniエラー
+    End Function
+
+    Public Shared Function FormatMessage(ByVal dwFlags As Integer, ByRef lpSource As IntPtr, ByVal dwMessageId As Integer, ByVal dwLanguageId As Integer, ByVal lpBuffer As System.Text.StringBuilder, ByVal nSize As Integer, ByRef Arguments As IntPtr) As Integer
+        lpBuffer.Append(New System.ComponentModel.Win32Exception(dwMessageId).Message)
+        Return lpBuffer.Length
+    End Function
+
+    ' There is no desktop window to hand the foreground to; a form's handle activates that form.
+    Public Shared Function GetDesktopWindow() As Integer
+        Return 0
+    End Function
+
+    Public Shared Function SetForegroundWindow(ByVal hWnd As IntPtr) As Boolean
+        Dim c As Control = Control.FromHandle(hWnd)
+        If c IsNot Nothing Then c.FindForm().Activate()
+        Return c IsNot Nothing
+    End Function
 #End Region
 
     Private ReadOnly Property IsおたよりNet() As Boolean
@@ -167,6 +222,22 @@ Public Class Form1
     End Sub
 
     Private Sub FCTool_init()
+        ' Result codes of FCWebAccess: 8 characters, success "00000000" (some followed by a space and
+        ' a value); a communication error puts "99" in characters 7-8.
+        正常終了コード = "00000000*"
+        通信エラーコード = "######99*"
+        DBエラーコード = "######98*"
+        ERRMSG_通信 = "クラウドサービスとの通信に失敗しました。"
+        ERRMSG_DB接続 = "データベースに接続できませんでした。"
+        ERRMSG_施設情報アップロード = "施設情報のアップロードに失敗しました。"
+        ERRMSG_DB不整合 = "クラウドサービスの施設情報とデータベースが一致しません。リセットしてください。"
+        ERRMSG_通信中 = "通信中です。しばらくしてから実行してください。"
+        mプロセス待機時間 = 500
+        mプロセス待機時間_最大 = 10000
+        DEF_NEXT_BKUPTIME = bkuptimeToDate(DEF_BKUPTIME)
+        MessageBoxShow_Delegate = AddressOf MessageBoxShow
+        MsgBox_Fctool_Reset_Delegate = AddressOf MsgBox_Fctool_Reset
+        MsgBox_Fctool_Show_Delegate = AddressOf MsgBox_Fctool_Show
         Try
             '処理中のため、ダイアログ表示なし
             '=======================================================================
@@ -233,7 +304,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Timer_Tick()
+    Private Sub Timer_Tick(state As Object)
 
         ' Ticks run on a thread-pool thread. A tick is skipped while an earlier tick, a manual
         ' send, a manual backup or a reset still holds the flag.
@@ -597,9 +668,9 @@ Public Class Form1
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Dim t As Type = NotifyIcon1.GetType()
             ' Calls NotifyIcon's non-public ShowContextMenu, so a left click opens the same menu
-            ' as a right click.
+            ' as a right click; Mono's NotifyIcon has no such method, so the menu is shown at the cursor.
             Dim mi As MethodInfo = t.GetMethod("ShowContextMenu", BindingFlags.Instance Or BindingFlags.NonPublic)
-            mi.Invoke(NotifyIcon1, Nothing)
+            If mi Is Nothing Then ContextMenuStrip1.Show(Cursor.Position) Else mi.Invoke(NotifyIcon1, Nothing)
         End If
         Try
             If m_設定Dlg IsNot Nothing AndAlso Not m_設定Dlg.IsDisposed Then
@@ -963,7 +1034,9 @@ Public Class Form1
     End Function
 
     Function CheckProcess(Optional ByVal psName As String = UPLOADER_PS_NAME)
-        Dim ps() As Process = System.Diagnostics.Process.GetProcesses
+        ' Only processes of that name are listed: under Mono reading the name of a process that has
+        ' just exited throws.
+        Dim ps() As Process = System.Diagnostics.Process.GetProcessesByName(psName)
         Dim p As Process
         For Each p In ps
             ' ProcessName has no ".exe" suffix, which is why a separate name constant is used
