@@ -3,7 +3,7 @@
 ''' something overwrites it. Fields without an initializer start at their type default: False, 0,
 ''' Nothing for strings and collections, and the minimum Date.
 ''' </summary>
-Module PropRes
+Public Module PropRes
     '他で使用する関数として使用する
     Public Const FONT_GOTHIC As String = "ＭＳ ゴシック"
     Public Const FONT_pGOTHIC As String = "ＭＳ Ｐゴシック"

@@ -3,7 +3,7 @@ Option Explicit On
 
 Imports System.Data.OleDb
 
-Module mAdo
+Public Module mAdo
     Public Const UNIQUE_KEYNAME As String = "更新キー"
 
     Public Const TBL_KANRI As String = "K_管理情報"
