@@ -85,7 +85,7 @@ Public Class d印刷プレビュー_base
     Public Sub New( _
         ByVal Landscape As AR_en.印刷_方向, _
         ByVal 印刷ドキュメント名 As String, _
-        Optional ByVal 印刷関連_定義 As BelriTix.c印刷関連_定義 = Nothing _
+        Optional ByVal 印刷関連_定義 As FcReports.c印刷関連_定義 = Nothing _
         )
 
         'この呼び出しは、Windows フォーム デザイナで必要です。

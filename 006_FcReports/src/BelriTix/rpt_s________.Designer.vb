@@ -1,7 +1,7 @@
 Namespace BelriTix
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class rpt_sテーブル_細線用
-    Inherits BelriTix.rpt_sテーブル
+    Inherits FcReports.rpt_sテーブル
 
     ' レポートは、コンポーネント一覧をクリーンアップするために dispose をオーバーライドします。
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)

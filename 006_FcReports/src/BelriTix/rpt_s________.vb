@@ -1,7 +1,7 @@
 Imports DataDynamics.ActiveReports
 Namespace BelriTix
 Public Class rpt_sテーブル_細線用
-    Inherits BelriTix.rpt_sテーブル
+    Inherits FcReports.rpt_sテーブル
 
 #Region " Windows フォーム デザイナで生成されたコード "
 

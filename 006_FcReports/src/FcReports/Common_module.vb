@@ -40,6 +40,9 @@ Namespace FcReports
         Public Enum 印刷_方向
             たて
             よこ
+            縦 = たて
+            A4_たて = たて
+            Landscape = よこ
         End Enum
         Public Enum 印刷_枠指定
             あり
