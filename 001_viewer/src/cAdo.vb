@@ -1210,8 +1210,8 @@ L0:
     End Sub
 
     ''' <summary>
-    ''' Uses its own OleDb connection built from the ini settings, separate from con. Column 2 of
-    ''' the schema rows is TABLE_NAME, and names are upper-cased.
+    ''' Uses its own connection built from the ini settings, separate from con. Column 2 of
+    ''' INFORMATION_SCHEMA.TABLES is TABLE_NAME, and names are upper-cased.
     ''' </summary>
     Public Function GetTableList() As String()
         Dim s(-1) As String
@@ -1224,15 +1224,16 @@ L0:
         If myDs = "" Then
             myDs = My.Computer.Name
         End If
-        Dim connectionString As String = String.Format("provider=sqloledb.1;data source={0}\{1};initial catalog={2};user id=sa;password={3};", _
+        Dim connectionString As String = String.Format("data source={0}\{1};initial catalog={2};user id=sa;password={3};", _
                                                         myDs, _
                                                         IniFc.GetString("MSEE", "Instance"), _
                                                         IniFc.GetString("MSEE", "db"), _
                                                         "YOUR_DB_PASSWORD")
 
-        Dim cn As New System.Data.OleDb.OleDbConnection(connectionString)
+        Dim cn As New SqlConnection(connectionString)
         cn.Open()
-        dt = cn.GetOleDbSchemaTable(Data.OleDb.OleDbSchemaGuid.Tables, New Object() {Nothing, Nothing, Nothing, "TABLE"})
+        dt = New DataTable
+        Call New SqlDataAdapter("SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_TYPE = 'BASE TABLE' ORDER BY TABLE_NAME", cn).Fill(dt)
 
         'ADDでもいい気がするが
         'とにもかくにも配列を初期化

@@ -1449,14 +1449,15 @@ L0:     '------------------
             ini_sqlserver = My.Computer.Name
         End If
         Dim connectionString As String _
-            = String.Format("provider=sqloledb.1;data source={0}\{1};initial catalog={2};user id=sa;password={3};", ini_sqlserver, fc.IniFc.GetString("MSEE", "Instance"), fc.IniFc.GetString("MSEE", "db"), "YOUR_SA_PASSWORD")
+            = String.Format("data source={0}\{1};initial catalog={2};user id=sa;password={3};", ini_sqlserver, fc.IniFc.GetString("MSEE", "Instance"), fc.IniFc.GetString("MSEE", "db"), "YOUR_SA_PASSWORD")
         If IsCe Then
             Return GetTableList_Ce専用()
         Else
-            Dim cn As New System.Data.OleDb.OleDbConnection(connectionString)
+            Dim cn As New System.Data.SqlClient.SqlConnection(connectionString)
 
             cn.Open()
-            Dim dt As System.Data.DataTable = cn.GetOleDbSchemaTable(System.Data.OleDb.OleDbSchemaGuid.Tables, New Object() {Nothing, Nothing, Nothing, "TABLE"})
+            Dim dt As New System.Data.DataTable
+            Call New System.Data.SqlClient.SqlDataAdapter("SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_TYPE = 'BASE TABLE' ORDER BY TABLE_NAME", cn).Fill(dt)
             cn.Close()
             ReDim strList(dt.Rows.Count)
             Dim lstListno As New List(Of String)
