@@ -25,7 +25,7 @@ Namespace DataDynamics.ActiveReports
 
         Public ReadOnly Property Document As New Document.Document
         Public ReadOnly Property PageSettings As New PageSettings
-        Public ReadOnly Property Sections As New List(Of Section)
+        Public ReadOnly Property Sections As New SectionCollection
         Public ReadOnly Property StyleSheet As New List(Of DDCssLib.StyleSheetRule)
         Public ReadOnly Property Fields As New FieldCollection
         Public Property DataSource As Object

@@ -421,6 +421,15 @@ Namespace DataDynamics.ActiveReports
         Inherits Section
     End Class
 
+    ''' <summary>A report's sections in print order; adding one whose Name is taken replaces that one in its place.</summary>
+    Public Class SectionCollection
+        Inherits List(Of Section)
+        Public Shadows Sub Add(section As Section)
+            Dim i = FindIndex(Function(s) s.Name <> "" AndAlso s.Name = section.Name)
+            If i >= 0 Then Item(i) = section Else MyBase.Add(section)
+        End Sub
+    End Class
+
     Public Class Field
         Public Property Value As Object
     End Class
