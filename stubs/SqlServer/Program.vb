@@ -43,17 +43,20 @@ Module Program
         Dim t As New Threading.Thread(
             Sub()
                 Do
-                    Dim from As IPEndPoint = Nothing
-                    Dim req = udp.Receive(from)
-                    If req.Length = 0 OrElse req(0) < 2 OrElse req(0) > 4 Then Continue Do
-                    Dim instance = If(req(0) = 4, Encoding.ASCII.GetString(req, 1, req.Length - 1).TrimEnd(ChrW(0)), "MSSQLSERVER")
-                    Dim body = Encoding.ASCII.GetBytes(String.Format("ServerName;{0};InstanceName;{1};IsClustered;No;Version;11.0.2100.60;tcp;{2};;", Environment.MachineName, instance, TcpPort))
-                    Dim resp(body.Length + 2) As Byte
-                    resp(0) = 5
-                    resp(1) = CByte(body.Length And 255)
-                    resp(2) = CByte(body.Length >> 8)
-                    body.CopyTo(resp, 3)
-                    udp.Send(resp, resp.Length, from)
+                    Try
+                        Dim from As IPEndPoint = Nothing
+                        Dim req = udp.Receive(from)
+                        If req.Length = 0 OrElse req(0) < 2 OrElse req(0) > 4 Then Continue Do
+                        Dim instance = If(req(0) = 4, Encoding.ASCII.GetString(req, 1, req.Length - 1).TrimEnd(ChrW(0)), "MSSQLSERVER")
+                        Dim body = Encoding.ASCII.GetBytes(String.Format("ServerName;{0};InstanceName;{1};IsClustered;No;Version;11.0.2100.60;tcp;{2};;", Environment.MachineName, instance, TcpPort))
+                        Dim resp(body.Length + 2) As Byte
+                        resp(0) = 5
+                        resp(1) = CByte(body.Length And 255)
+                        resp(2) = CByte(body.Length >> 8)
+                        body.CopyTo(resp, 3)
+                        udp.Send(resp, resp.Length, from)
+                    Catch ex As SocketException
+                    End Try
                 Loop
             End Sub) With {.IsBackground = True}
         t.Start()
@@ -95,23 +98,17 @@ Class Session
                 Dim msg = ReadMessage(type, status)
                 If msg Is Nothing Then Exit Do
                 Dim w As New TdsWriter()
-                If (status And &H18) <> 0 Then          ' reset connection (pooled connection reused)
-                    If _tran <> 0 Then Exec("ROLLBACK") : _tran = 0
-                    w.EnvChange(18, New Byte() {}, New Byte() {})
-                End If
-                Select Case type
-                    Case &H12 : PreLogin(w)
-                    Case &H10 : Login(msg, w)
-                    Case 1
-                        Dim p = HeadersEnd(msg)
-                        RunBatch(Encoding.Unicode.GetString(msg, p, msg.Length - p), Nothing, w, &HFD)
-                    Case 3 : Rpc(msg, w)
-                    Case 14 : TransactionManager(msg, w)
-                    Case 6 : w.Done(&HFD, &H20, 0, 0)      ' attention: every request has been answered already
-                    Case Else
-                        w.ServerError(50000, "unsupported TDS message type " & type)
-                        w.Done(&HFD, 2, 0, 0)
-                End Select
+                Try
+                    If (status And &H18) <> 0 Then          ' reset connection (pooled connection reused)
+                        If _tran <> 0 Then Exec("ROLLBACK") : _tran = 0
+                        w.EnvChange(18, New Byte() {}, New Byte() {})
+                    End If
+                    Respond(type, msg, w)
+                Catch ex As Exception When Not TypeOf ex Is IOException
+                    w = New TdsWriter()
+                    w.ServerError(50000, ex.Message)
+                    w.Done(&HFD, 2, 0, 0)
+                End Try
                 Send(w.ToArray())
             Loop
         Catch ex As IOException
@@ -119,6 +116,22 @@ Class Session
             If _conn IsNot Nothing Then _conn.Dispose()
             _client.Close()
         End Try
+    End Sub
+
+    Private Sub Respond(type As Byte, msg As Byte(), w As TdsWriter)
+        Select Case type
+            Case &H12 : PreLogin(w)
+            Case &H10 : Login(msg, w)
+            Case 1
+                Dim p = HeadersEnd(msg)
+                RunBatch(Encoding.Unicode.GetString(msg, p, msg.Length - p), Nothing, w, &HFD)
+            Case 3 : Rpc(msg, w)
+            Case 14 : TransactionManager(msg, w)
+            Case 6 : w.Done(&HFD, &H20, 0, 0)      ' attention: every request has been answered already
+            Case Else
+                w.ServerError(50000, "unsupported TDS message type " & type)
+                w.Done(&HFD, 2, 0, 0)
+        End Select
     End Sub
 
     Private Function ReadMessage(ByRef type As Byte, ByRef status As Byte) As Byte()
