@@ -413,4 +413,44 @@ Public Module PropRes
     ''' Declared with upper bound 99, which gives 100 entries, indices 0 to 99.
     ''' </summary>
     Private mDlgSelectedServiceSyurui(99) As Integer
+
+    ' 008 (TelmeVik): login state and the login user's permissions, set by its login path.
+    Public IsSQL_Server_ログイン成功 As Boolean
+    Public IsLogin_開発モード As Boolean
+    Public IsUserSyokuin As Boolean
+    Public IsUser居住モード As Boolean
+    Public IsUserTab居住者 As Boolean
+    Public IsUserTab利用管理 As Boolean
+    Public IsUserTab入居状況管理 As Boolean
+    Public IsUserTab健康管理 As Boolean
+    Public IsUser権限_加減算設定 As Boolean
+    Public IsUser権限_請求_給付管理あり As Boolean
+    Public IsUser権限_請求_サービス提供あり As Boolean
+    Public IsUser権限_月間個人実績更新機能 As Boolean
+    Public IsUser推移グラフ_利用者別 As Boolean
+    Public IsUser推移グラフ_事業者別 As Boolean
+    Public IsUser推移グラフ_自社実績推移 As Boolean
+    Public IsUser統計情報_利用者 As Boolean
+    Public IsUser統計情報_アセスメント As Boolean
+    Public IsUser統計情報_スケジュール実績 As Boolean
+    Public IsUser統計情報_登録情報 As Boolean
+    Public IsUser設定現況_サービス計画 As Boolean
+    Public IsUser設定現況_スケジュール実績 As Boolean
+    Public IsUser設定現況_月間スケジュール As Boolean
+
+    ' 008: print settings chosen in its print dialogs, kept for the next print.
+    Public 印刷設定_居宅サービス計画_枠外作成年月日 As Date
+    Public 印刷設定_居宅サービス計画_枠外作成年月日_未入力でも印刷 As Boolean
+    Public Dlg計画書_利用者同意欄の文章 As String
+    ''' <summary>The print-type number (tpPrintType) of the prevention support plan.</summary>
+    Public Dlg予防計画書_支援計画表_印刷形式 As Integer
+    ''' <summary>The privacy mode (008's en.印刷_セキュリティ考慮) taken from the ini.</summary>
+    Public IsDlgPrintSecretType As Integer
+    Public Selected利用者請求書_個別 As Boolean
+    Public Selected利用者請求書_個別_利用者選択リスト As List(Of String)
+    Public Selected利用者請求書_印刷対象_請求書 As Boolean
+    Public Selected利用者請求書_印刷対象_請求書_控え As Boolean
+    Public Selected利用者請求書_印刷対象_領収書 As Boolean
+    Public Selected利用者請求書_印刷対象_領収書_控え As Boolean
+    Public Selected利用者請求書_印刷対象_口座引き落とし日 As Boolean
 End Module

@@ -137,4 +137,25 @@ Public Module mAdo
         Return inval
     End Function
 
+    ''' <summary>
+    ''' Creates database dbName on the login's SQL server (PropRes.SQL_ServerName\SQL_Instance).
+    ''' Returns False when it fails; isSilent leaves the failure unreported.
+    ''' </summary>
+    Public Function MSEE_CreateDataBase(ByVal dbName As String, ByVal isSilent As Boolean) As Boolean
+        Dim cnStr As String = String.Format("Data Source={0}\{1};Initial Catalog=master;user id=sa;password={2};", _
+                                            PropRes.SQL_ServerName, PropRes.SQL_Instance, "YOUR_SA_PASSWORD")
+        Try
+            Using cn As New System.Data.SqlClient.SqlConnection(cnStr)
+                cn.Open()
+                Using cmd As New System.Data.SqlClient.SqlCommand("CREATE DATABASE [" & Replace(dbName, "]", "]]") & "]", cn)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+            Return True
+        Catch ex As Exception
+            If Not isSilent Then MsgBox("データベースの作成に失敗しました。" & vbCr & ex.Message)
+            Return False
+        End Try
+    End Function
+
 End Module
