@@ -97,6 +97,9 @@ Public Class SqlServerTests
             Xunit.Assert.Equal(1, SqlServerFixture.Rows(c, String.Format("Select * From [{0}] Where [氏名] LIKE '%[_]1'", _t)).Rows.Count)
             Xunit.Assert.Equal(2, SqlServerFixture.Rows(c, String.Format("Select * From [{0}] Where [氏名] = 'ﾔﾏﾀﾞ_1' Or [氏名] = 'abc'", _t)).Rows.Count)
             Xunit.Assert.Equal(2, SqlServerFixture.Rows(c, String.Format("Select * From [{0}] Where [氏名] LIKE 'ヤマダ%'", _t)).Rows.Count)
+            ' 003 matches selection values exactly with COLLATE Japanese_CS_AS_KS_WS
+            Xunit.Assert.Equal(0, SqlServerFixture.Rows(c, String.Format("Select * From [{0}] Where [氏名] LIKE 'ﾔﾏﾀﾞ_1' COLLATE Japanese_CS_AS_KS_WS", _t)).Rows.Count)
+            Xunit.Assert.Equal(1, SqlServerFixture.Rows(c, String.Format("Select * From [{0}] Where [氏名] LIKE 'やまだ[_]1' COLLATE Japanese_CS_AS_KS_WS", _t)).Rows.Count)
             ' dates compare as dates whatever form they were written in
             Xunit.Assert.Equal(1, SqlServerFixture.Rows(c, String.Format("Select * From [{0}] Where [日付] = '2010-01-02' And [日付] < '2011/3/4'", _t)).Rows.Count)
             Dim calc = SqlServerFixture.Rows(c, String.Format("Select [氏名] + ' ' + [氏名] As W, CONVERT(varchar,[日付],112) As D, LEN([氏名]) As L, GetDate() As G From [{0}] Where [回数] = '3'", _t)).Rows(0)

@@ -5,7 +5,7 @@ Module Functions
     Private ReadOnly LikeCache As New Concurrent.ConcurrentDictionary(Of String, Regex)
 
     Sub Register()
-        For Each t In {GetType(GetDateFunction), GetType(NewIdFunction), GetType(LenFunction), GetType(LikeFunction), GetType(LikeEscapeFunction),
+        For Each t In {GetType(GetDateFunction), GetType(NewIdFunction), GetType(LenFunction), GetType(LikeFunction), GetType(LikeEscapeFunction), GetType(LikeExactFunction),
                        GetType(ConvertFunction), GetType(TypeFunction), GetType(JapaneseCollation), GetType(DateCollation)}
             SqliteFunction.RegisterFunction(t)
         Next
@@ -44,12 +44,13 @@ Module Functions
         Return New String(c).ToUpperInvariant()
     End Function
 
-    ''' <summary>T-SQL LIKE: % _ [abc] [a-z] [^a] and an optional escape character.</summary>
-    Function LikeMatch(pattern As Object, value As Object, escape As Object) As Object
+    ''' <summary>T-SQL LIKE: % _ [abc] [a-z] [^a] and an optional escape character; exact = a case-, kana- and width-sensitive collation.</summary>
+    Function LikeMatch(pattern As Object, value As Object, escape As Object, Optional exact As Boolean = False) As Object
         If pattern Is DBNull.Value OrElse value Is DBNull.Value Then Return DBNull.Value
         Dim esc = If(escape Is Nothing OrElse escape Is DBNull.Value, "", CStr(escape))
-        Dim re = LikeCache.GetOrAdd(esc & ChrW(0) & CStr(pattern), Function(k) New Regex(LikeRegex(Fold(CStr(pattern)), esc), RegexOptions.Singleline))
-        Return If(re.IsMatch(Fold(Convert.ToString(value, CultureInfo.InvariantCulture))), 1L, 0L)
+        Dim fold As Func(Of String, String) = If(exact, Function(x) x, AddressOf Functions.Fold)
+        Dim re = LikeCache.GetOrAdd(If(exact, "=", "~") & esc & ChrW(0) & CStr(pattern), Function(k) New Regex(LikeRegex(fold(CStr(pattern)), esc), RegexOptions.Singleline))
+        Return If(re.IsMatch(fold(Convert.ToString(value, CultureInfo.InvariantCulture))), 1L, 0L)
     End Function
 
     Private Function LikeRegex(p As String, esc As String) As String
@@ -119,6 +120,14 @@ Class LikeEscapeFunction
     Inherits SqliteFunction
     Public Overrides Function Invoke(args As Object()) As Object
         Return LikeMatch(args(0), args(1), args(2))
+    End Function
+End Class
+
+<SqliteFunction(Name:="tsql_like_cs", Arguments:=2, FuncType:=FunctionType.Scalar)>
+Class LikeExactFunction
+    Inherits SqliteFunction
+    Public Overrides Function Invoke(args As Object()) As Object
+        Return LikeMatch(args(0), args(1), Nothing, True)
     End Function
 End Class
 

@@ -127,7 +127,16 @@ Module TSql
             Dim u = Up(Unquote(st(i)))
             If (u = "DBO" AndAlso i + 1 < st.Count AndAlso st(i + 1) = ".") OrElse (st(i) = "." AndAlso i > 0 AndAlso Up(Unquote(st(i - 1))) = "DBO") Then Continue For
             If (u = "ON" OrElse u = "TEXTIMAGE_ON") AndAlso i + 1 < st.Count AndAlso Up(st(i + 1)) = "[PRIMARY]" Then i += 1 : Continue For
-            If u = "COLLATE" Then i += 1 : Continue For
+            If u = "COLLATE" Then                   ' x LIKE 'p' COLLATE ..._CS_... compares exactly
+                Dim n = t.Count
+                If i + 1 < st.Count AndAlso Up(st(i + 1)).Contains("_CS") AndAlso n >= 3 AndAlso t(n - 1).StartsWith("'") AndAlso Up(t(n - 2)) = "LIKE" AndAlso (n = 3 OrElse t(n - 4) <> ".") Then
+                    Dim pattern = t(n - 1), subject = t(n - 3)
+                    t.RemoveRange(n - 3, 3)
+                    t.AddRange({"tsql_like_cs", "(", pattern, ",", subject, ")"})
+                End If
+                i += 1
+                Continue For
+            End If
             t.Add(st(i))
         Next
         Dim result As New List(Of String)
