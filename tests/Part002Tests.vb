@@ -4,6 +4,7 @@ Imports Xunit
 Imports 給付管理票の返戻対応ツール
 
 ' 002: the merge of an older and a newer benefit-management file, started as 008 starts it.
+<Collection("WinForms")>
 Public Class Part002Tests
     Private Shared ReadOnly SJIS As Encoding = Encoding.GetEncoding("Shift_JIS")
 
@@ -59,8 +60,7 @@ Public Class Part002Tests
         Using t As New Timer With {.Interval = 200}
             AddHandler t.Tick, Sub()
                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                       表題 = f.Text
-                                       f.Close()
+                                       If f.GetType().DeclaringType Is GetType(MessageBox) Then 表題 = f.Text : f.Close()
                                    Next
                                End Sub
             t.Start()
