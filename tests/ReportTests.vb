@@ -49,7 +49,7 @@ Public Class ReportTests
     <Xunit.Fact>
     Public Sub ThinLineTable_LongTextStretchesEveryCellOfItsRowOnly()
         Dim longText = String.Concat(Enumerable.Repeat("長い文章です。", 12))
-        Dim rpt As New BelriTix.rpt_sテーブル_細線用(Rows({longText, "1", ""}, {"短い", "2", ""}), Layout("氏名", "点数"))
+        Dim rpt As New FcReports.rpt_sテーブル_細線用(Rows({longText, "1", ""}, {"短い", "2", ""}), Layout("氏名", "点数"))
         rpt.Run()
         Dim items = rpt.Document.Pages(0).Items
         Dim rowTop = Function(s As String) items.First(Function(i) i.Text = s).Bounds

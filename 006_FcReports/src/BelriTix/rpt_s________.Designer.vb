@@ -1,4 +1,4 @@
-Namespace BelriTix
+Namespace FcReports
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class rpt_sテーブル_細線用
     Inherits FcReports.rpt_sテーブル

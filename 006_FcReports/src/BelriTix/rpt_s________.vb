@@ -1,5 +1,5 @@
 Imports DataDynamics.ActiveReports
-Namespace BelriTix
+Namespace FcReports
 Public Class rpt_sテーブル_細線用
     Inherits FcReports.rpt_sテーブル
 
