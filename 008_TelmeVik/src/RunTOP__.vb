@@ -553,27 +553,27 @@ Module RunTOP画面
         '-------------------------------------------
         Run.メインフレームForm.MakeTitle()
 
-        Topボタン_リスト(請求ボタン_Index).Enabled = PropRes.Isタブボタン_有効確認(en.タブボタン_番号.請求)
+        Topボタン_リスト(請求ボタン_Index).Enabled = RunNew_タブボタン_タブシート.Isタブボタン_ログインユーザー_有効権限(en.タブボタン_番号.請求)
         Topボタン_リスト(請求ボタン_Index).Refresh()
 
         If fc.Is居住モード Then
-            Topボタン_リスト(利用者情報ボタン_Index).Enabled = PropRes.Isタブボタン_有効確認(en.タブボタン_番号.利用者情報)
+            Topボタン_リスト(利用者情報ボタン_Index).Enabled = RunNew_タブボタン_タブシート.Isタブボタン_ログインユーザー_有効権限(en.タブボタン_番号.利用者情報)
             Topボタン_リスト(利用者情報ボタン_Index).Refresh()
             'アセスメント(入居管理)
-            Topボタン_リスト(アセスメントボタン_Index).Enabled = PropRes.Isタブボタン_有効確認(en.タブボタン_番号.入居状況管理)
+            Topボタン_リスト(アセスメントボタン_Index).Enabled = RunNew_タブボタン_タブシート.Isタブボタン_ログインユーザー_有効権限(en.タブボタン_番号.入居状況管理)
             Topボタン_リスト(アセスメントボタン_Index).Refresh()
             '予定管理(健康管理)
-            Topボタン_リスト(予定管理ボタン_Index).Enabled = PropRes.Isタブボタン_有効確認(en.タブボタン_番号.健康管理)
+            Topボタン_リスト(予定管理ボタン_Index).Enabled = RunNew_タブボタン_タブシート.Isタブボタン_ログインユーザー_有効権限(en.タブボタン_番号.健康管理)
             Topボタン_リスト(予定管理ボタン_Index).Refresh()
             '---------------------------------------------------
-            Topボタン_リスト(実績管理ボタン_Index).Enabled = PropRes.Isタブボタン_有効確認(en.タブボタン_番号.利用管理)
+            Topボタン_リスト(実績管理ボタン_Index).Enabled = RunNew_タブボタン_タブシート.Isタブボタン_ログインユーザー_有効権限(en.タブボタン_番号.利用管理)
             Topボタン_リスト(実績管理ボタン_Index).Refresh()
         Else
-            Topボタン_リスト(アセスメントボタン_Index).Enabled = PropRes.Isタブボタン_有効確認(en.タブボタン_番号.アセスメント)
+            Topボタン_リスト(アセスメントボタン_Index).Enabled = RunNew_タブボタン_タブシート.Isタブボタン_ログインユーザー_有効権限(en.タブボタン_番号.アセスメント)
             Topボタン_リスト(アセスメントボタン_Index).Refresh()
         End If
 
-        Topボタン_リスト(請求ボタン_Index).Enabled = PropRes.Isタブボタン_有効確認(en.タブボタン_番号.請求)
+        Topボタン_リスト(請求ボタン_Index).Enabled = RunNew_タブボタン_タブシート.Isタブボタン_ログインユーザー_有効権限(en.タブボタン_番号.請求)
         changeアイコンPicture_各モード()
 
         If m認証.Is記録パッケージ版 Then

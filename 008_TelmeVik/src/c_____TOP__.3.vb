@@ -39,7 +39,7 @@ Public Class c維持管理_TOP画面
 		.Button3.Enabled = PropRes.IsUserAdmin  '認証番号再設定
 		' The login user button needs the user-login tab sheet to be enabled, and it is never
 		' enabled for the 記録パッケージ版.
-		.Button4.Enabled = PropRes.Isタブシート_有効確認(en.タブボタン_番号.維持管理, en.タブシート_番号.維持管理_ユーザログイン) AndAlso (Not m認証.Is記録パッケージ版)
+		.Button4.Enabled = (RunNew_タブボタン_タブシート.Isタブボタン_ログインユーザー_有効権限(en.タブボタン_番号.維持管理) AndAlso RunNew_タブボタン_タブシート.Isタブシート_ログインユーザー_有効権限(en.タブシート_番号.維持管理_ユーザログイン)) AndAlso (Not m認証.Is記録パッケージ版)
 		.chk自動バージョンアップ確認する.Checked = Not PropIni.Is自動バージョンアップ確認しない
 		.Label4.Text &= PropIni.FAX連絡票_FAX
 		Call refresh画面情報()
