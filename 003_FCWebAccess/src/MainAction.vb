@@ -1,5 +1,3 @@
-Imports FCLib
-Imports FCLib.mFCLib
 Imports FcBackupKit
 Imports System.IO
 
@@ -8,25 +6,6 @@ Imports System.IO
 ''' and the process exit code is always 0, so callers read the outcome only from that line.
 ''' </summary>
 Module MainAction
-#Region "API宣言"
-    ''' <summary>
-    ''' Ansi declarations: ini keys and values pass through the system code page, not UTF-16.
-    ''' </summary>
-    Public Declare Ansi Function WritePrivateProfileString Lib "KERNEL32.DLL" Alias "WritePrivateProfileStringA" (ByVal lpAppName As String, ByVal lpKeyName As String, _
-         ByVal lpString As String, ByVal lpFileName As String) As Integer
-
-    Public Declare Ansi Function GetPrivateProfileString Lib "KERNEL32.DLL" Alias "GetPrivateProfileStringA" (ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpDefault As String, _
-        ByVal lpReturnedString As String, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
-
-    Public Declare Ansi Function GetLastError Lib "KERNEL32.DLL" Alias "GetLastError" () As Integer
-
-    Public Declare Ansi Function FormatMessage Lib "KERNEL32.DLL" Alias "FormatMessageA" (ByVal dwFlags As Integer, ByRef lpSource As IntPtr, _
-       ByVal dwMessageId As Integer, ByVal dwLanguageId As Integer, _
-       ByVal lpBuffer As System.Text.StringBuilder, ByVal nSize As Integer, _
-       ByRef Arguments As IntPtr) As Integer
-
-    Private Const FORMAT_MESSAGE_FROM_SYSTEM As Integer = &H1000
-#End Region
 
 #Region "変数宣言"
     ''' <summary>
@@ -573,7 +552,7 @@ Module MainAction
             Dim zipfile_dstpath As String = srcFolder & "\" & zipfile_temp
             ' The zip is built in the application folder, outside srcFolder, so it cannot include
             ' itself. It is then moved into the folder it was made from.
-            fz.CreateZip(zipfile_srcpath, srcFolder, True, Nothing, Nothing)
+            fz.CreateZip(zipfile_srcpath, srcFolder, True, CStr(Nothing), CStr(Nothing))
             fファイル関係.ファイルを移動(zipfile_srcpath, zipfile_dstpath)
             '送信済みとしてzipフォルダ名を保持しておく
             strSendFileNames.Add(zipfile_dstpath)
@@ -925,12 +904,12 @@ Module MainAction
 #End Region
 
         Try
-            Dim strFC_NINSHO As String = FCLib.PropDB.FC_認証番号
+            Dim strFC_NINSHO As String = PropDB.FC_認証番号
             Dim bln_enable_service() As Boolean = Nothing
             '認証種類を取得
             Dim strKomoku As String = m認証.Getエディション名(strFC_NINSHO, bln_enable_service)
             '「社会福祉法人」「管理者」はファイル化の対象とするため、施設版として統一する
-            If FCLib.mFCLib.Is居宅版 Then
+            If mFCLib.Is居宅版 Then
                 xConst.SQL_DEFINE_TEXT = "CreateTable.SQL.V5_居宅版"
             Else
                 xConst.SQL_DEFINE_TEXT = "CreateTable.SQL.V5_施設版"
@@ -942,10 +921,10 @@ Module MainAction
             Else
                 '起動パスのファイルに対して情報を割り当てる
                 Dim fvi As System.Diagnostics.FileVersionInfo
-                If FCLib.mFCLib.Is居宅版 Then
-                    fvi = System.Diagnostics.FileVersionInfo.GetVersionInfo(FCLib.mFCLib.aシステム関係.実行時のEXEパス() & "\TelmeVik.exe")
+                If mFCLib.Is居宅版 Then
+                    fvi = System.Diagnostics.FileVersionInfo.GetVersionInfo(fc.aシステム関係.実行時のEXEパス() & "\TelmeVik.exe")
                 Else
-                    fvi = System.Diagnostics.FileVersionInfo.GetVersionInfo(FCLib.mFCLib.aシステム関係.実行時のEXEパス() & "\TelmeVikS.exe")
+                    fvi = System.Diagnostics.FileVersionInfo.GetVersionInfo(fc.aシステム関係.実行時のEXEパス() & "\TelmeVikS.exe")
                 End If
                 Dim strVer As String = fvi.ProductVersion
                 Dim lngVerfition As Integer = Val(Mid(strVer, 1, 1))
@@ -956,12 +935,12 @@ Module MainAction
                     lngRevision = Fix(Val(Mid(strVer, 5)))
                 End If
                 BKUPVersion = String.Format("Ver{0}_{1}_{2:000}_{3}【{4}{5}】", lngVerfition, lngVersion, lngRevision,
-                PropDB.FC_認証時の事業所番号(False), strKomoku, CStr(IIf(mFCLib.Is体験版モード(), "_体験版", "")))
+                PropDB.FC_認証時の事業所番号(False), strKomoku, CStr(IIf(fc.Is体験版モード, "_体験版", "")))
 
                 ' The name is precise only to the minute, so a second run in the same minute hits
                 ' the existence check below.
                 strBkup_file = String.Format("{0}.{1}", Format(Now, "MM月dd日HH時mm分"), BKUPVersion)
-                mBackup.mBackupRestoreFullPath = FCLib.mFCLib.aシステム関係.実行時のEXEパス() & "\" & バックアップ作業フォルダ & "\" & strBkup_file & バックアップ拡張子
+                mBackup.mBackupRestoreFullPath = fc.aシステム関係.実行時のEXEパス() & "\" & バックアップ作業フォルダ & "\" & strBkup_file & バックアップ拡張子
             End If
 
 #Region "バックアップファイルの存在確認"
@@ -979,11 +958,11 @@ Module MainAction
             ' with one.
             Dim drp As New System.IO.DriveInfo(mBackup.mBackupRestoreFullPath.Substring(0, 1))
             If drp.IsReady Then
-                WriteTraceLog("ドライブ全体の空きバイト数:" & mFCLib.s文字関係.LongToバイト単位文字列(drp.TotalFreeSpace), Nothing, "", False)
+                WriteTraceLog("ドライブ全体の空きバイト数:" & mFCLib.LongToバイト単位文字列(drp.TotalFreeSpace), Nothing, "", False)
                 ' When the drive is not ready, the space check is skipped and the backup proceeds.
                 If drp.TotalFreeSpace < バックアップ必要空き容量 Then
                     innerret = INNERRET_MAKEBKUP_CAPACITY
-                    WriteTraceLog("ERROR_" & String.Concat(innerret, ret) & "：ドライブ全体の空き容量が" & mFCLib.s文字関係.LongToバイト単位文字列(バックアップ必要空き容量) & "未満の為、処理を続行できません。", Nothing, "", False)
+                    WriteTraceLog("ERROR_" & String.Concat(innerret, ret) & "：ドライブ全体の空き容量が" & mFCLib.LongToバイト単位文字列(バックアップ必要空き容量) & "未満の為、処理を続行できません。", Nothing, "", False)
                     ReturnWriteLine(String.Concat(innerret, ret))
                     Exit Sub
                 End If
@@ -1560,50 +1539,14 @@ Module MainAction
     ' 説明  : iniファイル用関数
     '
     Function GetIni(ByVal ApName As String, ByVal KeyName As String, ByVal Defaults As String, ByVal Filename As String) As String
-        ' Reads an ini value through a 255-character buffer, so longer values are cut off. Returns
-        ' the default when the key is absent.
-        Dim ret As Integer
-        Dim wrk As String
-        wrk = Space(255)
-        ret = GetPrivateProfileString(ApName, KeyName, Defaults, wrk, Len(wrk), Filename)
-        If ret = 0 Then
-            Dim erno As Integer
-            erno = GetLastError()
-            Select Case erno
-                ' A zero length with error 0 or 2 (file not found) counts as an empty value. Any
-                ' other error is logged and thrown.
-                Case 0, 2
-                Case Else
-                    Dim errMsg As New System.Text.StringBuilder(255)
-                    FormatMessage(FORMAT_MESSAGE_FROM_SYSTEM, System.IntPtr.Zero, erno, _
-                        0, errMsg, errMsg.Capacity, System.IntPtr.Zero)
-                    WriteTraceLog("【iniファイル読み込み】" & erno & " 項目名：" & ApName & KeyName & vbCrLf & errMsg.ToString(), Nothing, "", False)
-                    Throw New Exception("【iniファイル読み込み】" & erno & " 項目名：" & ApName & KeyName & vbCrLf & errMsg.ToString())
-            End Select
-        End If
-        ' Cuts the buffer at the NUL the API writes after the value.
-        GetIni = Left(wrk, InStr(wrk, vbNullChar) - 1)
-
+        ' Reads an ini value through the program's own ini reader. Returns the default when the key
+        ' (or the file) is absent or the value is empty.
+        Dim wrk As String = New cIniFile(Filename).GetString(ApName, KeyName)
+        Return If(wrk = "", Defaults, wrk)
     End Function
 
-    ''' <summary>
-    ''' Writes an ini value and throws on any nonzero error code.
-    ''' </summary>
     Sub PutIni(ByVal ApName As String, ByVal KeyName As String, ByVal Param As String, ByVal Filename As String)
-        Dim ret As Integer
-        ret = WritePrivateProfileString(ApName, KeyName, Param, Filename)
-        If ret = 0 Then
-            Dim erno As Integer
-            erno = GetLastError()
-            If erno <> 0 Then
-                Dim errMsg As New System.Text.StringBuilder(255)
-                FormatMessage(FORMAT_MESSAGE_FROM_SYSTEM, System.IntPtr.Zero, erno, _
-                    0, errMsg, errMsg.Capacity, System.IntPtr.Zero)
-                WriteTraceLog("【iniファイル書き込み】" & erno & " 項目名：" & ApName & KeyName & vbCrLf & errMsg.ToString(), Nothing, "", False)
-                Throw New Exception("【iniファイル書き込み】" & erno & " 項目名：" & ApName & KeyName & vbCrLf & errMsg.ToString())
-            End If
-        End If
-
+        Call New cIniFile(Filename).PutString(ApName, KeyName, Param)
     End Sub
 #End Region
 

@@ -1,7 +1,6 @@
 Imports System.Data.SqlClient
 Imports System.IO
 Imports System.Text
-Imports FCLib
 
 Public Class SQLServerAccess
     Implements IDisposable
@@ -70,9 +69,9 @@ Public Class SQLServerAccess
                 End If
             End If
 
-            Dim 認証番号 As String = FCLib.PropDB.FC_認証番号
-            エディション名 = FCLib.m認証.Getエディション名(認証番号, Nothing)
-            If FCLib.mFCLib.Is居宅版 Then
+            Dim 認証番号 As String = PropDB.FC_認証番号
+            エディション名 = m認証.Getエディション名(認証番号, Nothing)
+            If mFCLib.Is居宅版 Then
                 TBL_KEIKA = "T_サービス計画_介護支援経過"
             Else
                 TBL_KEIKA = "T_経過記録"
@@ -1534,12 +1533,12 @@ Public Class SQLServerAccess
             Dim isPinged As Boolean = False
 
             If SQLServer_ServerName = "" OrElse SQLServer_ServerName.ToUpper = "(LOCAL)" Then
-                SQLServer_ServerName = mFCLib.nネットワーク関係.コンピュータ名()
+                SQLServer_ServerName = fc.nネットワーク関係.コンピュータ名()
             End If
 
             SQLServer_ServerName = UCase(SQLServer_ServerName)
-            If UCase(mFCLib.nネットワーク関係.コンピュータ名()) <> SQLServer_ServerName Then
-                If Not mFCLib.nネットワーク関係.Isネットワークに接続済み() Then
+            If UCase(fc.nネットワーク関係.コンピュータ名()) <> SQLServer_ServerName Then
+                If Not fc.nネットワーク関係.Isネットワークに接続済み() Then
                     logger.WriteTraceLog("別のコンピュータ( " & SQLServer_ServerName & " )に接続しようとしていますが、ネットワークが使用できません。" & vbCr & _
                                  "FirstCare Ver4 をご使用前に LAN の構築を行う必要があります。", Nothing, "", False)
                     Return False
@@ -1548,14 +1547,14 @@ Public Class SQLServerAccess
                 If Not isPinged Then
                     ' （Browserサービスが確認済みなら有り得ない）Pingの確認は初回のみ行う
                     isFirstChecking = True
-                    If Not mFCLib.nネットワーク関係.IsPing成功(SQLServer_ServerName) Then
+                    If Not fc.nネットワーク関係.IsPing成功(SQLServer_ServerName) Then
                         ' 念のため（ＩｐＡｄｒｅｓへの名前解決ができているか否か）Hosts の設定を見に行く為、ここではPing失敗でもエラーとはしない
                     End If
                     isFirstChecking = False
                 End If
             Else
                 ' Loalｈostの場合　→　MSEEのパスを確認する
-                Dim インストールディレクトリ As String = FCLib.PropDB.MSEE_インストールフォルダ
+                Dim インストールディレクトリ As String = PropDB.MSEE_インストールフォルダ
                 If インストールディレクトリ = "" Then
                     logger.WriteTraceLog("このPCには、ファーストケアVer4のデータベースがインストールされていません。", Nothing, "", False)
                     Return False
@@ -1742,7 +1741,7 @@ Public Class SQLServerAccess
                     Cmd.CommandText = sql_wheres
                     最大SeqNo = DBGetInt(Cmd.ExecuteScalar) + 1
                     CSVData(.Columns.IndexOf("登録Seq番号")) = """" & 最大SeqNo.ToString & """"
-                    CSVData(.Columns.IndexOf("レコード更新情報")) = """" & FCLib.mFCLib.d日付関係.西暦YMDHMS(Now()) & """"
+                    CSVData(.Columns.IndexOf("レコード更新情報")) = """" & fc.d日付関係.西暦YMDHMS(Now()) & """"
 
 
                     For index As Integer = 0 To TableSchema.Columns.Count - 1
@@ -1787,12 +1786,12 @@ Public Class SQLServerAccess
                     upd_strs = String.Format("UPDATE {0} SET {1} WHERE ([値] LIKE '{2}' COLLATE Japanese_CS_AS_KS_WS AND [項目名] = '{3}' ) And レコード削除情報 Is Null", _
                                                TBL_SELECTION _
                                                                , set_strs _
-                                                                    , FCLib.mFCLib.s文字関係.Replace_Like文_WildCard(値) _
+                                                                    , fc.s文字関係.Replace_Like文_WildCard(値) _
                                                                                   , 項目名 _
                                              )
                     sql_wheres = String.Format("SELECT COUNT(*) FROM {0} WHERE ([値] LIKE '{1}' COLLATE Japanese_CS_AS_KS_WS AND [項目名] = '{2}' )  And レコード削除情報 Is Null", _
                                                                 TBL_SELECTION _
-                                                                            , FCLib.mFCLib.s文字関係.Replace_Like文_WildCard(値) _
+                                                                            , fc.s文字関係.Replace_Like文_WildCard(値) _
                                                                                            , 項目名 _
                                                )
 
@@ -1873,7 +1872,7 @@ Public Class SQLServerAccess
             '居宅とそれ以外でサービス名称が異なる
             Dim 更新ユーザー As String = SQLValue(konkai.Value(TableSchema.Columns.IndexOf(UpdDate_colName)), GetType(String)).Replace("'", "")
 
-            If FCLib.mFCLib.Is居宅版 = False Then
+            If mFCLib.Is居宅版 = False Then
                 sql_where = ""
                 About_DateField = "サービス計画書_支援経過_最終更新日"
                 About_NoField = "サービス計画書_支援経過_回数"
@@ -1898,7 +1897,7 @@ Public Class SQLServerAccess
 
         If 更新情報リスト.Count > 0 Then
             Dim Cmd As SqlCommand = Cn.CreateCommand
-            Dim sql_str As String = String.Format("UPDATE {0} SET [利用者_基本_更新日] = '{1}'", TBL_KANRI, FCLib.mFCLib.d日付関係.西暦YMDHMS(Now.AddSeconds(-1)))
+            Dim sql_str As String = String.Format("UPDATE {0} SET [利用者_基本_更新日] = '{1}'", TBL_KANRI, fc.d日付関係.西暦YMDHMS(Now.AddSeconds(-1)))
             Cmd.CommandText = sql_str
 
             logger.WriteTraceLog(vbNewLine & Cmd.CommandText, Nothing, TBL_KANRI, True)
@@ -1945,16 +1944,16 @@ Public Class SQLServerAccess
             i計画書回数 = DBGetInt(Cmd.ExecuteScalar)
 
             Dim 更新_str As String = String.Format("{0} = {1} , {2} = '{3}' , [レコード更新情報] = '{4}' ,[更新ユーザー情報] ='{5}'", _
-                                       SetNoField, i計画書回数, SetDateField, mFCLib.d日付関係.西暦YMDHMS(計画書Date), mFCLib.d日付関係.西暦YMDHMS(Now), 更新ユーザー)
+                                       SetNoField, i計画書回数, SetDateField, fc.d日付関係.西暦YMDHMS(計画書Date), fc.d日付関係.西暦YMDHMS(Now), 更新ユーザー)
 
 
             'add start '2009/07/22
             If i計画書回数 > 0 Then
                 更新_str = String.Format("{0} = {1} , {2} = '{3}' , [レコード更新情報] = '{4}' ,[更新ユーザー情報] ='{5}'", _
-                           SetNoField, i計画書回数, SetDateField, mFCLib.d日付関係.西暦YMDHMS(計画書Date), mFCLib.d日付関係.西暦YMDHMS(Now), 更新ユーザー)
+                           SetNoField, i計画書回数, SetDateField, fc.d日付関係.西暦YMDHMS(計画書Date), fc.d日付関係.西暦YMDHMS(Now), 更新ユーザー)
             Else
                 更新_str = String.Format("{0} = NULL , {2} = NULL , [レコード更新情報] = '{4}' ,[更新ユーザー情報] ='{5}'", _
-                           SetNoField, "", SetDateField, "", mFCLib.d日付関係.西暦YMDHMS(Now), 更新ユーザー)
+                           SetNoField, "", SetDateField, "", fc.d日付関係.西暦YMDHMS(Now), 更新ユーザー)
             End If
             'add end 
             Cmd.CommandText = String.Format("UPDATE {0} SET {1} WHERE [PK_利用者]='{2}'", TBL_RIYOSYA, 更新_str, 利用者Key)

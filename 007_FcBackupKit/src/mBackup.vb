@@ -1,7 +1,4 @@
 Imports System.Windows.Forms
-Imports FCLib.mFCLib
-Imports FCLib.PropDB
-Imports FCLib
 
 Public Module mBackup
 
@@ -40,8 +37,8 @@ Public Module mBackup
       backup_tail = UCase(Mid(backupFullPath, InStrRev(backupFullPath, ".")))
     End If
     Dim 今のバックアップフォルダ As String = aシステム関係.実行時のEXEパス() & "\" & FOLDER_NAME
-    If Not mFCLib.fファイル関係.Isフォルダが存在(今のバックアップフォルダ) Then
-      mFCLib.fファイル関係.フォルダを作成(今のバックアップフォルダ)
+    If Not fc.fファイル関係.Isフォルダが存在(今のバックアップフォルダ) Then
+      fc.fファイル関係.フォルダを作成(今のバックアップフォルダ)
     End If
     cleanupFiles(今のバックアップフォルダ)
     Dim file名_後半 As String
@@ -77,13 +74,13 @@ Public Module mBackup
     If is復旧前の強制バックアップ処理 Then
       backupFolderPath = aシステム関係.実行時のEXEパス() & "復旧前のバックアップ"
     End If
-    If Not mFCLib.fファイル関係.Isフォルダが存在(backupFolderPath) Then
-      mFCLib.fファイル関係.フォルダを作成(backupFolderPath)
+    If Not fc.fファイル関係.Isフォルダが存在(backupFolderPath) Then
+      fc.fファイル関係.フォルダを作成(backupFolderPath)
     End If
     'ZIP圧縮
     fullPath = String.Format("{0}\{1}.yz2a6", aシステム関係.実行時のEXEパス(), FOLDER_NAME)
-    If mFCLib.fファイル関係.Isファイルが存在(fullPath) Then
-      If Not mFCLib.fファイル関係.ファイルを削除(fullPath) Then
+    If fc.fファイル関係.Isファイルが存在(fullPath) Then
+      If Not fc.fファイル関係.ファイルを削除(fullPath) Then
         aシステム関係._アウトプット("Isファイルが存在エラー:" & fullPath)
         Return False
       End If
@@ -94,7 +91,7 @@ Public Module mBackup
       aシステム関係._アウトプット("プログラムの起動に失敗しました。")
       Return False
     End If
-    If Not mFCLib.fファイル関係.Isファイルが存在(fullPath) Then
+    If Not fc.fファイル関係.Isファイルが存在(fullPath) Then
       aシステム関係._アウトプット("圧縮後のIsファイルが存在エラー:" & fullPath)
       Return False
     End If
@@ -102,23 +99,23 @@ Public Module mBackup
       file名_後半 = file名_前半 & TAIL_SHORT
     End If
     s = String.Format("{0}\{1}", backupFolderPath, file名_後半)
-    If Not mFCLib.fファイル関係.ファイルを移動(fullPath, s) Then
+    If Not fc.fファイル関係.ファイルを移動(fullPath, s) Then
       aシステム関係._アウトプット("ファイルを移動でエラー:" & fullPath & " → " & s)
       Return False
     End If
     cleanupFiles(今のバックアップフォルダ)
-    PropDB.FC_前回標準バックアップ日時 = mFCLib.d日付関係.当日()
+    PropDB.FC_前回標準バックアップ日時 = fc.d日付関係.当日()
     aシステム関係._アウトプット("バックアップが完了しました。")
     Return True 'ここで返す.
   End Function
 
   Private Function cleanupFiles(path As String) As Boolean
     Dim axx() As String
-    axx = mFCLib.fファイル関係.ファイル名の全取得(path, "*.*")
+    axx = fc.fファイル関係.ファイル名の全取得(path, "*.*")
     Dim xxx As String
     For Each xxx In axx
       If xxx = "" Then Continue For
-      mFCLib.fファイル関係.ファイルを削除(xxx)
+      fc.fファイル関係.ファイルを削除(xxx)
     Next
     Return True
   End Function
@@ -138,7 +135,7 @@ Public Module mBackup
   Public Function DoBackup(backupFolderName As String, lblMsg As Label, pbar進行状況 As ProgressBar) As Boolean
     Try
       Dim blnIspack As Boolean = True
-      If Not mFCLib.fファイル関係.Isフォルダが存在(backupFolderName) Then mFCLib.fファイル関係.フォルダを作成(backupFolderName)
+      If Not fc.fファイル関係.Isフォルダが存在(backupFolderName) Then fc.fファイル関係.フォルダを作成(backupFolderName)
       cleanupFiles(backupFolderName)
       Dim ado As cAdo = AdoObj_Seq
       Dim axxTable() As String

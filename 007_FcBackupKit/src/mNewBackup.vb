@@ -2,7 +2,6 @@ Imports Microsoft.SqlServer.Management.Smo
 Imports Microsoft.SqlServer.Management.Common
 Imports System.IO
 Imports System.Windows.Forms
-Imports FCLib
 
 Public Module mNewBackup
 
@@ -110,7 +109,7 @@ Public Module mNewBackup
       End With
       result = True
     Catch ex As Exception
-      mFCLib.aシステム関係._アウトプット(ex.Message, "エラー")
+      fc.aシステム関係._アウトプット(ex.Message, "エラー")
     End Try
     If started Then
       RemoveHandler bak.PercentComplete, AddressOf processChanging
@@ -187,7 +186,7 @@ Public Module mNewBackup
         Dim output As String = ""
 
         If Not .SqlVerify(srv, output) Then
-          mFCLib.aシステム関係._アウトプット(output, "")
+          fc.aシステム関係._アウトプット(output, "")
           Return False
         End If
 
@@ -246,7 +245,7 @@ Public Module mNewBackup
       If ex.InnerException IsNot Nothing Then
         msg = msg & vbCr & ex.InnerException.Message
       End If
-      mFCLib.aシステム関係._アウトプット(msg, "エラー")
+      fc.aシステム関係._アウトプット(msg, "エラー")
     End Try
     If destination Then
       RemoveHandler rst.PercentComplete, AddressOf processChanging
