@@ -196,6 +196,12 @@ Public Class cデータ_登録_自社情報
         End Get
     End Property
 
+    ''' <summary>First and last service-kind slot of 自己_事業所番号リスト.</summary>
+    Public Enum Column
+        Column11_調査 = 11
+        Column98 = 98
+    End Enum
+
     Default Public ReadOnly Property 自己_事業所番号リスト(ByVal syurui As Integer) As String
         Get
             ' Service type 1 is read from slot 11. Every other type code is used directly as the
