@@ -213,7 +213,7 @@ Public Class My3Dパネル
         Dim Data As xData.g3D_Data
         Data.文字列 = Me.mText
         ' The alignment is converted by its number, not its name.
-        Data.文字表示位置 = xData.eVal_g3d表示位置(Me.mTextAlignment)
+        Data.文字表示位置 = CType(Me.mTextAlignment, xData.eVal_g3d表示位置)
         Data.文字表示X座標 = 0
 
         Data.文字フォント = Nothing

@@ -1,5 +1,15 @@
 Partial Public Class Ver5平成24年4月度対応_サービスコード表
 
+    ''' <summary>
+    ''' The master list of each service kind is that kind's 国保連 code table (the same "code,units,name"
+    ''' lines), indexed by the two-digit kind.
+    ''' </summary>
+    Friend Shared Sub Set介護保険マスタList()
+        ReDim 介護保険マスタList(99)
+        For Each f As Reflection.FieldInfo In GetType(国保連サービスコード).GetFields()
+            If f.Name.StartsWith("V4_ServiceCodeTable_") Then 介護保険マスタList(CInt(Mid(f.Name, 21))) = CType(f.GetValue(Nothing), String())
+        Next
+    End Sub
 End Class
 Public Class 国保連サービスコード
 
@@ -258,6 +268,7 @@ Err_Exit:
         Call InitServiceCodeTable_53()
         Call InitServiceCodeTable_76()
         Call InitServiceCodeTable_77()
+        Ver5平成24年4月度対応_サービスコード表.Set介護保険マスタList()
 
 
     End Sub

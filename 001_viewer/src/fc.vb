@@ -60,12 +60,12 @@ Module fc
 
         ' A missing Viewer.ini is written with default keys, so IniViewer always points at an
         ' existing file.
-        If False = fファイル関係.Isファイルが存在(s文字関係.AddTail(aシステム関係.実行時のEXEパス(), "\") + "Viewer.Ini") Then
+        If False = fファイル関係.Isファイルが存在(s文字関係.AddTail(aシステム関係.実行時のEXEパス(), "\") + "Viewer.ini") Then
             MsgBox("ファイルが不足していので、追加します。Viewer.ini")
             My.Computer.FileSystem.WriteAllText(s文字関係.AddTail(aシステム関係.実行時のEXEパス(), "\") + "Viewer.ini", "[VIEWER]" + vbCrLf + "様式番号位置_右=0" + vbCrLf + "五十音ソート=0" + vbCrLf + "様式二一覧分割=0" + vbCrLf, False)
-            IniViewer = New cIniFile(s文字関係.AddTail(aシステム関係.実行時のEXEパス(), "\") + "Viewer.Ini")
+            IniViewer = New cIniFile(s文字関係.AddTail(aシステム関係.実行時のEXEパス(), "\") + "Viewer.ini")
         Else
-            IniViewer = New cIniFile(s文字関係.AddTail(aシステム関係.実行時のEXEパス(), "\") + "Viewer.Ini")
+            IniViewer = New cIniFile(s文字関係.AddTail(aシステム関係.実行時のEXEパス(), "\") + "Viewer.ini")
         End If
         _AdoObj_ReNew()
         Ver4対応_サービスコード.m国保連マスタ_V4 = New 国保連サービスコード
