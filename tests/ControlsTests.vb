@@ -1,0 +1,63 @@
+Imports Xunit
+Imports System.Drawing
+Imports TelmeVik
+
+' 008: user controls the screens place (text box that grows, pie graph, date panel, reading from typed kana).
+Public Class ControlsTests
+
+    ' The box grows with its typed lines past 行数 + 1 lines and shrinks back; with _hasMaxHeight it stays.
+    <Fact>
+    Public Sub TransTextboxの高さは入力行数に従う()
+        Dim t As New TransTextbox With {.行数 = 2}
+        Dim h As Integer = CInt(t.fontHeight)
+        Dim raised As Integer = 0
+        AddHandler t.TextChanged, Sub(s, e) raised += 1
+        t._MyText = "1" & vbCrLf & "2" & vbCrLf & "3" & vbCrLf & "4"
+        Assert.Equal(5, t.入力行数)
+        Assert.Equal(h * 5, t.Height)
+        Assert.Equal(1, raised)
+        t.Text = "1"
+        Assert.Equal(h * 3, t.Height)
+        Assert.Equal("1", t.MyText)
+        t._hasMaxHeight = True
+        t._MyText = "1" & vbCrLf & "2" & vbCrLf & "3" & vbCrLf & "4"
+        Assert.Equal(h * 3, t.Height)
+    End Sub
+
+    ' Shares are percentages of the total in the order added; an all-zero graph gives 0, not NaN.
+    <Fact>
+    Public Sub 円グラフの割合は合計に対する百分率()
+        Dim g As New My円グラフ
+        g.Add(1, Color.Red) : g.Add(3, Color.Blue)
+        Assert.Equal(25.0, g.Items(0).パーセンテージ, 6)
+        Assert.Equal(75.0, g.Items(1).パーセンテージ, 6)
+        g.Clear()
+        g.Add(0, Color.Red)
+        Assert.Equal(0.0, g.Items(0).パーセンテージ)
+    End Sub
+
+    ' Only the 本日 pattern marks today; the month patterns drop the day.
+    <Fact>
+    Public Sub 日付表示パネルの本日表示()
+        Dim d As New Date(2024, 4, 1)
+        Dim p = My日付表示パネル.en日付表示パネル_表示パターン.日常業務_予定表_年月日_本日表示あり
+        Assert.EndsWith("本日", My日付表示パネル.表示文字列(d, p, d))
+        Assert.DoesNotContain("本日", My日付表示パネル.表示文字列(d, p, d.AddDays(1)))
+        Assert.DoesNotContain("1日", My日付表示パネル.表示文字列(d, My日付表示パネル.en日付表示パネル_表示パターン.年月, d))
+        Assert.Equal("", My日付表示パネル.表示文字列(Date.MinValue, p, d))
+    End Sub
+
+    ' Each insertion's kana is the reading, katakana as hiragana; kanji give none.
+    <Fact>
+    Public Sub ふりがなは入力されたかなから取る()
+        Dim tb As New System.Windows.Forms.TextBox
+        Dim f As New IMEComp.Furigana(tb)
+        Dim yomi As String = ""
+        AddHandler f.Converted, Sub(s, e) yomi &= e.FuriganaString
+        tb.Text = "やま"
+        tb.Text = "やまダ"
+        tb.Text = "山田"
+        tb.Text = "山田ｲﾁﾛｰ"
+        Assert.Equal("やまだいちろー", yomi)
+    End Sub
+End Class
