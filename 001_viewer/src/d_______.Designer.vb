@@ -137,15 +137,15 @@ Partial Class d印刷プレビュー
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
-    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Public WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Public WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
     Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
-    Friend WithEvents btn全ページ印刷 As System.Windows.Forms.Button
-    Friend WithEvents cmb倍率 As System.Windows.Forms.ComboBox
-    Friend WithEvents btn当ページのみ印刷 As System.Windows.Forms.Button
-    Friend WithEvents numページ As System.Windows.Forms.NumericUpDown
-    Friend WithEvents PrintPreviewControl1 As System.Windows.Forms.PrintPreviewControl
+    Public WithEvents btn全ページ印刷 As System.Windows.Forms.Button
+    Public WithEvents cmb倍率 As System.Windows.Forms.ComboBox
+    Public WithEvents btn当ページのみ印刷 As System.Windows.Forms.Button
+    Public WithEvents numページ As System.Windows.Forms.NumericUpDown
+    Public WithEvents PrintPreviewControl1 As System.Windows.Forms.PrintPreviewControl
     Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
     Friend WithEvents ToolStripLabel2 As System.Windows.Forms.ToolStripLabel
-    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Public WithEvents ToolTip1 As System.Windows.Forms.ToolTip
 End Class

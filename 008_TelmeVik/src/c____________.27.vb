@@ -89,7 +89,7 @@ Public Class c印刷_経過記録_健康管理居住モード
     End Get
   End Property
 
-  Protected Overrides Sub doPrint経過記録(ByVal arg印刷データ As System.Collections.Generic.List(Of System.Collections.Generic.List(Of cPrintReportBase.c印刷_Cell)))
+  Protected Overrides Sub doPrint経過記録(ByVal arg印刷データ As System.Collections.Generic.List(Of System.Collections.Generic.List(Of c印刷_Cell)))
 
     ' A fresh record object carries the header fields and rows into the print routine.
     Dim wDataRec As New cV4_データ_健康管理_経過記録()

@@ -571,6 +571,22 @@ Public Module m印刷処理
     '' 印刷処理
     ''=========================================================
 
+    ''' <summary>
+    ''' Sets the paper orientation (and the printer, when a name is given) and takes the printable area
+    ''' of the page into PrintableSize, in the units of the print cells.
+    ''' </summary>
+    Public Sub InitPrintInfo(ByVal pd As Drawing.Printing.PrintDocument, ByVal 方向 As en.印刷_方向, ByVal printerName As String)
+        If printerName <> "" Then pd.PrinterSettings.PrinterName = printerName
+        pd.DefaultPageSettings.Landscape = (方向 = en.印刷_方向.よこ)
+        Dim area As RectangleF = pd.DefaultPageSettings.PrintableArea
+        If pd.DefaultPageSettings.Landscape <> (area.Width > area.Height) Then
+            area = New RectangleF(area.Y, area.X, area.Height, area.Width)
+        End If
+        With fc.gグラフィック関係_印刷専用
+            PrintableSize = New Rectangle(.Inch2Mili(area.X), .Inch2Mili(area.Y), .Inch2Mili(area.Width), .Inch2Mili(area.Height))
+        End With
+    End Sub
+
     Public Sub PrintMain(ByVal pd As Drawing.Printing.PrintDocument, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         ''
         ' 印刷処理の実行（ページ単位）

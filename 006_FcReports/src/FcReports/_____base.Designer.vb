@@ -12,7 +12,7 @@ Partial Public Class レポート_base
 
     'Windows フォーム デザイナで必要です。
     Private WithEvents PageHeader As DataDynamics.ActiveReports.PageHeader
-    Private WithEvents Detail As DataDynamics.ActiveReports.Detail
+    Protected WithEvents Detail As DataDynamics.ActiveReports.Detail
     Private WithEvents PageFooter As DataDynamics.ActiveReports.PageFooter
     ' メモ: 以下のプロシージャは Windows フォーム デザイナで必要です。
     ' Windows フォーム デザイナを使用して変更できます。  
