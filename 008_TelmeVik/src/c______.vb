@@ -173,7 +173,7 @@ Public MustInherit Class cデータ_基本
     ''' that is dropped, e.g. "氏名/120" → "氏名". An empty or missing Tag adds nothing.
     ''' </summary>
     Public Sub ModifyList_View(Of T)(ByVal ListView As T)
-        Dim lv As Control = CType(ListView, Control)
+        Dim lv As Control = CType(CObj(ListView), Control)
 
         Dim s() As String
         Dim tmpstr As String = s文字関係.Null2String(CStr(lv.Tag))
@@ -787,7 +787,7 @@ Public MustInherit Class cデータ_基本
         更新キー = adoObj.GetString("更新キー")
         最終更新日 = adoObj.GetDate("レコード更新情報")
 
-        For Each data In mItemList
+        For Each data As cItemData In mItemList
             With data
                 Dim text As String = ""
 
@@ -822,7 +822,7 @@ Public MustInherit Class cデータ_基本
     ''' </summary>
     ''' <remarks></remarks>
     Public Overridable Sub Data2Screen()
-        For Each data In ItemList
+        For Each data As cItemData In ItemList
             cItemData.DispVal(data, Me)
             If TypeOf data.画面_コントロール Is MyHistoryCombo Then
                 '自動的にヒストリの読込みを実施
@@ -839,7 +839,7 @@ Public MustInherit Class cデータ_基本
     ''' <remarks></remarks>
     Public Overridable Function Screen2Data() As Boolean
         Debug.Print("Base >>>>>>Screen2Data()")
-        For Each data In ItemList
+        For Each data As cItemData In ItemList
             If TypeOf data.画面_コントロール Is RadioButton Then
                 If data.FI_項目.FieldType.Equals(GetType(Boolean)) Then
                     '全てFalse
@@ -852,7 +852,7 @@ Public MustInherit Class cデータ_基本
         Next
 
         'Public変数の型を調べ、値を設定
-        For Each data In ItemList
+        For Each data As cItemData In ItemList
             cItemData.ReadVal(data, Me)
         Next
 
@@ -929,7 +929,7 @@ Public MustInherit Class cデータ_基本
             ' History combos save their entries only after a successful save and unlock.
             If retSaveData Then
                 mLock.UnLockDB(adoObj, "", DateTime.MinValue)
-                For Each data In ItemList
+                For Each data As cItemData In ItemList
                     With data
                         Select Case .画面_項目タイプ
                             Case "MyHistoryCombo"
@@ -980,7 +980,7 @@ Public MustInherit Class cデータ_基本
         End If
 
         '// 入力されている内容をDBに反映
-        For Each data In mItemList
+        For Each data As cItemData In mItemList
             With data
                 If .FI_項目.Name = trimUnderLine(.FI_項目.Name) Then
                     cItemData.SaveVal(adoObj, data, Me)
