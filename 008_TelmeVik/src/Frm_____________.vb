@@ -323,13 +323,13 @@ Partial Public Class c予定管理_スケジュール画面
         Me.AddHandler_Focusイベント()
 
         If (mSelected利用者Key <> PK_Riyosya) Then
-            mVeltaTix_共通情報.Selected対象年月日 = Nothing
+            mFirstCare_共通情報.Selected対象年月日 = Nothing
             クライアントForm.cmb対象年月.SelectedIndex = -1
             クライアントForm_Myプログラム開始()
         Else
 
             If (propSelected_Cmb対象年月 IsNot Nothing) Then
-                mVeltaTix_共通情報.Selected対象年月日 = propSelected_対象年月_年月日
+                mFirstCare_共通情報.Selected対象年月日 = propSelected_対象年月_年月日
             End If
         End If
     End Sub

@@ -143,7 +143,7 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
             Exit Sub
         End If
 
-        mVeltaTix_共通情報.Selected利用者Key = PK_Key
+        mFirstCare_共通情報.Selected利用者Key = PK_Key
         クライアントForm.My利用者パネル1.s_Set利用者情報(PK_Key, _p対象年月)
 
         Dim in選択中サービス種類 As Integer = f_get選択中_サービス種類()

@@ -44,7 +44,7 @@ Public Class c実績管理_自社支援_推移グラフ
     Private m月別_見出し年月_リスト As New List(Of Label)
     Private mサービス種類色_リスト As New List(Of Panel)
     Private m最高単位数 As Integer
-    Private mケアマネージャ別集計_リスト As New List(Of cCareManager)
+    Private mケアマネージャ別集計_リスト As New List(Of c統計情報.cCareManager)
     Private mIs画面切替え直前 As Boolean = False
 #End Region
 
@@ -505,7 +505,7 @@ NextRecord:
             Dim xSum単位数_月別(11) As Integer
             Dim xSum人数_月別(11) As Integer
 
-            For Each xカアマネージャ As cCareManager In mケアマネージャ別集計_リスト
+            For Each xカアマネージャ As c統計情報.cCareManager In mケアマネージャ別集計_リスト
 
                 For i As Integer = 0 To 11
                     xSum単位数_月別(i) += xカアマネージャ.単位数_月別_利用単位数(i)
@@ -557,7 +557,7 @@ NextRecord:
             ' with the single color in xColors.
             Dim xYY(0, 11) As Integer
 
-            For Each xカアマネージャ As cCareManager In mケアマネージャ別集計_リスト
+            For Each xカアマネージャ As c統計情報.cCareManager In mケアマネージャ別集計_リスト
 
 
                 '年月別の利用単位数を取得
@@ -586,7 +586,7 @@ NextRecord:
             With .My一覧SelectList1
                 'MyList初期化
                 .ListClear()
-                For Each xCareManager As cCareManager In mケアマネージャ別集計_リスト
+                For Each xCareManager As c統計情報.cCareManager In mケアマネージャ別集計_リスト
                     Dim xData As New c一覧ComboData(False, "", "", xCareManager.職員コード)
 
                     xData._MyAddItem(Mid(xCareManager.氏名, 1, 12), True, Color.Black, 20)
@@ -744,9 +744,9 @@ NextRecord:
 #End Region
 
     Private Class cソート_ケアマネージャ別集計_リスト
-        Implements IComparer(Of cCareManager)
+        Implements IComparer(Of c統計情報.cCareManager)
 
-        Public Function Compare(ByVal x As cCareManager, ByVal y As cCareManager) As Integer Implements IComparer(Of cCareManager).Compare
+        Public Function Compare(ByVal x As c統計情報.cCareManager, ByVal y As c統計情報.cCareManager) As Integer Implements IComparer(Of c統計情報.cCareManager).Compare
 
 
             If x.氏名_かな < y.氏名_かな Then

@@ -52,7 +52,7 @@ Public Class cデータ_ガイドライン07_全体のまとめ_Main
             ' Rows are filtered by the currently selected client key, not by Me.FK_利用者, and
             ' are ordered by 全体のまとめ_Seq. Single quotes in the key are doubled so the filter
             ' string stays valid.
-            Me.Seqデータリスト = cデータ_基本.MakeList(Of cデータ_ガイドライン07_全体のまとめ_Seq)("Z_アセスメント_ガイドラインv4_全体のまとめ", String.Format("[FK_利用者] = '{0}' And [登録seq番号] = '{1}'", Replace(mVeltaTix_共通情報.Selected利用者Key, "'", "''"), Me.登録seq番号), "[全体のまとめ_Seq]", "")
+            Me.Seqデータリスト = cデータ_基本.MakeList(Of cデータ_ガイドライン07_全体のまとめ_Seq)("Z_アセスメント_ガイドラインv4_全体のまとめ", String.Format("[FK_利用者] = '{0}' And [登録seq番号] = '{1}'", Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''"), Me.登録seq番号), "[全体のまとめ_Seq]", "")
             ' 特記事項 is rebuilt on every load. It is "" when the list is Nothing or empty, and
             ' otherwise the notes are joined in Seq order with no separator.
             Me.特記事項 = ""

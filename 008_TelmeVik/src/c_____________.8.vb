@@ -514,7 +514,7 @@ Partial Public Class c予定管理_スケジュール画面
         End If
         Dim g As Graphics = e.Graphics
         Dim s文字 As String = ""
-        Dim d基準年月 As Date = d日付関係.月初(mVeltaTix_共通情報.Selected基準年月)
+        Dim d基準年月 As Date = d日付関係.月初(mFirstCare_共通情報.Selected基準年月)
         If propSelected_Cmb対象年月 IsNot Nothing Then
             d基準年月 = propSelected_対象年月_年月日
         End If

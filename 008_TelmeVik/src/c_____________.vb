@@ -44,11 +44,11 @@ Partial Public Class c利用者_医療保険_公費画面
         クライアントForm.rdo公費優先.Checked = False
         クライアントForm.rdo医療保険優先.Enabled = False
         クライアントForm.rdo公費優先.Enabled = False
-        Me.InvokeEnabledControls(Me.mData.ItemList, "" <> mVeltaTix_共通情報.Selected利用者Key)
-        Me.InvokeMakeList("[FK_利用者] = '{0}'", mVeltaTix_共通情報.Selected利用者Key, , , , "[有効期間_終了] Desc, [有効期間_開始] Desc")
+        Me.InvokeEnabledControls(Me.mData.ItemList, "" <> mFirstCare_共通情報.Selected利用者Key)
+        Me.InvokeMakeList("[FK_利用者] = '{0}'", mFirstCare_共通情報.Selected利用者Key, , , , "[有効期間_終了] Desc, [有効期間_開始] Desc")
 
         'mDataはSQL側で操作（削除や新規） 後で入れないと、インスを参照不可でエラーになる
-        Me.mData.FK_利用者 = mVeltaTix_共通情報.Selected利用者Key
+        Me.mData.FK_利用者 = mFirstCare_共通情報.Selected利用者Key
         Me.初期処理前_コントロール全表示()
         MyBase.初期状態_コントロール全有効化(False, Nothing)
         ' The list panel is enabled only when the user has at least one record.
@@ -57,7 +57,7 @@ Partial Public Class c利用者_医療保険_公費画面
         クライアントForm.btn切替_公費.Enabled = True
 
         'Pカテゴリ
-        Me.bcShow利用者パネル(mVeltaTix_共通情報.Selected利用者Key)
+        Me.bcShow利用者パネル(mFirstCare_共通情報.Selected利用者Key)
         'リスト更新後ロビー画面の［カテゴリ別共通リスト］を再表示する
         Me.Notifyカテゴリ別共通リスト_Refresh()
         Me.IsUpdate = False
@@ -1062,7 +1062,7 @@ Partial Public Class c利用者_医療保険_公費画面
     Public Overrides Function InvokeClearData() As Boolean
 
         MyBase.InvokeClearData()
-        Me.mData.FK_利用者 = mVeltaTix_共通情報.Selected利用者Key
+        Me.mData.FK_利用者 = mFirstCare_共通情報.Selected利用者Key
 
         With クライアントForm
 
