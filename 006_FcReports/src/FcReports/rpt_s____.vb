@@ -121,7 +121,7 @@ Partial Public Class rpt_sテーブル
     ''' Values go in by column position. Extra elements beyond the column count throw. Before 帳票構成
     ''' runs, mデータ is Nothing.
     ''' </summary>
-    Public Sub _AddRowデータ(ByVal 文字列_配列 As String())
+    Public Sub _AddRowデータ(ByVal ParamArray 文字列_配列 As String())
         Dim r As DataRow
         r = mデータ.NewRow
         For i = 0 To 文字列_配列.Length - 1
