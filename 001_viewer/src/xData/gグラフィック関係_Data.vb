@@ -17,11 +17,11 @@ Namespace xData
         End Sub
         ''' <summary>Hundredths of an inch to tenths of a millimetre.</summary>
         Public Function Inch2Mili(ByVal v As Single) As Integer
-            Return CInt(v * 0.254F)
+            Return CInt(v * 2.54F)
         End Function
         ''' <summary>Tenths of a millimetre to hundredths of an inch.</summary>
         Public Function M2I(ByVal v As Single) As Single
-            Return v / 0.254F
+            Return v / 2.54F
         End Function
         Private Function U(ByVal v As Single) As Single
             Return If(Is単位_ミリ, M2I(v), v)
@@ -50,7 +50,7 @@ Namespace xData
         ''' <summary>Size of the text in the current units.</summary>
         Public Function calc文字列_高さと幅(ByVal g As Graphics, ByVal 文字列 As String, ByVal f As Font) As SizeF
             Dim sz As SizeF = g.MeasureString(文字列, f)
-            Return If(Is単位_ミリ, New SizeF(sz.Width * 0.254F, sz.Height * 0.254F), sz)
+            Return If(Is単位_ミリ, New SizeF(sz.Width * 2.54F, sz.Height * 2.54F), sz)
         End Function
 
         Public Sub draw文字列(ByVal g As Graphics, ByVal x As Single, ByVal y As Single, ByVal 文字列 As String, Optional ByVal 色 As Color = Nothing, Optional ByVal f As Font = Nothing)
