@@ -1,5 +1,5 @@
 Namespace xData
-    ''' <summary>Where a 3D button puts its text; the numbers match en.表示位置.</summary>
+    ''' <summary>Where a 3D button puts its text (g3D_Data.文字表示位置); the numbers match en.表示位置.</summary>
     Public Enum eVal_g3d表示位置
         センタリング = 0
         左寄せ = 1
@@ -19,7 +19,7 @@ Namespace xData
         Public 文字色 As Color
         ''' <summary>Nothing uses the font made last by drawフォント作成.</summary>
         Public 文字フォント As Font
-        Public 文字表示位置 As eVal_g3d表示位置
+        Public 文字表示位置 As Integer
         ''' <summary>Left offset of left-aligned text.</summary>
         Public 文字表示X座標 As Integer
         Public 文字表示Topマージン As Integer
