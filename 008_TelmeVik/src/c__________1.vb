@@ -304,7 +304,7 @@ Public Class c予防計画書_基本情報1
         ' After the base selection handling, the shared module index is set from mSelIndex.
         mBrivariaModule.m予防計画書SelectedIndex = mSelIndex
     End Sub
-    Private Sub クライアントForm_計画書PageButtonsCliking(ByVal sender As TelmeVik.My予防_計画書PageButton.MyButton, ByRef isCancel As Boolean)
+    Private Sub クライアントForm_計画書PageButtonsCliking(ByVal sender As MyButton, ByRef isCancel As Boolean)
         Dim 変更フラグ As Boolean
         カテゴリ別共通リスト_Clicking(変更フラグ)
         クライアントForm.My予防_計画書PageButton1.変更フラグ = 変更フラグ
