@@ -4,6 +4,17 @@
 ''' </summary>
 Public Class cCashJigyosyo
     Public key As String
+    Public 更新キー As String
+    Public 詳細_訪問看護_施設区分_定期巡回随時訪問介護看護事業所と連携 As Boolean
+    ''' <summary>008's name for key.</summary>
+    Public Property PK_サービス事業者() As String
+        Get
+            Return key
+        End Get
+        Set(ByVal value As String)
+            key = value
+        End Set
+    End Property
 
     Public 有効フラグ As String
 
@@ -144,11 +155,13 @@ Public Class cCashJigyosyo
     ''' Reads columns by name. Several column names differ from the field they fill, so renaming a
     ''' field must not be mirrored into the column string.
     ''' </summary>
-    Public Sub LoadData_Ado(ByVal adoObj As cAdo_FcV2)
+    Public Sub LoadData_Ado(ByVal adoObj As Object)
         Dim ii As Integer
         With Me
 
             .key = adoObj.GetString("PK_サービス事業者")
+            .更新キー = adoObj.GetString("更新キー")
+            .詳細_訪問看護_施設区分_定期巡回随時訪問介護看護事業所と連携 = adoObj.GetBoolean("詳細_訪問看護_施設区分_定期巡回随時訪問介護看護事業所と連携")
             .事業所番号 = adoObj.GetString("事業所番号")
             .地域区分 = adoObj.GetString("地域区分")
             .事業区分 = adoObj.GetString("事業区分")
@@ -426,8 +439,8 @@ Public Class cCashJigyosyo
     ''' Holds indices 0 to 99, so every kind code must be two digits. The other two arrays take the
     ''' same bounds from UBound.
     ''' </summary>
-    Private TantoService(99) As Boolean
-    Private KobetuMeisyo(UBound(TantoService)) As String
+    Public TantoService(99) As Boolean
+    Public KobetuMeisyo(UBound(TantoService)) As String
     Private KobetuWaribiki(UBound(TantoService)) As Long
 
     ''' <summary>

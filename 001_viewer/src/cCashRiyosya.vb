@@ -155,6 +155,17 @@ Public Class cCashRiyosya
 	Public BankSinkiCode As String
 
 	Public KokyakuNo As String
+	''' <summary>The client lives in the residence (高齢者住宅版).</summary>
+	Public Is高齢者住宅版_入居の利用者 As Boolean
+	''' <summary>008's name for KokyakuNo.</summary>
+	Public Property 顧客番号() As String
+		Get
+			Return KokyakuNo
+		End Get
+		Set(ByVal value As String)
+			KokyakuNo = value
+		End Set
+	End Property
 
 	Public TogetuJotai As String
 	Public 預り金_入所者情報_更新年月日 As Date = Nothing
@@ -537,7 +548,7 @@ Public Class cCashRiyosya
 	''' columns. It also resets hokensyoData to a single unused slot 0, so certificates must be
 	''' loaded again with LoadData_Hiho afterwards.
 	''' </summary>
-	Public Sub LoadData_Ado(ByVal adoObj As cAdo_FcV2)
+	Public Sub LoadData_Ado(ByVal adoObj As Object)
 		With Me
 			.PK_Key = adoObj.GetString("PK_利用者")
 			.IsYuko = adoObj.GetBoolean("有効フラグ")
@@ -627,6 +638,7 @@ Public Class cCashRiyosya
 			.YokinsyaMei = adoObj.GetString("預金者名")                        '□預金者名
 			.BankSinkiCode = adoObj.GetString("新規コード")                    '□新規コード
 			.KokyakuNo = adoObj.GetString("顧客番号")
+			.Is高齢者住宅版_入居の利用者 = adoObj.GetBoolean("高齢者住宅版_入居の利用者")
 
 		End With
 	End Sub
@@ -674,6 +686,11 @@ Public Class cCashRiyosya
 	''' benefit restriction and care-plan office in force at that date, and its other-office
 	''' color is set.
 	''' </summary>
+	''' <summary>The form 008 calls, with a third argument that is always empty.</summary>
+	Public Function GetHokensyoInf(ByVal siteiBi As Date, ByVal isDay As Boolean, ByVal 空文字 As String) As cCashHokensyo
+		Return GetHokensyoInf(siteiBi, isDay)
+	End Function
+
 	Public Function GetHokensyoInf(Optional ByVal siteiBi As Date = Nothing, Optional ByVal isDay As Boolean = False) As cCashHokensyo
 		Dim juni As Integer
 		Dim tmpBi As Date					'指定日 月初・月末
