@@ -57,13 +57,13 @@ Public Class c画面_TMS_アップロード
     With クライアントForm
       Dim inti開始年月_西暦YM As Int32 = 0
       If mAdo.isNullDate(mFirstCare_共通情報.Selected利用者請求_対象年月日) = False Then
-        inti開始年月_西暦YM = 西暦YM_Int(mFirstCare_共通情報.Selected利用者請求_対象年月日)
+        inti開始年月_西暦YM = fc.d日付関係.西暦YM_Int(mFirstCare_共通情報.Selected利用者請求_対象年月日)
       Else
-        If 日付D_Int(当日()) > 11 Then
-          inti開始年月_西暦YM = 西暦YM_Int(月初(当日()))
+        If fc.d日付関係.日付D_Int(fc.d日付関係.当日()) > 11 Then
+          inti開始年月_西暦YM = fc.d日付関係.西暦YM_Int(月初(fc.d日付関係.当日()))
         End If
       End If
-      Dim intiToday西暦YM As Int32 = 西暦YM_Int(当日())
+      Dim intiToday西暦YM As Int32 = fc.d日付関係.西暦YM_Int(fc.d日付関係.当日())
       Dim inti年 As Int32 = intiToday西暦YM \ 100
       Dim inti月 As Int32 = intiToday西暦YM Mod 100
       ' January to March belong to the fiscal year that began the previous April. For example,
@@ -74,14 +74,14 @@ Public Class c画面_TMS_アップロード
       Dim obj As cComboData
       ' The month combo runs from April 2012 to the current month. Each month is inserted at index
       ' 0, so the newest month comes first.
-      Dim int月 As Int32 = 西暦YM_Int(New Date(2012, 4, 1))
+      Dim int月 As Int32 = fc.d日付関係.西暦YM_Int(New Date(2012, 4, 1))
       Do
-        obj = New cComboData(和暦YM(西暦YM_Int2Date月初(int月), False), CStr(int月))
+        obj = New cComboData(fc.d日付関係.和暦YM(fc.d日付関係.西暦YM_Int2Date月初(int月), False), CStr(int月))
         .cmb開始年月.Items.Insert(0, obj)
-        If 西暦YM_Int(当日()) = int月 Then
+        If fc.d日付関係.西暦YM_Int(fc.d日付関係.当日()) = int月 Then
           Exit Do
         End If
-        int月 = 西暦YM_Int(翌月または前月(西暦YM_Int2Date月初(int月), 1))
+        int月 = fc.d日付関係.西暦YM_Int(fc.d日付関係.翌月または前月(fc.d日付関係.西暦YM_Int2Date月初(int月), 1))
       Loop
       For Each obj In .cmb開始年月.Items
         If ToInt(obj.内部キー, False) = inti年度頭西暦YM Then
@@ -488,7 +488,7 @@ Public Class c画面_TMS_アップロード
         With data
           .更新キー = Guid.NewGuid.ToString
           .対象年月 = i対象年月YYYYMM_Int
-          .作成日時 = 当日()
+          .作成日時 = fc.d日付関係.当日()
           .実行結果 = s文字関係.Mid_半角文字数指定(i実行結果, 300, False)
           .CSVデータ = iCSVデータ_一つのString
 
@@ -519,12 +519,12 @@ Public Class c画面_TMS_アップロード
     m対象年月別_最新アップロード履歴_リストOfリスト.Clear()
 
     Dim intiFrom西暦YM As Int32 = ToInt(DirectCast(クライアントForm.cmb開始年月.SelectedItem, cComboData).内部キー, False)
-    Dim intiTo西暦YM As Int32 = 西暦YM_Int翌月または前月(intiFrom西暦YM, 11)
+    Dim intiTo西暦YM As Int32 = fc.d日付関係.西暦YM_Int翌月または前月(intiFrom西暦YM, 11)
     Dim cmd As cAdo
     For Each cmd In New SelectAll(cデータ_TMS_DB格納用._TBL名, String.Format("[対象年月] Between '{0}' And '{1}'", intiFrom西暦YM, intiTo西暦YM), "[対象年月] desc ,[作成日時] desc", AdoObj_Seq)
       Dim dataDB As New cデータ_TMS_DB格納用(cmd)
 
-      Dim CsvイメージLit As String() = Split(DecodeChar(dataDB.CSVデータ, True), vbCrLf)
+      Dim CsvイメージLit As String() = Split(fc.s文字関係.DecodeChar(dataDB.CSVデータ, True), vbCrLf)
       Dim 売上情報データ_リスト As List(Of cデータ_TMS_アップロード用_売上情報データ.cTMS_売上情報データ) = cデータ_TMS_アップロード用_売上情報データ.f_MakeFromCSV行データListToTMS_売上情報データ_リスト(CsvイメージLit)
       ' The placeholder keeps a row-less upload visible. "X" later means 0 people and blocks the
       ' detail dialog.
@@ -535,7 +535,7 @@ Public Class c画面_TMS_アップロード
         売上情報データ_リスト.Add(data売上情報)
       End If
       売上情報データ_リスト(0)._pアップロード日時 = dataDB.作成日時
-      売上情報データ_リスト(0)._p実行結果 = DecodeChar(dataDB.実行結果, True)
+      売上情報データ_リスト(0)._p実行結果 = fc.s文字関係.DecodeChar(dataDB.実行結果, True)
       m全アップロード履歴_リストOfリスト.Add(売上情報データ_リスト)
 
       Dim iInt対象西暦YM As Int32 = ToInt(売上情報データ_リスト(0).対象年月, False)
@@ -604,8 +604,8 @@ Public Class c画面_TMS_アップロード
           m一覧SelectListData.表示テキスト情報 = New List(Of cComboData.ComboTextItem)
 
           Dim c表示色 As Drawing.Color = Drawing.Color.Black
-          c一覧表示_基本クラス.Create表示項目(m一覧SelectListData, d日付関係.和暦YM(西暦YM_Int2Date月初(ToInt(売上情報データ_リスト(0).対象年月, False)), False), クライアントForm.Label8.Left, c表示色, False, False, 9)
-          c一覧表示_基本クラス.Create表示項目(m一覧SelectListData, Mid(和暦YMDHM(売上情報データ_リスト(0)._pアップロード日時), 6), クライアントForm.Label4.Left, c表示色, False, False, 9)
+          c一覧表示_基本クラス.Create表示項目(m一覧SelectListData, d日付関係.和暦YM(fc.d日付関係.西暦YM_Int2Date月初(ToInt(売上情報データ_リスト(0).対象年月, False)), False), クライアントForm.Label8.Left, c表示色, False, False, 9)
+          c一覧表示_基本クラス.Create表示項目(m一覧SelectListData, Mid(fc.d日付関係.和暦YMDHM(売上情報データ_リスト(0)._pアップロード日時), 6), クライアントForm.Label4.Left, c表示色, False, False, 9)
 
           ' Takes the first two characters, the "成功" or "失敗" prefix.
           Dim s実行結果 As String = Mid(売上情報データ_リスト(0)._p実行結果, 1, 2)
@@ -696,7 +696,7 @@ Public Class c画面_TMS_アップロード
   ''' </summary>
   Private Sub クライアントForm_MyRequestボタン値(ByRef value As Object, ByVal データ絶対位置_Index As Integer, ByVal カラムIndex As Integer, ByVal ctl As Control)
     Dim s日付和暦 As String
-    s日付和暦 = 和暦YMDHM(m表示用アップロード履歴_リストOfリスト(データ絶対位置_Index)(0)._pアップロード日時)
+    s日付和暦 = fc.d日付関係.和暦YMDHM(m表示用アップロード履歴_リストOfリスト(データ絶対位置_Index)(0)._pアップロード日時)
     value = "詳細"
   End Sub
 

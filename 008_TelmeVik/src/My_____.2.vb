@@ -12,7 +12,7 @@ Public Class My照会内容行
 
         ' Each Tag reads "column,type,length"; a control without a Tag gives an empty id.
         For Each ctl As System.Windows.Forms.Control In Controls
-            Dim id As String = Null2String(CStr(ctl.Tag))
+            Dim id As String = fc.s文字関係.Null2String(CStr(ctl.Tag))
             AddControl_List(ctl, id, lst)
         Next
 

@@ -35,7 +35,7 @@ Public Class My訪問看護報告書_訪問日
                     Dim mLabel As New Label
                     .PictureBox1.Controls.Add(mLabel)
                     mLabel.Text = ""
-                    mLabel.Font = drawフォント作成("ＭＳ ゴシック", 13, True)
+                    mLabel.Font = fc.gグラフィック関係.drawフォント作成("ＭＳ ゴシック", 13, True)
                     AddHandler mLabel.Click, AddressOf lbl_Click
                     mLabel.ForeColor = Color.Red
                     mLabel.BackColor = Color.Transparent

@@ -18,7 +18,7 @@ Public Class My予防計画書_サービス評価表_行
 
         Dim cArrcon As ArrayList = GetChildControlsList(Me, True)
         For Each cControl As Control In cArrcon
-            Dim tagText As String = Null2String(CStr(cControl.Tag))
+            Dim tagText As String = fc.s文字関係.Null2String(CStr(cControl.Tag))
             AddControl_List(cControl, tagText, cList)
         Next
         SetContextMenu("T_サービス計画_予防_サービス評価表02_詳細", cList, "")

@@ -168,7 +168,7 @@ Public Class c日常業務_報告連絡
         MyBase.クライアントForm_Myプログラム開始()
         ' A null stored date means first open, so the screen starts at today.
         If isNullDate(Now対象年月) Then
-            クライアントForm.Date対象年月日._My日付 = 当日()
+            クライアントForm.Date対象年月日._My日付 = fc.d日付関係.当日()
         Else
             クライアントForm.Date対象年月日._My日付 = Now対象年月
 
@@ -285,7 +285,7 @@ Public Class c日常業務_報告連絡
             Else
                 ' The time is stored with the row's own date in front, not the date on which it
                 ' was typed.
-                .時刻 = 西暦YMD(my詳細行.年月日._My日付) & " " & my詳細行.時刻.Text
+                .時刻 = fc.d日付関係.西暦YMD(my詳細行.年月日._My日付) & " " & my詳細行.時刻.Text
             End If
 
             ' If neither radio button is checked, 表示区分 keeps its previous value.
@@ -313,13 +313,13 @@ Public Class c日常業務_報告連絡
         Now対象年月 = クライアントForm.Date対象年月日._My日付
         Dim aYmd As String
         With クライアントForm
-            aYmd = 和暦YMDHMS(.Date対象年月日._My日付)
+            aYmd = fc.d日付関係.和暦YMDHMS(.Date対象年月日._My日付)
             ' Positions 3, 6 and 9 depend on the fixed layout returned by 和暦YMDHMS. If that layout
             ' changes, these labels break.
             .lbl年月_年.Text = Mid(aYmd, 3, 2)
             .lbl年月_月.Text = Mid(aYmd, 6, 2)
             .lbl年月_日.Text = Mid(aYmd, 9, 2)
-            .lbl年月_曜日.Text = 曜日_String(.Date対象年月日._My日付)
+            .lbl年月_曜日.Text = fc.d日付関係.曜日_String(.Date対象年月日._My日付)
             ' Grey by default, blue for Saturday and dark red for Sunday. Only the first character
             ' of the weekday text is checked.
             .lbl年月_曜日.ForeColor = Color.FromArgb(&H6C, &H6C, &H6C)
@@ -349,7 +349,7 @@ Public Class c日常業務_報告連絡
         Dim i As Integer
         i = 1
         For Each aData As c記録系_基本 In 行データリスト
-            If 西暦YMD(aData.年月日) = 西暦YMD(クライアントForm.Date対象年月日._My日付) Then
+            If fc.d日付関係.西暦YMD(aData.年月日) = fc.d日付関係.西暦YMD(クライアントForm.Date対象年月日._My日付) Then
 
                 aData._表示用番号 = i
 
@@ -687,7 +687,7 @@ Public Class c日常業務吹き出し_報告と連絡
                     .time登録時間.Text = ""
                 Else
 
-                    .time登録時間.Text = 時間HM(mData.時刻, False)
+                    .time登録時間.Text = fc.d日付関係.時間HM(mData.時刻, False)
                 End If
                 .cmbMyサービス種別._Selectedbyサービス種別番号 = mData.サービス種類
 
@@ -711,7 +711,7 @@ Public Class c日常業務吹き出し_報告と連絡
         If IsDate(クライアントForm.time登録時間.Text) Then
             ' A valid time is joined to today's date, not to the registration date. Invalid or
             ' empty text keeps the record time.
-            mData.Time登録日 = 西暦YMD(fc.d日付関係.当日()) & " " & クライアントForm.time登録時間.Text
+            mData.Time登録日 = fc.d日付関係.西暦YMD(fc.d日付関係.当日()) & " " & クライアントForm.time登録時間.Text
         Else
             mData.Time登録日 = mData.時刻
         End If

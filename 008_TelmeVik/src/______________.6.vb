@@ -119,7 +119,7 @@ Public Class c印刷_日常業務_報告連絡管理
     Private Function Is印刷対象データ有(mData As c記録系データ_日常業務_報告連絡) As Boolean
         With mData
             For Each aC記録系_基本 As c記録系_基本 In .詳細行リスト
-                If 西暦YMD(.対象年月日) = 西暦YMD(aC記録系_基本.年月日) Then
+                If fc.d日付関係.西暦YMD(.対象年月日) = fc.d日付関係.西暦YMD(aC記録系_基本.年月日) Then
                     Return True
                 End If
             Next

@@ -83,7 +83,7 @@ Public Class cV4_日常業務_食事摂取_利用者
         初期処理前_コントロール非表示()
 
 
-        mDate = 西暦YMD(当日())
+        mDate = fc.d日付関係.西暦YMD(fc.d日付関係.当日())
 
         'イベントハンドラーはまとめた方が見やすくなる ↓
         AddHandler_Sub()
@@ -111,7 +111,7 @@ Public Class cV4_日常業務_食事摂取_利用者
 
             .MyDate1._My日付 = mDate
 
-            .TextBox1.ContextMenuStrip = New cMyContextMenu(DB_TBL_NAME, Mid_指定文字直前まで(.TextBox1.Tag, ","), "", Nothing, Nothing)
+            .TextBox1.ContextMenuStrip = New cMyContextMenu(DB_TBL_NAME, fc.s文字関係.Mid_指定文字直前まで(.TextBox1.Tag, ","), "", Nothing, Nothing)
 
             '# MyComboButtonの選択肢
             'データ種類別のSetData
@@ -151,7 +151,7 @@ Public Class cV4_日常業務_食事摂取_利用者
             ' shift items that are yet to be checked.
             For i = .cmb基準年月.Items.Count - 1 To 0 Step -1
                 Dim e As cComboData = .cmb基準年月.Items(i)
-                If e.内部キー > 当日() Then
+                If e.内部キー > fc.d日付関係.当日() Then
                     .cmb基準年月.Items.RemoveAt(i)
                 End If
             Next
@@ -191,7 +191,7 @@ Public Class cV4_日常業務_食事摂取_利用者
         クライアントForm.lst食事一覧.ListIndex = -1
 
         ' Defaults to the current month unless a month is selected in the combo.
-        m検索条件_対象年月1日 = 月初(当日())
+        m検索条件_対象年月1日 = 月初(fc.d日付関係.当日())
         If クライアントForm.cmb基準年月.SelectedItem IsNot Nothing Then
             m検索条件_対象年月1日 = CType(CType(クライアントForm.cmb基準年月.SelectedItem, cComboData).内部キー, Date)
         End If
@@ -201,7 +201,7 @@ Public Class cV4_日常業務_食事摂取_利用者
 
         ' A resident with no residence in the month is deselected and the key is cleared, so
         ' the list below is queried with an empty key.
-        aSchedule = mスケジュール情報.Find入居中の利用者_対象年月分(aRiyosya.PK_Key, 西暦YM_Int(m検索条件_対象年月1日), True)
+        aSchedule = mスケジュール情報.Find入居中の利用者_対象年月分(aRiyosya.PK_Key, fc.d日付関係.西暦YM_Int(m検索条件_対象年月1日), True)
         If aSchedule Is Nothing Then
             m利用者リスト.UnSelectRiyosyaList()
             mOld_PK_Riyosya = ""
@@ -219,7 +219,7 @@ Public Class cV4_日常業務_食事摂取_利用者
 
         ' The resident key and month range fill the {0} to {2} placeholders; the dates compare
         ' as strings.
-        InvokeMakeList("[FK_利用者] = '{0}' And [対象年月日] Between '{1}' And '{2}'", mOld_PK_Riyosya, 西暦YMD(m検索条件_対象年月1日), 西暦YMD(月末(m検索条件_対象年月1日)), "", _
+        InvokeMakeList("[FK_利用者] = '{0}' And [対象年月日] Between '{1}' And '{2}'", mOld_PK_Riyosya, fc.d日付関係.西暦YMD(m検索条件_対象年月1日), fc.d日付関係.西暦YMD(月末(m検索条件_対象年月1日)), "", _
                        "[レコード作成情報] desc")
 
         initControls()
@@ -374,16 +374,16 @@ Public Class cV4_日常業務_食事摂取_利用者
                     .Label29.Text = A.主食区分
 
                     If "他" = A.主食区分 Then
-                        .Label29.Text = Mid_半角文字数指定(A.主食区分_他_備考, 20, False)
+                        .Label29.Text = fc.s文字関係.Mid_半角文字数指定(A.主食区分_他_備考, 20, False)
                     End If
 
 
                     ' The bread field is appended after "：" and the combined text is cut to 20
                     ' half-width characters.
                     If "他" = A.主食区分_パン食時_他_備考 Then
-                        .Label29.Text = Mid_半角文字数指定(.Label29.Text + "：" + A.主食区分_パン食時_他_備考, 20, False)
+                        .Label29.Text = fc.s文字関係.Mid_半角文字数指定(.Label29.Text + "：" + A.主食区分_パン食時_他_備考, 20, False)
                     Else
-                        .Label29.Text = Mid_半角文字数指定(.Label29.Text + "：" + A.主食区分_パン食時, 20, False)
+                        .Label29.Text = fc.s文字関係.Mid_半角文字数指定(.Label29.Text + "：" + A.主食区分_パン食時, 20, False)
 
                     End If
 
@@ -419,7 +419,7 @@ Public Class cV4_日常業務_食事摂取_利用者
             .zBase見出し.BackColor = Run.Get背景色と枠色(Run.MajorNo)
             .zBase食事箋_連絡票情報.BackColor = .zBase見出し.BackColor
             .zBase備考.BackColor = .zBase見出し.BackColor
-            .MyDate1._My日付 = 西暦YMD(当日())
+            .MyDate1._My日付 = fc.d日付関係.西暦YMD(fc.d日付関係.当日())
             .MyDate1._MyIsカレンダー_翌月翌年_前月前年ボタン非表示 = True
 
             IsUpdate = False
@@ -483,12 +483,12 @@ Public Class cV4_日常業務_食事摂取_利用者
 
             ' Months are compared as year-month integers, so a date from another month is
             ' rejected even if it is in the past.
-            If 西暦YM_Int(m検索条件_対象年月1日) <> 西暦YM_Int(mData.対象年月日) Then
+            If fc.d日付関係.西暦YM_Int(m検索条件_対象年月1日) <> fc.d日付関係.西暦YM_Int(mData.対象年月日) Then
                 MsgBox("対象日に基準年月以外の年月は指定できません")
                 Return False
             End If
 
-            If 西暦YMD(mData.対象年月日) > 西暦YMD(当日()) Then
+            If fc.d日付関係.西暦YMD(mData.対象年月日) > fc.d日付関係.西暦YMD(fc.d日付関係.当日()) Then
                 MsgBox("対象日に翌日以降は指定できません")
                 Return False
             End If
@@ -498,7 +498,7 @@ Public Class cV4_日常業務_食事摂取_利用者
             Dim aFind As Boolean = False
             For Each aDb As cデータ_食事摂取 In Me.m表示用List
 
-                If 西暦YMD(mData.対象年月日) = 西暦YMD(aDb.対象年月日) Then
+                If fc.d日付関係.西暦YMD(mData.対象年月日) = fc.d日付関係.西暦YMD(aDb.対象年月日) Then
                     aFind = True
                     Exit For
                 End If
@@ -757,17 +757,17 @@ Public Class cV4_日常業務_食事摂取_利用者
         mData = New cデータ_食事摂取(Me.myItemList, DB_TBL_NAME)
 
         mData.食事摂取_区分 = "その他水分摂取"
-        mData.その他水分摂取_時刻 = 当日()
+        mData.その他水分摂取_時刻 = fc.d日付関係.当日()
         If クライアントForm.cmb基準年月.SelectedItem IsNot Nothing Then
-            Dim m As Integer = 西暦YM_Int(CType(CType(クライアントForm.cmb基準年月.SelectedItem, cComboData).内部キー, Date))
+            Dim m As Integer = fc.d日付関係.西暦YM_Int(CType(CType(クライアントForm.cmb基準年月.SelectedItem, cComboData).内部キー, Date))
             ' If another month is displayed, the time is moved to the end of that month. This
             ' keeps the new entry inside the month that IsDataOK accepts.
-            If m <> 西暦YM_Int(当日()) Then  '表示中の月が当日ではない場合
-                mData.その他水分摂取_時刻 = 西暦YM_Int2Date月末(m)  '対象年月度に補正する
+            If m <> fc.d日付関係.西暦YM_Int(fc.d日付関係.当日()) Then  '表示中の月が当日ではない場合
+                mData.その他水分摂取_時刻 = fc.d日付関係.西暦YM_Int2Date月末(m)  '対象年月度に補正する
             End If
         End If
         ' 対象年月日 is taken from the date of that time.
-        mData.対象年月日 = CType(和暦YMD(mData.その他水分摂取_時刻, False), Date)
+        mData.対象年月日 = CType(fc.d日付関係.和暦YMD(mData.その他水分摂取_時刻, False), Date)
 
         InvokeData2Screen()
 
@@ -923,7 +923,7 @@ Public Class cV4_日常業務_食事摂取_利用者
 
                 mIs再入禁止 = True
                 For Each aCmb As cComboData In .cmb基準年月.Items
-                    If aCmb.内部キー = Replace(西暦YMD(m検索条件_対象年月1日), "-", "/") Then
+                    If aCmb.内部キー = Replace(fc.d日付関係.西暦YMD(m検索条件_対象年月1日), "-", "/") Then
                         .cmb基準年月.SelectedItem = aCmb
                         Exit For
                     End If
@@ -1045,11 +1045,11 @@ Public Class cV4_日常業務_食事摂取_利用者
         With data
 
 
-            aLine1 = 和暦MD(.対象年月日, False) & 曜日_カッコつき1文字(.対象年月日)
+            aLine1 = fc.d日付関係.和暦MD(.対象年月日, False) & fc.d日付関係.曜日_カッコつき1文字(.対象年月日)
 
             If 0 < InStr(.食事摂取_区分, "水分") Then
                 If Not isNullDate(.その他水分摂取_時刻) Then
-                    aLine1 &= " 水分摂取 " & 時間HM(.その他水分摂取_時刻, False)
+                    aLine1 &= " 水分摂取 " & fc.d日付関係.時間HM(.その他水分摂取_時刻, False)
                 Else
                 End If
 
@@ -1096,12 +1096,12 @@ Public Class cV4_日常業務_食事摂取_利用者
         aSchedule = mスケジュール情報.Find利用者(Selected利用者Key, data.対象年月日, False, True)
         If aSchedule Is Nothing Then
             'aScheduleは外泊中の時間以外を表す 時間関係なく見るように設定
-            aSchedule = mスケジュール情報.Find利用者(Selected利用者Key, CType(西暦YMD(data.対象年月日) & " 23:59", Date), False, True)
+            aSchedule = mスケジュール情報.Find利用者(Selected利用者Key, CType(fc.d日付関係.西暦YMD(data.対象年月日) & " 23:59", Date), False, True)
         End If
         ' "[外泊中]" is written into the row text, and the Clicking handler searches for it to
         ' ask before saving.
         If Not aSchedule Is Nothing AndAlso aSchedule.Is外泊 Then
-            aLine3 = "[外泊中]：" & Mid_半角文字数指定(data.メモ, 30, True)
+            aLine3 = "[外泊中]：" & fc.s文字関係.Mid_半角文字数指定(data.メモ, 30, True)
             aEtcColor = xConst.外出外泊_外泊中_文字色()
         Else
             aLine3 = Mid(data.メモ, 1, 20)
@@ -1157,18 +1157,18 @@ Public Class cV4_日常業務_食事摂取_利用者
             Next
         End If
 
-        If 6 = LenB(i文字列) Then
-            Return Mid_半角文字数指定(i文字列, 6, False)
-        ElseIf 5 = LenB(i文字列) Then
+        If 6 = fc.s文字関係.LenB(i文字列) Then
+            Return fc.s文字関係.Mid_半角文字数指定(i文字列, 6, False)
+        ElseIf 5 = fc.s文字関係.LenB(i文字列) Then
             Return i文字列 & " "
-        ElseIf 4 = LenB(i文字列) Then
+        ElseIf 4 = fc.s文字関係.LenB(i文字列) Then
             Return " " & i文字列 & " "
-        ElseIf 3 = LenB(i文字列) Then
+        ElseIf 3 = fc.s文字関係.LenB(i文字列) Then
             Return " " & i文字列 & "  "
 
-        ElseIf 2 = LenB(i文字列) Then
+        ElseIf 2 = fc.s文字関係.LenB(i文字列) Then
             Return "　" & i文字列 & "　"
-        ElseIf 1 = LenB(i文字列) Then
+        ElseIf 1 = fc.s文字関係.LenB(i文字列) Then
             Return "　" & i文字列 & "　 "
         Else
             Return "------"
@@ -1184,16 +1184,16 @@ Public Class cV4_日常業務_食事摂取_利用者
 
         ' The month combo must have a selection here, since SelectedItem is cast without a
         ' Nothing check.
-        m対象年 = 西暦YM_Int(CType(CType(クライアントForm.cmb基準年月.SelectedItem, cComboData).内部キー, Date))
+        m対象年 = fc.d日付関係.西暦YM_Int(CType(CType(クライアントForm.cmb基準年月.SelectedItem, cComboData).内部キー, Date))
 
         Dim aSchedule As cデータ_利用者_スケジュール情報.cスケジュール情報
 
         ' Walks every day of the selected month; a 28-day month gives 1 to 28.
-        For i対象日 As Integer = 1 To 日付D_Int(西暦YM_Int2Date月末(m対象年))
-            Dim m対象日 As Date = 西暦YM_Int2Date日指定(m対象年, i対象日)
+        For i対象日 As Integer = 1 To fc.d日付関係.日付D_Int(fc.d日付関係.西暦YM_Int2Date月末(m対象年))
+            Dim m対象日 As Date = fc.d日付関係.西暦YM_Int2Date日指定(m対象年, i対象日)
 
             ' Days after today are never listed.
-            If m対象日 > CType(西暦YMD(当日()), Date) Then
+            If m対象日 > CType(fc.d日付関係.西暦YMD(fc.d日付関係.当日()), Date) Then
                 'add20140226
                 Exit For
             End If
@@ -1749,7 +1749,7 @@ Public Class cV4_日常業務_食事摂取_利用者
                 ElseIf 0 < InStr(mData.食事摂取_区分, "水分摂取") Then
                     set食事_おやつ_その他コントロール関係(.btn食事_その他水分摂取)
                     If Not isNullDate(mData.その他水分摂取_時刻) Then
-                        .MyTime2.Text = 時間HM(mData.その他水分摂取_時刻, False)
+                        .MyTime2.Text = fc.d日付関係.時間HM(mData.その他水分摂取_時刻, False)
                     End If
                 End If
 
@@ -1805,7 +1805,7 @@ Public Class cV4_日常業務_食事摂取_利用者
             ' Only the newest 食事 note is read. If a 服薬 note exists, both are shown under
             ' headers; otherwise the 食事 text appears without a header.
             For Each aAdo As cAdo In New SelectAll("T_利用者情報_注意事項", String.Format("[FK_利用者] = '{0}' And ([分類] = '食事' Or [分類] = '[食事]')", Replace(mData.FK_利用者, "'", "''")), "[年月日] desc, [seq番号] desc", Nothing)
-                .TextBox2.Text &= DecodeChar(aAdo.GetString("内容"), True)
+                .TextBox2.Text &= fc.s文字関係.DecodeChar(aAdo.GetString("内容"), True)
 
                 Exit For
             Next
@@ -1818,7 +1818,7 @@ Public Class cV4_日常業務_食事摂取_利用者
                 .TextBox2.Text &= vbCrLf _
                                 & "【服薬】" & vbCrLf
 
-                .TextBox2.Text &= DecodeChar(aAdo.GetString("内容"), True)
+                .TextBox2.Text &= fc.s文字関係.DecodeChar(aAdo.GetString("内容"), True)
 
                 Exit For
             Next
@@ -1893,7 +1893,7 @@ Public Class cV4_日常業務_食事摂取_利用者
                 ' their listed date.
                 ElseIf .btn食事_その他水分摂取._MyIs選択状態 Then
                     If IsDate(.MyTime2.Text) Then
-                        mData.その他水分摂取_時刻 = CType(西暦YMD(mData.対象年月日) & " " & .MyTime2.Text, Date)
+                        mData.その他水分摂取_時刻 = CType(fc.d日付関係.西暦YMD(mData.対象年月日) & " " & .MyTime2.Text, Date)
 
                     End If
 
@@ -2005,7 +2005,7 @@ Public Class cV4_日常業務_食事摂取_利用者
 
                 ' In residential mode, a resident with no residence in the selected month
                 ' cannot be chosen.
-                If mスケジュール情報.Find入居中の利用者_対象年月分(aRiyosya.PK_Key, 西暦YM_Int(m検索条件_対象年月1日), True) Is Nothing Then
+                If mスケジュール情報.Find入居中の利用者_対象年月分(aRiyosya.PK_Key, fc.d日付関係.西暦YM_Int(m検索条件_対象年月1日), True) Is Nothing Then
                     Dim str入所かどうか As String = "入所"
 
                     If Is生活介護版 Then

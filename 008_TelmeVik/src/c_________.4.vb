@@ -252,7 +252,7 @@ Public Class c印刷_実績一覧印刷
                 End If
                 ' Insurance numbers and the care-planning office number come from the insurance
                 ' record valid at the end of the selected month.
-                Hokensyo = riy.GetHokensyoInf(西暦YM_Int2Date月末(mFirstCare_共通情報.Selected基準年月), False, "")
+                Hokensyo = riy.GetHokensyoInf(fc.d日付関係.西暦YM_Int2Date月末(mFirstCare_共通情報.Selected基準年月), False, "")
                 Gyomu月間srv.FK_利用者 = riy.PK_Key
                 Gyomu月間srv.利用者名 = riy.simei
                 Gyomu月間srv.状態 = mJisseki.XX_状態
@@ -353,7 +353,7 @@ Public Class c印刷_実績一覧印刷
                 ' "y<Tab>B02", and A01 and B02 are looked up. The leading vbCr makes buf(0) empty,
                 ' and the keybuf(1) <> "" test skips it. An empty list adds nothing.
                 buf = Split(vbCr & Replace(GyomudbRec.課金情報_リスト, "&r_", vbCr), vbCr)
-                buf = RedimPreserve(buf, 9)
+                buf = fc.s文字関係.RedimPreserve(buf, 9)
                 ' The arrays run 0 to 9. Slot 0 stays empty, and the detail routines read slots 1
                 ' to 9.
                 Gyomu月間srv.課金名称リスト = New String(9) {}
@@ -364,7 +364,7 @@ Public Class c印刷_実績一覧印刷
                     keybuf = Split(key, vbTab)
                     ' keybuf(1) is read next, so the array must reach index 1 even for an entry
                     ' without a tab.
-                    keybuf = RedimPreserve(keybuf, 1)
+                    keybuf = fc.s文字関係.RedimPreserve(keybuf, 1)
                     If keybuf(1) <> "" Then
                         ' A code that does not qualify is skipped without taking a slot, so slot
                         ' numbers count qualifying charges only. If the codes are A, B and C and
@@ -458,13 +458,13 @@ Public Class c印刷_実績一覧印刷
                         m一覧_76_データ_リスト.Add(Gyomu月間srv)
                         ' 【実績一覧表】訪問看護・訪問介護の初期加算は、利用者単位で出力する ・・・１人の利用者に対して、１行／１日～月末の初期加算は毎日出力される
                         If 0 < InStr(GyomudbRec.対象_サービスコード名称, "初期") Then
-                            For dx As Integer = 日付D_Int(GyomudbRec.サービス開始日時) + 1 To 日付D_Int(GyomudbRec.サービス終了日時)
+                            For dx As Integer = fc.d日付関係.日付D_Int(GyomudbRec.サービス開始日時) + 1 To fc.d日付関係.日付D_Int(GyomudbRec.サービス終了日時)
                                 Dim Gyomu月間srv追加 As New i利用者_一覧データ
                                 For Each f As System.Reflection.FieldInfo In Gyomu月間srv.GetType.GetFields
                                     f.SetValue(Gyomu月間srv追加, f.GetValue(Gyomu月間srv))
                                 Next
-                                Gyomu月間srv追加.開始時間 = 西暦YMD_Date日指定(GyomudbRec.サービス開始日時, dx)
-                                Gyomu月間srv追加.終了時間 = 西暦YMD(Gyomu月間srv.開始時間) + " 23:59:59"
+                                Gyomu月間srv追加.開始時間 = fc.d日付関係.西暦YMD_Date日指定(GyomudbRec.サービス開始日時, dx)
+                                Gyomu月間srv追加.終了時間 = fc.d日付関係.西暦YMD(Gyomu月間srv.開始時間) + " 23:59:59"
                                 m一覧_76_データ_リスト.Add(Gyomu月間srv追加)
                             Next
                         End If
@@ -1413,7 +1413,7 @@ Public Class c印刷_実績一覧印刷
         With pdX
             .NoFrame = False
             .Fontsize = 9
-            .Text1 = 日付D(ItiranData.開始時間) & "日" & 曜日_カッコつき1文字(ItiranData.開始時間)
+            .Text1 = fc.d日付関係.日付D(ItiranData.開始時間) & "日" & fc.d日付関係.曜日_カッコつき1文字(ItiranData.開始時間)
             .height = Ht1
             If stIdx > 1 Then
                 ' Each later slot is moved down 40 × (stIdx − 1) from where the copied cell lands,
@@ -1871,7 +1871,7 @@ Public Class c印刷_実績一覧印刷
                 .TextAlignH = en.印刷セル_テキスト印刷位置.左寄せ
                 .width = W0
             Else
-                .Text1 = 日付D(ItiranData.開始時間) & "日" & 曜日_カッコつき1文字(ItiranData.開始時間)
+                .Text1 = fc.d日付関係.日付D(ItiranData.開始時間) & "日" & fc.d日付関係.曜日_カッコつき1文字(ItiranData.開始時間)
                 .width = W1
             End If
             .height = Ht1
@@ -1914,7 +1914,7 @@ Public Class c印刷_実績一覧印刷
 
             With pdX
                 .TextAlignH = en.印刷セル_テキスト印刷位置.センター
-                .Text1 = 日付D(ItiranData.開始時間) & "日" & 曜日_カッコつき1文字(ItiranData.開始時間)
+                .Text1 = fc.d日付関係.日付D(ItiranData.開始時間) & "日" & fc.d日付関係.曜日_カッコつき1文字(ItiranData.開始時間)
                 .width = W1
                 If .height > Ht1 Then
                     .top = pdY.top + pdY.height - Ht1
@@ -2075,7 +2075,7 @@ Public Class c印刷_実績一覧印刷
         pdX = pdX.CellCopy(pdX, pdList, en.印刷セル_コピー方向.右, 1)
         With pdX
             ' The item count is padded to two half-width digits.
-            .Text1 = "計 " & To文字列_半角文字数桁固定(cnt福祉用具.ToString, 2) & "品目"
+            .Text1 = "計 " & fc.s文字関係.To文字列_半角文字数桁固定(cnt福祉用具.ToString, 2) & "品目"
             .width = W12 + W8x - 150
             .height = Ht1
         End With
@@ -2084,7 +2084,7 @@ Public Class c印刷_実績一覧印刷
             .TextAlignH = en.印刷セル_テキスト印刷位置.右寄せ
             ' ToString("C") follows the current culture's currency format before being padded to
             ' eight characters.
-            .Text1 = "計 " & To文字列_半角文字数桁固定(sum福祉用具.ToString("C"), 8)
+            .Text1 = "計 " & fc.s文字関係.To文字列_半角文字数桁固定(sum福祉用具.ToString("C"), 8)
             .width = W9x + 134 '計の分
         End With
     End Sub
@@ -2650,7 +2650,7 @@ Public Class c印刷_実績一覧印刷
         With pdX
             .TextAlignH = en.印刷セル_テキスト印刷位置.センター
             ' The weekday is the first character of 曜日_String, in parentheses.
-            .Text1 = 日付D(ItiranData.開始時間) & "日(" & Left(曜日_String(ItiranData.開始時間), 1) & ")"
+            .Text1 = fc.d日付関係.日付D(ItiranData.開始時間) & "日(" & Left(fc.d日付関係.曜日_String(ItiranData.開始時間), 1) & ")"
             .width = W2
         End With
         If stIdx = 1 Then

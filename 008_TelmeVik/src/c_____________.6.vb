@@ -100,7 +100,7 @@ Public Class cデータ_居宅サービス計画_一覧印刷
             警告 = "  "
         End If
         ' The mark is " !" or two spaces, so dates end at the same width whether flagged or not.
-        Return 和暦簡略Dot表示YMD(targetDate) & 警告
+        Return fc.d日付関係.和暦簡略Dot表示YMD(targetDate) & 警告
     End Function
     ReadOnly Property 作成日2_担当者会議 As String
         Get
@@ -317,7 +317,7 @@ Public Class c一覧表示_サービス計画_居宅サービス計画
         ' the blanks keep the width of "0#" and of the date, so the later columns stay aligned.
         If id.利用者キャッシュデータ.K_サービス計画書_最新作成番号 <> 0 And Not mAdo.isNullDate(id.利用者キャッシュデータ.K_サービス計画書_最新作成日) Then
             サービス計画書_日付 = Format(id.利用者キャッシュデータ.K_サービス計画書_最新作成番号, "0#")
-            サービス計画書_age = 和暦簡略Dot表示YMD(id.利用者キャッシュデータ.K_サービス計画書_最新作成日)
+            サービス計画書_age = fc.d日付関係.和暦簡略Dot表示YMD(id.利用者キャッシュデータ.K_サービス計画書_最新作成日)
         End If
         ' Each column's x is the previous column's x plus its width (400 + 60 = 460, 460 + 86 =
         ' 546, and so on). Changing one width means changing every later position.
@@ -327,7 +327,7 @@ Public Class c一覧表示_サービス計画_居宅サービス計画
         Dim 担当者会議_age As String = Space(12)
         If id.利用者キャッシュデータ.K_会議要点_回数 <> 0 And Not mAdo.isNullDate(id.利用者キャッシュデータ.K_会議要点_最新作成日) Then
             担当者会議_日付 = Format(id.利用者キャッシュデータ.K_会議要点_回数, "0#")
-            担当者会議_age = 和暦簡略Dot表示YMD(id.利用者キャッシュデータ.K_会議要点_最新作成日)
+            担当者会議_age = fc.d日付関係.和暦簡略Dot表示YMD(id.利用者キャッシュデータ.K_会議要点_最新作成日)
         End If
         Create表示項目(cd, 担当者会議_日付 & ":" & 担当者会議_age, 460 + 86, m更新期限カラー設定_アセスand居宅S計画(id.利用者キャッシュデータ.K_会議要点_最新作成日), , , 9)
 
@@ -335,7 +335,7 @@ Public Class c一覧表示_サービス計画_居宅サービス計画
         Dim 予防サ_age As String = Space(12)
         If id.利用者キャッシュデータ.K_予防S計画書_最新作成番号 <> 0 And Not mAdo.isNullDate(id.利用者キャッシュデータ.K_予防S計画書_最新作成日) Then
             予防サ計画 = Format(id.利用者キャッシュデータ.K_予防S計画書_最新作成番号, "0#")
-            予防サ_age = 和暦簡略Dot表示YMD(id.利用者キャッシュデータ.K_予防S計画書_最新作成日)
+            予防サ_age = fc.d日付関係.和暦簡略Dot表示YMD(id.利用者キャッシュデータ.K_予防S計画書_最新作成日)
         End If
         Create表示項目(cd, 予防サ計画 & ":" & 予防サ_age, 546 + 105, m更新期限カラー設定_予防S計画(id.利用者キャッシュデータ.K_予防S計画書_最新作成日), , , 9)
 
@@ -343,7 +343,7 @@ Public Class c一覧表示_サービス計画_居宅サービス計画
         Dim モニタリング_age As String = Space(12)
         If id.利用者キャッシュデータ.K_モニタリング_回数 <> 0 And Not mAdo.isNullDate(id.利用者キャッシュデータ.K_モニタリング_最新作成日) Then
             モニタリング_回数 = Format(id.利用者キャッシュデータ.K_モニタリング_回数, "0#")
-            モニタリング_age = 和暦簡略Dot表示YMD(id.利用者キャッシュデータ.K_モニタリング_最新作成日)
+            モニタリング_age = fc.d日付関係.和暦簡略Dot表示YMD(id.利用者キャッシュデータ.K_モニタリング_最新作成日)
         End If
         Create表示項目(cd, モニタリング_回数 & ":" & モニタリング_age, 651 + 105, m更新期限カラー設定_モニタリングand支援経過(id.利用者キャッシュデータ.K_モニタリング_最新作成日), , , 9)
 
@@ -352,7 +352,7 @@ Public Class c一覧表示_サービス計画_居宅サービス計画
         Dim 経過記録_age As String = Space(12)
         If id.利用者キャッシュデータ.K_経過記録_回数 <> 0 And Not mAdo.isNullDate(id.利用者キャッシュデータ.K_経過記録_最新作成日) Then
             経過記録_回数 = Format(id.利用者キャッシュデータ.K_経過記録_回数, "0##")
-            経過記録_age = 和暦簡略Dot表示YMD(id.利用者キャッシュデータ.K_経過記録_最新作成日)
+            経過記録_age = fc.d日付関係.和暦簡略Dot表示YMD(id.利用者キャッシュデータ.K_経過記録_最新作成日)
         End If
         Create表示項目(cd, 経過記録_回数 & ":" & 経過記録_age, 756 + 85, m更新期限カラー設定_モニタリングand支援経過(id.利用者キャッシュデータ.K_経過記録_最新作成日), , , 9)
 
@@ -360,10 +360,10 @@ Public Class c一覧表示_サービス計画_居宅サービス計画
     Private Function 計画書作成日_表示色(ByVal LoadDate As Date, ByVal kiknan1 As Integer, ByVal kikan2 As Integer) As Color
         Dim 表示色 As Color = System.Drawing.Color.Black
 
-        If DateDiff(DateInterval.Day, LoadDate, 当日) >= kiknan1 Then
+        If DateDiff(DateInterval.Day, LoadDate, fc.d日付関係.当日) >= kiknan1 Then
             表示色 = Color.FromArgb(&HAA, &HAA, &HAA)
         Else
-            If DateDiff(DateInterval.Day, LoadDate, 当日) >= kikan2 Then
+            If DateDiff(DateInterval.Day, LoadDate, fc.d日付関係.当日) >= kikan2 Then
                 表示色 = Color.Red
             End If
         End If
@@ -372,9 +372,9 @@ Public Class c一覧表示_サービス計画_居宅サービス計画
     Private Function 支援経過作成日_表示色(ByVal LoadDate As Date) As Color
         Dim 表示色 As Color = System.Drawing.Color.Black
 
-        If 和暦YM(LoadDate) = 和暦YM(翌月または前月(当日, -1)) Then
-            If CInt(日付D(当日)) >= 25 Then 表示色 = Color.GreenYellow
-        ElseIf 和暦YM(LoadDate) <> 和暦YM(当日) Then
+        If fc.d日付関係.和暦YM(LoadDate) = fc.d日付関係.和暦YM(fc.d日付関係.翌月または前月(fc.d日付関係.当日, -1)) Then
+            If CInt(fc.d日付関係.日付D(fc.d日付関係.当日)) >= 25 Then 表示色 = Color.GreenYellow
+        ElseIf fc.d日付関係.和暦YM(LoadDate) <> fc.d日付関係.和暦YM(fc.d日付関係.当日) Then
             表示色 = Color.Red
         End If
         Return 表示色
@@ -486,7 +486,7 @@ Public Class c一覧表示_サービス計画_居宅サービス計画
         Dim itemPerPage As Integer = 25
         ' One captured date serves as the basis for every row's warning and the printed date, so
         ' they cannot disagree across midnight.
-        Dim 今日 As Date = 当日()
+        Dim 今日 As Date = fc.d日付関係.当日()
 
         Dim i1 As Integer = 0
         For Each x As c一覧表示_データクラス In 表示データリスト
@@ -535,7 +535,7 @@ Public Class c一覧表示_サービス計画_居宅サービス計画
         End With
 
         rpt.textHeaderUpperRight.Text = "作成者：" & mCashManager.Get職員情報(PropRes.LoginUserId).氏名
-        rpt.textHeaderUnderRight.Text = "印刷日：" & 和暦YMD(今日) & 曜日_カッコつき1文字(今日)
+        rpt.textHeaderUnderRight.Text = "印刷日：" & fc.d日付関係.和暦YMD(今日) & fc.d日付関係.曜日_カッコつき1文字(今日)
 
         rpt.textFooterLeft.Text = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.Get自社情報().自己_PK_事業所_43).GetKobetuMeisyo(サービス事業所情報.個別名称_.基本情報)
 

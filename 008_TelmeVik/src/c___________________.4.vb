@@ -100,7 +100,7 @@ Public Class c提供サービス計画書_通所リハビリ計画書
         Dim hoge As Abstractデータ_提供サービス計画書_基本情報v5 = d
         ' "0#" pads the plan number to two digits, so 3 shows as "03", then a full-width space and
         ' the plan's base date.
-        Return New cComboData(Format(hoge.計画書番号, "0#") & "　" & 和暦YMD(hoge.計画基準日, False), hoge.PK_計画基準)
+        Return New cComboData(Format(hoge.計画書番号, "0#") & "　" & fc.d日付関係.和暦YMD(hoge.計画基準日, False), hoge.PK_計画基準)
     End Function
 
 #End Region
@@ -239,109 +239,109 @@ Public Class c提供サービス計画書_通所リハビリ計画書
                 If .time1.TextBox1.Text = "  :  " Then
                     mData.プログラム_時刻1 = Nothing
                 Else
-                    mData.プログラム_時刻1 = 西暦YMD(Now) & " " & 時間HM(mData.プログラム_時刻1, False)
+                    mData.プログラム_時刻1 = fc.d日付関係.西暦YMD(Now) & " " & fc.d日付関係.時間HM(mData.プログラム_時刻1, False)
                 End If
 
                 If .time2.TextBox1.Text = "  :  " Then
                     mData.プログラム_時刻2 = Nothing
                 Else
-                    mData.プログラム_時刻2 = 西暦YMD(Now) & " " & 時間HM(mData.プログラム_時刻2, False)
+                    mData.プログラム_時刻2 = fc.d日付関係.西暦YMD(Now) & " " & fc.d日付関係.時間HM(mData.プログラム_時刻2, False)
                 End If
 
                 If .Time3.TextBox1.Text = "  :  " Then
                     mData.プログラム_時刻3 = Nothing
                 Else
-                    mData.プログラム_時刻3 = 西暦YMD(Now) & " " & 時間HM(mData.プログラム_時刻3, False)
+                    mData.プログラム_時刻3 = fc.d日付関係.西暦YMD(Now) & " " & fc.d日付関係.時間HM(mData.プログラム_時刻3, False)
                 End If
 
                 If .time4.TextBox1.Text = "  :  " Then
                     mData.プログラム_時刻4 = Nothing
                 Else
-                    mData.プログラム_時刻4 = 西暦YMD(Now) & " " & 時間HM(mData.プログラム_時刻4, False)
+                    mData.プログラム_時刻4 = fc.d日付関係.西暦YMD(Now) & " " & fc.d日付関係.時間HM(mData.プログラム_時刻4, False)
                 End If
 
                 If .time5.TextBox1.Text = "  :  " Then
                     mData.プログラム_時刻5 = Nothing
                 Else
-                    mData.プログラム_時刻5 = 西暦YMD(Now) & " " & 時間HM(mData.プログラム_時刻5, False)
+                    mData.プログラム_時刻5 = fc.d日付関係.西暦YMD(Now) & " " & fc.d日付関係.時間HM(mData.プログラム_時刻5, False)
                 End If
 
                 If .time6.TextBox1.Text = "  :  " Then
                     mData.プログラム_時刻6 = Nothing
                 Else
-                    mData.プログラム_時刻6 = 西暦YMD(Now) & " " & 時間HM(mData.プログラム_時刻6, False)
+                    mData.プログラム_時刻6 = fc.d日付関係.西暦YMD(Now) & " " & fc.d日付関係.時間HM(mData.プログラム_時刻6, False)
                 End If
 
                 If .time7.TextBox1.Text = "  :  " Then
                     mData.プログラム_時刻7 = Nothing
                 Else
-                    mData.プログラム_時刻7 = 西暦YMD(Now) & " " & 時間HM(mData.プログラム_時刻7, False)
+                    mData.プログラム_時刻7 = fc.d日付関係.西暦YMD(Now) & " " & fc.d日付関係.時間HM(mData.プログラム_時刻7, False)
                 End If
 
                 If .time8.TextBox1.Text = "  :  " Then
                     mData.プログラム_時刻8 = Nothing
                 Else
-                    mData.プログラム_時刻8 = 西暦YMD(Now) & " " & 時間HM(mData.プログラム_時刻8, False)
+                    mData.プログラム_時刻8 = fc.d日付関係.西暦YMD(Now) & " " & fc.d日付関係.時間HM(mData.プログラム_時刻8, False)
                 End If
 
                 If .time9.TextBox1.Text = "  :  " Then
                     mData.プログラム_時刻9 = Nothing
                 Else
-                    mData.プログラム_時刻9 = 西暦YMD(Now) & " " & 時間HM(mData.プログラム_時刻9, False)
+                    mData.プログラム_時刻9 = fc.d日付関係.西暦YMD(Now) & " " & fc.d日付関係.時間HM(mData.プログラム_時刻9, False)
                 End If
 
                 If .time10.TextBox1.Text = "  :  " Then
                     mData.プログラム_時刻10 = Nothing
                 Else
-                    mData.プログラム_時刻10 = 西暦YMD(Now) & " " & 時間HM(mData.プログラム_時刻10, False)
+                    mData.プログラム_時刻10 = fc.d日付関係.西暦YMD(Now) & " " & fc.d日付関係.時間HM(mData.プログラム_時刻10, False)
                 End If
 
                 If .time11.TextBox1.Text = "  :  " Then
                     mData.プログラム_時刻11 = Nothing
                 Else
-                    mData.プログラム_時刻11 = 西暦YMD(Now) & " " & 時間HM(mData.プログラム_時刻11, False)
+                    mData.プログラム_時刻11 = fc.d日付関係.西暦YMD(Now) & " " & fc.d日付関係.時間HM(mData.プログラム_時刻11, False)
                 End If
 
                 If .time12.TextBox1.Text = "  :  " Then
                     mData.プログラム_時刻12 = Nothing
                 Else
-                    mData.プログラム_時刻12 = 西暦YMD(Now) & " " & 時間HM(mData.プログラム_時刻12, False)
+                    mData.プログラム_時刻12 = fc.d日付関係.西暦YMD(Now) & " " & fc.d日付関係.時間HM(mData.プログラム_時刻12, False)
                 End If
 
                 If .time13.TextBox1.Text = "  :  " Then
                     mData.プログラム_時刻13 = Nothing
                 Else
-                    mData.プログラム_時刻13 = 西暦YMD(Now) & " " & 時間HM(mData.プログラム_時刻13, False)
+                    mData.プログラム_時刻13 = fc.d日付関係.西暦YMD(Now) & " " & fc.d日付関係.時間HM(mData.プログラム_時刻13, False)
                 End If
 
                 If .time14.TextBox1.Text = "  :  " Then
                     mData.プログラム_時刻14 = Nothing
                 Else
-                    mData.プログラム_時刻14 = 西暦YMD(Now) & " " & 時間HM(mData.プログラム_時刻14, False)
+                    mData.プログラム_時刻14 = fc.d日付関係.西暦YMD(Now) & " " & fc.d日付関係.時間HM(mData.プログラム_時刻14, False)
                 End If
 
                 If .time15.TextBox1.Text = "  :  " Then
                     mData.プログラム_時刻15 = Nothing
                 Else
-                    mData.プログラム_時刻15 = 西暦YMD(Now) & " " & 時間HM(mData.プログラム_時刻15, False)
+                    mData.プログラム_時刻15 = fc.d日付関係.西暦YMD(Now) & " " & fc.d日付関係.時間HM(mData.プログラム_時刻15, False)
                 End If
 
                 If .time16.TextBox1.Text = "  :  " Then
                     mData.プログラム_時刻16 = Nothing
                 Else
-                    mData.プログラム_時刻16 = 西暦YMD(Now) & " " & 時間HM(mData.プログラム_時刻16, False)
+                    mData.プログラム_時刻16 = fc.d日付関係.西暦YMD(Now) & " " & fc.d日付関係.時間HM(mData.プログラム_時刻16, False)
                 End If
 
                 If .time開始.TextBox1.Text = "  :  " Then
                     mData.提供開始時刻 = Nothing
                 Else
-                    mData.提供開始時刻 = 西暦YMD(Now) & " " & 時間HM(mData.提供開始時刻, False)
+                    mData.提供開始時刻 = fc.d日付関係.西暦YMD(Now) & " " & fc.d日付関係.時間HM(mData.提供開始時刻, False)
                 End If
 
                 If .time終了.TextBox1.Text = "  :  " Then
                     mData.提供終了時刻 = Nothing
                 Else
-                    mData.提供終了時刻 = 西暦YMD(Now) & " " & 時間HM(mData.提供終了時刻, False)
+                    mData.提供終了時刻 = fc.d日付関係.西暦YMD(Now) & " " & fc.d日付関係.時間HM(mData.提供終了時刻, False)
                 End If
             End With
             Return True

@@ -124,7 +124,7 @@ Public Class d島村_新規作成_基本Dlg
                             End If
                             ' The number is padded to two digits, e.g. 7 gives "07", followed by a
                             ' full-width space and the era date.
-                            .Items.Add(New cComboData(txt + Format(Null2Int(k1.計画書番号), "0#") + ChrW(12288) + 和暦YMD(k1.S計画変更日, False), k1.FK_計画_基準))
+                            .Items.Add(New cComboData(txt + Format(Null2Int(k1.計画書番号), "0#") + ChrW(12288) + fc.d日付関係.和暦YMD(k1.S計画変更日, False), k1.FK_計画_基準))
                         Next
                         If .Items.Count > 0 Then
                             .SelectedIndex = 0

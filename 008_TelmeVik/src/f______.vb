@@ -201,7 +201,7 @@ Public Class f事業所リスト
 #Region "Paint"
     Private Sub f事業所リスト_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         ' Fills the whole form black, so the black shows in any gap the panels do not cover.
-        Call draw四角形_塗りつぶし(e.Graphics, 0, 0, Me.Width, Me.Height, Color.Black, Color.Black, 1)
+        Call fc.gグラフィック関係.draw四角形_塗りつぶし(e.Graphics, 0, 0, Me.Width, Me.Height, Color.Black, Color.Black, 1)
     End Sub
 #End Region
 

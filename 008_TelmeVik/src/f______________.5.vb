@@ -48,13 +48,13 @@ Partial Public Class c予定管理_スケジュール画面
             g3d.暗影色 = Color.White
             g3d.文字色 = Color.FromArgb(200, 200, 200)
             draw3Dボタン(g, 0, 0, w + 1, h + 1, g3d)
-            draw直線(g, 0, h, w, h, Color.FromArgb(106, 104, 105), 1)
-            draw直線(g, w, 1, w, h, Color.FromArgb(106, 104, 105), 1)
+            fc.gグラフィック関係.draw直線(g, 0, h, w, h, Color.FromArgb(106, 104, 105), 1)
+            fc.gグラフィック関係.draw直線(g, w, 1, w, h, Color.FromArgb(106, 104, 105), 1)
         Else
             draw3Dボタン(g, 0, 0, w, h, g3d)
-            draw四角形(g, 0, 0, w, h, Color.White, 1)
-            draw直線(g, 0, h, w, h, Color.FromArgb(106, 104, 105), 1)
-            draw直線(g, w, 1, w, h, Color.FromArgb(106, 104, 105), 1)
+            fc.gグラフィック関係.draw四角形(g, 0, 0, w, h, Color.White, 1)
+            fc.gグラフィック関係.draw直線(g, 0, h, w, h, Color.FromArgb(106, 104, 105), 1)
+            fc.gグラフィック関係.draw直線(g, w, 1, w, h, Color.FromArgb(106, 104, 105), 1)
         End If
     End Sub
 
@@ -81,9 +81,9 @@ Partial Public Class c予定管理_スケジュール画面
                 bc_map = bc_map
                 bc_do = bc_map
         End Select
-        draw四角形_グラデーション(g, 0, 1, sender.Width, sender.Height - 1, bc_map, bc_do)
-        draw直線(g, 0, sender.Height - 1, sender.Width, sender.Height - 1, bc_bo, 1)
-        draw直線(g, 0, 0, sender.Width, 0, sen, 1)
+        fc.gグラフィック関係.draw四角形_グラデーション(g, 0, 1, sender.Width, sender.Height - 1, bc_map, bc_do)
+        fc.gグラフィック関係.draw直線(g, 0, sender.Height - 1, sender.Width, sender.Height - 1, bc_bo, 1)
+        fc.gグラフィック関係.draw直線(g, 0, 0, sender.Width, 0, sen, 1)
 
         Dim y As Integer = 0
         Dim x As Integer = 0
@@ -142,7 +142,7 @@ Partial Public Class c予定管理_スケジュール画面
                         y = 2
                         cr_moji = PropIni.SS_FaceColor(wData.サービス種類, en.定義_透明度.不透明, False)
                         x = 2
-                        draw四角形_塗りつぶし(g, x, y, x + 10, y + 10, cr_moji, cr_moji, 1)
+                        fc.gグラフィック関係.draw四角形_塗りつぶし(g, x, y, x + 10, y + 10, cr_moji, cr_moji, 1)
 
                         cr_moji = Color.Black
                         x = 14
@@ -503,7 +503,7 @@ Partial Public Class c予定管理_スケジュール画面
         Select Case mView表示形式
             Case en.View表示形式.週間
 
-                draw四角形_グラデーション(g, 0, 0, sender.Width, sender.Height, クライアントForm.lst週間活動_提供回数._My通常_表面暗色, クライアントForm.lst週間活動_提供回数._My通常_表面明色)
+                fc.gグラフィック関係.draw四角形_グラデーション(g, 0, 0, sender.Width, sender.Height, クライアントForm.lst週間活動_提供回数._My通常_表面暗色, クライアントForm.lst週間活動_提供回数._My通常_表面明色)
 
                 ' The row key plus the scroll value decides the stripe colour, so stripes stay
                 ' with their rows while scrolling.
@@ -515,12 +515,12 @@ Partial Public Class c予定管理_スケジュール画面
                 s = cd.ToString()
                 draw文字列(g, 4, 2, s)
 
-                draw直線(g, 0, sender.Height - 1, sender.Width, sender.Height - 1, bc, 1)
+                fc.gグラフィック関係.draw直線(g, 0, sender.Height - 1, sender.Width, sender.Height - 1, bc, 1)
             Case en.View表示形式.月間
 
-                draw四角形_グラデーション(g, 0, 0, sender.Width, sender.Height, クライアントForm.lst週間活動_提供回数._My通常_表面暗色, クライアントForm.lst週間活動_提供回数._My通常_表面明色)
+                fc.gグラフィック関係.draw四角形_グラデーション(g, 0, 0, sender.Width, sender.Height, クライアントForm.lst週間活動_提供回数._My通常_表面暗色, クライアントForm.lst週間活動_提供回数._My通常_表面明色)
 
-                draw直線(g, 0, sender.Height - 1, sender.Width, sender.Height - 1, bc, 1)
+                fc.gグラフィック関係.draw直線(g, 0, sender.Height - 1, sender.Width, sender.Height - 1, bc, 1)
 
             Case en.View表示形式.提供票
         End Select

@@ -121,8 +121,8 @@ Module m職員リスト
                     str = Mid(str, 1, InStr(str, " "))
                 End If
                 '棒の表示
-                draw四角形_グラデーション(g, 0, 0, sender.Width, sender.Height - 1, Color.FromArgb(212, 216, 220), Color.FromArgb(228, 230, 233))
-                draw直線(g, 0, sender.Height - 1, sender.Width, sender.Height - 1, Color.FromArgb(0, 153, 255), 1)
+                fc.gグラフィック関係.draw四角形_グラデーション(g, 0, 0, sender.Width, sender.Height - 1, Color.FromArgb(212, 216, 220), Color.FromArgb(228, 230, 233))
+                fc.gグラフィック関係.draw直線(g, 0, sender.Height - 1, sender.Width, sender.Height - 1, Color.FromArgb(0, 153, 255), 1)
                 draw文字列(g, 10, 2, str, Color.Black, "ＭＳ ゴシック", 9, True)
                 draw文字列(g, 60, 2, strKosu, Color.Black, "ＭＳ ゴシック", 9, False)
 
@@ -152,7 +152,7 @@ Module m職員リスト
                     Case en.ボタン_表示状態.フォーカス
                         only色 = Color.FromArgb(225, 241, 253)
                 End Select
-                draw四角形_塗りつぶし(g, 0, 0, sender.Width, sender.Height, only色, only色, 1)
+                fc.gグラフィック関係.draw四角形_塗りつぶし(g, 0, 0, sender.Width, sender.Height, only色, only色, 1)
 
                 Dim ブラシ As Color = Color.Black
                 ' Staff without a login setup are greyed out only on the daily-work tab or the
@@ -574,7 +574,7 @@ Module m職員リスト
                 '-------------------------------------------------------------------
                 '       検索：　　職員名→？行
                 '-------------------------------------------------------------------
-                If InStr(ひらがな(ii), To全角ひらがな(Mid(obj.SeiFurigana, 1, 1))) > 0 Then
+                If InStr(ひらがな(ii), fc.s文字関係.To全角ひらがな(Mid(obj.SeiFurigana, 1, 1))) > 0 Then
                     Exit Do
                 End If
                 ii -= 1
@@ -773,14 +773,14 @@ Module m職員リスト
     End Sub
 
     Public Sub 職員リスト_ヘッダ描画(ByVal sender As My3Dパネル, ByVal g As Graphics, ByVal i表面色 As Color)
-        draw四角形_グラデーション(g, 0, 0, sender.Width, sender.Height, Color.FromArgb(212, 216, 220), Color.FromArgb(228, 230, 233))
+        fc.gグラフィック関係.draw四角形_グラデーション(g, 0, 0, sender.Width, sender.Height, Color.FromArgb(212, 216, 220), Color.FromArgb(228, 230, 233))
         ' Draws a 2-pixel strip of the surface color along the bottom edge.
-        draw四角形_塗りつぶし(g, 0, sender.Height - 2, sender.Width, sender.Height, i表面色, i表面色, 1)
+        fc.gグラフィック関係.draw四角形_塗りつぶし(g, 0, sender.Height - 2, sender.Width, sender.Height, i表面色, i表面色, 1)
         draw文字列(g, 50, 4, "職員名", Color.Black, "ＭＳ ゴシック", 9, True)
         m職員リスト_島村担当分.職員リスト_ヘッダ表示処理(g, sender.Width, sender.Height, i表面色)
     End Sub
     Public Sub 職員リスト_フッタ描画(ByVal sender As My3Dパネル, ByVal g As Graphics, ByVal i表面色 As Color)
-        draw四角形_塗りつぶし(g, 0, 0, sender.Width, sender.Height, i表面色, i表面色, 1)
+        fc.gグラフィック関係.draw四角形_塗りつぶし(g, 0, 0, sender.Width, sender.Height, i表面色, i表面色, 1)
         Dim strWork As String = ""
         Dim fontWork As Font = New Font("ＭＳ ゴシック", 9, FontStyle.Regular)
         Dim SizeWork As SizeF = New SizeF()

@@ -11,5 +11,9 @@ Namespace xData
         Public Function 和暦YMD(ByVal d As Date, Optional ByVal isNull空白 As Boolean = False) As String
             Return New d日付関係_DATA().和暦YMD(d, isNull空白)
         End Function
+        <Extension()>
+        Public Function ToInt(ByVal s As String) As Integer
+            Return fc.ToInt(s)
+        End Function
     End Module
 End Namespace
