@@ -60,4 +60,21 @@ Public Class ControlsTests
         tb.Text = "山田ｲﾁﾛｰ"
         Assert.Equal("やまだいちろー", yomi)
     End Sub
+    ' Ticking a row's check marks that row chosen and tells its index; an unset price reads as NULL_INT.
+    <Fact>
+    Public Sub 付帯サービス一覧は行の選択を番号で知らせる()
+        Dim l As New My部屋吹き出し_居住サービス一覧リスト With {.Items = Nothing}
+        l._f_Add一行(False, "01", "朝食", "日単位", 1, True, 500, True, True)
+        l._f_Add一行(False, "02", "洗濯", "月単位", 1, True, Integer.MinValue, False, True)
+        l._f_Adjust行数()
+        Dim idx As Integer = -1
+        AddHandler l._ev行Changed, Sub(s, e) idx = DirectCast(e, My部屋吹き出し_付帯サービス一覧リスト.EventArgs部屋吹き出し).int選択行Idx
+        DirectCast(l.Controls(0).Controls(1).Controls(0), System.Windows.Forms.CheckBox).Checked = True
+        Assert.Equal(1, idx)
+        Assert.True(l.Items(1).Is選択済み)
+        Assert.False(l.Items(0).Is選択済み)
+        Assert.True(_請求viewer.mAdo.isNullInt(l.Items(1).単価))
+        l._f_Clear行データ()
+        Assert.Empty(l.Items)
+    End Sub
 End Class
