@@ -293,7 +293,7 @@ Public Class cCashRiyosya
 	''' take UBound of hokensyoData. Per-user codes are OR-ed into errStatus. The return value
 	''' is only the last code set (1 or 2), or 0 when none was set.
 	''' </summary>
-	Public Function LoadData_Hiho(ByVal adoObj As cAdo_FcV2, ByVal updateRiyosyaIndexList() As Integer, ByVal riyosyaList() As cCashRiyosya) As Integer
+	Public Shared Function LoadData_Hiho(ByVal adoObj As Object, ByVal updateRiyosyaIndexList() As Integer, ByVal riyosyaList() As cCashRiyosya) As Integer
 		Dim OK As Integer
 		Dim isFound As Boolean
 		Dim hokensyo1 As cCashHokensyo
@@ -885,6 +885,102 @@ Public Class cCashRiyosya
 		End If
 		' When no certificate matches, callers get an empty cCashHokensyo, never Nothing.
 		Return New cCashHokensyo
+	End Function
+
+	' 008's cache: the subsidy (公費) and cost-reduction (負担額) certificates valid in the current month
+	' (システム当月_*) and in the month a list shows (プラン対象年月_*).
+	Public システム当月_KohiSeido As String
+	Public システム当月_KohiSyuryoBi As Date
+	Public プラン対象年月_KohiSeido As String
+	Public プラン対象年月_KohiFutansyaNo As String
+	Public プラン対象年月_KohiJukyusyaNo As String
+	Public プラン対象年月_KohiKaisiBi As Date
+	Public プラン対象年月_KohiSyuryoBi As Date
+	Public システム当月_FutanSeido As String
+	Public システム当月_FutanSyuryoBi As Date
+	Public プラン対象年月_FutanSeido As String
+	Public プラン対象年月_FutanKaisiBi As Date
+	Public プラン対象年月_FutanSyuryoBi As Date
+
+	''' <summary>
+	''' Takes, for the listed clients, the M_利用者情報_公費 row valid in the month (the latest-starting one
+	''' when several are): DateTime.MinValue means the current month (システム当月_*), another date its
+	''' month (プラン対象年月_*). Returns the number of rows taken.
+	''' </summary>
+	Public Shared Function LoadData_Kohi(ByVal adoObj As Object, ByVal updateRiyosyaIndexList() As Integer, ByVal riyosyaList() As cCashRiyosya, ByVal 対象月 As Date) As Integer
+		Dim is当月 As Boolean = isNullDate(対象月)
+		Return 月内の証を読む(adoObj, "M_利用者情報_公費", updateRiyosyaIndexList, riyosyaList, If(is当月, Today, 対象月),
+			Sub(r As cCashRiyosya, ado As Object)
+				If ado Is Nothing Then
+					If is当月 Then
+						r.システム当月_KohiSeido = "" : r.システム当月_KohiSyuryoBi = Nothing
+					Else
+						r.プラン対象年月_KohiSeido = "" : r.プラン対象年月_KohiFutansyaNo = "" : r.プラン対象年月_KohiJukyusyaNo = ""
+						r.プラン対象年月_KohiKaisiBi = Nothing : r.プラン対象年月_KohiSyuryoBi = Nothing
+					End If
+				ElseIf is当月 Then
+					r.システム当月_KohiSeido = ado.GetString("制度") : r.システム当月_KohiSyuryoBi = ado.GetDate("有効期間_終了")
+				Else
+					r.プラン対象年月_KohiSeido = ado.GetString("制度")
+					r.プラン対象年月_KohiFutansyaNo = ado.GetString("公費負担者番号")
+					r.プラン対象年月_KohiJukyusyaNo = ado.GetString("公費受給者番号")
+					r.プラン対象年月_KohiKaisiBi = ado.GetDate("有効期間_開始")
+					r.プラン対象年月_KohiSyuryoBi = ado.GetDate("有効期間_終了")
+				End If
+			End Sub)
+	End Function
+
+	''' <summary>As LoadData_Kohi, for the T_利用者情報_負担額 certificates.</summary>
+	Public Shared Function LoadData_Futan(ByVal adoObj As Object, ByVal updateRiyosyaIndexList() As Integer, ByVal riyosyaList() As cCashRiyosya, ByVal 対象月 As Date) As Integer
+		Dim is当月 As Boolean = isNullDate(対象月)
+		Return 月内の証を読む(adoObj, "T_利用者情報_負担額", updateRiyosyaIndexList, riyosyaList, If(is当月, Today, 対象月),
+			Sub(r As cCashRiyosya, ado As Object)
+				If ado Is Nothing Then
+					If is当月 Then
+						r.システム当月_FutanSeido = "" : r.システム当月_FutanSyuryoBi = Nothing
+					Else
+						r.プラン対象年月_FutanSeido = "" : r.プラン対象年月_FutanKaisiBi = Nothing : r.プラン対象年月_FutanSyuryoBi = Nothing
+					End If
+				ElseIf is当月 Then
+					r.システム当月_FutanSeido = ado.GetString("制度") : r.システム当月_FutanSyuryoBi = ado.GetDate("有効期間_終了")
+				Else
+					r.プラン対象年月_FutanSeido = ado.GetString("制度")
+					r.プラン対象年月_FutanKaisiBi = ado.GetDate("有効期間_開始")
+					r.プラン対象年月_FutanSyuryoBi = ado.GetDate("有効期間_終了")
+				End If
+			End Sub)
+	End Function
+
+	''' <summary>
+	''' Calls 取る(client, Nothing) for every listed client (all when the index list holds only its
+	''' placeholder slot 0), then 取る(client, ado) for each row of the table whose 有効期間 overlaps
+	''' the month of 月, in order of 有効期間_開始.
+	''' </summary>
+	Private Shared Function 月内の証を読む(ByVal adoObj As Object, ByVal テーブル As String, ByVal updateRiyosyaIndexList() As Integer, ByVal riyosyaList() As cCashRiyosya, ByVal 月 As Date, ByVal 取る As Action(Of cCashRiyosya, Object)) As Integer
+		Dim 対象 As New Dictionary(Of String, cCashRiyosya)
+		Dim 全員 As Boolean = updateRiyosyaIndexList Is Nothing OrElse UBound(updateRiyosyaIndexList) < 1
+		For i As Integer = If(全員, 0, 1) To If(全員, UBound(riyosyaList), UBound(updateRiyosyaIndexList))
+			Dim r As cCashRiyosya = If(全員, riyosyaList(i), riyosyaList(updateRiyosyaIndexList(i)))
+			If r IsNot Nothing AndAlso Not 対象.ContainsKey(r.PK_Key) Then
+				対象.Add(r.PK_Key, r)
+				取る(r, Nothing)
+			End If
+		Next
+		Dim 月初 As New Date(月.Year, 月.Month, 1)
+		Dim 月末 As Date = 月初.AddMonths(1).AddDays(-1)
+		Dim n As Integer = 0
+		adoObj.GetRs(String.Format("Select * From [{0}] {1} Order By [有効期間_開始]", テーブル, AdoMakeSqlWhere("", True)))
+		Do Until adoObj.EOF
+			Dim r As cCashRiyosya = Nothing
+			Dim 開始 As Date = adoObj.GetDate("有効期間_開始")
+			Dim 終了 As Date = adoObj.GetDate("有効期間_終了")
+			If 対象.TryGetValue(adoObj.GetString("FK_利用者"), r) AndAlso 開始 <= 月末 AndAlso Not isNullDate(終了) AndAlso 月初 <= 終了 Then
+				取る(r, adoObj)
+				n += 1
+			End If
+			adoObj.MoveNext()
+		Loop
+		Return n
 	End Function
 
 End Class

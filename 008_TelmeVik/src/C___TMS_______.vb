@@ -60,7 +60,7 @@ Public Class c画面_TMS_アップロード
         inti開始年月_西暦YM = fc.d日付関係.西暦YM_Int(mFirstCare_共通情報.Selected利用者請求_対象年月日)
       Else
         If fc.d日付関係.日付D_Int(fc.d日付関係.当日()) > 11 Then
-          inti開始年月_西暦YM = fc.d日付関係.西暦YM_Int(月初(fc.d日付関係.当日()))
+          inti開始年月_西暦YM = fc.d日付関係.西暦YM_Int(fc.d日付関係.月初(fc.d日付関係.当日()))
         End If
       End If
       Dim intiToday西暦YM As Int32 = fc.d日付関係.西暦YM_Int(fc.d日付関係.当日())

@@ -205,8 +205,8 @@ Partial Public Class c請求_基本
         ' should carry counts.
         For w日 As Integer = 1 To 31
             If 日付リスト.サービス日(0, w日) > 0 Then
-                Dim w日付 As Date = DateSerial(西暦Y_Int(サービス開始_日時), 西暦M_Int(サービス開始_日時), w日)
-                w曜日(曜日_Index(w日付, True)) = True
+                Dim w日付 As Date = DateSerial(fc.d日付関係.西暦Y_Int(サービス開始_日時), fc.d日付関係.西暦M_Int(サービス開始_日時), w日)
+                w曜日(fc.d日付関係.曜日_Index(w日付, True)) = True
             End If
         Next
 
@@ -224,8 +224,8 @@ Partial Public Class c請求_基本
                 .対象_XX_中山間地域事業所加算 = 対象_XX_中山間地域事業所
                 .対象_XX_中山間地域利用者加算 = 対象_XX_中山間地域利用者
 
-                Dim w開始時間 As String = 時間HM(サービス開始_日時, False)
-                Dim w終了時間 As String = 時間HM(サービス終了_日時, False)
+                Dim w開始時間 As String = fc.d日付関係.時間HM(サービス開始_日時, False)
+                Dim w終了時間 As String = fc.d日付関係.時間HM(サービス終了_日時, False)
                 ' Weekly records keep only the time of day, so every record is placed on the fixed
                 ' date 2099-01-01.
                 .サービス開始日時 = CDate("2099-01-01 " & w開始時間)
@@ -238,8 +238,8 @@ Partial Public Class c請求_基本
                     ' hh:mm. For example, 22:00–06:00 becomes 2099-01-01 22:00 to 2099-01-02
                     ' 06:00.
                     If w開始時間 > w終了時間 Then
-                        Dim w翌日 As Date = DateSerial(西暦Y_Int(CDate("2099-01-01")), 西暦M_Int(CDate("2099-01-01")), 2)
-                        .サービス終了日時 = CDate(西暦YMD(w翌日) & " " & w終了時間)
+                        Dim w翌日 As Date = DateSerial(fc.d日付関係.西暦Y_Int(CDate("2099-01-01")), fc.d日付関係.西暦M_Int(CDate("2099-01-01")), 2)
+                        .サービス終了日時 = CDate(fc.d日付関係.西暦YMD(w翌日) & " " & w終了時間)
                     End If
                 End If
                 .対象_曜日 = Mid("日月火水木金土", w曜, 1) & "曜日"
@@ -291,9 +291,9 @@ Partial Public Class c請求_基本
                 .FK_利用者 = iFK_利用者
                 .FK_XXメイン = iFK_XXメイン
                 .対象_サービス種類 = サービス種類
-                .サービス開始日時 = 西暦YMD_Date(サービス開始_日時)
+                .サービス開始日時 = fc.d日付関係.西暦YMD_Date(サービス開始_日時)
                 ' Ending at 23:59:59 keeps the last day inside the period.
-                .サービス終了日時 = CDate(西暦YMD(サービス終了_日時) & " 23:59:59")
+                .サービス終了日時 = CDate(fc.d日付関係.西暦YMD(サービス終了_日時) & " 23:59:59")
                 .FK_サービス事業所 = FK_事業所
                 .対象_サービスコード = サービスコード
                 .対象_サービスコード名称 = サービス名称
@@ -319,20 +319,20 @@ Partial Public Class c請求_基本
                         .FK_XXメイン = iFK_XXメイン
                         .対象_サービス種類 = サービス種類
 
-                        Dim w開始時間 As String = 時間HM(サービス開始_日時, False)
-                        Dim w終了時間 As String = 時間HM(サービス終了_日時, False)
+                        Dim w開始時間 As String = fc.d日付関係.時間HM(サービス開始_日時, False)
+                        Dim w終了時間 As String = fc.d日付関係.時間HM(サービス終了_日時, False)
                         ' Both start and end take the day w日. The end date from サービス終了_日時
                         ' contributes only its year and month.
-                        .サービス開始日時 = CDate(和暦YMD(西暦YMD_Date日指定(サービス開始_日時, w日), False) & " " & w開始時間)
-                        .サービス終了日時 = CDate(和暦YMD(西暦YMD_Date日指定(サービス終了_日時, w日), False) & " " & w終了時間)
+                        .サービス開始日時 = CDate(和暦YMD(fc.d日付関係.西暦YMD_Date日指定(サービス開始_日時, w日), False) & " " & w開始時間)
+                        .サービス終了日時 = CDate(和暦YMD(fc.d日付関係.西暦YMD_Date日指定(サービス終了_日時, w日), False) & " " & w終了時間)
                         If .Is通院乗降 Then
                             .サービス終了日時 = .サービス開始日時
                         Else
                             If w開始時間 > w終了時間 Then
                                 ' An overnight service ends on the next day. DateSerial rolls
                                 ' day+1 past the month end, so 31 Jan becomes 1 Feb.
-                                Dim w翌日 As Date = DateSerial(西暦Y_Int(.サービス開始日時), 西暦M_Int(.サービス開始日時), 日付D_Int(.サービス開始日時) + 1)
-                                .サービス終了日時 = CDate(西暦YMD(w翌日) & " " & w終了時間)
+                                Dim w翌日 As Date = DateSerial(fc.d日付関係.西暦Y_Int(.サービス開始日時), fc.d日付関係.西暦M_Int(.サービス開始日時), fc.d日付関係.日付D_Int(.サービス開始日時) + 1)
+                                .サービス終了日時 = CDate(fc.d日付関係.西暦YMD(w翌日) & " " & w終了時間)
                             End If
                         End If
                         .FK_サービス事業所 = FK_事業所
@@ -442,7 +442,7 @@ Partial Public Class c請求_基本
             ReDim Preserve w画面表示用キー(7)
             w画面表示用キー(7) = w画面表示用キー(6)
             w画面表示用キー(6) = w画面表示用キー(5)
-            w画面表示用キー(5) = 西暦YMD(o1.サービス開始_日時)
+            w画面表示用キー(5) = fc.d日付関係.西暦YMD(o1.サービス開始_日時)
 
             Dim w比較Key1 As String = ""
             For Each ww As String In w画面表示用キー
@@ -458,7 +458,7 @@ Partial Public Class c請求_基本
             ReDim Preserve w画面表示用キー(7)
             w画面表示用キー(7) = w画面表示用キー(6)
             w画面表示用キー(6) = w画面表示用キー(5)
-            w画面表示用キー(5) = 西暦YMD(o2.サービス開始_日時)
+            w画面表示用キー(5) = fc.d日付関係.西暦YMD(o2.サービス開始_日時)
 
             Dim w比較Key2 As String = ""
             For Each ww As String In w画面表示用キー
@@ -526,9 +526,9 @@ Partial Public Class c請求_基本
                     Return 0
                 End If
 
-                If 西暦YMD(o1.サービス開始_日時) > 西暦YMD(o2.サービス開始_日時) Then
+                If fc.d日付関係.西暦YMD(o1.サービス開始_日時) > fc.d日付関係.西暦YMD(o2.サービス開始_日時) Then
                     Return 1
-                ElseIf 西暦YMD(o1.サービス開始_日時) < 西暦YMD(o2.サービス開始_日時) Then
+                ElseIf fc.d日付関係.西暦YMD(o1.サービス開始_日時) < fc.d日付関係.西暦YMD(o2.サービス開始_日時) Then
                     Return -1
                 Else
                     Return 0
@@ -567,8 +567,8 @@ Partial Public Class c請求_基本
 
             ' Start and end times come before the date, so records in the same time slot are
             ' grouped across days within each type and facility.
-            ww1 = CStr(x.intサービス種類) & "_" & x.FK_事業所 & "_" & 時間HM(x.サービス開始_日時) & "_" & 時間HM(x.サービス終了_日時) & "_" & 西暦YMD(x.サービス開始_日時)
-            ww2 = CStr(y.intサービス種類) & "_" & y.FK_事業所 & "_" & 時間HM(y.サービス開始_日時) & "_" & 時間HM(y.サービス終了_日時) & "_" & 西暦YMD(y.サービス開始_日時)
+            ww1 = CStr(x.intサービス種類) & "_" & x.FK_事業所 & "_" & fc.d日付関係.時間HM(x.サービス開始_日時) & "_" & fc.d日付関係.時間HM(x.サービス終了_日時) & "_" & fc.d日付関係.西暦YMD(x.サービス開始_日時)
+            ww2 = CStr(y.intサービス種類) & "_" & y.FK_事業所 & "_" & fc.d日付関係.時間HM(y.サービス開始_日時) & "_" & fc.d日付関係.時間HM(y.サービス終了_日時) & "_" & fc.d日付関係.西暦YMD(y.サービス開始_日時)
             If ww1 < ww2 Then
                 Return -1
             Else

@@ -183,8 +183,8 @@ Public Class My訪問看護報告書_訪問日
     Public Function getLabelIndexByDate(ByVal SetDate As Date) As Integer
         Dim mList(42) As Integer
 
-        Dim mTopWeekDay As Integer = 曜日_Index(月初(_Myデフォルト年月), True)
-        Dim mLastDate As Integer = 日付D_Int(月末(_Myデフォルト年月))
+        Dim mTopWeekDay As Integer = fc.d日付関係.曜日_Index(fc.d日付関係.月初(_Myデフォルト年月), True)
+        Dim mLastDate As Integer = fc.d日付関係.日付D_Int(fc.d日付関係.月末(_Myデフォルト年月))
 
         For i As Integer = 1 To mTopWeekDay - 1
             mList(i) = 0
@@ -203,7 +203,7 @@ Public Class My訪問看護報告書_訪問日
         Dim mIndex As Integer = 0
         Dim mRetIndex As Integer
         For Each mDate As Integer In mList
-            If mDate = 日付D_Int(SetDate) Then
+            If mDate = fc.d日付関係.日付D_Int(SetDate) Then
                 mRetIndex = mIndex
             End If
             mIndex += 1

@@ -14,7 +14,7 @@ Public Class My予防支援計画_アセスメント行
         c = GetChildControlsList(Me, True)
         For Each c1 As Control In c
             Dim s2 As String
-            s2 = Null2String(c1.Tag)
+            s2 = fc.s文字関係.Null2String(c1.Tag)
             AddControl_List(c1, s2, l)
         Next
         SetContextMenu("T_サービス計画_予防_支援計画表02_詳細_アセスメント", l, "")

@@ -67,7 +67,7 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
             .width = m印刷Cell幅_月日
             ' The date cell is placed right after the 80-wide serial-number cell.
             .left = 80 '前回記録用
-            .Text1 = 日付D(日付) & "日" & 曜日_カッコつき1文字(日付)
+            .Text1 = fc.d日付関係.日付D(日付) & "日" & fc.d日付関係.曜日_カッコつき1文字(日付)
         End With
 
         ' RefTop moves down by this row's height now. The cells added after this point are
@@ -76,7 +76,7 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
 
         w1Cell = w1Cell.CellCopy(w1Cell, PrintDataList, en.印刷セル_コピー方向.右, 1)
         With w1Cell
-            .Text1 = To文字列_半角文字数桁固定(d.Count, 2, False) & " 名"
+            .Text1 = fc.s文字関係.To文字列_半角文字数桁固定(d.Count, 2, False) & " 名"
             .width = CInt(200)
         End With
         ' The footer uses this running total, and the printing routine resets it to 0 before
@@ -87,7 +87,7 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
         件数 = Me.f_count日付単位の合計(d, Me.f_get加減算_項目List(Me.f_get選択中_サービス種類), 件数2)
         w1Cell = w1Cell.CellCopy(w1Cell, PrintDataList, en.印刷セル_コピー方向.右, 1)
         With w1Cell
-            .Text1 = To文字列_半角文字数桁固定(件数, 2, False) & " 件"
+            .Text1 = fc.s文字関係.To文字列_半角文字数桁固定(件数, 2, False) & " 件"
             .width = 200
         End With
         m月別表示日付毎_合計件数 += 件数
@@ -101,7 +101,7 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
                 a加算毎件数(w1Count) += 件数2(w1Count)
                 ' An item with no count is left blank so that only non-zero counts stand out.
                 If 0 < 件数2(w1Count) Then
-                    .Text1 = To文字列_半角文字数桁固定(件数2(w1Count), 3, False) & " 件"
+                    .Text1 = fc.s文字関係.To文字列_半角文字数桁固定(件数2(w1Count), 3, False) & " 件"
                 End If
                 If w1Count = 0 Then
                     ' Only the first item cell sets its width; the remaining item cells are
@@ -297,14 +297,14 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
         w1Cell = w1Cell.CellCopy(w1Cell, PrintDataList, en.印刷セル_コピー方向.右, 1)
         With w1Cell
             .TextAlignH = en.印刷セル_テキスト印刷位置.左寄せ
-            .Text1 = Mid_半角文字数指定(i利用者毎_一覧データ.利用者キャッシュデータ.simei, 15, False)
+            .Text1 = fc.s文字関係.Mid_半角文字数指定(i利用者毎_一覧データ.利用者キャッシュデータ.simei, 15, False)
             .width = m印刷Cell幅_利用者名
         End With
 
         w1Cell = w1Cell.CellCopy(w1Cell, PrintDataList, en.印刷セル_コピー方向.右, 1)
         With w1Cell
             .TextAlignH = en.印刷セル_テキスト印刷位置.センター
-            .Text1 = To文字列_半角文字数桁固定(i利用者毎_一覧データ.Dic一行分の月間スケジュール.Count, 2, False) & " 件"
+            .Text1 = fc.s文字関係.To文字列_半角文字数桁固定(i利用者毎_一覧データ.Dic一行分の月間スケジュール.Count, 2, False) & " 件"
             .width = CInt(200)
         End With
         ' Every schedule entry for the client counts as one visit, and the footer total and
@@ -315,7 +315,7 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
         Dim 件数 As Integer = Me.f_count日付単位の合計(i利用者毎_一覧データ.Dic一行分の月間スケジュール, Me.f_get加減算_項目List(Me.f_get選択中_サービス種類), 件数2)
         w1Cell = w1Cell.CellCopy(w1Cell, PrintDataList, en.印刷セル_コピー方向.右, 1)
         With w1Cell
-            .Text1 = To文字列_半角文字数桁固定(件数, 2, False) & " 件"
+            .Text1 = fc.s文字関係.To文字列_半角文字数桁固定(件数, 2, False) & " 件"
             .width = 200
         End With
         m月別表示日付毎_合計件数 += 件数
@@ -328,7 +328,7 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
                 ' prints those totals.
                 a加算毎件数(w1Count) += 件数2(w1Count)
                 If 0 < 件数2(w1Count) Then
-                    .Text1 = To文字列_半角文字数桁固定(件数2(w1Count), 3, False) & " 件"
+                    .Text1 = fc.s文字関係.To文字列_半角文字数桁固定(件数2(w1Count), 3, False) & " 件"
                 End If
                 If w1Count = 0 Then
                     .width = CInt((Me.m印刷処理.PrintableSize.Width - .left) / Me.f_get加減算_項目List(Me.f_get選択中_サービス種類).Length)

@@ -57,8 +57,8 @@ Public Class c施設利用管理_New加算見直し_入所期間管理
     Private Sub initControls()
 
         With クライアントForm
-            .dateカレンダー._Myデフォルト年月 = 当日()
-            .dateカレンダー._Myデフォルト日付 = 日付D_Int(当日())
+            .dateカレンダー._Myデフォルト年月 = fc.d日付関係.当日()
+            .dateカレンダー._Myデフォルト日付 = fc.d日付関係.日付D_Int(fc.d日付関係.当日())
             .dateカレンダー.Is選択済みの日付の再クリックを無視 = True
 
             .lbl件数_全スケジュール.Text = ""
@@ -305,10 +305,10 @@ Public Class c施設利用管理_New加算見直し_入所期間管理
         o介護施設_ベッド数 = 0
         oショート_空きベッド数 = 0
 
-        i対象日 = CDate(西暦YMD(i対象日))
-        Dim d介護施設 As Date = DateSerial(Year(i対象日), Month(i対象日), 日付D_Int(i対象日) + i介護施設_日数)
+        i対象日 = CDate(fc.d日付関係.西暦YMD(i対象日))
+        Dim d介護施設 As Date = DateSerial(Year(i対象日), Month(i対象日), fc.d日付関係.日付D_Int(i対象日) + i介護施設_日数)
         If -1 = i介護施設_日数 OrElse d介護施設 > #9999/12/31# Then d介護施設 = #9999/12/31#
-        Dim dショート As Date = DateSerial(Year(i対象日), Month(i対象日), 日付D_Int(i対象日) + iショート_日数)
+        Dim dショート As Date = DateSerial(Year(i対象日), Month(i対象日), fc.d日付関係.日付D_Int(i対象日) + iショート_日数)
         If -1 = iショート_日数 OrElse dショート > #9999/12/31# Then dショート = #9999/12/31#
 
         Dim myList_介護施設 As New List(Of String)
@@ -386,11 +386,11 @@ Public Class c施設利用管理_New加算見直し_入所期間管理
             End If
         End If
 
-        Dim Am月初 As Date = 月初(クライアントForm.dateカレンダー._Myデフォルト年月)
+        Dim Am月初 As Date = fc.d日付関係.月初(クライアントForm.dateカレンダー._Myデフォルト年月)
 
         ' The view month is aligned with the calendar month before counting, since the counts
         ' depend on the view's items.
-        If 西暦YM_Int(Am月初) <> 西暦YM_Int(クライアントForm.Myビュー_日常業務デイ1.対象日) Then クライアントForm.Myビュー_日常業務デイ1.対象日 = Am月初
+        If fc.d日付関係.西暦YM_Int(Am月初) <> fc.d日付関係.西暦YM_Int(クライアントForm.Myビュー_日常業務デイ1.対象日) Then クライアントForm.Myビュー_日常業務デイ1.対象日 = Am月初
 
         Dim Am日付 As Date = DateSerial(Year(Am月初), Month(Am月初), num)
         Dim i空きベッド, i総ベッド As Integer
@@ -457,7 +457,7 @@ Public Class c施設利用管理_New加算見直し_入所期間管理
         mOldTime = Nothing
 
         With クライアントForm
-            .dateカレンダー._Myデフォルト日付 = 日付D_Int(clickDate)
+            .dateカレンダー._Myデフォルト日付 = fc.d日付関係.日付D_Int(clickDate)
             .Myビュー_日常業務デイ1.対象日 = clickDate
 
         End With
@@ -478,25 +478,25 @@ Public Class c施設利用管理_New加算見直し_入所期間管理
     Private Sub クライアントForm_タイマー(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         With クライアントForm
-            Dim time As String = 和暦YMDHMS(当日)
+            Dim time As String = fc.d日付関係.和暦YMDHMS(fc.d日付関係.当日)
 
             .My日付表示パネル1._My日付 = fc.d日付関係.当日
             Dim is初期実行 As Boolean = mAdo.isNullDate(mOldTime)
             Dim is日付初期実行 As Boolean = mAdo.isNullDate(mOldTime_Data)
 
             If Not is初期実行 Then
-                Dim doubleTime As Long = DateDiff(DateInterval.Second, mOldTime, 当日)
+                Dim doubleTime As Long = DateDiff(DateInterval.Second, mOldTime, fc.d日付関係.当日)
                 If (doubleTime >= 60) Or ("00" = Mid(time, Len(time) - 1, 2)) Then
                     is初期実行 = True
-                    doubleTime = DateDiff(DateInterval.Second, mOldTime_Data, 当日)
+                    doubleTime = DateDiff(DateInterval.Second, mOldTime_Data, fc.d日付関係.当日)
                     If doubleTime >= (60 * 15) Then
                         is日付初期実行 = True
                     End If
                 End If
             End If
             If is初期実行 Then
-                .Myビュー_日常業務デイ1.Set時間軸(当日)
-                mOldTime = 当日
+                .Myビュー_日常業務デイ1.Set時間軸(fc.d日付関係.当日)
+                mOldTime = fc.d日付関係.当日
 
                 Dim i件数 As Integer = クライアントForm.Myビュー_日常業務デイ1.Items.Count
                 .lbl件数_全スケジュール.Text = "ベッド数：" & Format(i件数, "##0") & " 床"
@@ -516,8 +516,8 @@ Public Class c施設利用管理_New加算見直し_入所期間管理
 
         With クライアントForm.Myビュー_日常業務デイ1
             Dim ビューList As List(Of Myビュー_施設利用管理_空床管理.Myビュー_日常業務デイ_施設系_Data) = .Items
-            Dim am月初 As Date = 月初(.対象日)
-            Dim am月末 As Date = 月末(am月初)
+            Dim am月初 As Date = fc.d日付関係.月初(.対象日)
+            Dim am月末 As Date = fc.d日付関係.月末(am月初)
 
             Dim is念の為 As Boolean = False
             Dim list20091201 As New List(Of cデータ_予約情報)
@@ -525,11 +525,11 @@ Public Class c施設利用管理_New加算見直し_入所期間管理
             For Each 予約 As cデータ_予約情報 In m全予約データリスト
                 With 予約
                     '月またぎの部屋スケジュールチェック
-                    If am月初 <= .開始日 AndAlso .開始日 < 翌日または前日(am月末, 1) Then
+                    If am月初 <= .開始日 AndAlso .開始日 < fc.d日付関係.翌日または前日(am月末, 1) Then
                         '含む
-                    ElseIf am月初 <= .終了日 AndAlso .終了日 < 翌日または前日(am月末, 1) Then
+                    ElseIf am月初 <= .終了日 AndAlso .終了日 < fc.d日付関係.翌日または前日(am月末, 1) Then
                         '含む
-                    ElseIf .開始日 <= am月初 AndAlso am月初 < 翌日または前日(.終了日, 1) Then
+                    ElseIf .開始日 <= am月初 AndAlso am月初 < fc.d日付関係.翌日または前日(.終了日, 1) Then
                         '含む
                     Else
                         '含まない
@@ -602,11 +602,11 @@ Public Class c施設利用管理_New加算見直し_入所期間管理
                 Dim is送迎_同一利用者 As Boolean
                 Dim la As cデータ_予約情報 = 予約_loop
 
-                ._pIs開始日は入所日 = (i対象年月_YYYYMM_Int = 西暦YM_Int(la.開始日))
-                ._pIs終了日は退所日 = (i対象年月_YYYYMM_Int = 西暦YM_Int(la.終了日))
+                ._pIs開始日は入所日 = (i対象年月_YYYYMM_Int = fc.d日付関係.西暦YM_Int(la.開始日))
+                ._pIs終了日は退所日 = (i対象年月_YYYYMM_Int = fc.d日付関係.西暦YM_Int(la.終了日))
 
-                ._pIs開始日は転室日 = (i対象年月_YYYYMM_Int = 西暦YM_Int(la.開始日) AndAlso Not la._pIs開始日は入所日)
-                ._pIs終了日は転室日 = (i対象年月_YYYYMM_Int = 西暦YM_Int(la.終了日) AndAlso Not la._pIs終了日は退所日)
+                ._pIs開始日は転室日 = (i対象年月_YYYYMM_Int = fc.d日付関係.西暦YM_Int(la.開始日) AndAlso Not la._pIs開始日は入所日)
+                ._pIs終了日は転室日 = (i対象年月_YYYYMM_Int = fc.d日付関係.西暦YM_Int(la.終了日) AndAlso Not la._pIs終了日は退所日)
                 ' Transfer texts are cleared on every call so that values from an earlier month do
                 ' not remain.
                 ._p転室元_部屋ベッド情報 = ""
@@ -615,11 +615,11 @@ Public Class c施設利用管理_New加算見直し_入所期間管理
                 If ._pIs開始日は転室日 Then
                     is転室元部屋情報あり = False
                     For Each laSub As cデータ_予約情報 In iリスト
-                        Dim s情報終了日 As String = 西暦YMD(翌日または前日(laSub.終了日, 1))
+                        Dim s情報終了日 As String = fc.d日付関係.西暦YMD(fc.d日付関係.翌日または前日(laSub.終了日, 1))
                         is送迎_同一利用者 = (0 < InStr(la.利用形態, "ショート"))
                         Dim is転室の場合ショート As Boolean = (0 < InStr(laSub.利用形態, "ショート"))
                         '入所日かどうか
-                        If 西暦YMD(la.開始日) = s情報終了日 Then
+                        If fc.d日付関係.西暦YMD(la.開始日) = s情報終了日 Then
                             If la.FK_利用者 = laSub.FK_利用者 AndAlso is送迎_同一利用者 = is転室の場合ショート Then
                                 If la.FK_部屋コード = laSub.FK_部屋コード Then
                                     ._pIs開始日は入所日 = False
@@ -641,10 +641,10 @@ Public Class c施設利用管理_New加算見直し_入所期間管理
                 If ._pIs終了日は転室日 Then
                     is転室先部屋情報あり = False
                     For Each laSub As cデータ_予約情報 In iリスト
-                        Dim s情報開始日 As String = 西暦YMD(翌日または前日(laSub.開始日, -1))
+                        Dim s情報開始日 As String = fc.d日付関係.西暦YMD(fc.d日付関係.翌日または前日(laSub.開始日, -1))
                         is送迎_同一利用者 = (0 < InStr(la.利用形態, "ショート"))
                         Dim is転室の場合ショート As Boolean = (0 < InStr(laSub.利用形態, "ショート"))
-                        If 西暦YMD(la.終了日) = s情報開始日 Then
+                        If fc.d日付関係.西暦YMD(la.終了日) = s情報開始日 Then
                             If la.FK_利用者 = laSub.FK_利用者 AndAlso is送迎_同一利用者 = is転室の場合ショート Then
                                 If la.FK_部屋コード = laSub.FK_部屋コード Then
                                     ._pIs終了日は退所日 = False
@@ -676,8 +676,8 @@ Public Class c施設利用管理_New加算見直し_入所期間管理
     Public Shared Function f_Load部屋情報(ByVal i対象年月YYYYMM_Int As Integer, Optional ByVal adoObj As cAdo = Nothing) As List(Of cデータ_予約情報)
         If adoObj Is Nothing Then adoObj = AdoObj_Seq
         Dim 部屋予約情報List As New List(Of cデータ_予約情報)
-        Dim am月初 As Date = 西暦YM_Int2Date月初(i対象年月YYYYMM_Int)
-        Dim am月末 As Date = 月末_最終時間(am月初)
+        Dim am月初 As Date = fc.d日付関係.西暦YM_Int2Date月初(i対象年月YYYYMM_Int)
+        Dim am月末 As Date = fc.d日付関係.月末_最終時間(am月初)
         'データ取得Where
         Dim s対象期間Where As String = _
                 String.Format("(([開始日] Between '{0}' And '{1}') Or ([終了日] Between '{0}' And '{1}') Or ('{0}' Between [開始日] And [終了日]))", am月初, am月末)
@@ -977,7 +977,7 @@ Public Class c施設利用管理_New加算見直し_入所期間管理
 
                 With Me.m転室操作時に後半の期間の部屋スケジュール
                     .更新キー = Guid.NewGuid().ToString()
-                    .開始日 = 翌日または前日(Run.吹き出し_予約_スケジュール.終了日, 1)
+                    .開始日 = fc.d日付関係.翌日または前日(Run.吹き出し_予約_スケジュール.終了日, 1)
                     .終了日 = Run.吹き出し_転室元_スケジュール.終了日
                     For Each ado As cAdo In New SelectAppend("T_入居管理_入居期間管理_部屋予約情報", adoObj)
                         .SaveData_Ado(ado, True)
@@ -1007,16 +1007,16 @@ Public Class c施設利用管理_New加算見直し_入所期間管理
     ''' </summary>
     Private Function is指定年月でFK_利用者の部屋予約情報が存在する(ByVal adoObj As cAdo, ByVal iFK_利用者 As String, ByVal i指定月YYYYMM_Int As Integer) As Boolean
         Dim rtn As Boolean = False
-        Dim am月初 As Date = 西暦YM_Int2Date月初(i指定月YYYYMM_Int)
+        Dim am月初 As Date = fc.d日付関係.西暦YM_Int2Date月初(i指定月YYYYMM_Int)
 
         For Each ado As cAdo In New SelectUpdate( _
                                 "T_入居管理_入居期間管理_部屋予約情報", _
                                 SQL_検索_FK_利用者(iFK_利用者, False) & _
                                 " And (" & _
-                                  SQL_検索_任意のキー_Between("開始日", 西暦YMD(am月初), 西暦YMDHMS(月末_最終時間(am月初))) & _
+                                  SQL_検索_任意のキー_Between("開始日", fc.d日付関係.西暦YMD(am月初), fc.d日付関係.西暦YMDHMS(fc.d日付関係.月末_最終時間(am月初))) & _
                                     " Or " & _
-                                 SQL_検索_任意のキー_Between("終了日", 西暦YMD(am月初), 西暦YMDHMS(月末_最終時間(am月初))) & _
-                                    " Or ('" & 西暦YMD(am月初) & _
+                                 SQL_検索_任意のキー_Between("終了日", fc.d日付関係.西暦YMD(am月初), fc.d日付関係.西暦YMDHMS(fc.d日付関係.月末_最終時間(am月初))) & _
+                                    " Or ('" & fc.d日付関係.西暦YMD(am月初) & _
                             "' Between [開始日] And [終了日]))", _
                             adoObj)
 
@@ -1094,7 +1094,7 @@ Public Class c施設利用管理_New加算見直し_入所期間管理
 
                 If Not mAdo.isNullInt(i最終月) Then
                     Dim d終了日 As Date = 予約情報.終了日
-                    If i最終月 < fc.d日付関係.西暦YM_Int(d終了日) Then d終了日 = 西暦YM_Int2Date月末(i最終月)
+                    If i最終月 < fc.d日付関係.西暦YM_Int(d終了日) Then d終了日 = fc.d日付関係.西暦YM_Int2Date月末(i最終月)
                     f_delete居住サービス_期間指定(adoObj, 予約情報.FK_利用者, 予約情報.開始日, d終了日, is開始月を丸ごと削除, is終了月を丸ごと削除)
                 End If
             End If

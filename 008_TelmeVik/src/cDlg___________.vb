@@ -194,9 +194,9 @@ Public Class cDlg印刷_売掛入金管理一覧
 
             ' Both combos are built around the last chosen end month, which the shared field keeps
             ' between openings.
-            Call c統計情報.MakeCombo基準年月(.cmb対象年月_開始, 西暦YM_Int(選択済み対象年月_1日_終了))
-            Call c統計情報.MakeCombo基準年月(.cmb対象年月_終了, 西暦YM_Int(選択済み対象年月_1日_終了))
-            w限界保存日 = 翌月または前月(月初(当日), 4)
+            Call c統計情報.MakeCombo基準年月(.cmb対象年月_開始, fc.d日付関係.西暦YM_Int(選択済み対象年月_1日_終了))
+            Call c統計情報.MakeCombo基準年月(.cmb対象年月_終了, fc.d日付関係.西暦YM_Int(選択済み対象年月_1日_終了))
+            w限界保存日 = fc.d日付関係.翌月または前月(fc.d日付関係.月初(fc.d日付関係.当日), 4)
 
             Dim cbo() As ComboBox
             ReDim cbo(1)
@@ -215,19 +215,19 @@ Public Class cDlg印刷_売掛入金管理一覧
 
             ' Appends 2012-03, 2012-02 and 2012-01 after the generated months; each entry object
             ' is shared by both combos.
-            w対象年月1日 = 翌月または前月(New Date(2012, 4, 1), -1)
+            w対象年月1日 = fc.d日付関係.翌月または前月(New Date(2012, 4, 1), -1)
 
-            cmbItem = New cComboData(和暦YM(w対象年月1日, False), w対象年月1日)
+            cmbItem = New cComboData(fc.d日付関係.和暦YM(w対象年月1日, False), w対象年月1日)
             .cmb対象年月_開始.Items.Add(cmbItem)
             .cmb対象年月_終了.Items.Add(cmbItem)
-            w対象年月1日 = 翌月または前月(w対象年月1日, -1)
+            w対象年月1日 = fc.d日付関係.翌月または前月(w対象年月1日, -1)
 
-            cmbItem = New cComboData(和暦YM(w対象年月1日, False), w対象年月1日)
+            cmbItem = New cComboData(fc.d日付関係.和暦YM(w対象年月1日, False), w対象年月1日)
             .cmb対象年月_開始.Items.Add(cmbItem)
             .cmb対象年月_終了.Items.Add(cmbItem)
-            w対象年月1日 = 翌月または前月(w対象年月1日, -1)
+            w対象年月1日 = fc.d日付関係.翌月または前月(w対象年月1日, -1)
 
-            cmbItem = New cComboData(和暦YM(w対象年月1日, False), w対象年月1日)
+            cmbItem = New cComboData(fc.d日付関係.和暦YM(w対象年月1日, False), w対象年月1日)
             .cmb対象年月_開始.Items.Add(cmbItem)
             .cmb対象年月_終了.Items.Add(cmbItem)
 

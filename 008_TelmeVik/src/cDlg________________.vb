@@ -179,26 +179,26 @@ Public Class cDlg印刷_売掛入金管理_年額レポート
             ' With no saved start, use April 1 of the year three months back: today 2024-05-10
             ' gives 2024/4/1, and today 2024-02-15 gives 2023/4/1.
             If mAdo.isNullDate(w_開始年月) Then
-                w_開始年月 = 西暦Y_Int(翌月または前月(月初(当日), -3)) & "/4/1"
+                w_開始年月 = fc.d日付関係.西暦Y_Int(fc.d日付関係.翌月または前月(fc.d日付関係.月初(fc.d日付関係.当日), -3)) & "/4/1"
             End If
 
             w_終了年月 = New Date(2012, 4, 1)
-            w_終了年月 = 翌月または前月(w_終了年月, -2)
+            w_終了年月 = fc.d日付関係.翌月または前月(w_終了年月, -2)
 
             ' Months run from 2012/1/1 up to but not including the limit, which is the first of
             ' the month four months ahead (today 2024-05-10: last item 2024-08).
-            w_基準年月 = 翌月または前月(w_終了年月, -1)
-            w_限界保存日 = 翌月または前月(月初(当日), 4)
-            Dim w_変換値 As DateTime = 翌月または前月(月初(PropDB.FC_認証期限日付), 2)
+            w_基準年月 = fc.d日付関係.翌月または前月(w_終了年月, -1)
+            w_限界保存日 = fc.d日付関係.翌月または前月(fc.d日付関係.月初(fc.d日付関係.当日), 4)
+            Dim w_変換値 As DateTime = fc.d日付関係.翌月または前月(fc.d日付関係.月初(PropDB.FC_認証期限日付), 2)
             ' In trial mode, or on or before the expiry date, there is no license cap. After
             ' expiry the cap is two months past the expiry month (expiry 2024-03-20: last item
             ' 2024-04).
-            If Is体験版ボタン押下による体験版モード OrElse 当日 < 翌日または前日(PropDB.FC_認証期限日付, 1) Then
+            If Is体験版ボタン押下による体験版モード OrElse fc.d日付関係.当日 < fc.d日付関係.翌日または前日(PropDB.FC_認証期限日付, 1) Then
                 w_変換値 = New Date(2099, 12, 31)
             End If
             If w_変換値 < w_限界保存日 Then w_限界保存日 = w_変換値
             Do While w_基準年月 < w_限界保存日
-                .cmb対象年度.Items.Add(New cComboData(和暦YM(w_基準年月, False), w_基準年月))
+                .cmb対象年度.Items.Add(New cComboData(fc.d日付関係.和暦YM(w_基準年月, False), w_基準年月))
 
                 ' This is an exact Date match; a saved start that is not the first day of a listed
                 ' month leaves no selection.
@@ -206,7 +206,7 @@ Public Class cDlg印刷_売掛入金管理_年額レポート
                     .cmb対象年度.SelectedIndex = .cmb対象年度.Items.Count - 1
                 End If
 
-                w_基準年月 = 翌月または前月(w_基準年月, 1)
+                w_基準年月 = fc.d日付関係.翌月または前月(w_基準年月, 1)
             Loop
 
             For Each cmbItem In 支払い方法_リスト

@@ -42,11 +42,11 @@ Partial Public Class cV4_データ_売掛入金
             Dim _対象年月 As Date = _表示開始年月
             For zz = 0 To 12 - 1
                 Dim _新規データ As New cV4_データ_売掛入金
-                _新規データ.Set初期設定(c一覧表示データ.利用者キャッシュデータ, "", "", 西暦YM_Int(_対象年月), Date.MinValue, 0, 0, 0)
+                _新規データ.Set初期設定(c一覧表示データ.利用者キャッシュデータ, "", "", fc.d日付関係.西暦YM_Int(_対象年月), Date.MinValue, 0, 0, 0)
                 _新規データ.Is新規作成 = True
                 '売掛入金データが存在しないときだけデータを追加する、（Cash）新月 新利用者ケア記録で既に売掛入金データが存在しているケースのため。
                 Insertデータが存在しないときだけ(_月別売掛入金情報リスト, _新規データ)
-                _対象年月 = 翌月または前月(_対象年月, 1)
+                _対象年月 = fc.d日付関係.翌月または前月(_対象年月, 1)
             Next zz
 
             Calc利用者指定_前月_次月繰越分と保留分(_月別売掛入金情報リスト, c一覧表示データ.利用者キャッシュデータ.PK_Key, Nothing)
@@ -55,7 +55,7 @@ Partial Public Class cV4_データ_売掛入金
             For zz = 0 To 12 - 1
                 Dim _指定月記録あり As Boolean = False
                 For Each c売掛入金データ In _月別売掛入金情報リスト
-                    If c売掛入金データ.対象年月 = 西暦YM_Int(_対象年月) Then
+                    If c売掛入金データ.対象年月 = fc.d日付関係.西暦YM_Int(_対象年月) Then
 
                         With mCashManager.Get利用者情報(c売掛入金データ.FK_利用者)
 
@@ -114,7 +114,7 @@ Partial Public Class cV4_データ_売掛入金
                         Exit For
                     End If
                 Next
-                _対象年月 = 翌月または前月(_対象年月, 1)
+                _対象年月 = fc.d日付関係.翌月または前月(_対象年月, 1)
             Next
             _年次_月別_売掛入金情報リスト.Add(_年間_月別売掛入金情報リスト)
         Next
@@ -218,8 +218,8 @@ Partial Public Class cV4_データ_売掛入金
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
-                If isNullDate(_売掛入金管理所管事業所_変更) Then _売掛入金管理所管事業所_変更 = 当日()
-                .Text1 = __和暦YMD_MyDate内部用(_売掛入金管理所管事業所_変更, "")
+                If isNullDate(_売掛入金管理所管事業所_変更) Then _売掛入金管理所管事業所_変更 = fc.d日付関係.当日()
+                .Text1 = fc.d日付関係.__和暦YMD_MyDate内部用(_売掛入金管理所管事業所_変更, "")
                 .TextAlignH = en.印刷セル_テキスト印刷位置.左寄せ
                 .TextAlignV = en.印刷セル_テキスト印刷位置.下寄せ
                 .NoFrame = True
@@ -244,7 +244,7 @@ Partial Public Class cV4_データ_売掛入金
                 .FontName = "ＭＳ ゴシック"
                 .Fontsize = 10
                 .FontBold = False
-                .Text1 = __和暦YM_MyDate内部用(_表示開始年月) & " ～ " & __和暦YM_MyDate内部用(翌月または前月(_表示開始年月, 11)) & "(1年間)"
+                .Text1 = fc.d日付関係.__和暦YM_MyDate内部用(_表示開始年月) & " ～ " & fc.d日付関係.__和暦YM_MyDate内部用(fc.d日付関係.翌月または前月(_表示開始年月, 11)) & "(1年間)"
                 .Text1 = Replace(.Text1, "年0", "年")
                 .TextAlignH = en.印刷セル_テキスト印刷位置.左寄せ
                 .TextAlignV = en.印刷セル_テキスト印刷位置.下寄せ

@@ -191,7 +191,7 @@ Public Class cV4_日常業務_食事摂取_利用者
         クライアントForm.lst食事一覧.ListIndex = -1
 
         ' Defaults to the current month unless a month is selected in the combo.
-        m検索条件_対象年月1日 = 月初(fc.d日付関係.当日())
+        m検索条件_対象年月1日 = fc.d日付関係.月初(fc.d日付関係.当日())
         If クライアントForm.cmb基準年月.SelectedItem IsNot Nothing Then
             m検索条件_対象年月1日 = CType(CType(クライアントForm.cmb基準年月.SelectedItem, cComboData).内部キー, Date)
         End If
@@ -219,7 +219,7 @@ Public Class cV4_日常業務_食事摂取_利用者
 
         ' The resident key and month range fill the {0} to {2} placeholders; the dates compare
         ' as strings.
-        InvokeMakeList("[FK_利用者] = '{0}' And [対象年月日] Between '{1}' And '{2}'", mOld_PK_Riyosya, fc.d日付関係.西暦YMD(m検索条件_対象年月1日), fc.d日付関係.西暦YMD(月末(m検索条件_対象年月1日)), "", _
+        InvokeMakeList("[FK_利用者] = '{0}' And [対象年月日] Between '{1}' And '{2}'", mOld_PK_Riyosya, fc.d日付関係.西暦YMD(m検索条件_対象年月1日), fc.d日付関係.西暦YMD(fc.d日付関係.月末(m検索条件_対象年月1日)), "", _
                        "[レコード作成情報] desc")
 
         initControls()
@@ -1412,7 +1412,7 @@ Public Class cV4_日常業務_食事摂取_利用者
                 ' Rows outside the selected month are skipped. The combo key is compared
                 ' against the first day of the row's month.
                 If Not .cmb基準年月.SelectedItem Is Nothing _
-                AndAlso CType(.cmb基準年月.SelectedItem, cComboData).内部キー <> 月初(i.対象年月日) Then
+                AndAlso CType(.cmb基準年月.SelectedItem, cComboData).内部キー <> fc.d日付関係.月初(i.対象年月日) Then
                     Continue For
                 End If
 

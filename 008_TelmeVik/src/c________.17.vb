@@ -11,18 +11,18 @@ Partial Public Class c請求_利用者情報
     ''' </summary>
     Public Function f_Findサービス中止かキャンセル記録By曜日(ByVal i曜日 As String) As cデータ_サービス開始終了記録
         Dim i集計開始日時 As DateTime
-        For wPOS As Integer = 1 To 日付D_Int(請求年月_月末)
-            i集計開始日時 = 西暦YMD_Date日指定(請求年月_月初, wPOS)
-            Dim w曜日 As String = 曜日_String(i集計開始日時)
+        For wPOS As Integer = 1 To fc.d日付関係.日付D_Int(請求年月_月末)
+            i集計開始日時 = fc.d日付関係.西暦YMD_Date日指定(請求年月_月初, wPOS)
+            Dim w曜日 As String = fc.d日付関係.曜日_String(i集計開始日時)
             If Mid(w曜日, 1, 1) = Mid(i曜日, 1, 1) Then
-                Dim wDBサービス開始終了_記録 As cデータ_サービス開始終了記録 = f_findサービス中止かキャンセル記録Sub(日付D_Int(i集計開始日時))
+                Dim wDBサービス開始終了_記録 As cデータ_サービス開始終了記録 = f_findサービス中止かキャンセル記録Sub(fc.d日付関係.日付D_Int(i集計開始日時))
                 If wDBサービス開始終了_記録 IsNot Nothing Then Return wDBサービス開始終了_記録
             End If
         Next
         Return Nothing
     End Function
     Public Function f_Findサービス中止かキャンセル記録(ByVal i対象年月日 As DateTime) As cデータ_サービス開始終了記録
-        Return f_findサービス中止かキャンセル記録Sub(日付D_Int(i対象年月日))
+        Return f_findサービス中止かキャンセル記録Sub(fc.d日付関係.日付D_Int(i対象年月日))
     End Function
     ''' <summary>
     ''' Returns the first record of the day whose kind is キャンセル, 中止 or 欠席. The empty branches fall
@@ -42,13 +42,13 @@ Partial Public Class c請求_利用者情報
         Return Nothing
     End Function
     Public Function f_Findサービス〆記録(ByVal i対象年月日 As DateTime) As cデータ_サービス開始終了記録
-        For Each wDBサービス開始終了_記録 As cデータ_サービス開始終了記録 In DBサービス開始終了_記録ListOfリスト(日付D_Int(i対象年月日))
+        For Each wDBサービス開始終了_記録 As cデータ_サービス開始終了記録 In DBサービス開始終了_記録ListOfリスト(fc.d日付関係.日付D_Int(i対象年月日))
             If wDBサービス開始終了_記録._p記録区分 = en.サービス開始終了記録.〆 Then Return wDBサービス開始終了_記録
         Next
         Return Nothing
     End Function
     Public Function f_Findサービス終了記録(ByVal i対象年月日 As DateTime) As cデータ_サービス開始終了記録
-        For Each wDBサービス開始終了_記録 As cデータ_サービス開始終了記録 In DBサービス開始終了_記録ListOfリスト(日付D_Int(i対象年月日))
+        For Each wDBサービス開始終了_記録 As cデータ_サービス開始終了記録 In DBサービス開始終了_記録ListOfリスト(fc.d日付関係.日付D_Int(i対象年月日))
             If wDBサービス開始終了_記録._p記録区分 = en.サービス開始終了記録.終了 Then Return wDBサービス開始終了_記録
         Next
         Return Nothing
@@ -96,9 +96,9 @@ Partial Public Class c請求_利用者情報
                 End If
                 Dim wDBサービス開始終了_記録 As cデータ_サービス開始終了記録 = Me.f_Findサービス中止かキャンセル記録(wC月間DB_データ.サービス開始日時)
                 w記録有りリスト &= String.Format("{0} {1}-{2} (記録が「{3}」のため)", _
-                              和暦MD(wC月間DB_データ.サービス開始日時, False), _
-                              時間HM(wC月間DB_データ.サービス開始日時, False),
-                              時間HM(wC月間DB_データ.サービス終了日時, False),
+                              fc.d日付関係.和暦MD(wC月間DB_データ.サービス開始日時, False), _
+                              fc.d日付関係.時間HM(wC月間DB_データ.サービス開始日時, False),
+                              fc.d日付関係.時間HM(wC月間DB_データ.サービス終了日時, False),
                               wC月間DB_データ._記録ステータス
                               )
             Next
@@ -149,7 +149,7 @@ Partial Public Class c請求_利用者情報
             If wC月間DB_データ.Is通所系スケジュール = False Then Continue For
             If mCashManager.認証適用後のサービス種類別自社FK_事業所List(wC月間DB_データ.Intサービス種類) <> wC月間DB_データ.FK_サービス事業所 Then Continue For
 
-            Dim wDBサービス開始終了_記録 As cデータ_サービス開始終了記録 = Me.f_find記録から_終了かつ時間変更あり(日付D_Int(wC月間DB_データ.サービス開始日時))
+            Dim wDBサービス開始終了_記録 As cデータ_サービス開始終了記録 = Me.f_find記録から_終了かつ時間変更あり(fc.d日付関係.日付D_Int(wC月間DB_データ.サービス開始日時))
             If wDBサービス開始終了_記録 IsNot Nothing Then
                 wリスト.Add(wC月間DB_データ)
             End If
@@ -164,11 +164,11 @@ Partial Public Class c請求_利用者情報
                     w記録有りリスト &= "  ... 以下、" & wリスト.Count - wFor._pInt処理中Index & " 件"
                     Exit For
                 End If
-                Dim wDBサービス開始終了_記録 As cデータ_サービス開始終了記録 = Me.f_find記録から_終了かつ時間変更あり(日付D_Int(wC月間DB_データ.サービス開始日時))
+                Dim wDBサービス開始終了_記録 As cデータ_サービス開始終了記録 = Me.f_find記録から_終了かつ時間変更あり(fc.d日付関係.日付D_Int(wC月間DB_データ.サービス開始日時))
                 w記録有りリスト &= String.Format("{0} {1}-{2} (記録が「{3}」のため)",
-                                                   和暦MD(wC月間DB_データ.サービス開始日時, False),
-                                                   時間HM(wC月間DB_データ.サービス開始日時, False),
-                                                   時間HM(wC月間DB_データ.サービス終了日時, False),
+                                                   fc.d日付関係.和暦MD(wC月間DB_データ.サービス開始日時, False),
+                                                   fc.d日付関係.時間HM(wC月間DB_データ.サービス開始日時, False),
+                                                   fc.d日付関係.時間HM(wC月間DB_データ.サービス終了日時, False),
                                                    wDBサービス開始終了_記録._p記録区分.ToString & "(" & wDBサービス開始終了_記録.時間変更_開始時間 & "-" & wDBサービス開始終了_記録.時間変更_終了時間 & ")")
             Next
             If "" <> w記録有りリスト Then
@@ -184,12 +184,12 @@ Partial Public Class c請求_利用者情報
                 End If
                 If wOK Then
                     For Each wC月間DB_データ As c月間DB_データ In wリスト
-                        Dim wDBサービス開始終了_記録 As cデータ_サービス開始終了記録 = Me.f_find記録から_終了かつ時間変更あり(日付D_Int(wC月間DB_データ.サービス開始日時))
+                        Dim wDBサービス開始終了_記録 As cデータ_サービス開始終了記録 = Me.f_find記録から_終了かつ時間変更あり(fc.d日付関係.日付D_Int(wC月間DB_データ.サービス開始日時))
                         ' The new times keep each value's own date and take the record's time
                         ' text. Example: a schedule on the 5th with record times 09:30 and 16:00
                         ' becomes 5th 09:30 to 5th 16:00.
-                        wC月間DB_データ.サービス開始日時 = CDate(西暦YMD(wC月間DB_データ.サービス開始日時) & " " & wDBサービス開始終了_記録.時間変更_開始時間)
-                        wC月間DB_データ.サービス終了日時 = CDate(西暦YMD(wC月間DB_データ.サービス終了日時) & " " & wDBサービス開始終了_記録.時間変更_終了時間)
+                        wC月間DB_データ.サービス開始日時 = CDate(fc.d日付関係.西暦YMD(wC月間DB_データ.サービス開始日時) & " " & wDBサービス開始終了_記録.時間変更_開始時間)
+                        wC月間DB_データ.サービス終了日時 = CDate(fc.d日付関係.西暦YMD(wC月間DB_データ.サービス終了日時) & " " & wDBサービス開始終了_記録.時間変更_終了時間)
 
                         ' Appended, so a status set by the removal pass stays visible.
                         wC月間DB_データ._記録ステータス &= " " & wDBサービス開始終了_記録._p記録区分.ToString & "(" & wDBサービス開始終了_記録.時間変更_開始時間 & "-" & wDBサービス開始終了_記録.時間変更_終了時間 & ")"
@@ -219,14 +219,14 @@ Partial Public Class c請求_利用者情報
         Dim w終り As DateTime
 
         Dim w保険者コード As String = ""
-        w初め = 月初(i対象年月日)
-        w終り = 月末(w初め)
+        w初め = fc.d日付関係.月初(i対象年月日)
+        w終り = fc.d日付関係.月末(w初め)
 
         w保険証 = Nothing
         Dim w更新キー As String = ""
-        wRecNo = 日付D_Int(w終り)
+        wRecNo = fc.d日付関係.日付D_Int(w終り)
         For wＩ As Integer = 1 To wRecNo '月のすべてのレコード分
-            Dim w保険証1 As cCashHokensyo = w利用者.GetHokensyoInf(DateSerial(西暦Y_Int(w初め), 西暦M_Int(w初め), wＩ), True, "")
+            Dim w保険証1 As cCashHokensyo = w利用者.GetHokensyoInf(DateSerial(fc.d日付関係.西暦Y_Int(w初め), fc.d日付関係.西暦M_Int(w初め), wＩ), True, "")
             ' A trial calculation with a specified care level works on a new certificate that
             ' carries the day's fields and the specified 要介護度. The certificate returned by
             ' GetHokensyoInf is not changed.
@@ -445,7 +445,7 @@ Partial Public Class c請求_利用者情報
                         w過去の保険証 = "(" & 和暦YMD(w保険証.kaisiBi(False), False) & " ～ " & 和暦YMD(w保険証.syuryoBi(False), False) & ")"
                     End If
                     If is保険証なしメッセージ表示 Then
-                        Dim wMsg As String = w利用者.simei & "さんの [" & 和暦YM(w初め, False) & "] の保険証が存在しません" & ControlChars.CrLf & ControlChars.CrLf _
+                        Dim wMsg As String = w利用者.simei & "さんの [" & fc.d日付関係.和暦YM(w初め, False) & "] の保険証が存在しません" & ControlChars.CrLf & ControlChars.CrLf _
                                     & " - 直近の保険証期間 " & w過去の保険証
                         MsgBox(wMsg)
                     End If
@@ -457,7 +457,7 @@ Partial Public Class c請求_利用者情報
         If w保険証 Is Nothing OrElse w保険証.HihoNo = "" Then Is保険証期限切れ = True
         Dim wSakuseiKubun As String = Me.Set作成区分(w保険証.SiteiJigyosyoNo43_Jno, w保険証.IsYobo)
         Set利用者情報(iKey_利用者, w利用者.simei, w利用者.KanaSei & " " & w利用者.KanaMei, w利用者.birth, w利用者.seibetu, w利用者.jusyo, w利用者.Is中山間地域に居住, w初め, Me.保険証情報, wSakuseiKubun, w利用者.serviceKaisiBi, w利用者.ServiceSyuryoBi, w利用者.serviceSyuryoRiyu)
-        Me.利用者請求書_お支払い方法 = w利用者.get__p支払い方法(西暦YM_Int(i対象年月日))
+        Me.利用者請求書_お支払い方法 = w利用者.get__p支払い方法(fc.d日付関係.西暦YM_Int(i対象年月日))
         ' When the user's 支払方法 is "その他", its free text replaces the monthly payment method.
         If "その他" = w利用者.支払方法 Then
             Me.利用者請求書_お支払い方法 = w利用者.支払方法_その他
@@ -532,7 +532,7 @@ Partial Public Class c請求_利用者情報
             .性別 = i性別
             .住所 = i住所
             .Is中山間地域に居住 = i中山間地域に居住
-            .請求年月_月初 = 月初(i請求年月日)
+            .請求年月_月初 = fc.d日付関係.月初(i請求年月日)
             ' When the certificate's validity starts after the 1st (application pending), billing
             ' starts at the first day of the unbroken run of days just before that start that
             ' already have a care level in 要介護リスト. Example: validity from the 15th, days 10 to 14
@@ -541,7 +541,7 @@ Partial Public Class c請求_利用者情報
             ' 1st.
             If .請求年月_月初 < i保険証情報.認定有効期間_開始 Then '申請中
                 Dim i日付 As Integer = 0
-                i日付 = 日付D_Int(i保険証情報.認定有効期間_開始) - 1
+                i日付 = fc.d日付関係.日付D_Int(i保険証情報.認定有効期間_開始) - 1
                 Do While 1 <= i日付
                     If i保険証情報.要介護リスト(i日付) = "" Then
                         Exit Do
@@ -549,9 +549,9 @@ Partial Public Class c請求_利用者情報
                     i日付 -= 1
                 Loop
                 i日付 += 1
-                .請求年月_月初 = DateSerial(西暦Y_Int(.請求年月_月初), 西暦M_Int(.請求年月_月初), i日付)
+                .請求年月_月初 = DateSerial(fc.d日付関係.西暦Y_Int(.請求年月_月初), fc.d日付関係.西暦M_Int(.請求年月_月初), i日付)
             End If
-            .請求年月_月末 = 月末(.請求年月_月初)
+            .請求年月_月末 = fc.d日付関係.月末(.請求年月_月初)
 
             .保険証情報 = i保険証情報
             Me.作成区分 = i作成区分

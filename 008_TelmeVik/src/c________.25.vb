@@ -15,7 +15,7 @@ Partial Public Class c請求_月単位情報
         End If
 
         'cCashHokensyoから、情報を移送している。
-        Dim i被保険者証 = i利用者.GetHokensyoInf(月末(Me.XX_対象年月_Date), False, "")
+        Dim i被保険者証 = i利用者.GetHokensyoInf(fc.d日付関係.月末(Me.XX_対象年月_Date), False, "")
         ' An empty insured number means no certificate applies at month end, so Is自社 is left
         ' unchanged.
         If ("" = i被保険者証.HihoNo) Then

@@ -327,7 +327,7 @@ Public Class c吹き出し_月間_21_短期生活
         Dim en要介護度 As String
         ' The care level comes from the start day only. 初期表示処理 keeps the end date inside a single
         ' care level.
-        en要介護度 = m要介護度リスト(日付D_Int(サービス開始日時))
+        en要介護度 = m要介護度リスト(fc.d日付関係.日付D_Int(サービス開始日時))
 
         ret = New c月間スケジュール21_短期生活(ToInt(dataC.サービス種類), True, dataC.更新キー, jjV2, mData.請求_利用者情報.公費リスト _
                                               , サービス開始日時, サービス終了日時, en要介護度 _
@@ -408,8 +408,8 @@ Public Class c吹き出し_月間_21_短期生活
 
             ' 0 stands for a null date, so the care-level check below needs both dates set and the
             ' start before the end.
-            d開始日 = IIf(isNullDate(scheduleData.サービス開始_日時), 0, 日付D_Int(scheduleData.サービス開始_日時))
-            d終了日 = IIf(isNullDate(scheduleData.サービス終了_日時), 0, 日付D_Int(scheduleData.サービス終了_日時))
+            d開始日 = IIf(isNullDate(scheduleData.サービス開始_日時), 0, fc.d日付関係.日付D_Int(scheduleData.サービス開始_日時))
+            d終了日 = IIf(isNullDate(scheduleData.サービス終了_日時), 0, fc.d日付関係.日付D_Int(scheduleData.サービス終了_日時))
 
             '要介護度が　変わっているか？
             If (0 < d開始日) AndAlso (0 < d終了日) _
@@ -422,12 +422,12 @@ Public Class c吹き出し_月間_21_短期生活
                 For i = d開始日 + 1 To d終了日
                     If m要介護度リスト(d開始日) <> m要介護度リスト(i) Then
                         Dim x_終了日付 As DateTime
-                        x_終了日付 = 西暦YMD_Date日指定(scheduleData.サービス開始_日時, i - 1)
-                        MsgBox(和暦MD(scheduleData.サービス終了_日時) _
+                        x_終了日付 = fc.d日付関係.西暦YMD_Date日指定(scheduleData.サービス開始_日時, i - 1)
+                        MsgBox(fc.d日付関係.和暦MD(scheduleData.サービス終了_日時) _
                         & "は、要介護度がことなるので、終了日付を" _
-                        & 和暦MD(x_終了日付) _
+                        & fc.d日付関係.和暦MD(x_終了日付) _
                         & "に変更しました")
-                        scheduleData.サービス終了_日時 = 西暦YMD(x_終了日付) & " 23:59:59"
+                        scheduleData.サービス終了_日時 = fc.d日付関係.西暦YMD(x_終了日付) & " 23:59:59"
                         ''終了日は、要介護度が異なる前日とする
                         Exit For
                     End If

@@ -102,10 +102,10 @@ Public Class c月間スケジュール99_保険外
             ' compares after any real HH:MM string, so they group and sort after timed
             ' entries.
             .利用提供票用集計キー = .事業所番号 & ".1.1." & .サービス種類 & "." & .サービスコード & "." & _
-                            CStr(IIf(Mid(.有無_時間指定, 1, 1) = "2", 時間HM(サービス開始_日時, False), "30:00")) & "." & 時間HM(サービス終了_日時, False)
+                            CStr(IIf(Mid(.有無_時間指定, 1, 1) = "2", fc.d日付関係.時間HM(サービス開始_日時, False), "30:00")) & "." & fc.d日付関係.時間HM(サービス終了_日時, False)
 
             .画面表示用ソートキー = "1." & _
-                                    CStr(IIf(Mid(.有無_時間指定, 1, 1) = "2", 時間HM(サービス開始_日時, False), "30:00")) & "." & 時間HM(サービス終了_日時, False) & "." & _
+                                    CStr(IIf(Mid(.有無_時間指定, 1, 1) = "2", fc.d日付関係.時間HM(サービス開始_日時, False), "30:00")) & "." & fc.d日付関係.時間HM(サービス終了_日時, False) & "." & _
                                     iサービス種類_番号 & "." & .FK_事業所 & "." & _
                                     .保険外コード & CStr(Format(ToInt(単価, False), "0000000")) & "." & .保険外事業所名
             ' 保険外_単価 and サービス名称 are set only when no error code was recorded.
@@ -158,12 +158,12 @@ Public Class c月間スケジュール99_保険外
         With o月間DB_データ
             ' Year and month always come from the start time, and both times go on the given
             ' day. DateSerial rolls a day past the month's end into the next month.
-            Dim iY As Integer = 西暦Y_Int(サービス開始_日時)
-            Dim iM As Integer = 西暦M_Int(サービス開始_日時)
+            Dim iY As Integer = fc.d日付関係.西暦Y_Int(サービス開始_日時)
+            Dim iM As Integer = fc.d日付関係.西暦M_Int(サービス開始_日時)
             Dim i時刻hm As String = ""
-            i時刻hm = 時間HM(サービス開始_日時, False)
+            i時刻hm = fc.d日付関係.時間HM(サービス開始_日時, False)
             .サービス開始日時 = CDate(CStr(DateSerial(iY, iM, i日付)) & " " & i時刻hm)
-            i時刻hm = 時間HM(サービス終了_日時, False)
+            i時刻hm = fc.d日付関係.時間HM(サービス終了_日時, False)
             .サービス終了日時 = CDate(CStr(DateSerial(iY, iM, i日付)) & " " & i時刻hm)
             .対象_99_保険外コード = 保険外コード
             .対象_99_サービス単位 = サービス単位

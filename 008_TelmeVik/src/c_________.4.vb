@@ -2312,7 +2312,7 @@ Public Class c印刷_実績一覧印刷
 
             .Text1 = Format(ItiranData.開始時間, "MM/dd") & "～"
             ' An end equal to what 月末 returns for it prints as "MM/末" instead of a day.
-            If 月末(ItiranData.終了時間) = ItiranData.終了時間 Then
+            If fc.d日付関係.月末(ItiranData.終了時間) = ItiranData.終了時間 Then
                 .Text1 = .Text1 & Format(ItiranData.終了時間, "MM") & "/末"
             Else
                 .Text1 = .Text1 & Format(ItiranData.終了時間, "MM/dd")

@@ -61,14 +61,14 @@ Public MustInherit Class c一覧表示_基本クラス
         ' 画面_基準年月 is Overridable, so a derived override runs here before the derived constructor
         ' has set its own fields.
         If Run.MajorNo = en.タブボタン_番号.実績管理 Then
-            If 西暦YM_Int(Temp基準年月) <= Selected基準年月 Then
-                画面_基準年月 = 西暦YM_Int2Date月初(Selected基準年月)
+            If fc.d日付関係.西暦YM_Int(Temp基準年月) <= Selected基準年月 Then
+                画面_基準年月 = fc.d日付関係.西暦YM_Int2Date月初(Selected基準年月)
             Else
                 画面_基準年月 = Temp基準年月
             End If
         Else
-            If Temp基準年月 <= 当日() Then
-                画面_基準年月 = 月初(当日())
+            If Temp基準年月 <= fc.d日付関係.当日() Then
+                画面_基準年月 = fc.d日付関係.月初(fc.d日付関係.当日())
             Else
                 画面_基準年月 = Temp基準年月
             End If
@@ -540,7 +540,7 @@ Public MustInherit Class c一覧表示_基本クラス
         If d = Me.Option基準年月 Then Exit Sub
         '-- 共通設定の取得処理 ---------------------------------------------------
         Me.Option基準年月 = d
-        Selected基準年月 = 西暦YM_Int(d)
+        Selected基準年月 = fc.d日付関係.西暦YM_Int(d)
         m利用者リスト.Select基準年月(d)
         Run.クライアントForm.Cursor = Cursors.WaitCursor
         Me.一覧表示データ_読み直し()
@@ -1245,7 +1245,7 @@ Public MustInherit Class c一覧表示_基本クラス
         ' With no match the loop ends at 0. Example: a reading starting with "ぱ" is found in row
         ' 6.
         For nIndex = UBound(kana) To 1 Step -1
-            If VB.InStr(kana(nIndex), To全角ひらがな(Mid(id.よみ, 1, 1))) > 0 Then
+            If VB.InStr(kana(nIndex), fc.s文字関係.To全角ひらがな(Mid(id.よみ, 1, 1))) > 0 Then
                 Exit For
             End If
         Next
@@ -1330,8 +1330,8 @@ Public MustInherit Class c一覧表示_基本クラス
                         表示対象 = True
                     ElseIf Me.画面_未定Check.Checked AndAlso
                         (id.被保険者証データ.HihoNo = "" OrElse
-                         id.被保険者証データ.開始年月日(False) > 西暦YMD(当日()) OrElse
-                         id.被保険者証データ.syuryoBi(False) < 西暦YMD(当日()) OrElse
+                         id.被保険者証データ.開始年月日(False) > fc.d日付関係.西暦YMD(fc.d日付関係.当日()) OrElse
+                         id.被保険者証データ.syuryoBi(False) < fc.d日付関係.西暦YMD(fc.d日付関係.当日()) OrElse
                          id.被保険者証データ.Yokaigodo = "") Then
                         表示対象 = True
                     ElseIf Me.画面_未定Check.Checked AndAlso Not id.被保険者証データ.HihoNo = "" AndAlso Not Mid(id.被保険者証データ.SinseiKubun, 1, 1) = "4" AndAlso Not Mid(id.被保険者証データ.SinseiKubun, 1, 1) = "5" Then
@@ -1371,7 +1371,7 @@ Public MustInherit Class c一覧表示_基本クラス
             If Not Me.画面_請求対象年月combo Is Nothing Then
                 ' The combo key and the row's 請求対象年月 are compared as 和暦YM(…, False) text, so the
                 ' combo keys must be built in that same form.
-                If Not Me.Option請求対象年月 = "" AndAlso Not (Me.Option請求対象年月 = 和暦YM(id.表示用_請求対象年月, False)) Then 表示対象 = False
+                If Not Me.Option請求対象年月 = "" AndAlso Not (Me.Option請求対象年月 = fc.d日付関係.和暦YM(id.表示用_請求対象年月, False)) Then 表示対象 = False
                 '請求対象年月
             End If
             ' With 国保連Check present, 包括Check and 利用者請求Check are read too and must exist. A row
@@ -1407,7 +1407,7 @@ Public MustInherit Class c一覧表示_基本クラス
             If Not Me.画面_受付年月combo Is Nothing Then
                 ' Compares by month, with both dates turned into 和暦YM text. A null Option受付年月
                 ' turns the filter off.
-                If Not isNullDate(Me.Option受付年月) AndAlso Not 和暦YM(id.施設利用_受付日付, False) = 和暦YM(Me.Option受付年月, False) Then 表示対象 = False
+                If Not isNullDate(Me.Option受付年月) AndAlso Not fc.d日付関係.和暦YM(id.施設利用_受付日付, False) = fc.d日付関係.和暦YM(Me.Option受付年月, False) Then 表示対象 = False
             End If
             If Not Me.画面_申込み状態combo Is Nothing Then
                 If Not Me.Option申込み状態 = "" AndAlso Not id.施設利用_申込み状態 = Me.Option申込み状態 Then 表示対象 = False
@@ -1478,13 +1478,13 @@ Public MustInherit Class c一覧表示_基本クラス
                 If cas.実績スケジュール.Is福祉用具 Then
                     ' Welfare-equipment rows show a day range padded to two digits. Example: a
                     ' start on day 5 and an end on day 20 give "05日 ～ 20日".
-                    .表示用_サービス開始_終了時間 = Format(日付D_Int(cas.実績スケジュール.サービス開始日時), "00") & "日 ～ " & Format(日付D_Int(cas.実績スケジュール.サービス終了日時), "00") & "日"
+                    .表示用_サービス開始_終了時間 = Format(fc.d日付関係.日付D_Int(cas.実績スケジュール.サービス開始日時), "00") & "日 ～ " & Format(fc.d日付関係.日付D_Int(cas.実績スケジュール.サービス終了日時), "00") & "日"
                 Else
-                    .表示用_サービス開始_終了時間 = 時間HM(cas.実績スケジュール.サービス開始日時, False)
+                    .表示用_サービス開始_終了時間 = fc.d日付関係.時間HM(cas.実績スケジュール.サービス開始日時, False)
                     ' Other rows show the start time. They add "-" and the end time only when an
                     ' end time is set and differs from the start.
                     If Not isNullDate(cas.実績スケジュール.サービス終了日時) AndAlso Not cas.実績スケジュール.サービス終了日時 = cas.実績スケジュール.サービス開始日時 Then
-                        .表示用_サービス開始_終了時間 &= "-" & 時間HM(cas.実績スケジュール.サービス終了日時, False)
+                        .表示用_サービス開始_終了時間 &= "-" & fc.d日付関係.時間HM(cas.実績スケジュール.サービス終了日時, False)
                     End If
                 End If
                 .表示用_サービス名称 = cas.実績スケジュール.サービスコード名称
@@ -1505,11 +1505,11 @@ Public MustInherit Class c一覧表示_基本クラス
                 .表示用_サービス種類 = cas.実績スケジュール.対象_サービス種類
                 .表示用_サービス日 = cas.実績スケジュール.サービス開始日時
                 If cas.実績スケジュール.Is福祉用具 Then
-                    .表示用_サービス開始_終了時間 = Format(日付D_Int(cas.実績スケジュール.サービス開始日時), "00") & "日 ～ " & Format(日付D_Int(cas.実績スケジュール.サービス終了日時), "00") & "日"
+                    .表示用_サービス開始_終了時間 = Format(fc.d日付関係.日付D_Int(cas.実績スケジュール.サービス開始日時), "00") & "日 ～ " & Format(fc.d日付関係.日付D_Int(cas.実績スケジュール.サービス終了日時), "00") & "日"
                 Else
-                    .表示用_サービス開始_終了時間 = 時間HM(cas.実績スケジュール.サービス開始日時, False)
+                    .表示用_サービス開始_終了時間 = fc.d日付関係.時間HM(cas.実績スケジュール.サービス開始日時, False)
                     If Not isNullDate(cas.実績スケジュール.サービス終了日時) AndAlso Not cas.実績スケジュール.サービス終了日時 = cas.実績スケジュール.サービス開始日時 Then
-                        .表示用_サービス開始_終了時間 &= "-" & 時間HM(cas.実績スケジュール.サービス終了日時, False)
+                        .表示用_サービス開始_終了時間 &= "-" & fc.d日付関係.時間HM(cas.実績スケジュール.サービス終了日時, False)
                     End If
                 End If
 
@@ -1568,12 +1568,12 @@ Public MustInherit Class c一覧表示_基本クラス
 
                 .表示用_サービス日 = cas.サービス日
                 If cas.Is福祉用具 Then
-                    .表示用_サービス開始_終了時間 = Format(日付D_Int(cas.開始時間), "00") & "日 ～ " & Format(日付D_Int(cas.終了時間), "00") & "日"
+                    .表示用_サービス開始_終了時間 = Format(fc.d日付関係.日付D_Int(cas.開始時間), "00") & "日 ～ " & Format(fc.d日付関係.日付D_Int(cas.終了時間), "00") & "日"
                 Else
-                    .表示用_サービス開始_終了時間 = 時間HM(cas.開始時間, False)
+                    .表示用_サービス開始_終了時間 = fc.d日付関係.時間HM(cas.開始時間, False)
                     'わかりづらい仕様　時間　時間-時間
                     If Not isNullDate(cas.終了時間) AndAlso Not cas.終了時間 = cas.開始時間 Then
-                        .表示用_サービス開始_終了時間 &= "-" & 時間HM(cas.終了時間, False)
+                        .表示用_サービス開始_終了時間 &= "-" & fc.d日付関係.時間HM(cas.終了時間, False)
                     End If
                 End If
                 .表示用_サービス名称 = cas.サービス名称
@@ -1628,12 +1628,12 @@ Public MustInherit Class c一覧表示_基本クラス
 
                 .表示用_サービス日 = cas.サービス日
                 If cas.Is福祉用具 Then
-                    .表示用_サービス開始_終了時間 = Format(日付D_Int(cas.開始時間), "00") & "日 ～ " & Format(日付D_Int(cas.終了時間), "00") & "日"
+                    .表示用_サービス開始_終了時間 = Format(fc.d日付関係.日付D_Int(cas.開始時間), "00") & "日 ～ " & Format(fc.d日付関係.日付D_Int(cas.終了時間), "00") & "日"
                 Else
-                    .表示用_サービス開始_終了時間 = 時間HM(cas.開始時間, False)
+                    .表示用_サービス開始_終了時間 = fc.d日付関係.時間HM(cas.開始時間, False)
                     'わかりづらい仕様　時間　時間-時間
                     If Not isNullDate(cas.終了時間) AndAlso Not cas.終了時間 = cas.開始時間 Then
-                        .表示用_サービス開始_終了時間 &= "-" & 時間HM(cas.終了時間, False)
+                        .表示用_サービス開始_終了時間 &= "-" & fc.d日付関係.時間HM(cas.終了時間, False)
                     End If
                 End If
 

@@ -264,7 +264,7 @@ Partial Public Class c画面_請求_医療保険請求
                 .Text1 = "▲"
             Else
                 ''ベースを取得
-                .Text1 = Mid(.Text1 & RepeatString(i記号_order + 1, "　"), 1, i記号_order + 1) & "▲"
+                .Text1 = Mid(.Text1 & fc.s文字関係.RepeatString(i記号_order + 1, "　"), 1, i記号_order + 1) & "▲"
             End If
             .left -= (5 - i記号_order * 2)
 

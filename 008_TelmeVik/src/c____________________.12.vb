@@ -63,7 +63,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
                 If 0 < lst.Count Then
                     Dim data As cデータ_入浴記録 = lst.Item(lst.Count - 1)
                     ' An empty 入浴実施 is shown as 未実施, and 時間帯 takes precedence over 入浴時刻.
-                    ret = Mid_半角文字数指定(data.入浴方法, 8) & vbCr & CStr(IIf("" = data.入浴実施, "未実施", data.入浴実施)) & vbCr & CStr(IIf("" <> data.時間帯, data.時間帯, 時間HM(data.入浴時刻)))
+                    ret = fc.s文字関係.Mid_半角文字数指定(data.入浴方法, 8) & vbCr & CStr(IIf("" = data.入浴実施, "未実施", data.入浴実施)) & vbCr & CStr(IIf("" <> data.時間帯, data.時間帯, fc.d日付関係.時間HM(data.入浴時刻)))
                 End If
                 Return ret
             End Get
@@ -79,13 +79,13 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
                 Dim data As cデータ_入浴記録 = lst.Item(lst.Count - 1)
                 ' IIf evaluates both arguments, so 時間HM runs on 入浴時刻 even when 時間帯 is the one
                 ' used.
-                Dim i時刻 As String = IIf("" <> data.時間帯, data.時間帯, 時間HM(data.入浴時刻))
+                Dim i時刻 As String = IIf("" <> data.時間帯, data.時間帯, fc.d日付関係.時間HM(data.入浴時刻))
                 ' Any 入浴実施 containing 未実施 qualifies. The memo text up to its first vbCr then
                 ' replaces the bathing method.
                 If 0 < InStr(data.入浴実施, "未実施") Then
-                    ret = Mid_半角文字数指定(Mid_指定文字直前まで(data.メモ, vbCr), i文字数, is文末に三点リーダーあり) & vbCr & "未実施" & vbCr & i時刻
+                    ret = fc.s文字関係.Mid_半角文字数指定(fc.s文字関係.Mid_指定文字直前まで(data.メモ, vbCr), i文字数, is文末に三点リーダーあり) & vbCr & "未実施" & vbCr & i時刻
                 Else
-                    ret = Mid_半角文字数指定(data.入浴方法, i文字数, is文末に三点リーダーあり) & vbCr & "実施" & vbCr & i時刻
+                    ret = fc.s文字関係.Mid_半角文字数指定(data.入浴方法, i文字数, is文末に三点リーダーあり) & vbCr & "実施" & vbCr & i時刻
                 End If
             End If
             Return ret
@@ -252,7 +252,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
                         ' The tooltip gets one line per record, with a line break only between
                         ' lines.
                         If "" <> Me.ツールチップ_食事摂取記録_水分 Then Me.ツールチップ_食事摂取記録_水分 &= vbCr
-                        Me.ツールチップ_食事摂取記録_水分 &= "" & 時間HM(dt.その他水分摂取_時刻) & " " & To文字列_半角文字数桁固定(dt.その他水分摂取_水分, 3) & "ml " & dt.その他水分摂取_内容
+                        Me.ツールチップ_食事摂取記録_水分 &= "" & fc.d日付関係.時間HM(dt.その他水分摂取_時刻) & " " & fc.s文字関係.To文字列_半角文字数桁固定(dt.その他水分摂取_水分, 3) & "ml " & dt.その他水分摂取_内容
                     Next
                     ' For example, records of 100, 150 and 200 ml give "3回", a line break,
                     ' then "450ml".
@@ -393,13 +393,13 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
                         If "" <> Me.ツールチップ_排泄記録_尿__便 Then Me.ツールチップ_排泄記録_尿__便 &= vbCr
                         Dim str_尿 As String = " なし "
                         If b_排尿あり Then
-                            str_尿 = "" & CStr(IIf("" = dt.排尿量, "失禁のみ", dt.排尿量)) & " " & To文字列_半角文字数桁固定(dt.排尿形態, 10)
+                            str_尿 = "" & CStr(IIf("" = dt.排尿量, "失禁のみ", dt.排尿量)) & " " & fc.s文字関係.To文字列_半角文字数桁固定(dt.排尿形態, 10)
                         End If
                         Dim str_便 As String = " なし "
                         If b_排便あり Then
-                            str_便 = "" & dt.排便量 & " " & To文字列_半角文字数桁固定(dt.排便形態, 10)
+                            str_便 = "" & dt.排便量 & " " & fc.s文字関係.To文字列_半角文字数桁固定(dt.排便形態, 10)
                         End If
-                        Me.ツールチップ_排泄記録_尿__便 &= "" & 時間HM(dt.記録日時) & " 【排尿】" & str_尿 & " 【排便】" & str_便 & " " & dt.排泄用具
+                        Me.ツールチップ_排泄記録_尿__便 &= "" & fc.d日付関係.時間HM(dt.記録日時) & " 【排尿】" & str_尿 & " 【排便】" & str_便 & " " & dt.排泄用具
                     Next
 
                     ' A record with both urine and stool counts once in each total. For

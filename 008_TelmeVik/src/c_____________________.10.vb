@@ -402,7 +402,7 @@ Public Class cデータ_居宅療養管理指導計画書_指導記録簿
             cCR = Get利用者情報(kd.FK_利用者)
             Dim str生年月日 As String = "　　　年　月　日 （　）歳"
             If isNullDate(cCR.birth) = False Then
-                str生年月日 = 和暦YMD(cCR.birth, False) & String.Format("（ {0} ）歳", 年齢(cCR.birth, Date.MinValue))
+                str生年月日 = 和暦YMD(cCR.birth, False) & String.Format("（ {0} ）歳", fc.d日付関係.年齢(cCR.birth, Date.MinValue))
             End If
             c2 = c2.CellCopy(c2, pdList, en.印刷セル_コピー方向.右, 1)
             With c2
@@ -570,11 +570,11 @@ Public Class cデータ_居宅療養管理指導計画書_指導記録簿
             Dim 有効期間開始 As String = ""
             Dim 有効期間終了 As String = ""
             If isNullDate(kd.認定有効期間開始) = False Then
-                有効期間開始 = Mid(和暦簡略Dot表示YMD(kd.認定有効期間開始), 1, 1) & _
+                有効期間開始 = Mid(fc.d日付関係.和暦簡略Dot表示YMD(kd.認定有効期間開始), 1, 1) & _
                 Mid(和暦YMD(kd.認定有効期間開始, False), 3)
             End If
             If isNullDate(kd.認定有効期間終了) = False Then
-                有効期間終了 = Mid(和暦簡略Dot表示YMD(kd.認定有効期間終了), 1, 1) & _
+                有効期間終了 = Mid(fc.d日付関係.和暦簡略Dot表示YMD(kd.認定有効期間終了), 1, 1) & _
                 Mid(和暦YMD(kd.認定有効期間終了, False), 3)
             End If
 

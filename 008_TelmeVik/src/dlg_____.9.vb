@@ -50,7 +50,7 @@ Partial Public Class dlg利用者追加
                 .性別 = "男性"
                 .生年月日 = CDate("昭和5年5月12日")
                 .担当者コード_利用者 = Me.mデータ_職員.SyokuinCode
-                .サービス開始日 = 翌月または前月(西暦YM_Int2Date月初(i作成年月), -1)
+                .サービス開始日 = fc.d日付関係.翌月または前月(fc.d日付関係.西暦YM_Int2Date月初(i作成年月), -1)
             End With
             Call Me.s_create利用者基本情報(adoObj, u利用者_基本)
 
@@ -160,7 +160,7 @@ Partial Public Class dlg利用者追加
                         ' The code is looked up by the first day of the month, the type number and
                         ' the composed name. An empty result means the name has no code for that
                         ' month.
-                        .対象_サービスコード = Ver4対応_サービスコード.Getサービス名称からサービスコード(西暦YM_Int2Date月初(i作成年月), ToInt(.対象_サービス種類, False), .対象_サービスコード名称)
+                        .対象_サービスコード = Ver4対応_サービスコード.Getサービス名称からサービスコード(fc.d日付関係.西暦YM_Int2Date月初(i作成年月), ToInt(.対象_サービス種類, False), .対象_サービスコード名称)
                         If "" = .対象_サービスコード Then
                             _Assert(False, .対象_サービス種類 & "　サービスコード取得不可 - " & .対象_サービスコード名称)
                         End If
@@ -270,7 +270,7 @@ Partial Public Class dlg利用者追加
                             .性別 = "男性"
                             .生年月日 = CDate("昭和5年3月1日")
                             .担当者コード_利用者 = Me.mデータ_職員.SyokuinCode
-                            .サービス開始日 = 翌月または前月(西暦YM_Int2Date月初(i作成年月), -1)
+                            .サービス開始日 = fc.d日付関係.翌月または前月(fc.d日付関係.西暦YM_Int2Date月初(i作成年月), -1)
                             .定期巡回の利用者 = True
                         End With
                         Call Me.s_create利用者基本情報(adoObj, u利用者_基本)
@@ -338,7 +338,7 @@ Partial Public Class dlg利用者追加
                             .対象_XX_サービス提供体制強化加算 = i事業所情報List(0).詳細_訪問看護_サービス提供体制強化加算
 
                             'ここは日割
-                            .サービス開始日時 = CDate(西暦YMD(西暦YM_Int2Date月初(i作成年月)) & " 9:00")
+                            .サービス開始日時 = CDate(fc.d日付関係.西暦YMD(fc.d日付関係.西暦YM_Int2Date月初(i作成年月)) & " 9:00")
                             .サービス終了日時 = DateAdd(DateInterval.Hour, 2, .サービス開始日時)
 
                             ' The name is "定期巡回訪看", plus "・准１" for 准 and "・介５" for level ５, plus
@@ -352,7 +352,7 @@ Partial Public Class dlg利用者追加
                             End If
                             .対象_サービスコード名称 &= "・日割"
 
-                            .対象_サービスコード = Ver4対応_サービスコード.Getサービス名称からサービスコード(西暦YM_Int2Date月初(i作成年月), ToInt(.対象_サービス種類, False), .対象_サービスコード名称)
+                            .対象_サービスコード = Ver4対応_サービスコード.Getサービス名称からサービスコード(fc.d日付関係.西暦YM_Int2Date月初(i作成年月), ToInt(.対象_サービス種類, False), .対象_サービスコード名称)
                             If "" = .対象_サービスコード Then
                                 _Assert(False, .対象_サービス種類 & "　サービスコード取得不可 - " & .対象_サービスコード名称)
                             End If
@@ -414,7 +414,7 @@ Partial Public Class dlg利用者追加
                             .サービス終了日時 = DateAdd(DateInterval.Hour, 1, .サービス開始日時)
 
                             .対象_サービスコード名称 = サービスコード名称
-                            .対象_サービスコード = Ver4対応_サービスコード.Getサービス名称からサービスコード(西暦YM_Int2Date月初(i作成年月), ToInt(.対象_サービス種類, False), .対象_サービスコード名称)
+                            .対象_サービスコード = Ver4対応_サービスコード.Getサービス名称からサービスコード(fc.d日付関係.西暦YM_Int2Date月初(i作成年月), ToInt(.対象_サービス種類, False), .対象_サービスコード名称)
                             If "" = .対象_サービスコード Then
                                 _Assert(False, .対象_サービス種類 & "(定期巡回)　サービスコード取得不可 - " & .対象_サービスコード名称)
                             End If

@@ -151,7 +151,7 @@ Public Class dlgサービス開始終了設定
                                                 "《" & ._p記録区分.ToString & "》"
 
                             .記録日時 = w記録日時
-                            .メモ = EncodeChar(txtメモ.Text, True)
+                            .メモ = fc.s文字関係.EncodeChar(txtメモ.Text, True)
                             .職員コード = MyCombo職員情報1._Selected職員Key
                             .職員名 = mCashManager.Get職員情報(.職員コード).氏名
                         End With
@@ -274,7 +274,7 @@ Public Class dlgサービス開始終了設定
 
                 intLeft = Me.lbl氏名.Left
                 '画面上の氏名の長さは12文字
-                item._MyAddItem(Mid_半角文字数指定(u.利用者キャッシュ.simei, 13, True), False, str文字色, intLeft)
+                item._MyAddItem(fc.s文字関係.Mid_半角文字数指定(u.利用者キャッシュ.simei, 13, True), False, str文字色, intLeft)
 
                 intLeft = Me.lbl開始終了時間.Left
                 w表示文字列 = String.Format("{0}", u.開始終了時間)
@@ -292,11 +292,11 @@ Public Class dlgサービス開始終了設定
                             w表示文字列 = "欠席"
                         End If
                     Else
-                        w表示文字列 = Mid_指定文字直前まで(u.出欠席, vbCr)
+                        w表示文字列 = fc.s文字関係.Mid_指定文字直前まで(u.出欠席, vbCr)
                     End If
 
                 Else
-                    w表示文字列 = Mid_指定文字直前まで(u.出欠席, vbCr)
+                    w表示文字列 = fc.s文字関係.Mid_指定文字直前まで(u.出欠席, vbCr)
                 End If
 
                 intLeft = Me.lbl出欠席.Left
@@ -335,7 +335,7 @@ Public Class dlgサービス開始終了設定
                 Else
                     ' The box is unchecked and the handler returns without recounting, so the
                     ' counts keep the state from before the click.
-                    MsgBox("「" & Mid_指定文字直前まで(u.出欠席, vbCr) & "」の" & u.利用者キャッシュ.simei & "さんは選択できません。")
+                    MsgBox("「" & fc.s文字関係.Mid_指定文字直前まで(u.出欠席, vbCr) & "」の" & u.利用者キャッシュ.simei & "さんは選択できません。")
                     Me.My一覧SelectList1.List(Index).IsChecked = False
                     Return
                 End If

@@ -40,18 +40,18 @@ Partial Public Class c予定管理_スケジュール画面
             ' Selected and disabled faces fill the full size (w + 1, h + 1). The normal face is
             ' drawn one pixel smaller and framed by a white border plus dark right and bottom
             ' edges.
-            draw3Dボタン(g, 0, 0, w + 1, h + 1, g3d)
+            fc.gグラフィック関係.draw3Dボタン(g, 0, 0, w + 1, h + 1, g3d)
         ElseIf Status = en.ボタン_表示状態.無効 Then
             g3d.Isグラデーション = False
             g3d.表面色 = Color.White
             g3d.明影色 = Color.White
             g3d.暗影色 = Color.White
             g3d.文字色 = Color.FromArgb(200, 200, 200)
-            draw3Dボタン(g, 0, 0, w + 1, h + 1, g3d)
+            fc.gグラフィック関係.draw3Dボタン(g, 0, 0, w + 1, h + 1, g3d)
             fc.gグラフィック関係.draw直線(g, 0, h, w, h, Color.FromArgb(106, 104, 105), 1)
             fc.gグラフィック関係.draw直線(g, w, 1, w, h, Color.FromArgb(106, 104, 105), 1)
         Else
-            draw3Dボタン(g, 0, 0, w, h, g3d)
+            fc.gグラフィック関係.draw3Dボタン(g, 0, 0, w, h, g3d)
             fc.gグラフィック関係.draw四角形(g, 0, 0, w, h, Color.White, 1)
             fc.gグラフィック関係.draw直線(g, 0, h, w, h, Color.FromArgb(106, 104, 105), 1)
             fc.gグラフィック関係.draw直線(g, w, 1, w, h, Color.FromArgb(106, 104, 105), 1)
@@ -149,17 +149,17 @@ Partial Public Class c予定管理_スケジュール画面
                         ' A name containing "・随時" is drawn in three pieces at fixed offsets of 48
                         ' and 10 pixels.
                         If InStr(wData.短縮_サービス種類名, "・随時") > 0 Then
-                            draw文字列(g, x, y, s文字関係.Mid_指定文字直前まで(wData.短縮_サービス種類名, "・"), cr_moji)
+                            fc.gグラフィック関係.draw文字列(g, x, y, s文字関係.Mid_指定文字直前まで(wData.短縮_サービス種類名, "・"), cr_moji)
                             x += 48
-                            draw文字列(g, x, y, "・", cr_moji)
+                            fc.gグラフィック関係.draw文字列(g, x, y, "・", cr_moji)
                             x += 10
-                            draw文字列(g, x, y, "随時", cr_moji)
+                            fc.gグラフィック関係.draw文字列(g, x, y, "随時", cr_moji)
                         Else
-                            draw文字列(g, x, y, wData.短縮_サービス種類名, cr_moji)
+                            fc.gグラフィック関係.draw文字列(g, x, y, wData.短縮_サービス種類名, cr_moji)
                         End If
 
                         x = 100
-                        draw文字列(g, x, y, wData.事業所番号, cr_moji)
+                        fc.gグラフィック関係.draw文字列(g, x, y, wData.事業所番号, cr_moji)
 
                         x = 184
                         Dim s As String
@@ -167,9 +167,9 @@ Partial Public Class c予定管理_スケジュール画面
                         ' for priority display is drawn bold.
                         s = s文字関係.Mid_半角文字数指定(wData.事業所名, 40, True)
                         If Me.m提供票_指定表示優先事業所_FK_事業所 = wData.FK_事業所番号 Then
-                            draw文字列(g, x, y, s, cr_moji, "ＭＳ ゴシック", 9, True)
+                            fc.gグラフィック関係.draw文字列(g, x, y, s, cr_moji, "ＭＳ ゴシック", 9, True)
                         Else
-                            draw文字列(g, x, y, s, cr_moji)
+                            fc.gグラフィック関係.draw文字列(g, x, y, s, cr_moji)
                         End If
 
                         ' Most column x positions are shifted left by this offset. For the first
@@ -206,7 +206,7 @@ Partial Public Class c予定管理_スケジュール画面
                             ' Padding and then taking the rightmost 6 characters right-aligns the
                             ' figure. For example, 1234 becomes " 1,234". Wider values lose their
                             ' leading characters.
-                            draw文字列(g, x, y, Right("      " & String.Format("{0:##,##0}", m_wプラン_当月単位数), 6), cr_moji)
+                            fc.gグラフィック関係.draw文字列(g, x, y, Right("      " & String.Format("{0:##,##0}", m_wプラン_当月単位数), 6), cr_moji)
 
                             Dim s大于小于イコール As String = "="
                             ' Green with ">" means the plan exceeds the actual, and red with "<"
@@ -219,23 +219,23 @@ Partial Public Class c予定管理_スケジュール画面
                                 cr_給付対象単位数 = Color.FromArgb(192, 0, 0)
                             End If
                             x = 484 - pKENG
-                            draw文字列(g, x, y, s大于小于イコール, cr_moji)
+                            fc.gグラフィック関係.draw文字列(g, x, y, s大于小于イコール, cr_moji)
 
                             x = 490 - pKENG
-                            draw文字列(g, x, y, Right("      " & String.Format("{0:##,##0}", .単位数_予定分または実績分), 6), cr_給付対象単位数)
+                            fc.gグラフィック関係.draw文字列(g, x, y, Right("      " & String.Format("{0:##,##0}", .単位数_予定分または実績分), 6), cr_給付対象単位数)
                         Else
-                            draw文字列(g, x, y, Right("      " & String.Format("{0:##,##0}", .単位数_予定分または実績分), 6), cr_給付対象単位数)
+                            fc.gグラフィック関係.draw文字列(g, x, y, Right("      " & String.Format("{0:##,##0}", .単位数_予定分または実績分), 6), cr_給付対象単位数)
                         End If
 
 
                         x = 544 - pKENG
-                        draw文字列(g, x, y, Right("      " & String.Format("{0:##,##0}", .単位数_国保請求), 6), cr_moji)
+                        fc.gグラフィック関係.draw文字列(g, x, y, Right("      " & String.Format("{0:##,##0}", .単位数_国保請求), 6), cr_moji)
 
                         If Not isNullInt(.単位数_給付管理) Then
                             s給付対象単位数 = Right("      " & String.Format("{0,6:##,##0}", .単位数_給付管理), 6)
                         End If
                         x = 596 - pKENG
-                        draw文字列(g, x, y, s給付対象単位数, cr_moji)
+                        fc.gグラフィック関係.draw文字列(g, x, y, s給付対象単位数, cr_moji)
 
                         x = 626
                         ' The excess column leaves out the part outside the limit. For example,
@@ -244,9 +244,9 @@ Partial Public Class c予定管理_スケジュール画面
                         m = .単位数_超過分 - .単位数_超過分_限度対象外
                         If 0 < m Then
                             cr_moji = Color.FromArgb(192, 0, 0)
-                            draw文字列(g, x, y, Right("      " & String.Format("{0:##,##0}", m), 6), cr_moji, "ＭＳ ゴシック", 9, True)
+                            fc.gグラフィック関係.draw文字列(g, x, y, Right("      " & String.Format("{0:##,##0}", m), 6), cr_moji, "ＭＳ ゴシック", 9, True)
                         Else
-                            draw文字列(g, x, y, Right("      " & String.Format("{0:##,##0}", m), 6), cr_moji)
+                            fc.gグラフィック関係.draw文字列(g, x, y, Right("      " & String.Format("{0:##,##0}", m), 6), cr_moji)
                         End If
 
                         x = 665
@@ -255,9 +255,9 @@ Partial Public Class c予定管理_スケジュール画面
                             cr_moji = Color.FromArgb(192, 0, 0)
                             ' The out-of-limit part is shown in angle brackets. For example, 120
                             ' shows as "<120>".
-                            draw文字列(g, x, y, Right("      " & String.Format("<{0:###0}>", m), 6), cr_moji, "ＭＳ ゴシック", 9, False)
+                            fc.gグラフィック関係.draw文字列(g, x, y, Right("      " & String.Format("<{0:###0}>", m), 6), cr_moji, "ＭＳ ゴシック", 9, False)
                         Else
-                            draw文字列(g, x, y, Right("      " & String.Format("<{0:###0}>", m), 6), cr_moji)
+                            fc.gグラフィック関係.draw文字列(g, x, y, Right("      " & String.Format("<{0:###0}>", m), 6), cr_moji)
                         End If
 
 
@@ -513,7 +513,7 @@ Partial Public Class c予定管理_スケジュール画面
 
                 Dim s As String
                 s = cd.ToString()
-                draw文字列(g, 4, 2, s)
+                fc.gグラフィック関係.draw文字列(g, 4, 2, s)
 
                 fc.gグラフィック関係.draw直線(g, 0, sender.Height - 1, sender.Width, sender.Height - 1, bc, 1)
             Case en.View表示形式.月間

@@ -123,8 +123,8 @@ Module m職員リスト
                 '棒の表示
                 fc.gグラフィック関係.draw四角形_グラデーション(g, 0, 0, sender.Width, sender.Height - 1, Color.FromArgb(212, 216, 220), Color.FromArgb(228, 230, 233))
                 fc.gグラフィック関係.draw直線(g, 0, sender.Height - 1, sender.Width, sender.Height - 1, Color.FromArgb(0, 153, 255), 1)
-                draw文字列(g, 10, 2, str, Color.Black, "ＭＳ ゴシック", 9, True)
-                draw文字列(g, 60, 2, strKosu, Color.Black, "ＭＳ ゴシック", 9, False)
+                fc.gグラフィック関係.draw文字列(g, 10, 2, str, Color.Black, "ＭＳ ゴシック", 9, True)
+                fc.gグラフィック関係.draw文字列(g, 60, 2, strKosu, Color.Black, "ＭＳ ゴシック", 9, False)
 
             Else
                 Dim ss As Integer
@@ -163,9 +163,9 @@ Module m職員リスト
                     End If
                 End If
                 ss = 2
-                draw文字列(g, 2, ss, obj.SyokuinCode, ブラシ, "ＭＳ ゴシック", 9, False)
+                fc.gグラフィック関係.draw文字列(g, 2, ss, obj.SyokuinCode, ブラシ, "ＭＳ ゴシック", 9, False)
                 Dim strName As String = obj.Sei + " " + obj.Mei
-                draw文字列(g, 52, ss, strName, ブラシ, "ＭＳ ゴシック", 9, False)
+                fc.gグラフィック関係.draw文字列(g, 52, ss, strName, ブラシ, "ＭＳ ゴシック", 9, False)
 
                 Dim X As Integer = 0
                 Dim strロ As String = ""
@@ -181,7 +181,7 @@ Module m職員リスト
                         If obj.Is権限_Admin Then
                             strロ = strロ & "(*)"
                         End If
-                        draw文字列(g, X, ss, strロ, 文字色, "ＭＳ ゴシック", 9, False)
+                        fc.gグラフィック関係.draw文字列(g, X, ss, strロ, 文字色, "ＭＳ ゴシック", 9, False)
                     End If
 
 
@@ -776,7 +776,7 @@ Module m職員リスト
         fc.gグラフィック関係.draw四角形_グラデーション(g, 0, 0, sender.Width, sender.Height, Color.FromArgb(212, 216, 220), Color.FromArgb(228, 230, 233))
         ' Draws a 2-pixel strip of the surface color along the bottom edge.
         fc.gグラフィック関係.draw四角形_塗りつぶし(g, 0, sender.Height - 2, sender.Width, sender.Height, i表面色, i表面色, 1)
-        draw文字列(g, 50, 4, "職員名", Color.Black, "ＭＳ ゴシック", 9, True)
+        fc.gグラフィック関係.draw文字列(g, 50, 4, "職員名", Color.Black, "ＭＳ ゴシック", 9, True)
         m職員リスト_島村担当分.職員リスト_ヘッダ表示処理(g, sender.Width, sender.Height, i表面色)
     End Sub
     Public Sub 職員リスト_フッタ描画(ByVal sender As My3Dパネル, ByVal g As Graphics, ByVal i表面色 As Color)
@@ -787,7 +787,7 @@ Module m職員リスト
         ' For example, 1234 is shown as "1,234名", right-aligned 8 pixels from the edge.
         strWork = "全職員数：" & Format(SyokuinList全職員数, "##,##0") & "名"
         SizeWork = g.MeasureString(strWork, fontWork)
-        draw文字列(g, sender.Width - CInt(SizeWork.Width) - 8, 4, strWork, Color.Black, fontWork)
+        fc.gグラフィック関係.draw文字列(g, sender.Width - CInt(SizeWork.Width) - 8, 4, strWork, Color.Black, fontWork)
         fontWork.Dispose()
     End Sub
 End Module

@@ -116,13 +116,13 @@ Module m保険者リスト
 					t詳細文字 = Mid(t文字, InStr(t文字, " "))
 					t文字 = Mid(t文字, 1, InStr(t文字, " "))
 				End If
-				draw四角形_グラデーション(g, 0, 0, sender.Width, sender.Height - 1, _
+				fc.gグラフィック関係.draw四角形_グラデーション(g, 0, 0, sender.Width, sender.Height - 1, _
 										System.Drawing.Color.FromArgb(212, 216, 220), _
 										System.Drawing.Color.FromArgb(228, 230, 233))
-				draw直線(g, 0, sender.Height - 1, sender.Width, sender.Height - 1, _
+				fc.gグラフィック関係.draw直線(g, 0, sender.Height - 1, sender.Width, sender.Height - 1, _
 							System.Drawing.Color.FromArgb(0, 153, 255), 1)
-				draw文字列(g, 10, 2, t文字, Color.Black, "ＭＳ ゴシック", 9, True)
-				draw文字列(g, 60, 2, t詳細文字, Color.Black, "ＭＳ ゴシック", 9, False)
+				fc.gグラフィック関係.draw文字列(g, 10, 2, t文字, Color.Black, "ＭＳ ゴシック", 9, True)
+				fc.gグラフィック関係.draw文字列(g, 60, 2, t詳細文字, Color.Black, "ＭＳ ゴシック", 9, False)
 			Else
 				' This relies on the list and HokensyaList having the same order, which make保険者リスト
 				' guarantees.
@@ -148,7 +148,7 @@ Module m保険者リスト
 						i表面色 = System.Drawing.Color.FromArgb(225, 241, 253)
 
 				End Select
-				draw四角形_塗りつぶし(g, 0, 0, _
+				fc.gグラフィック関係.draw四角形_塗りつぶし(g, 0, 0, _
 										 sender.Width, sender.Height, _
 										 i表面色, _
 										 i表面色, 1)
@@ -160,7 +160,7 @@ Module m保険者リスト
 				XPoint = 2
 				iColor = System.Drawing.Color.Black
 				sMesg = JBdat.保険者番号 & " " & JBdat.保険者名
-				draw文字列(g, XPoint, YPoint, sMesg, iColor, "ＭＳ ゴシック", 9, False)
+				fc.gグラフィック関係.draw文字列(g, XPoint, YPoint, sMesg, iColor, "ＭＳ ゴシック", 9, False)
 
 				XPoint = 0
 				sMesg = ""
@@ -168,7 +168,7 @@ Module m保険者リスト
 				If Status <> en.ボタン_表示状態.選択 Then
 					ForeColor = Get背景色と枠色(MajorNo)
 				End If
-				draw文字列(g, XPoint, YPoint, sMesg, ForeColor, "ＭＳ ゴシック", 9, False)
+				fc.gグラフィック関係.draw文字列(g, XPoint, YPoint, sMesg, ForeColor, "ＭＳ ゴシック", 9, False)
 			End If
 		End With
 	End Sub
@@ -550,7 +550,7 @@ Module m保険者リスト
 							FindID = 0
 							Exit Do
 						End If
-						If InStr(yomi_kana(FindID), To全角ひらがな(Mid(.保険者名かな, 1, 1))) > 0 Then
+						If InStr(yomi_kana(FindID), fc.s文字関係.To全角ひらがな(Mid(.保険者名かな, 1, 1))) > 0 Then
 							Exit Do
 						End If
 						FindID = FindID - 1
@@ -645,18 +645,18 @@ Module m保険者リスト
 	End Sub
 
 	Public Sub 保険者リスト_ヘッダ描画(sender As My3Dパネル, g As Graphics, i表面色 As System.Drawing.Color)
-		draw四角形_グラデーション(g, 0, 0, sender.Width, sender.Height, _
+		fc.gグラフィック関係.draw四角形_グラデーション(g, 0, 0, sender.Width, sender.Height, _
 									System.Drawing.Color.FromArgb(212, 216, 220), _
 									System.Drawing.Color.FromArgb(228, 230, 233))
-		draw四角形_塗りつぶし(g, 0, sender.Height - 2, sender.Width, sender.Height, _
+		fc.gグラフィック関係.draw四角形_塗りつぶし(g, 0, sender.Height - 2, sender.Width, sender.Height, _
 									i表面色, i表面色, 1)
 
-		draw文字列(g, 2, 4, "保険者番号", System.Drawing.Color.Black, "ＭＳ ゴシック", 9, True)
-		draw文字列(g, 90, 4, "保険者名", System.Drawing.Color.Black, "ＭＳ ゴシック", 9, True)
+		fc.gグラフィック関係.draw文字列(g, 2, 4, "保険者番号", System.Drawing.Color.Black, "ＭＳ ゴシック", 9, True)
+		fc.gグラフィック関係.draw文字列(g, 90, 4, "保険者名", System.Drawing.Color.Black, "ＭＳ ゴシック", 9, True)
 	End Sub
 
 	Public Sub 保険者リスト_フッタ描画(sender As My3Dパネル, g As Graphics, i表面色 As System.Drawing.Color)
-		draw四角形_塗りつぶし(g, 0, 0, sender.Width, sender.Height, i表面色, i表面色, 1)
+		fc.gグラフィック関係.draw四角形_塗りつぶし(g, 0, 0, sender.Width, sender.Height, i表面色, i表面色, 1)
 		Dim SS As String = ""
 		Dim SF As New System.Drawing.Font("ＭＳ ゴシック", 9, FontStyle.Regular)
 		Dim MesSizeF As New System.Drawing.SizeF
@@ -664,7 +664,7 @@ Module m保険者リスト
 		SS = "全保険者数：" & Format(HokensyaList全保険者数, "##,##0") & "件"
 
 		MesSizeF = g.MeasureString(SS, SF)
-		draw文字列(g, sender.Width - CInt(MesSizeF.Width) - 8 _
+		fc.gグラフィック関係.draw文字列(g, sender.Width - CInt(MesSizeF.Width) - 8 _
 				, 4, SS, System.Drawing.Color.Black, SF)
 		SF.Dispose()
 	End Sub

@@ -317,11 +317,11 @@ Module m用具貸与リスト
 
                     s見出し = Mid(s見出し, 1, InStr(s見出し, " "))
                 End If
-                draw四角形_グラデーション(g, 0, 0, sender.Width, sender.Height - 1 - 0, Color.FromArgb(212, 216, 220), Color.FromArgb(228, 230, 233))
-                draw直線(g, 0, sender.Height - 1, sender.Width, sender.Height - 1, Color.FromArgb(0, 153, 255), 1)
+                fc.gグラフィック関係.draw四角形_グラデーション(g, 0, 0, sender.Width, sender.Height - 1 - 0, Color.FromArgb(212, 216, 220), Color.FromArgb(228, 230, 233))
+                fc.gグラフィック関係.draw直線(g, 0, sender.Height - 1, sender.Width, sender.Height - 1, Color.FromArgb(0, 153, 255), 1)
 
-                draw文字列(g, 10, 2, s見出し, Color.Black, "ＭＳ ゴシック", 9, True)
-                draw文字列(g, 60, 2, sKensu, Color.Black, "ＭＳ ゴシック", 9, False)
+                fc.gグラフィック関係.draw文字列(g, 10, 2, s見出し, Color.Black, "ＭＳ ゴシック", 9, True)
+                fc.gグラフィック関係.draw文字列(g, 60, 2, sKensu, Color.Black, "ＭＳ ゴシック", 9, False)
                 Exit Sub
             End If
 
@@ -347,14 +347,14 @@ Module m用具貸与リスト
                 BackColor = Color.FromArgb(225, 241, 253)
         End Select
 
-        draw四角形_塗りつぶし(g, 0, 0, sender.Width, sender.Height, BackColor, BackColor, 1)
+        fc.gグラフィック関係.draw四角形_塗りつぶし(g, 0, 0, sender.Width, sender.Height, BackColor, BackColor, 1)
 
         Dim x As Integer = 2
 
 
         Dim y As Integer = 2, c As Color = Color.Black
         Dim sTmp As String = f.商品名
-        draw文字列(g, x, y, sTmp, c, , , False)
+        fc.gグラフィック関係.draw文字列(g, x, y, sTmp, c, , , False)
 
         x = 0
         sTmp = ""
@@ -362,7 +362,7 @@ Module m用具貸与リスト
         If Status <> en.ボタン_表示状態.選択 Then
             MozisyoColor = Get背景色と枠色(MajorNo)
         End If
-        draw文字列(g, x, y, sTmp, MozisyoColor, "ＭＳ ゴシック", 9, False)
+        fc.gグラフィック関係.draw文字列(g, x, y, sTmp, MozisyoColor, "ＭＳ ゴシック", 9, False)
 
 
     End Sub
@@ -1075,16 +1075,16 @@ nextCode:
 
     Public Sub 用具貸与リスト_ヘッダ描画(ByVal sender As My3Dパネル, ByVal g As Graphics, ByVal i表面色 As Color)
 
-        draw四角形_グラデーション(g, 0, 0, sender.Width, sender.Height, Color.FromArgb(212, 216, 220), Color.FromArgb(228, 230, 233))
+        fc.gグラフィック関係.draw四角形_グラデーション(g, 0, 0, sender.Width, sender.Height, Color.FromArgb(212, 216, 220), Color.FromArgb(228, 230, 233))
 
-        draw四角形_塗りつぶし(g, 0, sender.Height - 2, sender.Width, sender.Height, i表面色, i表面色, 1)
-        draw文字列(g, 2, 4, "用具貸与名称", Color.Black, "ＭＳ ゴシック", 9, True)
+        fc.gグラフィック関係.draw四角形_塗りつぶし(g, 0, sender.Height - 2, sender.Width, sender.Height, i表面色, i表面色, 1)
+        fc.gグラフィック関係.draw文字列(g, 2, 4, "用具貸与名称", Color.Black, "ＭＳ ゴシック", 9, True)
 
 
     End Sub
     Public Sub 用具貸与リスト_フッタ描画(ByVal sender As My3Dパネル, ByVal g As Graphics, ByVal i表面色 As Color)
 
-        draw四角形_塗りつぶし(g, 0, 0, sender.Width, sender.Height, i表面色, i表面色, 1)
+        fc.gグラフィック関係.draw四角形_塗りつぶし(g, 0, 0, sender.Width, sender.Height, i表面色, i表面色, 1)
 
         Dim s As String = "", font全用具貸与数 As New Font("ＭＳ ゴシック", 9, FontStyle.Regular)
         Dim s全用具貸与数 As New SizeF
@@ -1095,7 +1095,7 @@ nextCode:
 
         ' The text is right-aligned with an 8-pixel margin, measured with the same font that draws
         ' it.
-        draw文字列(g, sender.Width - CInt(s全用具貸与数.Width) - 8, 4, s, Color.Black, font全用具貸与数)
+        fc.gグラフィック関係.draw文字列(g, sender.Width - CInt(s全用具貸与数.Width) - 8, 4, s, Color.Black, font全用具貸与数)
 
         font全用具貸与数.Dispose()
 

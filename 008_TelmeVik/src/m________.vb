@@ -15,12 +15,12 @@ Module m利用者パネル情報
             .My認定有効期間_文字色 = Color.Black
             ' An omitted date arrives as the default DateTime. When isNullDate treats it as empty,
             ' today is used.
-            If isNullDate(対象年月日) Then 対象年月日 = 当日()
+            If isNullDate(対象年月日) Then 対象年月日 = fc.d日付関係.当日()
 
 
             ' The lookup uses the last day of the target month, so a certification valid on any
             ' day of that month counts.
-            Dim hoken As cCashHokensyo = cr.GetHokensyoInf(月末(対象年月日), True, "")
+            Dim hoken As cCashHokensyo = cr.GetHokensyoInf(fc.d日付関係.月末(対象年月日), True, "")
 
             If hoken.HihoNo <> "" Then
                 ' Mid from position 3 drops the first two characters of SinseiKubun. The same cut
@@ -218,7 +218,7 @@ Module m利用者パネル情報
             With i年齢
                 .Text = ""
                 If cr Is Nothing = False AndAlso cr.PK_Key <> "" Then
-                    .Text = 年齢(cr.birth) & "歳"
+                    .Text = fc.d日付関係.年齢(cr.birth) & "歳"
                 End If
             End With
         End If
@@ -445,7 +445,7 @@ Module m利用者パネル情報
                     If isNullDate(sd.birth) Then
                         .Text = ""
                     Else
-                        .Text = CStr(年齢(sd.birth)) & "歳"
+                        .Text = CStr(fc.d日付関係.年齢(sd.birth)) & "歳"
                     End If
                 End If
             End With
