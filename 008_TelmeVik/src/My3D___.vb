@@ -206,7 +206,7 @@ Public Class My3Dパネル
         g3dData.文字フォント = Nothing
         If g3dList.Count = 0 Then
             g3dData.文字列 = mText
-            g3dData.文字表示位置 = xData.eVal_g3d表示位置(mTextAlignment)
+            g3dData.文字表示位置 = CType(mTextAlignment, xData.eVal_g3d表示位置)
             g3dData.文字表示X座標 = 0
             g3dData.文字フォント = fc.gグラフィック関係.drawフォント作成(mTextFontName, mTextFontSize, mTextFontStyle)
             g3dData.文字色 = textColor

@@ -109,7 +109,7 @@ Public Class MyNameList
             '文字列
             o.文字列 = ._My文字列
             '文字表示位置
-            o.文字表示位置 = xData.eVal_g3d表示位置(en.文字列表示位置.中央寄せ)
+            o.文字表示位置 = CType(en.文字列表示位置.センター, xData.eVal_g3d表示位置)
             '文字色
             If ._MyIs選択状態 Then
                 o.文字色 = Color.White

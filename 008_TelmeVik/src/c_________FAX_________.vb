@@ -161,11 +161,11 @@ Public Class cデータ_日常業務_FAX連絡票_検索印刷用
             .img_data = GG.createThumbnail(dlg日常業務_FAX連絡票_ロゴ設定.Get連絡票ロゴ(Nothing), 120, 120, True)
             ' The position is given from the page edge, then shifted by the printable-area origin
             ' that the other cells are measured from.
-            .left = fc.Inch2Mili(280) - m印刷処理.PrintableSize.Left
-            .top = fc.Inch2Mili(225) - m印刷処理.PrintableSize.Top
+            .left = fc.gグラフィック関係.Inch2Mili(280) - m印刷処理.PrintableSize.Left
+            .top = fc.gグラフィック関係.Inch2Mili(225) - m印刷処理.PrintableSize.Top
 
-            .height = fc.Inch2Mili(.img_data.Height)
-            .width = fc.Inch2Mili(.img_data.Width)
+            .height = fc.gグラフィック関係.Inch2Mili(.img_data.Height)
+            .width = fc.gグラフィック関係.Inch2Mili(.img_data.Width)
 
         End With
 

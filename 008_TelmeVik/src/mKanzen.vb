@@ -215,7 +215,7 @@ aa:
             対象indexInt = VScrollBar1.Value + 描画対象行Y
 
             '★利用者の描画------------------------------------------------------------
-            para_body = New Global.xData.g3D_Data
+            para_body = New xData.g3D_Data
             para_body.Isグラデーション = False
             para_body.表面色 = Color.White
             para_body.明影色 = Color.FromArgb(244, 248, 251)
@@ -410,11 +410,11 @@ aa:
         If fc._Isデザインモード() Then Exit Sub
 
         Dim g As Graphics = e.Graphics
-        Dim para_body As Global.xData.g3D_Data
+        Dim para_body As xData.g3D_Data
         Dim Y, X, i, aaa, 対象indexInt As Integer
 
         '背景------------------------------------------------------------
-        para_body = New Global.xData.g3D_Data
+        para_body = New xData.g3D_Data
         para_body.Isグラデーション = False
         para_body.表面色 = Color.FromArgb(245, 245, 245)
         para_body.明影色 = Color.White
