@@ -137,6 +137,8 @@ Partial Module Run
 
       .PrintPreviewControl1.Zoom = 0.65
       .PrintPreviewControl1.StartPage = 0
+      ' The new preview renders from its first page; the last job left PrintCurPageNo past its end.
+      m印刷処理.PrintCurPageNo = 0
       .numページ.Enabled = False
       With .cmb倍率.Items
         .Clear()
