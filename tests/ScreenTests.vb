@@ -38,4 +38,25 @@ Public Class ScreenTests
         End Using
     End Sub
 
+    ''' <summary>Saving needs admin or a permission for one of the modes; a user with tab permissions only may not.</summary>
+    <Fact>
+    Public Sub SavePermission_NeedsAdminOrAModePermission()
+        _請求viewer.PropRes.IsUserAdmin = False : _請求viewer.PropRes.IsUserRun43 = False
+        _請求viewer.PropRes.IsUserRunNot43 = False : _請求viewer.PropRes.IsUser居住モード = False
+        _請求viewer.PropRes.IsUserTabToroku = True
+        Assert.False(_請求viewer.PropRes.Is権限_保存または新規_可否確認())
+        _請求viewer.PropRes.IsUserRunNot43 = True
+        Assert.True(_請求viewer.PropRes.Is権限_保存または新規_可否確認())
+        _請求viewer.PropRes.IsUserRunNot43 = False
+    End Sub
+
+    ''' <summary>Closing with unsaved edits: Enter goes back to the screen (OK keeps it open), Esc closes without saving.</summary>
+    <Fact>
+    Public Sub ClosingConfirmation_EnterReturnsToScreen_EscCloses()
+        Using dlg As New d終了時の確認
+            Assert.Equal(DialogResult.OK, DirectCast(dlg.AcceptButton, Button).DialogResult)
+            Assert.Equal(DialogResult.Cancel, DirectCast(dlg.CancelButton, Button).DialogResult)
+        End Using
+    End Sub
+
 End Class

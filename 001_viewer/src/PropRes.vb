@@ -453,4 +453,11 @@ Public Module PropRes
     Public Selected利用者請求書_印刷対象_領収書 As Boolean
     Public Selected利用者請求書_印刷対象_領収書_控え As Boolean
     Public Selected利用者請求書_印刷対象_口座引き落とし日 As Boolean
+    ''' <summary>
+    ''' 008: whether the login user may save, add or delete on a screen. Administrators may; other users
+    ''' need a permission for at least one of the program's modes (居宅介護支援, サービス提供, 居住).
+    ''' </summary>
+    Public Function Is権限_保存または新規_可否確認() As Boolean
+        Return IsUserAdmin OrElse IsUserRun43 OrElse IsUserRunNot43 OrElse IsUser居住モード
+    End Function
 End Module
