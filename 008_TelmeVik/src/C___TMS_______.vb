@@ -565,7 +565,7 @@ Public Class c画面_TMS_アップロード
   ''' </summary>
   Private Sub s_create画面表示用CSVデータ一覧()
     With クライアントForm
-      Dim iAddアップロード履歴_リストOfリスト As List(Of List(Of cデータ_TMS_アップロード用_売上情報データ.cTMS_売上情報データ))
+      Dim iAddアップロード履歴_リストOfリスト As List(Of cデータ_TMS_アップロード用_売上情報データ.cTMS_売上情報データ)
       m表示用アップロード履歴_リストOfリスト.Clear()
 
       m合計_費用総額 = 0
