@@ -137,7 +137,7 @@ Public Class cデータ_おたより帳
         Return Nothing
     End Function
 
-    Public ReadOnly Property GetString職種(ByVal arg検索中の職種 As String) As String Implements Iデータ_ケア記録.GetString職種
+    Public ReadOnly Property GetString職種(ByVal arg検索中の職種 As String) As String
         Get
             Return CStr(IIf("" = arg検索中の職種, mCashManager.Get職員情報(GetString職員情報).職種(True), arg検索中の職種))
         End Get
@@ -324,7 +324,7 @@ Public Class cデータ_サービス開始終了記録
     Public Function CreateDlgケア記録(ByVal IsNew As Boolean, ByVal 設定画面ID As String) As Form Implements Iデータ_ケア記録.CreateDlgケア記録
         Return Nothing
     End Function
-    Public ReadOnly Property GetString職種(ByVal arg検索中の職種 As String) As String Implements Iデータ_ケア記録.GetString職種
+    Public ReadOnly Property GetString職種(ByVal arg検索中の職種 As String) As String
         Get
             Return CStr(IIf("" = arg検索中の職種, mCashManager.Get職員情報(GetString職員情報).職種(True), arg検索中の職種))
         End Get

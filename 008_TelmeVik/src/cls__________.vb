@@ -220,7 +220,7 @@ Partial Public Class cデータ_サービス計画_サービス利用申込み
             .FontName = "ＭＳ ゴシック"
             .Fontsize = 10
             .FontBold = False
-            .Text1() = "TEL：" + 借り事業所.TEL + Space(3) + _
+            .Text1 = "TEL：" + 借り事業所.TEL + Space(3) + _
                                     "FAX：" + 借り事業所.FAX
             .TextAlignH = en.印刷セル_テキスト印刷位置.左寄せ
             .NoFrame = True
