@@ -69,7 +69,7 @@ Public Class ControlsTests
         l._f_Adjust行数()
         Dim idx As Integer = -1
         AddHandler l._ev行Changed, Sub(s, e) idx = DirectCast(e, My部屋吹き出し_付帯サービス一覧リスト.EventArgs部屋吹き出し).int選択行Idx
-        DirectCast(l.Controls(0).Controls(1).Controls(0), System.Windows.Forms.CheckBox).Checked = True
+        l.Controls(0).Controls(1).Controls.OfType(Of System.Windows.Forms.CheckBox)().Single.Checked = True
         Assert.Equal(1, idx)
         Assert.True(l.Items(1).Is選択済み)
         Assert.False(l.Items(0).Is選択済み)

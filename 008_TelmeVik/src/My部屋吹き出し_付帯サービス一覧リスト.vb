@@ -36,12 +36,12 @@ Public Class My部屋吹き出し_付帯サービス一覧リスト
     Protected Friend Panel1 As New Panel With {.Dock = DockStyle.Fill, .AutoScroll = True}
     Protected Friend Panel2 As New Panel With {.Height = 22, .Width = 397}
     Protected Friend TextBox1 As New TextBox With {.Left = 170, .Width = 25, .MaxLength = 2}
-    Protected Friend TextBox2 As New TextBox With {.Left = 240, .Width = 50, .MaxLength = 6, .Visible = False}
-    Protected Friend Label1 As New Label With {.Left = 197, .Width = 16, .Text = "個", .AutoSize = False}
-    Protected Friend Label2 As New Label With {.Left = 292, .Width = 16, .Text = "円", .AutoSize = False}
-    Protected Friend Label3 As New Label With {.Left = 312, .Width = 50, .AutoSize = False}
+    Protected Friend TextBox2 As New TextBox With {.Left = 224, .Width = 50, .MaxLength = 6, .Visible = False}
+    Protected Friend Label1 As New Label With {.Left = 197, .Width = 24, .Text = "個", .AutoSize = False}
+    Protected Friend Label2 As New Label With {.Left = 276, .Width = 16, .Text = "円", .AutoSize = False}
+    Protected Friend Label3 As New Label With {.Left = 296, .Width = 50, .AutoSize = False}
     Protected Friend Label4 As New Label With {.Left = 140, .Width = 28, .Text = "数量", .AutoSize = False}
-    Protected Friend Label5 As New Label With {.Left = 240, .Width = 30, .Text = "未設定", .AutoSize = False, .ForeColor = Color.Red}
+    Protected Friend Label5 As New Label With {.Left = 226, .Width = 30, .Text = "未設定", .AutoSize = False, .ForeColor = Color.Red}
 
     Private mRows As New List(Of Panel)
 
@@ -81,7 +81,11 @@ Public Class My部屋吹き出し_付帯サービス一覧リスト
         Dim tb個数 As New TextBox With {.Text = 数値文字列(個数), .Enabled = is数量可能}
         Dim tb単価 As New TextBox With {.Text = 数値文字列(単価), .ReadOnly = is単価固定}
         Dim lbl未設定 As New Label
-        row.Controls.AddRange(New Control() {chk, tb個数, tb単価, New Label, New Label, New Label With {.Text = 課金単位}, New Label, lbl未設定})
+        row.Tag = New Control() {chk, tb個数, tb単価, New Label, New Label, New Label With {.Text = 課金単位}, New Label, lbl未設定}
+        row.Controls.AddRange(CType(row.Tag, Control()))
+        lbl未設定.BringToFront()
+        AddHandler lbl未設定.Click, Sub(s, e) tb単価.Focus()
+        AddHandler tb単価.Enter, Sub(s, e) lbl未設定.Visible = False
         AddHandler chk.CheckedChanged, Sub(s, e)
                                            d.Is選択済み = chk.Checked
                                            行Changed(idx)
@@ -110,13 +114,14 @@ Public Class My部屋吹き出し_付帯サービス一覧リスト
         RaiseEvent _ev行Changed(Me, New EventArgs部屋吹き出し With {.int選択行Idx = idx})
     End Sub
 
-    ' Row controls: the check, then one a template control in the order of tmpl.
+    ' Row controls (row.Tag): the check, then one a template control in the order of tmpl.
     Private Sub 置く(ByVal row As Panel, ByVal idx As Integer)
+        Dim rc() As Control = CType(row.Tag, Control())
         row.SetBounds(0, idx * Panel2.Height, Panel2.Width, Panel2.Height)
-        row.Controls(0).SetBounds(2, 1, Math.Max(10, Label4.Left - 4), Panel2.Height - 2)
+        rc(0).SetBounds(2, 1, Math.Max(10, Label4.Left - 4), Panel2.Height - 2)
         Dim tmpl() As Control = {TextBox1, TextBox2, Label1, Label2, Label3, Label4, Label5}
         For i As Integer = 0 To tmpl.Length - 1
-            Dim c As Control = row.Controls(i + 1)
+            Dim c As Control = rc(i + 1)
             c.SetBounds(tmpl(i).Left, 1, tmpl(i).Width, Panel2.Height - 2)
             c.ForeColor = tmpl(i).ForeColor
             If TypeOf c Is TextBox Then
