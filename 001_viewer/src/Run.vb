@@ -563,6 +563,8 @@ Partial Module Run
       Try
         ' The selector's 1-based value becomes a 0-based page number for single-page printing.
         m印刷処理.PrintCurPageNo = CInt(Val(.numページ.Value)) - 1
+        ' A preview leaves its own controller on the document; printing goes to the printer.
+        .PrintDocument1.PrintController = New Printing.StandardPrintController()
         .PrintDocument1.Print()
       Catch ex As Exception
         MsgBox("印刷でエラーが発生しました。" & vbCr & vbCr & ex.Message)
@@ -579,6 +581,7 @@ Partial Module Run
       m印刷処理.PrintCurPageNo = 0 '_現在印刷中のページno
       m印刷処理.PrintAll = True '_全部を印刷をtrue
       Try
+        .PrintDocument1.PrintController = New Printing.StandardPrintController()
         .PrintDocument1.Print()
       Catch ex As Exception
         MsgBox("印刷でエラーが発生しました。" & vbCr & vbCr & ex.Message)

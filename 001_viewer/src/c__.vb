@@ -118,6 +118,8 @@ Public Class c印刷プレビュー
 					' The spinner is one-based and PrintCurPageNo is zero-based here: page 3 is
 					' printed as 2.
 					m印刷処理.PrintCurPageNo = CInt(Val(.numページ.Value)) - 1
+					' A preview leaves its own controller on the document; printing goes to the printer.
+					.PrintDocument1.PrintController = New StandardPrintController()
 					.PrintDocument1.Print()
 				Catch ex As Exception
 					MsgBox("印刷でエラーが発生しました。" & vbCr & vbCr & ex.Message)
@@ -137,6 +139,7 @@ Public Class c印刷プレビュー
 				m印刷処理.PrintCurPageNo = 0
 				m印刷処理.PrintAll = True
 				Try
+					.PrintDocument1.PrintController = New StandardPrintController()
 					.PrintDocument1.Print()
 				Catch ex As Exception
 					MsgBox("印刷でエラーが発生しました。" & vbCr & vbCr & ex.Message)

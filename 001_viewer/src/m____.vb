@@ -272,7 +272,21 @@ Module m印刷処理
             ' PrintCurPageNo is zero-based while ExecPrintPage takes a one-based number and reads
             ' index PageNo-1. Nothing in this module resets it to 0, so that must happen before a
             ' new job.
-            ExecPrintPage(e, PrintCurPageNo + 1)
+            If IsPreview Then
+                ExecPrintPage(e, PrintCurPageNo + 1)
+            Else
+                ' Mono's printer surface puts DrawString text at 100/72 of its place, so the page is
+                ' drawn on a 300 dpi bitmap (as the preview draws it) and the bitmap is printed.
+                Using bmp As New Bitmap(e.PageBounds.Width * 3, e.PageBounds.Height * 3)
+                    bmp.SetResolution(100, 100)
+                    Using g As Graphics = Graphics.FromImage(bmp)
+                        g.Clear(Color.White)
+                        g.ScaleTransform(3, 3)
+                        ExecPrintPage(New PrintPageEventArgs(g, e.MarginBounds, e.PageBounds, e.PageSettings), PrintCurPageNo + 1)
+                    End Using
+                    e.Graphics.DrawImage(bmp, e.PageBounds)
+                End Using
+            End If
 
             fc._DoEvents()
 
