@@ -1,0 +1,6 @@
+''' <summary>
+''' All controls are created in InitializeComponent in the designer part.
+''' </summary>
+Public Class f登録_TOP画面
+
+End Class
