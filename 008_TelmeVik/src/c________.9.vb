@@ -1005,9 +1005,9 @@ Public Class cデータ_照会内容
                 If jig Is Nothing Then Continue For
 
                 If jig.PK_サービス事業者 <> "" Then
-                    If jig.GetTantoService(居宅サービス種類.居宅介護支援) Then
+                    If jig.GetTantoService(EnumサービスKind.居宅介護支援) Then
                         If kd1.支援事業所_番号 = jig.事業所番号 Then
-                            .Text1 = .Text1 & jig.GetKobetuMeisyo(居宅サービス種類.居宅介護支援)
+                            .Text1 = .Text1 & jig.GetKobetuMeisyo(EnumサービスKind.居宅介護支援)
                             Exit For
                         End If
                     End If

@@ -951,9 +951,9 @@ Public Class cデータ_計画書_計画書1
         Dim sanjosyo_番号 As String = ""
         Dim SANGYOUSYOMEI_n As String = ""
         Dim kobetuMeisyo As String
-        mCashManager.Get_サービス事業所情報_JigyosyoNo(en_サービスNo.居宅介護支援, 支援事業所_番号, sanjosyo_番号, SANGYOUSYOMEI_n, False, "", "")
+        mCashManager.Get_サービス事業所情報_JigyosyoNo(EnumサービスKind.居宅介護支援, 支援事業所_番号, sanjosyo_番号, SANGYOUSYOMEI_n, False, "", "")
         ksangyosyo = mCashManager.Get_サービス事業所情報_PK_Key(sanjosyo_番号)
-        kobetuMeisyo = ksangyosyo.KobetuMeisyo(en_サービスNo.居宅介護支援)
+        kobetuMeisyo = ksangyosyo.KobetuMeisyo(EnumサービスKind.居宅介護支援)
         ' A Nothing from KobetuMeisyo also takes this branch, because VB compares Nothing equal to
         ' "". The Nothing check below then covers 名称 itself being Nothing before .Length is read.
         If kobetuMeisyo = "" Then
@@ -2474,9 +2474,9 @@ Public Class cデータ_計画書_計画書1
             For Each ksangyosyo In mCashManager.mJigyosyoJoho_V2
                 If ksangyosyo Is Nothing = False Then
                     If ksangyosyo.PK_サービス事業者 <> "" Then
-                        If ksangyosyo.GetTantoService(サービス.居宅介護支援) Then
+                        If ksangyosyo.GetTantoService(EnumサービスKind.居宅介護支援) Then
                             If 支援事業所_番号 = ksangyosyo.事業所番号 Then
-                                .Text1 = .Text1 & ksangyosyo.GetKobetuMeisyo(サービス.居宅介護支援)
+                                .Text1 = .Text1 & ksangyosyo.GetKobetuMeisyo(EnumサービスKind.居宅介護支援)
                                 Exit For
                             End If
                         End If

@@ -900,9 +900,9 @@ Public Class cデータ_サービス担当者会議
             Dim jigyo As cCashJigyosyo
             For Each jigyo In mCashManager.mJigyosyoJoho_V2
                 If jigyo IsNot Nothing AndAlso jigyo.PK_サービス事業者 <> "" Then
-                    If jigyo.GetTantoService(サービス種別コード.居宅介護支援) Then
+                    If jigyo.GetTantoService(EnumサービスKind.居宅介護支援) Then
                         If kd1.支援事業所_番号 = jigyo.事業所番号 Then
-                            .Text1 = (.Text1 & jigyo.GetKobetuMeisyo(サービス種別コード.居宅介護支援))
+                            .Text1 = (.Text1 & jigyo.GetKobetuMeisyo(EnumサービスKind.居宅介護支援))
                             Exit For
                         End If
                     End If
@@ -1036,9 +1036,9 @@ Public Class cデータ_サービス担当者会議
             ' printed.
             For Each jigyo In mCashManager.mJigyosyoJoho_V2
                 If jigyo IsNot Nothing AndAlso jigyo.PK_サービス事業者 <> "" Then
-                    If jigyo.GetTantoService(サービス種別コード.居宅介護支援) Then
+                    If jigyo.GetTantoService(EnumサービスKind.居宅介護支援) Then
                         If kd1.支援事業所_番号 = jigyo.事業所番号 Then
-                            .Text1 = (.Text1 & jigyo.GetKobetuMeisyo(サービス種別コード.居宅介護支援))
+                            .Text1 = (.Text1 & jigyo.GetKobetuMeisyo(EnumサービスKind.居宅介護支援))
                             Exit For
                         End If
                     End If
