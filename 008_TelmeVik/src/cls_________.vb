@@ -126,7 +126,7 @@ Partial Public Class cデータ_利用者情報_認定調査票
                 Return "非該当"
             Case 判定結果.要支援１
                 Return "要支援１"
-            Case 判定結果.支2_介1
+            Case 判定結果.要支援２
                 Return "支２/介１"
             Case 判定結果.要介護２
                 Return "要介護２"
@@ -147,7 +147,7 @@ Partial Public Class cデータ_利用者情報_認定調査票
         ElseIf pSum >= 25 And pSum < 32 Then
             pResult = 判定結果.要支援１
         ElseIf pSum >= 32 And pSum < 50 Then
-            pResult = 判定結果.支2_介1
+            pResult = 判定結果.要支援２
         ElseIf pSum >= 50 And pSum < 70 Then
             pResult = 判定結果.要介護２
         ElseIf pSum >= 70 And pSum < 90 Then
