@@ -71,6 +71,9 @@ Partial Public Class cデータ_提供サービス計画書_利用者状況記�
     Public Overrides Function GetDataClassType() As System.Type
         Return Me.GetType
     End Function
+    Public Sub New()
+        Me.New(Nothing, "T_サービス計画_提供_利用者状況記録1")
+    End Sub
     Public Sub New(ByVal itemList As List(Of cItemData), ByVal tblName As String)
         MyBase.New(itemList, tblName)
         MyClass.ModifyList("FK_計画基準")
