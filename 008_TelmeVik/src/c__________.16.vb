@@ -496,13 +496,25 @@ Public Class cデータ_登録_事業所
     ''' Default property, so obj(11) reads the kind-11 flag. An index outside 0 to 99 throws
     ''' IndexOutOfRangeException.
     ''' </summary>
-    Default Public Property [サービス種類nn_種類](ByVal idx As Integer) As Boolean
+    Default Public Property [サービス種類](ByVal idx As Integer) As Boolean
         Get
             Return mサービス種類nn_種類(idx)
         End Get
         Set(ByVal Value As Boolean)
             mサービス種類nn_種類(idx) = Value
         End Set
+    End Property
+    ''' <summary>A care-management office: it handles kind 43.</summary>
+    Public ReadOnly Property 居宅介護支援事業所である As Boolean
+        Get
+            Return サービス種類(EnumサービスKind.居宅介護支援)
+        End Get
+    End Property
+    ''' <summary>A community support centre: it handles preventive care management, kind 46.</summary>
+    Public ReadOnly Property 包括支援センターである As Boolean
+        Get
+            Return サービス種類(EnumサービスKind.予防居宅介護支援)
+        End Get
     End Property
     Public Property [サービス種類nn_名称](ByVal idx As Integer) As String
         Get
@@ -623,7 +635,7 @@ Public Class cデータ_登録_事業所
             ' with "種類" followed by a number from 0 to 99. A number above 99 throws
             ' IndexOutOfRangeException.
             idx = fc.ToInt(Mid(ss(i), 3), False)
-            Me.サービス種類nn_種類(idx) = adoObj.GetBoolean(ss(i))
+            Me.サービス種類(idx) = adoObj.GetBoolean(ss(i))
         Next
         ' Only the indices named in a list are loaded. Slots absent from a list are left untouched
         ' by the load, so a reused instance keeps their earlier values.
@@ -778,7 +790,7 @@ Public Class cデータ_登録_事業所
         Dim ss() As String = getサービス種類_DBフィールド名リスト()
         For i As Integer = 0 To ss.Length - 1
             idx = fc.ToInt(Mid(ss(i), 3), False)
-            adoObj.SetBoolean(ss(i), Me.サービス種類nn_種類(idx))
+            adoObj.SetBoolean(ss(i), Me.サービス種類(idx))
         Next
 
         ss = getサービス種類別個別事業所名称_DBフィールド名リスト()
