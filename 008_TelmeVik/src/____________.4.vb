@@ -28,7 +28,7 @@ Public Class cデータ_モニタリング評価
     Public 新しいニーズ_内容 As String
     Public プラン変更の必要性 As String
     Public 再アセスメントの必要性 As String
-    Public aj As String
+    Public 連絡調整の必要性 As String
     Public 評価_考察 As String
 
     Private AllGyoKaisu As Integer = 0
@@ -2099,14 +2099,14 @@ Public Class cデータ_モニタリング評価
             .Text1 = " 1.なし"
             .width = 120
         End With
-        ' The third yes/no pair, labelled 連絡・調整の必要性 on the sheet, is circled from aj.
-        If aj = "なし" Then drawCircle(pCell, pdList)
+        ' The third yes/no pair, labelled 連絡・調整の必要性 on the sheet, is circled from 連絡調整の必要性.
+        If 連絡調整の必要性 = "なし" Then drawCircle(pCell, pdList)
 
         pCell = pCell.CellCopy(pCell, pdList, en.印刷セル_コピー方向.右, 1)
         With pCell
             .Text1 = " 2.有り"
         End With
-        If aj = "有り" Then drawCircle(pCell, pdList)
+        If 連絡調整の必要性 = "有り" Then drawCircle(pCell, pdList)
 
         'パック評価
         pCell = pCell.CellCopy(pCell4left, pdList, en.印刷セル_コピー方向.下, 1)
