@@ -1149,4 +1149,12 @@ Public Class en
         かなり透明 = 48
     End Enum
 
+    ''' <summary>
+    ''' Page numbers of the 保険外サービス sheet: 0 the service-provision page, 1 the residence page.
+    ''' </summary>
+    Public Enum 上位ページ
+        提供 = 0
+        居住 = 1
+    End Enum
+
 End Class
