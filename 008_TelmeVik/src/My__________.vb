@@ -866,7 +866,7 @@ Public Class Myビュー_日常業務デイ
                     Else
                         mStr &= _
                         vbCr & _
-                        "事業所名：" & .get_表示用_事業所名(fc.ToInt(.対象_サービス種類, False)) & _
+                        "事業所名：" & .表示用_事業所名(fc.ToInt(.対象_サービス種類, False)) & _
                         " TEL：" & .表示用_事業所TEL
                     End If
 
@@ -1064,7 +1064,7 @@ Public Class Myビュー_日常業務デイ
                                 data.文字フォント = mFont氏名
                                 data.文字色 = Color.FromArgb(128, 128, 128)
                                 data.文字表示位置 = en.表示位置.左寄せ
-                                Dim mSrc文字列 As String = mスケジュール.get_表示用_事業所名(m対象_サービス種類)
+                                Dim mSrc文字列 As String = mスケジュール.表示用_事業所名(m対象_サービス種類)
                                 If mスケジュール.Is保険外_スケジュール Then
                                     Dim m保険外 As cデータ_登録_保険外サービス = mCashManager.Get保険外サービス情報(mスケジュール.対象_99_保険外コード)
                                     mSrc文字列 = m保険外.課金名称
