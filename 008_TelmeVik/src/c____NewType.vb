@@ -22,6 +22,26 @@ Public Class cデータ_NewType_登録_部屋情報
     Public ベッド区分2 As String                        ' ベッド区分2
     Public ベッド区分3 As String                        ' ベッド区分3
     Public ベッド区分4 As String                        ' ベッド区分4
+    ''' <summary>
+    ''' The bed label of one bed of the room, by a bed number 1 to 4 or by a room-bed key
+    ''' "コード.N" (its last character is the bed number); another bed number gives "".
+    ''' </summary>
+    Default Public ReadOnly Property Item(ByVal iベッド As String) As String
+        Get
+            Select Case Right(iベッド, 1)
+                Case "1" : Return ベッド区分1
+                Case "2" : Return ベッド区分2
+                Case "3" : Return ベッド区分3
+                Case "4" : Return ベッド区分4
+            End Select
+            Return ""
+        End Get
+    End Property
+    Public ReadOnly Property ベッド情報(ByVal iベッド As String) As String
+        Get
+            Return Item(iベッド)
+        End Get
+    End Property
 
     Public Overrides Function GetDataClassType() As System.Type
         Return Me.GetType
