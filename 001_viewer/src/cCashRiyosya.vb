@@ -157,6 +157,8 @@ Public Class cCashRiyosya
 	Public KokyakuNo As String
 	''' <summary>The client lives in the residence (高齢者住宅版).</summary>
 	Public Is高齢者住宅版_入居の利用者 As Boolean
+	''' <summary>An instruction sheet (訪問看護指示書) exists that a visiting-nursing plan can be tied to.</summary>
+	Public 提供サービス計画_訪問看護_指示書紐付け可能 As Boolean
 	''' <summary>008's name for KokyakuNo.</summary>
 	Public Property 顧客番号() As String
 		Get
@@ -639,6 +641,7 @@ Public Class cCashRiyosya
 			.BankSinkiCode = adoObj.GetString("新規コード")                    '□新規コード
 			.KokyakuNo = adoObj.GetString("顧客番号")
 			.Is高齢者住宅版_入居の利用者 = adoObj.GetBoolean("高齢者住宅版_入居の利用者")
+			.提供サービス計画_訪問看護_指示書紐付け可能 = adoObj.GetBoolean("提供サービス計画_訪問看護_指示書紐付け可能")
 
 		End With
 	End Sub
