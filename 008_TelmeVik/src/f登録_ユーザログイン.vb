@@ -12,9 +12,12 @@ Public Class f登録_ユーザログイン
     Friend WithEvents chk権限_Admin As New CheckBox With {.Tag = "権限_Admin,varchar,1", .Text = "システム管理者権限", .Location = New Point(320, 92), .AutoSize = True}
     Friend WithEvents btn保存 As New Button With {.Tag = "保存", .Text = "保存", .Location = New Point(880, 600), .Size = New Size(90, 30)}
 
-    ''' <summary>Group title, then (column, caption) of each permission.</summary>
+    ''' <summary>
+    ''' Group title, then (column, caption) of each permission. The service-provision mode has no box
+    ''' of its own: it follows the service kinds allowed (set on save).
+    ''' </summary>
     Private Shared ReadOnly m権限グループ As String()() = {
-        New String() {"動作モード", "権限_居宅介護支援版", "居宅介護支援", "権限_居宅サービス提供版", "サービス提供", "権限_高齢者専用住宅版", "居住"},
+        New String() {"動作モード", "権限_居宅介護支援版", "居宅介護支援", "権限_高齢者専用住宅版", "居住"},
         New String() {"サービス提供の対象", "権限_訪問介護", "訪問介護", "権限_訪問入浴", "訪問入浴", "権限_訪問看護", "訪問看護", "権限_訪問リハ", "訪問リハ",
                       "権限_通所介護", "通所介護", "権限_通所リハ", "通所リハ", "権限_福祉用具", "福祉用具", "権限_療養指導", "療養指導", "権限_夜間訪問", "夜間訪問",
                       "権限_認知通所", "認知症通所", "権限_小規模多", "小規模多機能", "権限_定期巡回随時訪問介護看護", "定期巡回随時", "権限_複合型サービス", "複合型サービス"},
