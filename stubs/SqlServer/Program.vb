@@ -221,7 +221,7 @@ Class Session
         If Not isMaster AndAlso Not File.Exists(DbPath(name)) Then
             Return String.Format("ログインで要求されたデータベース ""{0}"" を開けません。ログインに失敗しました。", name)
         End If
-        Dim conn As New SqliteConnection("Data Source=" & If(isMaster, ":memory:", DbPath(name)))
+        Dim conn As New SqliteConnection("Data Source=" & If(isMaster, ":memory:", DbPath(name) & ";Journal Mode=Wal"))
         conn.Open()
         If _conn IsNot Nothing Then _conn.Dispose()
         _conn = conn
