@@ -266,7 +266,7 @@ Module m事業所リスト
         Dim H204_X As Integer = 0
         Dim H204_文字列 As String = ""
         If Status <> en.ボタン_表示状態.選択 Then
-            h101_文字列色 = Get背景色と枠色(Run.MajorNo)
+            h101_文字列色 = Run.Get背景色と枠色(Run.MajorNo)
         Else
             h101_文字列色 = System.Drawing.Color.Black
         End If
@@ -646,7 +646,7 @@ Module m事業所リスト
                     Dim bcolor As System.Drawing.Color
 
                     fcolor = System.Drawing.Color.Black
-                    bcolor = Get背景色と枠色(Run.MajorNo)
+                    bcolor = Run.Get背景色と枠色(Run.MajorNo)
 
                     cd_temp = New cComboData(" ", j.PK_サービス事業者)
                     cd_temp.表示テキスト情報 = New System.Collections.Generic.List(Of cComboData.ComboTextItem)

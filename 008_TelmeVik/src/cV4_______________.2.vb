@@ -73,7 +73,7 @@ Public Class cV4_日常業務_バイタル_一覧設定
         Me.makeCmb建物区分()
 
         With Me.クライアントForm
-            .zBase見出し.BackColor = Get背景色と枠色(Run.MajorNo)
+            .zBase見出し.BackColor = Run.Get背景色と枠色(Run.MajorNo)
             .zBase合計.BackColor = .zBase見出し.BackColor
             .Label4.BackColor = .zBase見出し.BackColor
             .Label12.BackColor = .zBase見出し.BackColor

@@ -166,7 +166,7 @@ Public Class cView列ヘッダ
 
     Protected Overrides Sub OnPaint(ByVal pe As System.Windows.Forms.PaintEventArgs)
 
-        Dim backColor As Color = Get背景色と枠色(MajorNo)
+        Dim backColor As Color = Run.Get背景色と枠色(MajorNo)
         Dim frameColor As Color = Color.FromArgb(136, 136, 136)
         Dim textColor As Color = Color.Black
 

@@ -110,7 +110,7 @@ Public Class f利用者リスト
         End With
     End Sub
     Private Function Get表面色() As Color
-        Return Get背景色と枠色(MajorNo)
+        Return Run.Get背景色と枠色(MajorNo)
     End Function
     Private Sub f利用者リスト_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         ' Fills the whole form black, so any strip the panels leave bare shows as a border: 244 -

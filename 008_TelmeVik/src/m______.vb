@@ -166,7 +166,7 @@ Module m保険者リスト
 				sMesg = ""
 				ForeColor = System.Drawing.Color.Black
 				If Status <> en.ボタン_表示状態.選択 Then
-					ForeColor = Get背景色と枠色(MajorNo)
+					ForeColor = Run.Get背景色と枠色(MajorNo)
 				End If
 				fc.gグラフィック関係.draw文字列(g, XPoint, YPoint, sMesg, ForeColor, "ＭＳ ゴシック", 9, False)
 			End If
@@ -426,7 +426,7 @@ Module m保険者リスト
 
 						Dim iTitle As String = JBdat.保険者名
 						Dim iTitleColor As Drawing.Color = System.Drawing.Color.Black
-						Dim iBackColor As Drawing.Color = Get背景色と枠色(MajorNo)
+						Dim iBackColor As Drawing.Color = Run.Get背景色と枠色(MajorNo)
 
 						Dim wcd As cComboData
 						wcd = New cComboData(" ", JBdat.更新キー)

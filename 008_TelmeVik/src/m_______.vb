@@ -360,7 +360,7 @@ Module m用具貸与リスト
         sTmp = ""
         MozisyoColor = Color.Black
         If Status <> en.ボタン_表示状態.選択 Then
-            MozisyoColor = Get背景色と枠色(MajorNo)
+            MozisyoColor = Run.Get背景色と枠色(MajorNo)
         End If
         fc.gグラフィック関係.draw文字列(g, x, y, sTmp, MozisyoColor, "ＭＳ ゴシック", 9, False)
 
@@ -733,7 +733,7 @@ nextI:
                     Dim c As Color = Color.Black
                     Dim color背景色と枠色 As Color
 
-                    color背景色と枠色 = Get背景色と枠色(MajorNo)
+                    color背景色と枠色 = Run.Get背景色と枠色(MajorNo)
 
                     Dim cd As New cComboData(" ", f.登録コード)
                     cd.表示テキスト情報 = New List(Of cComboData.ComboTextItem)

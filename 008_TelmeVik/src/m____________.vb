@@ -156,7 +156,7 @@ Module m利用者リスト_島村担当分
         ' Unselected rows start with the tab's colour. Most sheets below replace it with a
         ' deadline colour, so the selection state shows only on sheets that keep it.
         If ButtonStatus <> en.ボタン_表示状態.選択 Then
-            w表示色 = Get背景色と枠色(MajorNo)
+            w表示色 = Run.Get背景色と枠色(MajorNo)
         End If
 
         aDo = AdoObj_Seq
