@@ -27,7 +27,7 @@ Module m保険者リスト
 		'保険者リストフォームは、１つしかない
 		If 保険者リストForm Is Nothing Then
 			保険者リストForm = New f保険者リスト
-			保険者リストForm.Icon = Getアイコン()
+			保険者リストForm.Icon = fc.iアイコン関係.Getアイコン()
 			保険者リストForm.Tag = en.XXリスト表示.保険者情報リスト.ToString
 			AddHandlerSub_保険者リストForm()
 
@@ -65,7 +65,7 @@ Module m保険者リスト
 			If isVisible = False Then
 				.TopMost = False
 			Else
-				.Icon = Getアイコン()
+				.Icon = fc.iアイコン関係.Getアイコン()
 
 				If Is保険者リスト座標初期化済み = False Then
 					Is保険者リスト座標初期化済み = True
@@ -77,7 +77,7 @@ Module m保険者リスト
 						' width on the screen. For example, main left 0, width 1000, frame 4,
 						' staff width 250 and screen right 1280 give min(1254, 1280) - 250 = 1004.
 						wPoint.X = Math.Min( _
-										.Left + .Width + (GetSystemMetrics(SM_CXFRAME) * 1) + 職員リストForm.Width, _
+										.Left + .Width + (Win32API.GetSystemMetrics(Win32API.SystemMetrics.SM_CXFRAME) * 1) + 職員リストForm.Width, _
 										My.Computer.Screen.WorkingArea.Left + My.Computer.Screen.WorkingArea.Width) _
 										- 職員リストForm.Width
 						wPoint.Y = .Top + 70 - My.Computer.Screen.WorkingArea.Top
