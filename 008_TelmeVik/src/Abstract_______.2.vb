@@ -31,16 +31,16 @@ Public Class c印刷_日常業務_ケア記録
         m印刷ダイアログ = New TelmeVik.Dlg印刷_日常業務_ケア記録
         ' An empty saved default falls back to the fixed text, so clearing the box and
         ' printing brings the default back next time.
-        If Me.mCashManager.m初期値情報.ケア記録_印刷_帳票タイトル = "" Then
+        If mCashManager.m初期値情報.ケア記録_印刷_帳票タイトル = "" Then
             m印刷ダイアログ.txtタイトル.Text = "ケア記録"
         Else
-            m印刷ダイアログ.txtタイトル.Text = Me.mCashManager.m初期値情報.ケア記録_印刷_帳票タイトル
+            m印刷ダイアログ.txtタイトル.Text = mCashManager.m初期値情報.ケア記録_印刷_帳票タイトル
         End If
 
-        If Me.mCashManager.m初期値情報.ケア記録_印刷_記録日時列タイトル = "" Then
+        If mCashManager.m初期値情報.ケア記録_印刷_記録日時列タイトル = "" Then
             m印刷ダイアログ.txt日付.Text = "記録日時"
         Else
-            m印刷ダイアログ.txt日付.Text = Me.mCashManager.m初期値情報.ケア記録_印刷_記録日時列タイトル
+            m印刷ダイアログ.txt日付.Text = mCashManager.m初期値情報.ケア記録_印刷_記録日時列タイトル
         End If
     End Sub
 
@@ -57,12 +57,12 @@ Public Class c印刷_日常業務_ケア記録
         ' or printing the report then fails.
         Me.DbUpdate()
 
-        Dim rpt As New cケア記録_印刷("ケア記録", Me.mCashManager.Get利用者情報(Me.mSelected利用者Key), Me.mCashManager.Get利用者情報(Me.mSelected利用者Key).GetHokensyoInf(Date.MinValue, False, "").Yokaigodo, Me.PropRes.LoginUserName, Microsoft.VisualBasic.Now, Me.GetSelected事業所名称, "ケア記録", Me.mList印刷用Impケア記録, Me.mケア記録_検索条件, Me.m印刷ダイアログ.txtタイトル.Text, Me.m印刷ダイアログ.txt日付.Text)
+        Dim rpt As New cケア記録_印刷("ケア記録", mCashManager.Get利用者情報(Me.mSelected利用者Key), mCashManager.Get利用者情報(Me.mSelected利用者Key).GetHokensyoInf(Date.MinValue, False, "").Yokaigodo, PropRes.LoginUserName, Microsoft.VisualBasic.Now, Me.GetSelected事業所名称, "ケア記録", Me.mList印刷用Impケア記録, Me.mケア記録_検索条件, Me.m印刷ダイアログ.txtタイトル.Text, Me.m印刷ダイアログ.txt日付.Text)
         rpt.doPrint()
     End Sub
 
     Private Sub DbUpdate()
-        With Me.mCashManager.m初期値情報
+        With mCashManager.m初期値情報
             ' The cached defaults change even when the database has no row to update below.
             .ケア記録_印刷_帳票タイトル = Me.m印刷ダイアログ.txtタイトル.Text
             .ケア記録_印刷_記録日時列タイトル = Me.m印刷ダイアログ.txt日付.Text
@@ -80,8 +80,8 @@ Public Class c印刷_日常業務_ケア記録
 
     Public Overrides Sub DoPrint()
         Me.DbUpdate()
-        Dim rpt As New cケア記録_印刷("ケア記録", Me.mCashManager.Get利用者情報(Me.mSelected利用者Key), Me.mCashManager.Get利用者情報(Me.mSelected利用者Key).GetHokensyoInf(Date.MinValue, False, "").Yokaigodo, Me.PropRes.LoginUserName, Microsoft.VisualBasic.Now, Me.GetSelected事業所名称, "ケア記録", Me.mList印刷用Impケア記録, Me.mケア記録_検索条件, Me.m印刷ダイアログ.txtタイトル.Text, Me.m印刷ダイアログ.txt日付.Text)
-        rpt.rpt印刷("ケア記録", Me.mCashManager.Get利用者情報(Me.mSelected利用者Key), Me.mCashManager.Get利用者情報(Me.mSelected利用者Key).GetHokensyoInf(Date.MinValue, False, "").Yokaigodo, Me.PropRes.LoginUserName, Microsoft.VisualBasic.Now, Me.GetSelected事業所名称, "ケア記録")
+        Dim rpt As New cケア記録_印刷("ケア記録", mCashManager.Get利用者情報(Me.mSelected利用者Key), mCashManager.Get利用者情報(Me.mSelected利用者Key).GetHokensyoInf(Date.MinValue, False, "").Yokaigodo, PropRes.LoginUserName, Microsoft.VisualBasic.Now, Me.GetSelected事業所名称, "ケア記録", Me.mList印刷用Impケア記録, Me.mケア記録_検索条件, Me.m印刷ダイアログ.txtタイトル.Text, Me.m印刷ダイアログ.txt日付.Text)
+        rpt.rpt印刷("ケア記録", mCashManager.Get利用者情報(Me.mSelected利用者Key), mCashManager.Get利用者情報(Me.mSelected利用者Key).GetHokensyoInf(Date.MinValue, False, "").Yokaigodo, PropRes.LoginUserName, Microsoft.VisualBasic.Now, Me.GetSelected事業所名称, "ケア記録")
     End Sub
 
     Protected Overrides ReadOnly Property Its印刷方向() As TelmeVik.en.印刷_方向

@@ -61,7 +61,7 @@ Public MustInherit Class Abstract印刷_サービス計画_提供サービス計
   Protected Overrides Sub doPrint各計画書毎の印刷(arg印刷データ As System.Collections.Generic.List(Of System.Collections.Generic.List(Of c印刷_Cell)))
 
     Dim Temp印刷データ As New System.Collections.Generic.List(Of c印刷_Cell)
-    Dim W幅 As Integer = Me.m印刷処理.PrintableSize.Width
+    Dim W幅 As Integer = m印刷処理.PrintableSize.Width
     Dim Y位置 As Integer = 0
 
     ' The printed record may itself be the basic info. Otherwise it is loaded by PK_計画基準 =

@@ -399,7 +399,7 @@ Public Class c介護保険_77複合型サービス
                 Dim afterSyuryoDate As Integer = i月間スケジュール.対象_XX_日割終了日
                 ' The reduction is looked up with this row's own prorated start and end days, so
                 ' split rows in a month can differ.
-                _p月単位_医療訪問看護減算 = cVal.To_1なし_or_2あり(cVal.Isあり(i月単位情報.get__p日割も考慮_医療訪問看護減算(beforeKaisiDate, afterSyuryoDate)))
+                _p月単位_医療訪問看護減算 = cVal.To_1なし_or_2あり(cVal.Isあり(i月単位情報._p日割も考慮_医療訪問看護減算(beforeKaisiDate, afterSyuryoDate)))
 
 
                 '-- 複合や訪看 初割施の表示条件のため、

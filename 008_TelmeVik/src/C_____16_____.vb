@@ -690,30 +690,30 @@ Public Class c吹き出し_月間_16_通所リハ
             ' for an own provider, the initial-value setting must also be 2. Outside those cases,
             ' bath, nutrition and oral keep the provider setting alone, while the two dementia
             ' add-ons are forced off.
-            Dim w自社サービス事業所 As Boolean = Me.mCashManager.mJisyaJoho.Is自社_サービス提供事業所(スケジュール16.intサービス種類, jjV2.PK_サービス事業者)
+            Dim w自社サービス事業所 As Boolean = mCashManager.mJisyaJoho.Is自社_サービス提供事業所(スケジュール16.intサービス種類, jjV2.PK_サービス事業者)
 
             Dim w入浴介助加算対象 As Boolean = (ToInt(Me.m入浴介助_デフォルト値, False) = 2)
             If w入浴介助加算対象 Then
                 If Isサービス提供モード OrElse w自社サービス事業所 Then
-                    w入浴介助加算対象 = (ToInt(Me.mCashManager.m初期値情報.val対象_16_入浴介助加算, False) = 2)
+                    w入浴介助加算対象 = (ToInt(mCashManager.m初期値情報.val対象_16_入浴介助加算, False) = 2)
                 End If
             End If
             Dim w栄養改善加算対象 As Boolean = (ToInt(Me.m栄養マネジメント_デフォルト値, False) = 2)
             If w栄養改善加算対象 Then
                 If Isサービス提供モード OrElse w自社サービス事業所 Then
-                    w栄養改善加算対象 = (ToInt(Me.mCashManager.m初期値情報.val対象_16_栄養改善加算, False) = 2)
+                    w栄養改善加算対象 = (ToInt(mCashManager.m初期値情報.val対象_16_栄養改善加算, False) = 2)
                 End If
             End If
             Dim w口腔機能向上加算対象 As Boolean = (ToInt(Me.m口腔機能_デフォルト値, False) = 2)
             If w口腔機能向上加算対象 Then
                 If Isサービス提供モード OrElse w自社サービス事業所 Then
-                    w口腔機能向上加算対象 = (ToInt(Me.mCashManager.m初期値情報.val対象_16_口腔機能向上, False) = 2)
+                    w口腔機能向上加算対象 = (ToInt(mCashManager.m初期値情報.val対象_16_口腔機能向上, False) = 2)
                 End If
             End If
             Dim w認知症短期集中リハビリ加算対象 As Boolean = (ToInt(Me.m認知症短期集中リハビリ_デフォルト値, False) = 2)
             If w認知症短期集中リハビリ加算対象 Then
                 If Isサービス提供モード OrElse w自社サービス事業所 Then
-                    w認知症短期集中リハビリ加算対象 = (ToInt(Me.mCashManager.m初期値情報.val対象_16_認知症短期集中リハビリ加算, False) = 2)
+                    w認知症短期集中リハビリ加算対象 = (ToInt(mCashManager.m初期値情報.val対象_16_認知症短期集中リハビリ加算, False) = 2)
                 Else
                     w認知症短期集中リハビリ加算対象 = False
                 End If
@@ -722,7 +722,7 @@ Public Class c吹き出し_月間_16_通所リハ
             Dim w若年性認知症ケア加算 As Boolean = (ToInt(jjV2.f_Get事象優先_事業所体制_若年性認知症利用者受入加算(スケジュール16.intサービス種類, 0, True), False) = 2)
             If w若年性認知症ケア加算 Then
                 If Isサービス提供モード OrElse w自社サービス事業所 Then
-                    w若年性認知症ケア加算 = Me.mCashManager.m初期値情報.val対象_16_若年性認知症利用者受入加算
+                    w若年性認知症ケア加算 = mCashManager.m初期値情報.val対象_16_若年性認知症利用者受入加算
                 Else
                     w若年性認知症ケア加算 = False
                 End If
@@ -820,7 +820,7 @@ Public Class c吹き出し_月間_16_通所リハ
                    w月間スケジュール.指定済み_訪問指導加算_FK_事業所 <> w月間スケジュール.FK_事業所 _
                 Then
                     Dim w指定済み_事業所 As cCashJigyosyo = _
-                     Me.mCashManager.Get_サービス事業所情報_PK_Key(w月間スケジュール.指定済み_訪問指導加算_FK_事業所)
+                     mCashManager.Get_サービス事業所情報_PK_Key(w月間スケジュール.指定済み_訪問指導加算_FK_事業所)
                     MsgBox("「老健での通所リハビリ計画～」加算は、同一月内で１ヵ所しか指定できません。" & _
                            "(指定済み事業所" & "【" & w指定済み_事業所.GetKobetuMeisyo(ToInt(w月間スケジュール.サービス種類, False)) & "】" & ")")
                     Me.クライアントForm.chk老健での通所リハビリ計画の作成.Checked = False

@@ -108,7 +108,7 @@ Partial Public Class c予定管理_スケジュール画面
                                                          mainData.PK_XXメイン),
                                                          False)
                             adoObj.ExecCmd(String.Format("Delete From [{0}] {1} [FK_メイン] = '{2}'",
-                                                         c医療_月間DB_データ.get__TBL名(en.プランまたは実績.実績),
+                                                         c医療_月間DB_データ._TBL名(en.プランまたは実績.実績),
                                                          mAdo.AdoMakeSqlWhere("", False),
                                                          mainData.PK_XXメイン),
                                                          False)
@@ -211,7 +211,7 @@ Partial Public Class c予定管理_スケジュール画面
                     '--------------------------------------------
                     '対象年月における医療月間データの残存確認
                     '--------------------------------------------
-                    For Each w訪看_医療_月間_スケジュール In New SelectUpdate(c医療_月間DB_データ.get__TBL名(プランまたは実績.実績),
+                    For Each w訪看_医療_月間_スケジュール In New SelectUpdate(c医療_月間DB_データ._TBL名(プランまたは実績.実績),
                                                                              String.Format("[FK_メイン] = '{0}'",
                                                                              jissekiMain.PK_XXメイン), adoObj)
                         Dim w処理ログ As String = w訪看_医療_月間_スケジュール.GetString("処理ログ")
@@ -237,7 +237,7 @@ Partial Public Class c予定管理_スケジュール画面
                 End If
             Else
                 '***訪問看護_医療保険：予定
-                For Each w訪問看護_医療保険月間データ In New SelectUpdate(c医療_月間DB_データ.get__TBL名(プランまたは実績.プラン),
+                For Each w訪問看護_医療保険月間データ In New SelectUpdate(c医療_月間DB_データ._TBL名(プランまたは実績.プラン),
                                                                          String.Format("[FK_メイン] = '{0}'",
                                                                          mainData.PK_XXメイン), adoObj)
                     w訪問看護_医療保険月間データ.Delete()
@@ -248,7 +248,7 @@ Partial Public Class c予定管理_スケジュール画面
                 If mプランの確定方法 = en.プランの確定方法.プランから実績を再作成 OrElse
                    mプランの確定方法 = en.プランの確定方法.内容が異なるもののみ更新 Then
 
-                    For Each w訪問看護_医療保険月間データ In New SelectUpdate(c医療_月間DB_データ.get__TBL名(プランまたは実績.実績),
+                    For Each w訪問看護_医療保険月間データ In New SelectUpdate(c医療_月間DB_データ._TBL名(プランまたは実績.実績),
                                                                              String.Format("[FK_メイン] = '{0}'",
                                                                              mainData.PK_XXメイン), adoObj)
                         w訪問看護_医療保険月間データ.Delete()
@@ -268,7 +268,7 @@ Partial Public Class c予定管理_スケジュール画面
                     is医療データあり = (0 < w医療スケジュールのみの月間_実績リスト.Count)
                 End If
                 If Not (is医療データあり) Then
-                    For Each w訪問看護_医療保険月間データ In New SelectUpdate(c医療_月間DB_データ.get__TBL名(プランまたは実績.実績),
+                    For Each w訪問看護_医療保険月間データ In New SelectUpdate(c医療_月間DB_データ._TBL名(プランまたは実績.実績),
                                                                              String.Format("[FK_メイン] = '{0}'",
                                                                              m請求計算情報_医療.DB月単位情報_実績.FK_メイン), adoObj)
                         w訪問看護_医療保険月間データ.Delete()

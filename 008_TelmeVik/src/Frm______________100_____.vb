@@ -547,7 +547,7 @@ Partial Public Class c画面_請求_医療保険請求
             If Nothing IsNot moto Then
                 If 1 < mOldYomiIndex Then
                     ' Only users whose reading index plus one equals the chosen index are shown.
-                    If mOldYomiIndex <> fc.get__よみインデックス(moto.氏名_フリガナ) + 1 Then
+                    If mOldYomiIndex <> fc._よみインデックス(moto.氏名_フリガナ) + 1 Then
                         Continue For
                     End If
                 End If

@@ -102,7 +102,7 @@ Public Class c利用者_被保画面
         Me.クライアントForm.ComboBox1.SelectedIndex = 0
 
         ' Editing stays disabled until a client is selected.
-        Me.InvokeEnabledControls(Me.mData.ItemList, Me.mFirstCare_共通情報.Selected利用者Key <> "")
+        Me.InvokeEnabledControls(Me.mData.ItemList, mFirstCare_共通情報.Selected利用者Key <> "")
 
 
         Me.InvokeMakeList("[FK_利用者] = '{0}'", mFirstCare_共通情報.Selected利用者Key, "", "", "", "[表示_有効期間_開始] Desc, [表示_有効期間_終了] Desc")
@@ -115,16 +115,16 @@ Public Class c利用者_被保画面
         End If
         '-----------------------------------------------------------------------------------------------
         Me.初期状態_コントロール全有効化(False)
-        Me.SetForm新規ボタン(Me.mFirstCare_共通情報.Selected利用者Key <> "")
+        Me.SetForm新規ボタン(mFirstCare_共通情報.Selected利用者Key <> "")
         '-----------------------------------------------------------------------------------------------
         Me.クライアントForm.lst被保険者証.Parent.Enabled = (0 < Me.クライアントForm.lst被保険者証.List.Count)
 
-        Me.bcShow利用者パネル(Me.mFirstCare_共通情報.Selected利用者Key)
+        Me.bcShow利用者パネル(mFirstCare_共通情報.Selected利用者Key)
 
         Me.Notifyカテゴリ別共通リスト_Refresh()
 
         ' New entries and the duplicate checks use this key as the owning client.
-        mData.FK_利用者 = Me.mFirstCare_共通情報.Selected利用者Key
+        mData.FK_利用者 = mFirstCare_共通情報.Selected利用者Key
 
         Dim s As String
 
@@ -1815,7 +1815,7 @@ Public Class c利用者_被保画面
             If "" = mData.被保険者番号 Then
                 Dim oCs As cCashRiyosya
 
-                oCs = mCashManager.Get利用者情報(Me.mFirstCare_共通情報.Selected利用者Key)
+                oCs = mCashManager.Get利用者情報(mFirstCare_共通情報.Selected利用者Key)
 
                 If "" <> oCs.PK_Key Then
                     .zip住所.TextBox1.Text = oCs.yubinNo

@@ -107,7 +107,7 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
                     ' Only the first item cell sets its width; the remaining item cells are
                     ' copied from it. The space right of .left is split evenly, so 1000
                     ' printable and left 560 give 440 / 4 = 110 per item.
-                    .width = CInt((Me.m印刷処理.PrintableSize.Width - .left) / Me.f_get加減算_項目List(Me.f_get選択中_サービス種類).Length)
+                    .width = CInt((m印刷処理.PrintableSize.Width - .left) / Me.f_get加減算_項目List(Me.f_get選択中_サービス種類).Length)
                 End If
             End With
         Next
@@ -185,7 +185,7 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
                 If w1Count = 0 Then
                     ' Uses the same split as the body rows so that footer totals line up under
                     ' their item columns.
-                    .width = CInt((Me.m印刷処理.PrintableSize.Width - .left) / Me.f_get加減算_項目List(Me.f_get選択中_サービス種類).Length)
+                    .width = CInt((m印刷処理.PrintableSize.Width - .left) / Me.f_get加減算_項目List(Me.f_get選択中_サービス種類).Length)
                 End If
             End With
         Next
@@ -250,7 +250,7 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
                 s_printBody月別表示利用者毎(idx + 1, 印刷CellTop, PrintDataList, PrintWidth, i一覧データ_リスト(idx))
                 ' The page is queued only once its 30th row is in, so a partly filled last
                 ' page is queued after the loop.
-                Me.m印刷処理.PrintDataListOfList.Add(PrintDataList)
+                m印刷処理.PrintDataListOfList.Add(PrintDataList)
                 PageCount = 0
             Else
                 s_printBody月別表示利用者毎(idx + 1, 印刷CellTop, PrintDataList, PrintWidth, i一覧データ_リスト(idx))
@@ -263,7 +263,7 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
         If pageNo > 0 Then
             Me.PrintFooter月別表示利用者毎(印刷CellTop, PrintDataList, PrintWidth, i一覧データ_リスト.Count)
             ' The last page is queued together with its footer.
-            Me.m印刷処理.PrintDataListOfList.Add(PrintDataList)
+            m印刷処理.PrintDataListOfList.Add(PrintDataList)
         End If
     End Sub
 
@@ -331,7 +331,7 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
                     .Text1 = fc.s文字関係.To文字列_半角文字数桁固定(件数2(w1Count), 3, False) & " 件"
                 End If
                 If w1Count = 0 Then
-                    .width = CInt((Me.m印刷処理.PrintableSize.Width - .left) / Me.f_get加減算_項目List(Me.f_get選択中_サービス種類).Length)
+                    .width = CInt((m印刷処理.PrintableSize.Width - .left) / Me.f_get加減算_項目List(Me.f_get選択中_サービス種類).Length)
                 End If
             End With
         Next
@@ -410,7 +410,7 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
                 If a加算毎件数(w1Count) <> 0 Then .Text1 = "計 " & a加算毎件数(w1Count) & " 件"
                 .TextAlignH = en.印刷セル_テキスト印刷位置.センター
                 If w1Count = 0 Then
-                    .width = CInt((Me.m印刷処理.PrintableSize.Width - .left) / Me.f_get加減算_項目List(Me.f_get選択中_サービス種類).Length)
+                    .width = CInt((m印刷処理.PrintableSize.Width - .left) / Me.f_get加減算_項目List(Me.f_get選択中_サービス種類).Length)
                 End If
             End With
         Next

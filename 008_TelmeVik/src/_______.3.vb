@@ -560,7 +560,7 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
         '=============================================================================================================
       End If
 
-      Me.mCashManager.Update管理情報_実績事象(ado)
+      mCashManager.Update管理情報_実績事象(ado)
 
       ' The edit flags are cleared only after every step has succeeded, so they stay set for a
       ' retry if an exception ends the save early.
@@ -575,10 +575,10 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
 
       ' A failed save cancels the lock; a successful one unlocks and reloads the cache.
       If Not b保存成功 Then
-        Me.mLock.CancelLockDB(ado)
+        mLock.CancelLockDB(ado)
       Else
-        Me.mLock.UnLockDB(ado, "", Date.MinValue)
-        Me.mCashManager.ReloadCashData(False)
+        mLock.UnLockDB(ado, "", Date.MinValue)
+        mCashManager.ReloadCashData(False)
       End If
 
       If Not b保存成功 Then
@@ -587,7 +587,7 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
     End Try
 
     'キャッシュデータの整合性をチェック
-    Me.mCashManager.自動キャッシュ更新()
+    mCashManager.自動キャッシュ更新()
 
     SetForm保存ボタン(False)
     Me.IsUpdate = False

@@ -66,7 +66,7 @@ Public Class c登録_自社情報画面
                 c.Items.Add(New cComboData("", ""))
             Next
 
-            For Each tor As cCashJigyosyo In Me.mCashManager.mJigyosyoJoho_V2
+            For Each tor As cCashJigyosyo In mCashManager.mJigyosyoJoho_V2
 
 
                 If tor Is Nothing Then Continue For
@@ -116,9 +116,9 @@ Public Class c登録_自社情報画面
                 ' skipped.
                 If 43 = j2 OrElse 46 = j2 Then
                     '←この２つは、バッチ更新しない
-                ElseIf "" = Me.mCashManager.認証適用後のサービス種類別自社FK_事業所List(j2) Then
+                ElseIf "" = mCashManager.認証適用後のサービス種類別自社FK_事業所List(j2) Then
                 Else
-                    Dim c As cCashJigyosyo = Me.mCashManager.Get_サービス事業所情報_PK_Key(Me.mCashManager.認証適用後のサービス種類別自社FK_事業所List(j2))
+                    Dim c As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.認証適用後のサービス種類別自社FK_事業所List(j2))
                     sFukusu.Add(c.GetKobetuMeisyo(j2), True, "", ",", "")
                 End If
             Next
@@ -189,7 +189,7 @@ Public Class c登録_自社情報画面
         Me.InvokeMakeList()
         With Me.クライアントForm
             .住所.Visible = fc.Is居住モード()
-            .grp口座振替情報.Parent.Visible = Me.PropIni.IsDebug_口座振替
+            .grp口座振替情報.Parent.Visible = PropIni.IsDebug_口座振替
             .chk自動引落しを行う.Parent.Enabled = Is自動引落し認証()
 
             Dim c() As Control = {.住所, .grp口座振替情報.Parent}
@@ -219,7 +219,7 @@ Public Class c登録_自社情報画面
         With Me.mData
             ' These checks apply only when the debug flag is set and auto-debit is switched on.
             ' Otherwise any entry passes.
-            If Me.PropIni.IsDebug_口座振替 AndAlso .自動引落しを行う Then
+            If PropIni.IsDebug_口座振替 AndAlso .自動引落しを行う Then
                 If .集金代行会社 = "" Then
                     PropMsg.Show("6202", MsgBoxStyle.OkOnly, "集金代行会社")
                     ' Holding Shift while confirming the message lets the save continue with no
@@ -356,13 +356,13 @@ Public Class c登録_自社情報画面
         ' count.
         Dim eDay As String = fc.d日付関係.西暦YMD(syuryoBi) + " 23:59:59"
         ' A type with no assigned office yields 0 without touching the database.
-        If "" = Me.mCashManager.認証適用後のサービス種類別自社FK_事業所List(syurui) Then Return 0
+        If "" = mCashManager.認証適用後のサービス種類別自社FK_事業所List(syurui) Then Return 0
         ' Records under either the type itself or its counterpart from Get居宅To予防_サービス種類 are
         ' counted together.
         Dim from二重 As Integer = c請求_基本.Get居宅To予防_サービス種類(syurui)
 
         findStr = String.Format("(SubString([対象_サービス種類], 1, 2) = '{0}' Or SubString([対象_サービス種類], 1, 2) = '{1}') And ([サービス開始日時] Between '{2}' And '{3}') And [FK_サービス事業所] = '{4}'", _
-                                syurui, from二重, fc.d日付関係.西暦YMD(kaisiBi), eDay, Me.mCashManager.認証適用後のサービス種類別自社FK_事業所List(syurui))
+                                syurui, from二重, fc.d日付関係.西暦YMD(kaisiBi), eDay, mCashManager.認証適用後のサービス種類別自社FK_事業所List(syurui))
 
         With fc.AdoObj_Seq
             .GetRs_SelectAll("T_実績管理_居宅_月間", findStr, "")

@@ -77,7 +77,7 @@ Public Class c計画書_照会内容
       ' Single quotes in the client key are doubled so they stay inside the quoted filter
       ' value. Plans are sorted newest plan number first.
       Me.関連計画書1データリスト = cデータ_基本.MakeList(Of cデータ_計画書_計画書1)("T_サービス計画_居宅_計画書1", _
-                   String.Format("[FK_利用者] = '{0}'", Replace(Me.mFirstCare_共通情報.Selected利用者Key, "'", "''")), "[計画書番号] desc", "")
+                   String.Format("[FK_利用者] = '{0}'", Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''")), "[計画書番号] desc", "")
       MyBase.クライアントForm_Myプログラム開始()
    End Sub
 
@@ -227,7 +227,7 @@ Public Class c計画書_照会内容
          End If
       Next
       With Me.クライアントForm
-         If Me.mAdo.isNullDate(d作成日) = False Then
+         If mAdo.isNullDate(d作成日) = False Then
             .lbl計画書1作成日.Text = fc.d日付関係.和暦YMD(d作成日, False)
          End If
          .My照会内容パネル1.行Data2Screen(mData.詳細行データ, False)
@@ -319,7 +319,7 @@ Public Class c計画書_照会内容
             ' Meetings whose plan is not in the client's plan list are left out of the combo.
             If a計画書番号 = 0 Then Continue For
 
-            If Me.mAdo.isNullDate(aKaigiData.開催日) Then
+            If mAdo.isNullDate(aKaigiData.開催日) Then
                strD = "平成  年  月  日"
             Else
                strD = fc.d日付関係.和暦YMD(aKaigiData.開催日, False)
@@ -343,8 +343,8 @@ Public Class c計画書_照会内容
             ' The "0#" format pads to two digits. Plan 3, meeting 2 from 10:00 to 11:30 reads
             ' "No03 - 02 <date> 10:00～11:30", and the item's value is the meeting count.
             .Items.Add(New cComboData(
-                           head & Format(Me.mAdo.Null2Int(a計画書番号), "0#") &
-                           " - " & Format(Me.mAdo.Null2Int(aKaigiData.回数), "0#") & " " & strD & " " & Format(aKaigiData.開始時間, "HH:mm") &
+                           head & Format(mAdo.Null2Int(a計画書番号), "0#") &
+                           " - " & Format(mAdo.Null2Int(aKaigiData.回数), "0#") & " " & strD & " " & Format(aKaigiData.開始時間, "HH:mm") &
                            "～" & Format(aKaigiData.終了時間, "HH:mm"), aKaigiData.回数))
          Next
 
@@ -376,7 +376,7 @@ Public Class c計画書_照会内容
    End Sub
 
    Public Overrides Sub Click_新規ボタン(sender As Object, e As System.EventArgs)
-      If Me.mFirstCare_共通情報.Selected利用者Key <> "" Then
+      If mFirstCare_共通情報.Selected利用者Key <> "" Then
          ' A new record needs at least one plan (1) for the selected client. When no client is
          ' selected, the check is skipped.
          If Me.関連計画書1データリスト.Length = 0 Then
@@ -395,7 +395,7 @@ Public Class c計画書_照会内容
       ' This is a warning only. The new record can still be created without a meeting.
       If Me.mKaigiList.Length = 0 Then
          MsgBox("計画書 No" &
-                Format(Me.mAdo.Null2Int(Me.mData.新規_データ_計画書_計画書1.計画書番号), "0#") &
+                Format(mAdo.Null2Int(Me.mData.新規_データ_計画書_計画書1.計画書番号), "0#") &
                 "：" &
                 fc.d日付関係.和暦YMD(Me.mData.新規_データ_計画書_計画書1.計画基準日, False) &
                 vbNewLine & "に対して作成された「担当者会議」がありません。")

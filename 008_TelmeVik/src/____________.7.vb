@@ -48,7 +48,7 @@ Partial Public Class c画面_請求_医療保険請求
             '-------------------------------------------------------------------------------
             '　国保と社保との切分．
             '-------------------------------------------------------------------------------
-            Me.m印刷処理.PrintDataListOfList = New List(Of List(Of c印刷_Cell))
+            m印刷処理.PrintDataListOfList = New List(Of List(Of c印刷_Cell))
             Me.pageカウント = 0
             Me.list印刷_様式第四_H26 = New List(Of 印刷_様式第四_H26_ページ数管理)
 

@@ -138,7 +138,7 @@ Partial Public Class c画面_請求_医療保険請求
                                     Dim is_予定FK_検索_and As String = _
                                         i月単位情報.FK_利用者 & "_" & fc.d日付関係.西暦YM_Int(is_同週)
                                     Dim cs_TBL名_請求_月単位情報 As String = c医療_請求_月単位情報.get__TBL名(en.プランまたは実績.プラン)
-                                    Dim cs_TBL名_請求_月ごとデータ As String = c医療_月間DB_データ.get__TBL名(en.プランまたは実績.プラン)
+                                    Dim cs_TBL名_請求_月ごとデータ As String = c医療_月間DB_データ._TBL名(en.プランまたは実績.プラン)
                                     Dim s As String
                                     ' The query reads previous-month plan rows from the week's
                                     ' first day to that month's end. It only uses rows whose

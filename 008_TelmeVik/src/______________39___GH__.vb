@@ -372,7 +372,7 @@ Public Class c吹き出し_月間_39_予防GH短期
             ' The flag is still True here, so this call only records the provider defaults and
             ' does not touch the checkbox.
             If sk1.FK_事業所 <> "" Then
-                クライアントForm_事業所選択後のデフォルト値を設定(Me.mCashManager.Get_サービス事業所情報_PK_Key(sk1.FK_事業所))
+                クライアントForm_事業所選択後のデフォルト値を設定(mCashManager.Get_サービス事業所情報_PK_Key(sk1.FK_事業所))
             End If
             ' Checked only when the saved value starts with "2", as in "2.あり". Any other first
             ' character leaves it unchecked.

@@ -27,9 +27,9 @@ Public Class c提供サービス計画書_訪問看護計画書
 
         ' The print class is created here, when a print command is used, and takes a snapshot of
         ' the list and the selected keys at that moment.
-        m印刷処理クラス = New c提供サービス計画書_印刷_訪問看護_指示書以降_計画書(Me.クライアントForm, Me.mFirstCare_共通情報.Selected利用者Key, _
+        m印刷処理クラス = New c提供サービス計画書_印刷_訪問看護_指示書以降_計画書(Me.クライアントForm, mFirstCare_共通情報.Selected利用者Key, _
                                                                                         Me.mKihonList, Me.mSelIndex, Me.mData, Me.mData.計画書番号Renew, "訪問看護計画書", _
-                                                                            Me.mShizisyoList, MyList.ToArray(), Me.mTelriviaModule.m提供計画書_計画書SelectedKey)
+                                                                            Me.mShizisyoList, MyList.ToArray(), mTelriviaModule.m提供計画書_計画書SelectedKey)
     End Sub
 
     Protected Overrides ReadOnly Property 印刷処理クラス() As I印刷_計画書系_基本
@@ -137,7 +137,7 @@ Public Class c提供サービス計画書_訪問看護計画書
         ' record's own flag.
         mIsH26年度版様式で作成 = True
         '前の画面の選択されていた計画書の開始
-        Me.mSelIndex = Me.mBrivariaModule.m提供計画書_計画書SelectedIndex
+        Me.mSelIndex = mBrivariaModule.m提供計画書_計画書SelectedIndex
 
         MyBase.m無視するコントロール = New Control(0) {}
         MyBase.m無視するコントロール(0) = Me.画面_提供_Pagebuttons
@@ -154,7 +154,7 @@ Public Class c提供サービス計画書_訪問看護計画書
         Me.bcInitCombo(Me.クライアントForm.cmb対象年月)
 
         'メニューセット
-        Me.mBrivariaModule.SetContextMenu(DB_TBL_NAME, list, "")
+        mBrivariaModule.SetContextMenu(DB_TBL_NAME, list, "")
 
         Me.mData = New cデータ_提供サービス計画書_訪問看護計画書(list, DB_TBL_NAME)
 
@@ -248,7 +248,7 @@ Public Class c提供サービス計画書_訪問看護計画書
             .Items.Clear()
             ' The blank first entry lets a plan have no manager.
             .Items.Add(New cComboData("", ""))
-            For Each dtLogin As cデータ_ログイン In Me.mCashManager.mSyokuinJoho
+            For Each dtLogin As cデータ_ログイン In mCashManager.mSyokuinJoho
                 If dtLogin Is Nothing Then Continue For
                 ' Only valid staff flagged for manager duty are offered.
                 If dtLogin.IsYuko = False Then Continue For
@@ -329,7 +329,7 @@ Public Class c提供サービス計画書_訪問看護計画書
         ' Single quotes in the user key are doubled so the key stays inside the SQL string
         ' literal.
         Dim whereStr As String = _
-            String.Format("[FK_利用者] = '{0}'", Replace(Me.mFirstCare_共通情報.Selected利用者Key, "'", "''"))
+            String.Format("[FK_利用者] = '{0}'", Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''"))
         ' The filter value goes through ToInt, so only a number reaches the SQL text.
         If findStr IsNot Nothing AndAlso "" <> findStr Then _
             whereStr += String.Format("and [対象年月_計画書] = '{0}'", ToInt(findStr, False))
@@ -523,14 +523,14 @@ Public Class c提供サービス計画書_訪問看護計画書
         MyBase.クライアントForm_DataListSelected(sender, e)
 
         '２画面目にて開いた計画書 保存
-        Me.mBrivariaModule.m提供計画書_計画書SelectedIndex = Me.mSelIndex
+        mBrivariaModule.m提供計画書_計画書SelectedIndex = Me.mSelIndex
 
         If Me.画面_DataSelectList.SelectedItem IsNot Nothing Then
             '２画面目にて開く計画書 保存
-            Me.mTelriviaModule.m提供計画書_計画書SelectedKey = DirectCast(Me.画面_DataSelectList.SelectedItem, cComboData).内部キー
+            mTelriviaModule.m提供計画書_計画書SelectedKey = DirectCast(Me.画面_DataSelectList.SelectedItem, cComboData).内部キー
 
             '計画書削除用キー
-            Me.mTelriviaModule.m提供計画書_削除用SelectedKey = Me.mTelriviaModule.m提供計画書_計画書SelectedKey
+            mTelriviaModule.m提供計画書_削除用SelectedKey = mTelriviaModule.m提供計画書_計画書SelectedKey
         End If
         ' After a normal selection the screen starts unmodified. An old-format conversion leaves
         ' IsUpdate set.

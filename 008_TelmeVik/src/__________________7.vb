@@ -80,7 +80,7 @@ Public Class c包括的自立支援プログラム_ケアチェック表7
     Dim PV As New c印刷プレビュー(en.印刷_方向.たて, "包括的自立支援プログラム")
     ' A new page list is made on each call, so the range passed to Show counts only pages added
     ' after this point.
-    Me.m印刷処理.PrintDataListOfList = New List(Of List(Of c印刷_Cell))
+    m印刷処理.PrintDataListOfList = New List(Of List(Of c印刷_Cell))
 
     Dim KiyhonKey As String
     Dim RetBool As Boolean
@@ -92,7 +92,7 @@ Public Class c包括的自立支援プログラム_ケアチェック表7
     在宅の検討.LoadData(c包括的自立支援プログラム_在宅の検討.DB_TBL_NAME, KiyhonKey, "")
     mData.PrintKeikakusyo(m印刷処理.PrintableSize.Width, 在宅の検討)
     ' Shows pages 0 to Count-1; three collected page lists give pages 0 to 2.
-    PV.Show(0, Me.m印刷処理.PrintDataListOfList.Count - 1)
+    PV.Show(0, m印刷処理.PrintDataListOfList.Count - 1)
 
     Return RetBool
   End Function

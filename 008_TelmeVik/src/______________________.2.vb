@@ -149,9 +149,9 @@ Public Class c実績管理_自社支援_推移グラフ
             '初回表示
             MyBase.初期状態_コントロール全有効化(True, New Control() {.btn利用者別推移, .btn事業者別推移, .btn自社実績推移})
 
-            .btn利用者別推移.Enabled = Me.PropRes.IsUser推移グラフ_利用者別
+            .btn利用者別推移.Enabled = PropRes.IsUser推移グラフ_利用者別
 
-            .btn事業者別推移.Enabled = Me.PropRes.IsUser推移グラフ_事業者別
+            .btn事業者別推移.Enabled = PropRes.IsUser推移グラフ_事業者別
 
             'カテゴリ共通リストを設定する。
             Notifyカテゴリ別共通リスト_Refresh()
@@ -319,7 +319,7 @@ Public Class c実績管理_自社支援_推移グラフ
             Dim xStartYM As Date = DateSerial(fc.d日付関係.西暦Y_Int(mSelectedYM), fc.d日付関係.西暦M_Int(mSelectedYM) - 11, 1)
 
             '結果取得SQL
-            S1 = String.Format("(Select Sum(訪通_当月単位数) From [{0}] {1} [FK_利用者] = M.FK_利用者 And [年月] = M.[実績_対象年月] And SubString([サービス種類コード], 1, 2) <> '31' And SubString([サービス種類コード], 1, 2) <> '34')" & " As [当月単位数]", DB_TBL_NAME, Me.mAdo.AdoMakeSqlWhere("", False))
+            S1 = String.Format("(Select Sum(訪通_当月単位数) From [{0}] {1} [FK_利用者] = M.FK_利用者 And [年月] = M.[実績_対象年月] And SubString([サービス種類コード], 1, 2) <> '31' And SubString([サービス種類コード], 1, 2) <> '34')" & " As [当月単位数]", DB_TBL_NAME, mAdo.AdoMakeSqlWhere("", False))
             ' S2 counts the non-deleted schedule rows of each record. The main query keeps
             ' only 確定 records from the start month through the selected month, and it joins
             ' both subqueries to every row.
@@ -328,7 +328,7 @@ Public Class c実績管理_自社支援_推移グラフ
             'ケアマネ別にまとめる
             mSQLstr = String.Format("Select *,{4}{5} From [{0}] M {1} [実績_対象年月] between '{2}' And '{3}' And [実績_状態] = '確定' Order By [FK_利用者]" _
                                     , "T_実績管理_月単位情報" _
-                                    , Me.mAdo.AdoMakeSqlWhere("", False) _
+                                    , mAdo.AdoMakeSqlWhere("", False) _
                                     , fc.d日付関係.西暦YM_Int(xStartYM) _
                                     , fc.d日付関係.西暦YM_Int(mSelectedYM) _
                                     , S1 _
@@ -387,9 +387,9 @@ Public Class c実績管理_自社支援_推移グラフ
                 Do While .EOF = False
 
                     'スケジュール件数
-                    Dim xCnt As Integer = Me.mAdo.Null2Int(.GetInt("実績スケジュール件数"))
+                    Dim xCnt As Integer = mAdo.Null2Int(.GetInt("実績スケジュール件数"))
                     '詳細集計の場合、スケジュールのないものは無効とする
-                    Dim mTanisu As Integer = Me.mAdo.Null2Int(.GetInt("当月単位数"))
+                    Dim mTanisu As Integer = mAdo.Null2Int(.GetInt("当月単位数"))
                     ' A record is skipped when it has no units or no schedule rows, so only
                     ' months with both are counted.
                     If mTanisu <= 0 OrElse xCnt <= 0 Then GoTo NextRecord '単位０はパス
@@ -706,7 +706,7 @@ NextRecord:
         Dim xJigyou As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(PK_Key)
 
         With クライアントForm
-            Me.m利用者パネル情報.Set利用者パネル情報_事業所情報(xJigyou, .lbl名称ふりがな, .lbl名称, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing)
+            m利用者パネル情報.Set利用者パネル情報_事業所情報(xJigyou, .lbl名称ふりがな, .lbl名称, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing)
         End With
 
     End Sub

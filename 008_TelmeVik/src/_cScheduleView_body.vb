@@ -48,9 +48,9 @@ Partial Public Class c予定管理_スケジュール画面
             Finally
                 ' ロック解除
                 If rtn Then
-                    Me.mLock.UnLockDB(ado, "", Nothing)
+                    mLock.UnLockDB(ado, "", Nothing)
                 Else
-                    Me.mLock.CancelLockDB(ado)
+                    mLock.CancelLockDB(ado)
                     PropLog.ExceptionLog("create試算()")
                 End If
                 ' mAdoObj is cleared so later saves do not reuse this locked connection.
@@ -501,7 +501,7 @@ Partial Public Class c予定管理_スケジュール画面
 #Region "*** 医療系処理 ***"
     Private Sub ロック中のDB更新処理_実績からプランExtractedFor医療スケジュール(ByVal adoObj As cAdo, ByVal list表示中の医療スケジュール As List(Of c月間DB_データ))
         With adoObj
-            For Each 週間dat As cAdo In New SelectUpdate(c医療_月間DB_データ.get__TBL名(en.プランまたは実績.プラン), String.Format("[FK_メイン] = '{0}'", Replace(m請求計算情報_医療.DB月単位情報_予定.FK_メイン, "'", "''")), adoObj)
+            For Each 週間dat As cAdo In New SelectUpdate(c医療_月間DB_データ._TBL名(en.プランまたは実績.プラン), String.Format("[FK_メイン] = '{0}'", Replace(m請求計算情報_医療.DB月単位情報_予定.FK_メイン, "'", "''")), adoObj)
                 '削除
                 週間dat.Delete()
                 週間dat.Update()
@@ -534,7 +534,7 @@ Partial Public Class c予定管理_スケジュール画面
                 予定dat.更新キー = System.Guid.NewGuid.ToString
                 tmpリスト.Add(予定dat)
             Next
-            For Each 週間dat As cAdo In New SelectAppend(c医療_月間DB_データ.get__TBL名(en.プランまたは実績.プラン), adoObj)
+            For Each 週間dat As cAdo In New SelectAppend(c医療_月間DB_データ._TBL名(en.プランまたは実績.プラン), adoObj)
                 Call c医療_月間DB_データ.WriteDB_介護スケジュールリストから保存(週間dat, en.プランまたは実績.プラン, m請求計算情報_医療.DB月単位情報_予定.FK_メイン, tmpリスト)
             Next
         End With

@@ -145,10 +145,10 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
                 Print利用者別(Me.mPageNo, PrintWidth, Me.クライアントForm.date対象年月日._My日付, Me.m利用者日付別_画面表示用List)
             Case 2
                 Print月別表示日付毎(Me.mPageNo, PrintWidth, _
-                                    d日付関係.和暦YM(Me.mFirstCare_共通情報.Selected付帯サービス_基準年月日, False), mFirstCare_共通情報.Selected利用者Key, Me.m月別表示_日付毎用List)
+                                    d日付関係.和暦YM(mFirstCare_共通情報.Selected付帯サービス_基準年月日, False), mFirstCare_共通情報.Selected利用者Key, Me.m月別表示_日付毎用List)
             Case 3
                 Print月別表示利用者毎(Me.mPageNo, PrintWidth, _
-                                      d日付関係.和暦YM(Me.mFirstCare_共通情報.Selected付帯サービス_基準年月日, False), mFirstCare_共通情報.Selected利用者Key, Me.m月別表示_利用者毎_表示用List)
+                                      d日付関係.和暦YM(mFirstCare_共通情報.Selected付帯サービス_基準年月日, False), mFirstCare_共通情報.Selected利用者Key, Me.m月別表示_利用者毎_表示用List)
         End Select
 
         printPreview.Show(0, m印刷処理.PrintDataListOfList.Count - 1)

@@ -254,7 +254,7 @@ Public Class cCSV_実績データ
 
             ' The medical count and select use the table named by c医療_月間DB_データ. selectCntSqlStr is
             ' empty, so the trailing placeholder adds nothing.
-            SqlText = String.Format(sc, c医療_月間DB_データ.get__TBL名(en.プランまたは実績.実績), mAdo.AdoMakeSqlWhere("", False), SqlText, selectCntSqlStr)
+            SqlText = String.Format(sc, c医療_月間DB_データ._TBL名(en.プランまたは実績.実績), mAdo.AdoMakeSqlWhere("", False), SqlText, selectCntSqlStr)
             SqlStr = String.Format(" From [{0}] {1} {2}",
                                    "T_実績管理_居宅_月間",
                                    mAdo.AdoMakeSqlWhere("", False),

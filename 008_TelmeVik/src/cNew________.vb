@@ -124,10 +124,10 @@ Public Class cNew印刷_利用者一覧
                 ' 0 to 2 month boundaries after the print date. For example, printed 5/20 with an
                 ' end of 7/10 gives 2; an end of 8/1 gives 3, which stays -1.
                 cls利用者一覧データ.int期限切れ月数 = -1
-                If Not IsNullDate(clH.get_syuryoBi(False)) Then
-                    If 0 <= DateDiff("m", iCls一覧_絞り込み条件.date印刷日付, clH.get_syuryoBi(False)) _
-                        AndAlso 3 > DateDiff("m", iCls一覧_絞り込み条件.date印刷日付, clH.get_syuryoBi(False)) Then
-                        cls利用者一覧データ.int期限切れ月数 = DateDiff("m", iCls一覧_絞り込み条件.date印刷日付, clH.get_syuryoBi(False))
+                If Not IsNullDate(clH.syuryoBi(False)) Then
+                    If 0 <= DateDiff("m", iCls一覧_絞り込み条件.date印刷日付, clH.syuryoBi(False)) _
+                        AndAlso 3 > DateDiff("m", iCls一覧_絞り込み条件.date印刷日付, clH.syuryoBi(False)) Then
+                        cls利用者一覧データ.int期限切れ月数 = DateDiff("m", iCls一覧_絞り込み条件.date印刷日付, clH.syuryoBi(False))
                         '-----------------------------
                     End If
                 End If
@@ -334,7 +334,7 @@ Public Class cNew印刷_利用者一覧
                     s(11) = strお祝い年齢
                     s(12) = iData利用者.cl被保険者証.Yokaigodo
                     ' The month count is appended only when it is 0 or more.
-                    s(13) = fc.d日付関係.__和暦YMD_MyDate内部用(iData利用者.cl被保険者証.get_syuryoBi(False), "") & " " & IIf(0 <= iData利用者.int期限切れ月数, iData利用者.int期限切れ月数, "")
+                    s(13) = fc.d日付関係.__和暦YMD_MyDate内部用(iData利用者.cl被保険者証.syuryoBi(False), "") & " " & IIf(0 <= iData利用者.int期限切れ月数, iData利用者.int期限切れ月数, "")
                     s(14) = fc.s文字関係.Mid_半角文字数指定(clt職員.氏名, 11, False)
                     s(15) = str第n段階
                     .list印刷データ_値 = New List(Of String)(s)

@@ -2760,7 +2760,7 @@ Public Class c週間DB_データ
                 Dim wObj As cデータ_登録_保険外サービス = mCashManager.Get保険外サービス情報(Me.対象_99_保険外コード)
                 Return wObj.通所日付別で表示対象とする
             Else
-                Return c請求_基本.get_Is通所系OrNot(Me.Intサービス種類)
+                Return c請求_基本.Is通所系OrNot(Me.Intサービス種類)
 
             End If
         End Get

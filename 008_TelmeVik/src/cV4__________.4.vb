@@ -1091,7 +1091,7 @@ Public Class cV4_請求_売掛入金管理
                     Continue For
                 End If
                 Dim cRiyo As cCashRiyosya = mCashManager.Get利用者情報(cli.売掛入金管理_データ.FK_利用者)
-                Dim p As String = cRiyo.get__p支払い方法(d日付関係.西暦YM_Int(m対象年月1日))
+                Dim p As String = cRiyo._p支払い方法(d日付関係.西暦YM_Int(m対象年月1日))
                 If p <> cV4_データ_売掛入金.en支払い方法.口座自動引落.ToString Then
                     is支払い方法が自動引落し以外なので除外.Add(cli.売掛入金管理_データ)
                     Continue For
@@ -1201,7 +1201,7 @@ Public Class cV4_請求_売掛入金管理
             Dim max返事 As Integer = 9
             Dim iMax As Integer
             For iMax = 0 To Math.Min(is支払い方法が自動引落し以外なので除外.Count - 1, max返事)
-                Dim s支払い方法 As String = mCashManager.Get利用者情報(is支払い方法が自動引落し以外なので除外(iMax).FK_利用者).get__p支払い方法(d日付関係.西暦YM_Int(m対象年月1日))
+                Dim s支払い方法 As String = mCashManager.Get利用者情報(is支払い方法が自動引落し以外なので除外(iMax).FK_利用者)._p支払い方法(d日付関係.西暦YM_Int(m対象年月1日))
                 msgIs支払い方法が自動引落し以外なので除外 &= vbCr & (iMax + 1) & "." & is支払い方法が自動引落し以外なので除外(iMax).氏名 & " さま・・・「" & s支払い方法 & "」"
             Next
             If iMax < is支払い方法が自動引落し以外なので除外.Count Then

@@ -909,7 +909,7 @@ Public Class cV4_日常業務_苦情処理
 
     Public Overrides Sub カテゴリ別共通リスト_Click(ByVal PK_Riyosya As String)
 
-        Dim ryosya As cCashRiyosya = Me.mCashManager.Get利用者情報(PK_Riyosya)
+        Dim ryosya As cCashRiyosya = mCashManager.Get利用者情報(PK_Riyosya)
 
         ' An unknown client comes back with an empty PK_Key, and nothing is changed then.
         If "" = ryosya.PK_Key Then Exit Sub

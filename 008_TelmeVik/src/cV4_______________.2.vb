@@ -159,7 +159,7 @@ Public Class cV4_日常業務_バイタル_一覧設定
 #End Region
 #Region "private Sub make建物区分()"
     Private Sub makeCmb建物区分()
-        cデータ_NewType_登録_部屋情報.Make建物区分Combo(Me.mCashManager.mRoom, Me.クライアントForm.cmb建物区分)
+        cデータ_NewType_登録_部屋情報.Make建物区分Combo(mCashManager.mRoom, Me.クライアントForm.cmb建物区分)
         Me.クライアントForm.cmb建物区分.SelectedIndex = 0
     End Sub
 #End Region
@@ -315,19 +315,19 @@ Public Class cV4_日常業務_バイタル_一覧設定
 
             ' The dialog is filled through shared members of dバイタル_一覧設定 and read back from them
             ' after it closes. That is why these members are set before ShowDialog.
-            dバイタル_一覧設定.脈拍_基準_上限値 = Me.mCashManager.m初期値情報.バイタル_初期値_脈拍_適正上限値
-            dバイタル_一覧設定.脈拍_基準_下限値 = Me.mCashManager.m初期値情報.バイタル_初期値_脈拍_適正下限値
-            dバイタル_一覧設定.呼吸_基準_上限値 = Me.mCashManager.m初期値情報.バイタル_初期値_呼吸_適正上限値
-            dバイタル_一覧設定.呼吸_基準_下限値 = Me.mCashManager.m初期値情報.バイタル_初期値_呼吸_適正下限値
-            dバイタル_一覧設定.血圧_基準_上限値 = Me.mCashManager.m初期値情報.バイタル_初期値_血圧_適正上限値
-            dバイタル_一覧設定.血圧_基準_下限値 = Me.mCashManager.m初期値情報.バイタル_初期値_血圧_適正下限値
-            dバイタル_一覧設定.体温_基準_上限値 = Me.mCashManager.m初期値情報.バイタル_初期値_体温_適正上限値
-            dバイタル_一覧設定.体温_基準_下限値 = Me.mCashManager.m初期値情報.バイタル_初期値_体温_適正下限値
-            dバイタル_一覧設定.酸素_基準_上限値 = Me.mCashManager.m初期値情報.バイタル_初期値_酸素_適正上限値
-            dバイタル_一覧設定.酸素_基準_下限値 = Me.mCashManager.m初期値情報.バイタル_初期値_酸素_適正下限値
+            dバイタル_一覧設定.脈拍_基準_上限値 = mCashManager.m初期値情報.バイタル_初期値_脈拍_適正上限値
+            dバイタル_一覧設定.脈拍_基準_下限値 = mCashManager.m初期値情報.バイタル_初期値_脈拍_適正下限値
+            dバイタル_一覧設定.呼吸_基準_上限値 = mCashManager.m初期値情報.バイタル_初期値_呼吸_適正上限値
+            dバイタル_一覧設定.呼吸_基準_下限値 = mCashManager.m初期値情報.バイタル_初期値_呼吸_適正下限値
+            dバイタル_一覧設定.血圧_基準_上限値 = mCashManager.m初期値情報.バイタル_初期値_血圧_適正上限値
+            dバイタル_一覧設定.血圧_基準_下限値 = mCashManager.m初期値情報.バイタル_初期値_血圧_適正下限値
+            dバイタル_一覧設定.体温_基準_上限値 = mCashManager.m初期値情報.バイタル_初期値_体温_適正上限値
+            dバイタル_一覧設定.体温_基準_下限値 = mCashManager.m初期値情報.バイタル_初期値_体温_適正下限値
+            dバイタル_一覧設定.酸素_基準_上限値 = mCashManager.m初期値情報.バイタル_初期値_酸素_適正上限値
+            dバイタル_一覧設定.酸素_基準_下限値 = mCashManager.m初期値情報.バイタル_初期値_酸素_適正下限値
 
-            dバイタル_一覧設定.血圧低_基準_上限値 = Me.mCashManager.m初期値情報.バイタル_初期値_血圧低_適正上限値
-            dバイタル_一覧設定.血圧低_基準_下限値 = Me.mCashManager.m初期値情報.バイタル_初期値_血圧低_適正下限値
+            dバイタル_一覧設定.血圧低_基準_上限値 = mCashManager.m初期値情報.バイタル_初期値_血圧低_適正上限値
+            dバイタル_一覧設定.血圧低_基準_下限値 = mCashManager.m初期値情報.バイタル_初期値_血圧低_適正下限値
 
             dバイタル_一覧設定.記録日時 = d
             dバイタル_一覧設定.利用者名 = .利用者キャッシュデータ.simei
@@ -874,76 +874,76 @@ Public Class cV4_日常業務_バイタル_一覧設定
 
             '#####################################################
             '  今回
-            If "" <> .日常業務_バイタル_脈拍 AndAlso (fc.ToInt(Me.mCashManager.m初期値情報.バイタル_初期値_脈拍_適正下限値) > fc.ToInt(.日常業務_バイタル_脈拍) OrElse _
-                fc.ToInt(.日常業務_バイタル_脈拍) > fc.ToInt(Me.mCashManager.m初期値情報.バイタル_初期値_脈拍_適正上限値)) Then
+            If "" <> .日常業務_バイタル_脈拍 AndAlso (fc.ToInt(mCashManager.m初期値情報.バイタル_初期値_脈拍_適正下限値) > fc.ToInt(.日常業務_バイタル_脈拍) OrElse _
+                fc.ToInt(.日常業務_バイタル_脈拍) > fc.ToInt(mCashManager.m初期値情報.バイタル_初期値_脈拍_適正上限値)) Then
                 基本色1 = 範囲外色
                 今回脈拍色1 = 範囲外色
             End If
-            If "" <> .日常業務_バイタル_呼吸 AndAlso (fc.ToInt(Me.mCashManager.m初期値情報.バイタル_初期値_呼吸_適正下限値) > fc.ToInt(.日常業務_バイタル_呼吸) OrElse _
-                fc.ToInt(.日常業務_バイタル_呼吸) > fc.ToInt(Me.mCashManager.m初期値情報.バイタル_初期値_呼吸_適正上限値)) Then
+            If "" <> .日常業務_バイタル_呼吸 AndAlso (fc.ToInt(mCashManager.m初期値情報.バイタル_初期値_呼吸_適正下限値) > fc.ToInt(.日常業務_バイタル_呼吸) OrElse _
+                fc.ToInt(.日常業務_バイタル_呼吸) > fc.ToInt(mCashManager.m初期値情報.バイタル_初期値_呼吸_適正上限値)) Then
                 基本色1 = 範囲外色
                 今回呼吸色1 = 範囲外色
             End If
-            If "" <> .日常業務_バイタル_血圧_高 AndAlso (fc.ToInt(Me.mCashManager.m初期値情報.バイタル_初期値_血圧_適正下限値) > fc.ToInt(.日常業務_バイタル_血圧_高) OrElse _
-                fc.ToInt(.日常業務_バイタル_血圧_高) > fc.ToInt(Me.mCashManager.m初期値情報.バイタル_初期値_血圧_適正上限値)) Then
+            If "" <> .日常業務_バイタル_血圧_高 AndAlso (fc.ToInt(mCashManager.m初期値情報.バイタル_初期値_血圧_適正下限値) > fc.ToInt(.日常業務_バイタル_血圧_高) OrElse _
+                fc.ToInt(.日常業務_バイタル_血圧_高) > fc.ToInt(mCashManager.m初期値情報.バイタル_初期値_血圧_適正上限値)) Then
                 基本色1 = 範囲外色
                 今回血圧_高色1 = 範囲外色
             End If
-            If "" <> .日常業務_バイタル_血圧_低 AndAlso (fc.ToInt(Me.mCashManager.m初期値情報.バイタル_初期値_血圧低_適正下限値) > fc.ToInt(.日常業務_バイタル_血圧_低) OrElse _
-                fc.ToInt(.日常業務_バイタル_血圧_低) > fc.ToInt(Me.mCashManager.m初期値情報.バイタル_初期値_血圧低_適正上限値)) Then
+            If "" <> .日常業務_バイタル_血圧_低 AndAlso (fc.ToInt(mCashManager.m初期値情報.バイタル_初期値_血圧低_適正下限値) > fc.ToInt(.日常業務_バイタル_血圧_低) OrElse _
+                fc.ToInt(.日常業務_バイタル_血圧_低) > fc.ToInt(mCashManager.m初期値情報.バイタル_初期値_血圧低_適正上限値)) Then
                 基本色1 = 範囲外色
                 今回血圧_低色1 = 範囲外色
             End If
             ' Temperature is compared as a Double so decimals count. The other values are compared
             ' as integers.
-            If "" <> .日常業務_バイタル_体温 AndAlso (CDbl(Me.mCashManager.m初期値情報.バイタル_初期値_体温_適正下限値) > CDbl(.日常業務_バイタル_体温) OrElse _
-                   CDbl(Me.mCashManager.m初期値情報.バイタル_初期値_体温_適正上限値) < CDbl(.日常業務_バイタル_体温)) Then
+            If "" <> .日常業務_バイタル_体温 AndAlso (CDbl(mCashManager.m初期値情報.バイタル_初期値_体温_適正下限値) > CDbl(.日常業務_バイタル_体温) OrElse _
+                   CDbl(mCashManager.m初期値情報.バイタル_初期値_体温_適正上限値) < CDbl(.日常業務_バイタル_体温)) Then
                 基本色1 = 範囲外色
                 今回体温色1 = 範囲外色
             End If
-            If "" <> .日常業務_バイタル_酸素 AndAlso (fc.ToInt(Me.mCashManager.m初期値情報.バイタル_初期値_酸素_適正下限値) > fc.ToInt(.日常業務_バイタル_酸素) OrElse _
-                fc.ToInt(.日常業務_バイタル_酸素) > fc.ToInt(Me.mCashManager.m初期値情報.バイタル_初期値_酸素_適正上限値)) Then
+            If "" <> .日常業務_バイタル_酸素 AndAlso (fc.ToInt(mCashManager.m初期値情報.バイタル_初期値_酸素_適正下限値) > fc.ToInt(.日常業務_バイタル_酸素) OrElse _
+                fc.ToInt(.日常業務_バイタル_酸素) > fc.ToInt(mCashManager.m初期値情報.バイタル_初期値_酸素_適正上限値)) Then
                 基本色1 = 範囲外色
                 今回酸素色1 = 範囲外色
             End If
             '------------------------------------------------------------------------------------------------
-            If "" <> .日常業務_バイタル_前回_脈拍 AndAlso (fc.ToInt(Me.mCashManager.m初期値情報.バイタル_初期値_脈拍_適正下限値) > fc.ToInt(.日常業務_バイタル_前回_脈拍) OrElse _
-                fc.ToInt(.日常業務_バイタル_前回_脈拍) > fc.ToInt(Me.mCashManager.m初期値情報.バイタル_初期値_脈拍_適正上限値)) Then
+            If "" <> .日常業務_バイタル_前回_脈拍 AndAlso (fc.ToInt(mCashManager.m初期値情報.バイタル_初期値_脈拍_適正下限値) > fc.ToInt(.日常業務_バイタル_前回_脈拍) OrElse _
+                fc.ToInt(.日常業務_バイタル_前回_脈拍) > fc.ToInt(mCashManager.m初期値情報.バイタル_初期値_脈拍_適正上限値)) Then
                 If 基本色1 <> 範囲外色 Then
                     基本色1 = 前回変動色
                 End If
                 前回脈拍色1 = 範囲外色
             End If
-            If "" <> .日常業務_バイタル_前回_呼吸 AndAlso (fc.ToInt(Me.mCashManager.m初期値情報.バイタル_初期値_呼吸_適正下限値) > fc.ToInt(.日常業務_バイタル_前回_呼吸) OrElse _
-                fc.ToInt(.日常業務_バイタル_前回_呼吸) > fc.ToInt(Me.mCashManager.m初期値情報.バイタル_初期値_呼吸_適正上限値)) Then
+            If "" <> .日常業務_バイタル_前回_呼吸 AndAlso (fc.ToInt(mCashManager.m初期値情報.バイタル_初期値_呼吸_適正下限値) > fc.ToInt(.日常業務_バイタル_前回_呼吸) OrElse _
+                fc.ToInt(.日常業務_バイタル_前回_呼吸) > fc.ToInt(mCashManager.m初期値情報.バイタル_初期値_呼吸_適正上限値)) Then
                 If 基本色1 <> 範囲外色 Then
                     基本色1 = 前回変動色
                 End If
                 前回呼吸色1 = 範囲外色
             End If
-            If "" <> .日常業務_バイタル_前回_血圧_高 AndAlso (fc.ToInt(Me.mCashManager.m初期値情報.バイタル_初期値_血圧_適正下限値) > fc.ToInt(.日常業務_バイタル_前回_血圧_高) OrElse _
-                fc.ToInt(.日常業務_バイタル_前回_血圧_高) > fc.ToInt(Me.mCashManager.m初期値情報.バイタル_初期値_血圧_適正上限値)) Then
+            If "" <> .日常業務_バイタル_前回_血圧_高 AndAlso (fc.ToInt(mCashManager.m初期値情報.バイタル_初期値_血圧_適正下限値) > fc.ToInt(.日常業務_バイタル_前回_血圧_高) OrElse _
+                fc.ToInt(.日常業務_バイタル_前回_血圧_高) > fc.ToInt(mCashManager.m初期値情報.バイタル_初期値_血圧_適正上限値)) Then
                 If 基本色1 <> 範囲外色 Then
                     基本色1 = 前回変動色
                 End If
                 前回血圧_高色1 = 範囲外色
             End If
-            If "" <> .日常業務_バイタル_前回_血圧_低 AndAlso (fc.ToInt(Me.mCashManager.m初期値情報.バイタル_初期値_血圧低_適正下限値) > fc.ToInt(.日常業務_バイタル_前回_血圧_低) OrElse _
-                    fc.ToInt(.日常業務_バイタル_前回_血圧_低) > fc.ToInt(Me.mCashManager.m初期値情報.バイタル_初期値_血圧低_適正上限値)) Then
+            If "" <> .日常業務_バイタル_前回_血圧_低 AndAlso (fc.ToInt(mCashManager.m初期値情報.バイタル_初期値_血圧低_適正下限値) > fc.ToInt(.日常業務_バイタル_前回_血圧_低) OrElse _
+                    fc.ToInt(.日常業務_バイタル_前回_血圧_低) > fc.ToInt(mCashManager.m初期値情報.バイタル_初期値_血圧低_適正上限値)) Then
                 If 基本色1 <> 範囲外色 Then
                     基本色1 = 前回変動色
                 End If
                 前回血圧_低色1 = 範囲外色
             End If
-            If "" <> .日常業務_バイタル_前回_体温 AndAlso (CDbl(Me.mCashManager.m初期値情報.バイタル_初期値_体温_適正下限値) > CDbl(.日常業務_バイタル_前回_体温) OrElse _
-                    CDbl(Me.mCashManager.m初期値情報.バイタル_初期値_体温_適正上限値) < CDbl(.日常業務_バイタル_前回_体温)) Then
+            If "" <> .日常業務_バイタル_前回_体温 AndAlso (CDbl(mCashManager.m初期値情報.バイタル_初期値_体温_適正下限値) > CDbl(.日常業務_バイタル_前回_体温) OrElse _
+                    CDbl(mCashManager.m初期値情報.バイタル_初期値_体温_適正上限値) < CDbl(.日常業務_バイタル_前回_体温)) Then
                 If 基本色1 <> 範囲外色 Then
                     基本色1 = 前回変動色
                 End If
                 前回体温色1 = 範囲外色
             End If
-            If "" <> .日常業務_バイタル_前回_酸素 AndAlso (fc.ToInt(Me.mCashManager.m初期値情報.バイタル_初期値_酸素_適正下限値) > fc.ToInt(.日常業務_バイタル_前回_酸素) OrElse _
-                fc.ToInt(.日常業務_バイタル_前回_酸素) > fc.ToInt(Me.mCashManager.m初期値情報.バイタル_初期値_酸素_適正上限値)) Then
+            If "" <> .日常業務_バイタル_前回_酸素 AndAlso (fc.ToInt(mCashManager.m初期値情報.バイタル_初期値_酸素_適正下限値) > fc.ToInt(.日常業務_バイタル_前回_酸素) OrElse _
+                fc.ToInt(.日常業務_バイタル_前回_酸素) > fc.ToInt(mCashManager.m初期値情報.バイタル_初期値_酸素_適正上限値)) Then
                 If 基本色1 <> 範囲外色 Then
                     基本色1 = 前回変動色
                 End If
@@ -1213,7 +1213,7 @@ Public Class cV4_日常業務_バイタル_一覧設定
                 Dim c1 As New c一覧表示_データクラス
                 With c1
                     .内部キー_FK_利用者 = バイタルデータ.FK_利用者
-                    .利用者キャッシュデータ = Me.mCashManager.Get利用者情報(.内部キー_FK_利用者)
+                    .利用者キャッシュデータ = mCashManager.Get利用者情報(.内部キー_FK_利用者)
                     .Dis利用者名 = バイタルデータ.本人_氏名
 
                     ' Day-service residents get no floor. Whenever a floor filter is set, Is条件_一致

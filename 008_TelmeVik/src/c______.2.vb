@@ -215,7 +215,7 @@ Public Class c利用者_公費画面
                             If vPrgOrJisseki = en.プランまたは実績.実績 Then sSql_Where = String.Format("[FK_実績_メイン] = '{0}'", t月単位情報.PK_XXメイン)
 
                             Dim GetScheduleArray As New List(Of c月間DB_データ)
-                            For Each ado As cAdo In New SelectAll(c月間DB_データ.get__TBL名(vPrgOrJisseki), sSql_Where, "", fc.AdoObj_Seq)
+                            For Each ado As cAdo In New SelectAll(c月間DB_データ._TBL名(vPrgOrJisseki), sSql_Where, "", fc.AdoObj_Seq)
                                 Dim _データ As New c月間DB_データ
                                 _データ.LoadData_Ado(ado, vPrgOrJisseki)
                                 GetScheduleArray.Add(_データ)

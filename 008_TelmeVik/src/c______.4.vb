@@ -190,7 +190,7 @@ Public Class c主治医意見書
     ' Single quotes in the client key are doubled for the SQL literal. Records are listed newest
     ' 作成番号 first.
     MyBase.mViewList = cデータ_基本.MakeList(Of cデータ_主治医意見書)(DB_TBL_NAME, _
-                                      "[FK_利用者] = '" & Replace(Me.mFirstCare_共通情報.Selected利用者Key, "'", "''") & "'", _
+                                      "[FK_利用者] = '" & Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''") & "'", _
                                       "[作成番号] desc", _
                                       "")
 
@@ -329,7 +329,7 @@ Public Class c主治医意見書
   Private PnlLeft As Integer = 18
 
   Private Sub クライアントForm_btn複写Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-    Dim CashRiyosya As cCashRiyosya = mCashManager.Get利用者情報(Me.mFirstCare_共通情報.Selected利用者Key)
+    Dim CashRiyosya As cCashRiyosya = mCashManager.Get利用者情報(mFirstCare_共通情報.Selected利用者Key)
 
     Dim c保険者情報 As cCashHokensyo = CashRiyosya.GetHokensyoInf(#12/31/2099#, False, "")
     Dim CashJigyosyo As cCashJigyosyo = Nothing
@@ -363,7 +363,7 @@ Public Class c主治医意見書
   ''' left as it is.
   ''' </summary>
   Private Sub クライアントForm_btn主治医Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-    Dim CashRiyosya As cCashRiyosya = mCashManager.Get利用者情報(Me.mFirstCare_共通情報.Selected利用者Key)
+    Dim CashRiyosya As cCashRiyosya = mCashManager.Get利用者情報(mFirstCare_共通情報.Selected利用者Key)
 
     With CType(Me.クライアントForm, f主治医意見書)
       .cmb主治医_病院名.Text = CashRiyosya.Syujii_ByoinMei

@@ -578,7 +578,7 @@ Public Class c担当職員管理
         ' An empty key is ignored and leaves the current client in place.
         If PK_Key = "" Then
         Else
-            Me.mFirstCare_共通情報.Selected利用者Key = PK_Key
+            mFirstCare_共通情報.Selected利用者Key = PK_Key
             Me.show氏名()
             IsUpdate = False
             If mAdo.isNullDate(m利用者リスト.RiyosyaListOptionNengetu) = False Then

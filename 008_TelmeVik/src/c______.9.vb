@@ -204,7 +204,7 @@ Public Class c集金代行業者_三菱UFJニコス
         Get
             If 15 = Len(Trim(Me.mF26D_顧客番号)) Then
                 Dim c As cCashRiyosya
-                c = Me.mCashManager.Get利用者情報("KY" & Mid(mF26D_顧客番号, 10, 6))
+                c = mCashManager.Get利用者情報("KY" & Mid(mF26D_顧客番号, 10, 6))
                 ' An empty PK_Key is treated as no matching service user.
                 If "" <> c.PK_Key Then
                     Return True

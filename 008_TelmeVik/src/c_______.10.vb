@@ -93,14 +93,14 @@ Public Class c登録_職員画面
     Public Overrides Sub クライアントForm_Myプログラム開始()
 
         ' Only key1 is given, so the stored staff-code filter is formatted with the selected key.
-        Me.InvokeLoadData(, Me.mFirstCare_共通情報.Selected職員Key)
+        Me.InvokeLoadData(, mFirstCare_共通情報.Selected職員Key)
         Me.InvokeData2Screen()
-        Me.bcShow利用者パネル(Me.mFirstCare_共通情報.Selected職員Key)
+        Me.bcShow利用者パネル(mFirstCare_共通情報.Selected職員Key)
 
         '「削除」時の初期表示・・・・コントロールをすべて表示
         Call Me.初期処理前_コントロール全表示(Nothing)
         ' Controls are enabled only when a staff member is selected.
-        MyBase.初期状態_コントロール全有効化(Me.mFirstCare_共通情報.Selected職員Key <> "", Nothing)
+        MyBase.初期状態_コントロール全有効化(mFirstCare_共通情報.Selected職員Key <> "", Nothing)
 
         Me.Notifyカテゴリ別共通リスト_Refresh()
 
@@ -145,7 +145,7 @@ Public Class c登録_職員画面
         ' record was changed elsewhere or the code is already used. InvokeClearData empties the
         ' key, so a new entry that reuses an existing code is stopped here. An empty cached key
         ' means the code is not yet registered.
-        Dim dataConLogin As cデータ_ログイン = Me.mCashManager.Get職員情報(d.職員コード)
+        Dim dataConLogin As cデータ_ログイン = mCashManager.Get職員情報(d.職員コード)
         If dataConLogin.更新キー <> "" Then
             If dataConLogin.更新キー <> d.更新キー Then
                 PropMsg.Show("8101", MsgBoxStyle.OkOnly, "職員名[" & dataConLogin.Sei & " " & dataConLogin.Mei & "]")
@@ -210,7 +210,7 @@ Public Class c登録_職員画面
             ' A number is flagged as a duplicate when another staff code holds it. Entries whose
             ' number converts to 0 are ignored. Each duplicate asks separately, and any No stops
             ' the save.
-            For Each item As cデータ_ログイン In Me.mCashManager.mSyokuinJoho
+            For Each item As cデータ_ログイン In mCashManager.mSyokuinJoho
                 If item Is Nothing Then Continue For
 
                 If item.SenmonCode = d.介護支援専門員番号 _
@@ -788,7 +788,7 @@ Public Class c登録_職員画面
                 ' form 職員_<code>_本人写真_<GUID>.
                 .Text = IIf(Me.mData.写真データKey = "" OrElse _
                             Me.mData.写真データKey = "利用者__本人写真", _
-                            "職員_" & Me.mFirstCare_共通情報.Selected職員Key & "_本人写真_" & System.Guid.NewGuid.ToString, _
+                            "職員_" & mFirstCare_共通情報.Selected職員Key & "_本人写真_" & System.Guid.NewGuid.ToString, _
                             Me.mData.写真データKey)
             End With
         End If
@@ -834,8 +834,8 @@ Public Class c登録_職員画面
         ReDim Me.mViewList(-1)
         Dim cnt As Integer
 
-        For k2 As Integer = 0 To Me.mCashManager.mRiyosya.Length - 1
-            Dim riyosya As cCashRiyosya = Me.mCashManager.mRiyosya(k2)
+        For k2 As Integer = 0 To mCashManager.mRiyosya.Length - 1
+            Dim riyosya As cCashRiyosya = mCashManager.mRiyosya(k2)
 
             If riyosya Is Nothing OrElse _
                 "" = riyosya.PK_Key Then Continue For
@@ -867,7 +867,7 @@ Public Class c登録_職員画面
     Public Overrides Sub bcShow利用者パネル(ByVal 職員コード As String)
         ' The name fields come from the loaded screen data, so the panel shows what the screen
         ' holds, not only the cached login.
-        Dim obj As cデータ_ログイン = Me.mCashManager.Get職員情報(職員コード)
+        Dim obj As cデータ_ログイン = mCashManager.Get職員情報(職員コード)
         With Me.クライアントForm
             obj.SyokuinCode = Me.mData.職員コード
             obj.Sei = Me.mData.職員名称_姓
@@ -933,7 +933,7 @@ Public Class c登録_職員画面
         Dim b As Boolean = MyBase.InvokeSaveData(isNew)
         If b Then
 
-            Me.mFirstCare_共通情報.Selected職員Key = Me.mData.職員コード
+            mFirstCare_共通情報.Selected職員Key = Me.mData.職員コード
 
         End If
 
@@ -1012,7 +1012,7 @@ Public Class c登録_職員画面
 
             Me.mData.職員コード = ""
 
-            Me.m職員リスト.UnSelectSyokuinList()
+            m職員リスト.UnSelectSyokuinList()
         End If
 
         Return wkStr
@@ -1052,7 +1052,7 @@ Public Class c登録_職員画面
         ' An empty key is the "new" entry in the list and is ignored here.
         If 更新キー = "" Then Exit Sub  '新規クリック
 
-        Me.mFirstCare_共通情報.Selected職員Key = 更新キー
+        mFirstCare_共通情報.Selected職員Key = 更新キー
 
         Me.クライアントForm_Myプログラム開始()
 

@@ -919,7 +919,7 @@ Public Class c実績管理_一覧
     End Sub
 
     Private Sub クライアントForm_btn一覧Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Me.mFirstCare_共通情報.Selected実績一覧用_基準年月日 = 画面_基準年月
+        mFirstCare_共通情報.Selected実績一覧用_基準年月日 = 画面_基準年月
         If sender.Equals(Me.m利用者別一覧) Then
             Run.DispatchPage(en.タブボタン_番号.実績管理, en.タブシート_番号.実績管理_一覧, 0, False)
         ElseIf sender.Equals(Me.m利用者_事業者別一覧) Then
@@ -1580,7 +1580,7 @@ Public Class c実績管理_一覧
     '''  [月単位情報_実績][単位数管理_実績] から　[補助情報]を作って信じる
     ''' </summary>
     Public Overrides Sub Renew表示用リストBy条件一致()
-        Me.mFirstCare_共通情報.Selected実績一覧用_基準年月日 = Me.画面_基準年月
+        mFirstCare_共通情報.Selected実績一覧用_基準年月日 = Me.画面_基準年月
 
         Call Me.clearTotal()
 
@@ -2227,9 +2227,9 @@ Public Class c実績管理_一覧
     ''' </summary>
     Public Overrides Function Get選択済みキー情報() As String
         If 実績一覧画面ID = en.実績一覧画面.利用者別一覧 Then
-            Return Me.mFirstCare_共通情報.Selected利用者Key
+            Return mFirstCare_共通情報.Selected利用者Key
         Else
-            Return Me.mFirstCare_共通情報.Selected利用者Key & vbTab & Me.mFirstCare_共通情報.Selected事業所Key
+            Return mFirstCare_共通情報.Selected利用者Key & vbTab & mFirstCare_共通情報.Selected事業所Key
         End If
     End Function
 

@@ -249,7 +249,7 @@ Public Class c集金代行業者_SMBCファイナンス
     Public Overrides Function Get入力顧客番号_利用者キャッシュ(ByVal i入力顧客番号 As String) As cCashRiyosya
         If "" = i入力顧客番号 Then Return New cCashRiyosya
         Dim cash As cCashRiyosya
-        cash = Me.mCashManager.Get利用者情報_利用者基本_顧客番号(i入力顧客番号)
+        cash = mCashManager.Get利用者情報_利用者基本_顧客番号(i入力顧客番号)
         Return cash
     End Function
     Public Overrides ReadOnly Property _pIsOK_消込み用Text_F26D_顧客番号() As Boolean
@@ -281,7 +281,7 @@ Public Class c集金代行業者_SMBCファイナンス
                 Dim riyo顧客番号 As cCashRiyosya
                 Dim 顧客番号 As String
                 顧客番号 = f_MidRight(mF26D_顧客番号, _p利用者基本_顧客番号_長さ)
-                riyo顧客番号 = Me.mCashManager.Get利用者情報_利用者基本_顧客番号(顧客番号)
+                riyo顧客番号 = mCashManager.Get利用者情報_利用者基本_顧客番号(顧客番号)
                 If "" <> riyo顧客番号.PK_Key Then
                     Return riyo顧客番号.PK_Key
                 End If
@@ -310,7 +310,7 @@ Public Class c集金代行業者_SMBCファイナンス
             End If
             ' With no saved name and no transfer date, this returns the empty saved name.
             ' Otherwise it returns "ForSMBC_" plus the 8-digit date plus ".txt".
-            If Me.mAdo.isNullDate(Me.mデータ_振替年月日_YYYYMMDD) Then
+            If mAdo.isNullDate(Me.mデータ_振替年月日_YYYYMMDD) Then
                 Return ret
             End If
             Return "ForSMBC_" & fc.d日付関係.__西暦YYYYMMDD_内部用(Me.mデータ_振替年月日_YYYYMMDD) & ".txt"

@@ -457,7 +457,7 @@ Partial Public Class c請求_利用者情報
         If w保険証 Is Nothing OrElse w保険証.HihoNo = "" Then Is保険証期限切れ = True
         Dim wSakuseiKubun As String = Me.Set作成区分(w保険証.SiteiJigyosyoNo43_Jno, w保険証.IsYobo)
         Set利用者情報(iKey_利用者, w利用者.simei, w利用者.KanaSei & " " & w利用者.KanaMei, w利用者.birth, w利用者.seibetu, w利用者.jusyo, w利用者.Is中山間地域に居住, w初め, Me.保険証情報, wSakuseiKubun, w利用者.serviceKaisiBi, w利用者.ServiceSyuryoBi, w利用者.serviceSyuryoRiyu)
-        Me.利用者請求書_お支払い方法 = w利用者.get__p支払い方法(fc.d日付関係.西暦YM_Int(i対象年月日))
+        Me.利用者請求書_お支払い方法 = w利用者._p支払い方法(fc.d日付関係.西暦YM_Int(i対象年月日))
         ' When the user's 支払方法 is "その他", its free text replaces the monthly payment method.
         If "その他" = w利用者.支払方法 Then
             Me.利用者請求書_お支払い方法 = w利用者.支払方法_その他

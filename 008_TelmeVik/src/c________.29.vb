@@ -480,8 +480,8 @@ Partial Public Class c登録_事業所画面
         ReDim mViewList(-1)
         Dim view_Counter As Integer = 0
         Dim i As Integer
-        For i = 0 To Me.mCashManager.mHokengaiService.Length - 1
-            Dim target保険外サービス As cデータ_登録_保険外サービス = Me.mCashManager.mHokengaiService(i)
+        For i = 0 To mCashManager.mHokengaiService.Length - 1
+            Dim target保険外サービス As cデータ_登録_保険外サービス = mCashManager.mHokengaiService(i)
             If target保険外サービス Is Nothing Then Continue For
             ' An empty provider key matches nothing, so the list stays empty. Nothing entries
             ' in the cache are skipped.

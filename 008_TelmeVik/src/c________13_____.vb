@@ -841,7 +841,7 @@ Public Class c吹き出し_月間_13_訪問看護 : Inherits c吹き出し_画�
                         ' Other schedules exist, so ask the monthly unit data which office already
                         ' holds the emergency add-on. A different office makes the check invalid.
                         If flag同時間帯に既にスケジュールあり Then
-                            s13_at外 = Me.請求_利用者情報._p予定または実績_月単位情報DBデータ.get__p緊急時訪問看護加算_FK_事業所(s13.intサービス種類)
+                            s13_at外 = Me.請求_利用者情報._p予定または実績_月単位情報DBデータ._p緊急時訪問看護加算_FK_事業所(s13.intサービス種類)
                             If "" <> s13_at外 AndAlso s13_at外 <> s13.FK_事業所 Then
                                 jj_event = mCashManager.Get_サービス事業所情報_PK_Key(s13_at外)
                                 MsgBox("緊急時訪問加算は、同一月内で１ヵ所しか指定できません。" & vbCr & "(指定済み事業所【" & jj_event.GetKobetuMeisyo(fc.ToInt(s13.サービス種類, False)) & "】)")
@@ -875,7 +875,7 @@ Public Class c吹き出し_月間_13_訪問看護 : Inherits c吹き出し_画�
                             ' re-enable the radios and restore the category it already set: 2 for
                             ' Ⅰ, 3 for Ⅱ.
                             If flag同時間帯に既にスケジュールあり Then
-                                s13_at外 = Me.請求_利用者情報._p予定または実績_月単位情報DBデータ.get__p特別管理加算_FK_事業所(s13_06A.intサービス種類)
+                                s13_at外 = Me.請求_利用者情報._p予定または実績_月単位情報DBデータ._p特別管理加算_FK_事業所(s13_06A.intサービス種類)
                                 If "" <> s13_at外 AndAlso s13_at外 <> s13_06A.FK_事業所 Then
                                     jj_event = mCashManager.Get_サービス事業所情報_PK_Key(s13_at外)
                                     MsgBox("特別管理加算は、同一月内で１ヵ所しか指定できません。" & vbCr & "(指定済み事業所【" & jj_event.GetKobetuMeisyo(fc.ToInt(s13_06A.サービス種類, False)) & "】)")
@@ -931,7 +931,7 @@ Public Class c吹き出し_月間_13_訪問看護 : Inherits c吹き出し_画�
                     '_______________________________
                     Dim s13_06C As c月間スケジュール13_訪問看護 = mData.スケジュールデータ
                     Dim s1366 = s13_06C
-                    Dim s13_at外1 As String = Me.請求_利用者情報._p予定または実績_月単位情報DBデータ.get__pターミナルケア加算_FK_事業所(s1366.intサービス種類)
+                    Dim s13_at外1 As String = Me.請求_利用者情報._p予定または実績_月単位情報DBデータ._pターミナルケア加算_FK_事業所(s1366.intサービス種類)
                     ' Terminal care can be held by one office only. This check runs whether or not
                     ' other schedules exist.
                     If chk.Equals(.chkターミナルケア) AndAlso .chkターミナルケア.Checked AndAlso "" <> s13_at外1 AndAlso s13_at外1 <> s1366.FK_事業所 Then

@@ -336,7 +336,7 @@ Public Class c吹き出し_月間_61_予防訪問介護
 
             If "" <> weekSch_Mot.FK_事業所 Then
                 '事業所情報選択後に提供地域判定しないと判定が正常に動作しないため、先にデフォルト値を設定する
-                Dim cj2 As cCashJigyosyo = Me.mCashManager.Get_サービス事業所情報_PK_Key(weekSch_Mot.FK_事業所)
+                Dim cj2 As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(weekSch_Mot.FK_事業所)
                 ' This runs while the Screen2Data flag is still True, so the call only records the
                 ' coordinator default and returns early. CheckBox2 is set from the schedule at 339
                 ' instead.
@@ -367,7 +367,7 @@ Public Class c吹き出し_月間_61_予防訪問介護
 
         End With
 
-        Me.m事業所リスト.RefreshJigyosyoList()
+        m事業所リスト.RefreshJigyosyoList()
 
         Return
 
@@ -572,7 +572,7 @@ Public Class c吹き出し_月間_61_予防訪問介護
         End With
 
         Call InvokeScreen2Data()
-        Me.m事業所リスト.RefreshJigyosyoList()
+        m事業所リスト.RefreshJigyosyoList()
 
 
     End Sub

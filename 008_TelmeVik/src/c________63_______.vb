@@ -758,7 +758,7 @@ Public Class c吹き出し_月間_63_予防訪問看護
                             wSchedule.指定済み_退院時共同指導加算_FK_事業所_1回目 = wスケジュール13.FK_事業所)) Then
                             ' A round held by this provider needs a guidance date. Without one,
                             ' the error status clears the units and disables OK.
-                            If Me.mAdo.isNullDate(wスケジュール13.摘要_指導加算_指導日_1回目) Then
+                            If mAdo.isNullDate(wスケジュール13.摘要_指導加算_指導日_1回目) Then
                                 Me.s_setエラーステータス("退院時共同指導加算(１回目)の指導実施年月日を指定してください。")
                             Else
 
@@ -767,7 +767,7 @@ Public Class c吹き出し_月間_63_予防訪問看護
                         If (Me.クライアントForm.chk退院時共同指導加算_2回目.Checked AndAlso _
                            (wSchedule.指定済み_退院時共同指導加算_サービス種類_2回目 = wスケジュール13.intサービス種類 AndAlso _
                             wSchedule.指定済み_退院時共同指導加算_FK_事業所_2回目 = wスケジュール13.FK_事業所)) Then
-                            If Me.mAdo.isNullDate(wスケジュール13.摘要_指導加算_指導日_2回目) Then
+                            If mAdo.isNullDate(wスケジュール13.摘要_指導加算_指導日_2回目) Then
                                 Me.s_setエラーステータス("退院時共同指導加算(２回目)の指導実施年月日を指定してください。")
                             Else
 
@@ -847,7 +847,7 @@ Public Class c吹き出し_月間_63_予防訪問看護
                     ' this path returns without recomputing.
                     If wControl.Equals(Me.クライアントForm.chk緊急時訪問加算) AndAlso (Me.クライアントForm.chk緊急時訪問加算.Checked) Then
                         If is同一時間帯に他のサービスが存在する Then
-                            w緊急時_事業所ID = Me.請求_利用者情報()._p予定または実績_月単位情報DBデータ.get__p緊急時訪問看護加算_FK_事業所(wSchedule.intサービス種類)
+                            w緊急時_事業所ID = Me.請求_利用者情報()._p予定または実績_月単位情報DBデータ._p緊急時訪問看護加算_FK_事業所(wSchedule.intサービス種類)
                             If "" = w緊急時_事業所ID OrElse w緊急時_事業所ID = wSchedule.FK_事業所 Then
                             Else
                                 jj_緊急時 = mCashManager.Get_サービス事業所情報_PK_Key(w緊急時_事業所ID)
@@ -914,7 +914,7 @@ Public Class c吹き出し_月間_63_予防訪問看護
                     ' stays checked.
                     If Me.クライアントForm.chk特別管理加算.Checked Then
                         If is同一時間帯に他のサービスが存在する Then
-                            w特別管理加算_事業所ID = Me.請求_利用者情報()._p予定または実績_月単位情報DBデータ.get__p特別管理加算_FK_事業所(wSchedule.intサービス種類)
+                            w特別管理加算_事業所ID = Me.請求_利用者情報()._p予定または実績_月単位情報DBデータ._p特別管理加算_FK_事業所(wSchedule.intサービス種類)
                             If "" = w特別管理加算_事業所ID OrElse w特別管理加算_事業所ID = wSchedule.FK_事業所 Then
                             Else
                                 jj_特別管理 = mCashManager.Get_サービス事業所情報_PK_Key(w特別管理加算_事業所ID)
@@ -1113,7 +1113,7 @@ Public Class c吹き出し_月間_63_予防訪問看護
             Else
                 ' Marks the round as the company's own when its provider matches the company's
                 ' provider for that service type.
-                str_1回目 = str_1回目 & IIf(Me.mCashManager.認証適用後のサービス種類別自社FK_事業所List(w_サービス種類) = w_事業所ID, "●自社●", "○他社○")
+                str_1回目 = str_1回目 & IIf(mCashManager.認証適用後のサービス種類別自社FK_事業所List(w_サービス種類) = w_事業所ID, "●自社●", "○他社○")
                 str_1回目 = str_1回目 & " " & mCashManager.Get_サービス事業所情報_PK_Key(w_事業所ID).GetKobetuMeisyo(w_サービス種類)
                 str_1回目 = str_1回目 & " 【" & c請求_基本.Getサービス種類名称(w_サービス種類, en.Getサービス種類名称_オプション.番号つき) & "】"
             End If
@@ -1125,7 +1125,7 @@ Public Class c吹き出し_月間_63_予防訪問看護
             If "" = w_事業所ID Then
                 str_2回目 = str_2回目 & "- 指定なし -"
             Else
-                str_2回目 = str_2回目 & IIf(Me.mCashManager.認証適用後のサービス種類別自社FK_事業所List(w_サービス種類) = w_事業所ID, "●自社●", "○他社○")
+                str_2回目 = str_2回目 & IIf(mCashManager.認証適用後のサービス種類別自社FK_事業所List(w_サービス種類) = w_事業所ID, "●自社●", "○他社○")
                 str_2回目 = str_2回目 & " " & mCashManager.Get_サービス事業所情報_PK_Key(w_事業所ID).GetKobetuMeisyo(w_サービス種類)
                 str_2回目 = str_2回目 & " 【" & c請求_基本.Getサービス種類名称(w_サービス種類, en.Getサービス種類名称_オプション.番号つき) & "】"
             End If

@@ -1353,7 +1353,7 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
                 ' Only one office per month may hold emergency visit. A claim by another office in
                 ' the month-level data is refused with a message, the box is cleared, and the
                 ' handler returns without recalculating.
-                Dim 緊急時訪問事業所 As String = 請求_利用者情報._p予定または実績_月単位情報DBデータ.get__p緊急時訪問看護加算_FK_事業所(s7x.intサービス種類)
+                Dim 緊急時訪問事業所 As String = 請求_利用者情報._p予定または実績_月単位情報DBデータ._p緊急時訪問看護加算_FK_事業所(s7x.intサービス種類)
                 If chk.Equals(Me.クライアントForm.chk緊急時訪問加算) _
                     AndAlso Me.クライアントForm.chk緊急時訪問加算.Checked _
                             AndAlso 緊急時訪問事業所 <> "" _
@@ -1378,7 +1378,7 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
                     mCtl_chk緊急時加算 = chk
                 End If
 
-                Dim 特別管理加算事業所 As String = 請求_利用者情報._p予定または実績_月単位情報DBデータ.get__p特別管理加算_FK_事業所(s7x.intサービス種類)
+                Dim 特別管理加算事業所 As String = 請求_利用者情報._p予定または実績_月単位情報DBデータ._p特別管理加算_FK_事業所(s7x.intサービス種類)
                 If chk.Equals(Me.クライアントForm.chk特別管理加算) Then
                     If Me.クライアントForm.chk特別管理加算.Checked Then
                         If 特別管理加算事業所 <> "" _
@@ -1433,7 +1433,7 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
                 End If
 
                 Dim sターミナル指定済みの事業所ID As String
-                sターミナル指定済みの事業所ID = 請求_利用者情報._p予定または実績_月単位情報DBデータ.get__pターミナルケア加算_FK_事業所(s7x.intサービス種類)
+                sターミナル指定済みの事業所ID = 請求_利用者情報._p予定または実績_月単位情報DBデータ._pターミナルケア加算_FK_事業所(s7x.intサービス種類)
                 If chk.Equals(Me.クライアントForm.chkターミナルケア) AndAlso Me.クライアントForm.chkターミナルケア.Checked AndAlso sターミナル指定済みの事業所ID <> "" AndAlso sターミナル指定済みの事業所ID <> s7x.FK_事業所 Then
                     Dim 事業所 As cCashJigyosyo = CType(mCashManager.Get_サービス事業所情報_PK_Key(sターミナル指定済みの事業所ID), cCashJigyosyo)
                     MsgBox("ターミナルケア加算は、１ヵ所しか指定できません。" _
@@ -1503,7 +1503,7 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
         If sender.Equals(Me.クライアントForm.date退院時共同指導加算1回目_指導日) OrElse sender.Equals(Me.クライアントForm.date死亡日) OrElse sender.Equals(Me.クライアントForm.date退院時共同指導加算2回目_指導日) Then
             Return
         End If
-        Me.m事業所リスト.RefreshJigyosyoList()
+        m事業所リスト.RefreshJigyosyoList()
 
     End Sub
 

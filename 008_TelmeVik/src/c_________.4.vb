@@ -1202,11 +1202,11 @@ Public Class c印刷_実績一覧印刷
             .height = 30
             .width = 170
         End With
-        Cjz = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.Get自社情報().get_自己_PK_事業者リスト(Syurui))
+        Cjz = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.Get自社情報().自己_PK_事業者リスト(Syurui))
         pdX = pdX.CellCopy(pdX, pageDataList, en.印刷セル_コピー方向.右, 1)
         With pdX
             .Fontsize = 9
-            .Text1 = mCashManager.Get自社情報().get_自己_事業所名称リスト(Syurui) & " TEL:" & Cjz.TEL & " FAX:" & Cjz.FAX
+            .Text1 = mCashManager.Get自社情報().自己_事業所名称リスト(Syurui) & " TEL:" & Cjz.TEL & " FAX:" & Cjz.FAX
         End With
         pdX = pdX.CellCopy(pdX, pageDataList, en.印刷セル_コピー方向.右, 1)
 

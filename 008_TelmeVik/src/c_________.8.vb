@@ -126,7 +126,7 @@ Partial Public Class c医療_請求_利用者情報
                 Me._合計_保険分 += i保険分
 
                 ' Rounding difference: if rounding turns 1,236 into 1,240, the difference is 4.
-                DataRowTmp._利用者請求書用_利用者負担額10円未満四捨五入した差分 = cデータ_医療_保険請求.get__p利用者負担額調整_四捨五入(DataRowTmp._利用者請求書用_利用者負担額) - DataRowTmp._利用者請求書用_利用者負担額
+                DataRowTmp._利用者請求書用_利用者負担額10円未満四捨五入した差分 = cデータ_医療_保険請求._p利用者負担額調整_四捨五入(DataRowTmp._利用者請求書用_利用者負担額) - DataRowTmp._利用者請求書用_利用者負担額
                 Me._合計_利用者負担分 += (DataRowTmp._利用者請求書用_利用者負担額10円未満四捨五入した差分 + DataRowTmp._利用者請求書用_利用者負担額)
 
 

@@ -665,7 +665,7 @@ Public Class cデータ_登録_事業所
             Me.Is自社 = False
             ' The flag is reset just above and only ever raised in this loop, so a reused instance
             ' cannot carry a match over from an earlier record.
-            Dim jc As cデータ_登録_自社情報 = Me.mCashManager.Get自社情報
+            Dim jc As cデータ_登録_自社情報 = mCashManager.Get自社情報
             Dim s事業所番号 As String = ""
             Dim s事業所名称 As String = ""
             ' Indices 11 to 99 are all tried. A match at any index sets the flag, and later
@@ -738,7 +738,7 @@ Public Class cデータ_登録_事業所
 
         ' Monthly records are rewritten only when a start date has been set on this instance.
         ' Otherwise the save affects the provider row and the provider 管理情報 alone.
-        If Not Me.mAdo.isNullDate(Me._p居宅介護支援_体制加算_更新開始年月日) Then
+        If Not mAdo.isNullDate(Me._p居宅介護支援_体制加算_更新開始年月日) Then
             adoObj.LockありのDB更新(AddressOf f_dbUpdate実績事象)
             '前段の更新を上書きするため、ロックなしからロックありに移動 2012_12_1
             mCashManager.Update管理情報_実績事象(adoObj)
@@ -746,7 +746,7 @@ Public Class cデータ_登録_事業所
 
         ' Runs after every successful save, as DeleteData_Ado does after a delete, so the provider
         ' 管理情報 follows the table.
-        Me.mCashManager.Update管理情報_事業所情報(adoObj)
+        mCashManager.Update管理情報_事業所情報(adoObj)
         Return True
     End Function
 
@@ -807,7 +807,7 @@ Public Class cデータ_登録_事業所
     Public Overrides Function DeleteData_Ado(ByVal adoObj As cAdo) As Boolean
         ' Mirrors the save. The provider 管理情報 is refreshed only after the base delete succeeds.
         If Not MyBase.DeleteData_Ado(adoObj) Then Return False
-        Me.mCashManager.Update管理情報_事業所情報(adoObj)
+        mCashManager.Update管理情報_事業所情報(adoObj)
         Return True
     End Function
 End Class

@@ -308,7 +308,7 @@ Public Class c予定表_職員行動予定表
         Dim ret As Boolean = True
         'よみ
         If 1 < m検索条件_フリガナ_Index Then
-            If fc.get__よみインデックス(item.カナ職員) <> m検索条件_フリガナ_Index - 1 Then
+            If fc._よみインデックス(item.カナ職員) <> m検索条件_フリガナ_Index - 1 Then
                 ret = False
             End If
         End If

@@ -179,7 +179,7 @@ Partial Public Class c医療_請求_利用者情報
             Next
 
             ''*** スケジュールー月間データの取得
-            For Each cAdoRecに As cAdo In New SelectAll(c医療_月間DB_データ.get__TBL名(en.プランまたは実績.プラン), sKey, "", cAdo)
+            For Each cAdoRecに As cAdo In New SelectAll(c医療_月間DB_データ._TBL名(en.プランまたは実績.プラン), sKey, "", cAdo)
 
                 Dim dbItem月間 = New c医療_月間DB_データ()
                 dbItem月間.LoadData_Ado(cAdoRecに)
@@ -244,7 +244,7 @@ Partial Public Class c医療_請求_利用者情報
             Next
 
             '*** スケジュールー月間データの取得
-            For Each cAdoRecに As cAdo In New SelectAll(c医療_月間DB_データ.get__TBL名(en.プランまたは実績.実績), sKey, "", cAdo)
+            For Each cAdoRecに As cAdo In New SelectAll(c医療_月間DB_データ._TBL名(en.プランまたは実績.実績), sKey, "", cAdo)
 
                 Dim dbItem月間 = New c医療_月間DB_データ()
                 dbItem月間.LoadData_Ado(cAdoRecに)

@@ -103,7 +103,7 @@ Partial Public Class c医療_請求_利用者情報
                             sLine = Mid(.FK_メイン, 1, 9) & fc.d日付関係.西暦YM_Int(w_当該週の前月同曜日)
                             Dim sTbl予定_週 As String
                             sTbl予定_週 = c医療_請求_月単位情報.get__TBL名(予定または実績)
-                            Dim sTabl月間 As String = c医療_月間DB_データ.get__TBL名(予定または実績)
+                            Dim sTabl月間 As String = c医療_月間DB_データ._TBL名(予定または実績)
                             Const s前月状態 As String = "試算"
                             ' Takes previous-month rows only whose month header is not in the "試算"
                             ' state, with both sides not deleted.

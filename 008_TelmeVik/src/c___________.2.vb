@@ -130,8 +130,8 @@ Public Class cアセスメント_一覧表示
     ''' </summary>
     Sub New()
         クライアントForm = My.Forms.f2アセスメント_一覧表示
-        Me.Run.クライアントForm = クライアントForm
-        Me.Run.クライアントFormLoadCompeted = True
+        Run.クライアントForm = クライアントForm
+        Run.クライアントFormLoadCompeted = True
         クライアントForm.Cursor = Cursors.WaitCursor
         Me.Make初期データリスト(mCashManager.mRiyosya)
         クライアントForm.Cursor = Cursors.Default

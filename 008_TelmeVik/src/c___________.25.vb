@@ -957,7 +957,7 @@ Partial Public Class c印刷_利用提供票_別表
         ' The result line prints only on a provider slip, in plan mode, with the INI option on.
         If is利用票または提供票 = en.利用票または提供票.提供票 AndAlso _
             isプランまたは実績 = en.プランまたは実績.プラン AndAlso _
-            Me.PropIni.Is印刷_実績報告記入欄あり Then
+            PropIni.Is印刷_実績報告記入欄あり Then
             currentCell = currentCell.CellCopy(currentCell, pageDataList, en.印刷セル_コピー方向.同位置, 1)
             With currentCell
                 .FontColor = Color.Black

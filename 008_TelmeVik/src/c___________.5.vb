@@ -131,7 +131,7 @@ Public Class c提供サービス計画書_印刷_通所介護
             End If
             With Me.Get通所介護計画書データ_印刷用
                 .PrintKeikakusyo(Me.データ_基本情報, printWidth, mCurrent印刷データ, Me.Is題名に介護予防をつける)
-                Me.m印刷処理.PrintDataListOfList.Add(mCurrent印刷データ)
+                m印刷処理.PrintDataListOfList.Add(mCurrent印刷データ)
             End With
 
         End If
@@ -177,7 +177,7 @@ Public Class c提供サービス計画書_印刷_通所介護
 
                 ' Goes through the training-plan entry so mIs機能訓練計画書印刷 is set, and appends to the
                 ' list added last in PrintDataListOfList.
-                Me.Get通所介護計画書データ_印刷用.PrintBody同意欄_交付欄_機能訓練計画書印刷用(Me.m印刷処理.PrintDataListOfList(Me.m印刷処理.PrintDataListOfList.Count - 1), tmpTop _
+                Me.Get通所介護計画書データ_印刷用.PrintBody同意欄_交付欄_機能訓練計画書印刷用(m印刷処理.PrintDataListOfList(m印刷処理.PrintDataListOfList.Count - 1), tmpTop _
                 , printWidth)
 
             End If

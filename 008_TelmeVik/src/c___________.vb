@@ -313,7 +313,7 @@ Public Class c利用者情報_認定調査票
     Public Overrides Sub InvokeMakeList(Optional ByVal findStr As String = "", Optional ByVal key1 As String = "", Optional ByVal key2 As String = "", Optional ByVal key3 As String = "", Optional ByVal key4 As String = "", Optional ByVal orderStr As String = "")
         ' Single quotes in the client key are doubled before it goes into the filter string.
         ' Newest records come first because of the descending 作成番号.
-        Me.mViewList = cデータ_基本.MakeList(Of cデータ_利用者情報_認定調査票)(DB_TBL_NAME, String.Format("[FK_利用者] = '{0}'", Replace(Me.mFirstCare_共通情報.Selected利用者Key, "'", "''")), "[作成番号] desc", "")
+        Me.mViewList = cデータ_基本.MakeList(Of cデータ_利用者情報_認定調査票)(DB_TBL_NAME, String.Format("[FK_利用者] = '{0}'", Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''")), "[作成番号] desc", "")
         MyBase.InvokeMakeList("", "", "", "", "", "")
     End Sub
 
@@ -325,7 +325,7 @@ Public Class c利用者情報_認定調査票
 
     Public Overrides Sub Invoke新規作成時DataSet(ByVal NewDate As Date, ByVal NewK1Data As cデータ_計画書_計画書1, ByVal NewService As String, ByVal Newひな型 As cデータ_日常業務_日誌_基本)
         mData.作成年月日 = NewDate
-        mData.FK_利用者 = Me.mFirstCare_共通情報.Selected利用者Key
+        mData.FK_利用者 = mFirstCare_共通情報.Selected利用者Key
     End Sub
 
     Public Overrides Sub 利用者リスト更新()

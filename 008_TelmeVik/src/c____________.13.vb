@@ -86,23 +86,23 @@ Partial Public Class c画面_請求_医療保険請求
             '画面に表示する
             Dim PreView As New c印刷プレビュー(en.印刷_方向.たて, "訪問看護療養費明細書")
             Dim cells As New List(Of c印刷_Cell)
-            Me.m印刷処理.PrintDataListOfList = New List(Of List(Of c印刷_Cell))
+            m印刷処理.PrintDataListOfList = New List(Of List(Of c印刷_Cell))
             '社保   様式第一 -> 様式第四
             If 0 < Me.m医療保険請求データリスト_社保.Count Then
-                Call Me.Print様式第一(Me.m医療保険請求データリスト_社保, cells, Me.m印刷処理.PrintDataListOfList)
-                Call Me.Print様式第四(Me.m医療保険請求データリスト_社保, cells, Me.m印刷処理.PrintDataListOfList)
+                Call Me.Print様式第一(Me.m医療保険請求データリスト_社保, cells, m印刷処理.PrintDataListOfList)
+                Call Me.Print様式第四(Me.m医療保険請求データリスト_社保, cells, m印刷処理.PrintDataListOfList)
             End If
             '国保   様式第二 -> 様式第四
             If 0 < Me.m医療保険請求データリスト_国保.Count Then
-                Call Me.Print様式第二(Me.m医療保険請求データリスト_国保, cells, Me.m印刷処理.PrintDataListOfList)
-                Call Me.Print様式第四(Me.m医療保険請求データリスト_国保, cells, Me.m印刷処理.PrintDataListOfList)
+                Call Me.Print様式第二(Me.m医療保険請求データリスト_国保, cells, m印刷処理.PrintDataListOfList)
+                Call Me.Print様式第四(Me.m医療保険請求データリスト_国保, cells, m印刷処理.PrintDataListOfList)
             End If
             '後期   様式第三 -> 様式第四
             If 0 < Me.m医療保険請求データリスト_後期.Count Then
-                Call Me.Print様式第三(Me.m医療保険請求データリスト_後期, cells, Me.m印刷処理.PrintDataListOfList)
-                Call Me.Print様式第四(Me.m医療保険請求データリスト_後期, cells, Me.m印刷処理.PrintDataListOfList)
+                Call Me.Print様式第三(Me.m医療保険請求データリスト_後期, cells, m印刷処理.PrintDataListOfList)
+                Call Me.Print様式第四(Me.m医療保険請求データリスト_後期, cells, m印刷処理.PrintDataListOfList)
             End If
-            PreView.Show(0, Me.m印刷処理.PrintDataListOfList.Count - 1)
+            PreView.Show(0, m印刷処理.PrintDataListOfList.Count - 1)
         End With
     End Sub
 

@@ -268,7 +268,7 @@ Public Class c施設利用管理_問合せ画面
         combo.Items.Clear()
         combo.Items.Add(New cComboData("", ""))
 
-        For Each data As cデータ_ログイン In Me.mCashManager.mSyokuinJoho
+        For Each data As cデータ_ログイン In mCashManager.mSyokuinJoho
           If data Is Nothing Then Continue For
           Dim disp As String = data.氏名
           ' Invalid staff stay in the list with a marker, so older inquiries still show who took
@@ -305,7 +305,7 @@ Public Class c施設利用管理_問合せ画面
         Dim lst小 As Integer() = {43, 11, 12, 13, 14, 15, 16, 17, 31, 71, 72, 73}
 
         For Each サービス種類コード As Integer In lst小
-          If "" <> Me.mCashManager.認証適用後のサービス種類別自社FK_事業所List(サービス種類コード) Then
+          If "" <> mCashManager.認証適用後のサービス種類別自社FK_事業所List(サービス種類コード) Then
             combo.Items.Add(New cComboData(c請求_基本.Getサービス種類名称(サービス種類コード, en.Getサービス種類名称_オプション.短縮名), CStr(サービス種類コード)))
           End If
         Next
@@ -553,7 +553,7 @@ Public Class c施設利用管理_問合せ画面
 
       col2 = .連絡区分
 
-      Dim data_担当者 As cデータ_ログイン = Me.mCashManager.Get職員情報(.受付_担当者ID)
+      Dim data_担当者 As cデータ_ログイン = mCashManager.Get職員情報(.受付_担当者ID)
       ' Names are cut to 13 half-width characters so the following columns stay aligned.
       col3 = Mid(fc.s文字関係.Mid_半角文字数指定(data_担当者.氏名, 13, False), 1, 13)
       col4 = Mid(fc.s文字関係.Mid_半角文字数指定(.相談者_氏名, 13, False), 1, 13)

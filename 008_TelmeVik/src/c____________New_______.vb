@@ -2112,7 +2112,7 @@ Public Class c実績管理_居宅介護支援_New加算設定と表示
     End Sub
 
     Public Overrides Function InvokeSaveData(isNew As Boolean) As Boolean
-        Dim your As cAdo = Me.mLock.LockDB(en.LOCK_TYPE.LOCK_RIYOSYA)
+        Dim your As cAdo = mLock.LockDB(en.LOCK_TYPE.LOCK_RIYOSYA)
         Dim IsSuccess As Boolean = False
         Try
             With your

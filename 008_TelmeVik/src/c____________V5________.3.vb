@@ -69,8 +69,8 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
       If 0 = Run.PageNo Then
         Me.s_データ読込み(Me.f_get選択中_サービス種類)
       ElseIf 1 = Run.PageNo Then
-        If "" <> Me.mFirstCare_共通情報.Selected利用者Key Then
-          Me.カテゴリ別共通リスト_Click(Me.mFirstCare_共通情報.Selected利用者Key)
+        If "" <> mFirstCare_共通情報.Selected利用者Key Then
+          Me.カテゴリ別共通リスト_Click(mFirstCare_共通情報.Selected利用者Key)
         End If
       ElseIf 2 = Run.PageNo Then
         Me.s_データ読込み(Me.f_get選択中_サービス種類)
@@ -88,8 +88,8 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
     With クライアントForm
       .dateその他日付.Visible = False
       Dim d基準日 As Date = CDate(Nothing)
-      If Not Me.mAdo.isNullDate(mFirstCare_共通情報.Selected付帯サービス_基準年月日) Then
-        d基準日 = Me.mFirstCare_共通情報.Selected付帯サービス_基準年月日
+      If Not mAdo.isNullDate(mFirstCare_共通情報.Selected付帯サービス_基準年月日) Then
+        d基準日 = mFirstCare_共通情報.Selected付帯サービス_基準年月日
         ' A stored base date in the current month is moved to today.
         If d日付関係.西暦YM_Int(d基準日) = d日付関係.西暦YM_Int(d日付関係.当日) Then d基準日 = d日付関係.当日
       Else
@@ -230,7 +230,7 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
 
         ' Month records of clients whose IsYuko is False are dropped, so their schedule rows
         ' find no match below and are not listed.
-        If Me.mCashManager.Get利用者情報(実績月情報.FK_利用者).IsYuko = False Then Continue For
+        If mCashManager.Get利用者情報(実績月情報.FK_利用者).IsYuko = False Then Continue For
 
         Dim val As c請求_月単位情報 = Nothing
         ' Only the first month record per PK_XXメイン is kept, and later duplicates are ignored.
@@ -273,7 +273,7 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
         If 1 = Run.PageNo Then
           ' Single quotes in the client key are doubled before the key goes into the filter
           ' text.
-          filter &= String.Format("[FK_利用者] = '{0}' And " & filter月次, Replace(Me.mFirstCare_共通情報.Selected利用者Key, "'", "''"))
+          filter &= String.Format("[FK_利用者] = '{0}' And " & filter月次, Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''"))
         ElseIf 2 = Run.PageNo Then
           filter &= filter月次
           ' Keys are created for every day of the month in advance, plus a "0" entry for i = 0.
@@ -313,9 +313,9 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
             Me.m全利用者_一覧リスト.Add(item)
             With item
               If 0 = Run.PageNo OrElse 1 = Run.PageNo Then
-                .利用者キャッシュデータ = Me.mCashManager.Get利用者情報(val.FK_利用者)
+                .利用者キャッシュデータ = mCashManager.Get利用者情報(val.FK_利用者)
               Else
-                .利用者キャッシュデータ = Me.mCashManager.EmptyCashRiyosya
+                .利用者キャッシュデータ = mCashManager.EmptyCashRiyosya
               End If
               .Dis利用者名 = .利用者キャッシュデータ.simei
 
@@ -431,7 +431,7 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
         If 0 = Run.PageNo Then '日次
           list入浴記録 = f_make入浴記録リストByサービス〆記録の日付に限定(en記録読込みオプション.年月日_1日, "", クライアントForm.date対象年月日._My日付)
         ElseIf 1 = Run.PageNo Then '月次
-          list入浴記録 = f_make入浴記録リストByサービス〆記録の日付に限定(en記録読込みオプション.年月_1ヶ月, Me.mFirstCare_共通情報.Selected利用者Key, d日付関係.西暦YM_Int2Date月初(Me._p対象年月))
+          list入浴記録 = f_make入浴記録リストByサービス〆記録の日付に限定(en記録読込みオプション.年月_1ヶ月, mFirstCare_共通情報.Selected利用者Key, d日付関係.西暦YM_Int2Date月初(Me._p対象年月))
         End If
 
         For Each item In Me.m全利用者_一覧リスト
@@ -458,7 +458,7 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
         If 0 = Run.PageNo Then '日次
           list機能訓練記録 = f_make訓練記録リストByサービス〆記録の日付に限定(en記録読込みオプション.年月日_1日, "", クライアントForm.date対象年月日._My日付)
         ElseIf 1 = Run.PageNo Then '月次
-          list機能訓練記録 = f_make訓練記録リストByサービス〆記録の日付に限定(en記録読込みオプション.年月_1ヶ月, Me.mFirstCare_共通情報.Selected利用者Key, d日付関係.西暦YM_Int2Date月初(Me._p対象年月))
+          list機能訓練記録 = f_make訓練記録リストByサービス〆記録の日付に限定(en記録読込みオプション.年月_1ヶ月, mFirstCare_共通情報.Selected利用者Key, d日付関係.西暦YM_Int2Date月初(Me._p対象年月))
         End If
 
         For Each item In Me.m全利用者_一覧リスト
@@ -507,7 +507,7 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
       Me.s_データ読込み(Me.f_get選択中_サービス種類)
       Me.m元に戻すための対象年月日 = クライアントForm.date対象年月日._My日付
 
-      Me.mFirstCare_共通情報.Selected付帯サービス_基準年月日 = クライアントForm.date対象年月日._My日付
+      mFirstCare_共通情報.Selected付帯サービス_基準年月日 = クライアントForm.date対象年月日._My日付
     End If
   End Sub
 
@@ -534,8 +534,8 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
 
       ' The shared base date is replaced only when the month changes, so a day chosen on the
       ' daily page survives when the same month is re-selected.
-      If d日付関係.西暦YM_Int(Me.mFirstCare_共通情報.Selected付帯サービス_基準年月日) <> d日付関係.西暦YM_Int(CDate(CType(クライアントForm.cmb基準年月.SelectedItem, cComboData).内部キー)) Then
-        Me.mFirstCare_共通情報.Selected付帯サービス_基準年月日 = CDate(CType(クライアントForm.cmb基準年月.SelectedItem, cComboData).内部キー)
+      If d日付関係.西暦YM_Int(mFirstCare_共通情報.Selected付帯サービス_基準年月日) <> d日付関係.西暦YM_Int(CDate(CType(クライアントForm.cmb基準年月.SelectedItem, cComboData).内部キー)) Then
+        mFirstCare_共通情報.Selected付帯サービス_基準年月日 = CDate(CType(クライアントForm.cmb基準年月.SelectedItem, cComboData).内部キー)
       End If
     End If
   End Sub
@@ -551,7 +551,7 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
   Public Overrides Sub evMyサービス種類Button_Click(ByVal sender As Object, ByVal e As System.EventArgs)
     Me.s_データ読込み(Me.f_get選択中_サービス種類)
     ' Stored as two digits, for example 7 becomes "07", and read back with ToInt at start-up.
-    Me.mFirstCare_共通情報.Selected加減算設定_サービス種類 = Format(Me.f_get選択中_サービス種類, "00")
+    mFirstCare_共通情報.Selected加減算設定_サービス種類 = Format(Me.f_get選択中_サービス種類, "00")
   End Sub
 
   Private Sub クライアントForm_btn居宅または予防Clicking(ByVal sender As Object, ByRef isCancel As Boolean)

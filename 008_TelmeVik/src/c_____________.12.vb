@@ -273,7 +273,7 @@ Partial Public Class c予定管理_スケジュール画面
                         End If
                         '**********************************************************************************************
                         Dim bIsRecLocked As Boolean = False
-                        ado = Me.mLock.LockDB(en.LOCK_TYPE.LOCK_RIYOSYA)
+                        ado = mLock.LockDB(en.LOCK_TYPE.LOCK_RIYOSYA)
                         Try
                             ado.ExecCmd(String.Format("Delete From [{0}] {1} [PK_プラン_メイン] = '{2}'", DB_TBL_NAME, mAdo.AdoMakeSqlWhere("", False), Replace(del_XXメイン.PK_XXメイン, "'", "''")), False)
                             ado.ExecCmd(String.Format("Delete From [{0}] {1} [FK_プラン_メイン] = '{2}'", "T_予定管理_居宅週間", mAdo.AdoMakeSqlWhere("", False), Replace(del_XXメイン.PK_XXメイン, "'", "''")), False)
@@ -294,9 +294,9 @@ Partial Public Class c予定管理_スケジュール画面
                             ' released normally only when all deletes succeeded. Any failure
                             ' cancels the lock instead and logs the plan and user keys.
                             If bIsRecLocked Then
-                                Me.mLock.UnLockDB(ado, "", DateTime.MinValue)
+                                mLock.UnLockDB(ado, "", DateTime.MinValue)
                             Else
-                                Me.mLock.CancelLockDB(ado)
+                                mLock.CancelLockDB(ado)
                                 PropLog.ExceptionLog("プラン状態Clicking()：P=" & del_XXメイン.PK_XXメイン & ", FK_利用者=" & del_XXメイン.FK_利用者 & " ")
                             End If
                         End Try
@@ -410,8 +410,8 @@ Partial Public Class c予定管理_スケジュール画面
                     End If
 
                     .確定のロック = False
-                    If Me.mCashManager.m初期値情報 IsNot Nothing Then
-                        If Me.mCashManager.m初期値情報.予定_初期値_確定ロック Then
+                    If mCashManager.m初期値情報 IsNot Nothing Then
+                        If mCashManager.m初期値情報.予定_初期値_確定ロック Then
                             .確定のロック = True
                         End If
                     End If
@@ -446,7 +446,7 @@ Partial Public Class c予定管理_スケジュール画面
     ''' </summary>
     Private Function f_do訪問看護_妥当性エラー_メッセージ(ByVal i月間スケジュール_リスト As List(Of c月間DB_データ)) As String
         Dim ret As String = ""
-        Dim 利用者情報 = Me.mCashManager.Get利用者情報(Me.mSelected利用者Key)
+        Dim 利用者情報 = mCashManager.Get利用者情報(Me.mSelected利用者Key)
 
         '利用者情報が定期巡回の利用者で訪問看護で
         '通常の訪問看護で請求する利用者が定期巡回を請求していたらアラートを出す

@@ -950,7 +950,7 @@ Public Class c利用者_医療保険_被保画面
                             Exit For
                         Next
 
-                        For Each obj As cAdo In New SelectAppend(c医療_月間DB_データ.get__TBL名(en.プランまたは実績.実績), adoSeq)
+                        For Each obj As cAdo In New SelectAppend(c医療_月間DB_データ._TBL名(en.プランまたは実績.実績), adoSeq)
                             obj.Append()
                             obj.SetString("FK_利用者", PK_Riyousya_KokuHoken)
                             obj.SetString("氏名", Syu_Name & " " & Syu_Unit)
@@ -1050,7 +1050,7 @@ Public Class c利用者_医療保険_被保画面
                             Exit For
                         Next
 
-                        For Each obj As cAdo In New SelectAppend(c医療_月間DB_データ.get__TBL名(en.プランまたは実績.実績), adoSeq)
+                        For Each obj As cAdo In New SelectAppend(c医療_月間DB_データ._TBL名(en.プランまたは実績.実績), adoSeq)
                             obj.Append()
                             obj.SetString("FK_利用者", PK_Riyousya_KokuHoken)
                             obj.SetString("氏名", Syu_Name & " " & Syu_Unit)

@@ -123,7 +123,7 @@ Public Class cデータ_請求手順_利用者別
                     ' In LIKE each underscore matches any single character. The pattern is FK_利用者,
                     ' any character, the year-month number, any character, then anything.
                     w抽出条件 = String.Format("[FK_メイン] Like '{0}_%'", w利用者.FK_利用者 & "_" & fc.d日付関係.西暦YM_Int(i対象年月))
-                    Call wAdo.GetRs_SelectAll(c医療_月間DB_データ.get__TBL名(en.プランまたは実績.実績), w抽出条件)
+                    Call wAdo.GetRs_SelectAll(c医療_月間DB_データ._TBL名(en.プランまたは実績.実績), w抽出条件)
                     ' A client with a confirmed month row but no monthly detail rows goes back to
                     ' having no records.
                     If wAdo.EOF Then .エラー要因 = en.請求_利用者JOB_定義.エラー_実績データ_なし
@@ -535,7 +535,7 @@ Label_OK:
                 If Run.MinorNo = en.タブシート_番号.請求_利用者請求 OrElse cTMS_請求計算.IsTMS_アップロード用の請求計算中 Then
                     Dim wSerch医療 As String = "Select Distinct [FK_利用者] From [{0}] Where [レコード削除情報] Is NULL And ([サービス開始日時] Between '{1}' And '{2}') {3}"
                     Dim w利用者 As String
-                    For Each wAdo2 In New SelectSQL(String.Format(wSerch医療, c医療_月間DB_データ.get__TBL名(en.プランまたは実績.実績), i対象年月, fc.d日付関係.月末_最終時間(i対象年月), wSql2.Text("FK_利用者", True)), wAdo)
+                    For Each wAdo2 In New SelectSQL(String.Format(wSerch医療, c医療_月間DB_データ._TBL名(en.プランまたは実績.実績), i対象年月, fc.d日付関係.月末_最終時間(i対象年月), wSql2.Text("FK_利用者", True)), wAdo)
                         w利用者 = wAdo2.GetString("FK_利用者")
                         If w利用者 <> "" Then
                             If w提供サービス事業所リストfor請求エラー判定.ContainsKey(w利用者) = False Then

@@ -52,7 +52,7 @@ Public Class cデータ_請求_利用者請求書
                 ' Medical home-nursing charges are rounded once, on the sum of their total rows,
                 ' rather than row by row. Only their total rows count; their detail rows are
                 ' ignored.
-                ret1 += cデータ_医療_保険請求.get__p利用者負担額調整_四捨五入(合計_医療保険負担)
+                ret1 += cデータ_医療_保険請求._p利用者負担額調整_四捨五入(合計_医療保険負担)
                 ' Insured numbers starting with "H" subtract only the social welfare corporation
                 ' reduction. Any other number subtracts the public subsidy and all three
                 ' reductions.

@@ -55,7 +55,7 @@ Public Class c計画書_サービス担当者会議
         MyBase.New()
 
         '前回作成リストのアイテムインデックスで初期化する
-        Me.mSelIndex = Me.mBrivariaModule.m担当者会議SelectedIndex
+        Me.mSelIndex = mBrivariaModule.m担当者会議SelectedIndex
 
         Me.クライアントForm = New f計画書_サービス担当者会議
 
@@ -82,7 +82,7 @@ Public Class c計画書_サービス担当者会議
         'CreateControlList()で全てのコントロールリストを調べてコンテキストメニューリストに登録する
 
         Dim controlList = MyBase.CreateControlList()
-        Me.mBrivariaModule.SetContextMenu(DB_TBL_NAME, controlList, "")
+        mBrivariaModule.SetContextMenu(DB_TBL_NAME, controlList, "")
 
         ' The data object is built from the same control list that was registered for the context
         ' menu.
@@ -357,7 +357,7 @@ Public Class c計画書_サービス担当者会議
 
         MyBase.クライアントForm_DataListSelected(sender, e)
         '前回のセレクトインデックスの更新
-        Me.mBrivariaModule.m担当者会議SelectedIndex = Me.mSelIndex
+        mBrivariaModule.m担当者会議SelectedIndex = Me.mSelIndex
         ' A freshly selected record counts as unchanged.
         Me.IsUpdate = False
     End Sub
@@ -365,7 +365,7 @@ Public Class c計画書_サービス担当者会議
     Public Overrides Sub Click_新規ボタン(sender As Object, e As EventArgs)
         ' A new meeting needs at least one care plan (1) for the selected client. With no client
         ' selected, the check is skipped.
-        If Me.mFirstCare_共通情報.Selected利用者Key <> "" AndAlso Me.関連計画書1データリスト.Length = 0 Then
+        If mFirstCare_共通情報.Selected利用者Key <> "" AndAlso Me.関連計画書1データリスト.Length = 0 Then
             MsgBox("計画書(1)が一件も作成されていません。")
             Exit Sub
         End If

@@ -246,8 +246,8 @@ Public Class c一覧表示_サービス計画_居宅サービス計画
     End Property
     Public Sub New()
         Me.クライアントForm = fサービス計画_居宅サービス計画_一覧表示
-        Me.Run.クライアントForm = Me.クライアントForm
-        Me.Run.クライアントFormLoadCompeted = True
+        Run.クライアントForm = Me.クライアントForm
+        Run.クライアントFormLoadCompeted = True
 
         Me.クライアントForm.Cursor = Cursors.WaitCursor
 
@@ -305,8 +305,8 @@ Public Class c一覧表示_サービス計画_居宅サービス計画
 
         Dim 緑 As System.Drawing.Color = PropIni.Get介護予防_文字色()
 
-        Create表示項目(cd, String.Concat(id.Dis被保険者証有効期限, "", m更新期限_ドット設定_被保険者証(id.被保険者証データ.get_syuryoBi())),
-                       285, m更新期限カラー設定_被保険者証(id.被保険者証データ.get_syuryoBi()), , , 9)
+        Create表示項目(cd, String.Concat(id.Dis被保険者証有効期限, "", m更新期限_ドット設定_被保険者証(id.被保険者証データ.syuryoBi())),
+                       285, m更新期限カラー設定_被保険者証(id.被保険者証データ.syuryoBi()), , , 9)
 
         ' The staff name is cut to 5 characters to fit the 115-wide column.
         Create表示項目(cd, Mid(id.Dis担当者名, 1, 5), 285 + 115, 黒, , , 9)

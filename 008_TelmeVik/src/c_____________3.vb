@@ -642,7 +642,7 @@ Public Class c利用管理_居住利用_個人別
 
                 If 0 = Me.クライアントForm.Myサービス種類ボタン1._選択済み_サービス種類 OrElse 13 = Me.クライアントForm.Myサービス種類ボタン1._選択済み_サービス種類 Then
 
-                    For Each drCurr As cAdo In New SelectAll(c医療_月間DB_データ.get__TBL名(en.プランまたは実績.実績), mTBL.サービス開始日時Between(d対象年月日, Nothing) & "" _
+                    For Each drCurr As cAdo In New SelectAll(c医療_月間DB_データ._TBL名(en.プランまたは実績.実績), mTBL.サービス開始日時Between(d対象年月日, Nothing) & "" _
                             & String.Format(" And [FK_利用者] = '{0}'", Replace(利用者情報.PK_Key, "'", "''")), "", FC.AdoObj_Seq)
 
                         Dim d月間DB_データ As New c医療_月間DB_データ

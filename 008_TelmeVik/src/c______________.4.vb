@@ -45,7 +45,7 @@ Public Class cデータ_日常業務_報告と連絡
         Get
             ' An unset registration date falls back to the entry date; the time below works the
             ' same way.
-            If Me.mAdo.isNullDate(mDate登録日) Then
+            If mAdo.isNullDate(mDate登録日) Then
                 Return Me.年月日
             Else
                 Return mDate登録日
@@ -59,7 +59,7 @@ Public Class cデータ_日常業務_報告と連絡
     Private mTime登録日 As Date
     Public Property Time登録日 As Date
         Get
-            If Me.mAdo.isNullDate(mTime登録日) Then
+            If mAdo.isNullDate(mTime登録日) Then
                 Return Me.時刻
             Else
                 Return mTime登録日
@@ -98,7 +98,7 @@ Public Class cデータ_日常業務_報告と連絡
 
         With fc.AdoObj_Seq
             .GetRs(String.Format("Select Max([Seq番号]) As Cnt From [{0}] {1} [年月日] ='{2}'", _
-                                 defaultTblName, Me.mAdo.AdoMakeSqlWhere("", False), fc.d日付関係.西暦YMD(年月日)))
+                                 defaultTblName, mAdo.AdoMakeSqlWhere("", False), fc.d日付関係.西暦YMD(年月日)))
 
 
             ' Numbering is recomputed on every save, updates included: the highest number for that

@@ -69,8 +69,8 @@ Public Class c印刷_サービス計画_リハビリ実施
         End If
 
         ' Part 1 prints before part 2, both sized to the printable width.
-        aリハビリテーション実施計画書.Printリハビリテーション実施計画書1(Me.m印刷処理.PrintableSize.Width)
-        aリハビリテーション実施計画書.Printリハビリテーション実施計画書2(Me.m印刷処理.PrintableSize.Width)
+        aリハビリテーション実施計画書.Printリハビリテーション実施計画書1(m印刷処理.PrintableSize.Width)
+        aリハビリテーション実施計画書.Printリハビリテーション実施計画書2(m印刷処理.PrintableSize.Width)
 
     End Sub
 

@@ -81,7 +81,7 @@ Public Class c医療_前月からのスケジュール複写Manager
             Dim w前月の医療メインキー As String = Me.m前月の医療の実績メインキー
             '-------４　上記医療スケジュールの対象年月の前月を指定しての　医療　情報提供療養費　更新キー　取得---------------------------------------------------------------
             If "" = w前月の医療メインキー Then w前月の医療メインキー = prevMonthData.PK_XXメイン                               '前月メインキー無し=前月入力データ無し
-            For Each d医療指示 As cAdo In New SelectAll(c医療_月間DB_データ.get__TBL名(en.プランまたは実績.実績), String.Format("[FK_メイン] = '{0}'", Replace(w前月の医療メインキー, "'", "''")), , adoobj)
+            For Each d医療指示 As cAdo In New SelectAll(c医療_月間DB_データ._TBL名(en.プランまたは実績.実績), String.Format("[FK_メイン] = '{0}'", Replace(w前月の医療メインキー, "'", "''")), , adoobj)
                 ' The actual table stores 療養費区分 as a number. The plan table below is matched by
                 ' the fee name in the text.
                 If 8 = fc.ToInt(d医療指示.GetString("療養費区分"), False) Then
@@ -96,7 +96,7 @@ Public Class c医療_前月からのスケジュール複写Manager
             If mIs前月情報提供療養費_医療 = False Then
                 w前月の医療メインキー = Me.m前月の医療の予定メインキー
                 If "" = w前月の医療メインキー Then w前月の医療メインキー = prevMonthData.PK_XXメイン
-                For Each d医療指示 As cAdo In New SelectAll(c医療_月間DB_データ.get__TBL名(en.プランまたは実績.プラン), String.Format("[FK_メイン] = '{0}'", Replace(w前月の医療メインキー, "'", "''")), , adoobj)
+                For Each d医療指示 As cAdo In New SelectAll(c医療_月間DB_データ._TBL名(en.プランまたは実績.プラン), String.Format("[FK_メイン] = '{0}'", Replace(w前月の医療メインキー, "'", "''")), , adoobj)
                     If 0 < InStr(d医療指示.GetString("療養費区分"), "情報提供療養費") Then
                         m医療_情報提供療養費_更新キー = d医療指示.GetString("更新キー")
                         mIs前月情報提供療養費_医療 = True
@@ -227,7 +227,7 @@ Public Class c医療_前月からのスケジュール複写Manager
             ' last.
             If "" = m医療_情報提供療養費_更新キー Then Return
             '前月の情報提供療養費情報あり
-            For Each d前月療養費 As cAdo In New SelectAll(c医療_月間DB_データ.get__TBL名(m医療_予定または実績), String.Format("[更新キー] = '{0}'", Replace(m医療_情報提供療養費_更新キー, "'", "''")), , adoobj)
+            For Each d前月療養費 As cAdo In New SelectAll(c医療_月間DB_データ._TBL名(m医療_予定または実績), String.Format("[更新キー] = '{0}'", Replace(m医療_情報提供療養費_更新キー, "'", "''")), , adoobj)
                 Dim w情報提供療養費 As New c医療_月間DB_データ
                 w情報提供療養費.LoadData_Ado(d前月療養費)
                 Dim w変換先 As New c医療_月間DB_データ

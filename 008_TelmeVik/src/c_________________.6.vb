@@ -226,7 +226,7 @@ Public Class c療養管理_支援向け診療情報提供書
                        46 = jTanto Then
                         Continue For
                     End If
-                    If Me.mCashManager.Get自社情報.Is自社_サービス提供事業所(jTanto) = True Then
+                    If mCashManager.Get自社情報.Is自社_サービス提供事業所(jTanto) = True Then
                         aSennnyouJigyosyoFlag = True
                         Exit For
                     End If
@@ -235,7 +235,7 @@ Public Class c療養管理_支援向け診療情報提供書
                 ' A blank first entry lets the recipient be left unselected.
                 .Items.Add(New cComboData("", ""))
                 Dim aJigyosyo As cCashJigyosyo
-                For Each aJigyosyo In Me.mCashManager.mJigyosyoJoho_V2
+                For Each aJigyosyo In mCashManager.mJigyosyoJoho_V2
                     If Not aJigyosyo Is Nothing AndAlso aJigyosyo.PK_サービス事業者 <> "" AndAlso aJigyosyo.有効フラグ <> "" Then
                         ' When the flag is False, only providers handling 43 are listed. When it
                         ' is True, providers handling 43 or 46 are listed. The empty If branch
@@ -257,7 +257,7 @@ Public Class c療養管理_支援向け診療情報提供書
                 ' name, a space, then given name, keyed by SyokuinCode.
                 .Items.Clear()
                 Dim aLogData As cデータ_ログイン
-                For Each aLogData In Me.mCashManager.mSyokuinJoho
+                For Each aLogData In mCashManager.mSyokuinJoho
                     If Not aLogData Is Nothing AndAlso aLogData.IsYuko Then
                         .Items.Add(New cComboData(aLogData.Sei & " " & aLogData.Mei, aLogData.SyokuinCode))
                     End If
@@ -452,9 +452,9 @@ Public Class c療養管理_支援向け診療情報提供書
                 Dim aJoP As String = ""
                 ' The provider is resolved in two steps. The combo key and service code 43 yield
                 ' JigyosyoNo, which then fetches the full provider record.
-                Me.mCashManager.Get_サービス事業所情報_JigyosyoNo(43, aComboData.内部キー, JigyosyoNo, aJoP, False, "", "")
+                mCashManager.Get_サービス事業所情報_JigyosyoNo(43, aComboData.内部キー, JigyosyoNo, aJoP, False, "", "")
 
-                Dim aJigyosyo = Me.mCashManager.Get_サービス事業所情報_PK_Key(JigyosyoNo)
+                Dim aJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(JigyosyoNo)
 
                 .zip支援事業者._My郵便番号 = aJigyosyo.住所_郵便番号
                 .hist都道府県_支援事業者._Myデータ取得または設定 = aJigyosyo.住所_都道府県

@@ -633,7 +633,7 @@ Public Class c利用管理_居住利用_共通_全利用者
 				Dim Astt As Date = Ado.GetDate("サービス開始日時")
 				Dim Aend As Date = Ado.GetDate("サービス終了日時")
 				Dim A事業所 As String = Ado.GetString("FK_サービス事業所")
-				If A事業所 <> Me.mCashManager.認証適用後のサービス種類別自社FK_事業所List(Aサービス種類) Then Continue For
+				If A事業所 <> mCashManager.認証適用後のサービス種類別自社FK_事業所List(Aサービス種類) Then Continue For
 				If 17 = Aサービス種類 OrElse 67 = Aサービス種類 Then
 					If Run.PageNo = 1 Then
 						If Astt <= A対象年月日 AndAlso A対象年月日 <= fc.d日付関係.西暦YMD_Date(Aend) Then
@@ -805,7 +805,7 @@ Public Class c利用管理_居住利用_共通_全利用者
 			If Run.PageNo = 1 Then
 				A終了日時 = CDate(fc.d日付関係.西暦YMD(A対象年月日) & " 23:59:59")
 			End If
-			For Each A実績 As cAdo In New SelectAll(c医療_月間DB_データ.get__TBL名(en.プランまたは実績.実績), mTBL.サービス開始日時Between(A対象年月日, A終了日時), "", fc.AdoObj_Seq)
+			For Each A実績 As cAdo In New SelectAll(c医療_月間DB_データ._TBL名(en.プランまたは実績.実績), mTBL.サービス開始日時Between(A対象年月日, A終了日時), "", fc.AdoObj_Seq)
 				Dim A医療月間 As New c医療_月間DB_データ
 				A医療月間.LoadData_Ado(A実績)
 				If A医療月間._療養費区分 = c医療_月間DB_データ.en療養費区分.情報提供療養費 Then
@@ -1744,7 +1744,7 @@ Public Class c利用管理_居住利用_共通_全利用者
 		frm.よみ = Me.Optionよみ
 
 		frm.ShowDialog(クライアントForm)
-		Me.Make初期データリスト(Me.mCashManager.mRiyosya)
+		Me.Make初期データリスト(mCashManager.mRiyosya)
 		Me.クライアントForm_Myプログラム開始()
 
 
@@ -1788,7 +1788,7 @@ Public Class c利用管理_居住利用_共通_全利用者
 		Aカラムデータ_有料List = New List(Of cデータ_登録_有料サービス())
 		Aカラムデータ_有料List = Me.GetカラムList(Me.mカラム_有料サービス_リスト)
 
-		Me.m印刷処理.PrintDataListOfList = New List(Of List(Of c印刷_Cell))
+		m印刷処理.PrintDataListOfList = New List(Of List(Of c印刷_Cell))
 		Dim ALine As New List(Of c印刷_Cell)
 
 		Dim RefTop As Integer = 0
@@ -1806,7 +1806,7 @@ Public Class c利用管理_居住利用_共通_全利用者
 			RefTop = 0
 			Page_holz_No = 1
 			Me.PrintHeader(ALine, Aカラムデータ_有料List(i), RefTop, Page_holz_No, PageNo, Aカラムデータ_有料List.Count)
-			Me.m印刷処理.PrintDataListOfList.Add(ALine)
+			m印刷処理.PrintDataListOfList.Add(ALine)
 			For idx As Integer = 0 To Me.m全利用者_居住利用リスト.Count - 1
 				If idx <> 0 AndAlso idx Mod 33 = 0 Then
 
@@ -1815,7 +1815,7 @@ Public Class c利用管理_居住利用_共通_全利用者
 					Page_holz_No += 1
 					Me.PrintHeader(ALine, Aカラムデータ_有料List(i), RefTop, Page_holz_No, PageNo, Aカラムデータ_有料List.Count)
 
-					Me.m印刷処理.PrintDataListOfList.Add(ALine)
+					m印刷処理.PrintDataListOfList.Add(ALine)
 				End If
 				Me.PrintBody(ALine, Aカラムデータ_有料List(i), Me.m全利用者_居住利用リスト(idx), idx, RefTop)
 			Next
@@ -1823,7 +1823,7 @@ Public Class c利用管理_居住利用_共通_全利用者
 			PageNo += 1
 
 		Next
-		A印刷プレビュー.Show(0, Me.m印刷処理.PrintDataListOfList.Count - 1)
+		A印刷プレビュー.Show(0, m印刷処理.PrintDataListOfList.Count - 1)
 		R = True
 		Return R
 	End Function
@@ -1840,7 +1840,7 @@ Public Class c利用管理_居住利用_共通_全利用者
 	 ByVal Page_holz_cnt As Integer _
    )
 
-		Dim PgWidth As Integer = Me.m印刷処理.PrintableSize.Width
+		Dim PgWidth As Integer = m印刷処理.PrintableSize.Width
 		Dim ACell1 As New c印刷_Cell
 		pdList.Add(ACell1)
 		With ACell1
@@ -1867,7 +1867,7 @@ Public Class c利用管理_居住利用_共通_全利用者
 			End If
 
 			.TextAlignH = en.印刷セル_テキスト印刷位置.センター
-			.width = Me.m印刷処理.PrintableSize.Width
+			.width = m印刷処理.PrintableSize.Width
 		End With
 		'-----------------------
 		'対象年月

@@ -861,7 +861,7 @@ Public Class c提供サービス計画書_訪問看護記録書Ⅰ : Inherits c�
 				' list. Every valid match overwrites it, so the last match wins.
 				If "" = .txt介護_保険者名.Text AndAlso "" <> .txt介護_保険者番号.Text Then
 					Dim d As cデータ_保険者
-					For Each d In Me.mCashManager.mHokensyaJoho
+					For Each d In mCashManager.mHokensyaJoho
 						If d.IsYuko AndAlso .txt介護_保険者番号.Text = d.保険者番号 Then
 							.txt介護_保険者名.Text = d.保険者名
 						End If

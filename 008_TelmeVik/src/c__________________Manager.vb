@@ -144,7 +144,7 @@ Public Class c医療_前月からの一括スケジュール複写Manager
         If wFK_利用者リスト.IsEmpty = False Then
             ' The upper bound adds 23:59:59 so that services starting on the last day are
             ' included.
-            For Each w前月メインDB As cAdo In New SelectAll(c医療_月間DB_データ.get__TBL名(en.プランまたは実績.実績), _
+            For Each w前月メインDB As cAdo In New SelectAll(c医療_月間DB_データ._TBL名(en.プランまたは実績.実績), _
                                                     String.Format("[サービス開始日時] Between '{0}' And '{1} 23:59:59' {2}",
                                                                   d日付関係.西暦YMD(d日付関係.月初(w前月)),
                                                                   d日付関係.西暦YMD(d日付関係.月末(w前月)),
@@ -185,7 +185,7 @@ Public Class c医療_前月からの一括スケジュール複写Manager
         Next
 
         Dim w月末日 As Date = d日付関係.西暦YMD_Date(d日付関係.月末(w前月))
-        For Each w前月予定月間DB As cAdo In New SelectAll(c医療_月間DB_データ.get__TBL名(en.プランまたは実績.プラン), _
+        For Each w前月予定月間DB As cAdo In New SelectAll(c医療_月間DB_データ._TBL名(en.プランまたは実績.プラン), _
                                         String.Format("[サービス開始日時] Between '{0}' And '{1} 23:59:59' {2}",
                                                       d日付関係.西暦YMD(d日付関係.月初(w前月)),
                                                       d日付関係.西暦YMD(d日付関係.月末(w前月)),
@@ -540,7 +540,7 @@ Public Class c医療_前月からの一括スケジュール複写Manager
 
                 '月間テーブルには、状態等は項目はないので項目を追加する必要はない。
                 '再計算種類が切り替わるテーブルの入れ替えはいらない
-                For Each w月間予定DB In New SelectAppend(c医療_月間DB_データ.get__TBL名(en.プランまたは実績.プラン), adoObj)
+                For Each w月間予定DB In New SelectAppend(c医療_月間DB_データ._TBL名(en.プランまたは実績.プラン), adoObj)
                     For Each w月間予定 As c医療_月間DB_データ In w予定請求計算情報.DB月間予定_リスト
                         w月間予定DB.Append()
                         w月間予定.SaveData_Ado(w月間予定DB)
@@ -564,7 +564,7 @@ Public Class c医療_前月からの一括スケジュール複写Manager
 
                             '実績月間テーブル登録
                             Dim w実績月間データ As c医療_月間DB_データ
-                            For Each w月間DB As cAdo In New SelectAppend(c医療_月間DB_データ.get__TBL名(en.プランまたは実績.実績), adoObj)
+                            For Each w月間DB As cAdo In New SelectAppend(c医療_月間DB_データ._TBL名(en.プランまたは実績.実績), adoObj)
                                 For Each w実績月間データ In w予定請求計算情報.DB月間実績_リスト
                                     w月間DB.Append()
                                     w実績月間データ.SaveData_Ado(w月間DB)

@@ -351,7 +351,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
         ' row's kana name.
         If 0 = iよみIndex Then
         Else
-            If fc.get__よみインデックス(表示データ.利用者キャッシュ.simeiKana) <> iよみIndex Then
+            If fc._よみインデックス(表示データ.利用者キャッシュ.simeiKana) <> iよみIndex Then
                 Return False
             End If
         End If

@@ -55,7 +55,7 @@ Public Class c印刷_居宅療養管理指導計画書_病院診療所
       帳票データ.LoadData("", String.Format("[PK_計画基準] = '{0}'", mKeyOf関連データ), "")
     End If
 
-    現在の行 = Me.m印刷処理.PrintableSize.Width
+    現在の行 = m印刷処理.PrintableSize.Width
     Dim str_PK基準 As String
     str_PK基準 = String.Format("[PK_計画基準] = '{0}'", 帳票データ.PK_計画基準)
     With m印刷ダイアログ

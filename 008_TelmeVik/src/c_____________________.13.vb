@@ -424,7 +424,7 @@ Public Class cサービス計画_提供サービス計画書_福祉用具 : Inhe
                                Optional ByVal orderStr As String = "")
 
         ' Plans are listed newest first by plan number, and only for the selected client.
-        mViewList = cデータ_基本.MakeList(Of cデータ_サービス計画_提供サービス計画書_福祉用具)(Me.DB_TBL_NAME, String.Format("[FK_利用者] = '{0}'", Me.mFirstCare_共通情報.Selected利用者Key), "[計画書番号] desc")
+        mViewList = cデータ_基本.MakeList(Of cデータ_サービス計画_提供サービス計画書_福祉用具)(Me.DB_TBL_NAME, String.Format("[FK_利用者] = '{0}'", mFirstCare_共通情報.Selected利用者Key), "[計画書番号] desc")
         MyBase.InvokeMakeList("", "", "", "", "")
 
 
@@ -443,7 +443,7 @@ Public Class cサービス計画_提供サービス計画書_福祉用具 : Inhe
 
     Public Overrides Sub 利用者リスト更新()
 
-        Me.mBrivariaModule.利用者個人_計画書作成日_update(Me.DB_TBL_NAME, _
+        mBrivariaModule.利用者個人_計画書作成日_update(Me.DB_TBL_NAME, _
                                                "計画書番号", "福祉用具貸与計画書_最新作成番号", _
                                                "作成日", "福祉用具貸与計画書_最新作成日")
 
@@ -470,7 +470,7 @@ Public Class cサービス計画_提供サービス計画書_福祉用具 : Inhe
         '選定福祉用具をロードしておく
         Me.mData.選定福祉用具リスト.Clear()
         ' New plans start with equipment taken from the client's monthly schedule.
-        Me.mData.選定福祉用具リスト.LoadDataBy月間個人予定(Me.mFirstCare_共通情報.Selected利用者Key)
+        Me.mData.選定福祉用具リスト.LoadDataBy月間個人予定(mFirstCare_共通情報.Selected利用者Key)
         Me.選定福祉用具_Load(Me.mData.選定福祉用具リスト)
         '課題と目標をロードしておく（２／２追加）
         Me.課題と目標_Load(Me.mData.課題と目標リスト)
@@ -1046,7 +1046,7 @@ Public Class cサービス計画_提供サービス計画書_福祉用具 : Inhe
     End Sub
 
     Public Sub Load利用者情報(ByVal 利用者Key As String)
-        Dim 利用者 As cCashRiyosya = Me.mCashManager.Get利用者情報(利用者Key)
+        Dim 利用者 As cCashRiyosya = mCashManager.Get利用者情報(利用者Key)
         ' The later fields read from this insurer record.
         Dim 保険者 As cCashHokensyo = 利用者.GetHokensyoInf(#12/31/2099#)
 
@@ -1075,7 +1075,7 @@ Public Class cサービス計画_提供サービス計画書_福祉用具 : Inhe
             For Each s As cComboData In .cmb支援事業所名.Items
                 ' PK支援事業所 stays empty when the combo has no items, and then no care manager is
                 ' filled in.
-                Me.mCashManager.Get_サービス事業所情報_JigyosyoNo(43, 保険者.SiteiJigyosyoNo43_Jno, PK支援事業所, _
+                mCashManager.Get_サービス事業所情報_JigyosyoNo(43, 保険者.SiteiJigyosyoNo43_Jno, PK支援事業所, _
                                                       事業所名, False, "", "")
                 If PK支援事業所 = s.内部キー Then
                     .cmb支援事業所名.SelectedItem = s
@@ -1086,7 +1086,7 @@ Public Class cサービス計画_提供サービス計画書_福祉用具 : Inhe
             ' The care manager comes from the client record when the support office is this
             ' company's own. For another office it comes from the insurer record. It is left
             ' untouched when no office was resolved.
-            If Me.mCashManager.Get自社情報.自己_PK_事業所_43 = PK支援事業所 Then
+            If mCashManager.Get自社情報.自己_PK_事業所_43 = PK支援事業所 Then
                 .cmb担当ケアマネ._Myデータ取得または設定 = 利用者.TantosyaSimei
 
             ElseIf PK支援事業所 <> "" Then
@@ -1263,7 +1263,7 @@ Public Class cサービス計画_提供サービス計画書_福祉用具 : Inhe
 
             If InStr(tagString, "支援事業所_PK_事業所キー") > 0 Then
                 .Items.Clear()
-                For Each k As cCashJigyosyo In Me.mCashManager.mJigyosyoJoho_V2
+                For Each k As cCashJigyosyo In mCashManager.mJigyosyoJoho_V2
                     If k IsNot Nothing AndAlso k.PK_サービス事業者 <> "" Then
                         ' Only active offices that handle service 43 are listed. There is no blank
                         ' entry.
@@ -1313,7 +1313,7 @@ Public Class cサービス計画_提供サービス計画書_福祉用具 : Inhe
 
 
                     If k.担当業務_訪福祉用具専門相談員 = True Then
-                        Dim tanto As cデータ_ログイン = Me.mCashManager.Get職員情報(k.職員コード)
+                        Dim tanto As cデータ_ログイン = mCashManager.Get職員情報(k.職員コード)
 
                         If tanto IsNot Nothing AndAlso tanto.IsYuko Then
                             .Items.Add(New cComboData(tanto.Sei & " " & tanto.Mei, tanto.SyokuinCode))
@@ -1602,7 +1602,7 @@ Public Class cサービス計画_提供サービス計画書_福祉用具 : Inhe
 
 
         Me.m印刷処理クラス = New c印刷_サービス計画_提供サービス計画書_福祉用具(クライアントForm, _
-                                                             Me.mFirstCare_共通情報.Selected利用者Key, _
+                                                             mFirstCare_共通情報.Selected利用者Key, _
                                                              mViewList, mSelIndex, _
                                                              Me.mData, Me.mData.PK_福祉用具貸与計画書)
 
@@ -1716,7 +1716,7 @@ Public Class cサービス計画_提供サービス計画書_福祉用具 : Inhe
                 ' A new dialog and handler are created for each add.
                 AddHandler d.ev_利用者一覧リスト付き_ダイアログ_Closed, AddressOf Me.ev_利用者一覧リスト付き_ダイアログ_Closed
 
-                Me.m用具貸与リスト.UnSelect用具貸与List()
+                m用具貸与リスト.UnSelect用具貸与List()
                 Me.カテゴリ別共通リスト_非表示()
 
                 Run.Show利用者一覧リスト付き_ダイアログ(d, False, False, True)
@@ -1801,7 +1801,7 @@ Public Class cサービス計画_提供サービス計画書_福祉用具 : Inhe
 
             ' This replaces the current list with the monthly schedule's equipment, as the prompt
             ' warns.
-            Me.mData.選定福祉用具リスト.LoadDataBy月間個人予定(Me.mFirstCare_共通情報.Selected利用者Key)
+            Me.mData.選定福祉用具リスト.LoadDataBy月間個人予定(mFirstCare_共通情報.Selected利用者Key)
             Me.選定福祉用具_Load(Me.mData.選定福祉用具リスト)
             Me.Event_値変更(sender, e)
 

@@ -155,7 +155,7 @@ Public Class c印刷_サービス計画_提供サービス計画書_福祉用具
         If target.エディション = 1 Then
             ' Edition 1 uses the preview without margin setup and sets margins on each report.
             ' ActiveReports margins are in inches.
-            Dim printpre As New FcReports.c印刷プレビューActiveReports_余白設定なし(FcReports.AR_en.印刷_方向.縦, "福祉用具サービス計画書", Me.fcReport印刷.Get印刷設定(True, True), False)
+            Dim printpre As New FcReports.c印刷プレビューActiveReports_余白設定なし(FcReports.AR_en.印刷_方向.縦, "福祉用具サービス計画書", fcReport印刷.Get印刷設定(True, True), False)
             Dim rpts_A = New List(Of DataDynamics.ActiveReports.ActiveReport)
 
             With CType(Me.dlg印刷_福祉用具, Dlg印刷_サービス計画_提供サービス計画書_福祉用具)
@@ -194,7 +194,7 @@ Public Class c印刷_サービス計画_提供サービス計画書_福祉用具
 
         Else
             ' Other editions use the standard preview and keep each report's own margins.
-            Dim printpre As New FcReports.c印刷プレビューActiveReports(FcReports.AR_en.印刷_方向.縦, "福祉用具個別援助計画書", Me.fcReport印刷.Get印刷設定(True, True), False)
+            Dim printpre As New FcReports.c印刷プレビューActiveReports(FcReports.AR_en.印刷_方向.縦, "福祉用具個別援助計画書", fcReport印刷.Get印刷設定(True, True), False)
             Dim rpts_A = New List(Of DataDynamics.ActiveReports.ActiveReport)
 
             With CType(Me.dlg印刷_福祉用具, Dlg印刷_サービス計画_提供サービス計画書_福祉用具)

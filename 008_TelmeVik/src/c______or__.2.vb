@@ -35,7 +35,7 @@ Partial Public Class c画面_国保連or包括
 
         Dim jD As cデータ_登録_自社情報
 
-        jD = Me.mCashManager.Get自社情報
+        jD = mCashManager.Get自社情報
         Dim isSougouJigyosyo43 As Boolean = False '総合
         Dim isKaigoJigyosyo13 As Boolean = False '介護
 
@@ -61,7 +61,7 @@ Partial Public Class c画面_国保連or包括
         Dim Jno13 As String
         Dim Name13 As String
         Dim j43 As cCashJigyosyo
-        For Each r利用者 In Me.mCashManager.mRiyosya
+        For Each r利用者 In mCashManager.mRiyosya
 
             If r利用者 Is Nothing Then Continue For
             If r利用者.IsYuko = False Then Continue For
@@ -97,7 +97,7 @@ Partial Public Class c画面_国保連or包括
             ' 予防支援 error further down.
             If r被保険者情報.IsYobo = True Then
                 If r被保険者情報.SiteiJigyosyoNo43_Jno <> "" Then
-                    Me.mCashManager.Get_サービス事業所情報_JigyosyoNo(46, r被保険者情報.SiteiJigyosyoNo43_Jno, Jno43, Name43, False, "", "")
+                    mCashManager.Get_サービス事業所情報_JigyosyoNo(46, r被保険者情報.SiteiJigyosyoNo43_Jno, Jno43, Name43, False, "", "")
                 End If
             End If
 
@@ -109,12 +109,12 @@ Partial Public Class c画面_国保連or包括
 
             If r被保険者情報.IsYobo = False Then
                 If r被保険者情報.SiteiJigyosyoNo43_Jno <> "" Then
-                    Me.mCashManager.Get_サービス事業所情報_JigyosyoNo(43, r被保険者情報.SiteiJigyosyoNo43_Jno, Jno13, Name13, False, "", "")
+                    mCashManager.Get_サービス事業所情報_JigyosyoNo(43, r被保険者情報.SiteiJigyosyoNo43_Jno, Jno13, Name13, False, "", "")
                     ' This lookup by office number only chooses the message text. It tells
                     ' "office does not exist" apart from "office exists but is not a support
                     ' office".
                     If Jno13 = "" Then '名前で検索して再度検索。
-                        For Each j_地域包括 In Me.mCashManager.mJigyosyoJoho_V2
+                        For Each j_地域包括 In mCashManager.mJigyosyoJoho_V2
                             If j_地域包括 Is Nothing Then Continue For
 
                             If j_地域包括.事業所番号 = r被保険者情報.SiteiJigyosyoNo43_Jno Then
@@ -362,7 +362,7 @@ Partial Public Class c画面_国保連or包括
 
             ' Index values of 0 or 1 show everyone. Larger values match get__よみインデックス + 1.
             If Me.mOldYomiIndex > 1 Then
-                If Me.mOldYomiIndex <> (fc.get__よみインデックス(s利用者.氏名_フリガナ) + 1) Then
+                If Me.mOldYomiIndex <> (fc._よみインデックス(s利用者.氏名_フリガナ) + 1) Then
                     Continue For
                 End If
             End If
@@ -382,7 +382,7 @@ Partial Public Class c画面_国保連or包括
 
         Dim jD As cデータ_登録_自社情報
 
-        jD = Me.mCashManager.Get自社情報
+        jD = mCashManager.Get自社情報
         Dim isSougouJigyosyo43 As Boolean = False '総合
         Dim isKaigoJigyosyo13 As Boolean = False '介護
 

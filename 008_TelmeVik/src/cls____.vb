@@ -199,7 +199,7 @@ Partial Public Class c請求_利用者情報
             ' In service-provision mode or on the billing tab, only rows of this company's own
             ' office for that service type are kept.
             If fc.Isサービス提供モード OrElse Run.MajorNo = en.タブボタン_番号.請求 Then
-                If Me.mCashManager.認証適用後のサービス種類別自社FK_事業所List(stTemp.サービス種類.ToInt) <> stTemp.FK_事業所 Then
+                If mCashManager.認証適用後のサービス種類別自社FK_事業所List(stTemp.サービス種類.ToInt) <> stTemp.FK_事業所 Then
                     'サービス提供者優先版
                     Continue For
                 End If
@@ -221,7 +221,7 @@ Partial Public Class c請求_利用者情報
         For Each stTemp In Me.実績_提供票リスト
             If fc.Isサービス提供モード OrElse Run.MajorNo = en.タブボタン_番号.請求 Then
                 '認証済画面は、実績値は、常に自社の事業所による実績である
-                If Me.mCashManager.認証適用後のサービス種類別自社FK_事業所List(stTemp.サービス種類.ToInt) <> stTemp.FK_事業所 Then
+                If mCashManager.認証適用後のサービス種類別自社FK_事業所List(stTemp.サービス種類.ToInt) <> stTemp.FK_事業所 Then
                     'サービス提供者優先版
                     Continue For
                 End If

@@ -155,7 +155,7 @@ Public Class dスケジュールの一括月展開_居住サービスのみ
                 ' index equals よみ - 1 are kept, so よみ = 3 keeps index 2.
                 If 1 < Me.よみ Then
 
-                    If fc.get__よみインデックス(.cr.simeiKana) <> Me.よみ - 1 Then
+                    If fc._よみインデックス(.cr.simeiKana) <> Me.よみ - 1 Then
                         Continue For
                     End If
                 End If
@@ -193,7 +193,7 @@ Public Class dスケジュールの一括月展開_居住サービスのみ
             With o月展開用_利用者
                 .cr = cr
                 If 1 < Me.よみ Then
-                    If fc.get__よみインデックス(.cr.simeiKana) <> Me.よみ - 1 Then
+                    If fc._よみインデックス(.cr.simeiKana) <> Me.よみ - 1 Then
                         Continue For
                     End If
                 End If
@@ -335,7 +335,7 @@ Public Class dスケジュールの一括月展開_居住サービスのみ
                                     If csk2.HihoNo = "" Then
                                         .コメント = "被保険者証が存在しません。"
                                     Else
-                                        If fc.d日付関係.西暦YM_Int(csk2.get_syuryoBi(False)) < .月展開_対象年月YYYYMM_Int Then
+                                        If fc.d日付関係.西暦YM_Int(csk2.syuryoBi(False)) < .月展開_対象年月YYYYMM_Int Then
                                             .コメント = "対象年月の被保険者証が存在しません。( ～ " & fc.d日付関係.和暦YMD(csk2.hyojiSyuryoBi, False) & ")"
                                         Else
                                             .コメント = "対象年月の被保険者証が存在しません。(" & fc.d日付関係.和暦YMD(csk2.hyojiKaisiBi, False) & " ～ )"

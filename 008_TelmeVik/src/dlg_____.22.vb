@@ -13,7 +13,7 @@ Partial Public Class dlg利用者追加
     Private Sub s_createテストデータ_平成26年度4月版(ByVal i作成年月 As Integer, ByVal i作成_サービス種類List() As Boolean)
         ' This is the unlocked update connection, used only by the insurer and staff creation
         ' below. It is replaced by the locked connection before any office or schedule is written.
-        Dim wCn As cAdo = Me.fc.AdoObj_Upd
+        Dim wCn As cAdo = fc.AdoObj_Upd
 
         Dim wWork As d請求計算_進行状況
         Dim ca事業所 As cCashJigyosyo
@@ -97,7 +97,7 @@ Partial Public Class dlg利用者追加
         ' The dialog is shown modeless with this form as owner. Refresh and _DoEvents let the
         ' message paint before the long synchronous work below starts.
         wWork.Show(Me)
-        Me.fc._DoEvents()
+        fc._DoEvents()
 
         Try
             ' Offices in this array are shared across service types. wJi(0) is configured for

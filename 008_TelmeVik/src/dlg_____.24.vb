@@ -254,8 +254,8 @@ Partial Public Class dlg利用者追加
 			New String() {c医療_週間DB_データ._TBL名, "FK_メイン"}, _
 			New String() {c医療_請求_月単位情報.get__TBL名(en.プランまたは実績.プラン), "FK_メイン"}, _
 			New String() {c医療_請求_月単位情報.get__TBL名(en.プランまたは実績.実績), "FK_メイン"}, _
-			New String() {c医療_月間DB_データ.get__TBL名(en.プランまたは実績.プラン), "FK_メイン"}, _
-			New String() {c医療_月間DB_データ.get__TBL名(en.プランまたは実績.実績), "FK_メイン"} _
+			New String() {c医療_月間DB_データ._TBL名(en.プランまたは実績.プラン), "FK_メイン"}, _
+			New String() {c医療_月間DB_データ._TBL名(en.プランまたは実績.実績), "FK_メイン"} _
 			}
 			
 			' Each pair is table name and key column. All twelve tables are cleared with the same

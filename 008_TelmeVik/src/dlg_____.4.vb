@@ -223,11 +223,11 @@ Partial Public Class dlg利用者追加
         '----サービス、担当サービスをセット
         Dim vServiceList(100) As Boolean
         Call m認証.Get新認証番号(vServiceList)
-        Dim v事業所番号 As String = PropDB.get_FC_認証時の事業所番号(False)
+        Dim v事業所番号 As String = PropDB.FC_認証時の事業所番号(False)
 
         'すでに事業所が登録されているかどうか
         Dim b事業所未登録 As Boolean = True
-        For Each jigyo As cCashJigyosyo In Me.mCashManager.mJigyosyoJoho_V2
+        For Each jigyo As cCashJigyosyo In mCashManager.mJigyosyoJoho_V2
             If jigyo Is Nothing Then
             ElseIf "" = jigyo.事業所番号 Then
                 b事業所未登録 = False
@@ -237,8 +237,8 @@ Partial Public Class dlg利用者追加
 
 
         '認証サービスに未定義の場合はサービス事業所も登録する
-        Dim existSvc_介護予防訪看 As cCashJigyosyo = Me.mCashManager.Get_サービス事業所情報_PK_Key( _
-            Me.mCashManager.認証適用後のサービス種類別自社FK_事業所List(43))
+        Dim existSvc_介護予防訪看 As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key( _
+            mCashManager.認証適用後のサービス種類別自社FK_事業所List(43))
         ' Among the conditions for registering a default office: service 43 or 46 is licensed, the
         ' own-company office for 43 has no key yet, and the edition is not the authenticated
         ' 小規模多機能版.
@@ -330,7 +330,7 @@ Partial Public Class dlg利用者追加
 
                         ' Reloads the cache so the office list built below includes the office
                         ' just registered.
-                        Call Me.mCashManager.ReloadCashData(False)
+                        Call mCashManager.ReloadCashData(False)
                     End If
                 End If
             End If
@@ -346,7 +346,7 @@ Partial Public Class dlg利用者追加
             End If
 
 
-            For Each jigyo As cCashJigyosyo In Me.mCashManager.mJigyosyoJoho_V2
+            For Each jigyo As cCashJigyosyo In mCashManager.mJigyosyoJoho_V2
                 If jigyo Is Nothing Then
                     Continue For
                 ElseIf Not jigyo.GetTantoService(43) AndAlso _

@@ -292,13 +292,13 @@ Partial Public Class dlg療養費明細書情報
     Protected Function count行数_特記４(ByVal arg月単位情報 As c医療_請求_月単位情報, ByVal argInt一行の文字数 As Integer) As Integer
         ' Builds the line exactly as printed, "(4)特地 " + address + "(片道" + minutes + "分)", and
         ' wraps it at the given width.
-        Return UBound(Me.m印刷処理.MakeSentence("(4)特地 " & arg月単位情報.特記事項４_特地_利用者の住所及び片道時間 & "(片道" & arg月単位情報.特別地域訪問看護加算_時間 & "分)", argInt一行の文字数, vbCrLf, False), 1)
+        Return UBound(m印刷処理.MakeSentence("(4)特地 " & arg月単位情報.特記事項４_特地_利用者の住所及び片道時間 & "(片道" & arg月単位情報.特別地域訪問看護加算_時間 & "分)", argInt一行の文字数, vbCrLf, False), 1)
     End Function
     '20111114
     Protected Function count行数_特記事項(ByVal arg月単位情報 As c医療_請求_月単位情報, ByVal argInt一行の文字数 As Integer) As Integer
         ' 特記事項 is stored encoded, so it is decoded before wrapping. Otherwise the line count would
         ' be taken on the encoded text.
-        Dim aryStr() As String = Me.m印刷処理.MakeSentence(s文字関係.DecodeChar(arg月単位情報.特記事項, True), argInt一行の文字数, vbCrLf, False)
+        Dim aryStr() As String = m印刷処理.MakeSentence(s文字関係.DecodeChar(arg月単位情報.特記事項, True), argInt一行の文字数, vbCrLf, False)
         Return UBound(aryStr, 1)
     End Function
 

@@ -208,7 +208,7 @@ Public Class dlg個別_通所系設定
             End If
             cd._MyAddItem(表示行, True, Color, lbl区分.Left)
             cd._MyAddItem(fc.d日付関係.__和暦HYYdotMMdotDD_内部用(dt記録データ.記録日時) & " " & fc.d日付関係.時間HM(dt記録データ.記録日時), True, Color, lbl記録日時.Left)
-            cd._MyAddItem(fc.s文字関係.Mid_半角文字数指定(Me.mCashManager.Get職員情報(dt記録データ.職員コード).氏名, 9), True, Color, lbl報告者.Left - 10)
+            cd._MyAddItem(fc.s文字関係.Mid_半角文字数指定(mCashManager.Get職員情報(dt記録データ.職員コード).氏名, 9), True, Color, lbl報告者.Left - 10)
             cd._MyAddItem(dt記録データ.メモ, True, Color, lblメモ.Left)
             MySelectList1.ListAdd(cd)
         Next
@@ -448,9 +448,9 @@ Public Class dlg個別_通所系設定
                 AndAlso IsDate(time時間変更_終了時間.Text) Then
                     Dim l間隔分 As Long = DateDiff(DateInterval.Minute, CType(time時間変更_開始時間.Text, DateTime), CType(time時間変更_終了時間.Text, DateTime))
 
-                    If (15 = Me.mInt居宅固定_サービス種類 AndAlso 2 = fc.ToInt(Me.mCashManager.m初期値情報.時間区切り_15_未満_以上)) _
-                    OrElse (16 = Me.mInt居宅固定_サービス種類 AndAlso 2 = fc.ToInt(Me.mCashManager.m初期値情報.時間区切り_16_未満_以上)) _
-                    OrElse ((72 = Me.mInt居宅固定_サービス種類 OrElse 74 = Me.mInt居宅固定_サービス種類) AndAlso 2 = fc.ToInt(Me.mCashManager.m初期値情報.時間区切り_72_未満_以上)) _
+                    If (15 = Me.mInt居宅固定_サービス種類 AndAlso 2 = fc.ToInt(mCashManager.m初期値情報.時間区切り_15_未満_以上)) _
+                    OrElse (16 = Me.mInt居宅固定_サービス種類 AndAlso 2 = fc.ToInt(mCashManager.m初期値情報.時間区切り_16_未満_以上)) _
+                    OrElse ((72 = Me.mInt居宅固定_サービス種類 OrElse 74 = Me.mInt居宅固定_サービス種類) AndAlso 2 = fc.ToInt(mCashManager.m初期値情報.時間区切り_72_未満_以上)) _
                     Then
                     Else
                         l間隔分 -= 1
@@ -679,9 +679,9 @@ Public Class dlg個別_通所系設定
             Dim l間隔分 As Long = DateDiff(DateInterval.Minute, CType(time時間変更_開始時間.Text, DateTime), CType(time時間変更_終了時間.Text, DateTime))
 
             ' * 時間区分制御
-            If (15 = Me.mInt居宅固定_サービス種類 AndAlso 2 = fc.ToInt(Me.mCashManager.m初期値情報.時間区切り_15_未満_以上)) _
-            OrElse (16 = Me.mInt居宅固定_サービス種類 AndAlso 2 = fc.ToInt(Me.mCashManager.m初期値情報.時間区切り_16_未満_以上)) _
-            OrElse ((72 = Me.mInt居宅固定_サービス種類 OrElse 74 = Me.mInt居宅固定_サービス種類) AndAlso 2 = fc.ToInt(Me.mCashManager.m初期値情報.時間区切り_72_未満_以上)) _
+            If (15 = Me.mInt居宅固定_サービス種類 AndAlso 2 = fc.ToInt(mCashManager.m初期値情報.時間区切り_15_未満_以上)) _
+            OrElse (16 = Me.mInt居宅固定_サービス種類 AndAlso 2 = fc.ToInt(mCashManager.m初期値情報.時間区切り_16_未満_以上)) _
+            OrElse ((72 = Me.mInt居宅固定_サービス種類 OrElse 74 = Me.mInt居宅固定_サービス種類) AndAlso 2 = fc.ToInt(mCashManager.m初期値情報.時間区切り_72_未満_以上)) _
             Then
             Else
                 l間隔分 -= 1
