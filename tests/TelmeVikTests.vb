@@ -1,4 +1,10 @@
 ' 008's start path: the client cache the list window and the billing screens read.
+' The viewer's ini reader (fc.IniFc) is one global that the viewer's tests set as well.
+<Xunit.CollectionDefinition("viewer ini", DisableParallelization:=True)>
+Public Class ViewerIniCollection
+End Class
+
+<Xunit.Collection("viewer ini")>
 Public Class TelmeVikTests
     Implements Xunit.IClassFixture(Of SqlServerFixture)
 
@@ -13,6 +19,7 @@ Public Class TelmeVikTests
     Private Function Load(table As String, taken As Integer, rows As String(), loader As Func(Of Object, _請求viewer.cCashRiyosya(), Integer)) As _請求viewer.cCashRiyosya()
         Dim ini = IO.Path.Combine(_fx.DataDir, "FirstCare.ini")
         IO.File.WriteAllText(ini, "[MSEE]" & vbCrLf)
+        Dim saved = _請求viewer.fc.IniFc
         _請求viewer.fc.IniFc = New _請求viewer.cIniFile(ini)
         Dim list = {Nothing, New _請求viewer.cCashRiyosya With {.PK_Key = "A"}, New _請求viewer.cCashRiyosya With {.PK_Key = "B"}}
         Using a As New _請求viewer.cAdo_FcV2
@@ -24,6 +31,7 @@ Public Class TelmeVikTests
             list(2).システム当月_FutanSeido = "old"
             Xunit.Assert.Equal(taken, loader(a, list))
         End Using
+        _請求viewer.fc.IniFc = saved
         Return list
     End Function
 
