@@ -159,6 +159,17 @@ Public Class cCashRiyosya
 	Public Is高齢者住宅版_入居の利用者 As Boolean
 	''' <summary>An instruction sheet (訪問看護指示書) exists that a visiting-nursing plan can be tied to.</summary>
 	Public 提供サービス計画_訪問看護_指示書紐付け可能 As Boolean
+	''' <summary>The reading of the name, surname and given name joined by one space as simei is.</summary>
+	Public ReadOnly Property simeiKana_Trimなし() As String
+		Get
+			Return KanaSei & " " & KanaMei
+		End Get
+	End Property
+	Public ReadOnly Property simeiKana() As String
+		Get
+			Return Trim(simeiKana_Trimなし)
+		End Get
+	End Property
 	''' <summary>008's name for KokyakuNo.</summary>
 	Public Property 顧客番号() As String
 		Get

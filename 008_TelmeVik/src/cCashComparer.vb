@@ -62,8 +62,8 @@ Public Class cCashComparer(Of T)
                 ElseIf GetType(c一覧表示_データクラス).IsInstanceOfType(o1) Then
                     ' The supplementary key is appended directly, with no padding, as a tiebreaker
                     ' for the same kana name.
-                    Dim pKey1 As String = makeSortKey氏名(CType(o1, c一覧表示_データクラス).利用者キャッシュデータ.simeiKana_Trimなし) & CType(o1, c一覧表示_データクラス).ソート用_キー_補助情報
-                    Dim pKey2 As String = makeSortKey氏名(CType(o2, c一覧表示_データクラス).利用者キャッシュデータ.simeiKana_Trimなし) & CType(o2, c一覧表示_データクラス).ソート用_キー_補助情報
+                    Dim pKey1 As String = makeSortKey氏名(CType(CObj(o1), c一覧表示_データクラス).利用者キャッシュデータ.simeiKana_Trimなし) & CType(CObj(o1), c一覧表示_データクラス).ソート用_キー_補助情報
+                    Dim pKey2 As String = makeSortKey氏名(CType(CObj(o2), c一覧表示_データクラス).利用者キャッシュデータ.simeiKana_Trimなし) & CType(CObj(o2), c一覧表示_データクラス).ソート用_キー_補助情報
                     If StrComp(pKey1, pKey2, CompareMethod.Binary) = 0 Then Return 0
                     If StrComp(pKey1, pKey2, CompareMethod.Binary) < 0 Then Return -1
                     If StrComp(pKey1, pKey2, CompareMethod.Binary) > 0 Then Return 1
@@ -74,14 +74,14 @@ Public Class cCashComparer(Of T)
                     If Not o1 Is Nothing AndAlso o2 Is Nothing Then Return 1
 
                     ' Rows sort by client kana, then by rank, then by service date.
-                    Dim pKey1 As String = makeSortKey氏名(CType(o1, c付帯サービス設定と表示.c一覧_日常業務_日付別).cr.simeiKana_Trimなし)
-                    Dim pKey2 As String = makeSortKey氏名(CType(o2, c付帯サービス設定と表示.c一覧_日常業務_日付別).cr.simeiKana_Trimなし)
+                    Dim pKey1 As String = makeSortKey氏名(CType(CObj(o1), c付帯サービス設定と表示.c一覧_日常業務_日付別).cr.simeiKana_Trimなし)
+                    Dim pKey2 As String = makeSortKey氏名(CType(CObj(o2), c付帯サービス設定と表示.c一覧_日常業務_日付別).cr.simeiKana_Trimなし)
                     If StrComp(pKey1, pKey2, CompareMethod.Binary) < 0 Then Return -1
                     If StrComp(pKey1, pKey2, CompareMethod.Binary) > 0 Then Return 1
 
                     ' 利用者別の並び順により、貸与を優先とする必要あり
-                    Dim o1_ As c付帯サービス設定と表示.c一覧_日常業務_日付別 = CType(o1, c付帯サービス設定と表示.c一覧_日常業務_日付別)
-                    Dim o2_ As c付帯サービス設定と表示.c一覧_日常業務_日付別 = CType(o2, c付帯サービス設定と表示.c一覧_日常業務_日付別)
+                    Dim o1_ As c付帯サービス設定と表示.c一覧_日常業務_日付別 = CType(CObj(o1), c付帯サービス設定と表示.c一覧_日常業務_日付別)
+                    Dim o2_ As c付帯サービス設定と表示.c一覧_日常業務_日付別 = CType(CObj(o2), c付帯サービス設定と表示.c一覧_日常業務_日付別)
                     Dim o1_Val As Integer = fc.ToInt(Mid(o1_.サービスコード6桁, 1, 2), False)
                     ' Only Is福祉用具 decides the rank: 80 for welfare equipment, otherwise 0. The
                     ' value parsed from the service code is overwritten. Within one client,
@@ -107,8 +107,8 @@ Public Class cCashComparer(Of T)
                 ElseIf GetType(cV4_データ_売掛入金).IsInstanceOfType(o1) Then
                     ' The reading is compared exactly as stored, without the wide and hiragana
                     ' normalisation or the 0/9 prefix.
-                    Dim pKey1 As String = CType(o1, cV4_データ_売掛入金)._p氏名フリガナ
-                    Dim pKey2 As String = CType(o2, cV4_データ_売掛入金)._p氏名フリガナ
+                    Dim pKey1 As String = CType(CObj(o1), cV4_データ_売掛入金)._p氏名フリガナ
+                    Dim pKey2 As String = CType(CObj(o2), cV4_データ_売掛入金)._p氏名フリガナ
                     If StrComp(pKey1, pKey2, CompareMethod.Binary) = 0 Then Return 0
                     If StrComp(pKey1, pKey2, CompareMethod.Binary) < 0 Then Return -1
                     If StrComp(pKey1, pKey2, CompareMethod.Binary) > 0 Then Return 1
@@ -148,16 +148,16 @@ Public Class cCashComparer(Of T)
                     ' The kana column is used only when both rows' tables have 氏名カナ. Otherwise the
                     ' rows fall through to 0 and count as equal. A DBNull reading becomes "" and
                     ' gets the "9" prefix.
-                    If CType(o1, System.Data.DataRow).Table.Columns.Contains("氏名カナ") AndAlso CType(o2, System.Data.DataRow).Table.Columns.Contains("氏名カナ") Then
-                        Dim pKey1 As String = makeSortKey氏名(CType(o1, System.Data.DataRow).Item("氏名カナ").ToString)
-                        Dim pKey2 As String = makeSortKey氏名(CType(o2, System.Data.DataRow).Item("氏名カナ").ToString)
+                    If CType(CObj(o1), System.Data.DataRow).Table.Columns.Contains("氏名カナ") AndAlso CType(CObj(o2), System.Data.DataRow).Table.Columns.Contains("氏名カナ") Then
+                        Dim pKey1 As String = makeSortKey氏名(CType(CObj(o1), System.Data.DataRow).Item("氏名カナ").ToString)
+                        Dim pKey2 As String = makeSortKey氏名(CType(CObj(o2), System.Data.DataRow).Item("氏名カナ").ToString)
                         If StrComp(pKey1, pKey2, CompareMethod.Binary) = 0 Then Return 0
                         If StrComp(pKey1, pKey2, CompareMethod.Binary) < 0 Then Return -1
                         If StrComp(pKey1, pKey2, CompareMethod.Binary) > 0 Then Return 1
                     End If
                 ElseIf GetType(dスケジュールの一括月展開_居住サービスのみ.c月展開用_利用者).IsInstanceOfType(o1) Then
-                    Dim pKey1 As String = makeSortKey氏名(CType(o1, dスケジュールの一括月展開_居住サービスのみ.c月展開用_利用者).cr.simeiKana_Trimなし)
-                    Dim pKey2 As String = makeSortKey氏名(CType(o2, dスケジュールの一括月展開_居住サービスのみ.c月展開用_利用者).cr.simeiKana_Trimなし)
+                    Dim pKey1 As String = makeSortKey氏名(CType(CObj(o1), dスケジュールの一括月展開_居住サービスのみ.c月展開用_利用者).cr.simeiKana_Trimなし)
+                    Dim pKey2 As String = makeSortKey氏名(CType(CObj(o2), dスケジュールの一括月展開_居住サービスのみ.c月展開用_利用者).cr.simeiKana_Trimなし)
                     If StrComp(pKey1, pKey2, CompareMethod.Binary) = 0 Then Return 0
                     If StrComp(pKey1, pKey2, CompareMethod.Binary) < 0 Then Return -1
                     If StrComp(pKey1, pKey2, CompareMethod.Binary) > 0 Then Return 1
@@ -165,8 +165,8 @@ Public Class cCashComparer(Of T)
                     ' The blocks below are independent Ifs. Each returns only on a difference, and
                     ' a tie in every key reaches the final 0.
                     If GetType(cデータ_医療_保険請求).IsInstanceOfType(o1) Then
-                        Dim oo1 As cデータ_医療_保険請求 = CType(o1, cデータ_医療_保険請求)
-                        Dim oo2 As cデータ_医療_保険請求 = CType(o2, cデータ_医療_保険請求)
+                        Dim oo1 As cデータ_医療_保険請求 = CType(CObj(o1), cデータ_医療_保険請求)
+                        Dim oo2 As cデータ_医療_保険請求 = CType(CObj(o2), cデータ_医療_保険請求)
                         ' The year-month is compared as text, so it follows numeric order only
                         ' while every value has the same number of digits.
                         Dim p1 As String = oo1.出力対象年月.ToString
@@ -194,8 +194,8 @@ Public Class cCashComparer(Of T)
                         End If
                     End If
                     If GetType(cデータ_利用者_医療保険_被保).IsInstanceOfType(o1) Then
-                        Dim oo1 As cデータ_利用者_医療保険_被保 = CType(o1, cデータ_利用者_医療保険_被保)
-                        Dim oo2 As cデータ_利用者_医療保険_被保 = CType(o2, cデータ_利用者_医療保険_被保)
+                        Dim oo1 As cデータ_利用者_医療保険_被保 = CType(CObj(o1), cデータ_利用者_医療保険_被保)
+                        Dim oo2 As cデータ_利用者_医療保険_被保 = CType(CObj(o2), cデータ_利用者_医療保険_被保)
                         ' Insurance entries sort by start of validity, then by end.
                         Dim p1 As Date = oo1.有効期間_開始
                         Dim p2 As Date = oo2.有効期間_開始
@@ -214,8 +214,8 @@ Public Class cCashComparer(Of T)
                         End If
                     End If
                     If GetType(c医療_月間DB_データ).IsInstanceOfType(o1) Then
-                        Dim oo1 As c医療_月間DB_データ = CType(o1, c医療_月間DB_データ)
-                        Dim oo2 As c医療_月間DB_データ = CType(o2, c医療_月間DB_データ)
+                        Dim oo1 As c医療_月間DB_データ = CType(CObj(o1), c医療_月間DB_データ)
+                        Dim oo2 As c医療_月間DB_データ = CType(CObj(o2), c医療_月間DB_データ)
                         Dim p1 As Date = oo1.サービス開始日時
                         Dim p2 As Date = oo2.サービス開始日時
                         If p1 < p2 Then
@@ -225,8 +225,8 @@ Public Class cCashComparer(Of T)
                         End If
                     End If
                     If GetType(cデータ_提供サービス計画書_訪問看護指示書_薬剤).IsInstanceOfType(o1) Then
-                        Dim oo1 As cデータ_提供サービス計画書_訪問看護指示書_薬剤 = CType(o1, cデータ_提供サービス計画書_訪問看護指示書_薬剤)
-                        Dim oo2 As cデータ_提供サービス計画書_訪問看護指示書_薬剤 = CType(o2, cデータ_提供サービス計画書_訪問看護指示書_薬剤)
+                        Dim oo1 As cデータ_提供サービス計画書_訪問看護指示書_薬剤 = CType(CObj(o1), cデータ_提供サービス計画書_訪問看護指示書_薬剤)
+                        Dim oo2 As cデータ_提供サービス計画書_訪問看護指示書_薬剤 = CType(CObj(o2), cデータ_提供サービス計画書_訪問看護指示書_薬剤)
                         Dim p1 As Integer = oo1.PK_薬剤
                         Dim p2 As Integer = oo2.PK_薬剤
                         If p1 < p2 Then
@@ -236,8 +236,8 @@ Public Class cCashComparer(Of T)
                         End If
                     End If
                     If GetType(cデータ_提供サービス計画書_訪問看護計画書_問題点解決策).IsInstanceOfType(o1) Then
-                        Dim oo1 As cデータ_提供サービス計画書_訪問看護計画書_問題点解決策 = CType(o1, cデータ_提供サービス計画書_訪問看護計画書_問題点解決策)
-                        Dim oo2 As cデータ_提供サービス計画書_訪問看護計画書_問題点解決策 = CType(o2, cデータ_提供サービス計画書_訪問看護計画書_問題点解決策)
+                        Dim oo1 As cデータ_提供サービス計画書_訪問看護計画書_問題点解決策 = CType(CObj(o1), cデータ_提供サービス計画書_訪問看護計画書_問題点解決策)
+                        Dim oo2 As cデータ_提供サービス計画書_訪問看護計画書_問題点解決策 = CType(CObj(o2), cデータ_提供サービス計画書_訪問看護計画書_問題点解決策)
                         Dim p1 As Integer = oo1.PK_問題点解決策
                         Dim p2 As Integer = oo2.PK_問題点解決策
                         If p1 < p2 Then
@@ -247,8 +247,8 @@ Public Class cCashComparer(Of T)
                         End If
                     End If
                     If GetType(cデータ_提供サービス計画書_訪問看護計画書_処置の内容).IsInstanceOfType(o1) Then
-                        Dim oo1 As cデータ_提供サービス計画書_訪問看護計画書_処置の内容 = CType(o1, cデータ_提供サービス計画書_訪問看護計画書_処置の内容)
-                        Dim oo2 As cデータ_提供サービス計画書_訪問看護計画書_処置の内容 = CType(o2, cデータ_提供サービス計画書_訪問看護計画書_処置の内容)
+                        Dim oo1 As cデータ_提供サービス計画書_訪問看護計画書_処置の内容 = CType(CObj(o1), cデータ_提供サービス計画書_訪問看護計画書_処置の内容)
+                        Dim oo2 As cデータ_提供サービス計画書_訪問看護計画書_処置の内容 = CType(CObj(o2), cデータ_提供サービス計画書_訪問看護計画書_処置の内容)
                         Dim p1 As Integer = oo1.PK_処置の内容
                         Dim p2 As Integer = oo2.PK_処置の内容
                         If p1 < p2 Then
@@ -258,8 +258,8 @@ Public Class cCashComparer(Of T)
                         End If
                     End If
                     If GetType(cデータ_提供サービス計画書_訪問看護記録書Ⅰ_公費).IsInstanceOfType(o1) Then
-                        Dim oo1 As cデータ_提供サービス計画書_訪問看護記録書Ⅰ_公費 = CType(o1, cデータ_提供サービス計画書_訪問看護記録書Ⅰ_公費)
-                        Dim oo2 As cデータ_提供サービス計画書_訪問看護記録書Ⅰ_公費 = CType(o2, cデータ_提供サービス計画書_訪問看護記録書Ⅰ_公費)
+                        Dim oo1 As cデータ_提供サービス計画書_訪問看護記録書Ⅰ_公費 = CType(CObj(o1), cデータ_提供サービス計画書_訪問看護記録書Ⅰ_公費)
+                        Dim oo2 As cデータ_提供サービス計画書_訪問看護記録書Ⅰ_公費 = CType(CObj(o2), cデータ_提供サービス計画書_訪問看護記録書Ⅰ_公費)
                         Dim p1 As Integer = oo1.PK_記録書Ⅰ_公費
                         Dim p2 As Integer = oo2.PK_記録書Ⅰ_公費
                         If p1 < p2 Then
@@ -269,8 +269,8 @@ Public Class cCashComparer(Of T)
                         End If
                     End If
                     If GetType(c月間DB_データ).IsInstanceOfType(o1) Then
-                        Dim oo1 As c月間DB_データ = CType(o1, c月間DB_データ)
-                        Dim oo2 As c月間DB_データ = CType(o2, c月間DB_データ)
+                        Dim oo1 As c月間DB_データ = CType(CObj(o1), c月間DB_データ)
+                        Dim oo2 As c月間DB_データ = CType(CObj(o2), c月間DB_データ)
                         Dim p1 As Date = oo1.サービス開始日時
                         Dim p2 As Date = oo2.サービス開始日時
                         If p1 < p2 Then
@@ -280,8 +280,8 @@ Public Class cCashComparer(Of T)
                         End If
                     End If
                     If GetType(c週間DB_データ).IsInstanceOfType(o1) Then
-                        Dim oo1 As c週間DB_データ = CType(o1, c週間DB_データ)
-                        Dim oo2 As c週間DB_データ = CType(o2, c週間DB_データ)
+                        Dim oo1 As c週間DB_データ = CType(CObj(o1), c週間DB_データ)
+                        Dim oo2 As c週間DB_データ = CType(CObj(o2), c週間DB_データ)
                         Dim p1 As Date = oo1.サービス開始日時
                         Dim p2 As Date = oo2.サービス開始日時
                         If p1 < p2 Then
