@@ -159,6 +159,16 @@ Public Class cCashRiyosya
 	Public Is高齢者住宅版_入居の利用者 As Boolean
 	''' <summary>An instruction sheet (訪問看護指示書) exists that a visiting-nursing plan can be tied to.</summary>
 	Public 提供サービス計画_訪問看護_指示書紐付け可能 As Boolean
+	''' <summary>How the client pays (M_利用者_個人.支払方法).</summary>
+	Public 支払方法 As String
+	' Set by 008's list prints from the certificate they print, and read back for sorting and marks.
+	Public 印刷ソート用_保険者_被保番号 As String
+	Public 印刷用_要介護度 As String
+	Public 印刷用_認知症度 As String
+	Public 印刷用_申請区分 As String
+	Public 印刷用_有効期間_開始 As Date
+	Public 印刷用_有効期間_終了 As Date
+	Public 印刷用_終了期限_マーク As String
 	''' <summary>The reading of the name, surname and given name joined by one space as simei is.</summary>
 	Public ReadOnly Property simeiKana_Trimなし() As String
 		Get
@@ -651,6 +661,7 @@ Public Class cCashRiyosya
 			.YokinsyaMei = adoObj.GetString("預金者名")                        '□預金者名
 			.BankSinkiCode = adoObj.GetString("新規コード")                    '□新規コード
 			.KokyakuNo = adoObj.GetString("顧客番号")
+			.支払方法 = adoObj.GetString("支払方法")
 			.Is高齢者住宅版_入居の利用者 = adoObj.GetBoolean("高齢者住宅版_入居の利用者")
 			.提供サービス計画_訪問看護_指示書紐付け可能 = adoObj.GetBoolean("提供サービス計画_訪問看護_指示書紐付け可能")
 
