@@ -1,4 +1,4 @@
-Option Explicit On
+﻿Option Explicit On
 Option Strict Off
 
 Public MustInherit Class c吹き出し_月間_03_医療訪問看護
@@ -475,7 +475,8 @@ Public MustInherit Class c吹き出し_月間_03_医療訪問看護
 
         If Me.Is医療訪問看護処理中 = False Then Exit Sub
 
-        With DirectCast(Me.mData.スケジュールデータ, c月間スケジュール13_訪問看護)
+        Dim s13 As c月間スケジュール13_訪問看護 = DirectCast(Me.mData.スケジュールデータ, c月間スケジュール13_訪問看護)
+        With s13
             ' Info-provision and terminal care entries carry a date only. The start is cut to its
             ' date and the end is set equal to it.
             If ._医療_訪問看護スケジュール._療養費区分 = c医療_月間DB_データ.en療養費区分.情報提供療養費 OrElse _
@@ -535,11 +536,11 @@ Public MustInherit Class c吹き出し_月間_03_医療訪問看護
                 ' so only the other categories are looked up. The stored value must contain a dot.
                 ' The part after the first dot is matched with the item key, which is the enum
                 ' name set in クライアントForm_Set療養費区分.
-                If ._医療_訪問看護スケジュール._療養費区分 <> c医療_月間DB_データ.en療養費区分.未指定 AndAlso _
-                   ._医療_訪問看護スケジュール._療養費区分 <> c医療_月間DB_データ.en療養費区分.情報提供療養費 AndAlso _
-                   ._医療_訪問看護スケジュール._療養費区分 <> c医療_月間DB_データ.en療養費区分.ターミナルケア療養費 Then
+                If s13._医療_訪問看護スケジュール._療養費区分 <> c医療_月間DB_データ.en療養費区分.未指定 AndAlso _
+                   s13._医療_訪問看護スケジュール._療養費区分 <> c医療_月間DB_データ.en療養費区分.情報提供療養費 AndAlso _
+                   s13._医療_訪問看護スケジュール._療養費区分 <> c医療_月間DB_データ.en療養費区分.ターミナルケア療養費 Then
                     For Each cd As cComboData In Me.クライアントForm.cmb医療_療養費区分.Items
-                        If cd.内部キー = Split(._医療_訪問看護スケジュール.療養費区分, ".")(1) Then
+                        If cd.内部キー = Split(s13._医療_訪問看護スケジュール.療養費区分, ".")(1) Then
                             .cmb医療_療養費区分.SelectedItem = cd
                         End If
                     Next
@@ -547,47 +548,47 @@ Public MustInherit Class c吹き出し_月間_03_医療訪問看護
 
 
                 .cmb医療_資格者区分.SelectedItem = Nothing
-                If "" <> ._医療_訪問看護スケジュール.資格者区分 Then
+                If "" <> s13._医療_訪問看護スケジュール.資格者区分 Then
                     ' These one-character codes are the ones InvokeScreen2Data writes back, so
                     ' keep both tables in step. FindStringExact gives -1 when the item is not
                     ' listed, as for the specialist nurses in the weekly view, and the selection
                     ' is then cleared.
-                    If "正" = ._医療_訪問看護スケジュール.資格者区分 Then
+                    If "正" = s13._医療_訪問看護スケジュール.資格者区分 Then
                         .cmb医療_資格者区分.SelectedIndex = .cmb医療_資格者区分.FindStringExact("正看護師等")
-                    ElseIf "理" = ._医療_訪問看護スケジュール.資格者区分 Then
+                    ElseIf "理" = s13._医療_訪問看護スケジュール.資格者区分 Then
                         .cmb医療_資格者区分.SelectedIndex = .cmb医療_資格者区分.FindStringExact("理学療法士等")
-                    ElseIf "作" = ._医療_訪問看護スケジュール.資格者区分 Then
+                    ElseIf "作" = s13._医療_訪問看護スケジュール.資格者区分 Then
                         .cmb医療_資格者区分.SelectedIndex = .cmb医療_資格者区分.FindStringExact("作業療法士")
-                    ElseIf "准" = ._医療_訪問看護スケジュール.資格者区分 Then
+                    ElseIf "准" = s13._医療_訪問看護スケジュール.資格者区分 Then
                         .cmb医療_資格者区分.SelectedIndex = .cmb医療_資格者区分.FindStringExact("准看護師")
-                    ElseIf "が" = ._医療_訪問看護スケジュール.資格者区分 Then
+                    ElseIf "が" = s13._医療_訪問看護スケジュール.資格者区分 Then
                         .cmb医療_資格者区分.SelectedIndex = .cmb医療_資格者区分.FindStringExact("がん緩和ケア専門看護師")
-                    ElseIf "褥" = ._医療_訪問看護スケジュール.資格者区分 Then
+                    ElseIf "褥" = s13._医療_訪問看護スケジュール.資格者区分 Then
                         .cmb医療_資格者区分.SelectedIndex = .cmb医療_資格者区分.FindStringExact("褥瘡ケア専門看護師")
                     End If
                 Else
                     ' With no stored qualification, these categories default to 正看護師等.
-                    If c医療_月間DB_データ.en療養費区分.療養費Ⅲ = ._医療_訪問看護スケジュール._療養費区分 OrElse _
-                       c医療_月間DB_データ.en療養費区分.精神療養費Ⅱ = ._医療_訪問看護スケジュール._療養費区分 OrElse _
-                       c医療_月間DB_データ.en療養費区分.精神療養費Ⅳ = ._医療_訪問看護スケジュール._療養費区分 Then
+                    If c医療_月間DB_データ.en療養費区分.療養費Ⅲ = s13._医療_訪問看護スケジュール._療養費区分 OrElse _
+                       c医療_月間DB_データ.en療養費区分.精神療養費Ⅱ = s13._医療_訪問看護スケジュール._療養費区分 OrElse _
+                       c医療_月間DB_データ.en療養費区分.精神療養費Ⅳ = s13._医療_訪問看護スケジュール._療養費区分 Then
                         .cmb医療_資格者区分.SelectedIndex = .cmb医療_資格者区分.FindStringExact("正看護師等")
                     End If
                 End If
 
                 .cmb医療_夜間早朝深夜加算.SelectedItem = Nothing
-                If ._医療_訪問看護スケジュール.夜間早朝加算 Then
+                If s13._医療_訪問看護スケジュール.夜間早朝加算 Then
                     .cmb医療_夜間早朝深夜加算.SelectedIndex = .cmb医療_夜間早朝深夜加算.FindStringExact("夜間・早朝")
-                ElseIf ._医療_訪問看護スケジュール.深夜加算 Then
+                ElseIf s13._医療_訪問看護スケジュール.深夜加算 Then
                     .cmb医療_夜間早朝深夜加算.SelectedIndex = .cmb医療_夜間早朝深夜加算.FindStringExact("深夜")
                 End If
 
                 .chk医療_在宅患者緊急時カンファレンス加算.Checked = False
-                If ._医療_訪問看護スケジュール.在宅患者緊急時カンファレンス加算 = True Then
+                If s13._医療_訪問看護スケジュール.在宅患者緊急時カンファレンス加算 = True Then
                     .chk医療_在宅患者緊急時カンファレンス加算.Checked = True
                 End If
 
                 .chk医療_退院支援指導加算.Checked = False
-                If ._医療_訪問看護スケジュール.退院支援指導加算 = True Then
+                If s13._医療_訪問看護スケジュール.退院支援指導加算 = True Then
                     .chk医療_退院支援指導加算.Checked = True
                 End If
 
@@ -599,8 +600,8 @@ Public MustInherit Class c吹き出し_月間_03_医療訪問看護
                 ' A stored "2" means one guidance session in the month and "3" means two, as
                 ' InvokeScreen2Data writes them. Anything else leaves both boxes cleared. The
                 ' special management guidance box is restored only together with them.
-                If 1 < fc.ToInt(._医療_訪問看護スケジュール.退院時共同指導加算, False) Then
-                    Select Case ._医療_訪問看護スケジュール.退院時共同指導加算
+                If 1 < fc.ToInt(s13._医療_訪問看護スケジュール.退院時共同指導加算, False) Then
+                    Select Case s13._医療_訪問看護スケジュール.退院時共同指導加算
                         Case "2"
                             .chk医療_退院時共同指導加算.Checked = True
                         Case "3"
@@ -609,38 +610,38 @@ Public MustInherit Class c吹き出し_月間_03_医療訪問看護
                         Case Else
                             .chk医療_退院時共同指導加算_月２回.Enabled = False
                     End Select
-                    If ._医療_訪問看護スケジュール.特別管理指導加算 = True Then
+                    If s13._医療_訪問看護スケジュール.特別管理指導加算 = True Then
                         .chk医療_特別管理指導加算.Checked = True
                         .chk医療_特別管理指導加算.Enabled = True
                     End If
                 End If
 
-                If "" <> ._医療_訪問看護スケジュール.複数名訪問看護加算 Then
+                If "" <> s13._医療_訪問看護スケジュール.複数名訪問看護加算 Then
 
                     ' These are the same companion codes InvokeScreen2Data writes back. An unknown
                     ' code leaves the surcharge off and the companion combo disabled at its first
                     ' item.
-                    If "正" = ._医療_訪問看護スケジュール.複数名訪問看護加算 Then
+                    If "正" = s13._医療_訪問看護スケジュール.複数名訪問看護加算 Then
                         .chk医療_複数名訪問看護加算.Checked = True
                         .cmb医療_複数名訪問_同行者区分.SelectedIndex = .cmb医療_複数名訪問_同行者区分.FindStringExact("正看護師等")
 
-                    ElseIf "理" = ._医療_訪問看護スケジュール.複数名訪問看護加算 Then
+                    ElseIf "理" = s13._医療_訪問看護スケジュール.複数名訪問看護加算 Then
                         .chk医療_複数名訪問看護加算.Checked = True
                         .cmb医療_複数名訪問_同行者区分.SelectedIndex = .cmb医療_複数名訪問_同行者区分.FindStringExact("理学療法士等")
 
-                    ElseIf "作" = ._医療_訪問看護スケジュール.複数名訪問看護加算 Then
+                    ElseIf "作" = s13._医療_訪問看護スケジュール.複数名訪問看護加算 Then
                         .chk医療_複数名訪問看護加算.Checked = True
                         .cmb医療_複数名訪問_同行者区分.SelectedIndex = .cmb医療_複数名訪問_同行者区分.FindStringExact("作業療法士")
 
-                    ElseIf "准" = ._医療_訪問看護スケジュール.複数名訪問看護加算 Then
+                    ElseIf "准" = s13._医療_訪問看護スケジュール.複数名訪問看護加算 Then
                         .chk医療_複数名訪問看護加算.Checked = True
                         .cmb医療_複数名訪問_同行者区分.SelectedIndex = .cmb医療_複数名訪問_同行者区分.FindStringExact("准看護師")
 
-                    ElseIf "補" = ._医療_訪問看護スケジュール.複数名訪問看護加算 Then
+                    ElseIf "補" = s13._医療_訪問看護スケジュール.複数名訪問看護加算 Then
                         .chk医療_複数名訪問看護加算.Checked = True
                         .cmb医療_複数名訪問_同行者区分.SelectedIndex = .cmb医療_複数名訪問_同行者区分.FindStringExact("看護補助者")
 
-                    ElseIf "精" = ._医療_訪問看護スケジュール.複数名訪問看護加算 Then
+                    ElseIf "精" = s13._医療_訪問看護スケジュール.複数名訪問看護加算 Then
                         .chk医療_複数名訪問看護加算.Checked = True
                         .cmb医療_複数名訪問_同行者区分.SelectedIndex = .cmb医療_複数名訪問_同行者区分.FindStringExact("精神保健福祉士")
                     Else
@@ -651,7 +652,7 @@ Public MustInherit Class c吹き出し_月間_03_医療訪問看護
                 End If
 
                 .chk医療_長時間訪問看護加算.Checked = False
-                If ._医療_訪問看護スケジュール.長時間訪問看護加算 = True Then
+                If s13._医療_訪問看護スケジュール.長時間訪問看護加算 = True Then
                     .chk医療_長時間訪問看護加算.Checked = True
                 End If
 
@@ -660,7 +661,7 @@ Public MustInherit Class c吹き出し_月間_03_医療訪問看護
                 ' 24-hour box enabled here is decided again further down.
                 If 2 = fc.ToInt(tgtAddCSV, False) Then
                     .chk医療_体制加算_24時間.Enabled = True
-                    If ._医療_訪問看護スケジュール.緊急訪問看護加算 = True Then
+                    If s13._医療_訪問看護スケジュール.緊急訪問看護加算 = True Then
                         .chk医療_緊急訪問看護加算.Checked = True
                     End If
                 Else
@@ -668,8 +669,8 @@ Public MustInherit Class c吹き出し_月間_03_医療訪問看護
                     .chk医療_体制加算_24時間.Enabled = False
                 End If
 
-                If "" <> ._医療_訪問看護スケジュール.延長時間加算 Then
-                    Me.クライアントForm.cmb医療_延長時間加算.SelectedItem = ._医療_訪問看護スケジュール.延長時間加算 & "時間"
+                If "" <> s13._医療_訪問看護スケジュール.延長時間加算 Then
+                    Me.クライアントForm.cmb医療_延長時間加算.SelectedItem = s13._医療_訪問看護スケジュール.延長時間加算 & "時間"
                     .chk医療_延長時間加算.Checked = True
                 Else
                     .cmb医療_延長時間加算.Enabled = False
@@ -678,20 +679,20 @@ Public MustInherit Class c吹き出し_月間_03_医療訪問看護
 
 
                 .chk医療_難病複数回訪問加算.Checked = False
-                If ._医療_訪問看護スケジュール.難病複数回訪問加算 = True Then
+                If s13._医療_訪問看護スケジュール.難病複数回訪問加算 = True Then
                     .chk医療_難病複数回訪問加算.Checked = True
                 End If
 
                 ' The age surcharge box is never user-editable here; s_Set乳幼児幼児加算 sets it from the
                 ' birth date.
                 .chk医療_乳幼児_幼児加算.Enabled = False
-                If ._医療_訪問看護スケジュール.乳幼児加算 = True Then
+                If s13._医療_訪問看護スケジュール.乳幼児加算 = True Then
                     .chk医療_乳幼児_幼児加算.Checked = True
                     .chk医療_乳幼児_幼児加算.Enabled = False
                     .rdo医療_乳幼児加算.Checked = True
                     .pnl医療_乳幼児_幼児加算.BringToFront()
 
-                ElseIf ._医療_訪問看護スケジュール.幼児加算 = True Then
+                ElseIf s13._医療_訪問看護スケジュール.幼児加算 = True Then
                     .chk医療_乳幼児_幼児加算.Checked = True
                     .chk医療_乳幼児_幼児加算.Enabled = False
                     .rdo医療_幼児加算.Checked = True
@@ -708,7 +709,7 @@ Public MustInherit Class c吹き出し_月間_03_医療訪問看護
                 ' checks it. The label shows the office setting as it is.
                 If 2 = fc.ToInt(tgtAdd24, False) Or 3 = fc.ToInt(tgtAdd24, False) Then .chk医療_体制加算_24時間.Enabled = True
                 .chk医療_体制加算_24時間.Checked = False
-                If 2 = fc.ToInt(._医療_訪問看護スケジュール.体制加算_２４時間, False) OrElse 3 = fc.ToInt(._医療_訪問看護スケジュール.体制加算_２４時間, False) Then
+                If 2 = fc.ToInt(s13._医療_訪問看護スケジュール.体制加算_２４時間, False) OrElse 3 = fc.ToInt(s13._医療_訪問看護スケジュール.体制加算_２４時間, False) Then
                     .chk医療_体制加算_24時間.Checked = True
                 End If
                 .lbl医療_体制加算_24時間.Text = tgtAdd24
@@ -724,7 +725,7 @@ Public MustInherit Class c吹き出し_月間_03_医療訪問看護
                 If 2 = fc.ToInt(tgtTokubetsu, False) Then
                     .chk医療_特別管理加算.Enabled = True
                     .chk医療_特別管理加算_重.Enabled = True
-                    Select Case fc.ToInt(._医療_訪問看護スケジュール.特別管理加算, False)
+                    Select Case fc.ToInt(s13._医療_訪問看護スケジュール.特別管理加算, False)
                         Case 2
                             .chk医療_特別管理加算.Checked = True
                         Case 3
@@ -744,16 +745,16 @@ Public MustInherit Class c吹き出し_月間_03_医療訪問看護
                 .chk管理療養費はすべて２回以上で算定.Checked = Me.m月単位情報.is訪問看護管理療養費をすべて２回以上で算定
 
                 .chk医療_在宅患者連携指導加算.Checked = False
-                If ._医療_訪問看護スケジュール.在宅患者連携指導加算 = True Then
+                If s13._医療_訪問看護スケジュール.在宅患者連携指導加算 = True Then
                     .chk医療_在宅患者連携指導加算.Checked = True
                 End If
 
                 .radio医療_情報提供療養費.Checked = False
-                If ._医療_訪問看護スケジュール._療養費区分 = c医療_月間DB_データ.en療養費区分.情報提供療養費 Then
+                If s13._医療_訪問看護スケジュール._療養費区分 = c医療_月間DB_データ.en療養費区分.情報提供療養費 Then
                     .radio医療_情報提供療養費.Checked = True
                 End If
                 .radio医療_ターミナルケア療養費.Checked = False
-                If ._医療_訪問看護スケジュール._療養費区分 = c医療_月間DB_データ.en療養費区分.ターミナルケア療養費 Then
+                If s13._医療_訪問看護スケジュール._療養費区分 = c医療_月間DB_データ.en療養費区分.ターミナルケア療養費 Then
                     .radio医療_ターミナルケア療養費.Checked = True
                 End If
 

@@ -409,11 +409,11 @@ Public Class c吹き出し_月間_13_訪問看護_定期巡回
 
 
             Me.ToComboBox資格者区分(.cmb資格者区分, sc.db資格者区分)
-            ToCheckBox_あり(.chk初回加算, sc._Is一月全体での初回加算有無)
-            ToCheckBox_あり(.chk看護介護職員連携加算, Isあり(sc.db介護連携強化加算))
+            cVal.ToCheckBox_あり(.chk初回加算, sc._Is一月全体での初回加算有無)
+            cVal.ToCheckBox_あり(.chk看護介護職員連携加算, cVal.Isあり(sc.db介護連携強化加算))
             .date出席日._My日付 = sc.db出席日
 
-            ToCheckBox_あり(.CheckBox1, en.訪問看護_定期巡回用サービス種別.訪問看護特別指示減算 = sc._t訪問看護_サービス種別)
+            cVal.ToCheckBox_あり(.CheckBox1, en.訪問看護_定期巡回用サービス種別.訪問看護特別指示減算 = sc._t訪問看護_サービス種別)
 
 
             Me.s_setコントロール有効_無効()
@@ -425,7 +425,7 @@ Public Class c吹き出し_月間_13_訪問看護_定期巡回
             .chk特別管理加算.Checked = If(sc._p13看護系_Is特別管理加算を算定 = False OrElse sc._p13看護系_特別管理加算_月単位情報_FK_事業所 <> sc.dbFK_サービス事業所, 0, 1)
 
             If .chk特別管理加算.Checked Then
-                ToRadioButton_なし_Ⅰ_Ⅱ(Nothing, .rdo特別管理加算Ⅰ, .rdo特別管理加算Ⅱ, sc._p13看護系_特別管理加算_区分)
+                cVal.ToRadioButton_なし_Ⅰ_Ⅱ(Nothing, .rdo特別管理加算Ⅰ, .rdo特別管理加算Ⅱ, sc._p13看護系_特別管理加算_区分)
             Else
                 .rdo特別管理加算Ⅰ.Checked = False
                 .rdo特別管理加算Ⅱ.Checked = False
@@ -433,7 +433,7 @@ Public Class c吹き出し_月間_13_訪問看護_定期巡回
                 .rdo特別管理加算Ⅱ.Enabled = .rdo特別管理加算Ⅰ.Enabled
             End If
 
-            ToControls退院時共同指導加算(.chk退院時共同指導加算, .chk退院時共同指導加算_1回目, .date退院時共同指導加算1回目_指導日, .chk退院時共同指導加算_2回目, .date退院時共同指導加算2回目_指導日, .chk初回加算, sc)
+            cVal.ToControls退院時共同指導加算(.chk退院時共同指導加算, .chk退院時共同指導加算_1回目, .date退院時共同指導加算1回目_指導日, .chk退院時共同指導加算_2回目, .date退院時共同指導加算2回目_指導日, .chk初回加算, sc)
 
             ' Discharge guidance shows as checked only when the initial add-on is off and the
             ' month info says guidance is being claimed. s_set看護系加算のデフォルト設定 uses the same rule.
@@ -525,8 +525,8 @@ Public Class c吹き出し_月間_13_訪問看護_定期巡回
             sc.db資格者区分 = .cmb資格者区分.SelectedItem
             Dim 資格者区分の指定がない As Boolean = (String.Empty = sc.db資格者区分)
 
-            sc.db初回加算 = To_1なし_or_2あり(.chk初回加算.Checked)
-            sc.db介護連携強化加算 = To_1なし_or_2あり(.chk看護介護職員連携加算.Checked)
+            sc.db初回加算 = cVal.To_1なし_or_2あり(.chk初回加算.Checked)
+            sc.db介護連携強化加算 = cVal.To_1なし_or_2あり(.chk看護介護職員連携加算.Checked)
 
             If .chk看護介護職員連携加算.Checked Then
             Else
@@ -535,12 +535,12 @@ Public Class c吹き出し_月間_13_訪問看護_定期巡回
             sc.db出席日 = .date出席日._My日付
 
 
-            sc.dbサービス提供体制加算 = FromCheckBox_あり(Me.画面_サービス提供強化加算)
-            sc.db処遇改善加算 = FromRadioButton_なし_Ⅰ_Ⅱ_Ⅲ(Me.画面_介護職員処遇改善加算_なし, Me.画面_介護職員処遇改善加算_Ⅰ, Me.画面_介護職員処遇改善加算_Ⅱ, Me.画面_介護職員処遇改善加算_Ⅲ)
+            sc.dbサービス提供体制加算 = cVal.FromCheckBox_あり(Me.画面_サービス提供強化加算)
+            sc.db処遇改善加算 = cVal.FromRadioButton_なし_Ⅰ_Ⅱ_Ⅲ(Me.画面_介護職員処遇改善加算_なし, Me.画面_介護職員処遇改善加算_Ⅰ, Me.画面_介護職員処遇改善加算_Ⅱ, Me.画面_介護職員処遇改善加算_Ⅲ)
 
 
-            sc.db中山間事業所加算 = FromCheckBox_該当(Me.画面_中山間地域事業所)
-            sc.db中山間利用者加算 = FromCheckBox_該当(Me.画面_中山間地域利用者)
+            sc.db中山間事業所加算 = cVal.FromCheckBox_該当(Me.画面_中山間地域事業所)
+            sc.db中山間利用者加算 = cVal.FromCheckBox_該当(Me.画面_中山間地域利用者)
 
 
             ' True only when Value_Changed recorded the emergency checkbox as the sender in
@@ -601,7 +601,7 @@ Public Class c吹き出し_月間_13_訪問看護_定期巡回
             ' stored grade is kept.
             If .chk特別管理加算.Checked And Not (String.Empty = mData.スケジュールデータ.FK_事業所) Then
                 sc._p13看護系_特別管理加算_区分 = ""
-                sc._p13看護系_特別管理加算_区分 = FromRadioButton_なし_Ⅰ_Ⅱ(Nothing, .rdo特別管理加算Ⅰ, .rdo特別管理加算Ⅱ)
+                sc._p13看護系_特別管理加算_区分 = cVal.FromRadioButton_なし_Ⅰ_Ⅱ(Nothing, .rdo特別管理加算Ⅰ, .rdo特別管理加算Ⅱ)
             End If
 
             If .chk特別管理加算.Checked Then
@@ -617,9 +617,9 @@ Public Class c吹き出し_月間_13_訪問看護_定期巡回
 
             If String.Empty = sc.dbFK_サービス事業所 = False Then
 
-                FromControls退院時共同指導加算(.chk退院時共同指導加算, .chk退院時共同指導加算_1回目, .date退院時共同指導加算1回目_指導日, .chk退院時共同指導加算_2回目, .date退院時共同指導加算2回目_指導日, .chk初回加算, sc)
+                cVal.FromControls退院時共同指導加算(.chk退院時共同指導加算, .chk退院時共同指導加算_1回目, .date退院時共同指導加算1回目_指導日, .chk退院時共同指導加算_2回目, .date退院時共同指導加算2回目_指導日, .chk初回加算, sc)
 
-                ToControls退院時共同指導加算(.chk退院時共同指導加算, .chk退院時共同指導加算_1回目, .date退院時共同指導加算1回目_指導日, .chk退院時共同指導加算_2回目, .date退院時共同指導加算2回目_指導日, .chk初回加算, sc)
+                cVal.ToControls退院時共同指導加算(.chk退院時共同指導加算, .chk退院時共同指導加算_1回目, .date退院時共同指導加算1回目_指導日, .chk退院時共同指導加算_2回目, .date退院時共同指導加算2回目_指導日, .chk初回加算, sc)
             End If
 
             If .chk退院時共同指導加算.Enabled AndAlso .chk退院時共同指導加算.Checked Then
@@ -1473,7 +1473,7 @@ NEX1:
 
         With i月間スケジュール
 
-            ToCheckBox_あり(Me.クライアントForm.chk初回加算, .対象_13_初回加算)
+            cVal.ToCheckBox_あり(Me.クライアントForm.chk初回加算, .対象_13_初回加算)
 
         End With
 
@@ -1494,7 +1494,7 @@ NEX1:
 
         With i週間スケジュール
 
-            ToCheckBox_あり(Me.クライアントForm.chk初回加算, .対象_13_初回加算)
+            cVal.ToCheckBox_あり(Me.クライアントForm.chk初回加算, .対象_13_初回加算)
 
         End With
 

@@ -1,3 +1,3 @@
-Partial Class f吹き出し_03_医療訪問看護
+Partial Public Class f吹き出し_03_医療訪問看護
 
 End Class
