@@ -8,13 +8,16 @@ Public Class d印刷プレビュー
     End Sub
 
 
-    Private Sub PrintDocument1_QueryPageSettings(ByVal sender As Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintDocument1.QueryPageSettings
-        ' Mono's preview sizes each page from the paper alone, so a landscape page is previewed
-        ' on paper of the turned size.
-        If PrintDocument1.PrintController.IsPreview AndAlso e.PageSettings.Landscape Then
-            e.PageSettings.PaperSize = New System.Drawing.Printing.PaperSize(e.PageSettings.PaperSize.PaperName, e.PageSettings.PaperSize.Height, e.PageSettings.PaperSize.Width)
-            e.PageSettings.Landscape = False
-        End If
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        ' Mono previews a landscape page on upright paper, and hands CUPS "landscape" on top of
+        ' pages it already lays out turned; a landscape job goes out as upright paper of the turned
+        ' size instead.
+        With PrintDocument1.DefaultPageSettings
+            If .Landscape Then
+                .PaperSize = New System.Drawing.Printing.PaperSize(.PaperSize.PaperName, .PaperSize.Height, .PaperSize.Width)
+                .Landscape = False
+            End If
+        End With
     End Sub
 
     Private Sub d印刷プレビュー_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

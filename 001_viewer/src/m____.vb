@@ -277,17 +277,14 @@ Module m印刷処理
             Else
                 ' Mono's printer surface puts DrawString text at 100/72 of its place, so the page is
                 ' drawn on a 300 dpi bitmap (as the preview draws it) and the bitmap is printed.
-                ' Mono leaves PageBounds upright on a landscape page; it is turned as in InitPrintInfo.
-                Dim page As Rectangle = e.PageBounds
-                If e.PageSettings.Landscape <> (page.Width > page.Height) Then page = New Rectangle(page.Y, page.X, page.Height, page.Width)
-                Using bmp As New Bitmap(page.Width * 3, page.Height * 3)
+                Using bmp As New Bitmap(e.PageBounds.Width * 3, e.PageBounds.Height * 3)
                     bmp.SetResolution(100, 100)
                     Using g As Graphics = Graphics.FromImage(bmp)
                         g.Clear(Color.White)
                         g.ScaleTransform(3, 3)
-                        ExecPrintPage(New PrintPageEventArgs(g, e.MarginBounds, page, e.PageSettings), PrintCurPageNo + 1)
+                        ExecPrintPage(New PrintPageEventArgs(g, e.MarginBounds, e.PageBounds, e.PageSettings), PrintCurPageNo + 1)
                     End Using
-                    e.Graphics.DrawImage(bmp, page)
+                    e.Graphics.DrawImage(bmp, e.PageBounds)
                 End Using
             End If
 
