@@ -183,12 +183,6 @@ Public Class cCashJigyosyo
     <同名の列> Public 詳細_通所リハ_単位2_開始時間, 詳細_通所リハ_単位3_終了時間, 詳細_通所リハ_単位3_開始時間, 詳細_通所介護_単位1_終了時間, 詳細_通所介護_単位1_開始時間 As Date
     <同名の列> Public 詳細_通所介護_単位2_終了時間, 詳細_通所介護_単位2_開始時間, 詳細_通所介護_単位3_終了時間, 詳細_通所介護_単位3_開始時間 As Date
 
-    ''' <summary>Marks the fields LoadData_Ado fills from the column of the same name.</summary>
-    <AttributeUsage(AttributeTargets.Field)>
-    Private Class 同名の列Attribute
-        Inherits Attribute
-    End Class
-    Private Shared ReadOnly 同名の列の項目 As Reflection.FieldInfo() = GetType(cCashJigyosyo).GetFields().Where(Function(f) f.IsDefined(GetType(同名の列Attribute), False)).ToArray()
 
     ''' <summary>
     ''' Reads columns by name. Several column names differ from the field they fill, so renaming a
@@ -467,9 +461,7 @@ Public Class cCashJigyosyo
                 ' stored.
                 .KobetuWaribiki(CInt(Val(Mid(sKobetuWaribiki(ii), 3, 2)))) = mAdo.Null2Long(adoObj.GetLong(sKobetuWaribiki(ii)))
             Next
-            For Each f As Reflection.FieldInfo In 同名の列の項目
-                f.SetValue(Me, If(f.FieldType Is GetType(Date), CObj(adoObj.GetDate(f.Name)), adoObj.GetString(f.Name)))
-            Next
+            同名の列Attribute.読む(Me, adoObj)
 
 
 

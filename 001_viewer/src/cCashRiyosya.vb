@@ -159,6 +159,15 @@ Public Class cCashRiyosya
 	Public Is高齢者住宅版_入居の利用者 As Boolean
 	''' <summary>An instruction sheet (訪問看護指示書) exists that a visiting-nursing plan can be tied to.</summary>
 	Public 提供サービス計画_訪問看護_指示書紐付け可能 As Boolean
+	' 008's client data, each named as its M_利用者_個人 column (read by LoadData_Ado).
+	<同名の列> Public 医療情報3_住所, 医療情報3_氏名, 医療情報3_病院名, 口座番号, 家族図, 引落とし銀行名, 引落とし銀行名_カナ, 引落とし銀行支店名, 引落とし銀行支店名_カナ As String
+	<同名の列> Public 引落とし銀行支店番号, 引落とし銀行番号, 支払方法_その他, 歯科医_FAX, 歯科医_TEL, 歯科医_住所, 歯科医_氏名, 歯科医_病院名, 歯科医_郵便番号 As String
+	<同名の列> Public 薬局_住所, 薬局_担当者名, 薬局_薬局名, 預金科目, 預金者名_カナ As String
+	<同名の列> Public 口座振替_終了日, 口座振替_開始日 As Date
+	<同名の列> Public 引落し必須項目チェックなし As Boolean
+	' The latest instruction-sheet periods, kept in M_利用者_個人 under the names without K_.
+	Public K_訪問看護指示書_最新期間_開始日, K_訪問看護指示書_最新期間_終了日 As Date
+	Public K_訪問看護指示書_最新期間_開始日_特別, K_訪問看護指示書_最新期間_終了日_特別 As Date
 	''' <summary>How the client pays (M_利用者_個人.支払方法).</summary>
 	Public 支払方法 As String
 	' Set by 008's list prints from the certificate they print, and read back for sorting and marks.
@@ -662,6 +671,11 @@ Public Class cCashRiyosya
 			.BankSinkiCode = adoObj.GetString("新規コード")                    '□新規コード
 			.KokyakuNo = adoObj.GetString("顧客番号")
 			.支払方法 = adoObj.GetString("支払方法")
+			.K_訪問看護指示書_最新期間_開始日 = adoObj.GetDate("訪問看護指示書_最新期間_開始日")
+			.K_訪問看護指示書_最新期間_終了日 = adoObj.GetDate("訪問看護指示書_最新期間_終了日")
+			.K_訪問看護指示書_最新期間_開始日_特別 = adoObj.GetDate("訪問看護指示書_最新期間_開始日_特別")
+			.K_訪問看護指示書_最新期間_終了日_特別 = adoObj.GetDate("訪問看護指示書_最新期間_終了日_特別")
+			同名の列Attribute.読む(Me, adoObj)
 			.Is高齢者住宅版_入居の利用者 = adoObj.GetBoolean("高齢者住宅版_入居の利用者")
 			.提供サービス計画_訪問看護_指示書紐付け可能 = adoObj.GetBoolean("提供サービス計画_訪問看護_指示書紐付け可能")
 
