@@ -649,7 +649,9 @@ Partial Module Run
       ' This jumps past the first page, which holds 様式第一, but only when a second page exists. The
       ' flag is then cleared, so the skip happens once.
       If 1 < PrintDataListOfList.Count Then
-        印刷プレビューForm.numページ.Value = 2 '_様式第一を含む1ページ目を除外して、2ページにスキップ
+        ' Set once the preview has finished rendering: the page change repaints the preview, which
+        ' on Mono would render it again from inside this job.
+        印刷プレビューForm.BeginInvoke(Sub() 印刷プレビューForm.numページ.Value = 2) '_様式第一を含む1ページ目を除外して、2ページにスキップ
       End If
       PropRes.Is様式第一を印刷しない = False
     End If
