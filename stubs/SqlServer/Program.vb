@@ -1,7 +1,8 @@
-' Stand-in for Microsoft SQL Server: speaks the TDS of System.Data.SqlClient on 127.0.0.1, answers the SQL Browser, keeps each database in a SQLite file.
+' Stand-in for Microsoft SQL Server: speaks the TDS of System.Data.SqlClient on this machine's addresses, answers the SQL Browser, keeps each database in a SQLite file.
 ''' <summary>
 ''' usage: SqlServer.exe PORT DATA_FOLDER [BROWSER_PORT]
-''' Listens for TDS on 127.0.0.1:PORT; answers SQL Browser requests on UDP BROWSER_PORT (default 1434,
+''' Listens for TDS on PORT of this machine's addresses (127.0.0.1 and the computer name, which the program
+''' connects by when its ini names no server); answers SQL Browser requests on UDP BROWSER_PORT (default 1434,
 ''' 0 = none) with PORT for any instance name, so "127.0.0.1\INSTANCE" resolves. Database X is the
 ''' file DATA_FOLDER/x.sqlite; master is an empty in-memory database. T-SQL is translated (TSql.vb)
 ''' and run by SQLite.
@@ -19,11 +20,11 @@ Module Program
         DataDir = Path.GetFullPath(args(1))
         Directory.CreateDirectory(DataDir)
         Functions.Register()
-        Dim listener As New TcpListener(IPAddress.Loopback, TcpPort)
+        Dim listener As New TcpListener(IPAddress.Any, TcpPort)
         listener.Start()
         Dim browserPort = If(args.Length > 2, CInt(args(2)), 1434)
         If browserPort > 0 Then StartBrowser(browserPort)
-        Console.WriteLine("SQL Server stand-in on 127.0.0.1:{0}, databases in {1}", TcpPort, DataDir)
+        Console.WriteLine("SQL Server stand-in on port {0}, databases in {1}", TcpPort, DataDir)
         Do
             Dim session As New Session(listener.AcceptTcpClient())
             Dim t As New Threading.Thread(AddressOf session.Run) With {.IsBackground = True}
@@ -35,7 +36,7 @@ Module Program
     Private Sub StartBrowser(udpPort As Integer)
         Dim udp As UdpClient
         Try
-            udp = New UdpClient(New IPEndPoint(IPAddress.Loopback, udpPort))
+            udp = New UdpClient(New IPEndPoint(IPAddress.Any, udpPort))
         Catch ex As SocketException
             Console.Error.WriteLine("SQL Browser port {0} not available ({1}); connect by 127.0.0.1,{2}", udpPort, ex.Message, TcpPort)
             Return
