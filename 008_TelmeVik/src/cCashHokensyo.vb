@@ -5,12 +5,8 @@ Imports TelmeVik.fc.s文字関係
 ''' support offices, benefit limits and benefit restrictions.
 ''' </summary>
 Public Class cCashHokensyo
+    Inherits _請求viewer.cCashHokensyo
     Public 更新キー As String
-    Public PK_Hokensyo As String = ""
-    Private m内部_KaisiBi As Date = Nothing
-    Private m内部_syuryoBi As Date = Nothing
-    Public hyojiKaisiBi As Date = Nothing
-    Public hyojiSyuryoBi As Date = Nothing
     Public 保険者番号が異なるときの_認定の有効期間_開始日 As Date
     Public 保険者番号が異なるときの_認定の有効期間_終了日 As Date
 
@@ -20,10 +16,10 @@ Public Class cCashHokensyo
     ''' the date for a different insurer number is used, then the display date, and finally the
     ''' internal date, which may be empty.
     ''' </summary>
-    Public Property kaisiBi(Optional ByVal is内部の請求用期間を使用する As Boolean = False) As Date
+    Public Shadows Property kaisiBi(Optional ByVal is内部の請求用期間を使用する As Boolean = False) As Date
         Get
             If is内部の請求用期間を使用する Then
-                If Not mAdo.isNullDate(m内部_KaisiBi) Then Return m内部_KaisiBi
+                If Not mAdo.isNullDate(MyBase.kaisiBi) Then Return MyBase.kaisiBi
             End If
             If Not mAdo.isNullDate(保険者番号が異なるときの_認定の有効期間_開始日) Then
                 Return 保険者番号が異なるときの_認定の有効期間_開始日
@@ -31,20 +27,20 @@ Public Class cCashHokensyo
                 If Not mAdo.isNullDate(hyojiKaisiBi) Then
                     Return hyojiKaisiBi
                 Else
-                    Return m内部_KaisiBi
+                    Return MyBase.kaisiBi
                 End If
             End If
         End Get
         Set(ByVal value As Date)
             ' Only the internal date is written. A read without the flag can return a different
             ' date from the one just set whenever the display or different-insurer date is filled.
-            m内部_KaisiBi = value
+            MyBase.kaisiBi = value
         End Set
     End Property
-    Public Property syuryoBi(Optional ByVal is内部の請求用期間を使用する As Boolean = False) As Date
+    Public Shadows Property syuryoBi(Optional ByVal is内部の請求用期間を使用する As Boolean = False) As Date
         Get
             If is内部の請求用期間を使用する Then
-                If Not mAdo.isNullDate(m内部_syuryoBi) Then Return m内部_syuryoBi
+                If Not mAdo.isNullDate(MyBase.syuryoBi) Then Return MyBase.syuryoBi
             End If
             If Not mAdo.isNullDate(保険者番号が異なるときの_認定の有効期間_終了日) Then
                 Return 保険者番号が異なるときの_認定の有効期間_終了日
@@ -52,14 +48,14 @@ Public Class cCashHokensyo
                 If Not mAdo.isNullDate(hyojiSyuryoBi) Then
                     Return hyojiSyuryoBi
                 Else
-                    Return m内部_syuryoBi
+                    Return MyBase.syuryoBi
                 End If
             End If
         End Get
         Set(ByVal value As Date)
             ' As with kaisiBi, only the internal date changes, so a read without the flag may
             ' return another date.
-            m内部_syuryoBi = value
+            MyBase.syuryoBi = value
         End Set
     End Property
     Public ReadOnly Property Is認知症() As Boolean
@@ -98,53 +94,14 @@ Public Class cCashHokensyo
             Return rVal
         End Get
     End Property
-    Public IsTajigyosyo As Boolean = False
-    Public TajigyosyoColor As Color = Color.White
-    Public IsYobo As Boolean = False
-    Public HokatuJigyosyoNo As String = ""
-    Public HokatuSemonninNo As String = ""
-    Public HokensyaNo As String = ""
-    Public HihoNo As String = ""
-    Public Yokaigodo As String = ""
-    Public SinseiKubun As String = ""
-    ''' <summary>
-    ''' Date fields set to Nothing hold the default Date value until filled.
-    ''' </summary>
-    Public NinteiBi As Date = Nothing
-    Public Sinsakai As String = ""
-    Public JigyosyoNo43_Jno_1 As String = ""
-    Public JigyosyoNo43_Tanto_1 As String = ""
-    Public JigyosyoNo43_KaisiBi_1 As Date = Nothing
-    Public JigyosyoNo43_Jno_2 As String = ""
-    Public JigyosyoNo43_Tanto_2 As String = ""
-    Public JigyosyoNo43_KaisiBi_2 As Date = Nothing
-    Public JigyosyoNo43_Jno_3 As String = ""
-    Public JigyosyoNo43_Tanto_3 As String = ""
-    Public JigyosyoNo43_KaisiBi_3 As Date = Nothing
-    Public SiteiJigyosyoNo43_Jno As String = ""
-    Public SiteiJigyosyoNo43_Tanto As String = ""
-    Public SiteiJigyosyoNo43_KaisiBi As Date = Nothing
-    Public Syuruibetu_ServiceSyurui_1 As String = ""
-    Public Syuruibetu_GendoGaku_1 As Integer = 0
-    Public Syuruibetu_ServiceSyurui_2 As String = ""
-    Public Syuruibetu_GendoGaku_2 As Integer = 0
-    Public Syuruibetu_ServiceSyurui_3 As String = ""
-    Public Syuruibetu_GendoGaku_3 As Integer = 0
-    Public KyufuSeigen_Kubun_1 As String = ""
-    Public KyufuSeigen_KaisiBi_1 As Date = Nothing
-    Public KyufuSeigen_SyuryoBi_1 As Date = Nothing
-    Public kyufuSeigen_KyufuRitu_1 As Integer = 0
-    Public KyufuSeigen_Kubun_2 As String = ""
-    Public KyufuSeigen_KaisiBi_2 As Date = Nothing
-    Public KyufuSeigen_SyuryoBi_2 As Date = Nothing
-    Public kyufuSeigen_KyufuRitu_2 As Integer = 0
-    Public KyufuSeigen_Kubun_3 As String = ""
-    Public KyufuSeigen_KaisiBi_3 As Date = Nothing
-    Public KyufuSeigen_SyuryoBi_3 As Date = Nothing
-    Public kyufuSeigen_KyufuRitu_3 As Integer = 0
-    Public SiteiKyufuSeigen_Kubun As String = ""
-    Public SiteiKyufuSeigen_KaisiBi As Date = Nothing
-    Public SiteiKyufuSeigen_SyuryoBi As Date = Nothing
-    Public SiteikyufuSeigen_KyufuRitu As Integer = 0
     Public 認知症 As String = ""
+    ''' <summary>The certificate the viewer's client cache picked, as 008's type (every field of the viewer's copy).</summary>
+    Friend Shared Function From(ByVal v As _請求viewer.cCashHokensyo) As cCashHokensyo
+        If v Is Nothing Then Return Nothing
+        Dim h As New cCashHokensyo
+        For Each f In GetType(_請求viewer.cCashHokensyo).GetFields()
+            f.SetValue(h, f.GetValue(v))
+        Next
+        Return h
+    End Function
 End Class
