@@ -51,7 +51,7 @@ Public Class cV4_登録_職員グループ画面
 
         InvokeMakeList("", "", "", "", "", "[グループ名]")
 
-        初期処理前_コントロール全表示(Nothing)
+        初期処理前_コントロール全表示(CType(Nothing, List(Of Control)))
         MyBase.初期状態_コントロール全有効化(False)
         MyBase.SetForm新規ボタン(True)
         クライアントForm.lst職員グループ情報.Parent.Parent.Enabled = クライアントForm.lst職員グループ情報.List.Count > 0
