@@ -82,25 +82,14 @@ Partial Public Class My訪問看護記録書Ⅱ
     ''' </summary>
     Public pListバイタルデータ As System.Collections.Generic.List(Of cデータ_バイタル)
     ''' <summary>
-    ''' An auto-implemented property gets a hidden backing field named with one extra leading
-    ''' underscore, so names such as __PreVitalList, __Vital_TBL_NAME, __DB_TBL_NAME and
-    ''' __IsMyプログラム開始中 are already taken in this class, and declaring a field with one of them will
-    ''' not compile.
-    ''' </summary>
-    Private Property _PreVitalList As System.Collections.Generic.List(Of cデータ_バイタル)
-
-    Private Property _Vital_TBL_NAME As String
-    Private Property _DB_TBL_NAME As String
-    ''' <summary>
     ''' ArrayList stores Object, so items need a cast when read back and elements of any type can be
     ''' added.
     ''' </summary>
     Private mControlList As System.Collections.ArrayList
 
     ''' <summary>
-    ''' This property and the two fields below start as False and nothing in this file sets them.
+    ''' The two fields below start as False and nothing in this file sets them.
     ''' </summary>
-    Private Property _IsMyプログラム開始中 As Boolean
     Private IsInvokeData2Screen中 As Boolean
     Private IsInvokeClear中 As Boolean
 End Class

@@ -191,7 +191,6 @@ Partial Public Class c予定管理_スケジュール画面
     Private mLblショート日数_継続利用分_見出し As Label
     Private mLblショート日数_継続利用分_数値 As Label
 
-    Private WithEvents m請求計算情報 As c請求_利用者情報
 
     Private m別表_明細行と合計行リスト As List(Of c請求_基本)
     Private mサービス種類別単位数リスト() As Integer

@@ -1,7 +1,6 @@
 Partial Public Class c画面_請求_医療保険請求
     Inherits c画面_基本
 
-    Private WithEvents クライアントForm As f請求_医療保険請求
 
 #Region " 請求計算 "
 

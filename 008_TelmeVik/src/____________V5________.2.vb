@@ -10,7 +10,6 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
 
 #Region ""
 
-    Private Property _p対象年月() As Integer
 
 #End Region
 

@@ -12,7 +12,6 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
     Private mCell_通常行_フォーカス中_明るい背景色 As Color
     Private mCell_通常行_フォーカス中_暗い背景色 As Color
     Private クライアントForm As f日常業務_サービス提供_通所日付別設定
-    Private Property _p対象年月日 As Date
 
     Private Sub s_do入浴介助記録(ByVal i選択_利用者データ As c通所系日付別設定DataSet)
         Dim dケア記録 As cデータ_ケア記録用_入浴記録

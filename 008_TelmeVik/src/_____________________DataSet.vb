@@ -363,7 +363,6 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
 #End Region
 
 #Region " 出欠席記録データ "
-        Private Shared Property _p対象年月日_出欠席記録_リスト As List(Of cデータ_サービス開始終了記録)
 
         Public Shared Function f_Find出欠席記録リスト(ByVal iFK_利用者 As String _
             , Optional ByVal i区分List() As en.サービス開始終了記録 = Nothing _
@@ -398,7 +397,6 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
 #End Region
 
 #Region " バイタル記録データ "
-        Private Shared Property _p対象年月日_バイタル記録_リスト As List(Of cデータ_バイタル)
 
         Public Shared Function f_Findバイタル記録リスト(ByVal iFK_利用者 As String _
             , Optional ByVal i対象カテゴリList() As String = Nothing _
@@ -454,7 +452,6 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
 #End Region
 
 #Region " 入浴記録データ "
-        Private Shared Property _p対象年月日_入浴記録_リスト As List(Of cデータ_入浴記録)
 
         Public Shared Function f_Find入浴記録リスト(ByVal iFK_利用者 As String) As List(Of cデータ_入浴記録)
 
@@ -469,7 +466,6 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
 #End Region
 
 #Region " 機能訓練記録データ "
-        Private Shared Property _p対象年月日_機能訓練計画書_リスト As List(Of cデータ_提供サービス計画_機能訓練計画01_基本)
 
         Public Shared Function f_Find機能訓練計画書リスト(ByVal iFK_利用者 As String) As List(Of cデータ_提供サービス計画_機能訓練計画01_基本)
             Dim iリスト As New List(Of cデータ_提供サービス計画_機能訓練計画01_基本)
@@ -482,7 +478,6 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
             Return iリスト
         End Function
 
-        Private Shared Property _p対象年月日_機能訓練記録_リスト As List(Of cデータ_機能訓練記録01_基本)
 
         Public Shared Function f_Find機能訓練記録リスト(ByVal iFK_利用者 As String) As List(Of cデータ_機能訓練記録01_基本)
 
@@ -510,7 +505,6 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
 #End Region
 
 #Region " 食事摂取記録データ "
-        Private Shared Property _p対象年月日_食事摂取記録_リスト As List(Of cデータ_食事摂取)
 
         Public Shared Function f_Find食事摂取記録リスト(ByVal iFK_利用者 As String _
             , ByVal i食事摂取_区分 As String _
@@ -538,7 +532,6 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
 #End Region
 
 #Region " 排泄記録データ "
-        Private Shared Property _p対象年月日_排泄記録_リスト As List(Of cデータ_排泄管理)
 
         Private Shared Function f_find排泄記録リスト(ByVal iFK_利用者 As String) As List(Of cデータ_排泄管理)
 
@@ -553,7 +546,6 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
 #End Region
 
 #Region " 週間スケジュール読込 "
-        Private Shared Property _p対象曜日_週間スケジュール_リスト As List(Of c週間DB_データ)
         Private Shared Function f_find週間スケジュール(ByVal iFK_利用者 As String) As c週間DB_データ
 
             ' Returns the first record for the client. Any later record for the same client is
@@ -566,7 +558,6 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
             Return Nothing
         End Function
 
-        Private Shared Property _p対象年月日_予定スケジュール_リスト As List(Of c月間DB_データ)
         Private Shared Function f_find予定スケジュール(ByVal iFK_利用者 As String) As c月間DB_データ
             For Each i1 As c月間DB_データ In _p対象年月日_予定スケジュール_リスト
                 If i1.FK_利用者 = iFK_利用者 Then
@@ -576,7 +567,6 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
             Return Nothing
         End Function
 
-        Private Shared Property _p対象年月日_実績スケジュール_リスト As List(Of c月間DB_データ)
         Private Shared Function f_find実績スケジュール(ByVal iFK_利用者 As String) As c月間DB_データ
             For Each i1 As c月間DB_データ In _p対象年月日_実績スケジュール_リスト
                 If i1.FK_利用者 = iFK_利用者 Then

@@ -63,7 +63,7 @@ Partial Public Class c予定管理_スケジュール画面
     Private mOldSelected_Cmb対象年月 As c請求_月単位情報 = Nothing
     Private mIsNeed請求計算_プラン As Boolean = True
     Private mIsNeed請求計算_実績 As Boolean = True
-    Private m請求計算情報 As New c請求_利用者情報(en.請求計算方式.利用提供票別表_方式)
+    Private WithEvents m請求計算情報 As New c請求_利用者情報(en.請求計算方式.利用提供票別表_方式)
     Private m請求計算情報_医療 As New c医療_請求_利用者情報
     Private mIsInit As Boolean = False
     Private mIsAdded_Focusイベント As Boolean = False

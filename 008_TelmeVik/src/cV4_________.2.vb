@@ -100,7 +100,6 @@ Partial Public Class cV4_データ_売掛入金
         End Set
     End Property
 
-    Public Property 読込み直後の請求金額 As Integer
 
 
     '★ロック管理下での処理で使用する情報

@@ -518,7 +518,6 @@ Partial Public Class cV4_データ_売掛入金
     End Function
 
 
-    Public Shared Property エラー詳細_利用者_自動引落し情報 As String
 
 #End Region
 

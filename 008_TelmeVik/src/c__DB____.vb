@@ -663,7 +663,6 @@ Partial Public Class c月間DB_データ
     Private mIs新規スケジュール As Boolean
 
 
-    Public Property _記録ステータス() As String
 #End Region
 
 End Class

@@ -1,12 +1,6 @@
 Partial Public Class c登録_事業所画面
     Inherits c画面_基本
 
-    ''//ADD xxx 2010/01/21
-    ''// 戻る機能改変用ワーク
-    Private mKey2 As String
-    Private mKey3 As String
-    Private mKey4 As String
-    ''//ADD xxx 2010/01/21
 
 
 

@@ -39,11 +39,6 @@ Partial Public Class c医療_請求_利用者情報
 
 	Public 公費リスト_医療 As New List(Of c医療_請求_公費情報)
 
-	''' <summary>
-	''' Both values are 0 until set.
-	''' </summary>
-	Public スケジュール表示用_指示期間開始日 As Integer = 0
-	Public スケジュール表示用_指示期間終了日 As Integer = 0
 
 	''' <summary>
 	''' This creates a one-element array whose only element is Nothing. No List is created, so

@@ -7,7 +7,6 @@ Imports System.Collections.Generic
 Partial Public Class c画面_請求_医療保険請求
     Inherits c画面_基本
 
-    Private Property クライアントForm() As f請求_医療保険請求
 
     ''' <summary>
     ''' Appends the footer cells to pdList. Each cell is made from the one before, so the order of

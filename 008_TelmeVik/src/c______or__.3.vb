@@ -1,7 +1,6 @@
 Partial Public Class c画面_国保連or包括
     Inherits TelmeVik.c画面_基本
 
-    Private Property クライアントForm As f請求_国保連or包括
 
     Private Sub クライアントForm_btn請求計算Click(ByVal sender As Object, ByVal e As System.EventArgs)
         d給付管理票の結合1.三月以前_給付管理データ_ファイル名_リスト = New List(Of String)
