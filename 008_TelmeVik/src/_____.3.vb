@@ -35,7 +35,6 @@ Partial Public Class c請求_基本
     Public 地域区分 As String = ""
     Public 事業区分 As String = ""
     Public 種類23or26_施設区分 As String = ""
-    Public 事業所_割引率 As Double = 0.00
     Public Is特別地域_事業所加算 As Boolean = False
 
     Public サービス種類 As String = ""
@@ -57,7 +56,6 @@ Partial Public Class c請求_基本
     Public 対象_XX_同一建物居住減算 As String
     Public 対象_XX_サービス提供体制強化 As String = ""
     Public 対象_XX_中山間地域事業所 As String = ""
-    Public 中山間利用者加算専用_特地加算などに適用する単位数() As Integer = {0, 0, 0, 0, 0, 0, 0, 0, 0}
     Public 中山間利用者加算専用_対象外_日付リスト As String = "^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^" '31日分
     Public 対象_XX_中山間地域利用者 As String = ""
     Public 対象_XX_若年性認知症利用者受入加算 As String = ""
@@ -77,19 +75,14 @@ Partial Public Class c請求_基本
 
     Public 割引後単位数 As Integer = 0
 
-    Public 公費含む回数() As Integer = {0, 0, 0, 0, 0, 0, 0, 0, 0}
-    Public 公費含むサービス単位数_金額() As Integer = {0, 0, 0, 0, 0, 0, 0, 0, 0}
 
     Public 種類支給限度基準を超える単位数 As Integer = 0
-    Public 公費含む種類支給限度基準内単位数() As Integer = {0, 0, 0, 0, 0, 0, 0, 0, 0}
     Public 区分支給限度基準を超える単位数 As Integer = 0
-    Public 公費含む区分支給限度基準内単位数() As Integer = {0, 0, 0, 0, 0, 0, 0, 0, 0}
     Public 利用者全額負担分単位数 As Integer = 0
     Public 単位数単価 As Integer = 0
     Public 費用総額 As Integer = 0
 
 
-    Public 保険給付率 As Double = 0.0
     Public Is生活保護単独受給者 As Boolean = False
     Public 保険給付額 As Integer = 0
     Public 利用者負担額_保険対象分 As Integer = 0
@@ -99,10 +92,7 @@ Partial Public Class c請求_基本
     ''' </summary>
     Public 公費請求額(2) As Integer '1:市町村, 2:都道府県
     Public 公費本人負担額(2) As Integer '1:市町村, 2:都道府県
-    Public 公費含む区分支給限度対象外_単位数() As Integer = {0, 0, 0, 0, 0, 0, 0, 0, 0}
 
-    Public 公費含む公費別請求額() As Integer = {0, 0, 0, 0, 0, 0, 0, 0, 0}
-    Public 公費含む利用者負担額() As Integer = {0, 0, 0, 0, 0, 0, 0, 0, 0}
 
 
     Public 福祉用具用_単価 As Integer = -1
@@ -118,8 +108,6 @@ Partial Public Class c請求_基本
     Public 保険外事業所名 As String = ""
 
 
-    Public 日付リスト As c請求_日付 = New c請求_日付
-    Public 公費計算用_データ As c公費計算用_データ = New c公費計算用_データ
 
 #Region "//////////////////// c請求_基本(iサービス種類) ////////////////////"
     Public Sub New( _

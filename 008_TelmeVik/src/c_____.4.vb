@@ -66,8 +66,6 @@ Partial Public Class c請求_基本
     Public 保険給付率 As Double = 0.0#
     Public 償還払い等での給付率0パーセントによる全額利用者負担金額 As Integer
 
-    Public 公費請求額() As Integer = {0, 0, 0}
-    Public 公費本人負担額() As Integer = {0, 0, 0}
     Public 公費含む区分支給限度対象外_単位数() As Integer = _
     {0, 0, 0, 0, 0, 0, 0, 0, 0}
     Public 公費含む公費別請求額() As Integer = _
