@@ -92,7 +92,7 @@ Public Class cCashRiyosya
 	''' Certificates are kept from index 1, with slot 0 as a placeholder, newest first as
 	''' loaded.
 	''' </summary>
-	Private hokensyoData() As cCashHokensyo
+	Protected hokensyoData() As cCashHokensyo
 
 	Public TajigyosyoColor As Color
 	Public GyoColor As Color
@@ -711,7 +711,7 @@ Public Class cCashRiyosya
 	''' Appends a new empty entry and returns it for the caller to fill. The array grows by one
 	''' per call.
 	''' </summary>
-	Public Function AddHokensyoInf() As cCashHokensyo
+	Public Overridable Function AddHokensyoInf() As cCashHokensyo
 		Dim cnt As Integer
 		cnt = UBound(Me.hokensyoData) + 1
 		ReDim Preserve Me.hokensyoData(cnt)
