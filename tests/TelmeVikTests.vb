@@ -69,4 +69,14 @@ Public Class TelmeVikTests
         Xunit.Assert.Equal("old", list(2).システム当月_FutanSeido)
     End Sub
 
+    <Xunit.Fact>
+    Public Sub SpecialAreaAddOnFollowsTheKindsSetting()
+        ' "2.あり" takes the add-on, "1.なし" not; code 1 is 訪問介護 (11); a kind without the setting never.
+        Dim j As New _請求viewer.cCashJigyosyo With {.詳細_訪問介護_特別地域 = "2.あり", .詳細_訪問看護_特別地域 = "1.なし", .詳細_定期巡回随時訪問介護看護_特別地域 = "2.あり"}
+        Xunit.Assert.True(j.GetKobetuTokutiKasan(1))
+        Xunit.Assert.True(j.GetKobetuTokutiKasan(76))
+        Xunit.Assert.False(j.GetKobetuTokutiKasan(13))
+        Xunit.Assert.False(j.GetKobetuTokutiKasan(15))
+    End Sub
+
 End Class

@@ -184,6 +184,7 @@ Public Class cCashJigyosyo
     <同名の列> Public 詳細_通所介護_単位2_終了時間, 詳細_通所介護_単位2_開始時間, 詳細_通所介護_単位3_終了時間, 詳細_通所介護_単位3_開始時間 As Date
     <同名の列> Public 担当_1_氏名, 担当_1_肩書き, 担当_1_TEL, 担当_1_FAX, 担当_2_氏名, 備考 As String
     <同名の列> Public FAX送信対象フラグ As Boolean
+    <同名の列> Public 詳細_定期巡回随時訪問介護看護_特別地域 As String
 
 
     ''' <summary>
@@ -517,6 +518,29 @@ Public Class cCashJigyosyo
     ''' Returns the per-kind name if it is set, otherwise the provider's 名称. Codes 10 and below,
     ''' other than 1, return "".
     ''' </summary>
+    ''' <summary>
+    ''' Whether the office takes the special-area add-on (特別地域加算) for the kind: its 詳細_*_特別地域
+    ''' setting converts to 2 (2.あり). Kinds without that setting give False; code 1 is kind 11.
+    ''' </summary>
+    Public Function GetKobetuTokutiKasan(ByVal iSyurui As Integer) As Boolean
+        If iSyurui = 1 Then iSyurui = 11
+        Dim s As String
+        Select Case iSyurui
+            Case 11 : s = 詳細_訪問介護_特別地域
+            Case 12 : s = 詳細_訪問入浴_特別地域
+            Case 13 : s = 詳細_訪問看護_特別地域
+            Case 17 : s = 詳細_福祉用具_特別地域
+            Case 43 : s = 詳細_サービス計画_特別地域
+            Case 61 : s = 詳細_介護予防訪問介護_特別地域
+            Case 62 : s = 詳細_介護予防訪問入浴_特別地域
+            Case 63 : s = 詳細_介護予防訪問看護_特別地域
+            Case 67 : s = 詳細_介護予防福祉用具_特別地域
+            Case 76 : s = 詳細_定期巡回随時訪問介護看護_特別地域
+            Case Else : Return False
+        End Select
+        Return Val(s) = 2
+    End Function
+
     Public Function GetKobetuMeisyo(ByVal iSyurui As Integer) As String
 
         ' 訪問介護/訪問入浴統合

@@ -159,6 +159,13 @@ Public Class cCashRiyosya
 	Public Is高齢者住宅版_入居の利用者 As Boolean
 	''' <summary>An instruction sheet (訪問看護指示書) exists that a visiting-nursing plan can be tied to.</summary>
 	Public 提供サービス計画_訪問看護_指示書紐付け可能 As Boolean
+
+	' 008's names for M_利用者_個人 columns named otherwise (read by LoadData_Ado).
+	Public TEL_keitai, Renraku1_TEL_Keitai As String
+	Public 医療情報3_病院科名, 医療情報3_住所_都道府県, 医療情報3_住所_市区町村, 医療情報3_住所_その他1 As String
+	Public 歯科医_病院科名, 歯科医_住所_都道府県, 歯科医_住所_市区町村, 歯科医_住所_その他1 As String
+	Public 薬局_住所_都道府県, 薬局_住所_市区町村, 薬局_住所_その他1 As String
+	Public Is自立, Is定期巡回の利用者 As Boolean
 	' 008's client data, each named as its M_利用者_個人 column (read by LoadData_Ado).
 	<同名の列> Public 医療情報3_住所, 医療情報3_氏名, 医療情報3_病院名, 口座番号, 家族図, 引落とし銀行名, 引落とし銀行名_カナ, 引落とし銀行支店名, 引落とし銀行支店名_カナ As String
 	<同名の列> Public 引落とし銀行支店番号, 引落とし銀行番号, 支払方法_その他, 歯科医_FAX, 歯科医_TEL, 歯科医_住所, 歯科医_氏名, 歯科医_病院名, 歯科医_郵便番号 As String
@@ -678,6 +685,21 @@ Public Class cCashRiyosya
 			同名の列Attribute.読む(Me, adoObj)
 			.Is高齢者住宅版_入居の利用者 = adoObj.GetBoolean("高齢者住宅版_入居の利用者")
 			.提供サービス計画_訪問看護_指示書紐付け可能 = adoObj.GetBoolean("提供サービス計画_訪問看護_指示書紐付け可能")
+			.TEL_keitai = adoObj.GetString("携帯番号")
+			.Renraku1_TEL_Keitai = adoObj.GetString("連絡先1_携帯")
+			.医療情報3_病院科名 = adoObj.GetString("医療情報3_科名")
+			.医療情報3_住所_都道府県 = adoObj.GetString("医療情報3_都道府県")
+			.医療情報3_住所_市区町村 = adoObj.GetString("医療情報3_市区町村")
+			.医療情報3_住所_その他1 = adoObj.GetString("医療情報3_住所")
+			.歯科医_病院科名 = adoObj.GetString("歯科医_科名")
+			.歯科医_住所_都道府県 = adoObj.GetString("歯科医_都道府県")
+			.歯科医_住所_市区町村 = adoObj.GetString("歯科医_市区町村")
+			.歯科医_住所_その他1 = adoObj.GetString("歯科医_住所")
+			.薬局_住所_都道府県 = adoObj.GetString("薬局_都道府県")
+			.薬局_住所_市区町村 = adoObj.GetString("薬局_市区町村")
+			.薬局_住所_その他1 = adoObj.GetString("薬局_住所")
+			.Is自立 = adoObj.GetBoolean("自立")
+			.Is定期巡回の利用者 = adoObj.GetBoolean("定期巡回の利用者")
 
 		End With
 	End Sub
