@@ -887,7 +887,7 @@ Public MustInherit Class Abstract画面_記録系クラス
         Dim num As Integer = 0
         Dim CyclCount = 0
         For CyclCount = 0 To 行データリスト.Count - 1 Step 1
-            If m画面_詳細_選択行._更新キー = 行データリスト(CyclCount).更新キー() Then
+            If m画面_詳細_選択行._更新キー = 行データリスト(CyclCount).更新キー Then
                 行データリスト.RemoveAt(CyclCount)
                 Exit For
             End If

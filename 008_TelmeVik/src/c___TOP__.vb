@@ -17,7 +17,7 @@ Public Class c請求_TOP画面
 
 #Region " 初期処理 "
     Public Overrides Sub クライアントForm_Myプログラム開始()
-        初期処理前_コントロール全表示(Nothing)
+        初期処理前_コントロール全表示()
 
         クライアントForm.pic背景_機能説明.Image = RunNew_タブボタン_タブシート.Get機能説明Image(Run.MinorNo)
 

@@ -135,7 +135,7 @@ Public Class c利用者_TOP画面
 
         Me.dispPage(Run.PageNo)
 
-        初期処理前_コントロール全表示(Nothing)
+        初期処理前_コントロール全表示()
     End Sub
 
     Private Sub calc統計情報()

@@ -98,7 +98,7 @@ Public Class c登録_職員画面
         Me.bcShow利用者パネル(mFirstCare_共通情報.Selected職員Key)
 
         '「削除」時の初期表示・・・・コントロールをすべて表示
-        Call Me.初期処理前_コントロール全表示(Nothing)
+        Call Me.初期処理前_コントロール全表示()
         ' Controls are enabled only when a staff member is selected.
         MyBase.初期状態_コントロール全有効化(mFirstCare_共通情報.Selected職員Key <> "", Nothing)
 

@@ -46,7 +46,7 @@ Public Class c登録_用具貸与
         InvokeLoadData(, mFirstCare_共通情報.Selected福祉用具Key)
         InvokeData2Screen()
 
-        初期処理前_コントロール全表示(Nothing)
+        初期処理前_コントロール全表示()
         初期状態_コントロール全有効化("" <> mFirstCare_共通情報.Selected福祉用具Key, New Control() {Me.クライアントForm.cmb事業者})
         クライアントForm.My登録情報_その他情報PageButton1.Enabled = True
 

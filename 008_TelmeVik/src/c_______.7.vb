@@ -269,7 +269,7 @@ Public Class c請求_履歴一覧
     ''' </summary>
     ''' <param name="LoadList"></param>
     ''' <remarks></remarks>
-    Public Overrides Sub Make初期データリスト(ByVal ParamArray LoadList() As Object)
+    Public Overrides Sub Make初期データリスト(ByVal LoadList() As Object)
         '表示8項目のDataを集める
         一覧データリスト = New List(Of c一覧表示_データクラス)
 

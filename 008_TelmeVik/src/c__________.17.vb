@@ -681,7 +681,7 @@ Public Class c登録_初期値情報画面
 
         InvokeData2Screen()
 
-        初期処理前_コントロール全表示(Nothing)
+        初期処理前_コントロール全表示()
         Notifyカテゴリ別共通リスト_Refresh()
 
     End Sub

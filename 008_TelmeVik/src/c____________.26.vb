@@ -87,7 +87,7 @@ Public Class c施設利用管理_問合せ画面
     Me.クライアントForm.lst問合せ.ListIndex = -1
     Me.InvokeMakeList("[更新キー] Is Not Null", , , , , Me.mOrderStr)
 
-    Me.初期処理前_コントロール全表示(Nothing)
+    Me.初期処理前_コントロール全表示()
 
     Me.初期状態_コントロール全有効化(False)
     Me.クライアントForm.lst問合せ.Parent.Enabled = True

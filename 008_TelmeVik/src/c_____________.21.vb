@@ -266,7 +266,7 @@ Partial Public Class c予定管理_スケジュール画面 : Inherits c画面_�
         Dim スケジュール_対象サービス種類() As Integer = {15, 65, 16, 66, _
                                                  21, 24, 22, 25, _
                                                  99}
-        For Each サービス種類 In スケジュール_対象サービス種類
+        For Each サービス種類 As Integer In スケジュール_対象サービス種類
             ' This summary counts every facility record of the type, not just the days that were
             ' compared.
             If 0 < 施設TBL単位数_Int(サービス種類) Then

@@ -253,7 +253,7 @@ Public Class c利用管理_居住利用_月別利用者毎_一覧
                 If sHokensyo.HihoNo = "" Then
                     sHokensyo = riyo.GetHokensyoInf(#12/31/2099#, False, "")
                 End If
-                riyoInf.Is予防 = sHokensyo.IsYobo()
+                riyoInf.Is予防 = sHokensyo.IsYobo
 
                 m利用者別リスト.Add(riyoInf)
             End If

@@ -32,7 +32,7 @@ Public Class f事業所リスト
                                               ByRef IsNoDisp As Boolean, _
                                               ByRef g3dList As Collection) _
                                            Handles MyNameList1._My行情報_Painting
-        Disp行情報(sender, Index, g, Status, cd, IsNoDisp)
+        m事業所リスト.Disp行情報(sender, Index, g, Status, cd, IsNoDisp)
         ' Set only after Disp行情報 has drawn the row with this Graphics. The flag goes back to the
         ' list by reference.
         IsNoDisp = True

@@ -43,7 +43,7 @@ Public Class f用具貸与リスト
                                               ByRef cd As cComboData, _
                                               ByRef IsNoDisp As Boolean, _
                                               ByRef g3dList As Microsoft.VisualBasic.Collection) Handles MyNameList1._My行情報_Painting
-        Disp行情報(sender, Index, g, Status, cd, IsNoDisp)
+        m用具貸与リスト.Disp行情報(sender, Index, g, Status, cd, IsNoDisp)
         ' Row drawing is done by Disp行情報, so True tells the list not to draw the row itself.
         IsNoDisp = True
 
