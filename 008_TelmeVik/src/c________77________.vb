@@ -86,7 +86,7 @@ Public Class c月間スケジュール77_複合型サービス
         , i介護保険情報.dbM減算区分 _
         , i介護保険情報._pCash事業所情報.GetKobetuTokutiKasan(i介護保険情報._pサービス種類) _
         , False, False, i介護保険情報.dbサービス提供体制加算, False, i介護保険情報.db処遇改善加算, False, False _
-        , "", VB.CStr(i介護保険情報._pサービス種類))
+        , "", CStr(i介護保険情報._pサービス種類))
 
         Dim b要介護度変更エラー, bサービス事業所未指定エラー As Boolean
         Dim bサービス開始時間エラー, bサービス終了時間エラー, b事業所サービスがない As Boolean

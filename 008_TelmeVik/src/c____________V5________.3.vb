@@ -48,7 +48,7 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
     ' With no saved service type, pick the first code from 11 to 98, skipping 43 and 46, that
     ' has an own office. A composite or small-scale build then prefers 77 or 73 when that type
     ' has an office.
-    Dim int = mFirstCare_共通情報.Selected加減算設定_サービス種類.ToInt(False)
+    Dim int = fc.ToInt(mFirstCare_共通情報.Selected加減算設定_サービス種類, False)
     If 0 = int Then
       For i = 11 To 98
         If i = 43 OrElse i = 46 Then Continue For

@@ -599,7 +599,7 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
 
     End Sub
 
-    Public Overrides Function InvokeSaveData(Optional ByVal isNew As Boolean = False) As Boolean
+    Public Overrides Function InvokeSaveData(ByVal isNew As Boolean) As Boolean
 
         Me.mFK_利用者List = New cSqlString()
         Me.m更新キーList = New cSqlString()
