@@ -967,7 +967,7 @@ Public Class cV4_日常業務_排泄管理_一覧設定
     End Function
     Public Overrides Sub bc保存成功()
         mCashManager.ReloadCashData(False)
-        Me.m利用者リスト.RefreshRiyosyaList()
+        m利用者リスト.RefreshRiyosyaList()
 
     End Sub
 
@@ -1225,11 +1225,11 @@ Public Class cV4_日常業務_排泄管理_一覧設定
     End Sub
 
     Private Sub クライアントForm_警告List_Click(ByVal Index As Integer, ByRef obj As cComboData)
-        Me.m利用者リスト.mClick利用者_内部キー = ""
-        Me.m利用者リスト.UnSelectRiyosyaList()
+        m利用者リスト.mClick利用者_内部キー = ""
+        m利用者リスト.UnSelectRiyosyaList()
 
         '文字を赤くする
-        Me.m利用者リスト.RenewRiyosyaList(en.タブボタン_番号.非初期化, en.タブシート_番号.非初期化, -1, False)
+        m利用者リスト.RenewRiyosyaList(en.タブボタン_番号.非初期化, en.タブシート_番号.非初期化, -1, False)
 
         ' The warning row key is the resident key, so clicking a warning selects that resident.
         mFirstCare_共通情報.Selected利用者Key = obj.内部キー

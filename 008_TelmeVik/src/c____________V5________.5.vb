@@ -294,7 +294,7 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
         If PageNo = 0 OrElse PageNo = 3 Then
             If Me.表示データリスト.Count > 0 AndAlso "" <> Me.表示データリスト(Index).利用者キャッシュデータ.PK_Key Then
 
-                Me.m利用者リスト.UnSelectRiyosyaList()
+                m利用者リスト.UnSelectRiyosyaList()
                 mFirstCare_共通情報.Selected利用者Key = Me.表示データリスト(Index).利用者キャッシュデータ.PK_Key
             End If
         End If
