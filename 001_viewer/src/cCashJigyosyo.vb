@@ -185,6 +185,8 @@ Public Class cCashJigyosyo
     <同名の列> Public 担当_1_氏名, 担当_1_肩書き, 担当_1_TEL, 担当_1_FAX, 担当_2_氏名, 備考 As String
     <同名の列> Public FAX送信対象フラグ As Boolean
     <同名の列> Public 詳細_定期巡回随時訪問介護看護_特別地域 As String
+    ''' <summary>The kana row (よみ) 008's office list puts the entry under.</summary>
+    Public YomiIndex As Integer
 
 
     ''' <summary>

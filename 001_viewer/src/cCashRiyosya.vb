@@ -166,6 +166,8 @@ Public Class cCashRiyosya
 	Public 歯科医_病院科名, 歯科医_住所_都道府県, 歯科医_住所_市区町村, 歯科医_住所_その他1 As String
 	Public 薬局_住所_都道府県, 薬局_住所_市区町村, 薬局_住所_その他1 As String
 	Public Is自立, Is定期巡回の利用者 As Boolean
+	''' <summary>The kana row (よみ) 008's lists put the entry under and filter by.</summary>
+	Public YomiIndex As Integer
 	' 008's client data, each named as its M_利用者_個人 column (read by LoadData_Ado).
 	<同名の列> Public 医療情報3_住所, 医療情報3_氏名, 医療情報3_病院名, 口座番号, 家族図, 引落とし銀行名, 引落とし銀行名_カナ, 引落とし銀行支店名, 引落とし銀行支店名_カナ As String
 	<同名の列> Public 引落とし銀行支店番号, 引落とし銀行番号, 支払方法_その他, 歯科医_FAX, 歯科医_TEL, 歯科医_住所, 歯科医_氏名, 歯科医_病院名, 歯科医_郵便番号 As String
