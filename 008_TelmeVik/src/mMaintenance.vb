@@ -144,10 +144,16 @@ L_010:
             patch_島村_計画書2_移行(lblMsg, pbar)
             patch_島村_担当者会議_移行(lblMsg, pbar)
             patch_島村_照会内容_移行(lblMsg, pbar)
+            Patch_島村_予防計画書_移行(lblMsg, pbar)
             patch_島村_予防支援計画表_移行(lblMsg, pbar)
             Patch_島村_支援経過_移行(lblMsg, pbar)
             Patch_島村_基本調査票_移行(lblMsg, pbar)
+            Patch_島村_利用者個人_計画書作成日_移行(lblMsg, pbar)
+            Patch_島村_日誌_基本フォーマットセット(lblMsg, pbar)
+            Patch_島村_ヒストリーコンボ項目セット(lblMsg, pbar)
 
+            Patch_島村_提供サービス計画書_移行(lblMsg, pbar)
+            Patch_島村_提供サービス計画書_利用者名再セット(lblMsg, pbar)
 
             Patch_fennezo_通所介護施設区分と大規模減算_年度別項目移行(lblMsg, pbar)
             Patch_fennezo_事業所情報Ver4移行(lblMsg, pbar)
@@ -156,7 +162,9 @@ L_010:
             Patch_fennezo_実績PKキー値更新(lblMsg, pbar)
             Patch_fennezo_patch_fennezo_ヘルパー休暇情報月末重複削除(lblMsg, pbar)
 
+            Patch_島村_ver090経過記録復活_更新日(lblMsg, pbar)
             Patch_fennezo_利用者情報サービス種類セット(lblMsg, pbar)
+            Patch_島村_予防サービス計画書_FK_利用者キー再セット(lblMsg, pbar)
 
             Patch_v5移行後_親テーブルが削除されているレコードを検索(lblMsg, pbar)
             Patch_食事時間_初期値登録()
