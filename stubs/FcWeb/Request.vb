@@ -1,3 +1,4 @@
+' Stand-in for the vendor's web server that 003_FCWebAccess talks to: one HTTP request as it arrives.
 ''' <summary>
 ''' One HTTP request as the helper sends it: GET with a query, POST as a form
 ''' (jn=..&amp;ci=..&amp;…, values not URL-encoded) or as multipart/form-data with one file.

@@ -1,3 +1,4 @@
+' Stand-in for Microsoft SQL Server: the T-SQL functions, LIKE and collations, run in SQLite.
 ''' <summary>The T-SQL functions, LIKE and collations that SQLite lacks, and the date handling they share.</summary>
 Module Functions
     Private ReadOnly DateFormats As String() = {"yyyy/M/d", "yyyy-M-d", "yyyyMMdd", "yyyy/M/d H:m", "yyyy/M/d H:m:s", "yyyy/M/d H:m:s.FFFFFFF",

@@ -1,3 +1,4 @@
+' Stand-in for Microsoft SQL Server: T-SQL translated to SQLite.
 ''' <summary>Translates the T-SQL the programs send into SQLite, statement by statement.</summary>
 Module TSql
     ''' <summary>

@@ -1,3 +1,4 @@
+' Stand-in for Microsoft SQL Server: the TDS tokens it answers with.
 ''' <summary>Builds one TDS response (tokens); Session.Send cuts it into packets.</summary>
 Class TdsWriter
     Private ReadOnly _b As New MemoryStream()
