@@ -670,12 +670,12 @@ Public Class c日常業務吹き出し_報告と連絡
             ' the ini default. IsUpdate marks it as changed so it can be saved without further
             ' edits.
             If mData.更新キー = "" Then
-                .date登録日._My日付 = mData.年月日()
-                If isNullDate(mData.時刻()) Then
+                .date登録日._My日付 = mData.年月日
+                If isNullDate(mData.時刻) Then
                     .time登録時間.Text = ""
                 Else
 
-                    .time登録時間.Text = fc.d日付関係.時間HM(mData.時刻(), False)
+                    .time登録時間.Text = fc.d日付関係.時間HM(mData.時刻, False)
                 End If
                 .cmbMyサービス種別._Selectedbyサービス種別番号 = PropIni.ケア記録サービス種類
 

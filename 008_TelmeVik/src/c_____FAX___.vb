@@ -223,7 +223,7 @@ Public Class c日常業務_FAX連絡票
         MyBase.Invoke行Data2Screen(n, GyoCtl)
         Dim myGyoCtl As My日常業務_FAX連絡票_行 = GyoCtl
         myGyoCtl.cmb区分.Text = Me.行データ検索後リスト(n).区分
-        myGyoCtl.Date作成日.My日付 = Me.行データ検索後リスト(n).年月日
+        myGyoCtl.Date作成日._My日付 = Me.行データ検索後リスト(n).年月日
         ' The stored recipient type is matched against the radio button captions. A value that
         ' matches no caption leaves the buttons as they were.
         Dim rbs() As RadioButton = New RadioButton() {myGyoCtl.rb宛先_事業所, myGyoCtl.rb宛先_利用者, myGyoCtl.rb宛先_その他}
@@ -238,8 +238,8 @@ Public Class c日常業務_FAX連絡票
         myGyoCtl.txt送信先.Text = Me.行データ検索後リスト(n).送信先
         myGyoCtl.txt担当者1.Text = Me.行データ検索後リスト(n).担当者1
         myGyoCtl.txt担当者2.Text = Me.行データ検索後リスト(n).担当者2
-        myGyoCtl.txtTEL.My電話番号 = Me.行データ検索後リスト(n).TEL
-        myGyoCtl.txtFAX.My電話番号 = Me.行データ検索後リスト(n).FAX
+        myGyoCtl.txtTEL._My電話番号 = Me.行データ検索後リスト(n).TEL
+        myGyoCtl.txtFAX._My電話番号 = Me.行データ検索後リスト(n).FAX
         myGyoCtl.txt送信枚数.Text = Me.行データ検索後リスト(n).送信枚数
         Dim IsUpdate As Boolean
         IsUpdate = Me.行データ検索後リスト(n).IsUpdate
@@ -261,7 +261,7 @@ Public Class c日常業務_FAX連絡票
         With GyoData
             Dim myGyoCtl As My日常業務_FAX連絡票_行 = GyoCtl
             .区分 = myGyoCtl.cmb区分.Text
-            .年月日 = myGyoCtl.Date作成日.My日付
+            .年月日 = myGyoCtl.Date作成日._My日付
             ' If no radio button is checked, 宛先_種類 keeps its previous value.
             Dim rbs() As RadioButton = New RadioButton() {myGyoCtl.rb宛先_事業所, myGyoCtl.rb宛先_利用者, myGyoCtl.rb宛先_その他}
             For Each rb As RadioButton In rbs
@@ -273,8 +273,8 @@ Public Class c日常業務_FAX連絡票
             .送信先 = myGyoCtl.txt送信先.Text
             .担当者1 = myGyoCtl.txt担当者1.Text
             .担当者2 = myGyoCtl.txt担当者2.Text
-            .TEL = myGyoCtl.txtTEL.My電話番号
-            .FAX = myGyoCtl.txtFAX.My電話番号
+            .TEL = myGyoCtl.txtTEL._My電話番号
+            .FAX = myGyoCtl.txtFAX._My電話番号
             .送信枚数 = myGyoCtl.txt送信枚数.Text
 
             .表題 = myGyoCtl.txt表題.Text
@@ -341,11 +341,11 @@ Public Class c日常業務_FAX連絡票
             End If
 
             Dim list宛先 As New List(Of String())
-            .cmb検索_宛先文字列.Myヒストリ項目名 = "連絡票_検索_宛先"
-            .cmb検索_宛先文字列.Myデータ読込み("")
+            .cmb検索_宛先文字列._Myヒストリ項目名 = "連絡票_検索_宛先"
+            .cmb検索_宛先文字列._Myデータ読込み("")
 
-            .cmb検索_文字列.Myヒストリ項目名 = "連絡票_検索_内容文字列"
-            .cmb検索_文字列.Myデータ読込み("")
+            .cmb検索_文字列._Myヒストリ項目名 = "連絡票_検索_内容文字列"
+            .cmb検索_文字列._Myデータ読込み("")
 
         End With
     End Sub
@@ -385,15 +385,15 @@ Public Class c日常業務_FAX連絡票
                 ' radio button is checked. With neither checked, or with empty text, every record
                 ' passes.
                 If .rb検索_表題.Checked Then
-                    If .cmb検索_文字列.Myデータ取得または設定 = "" Then
+                    If .cmb検索_文字列._Myデータ取得または設定 = "" Then
                         IsOk(1) = True
-                    ElseIf InStr(重要Data.表題, .cmb検索_文字列.Myデータ取得または設定) > 0 Then
+                    ElseIf InStr(重要Data.表題, .cmb検索_文字列._Myデータ取得または設定) > 0 Then
                         IsOk(1) = True
                     End If
                 ElseIf .rb検索_本文.Checked Then
-                    If .cmb検索_文字列.Myデータ取得または設定 = "" Then
+                    If .cmb検索_文字列._Myデータ取得または設定 = "" Then
                         IsOk(1) = True
-                    ElseIf InStr(重要Data.内容, .cmb検索_文字列.Myデータ取得または設定) > 0 Then
+                    ElseIf InStr(重要Data.内容, .cmb検索_文字列._Myデータ取得または設定) > 0 Then
                         IsOk(1) = True
                     End If
                 Else
@@ -408,10 +408,10 @@ Public Class c日常業務_FAX連絡票
                 End If
 
                 If .cmb検索_宛先.Text <> "" Then
-                    If .cmb検索_宛先文字列.Myデータ取得または設定 = "" Then
+                    If .cmb検索_宛先文字列._Myデータ取得または設定 = "" Then
                         IsOk(3) = True
                     ElseIf .cmb検索_宛先.Text = 重要Data.宛先_内容 Then
-                        If InStr(重要Data.宛先_内容, .cmb検索_宛先文字列.Myデータ取得または設定) > 0 Then
+                        If InStr(重要Data.宛先_内容, .cmb検索_宛先文字列._Myデータ取得または設定) > 0 Then
                             IsOk(3) = True
                         End If
                     End If
@@ -421,10 +421,10 @@ Public Class c日常業務_FAX連絡票
 
                 ' The date filter applies only when both bounds are set, and both ends are
                 ' inclusive. For example, 2024/4/1 to 2024/4/30 keeps sheets dated on either day.
-                If Not mAdo.isNullDate(.Date検索_開始日.My日付) And _
-                   Not mAdo.isNullDate(.Date検索_終了日.My日付) Then
-                    If .Date検索_開始日.My日付 <= 重要Data.年月日 And _
-                       .Date検索_終了日.My日付 >= 重要Data.年月日 Then
+                If Not mAdo.isNullDate(.Date検索_開始日._My日付) And _
+                   Not mAdo.isNullDate(.Date検索_終了日._My日付) Then
+                    If .Date検索_開始日._My日付 <= 重要Data.年月日 And _
+                       .Date検索_終了日._My日付 >= 重要Data.年月日 Then
                         IsOk(4) = True
                     End If
                 Else
@@ -486,13 +486,13 @@ Public Class c日常業務_FAX連絡票
                 If .rb検索_本文.Checked Then
                     ' Occurrences of the search text in the body are colored only when searching
                     ' the body.
-                    RichTextSetColor(検索結果行.Trtb.RichTextBox1, .cmb検索_文字列.Myデータ取得または設定)
+                    RichTextSetColor(検索結果行.Trtb.RichTextBox1, .cmb検索_文字列._Myデータ取得または設定)
                 End If
                 .Panel検索行.Controls.Add(検索結果行)
                 重要検索表示行 = 検索結果行.Top + 検索結果行.Height
                 ' Search history is saved only when at least one row matches.
-                .cmb検索_文字列.Myデータ保存(.cmb検索_文字列.ComboBox1.Text)
-                .cmb検索_宛先文字列.Myデータ保存(.cmb検索_宛先文字列.ComboBox1.Text)
+                .cmb検索_文字列._Myデータ保存(.cmb検索_文字列.ComboBox1.Text)
+                .cmb検索_宛先文字列._Myデータ保存(.cmb検索_宛先文字列.ComboBox1.Text)
             End With
         Next
         クライアントForm.lbl検索結果.Text = "該当件数 " & _
@@ -529,16 +529,16 @@ Public Class c日常業務_FAX連絡票
                     gyo.txt送信先.Text = myリスト.simei
                     gyo.txt担当者1.Text = ""
                     gyo.txt担当者2.Text = ""
-                    gyo.txtTEL.My電話番号 = myリスト.TEL
-                    gyo.txtFAX.My電話番号 = myリスト.FAX
+                    gyo.txtTEL._My電話番号 = myリスト.TEL
+                    gyo.txtFAX._My電話番号 = myリスト.FAX
                 Else
                     Dim myリスト As cCashJigyosyo
                     myリスト = mCashManager.Get_サービス事業所情報_PK_Key(PK_Riyosya)
                     gyo.txt送信先.Text = myリスト.名称
                     gyo.txt担当者1.Text = myリスト.担当_1_氏名
                     gyo.txt担当者2.Text = myリスト.担当_2_氏名
-                    gyo.txtTEL.My電話番号 = myリスト.TEL
-                    gyo.txtFAX.My電話番号 = myリスト.FAX
+                    gyo.txtTEL._My電話番号 = myリスト.TEL
+                    gyo.txtFAX._My電話番号 = myリスト.FAX
                 End If
                 gyo.txt宛先.Text = 宛先
             End If
