@@ -9,28 +9,6 @@ Partial Public Class rptサービス計画_提供サービス計画書_福祉用
     Inherits FcReports.レポート_base
 
 
-    Private Property Txt生活全般の解決すべき課題1 As DataDynamics.ActiveReports.TextBox
-    Private Property Txt管理番号 As DataDynamics.ActiveReports.TextBox
-    Private Property Txt福祉用具利用目標1 As DataDynamics.ActiveReports.TextBox
-    Private Property Txt機種型式1 As DataDynamics.ActiveReports.TextBox
-    Private Property Txt留意点 As DataDynamics.ActiveReports.TextBox
-    Private Property lbl同意欄 As DataDynamics.ActiveReports.Label
-    Private Property Lbl法人名称 As DataDynamics.ActiveReports.Label
-    Private Property Lbl住所 As DataDynamics.ActiveReports.Label
-    Private Property LblTel As DataDynamics.ActiveReports.Label
-    Private Property LblFax As DataDynamics.ActiveReports.Label
-    Private Property lbl福祉用具専門相談員 As DataDynamics.ActiveReports.Label
-    Private Property Txt機種型式2 As DataDynamics.ActiveReports.TextBox
-    Private Property Txt機種型式3 As DataDynamics.ActiveReports.TextBox
-    Private Property Txt機種型式4 As DataDynamics.ActiveReports.TextBox
-    Private Property Txt機種型式5 As DataDynamics.ActiveReports.TextBox
-    Private Property Txt機種型式6 As DataDynamics.ActiveReports.TextBox
-    Private Property Txt機種型式7 As DataDynamics.ActiveReports.TextBox
-    Private Property Txt機種型式8 As DataDynamics.ActiveReports.TextBox
-    Private Property Txtフリガナ As DataDynamics.ActiveReports.TextBox
-    Private Property Txt氏名 As DataDynamics.ActiveReports.TextBox
-    Private Property Txt性別 As DataDynamics.ActiveReports.TextBox
-    Private Property Txt年齢 As DataDynamics.ActiveReports.TextBox
     Private WithEvents TextBox15 As DataDynamics.ActiveReports.TextBox
     Private WithEvents Txt介護度 As DataDynamics.ActiveReports.TextBox
     Private WithEvents TextBox16 As DataDynamics.ActiveReports.TextBox
