@@ -43,13 +43,6 @@ Partial Public Class cV4_データ_売掛入金
 
     Public Property _p氏名フリガナ As String
 
-    Enum en支払い方法
-        現金集金
-        指定口座振込
-        口座自動引落
-        その他
-        無指定
-    End Enum
     Public ReadOnly Property _p支払い方法() As en支払い方法
         Get
             ' Any non-empty text other than the three known methods maps to その他. Empty or
@@ -71,65 +64,8 @@ Partial Public Class cV4_データ_売掛入金
     Public Property _p引落し必須項目チェックなし As Boolean
 
     ''' <summary>
-    ''' These numbers are persisted in 状態. Members without an explicit value take the previous
-    ''' value plus one, for example 売掛入金管理画面で変更 = 5, 新規追加 = 6, 振替依頼情報消し込み済み = 62. Inserting or
-    ''' reordering members therefore changes what stored rows mean. Renaming a member changes
-    ''' the text written by the setter.
-    ''' </summary>
-    Enum en状態
-        不明
-
-        '--------- この範囲は請求処理にて作成されたデータ
-        請求管理Menuより一括作製_支払い方法_当月請求金額0 = 1
-        請求管理Menuより一括作製_当月以降の必須項目不足_の保留_支払い方法と金額_当月請求金額0 = 2
-        請求管理Menuより一括作製_当月以降の必須項目不足_の肯定_支払い方法or金額_当月請求金額0 = 3
-        請求管理Menuより一括作製_当月以降の必須項目不足_の保留_支払い方法or金額_当月請求金額0 = 4
-        売掛入金管理画面で変更  ' 毎回の画面表示から作成
-        新規追加    ' 売掛入金管理画面で新規追加
-        利用者請求書から作成済み = 49 ' 一人の顧客に複数の売掛入金レコードができる場合がある
-        請求書を発行_請求管理から = 50 ' 請求管理画面Menuより実行
-        '------------------------------------------------------------------
-
-        自動振替情報から作成済み = 60 ' 消し込みファイルから作成
-        振替依頼情報出力済み
-        振替依頼情報消し込み済み
-        振替依頼情報消し込み済みから出力済みへ変更
-
-        指定口座連動から作成済み = 70 ' 消し込みファイルから作成
-
-        '---------  入金の状態 消込み 入金消込済みへ
-        請求管理Menuより入金消込作業時アルメゾン = 88
-        請求管理Menuより入金消込_一括実施 = 80  ' 消し込み等にて状態を更新
-        請求管理Menuより入金消込_一括実施_領収書発行時に金額を集金代行業者_0基本と変更させた場合 = 81
-        請求管理Menuより入金消込作業時_画面より作成 = 92  ' 月一括処理に作成　エラーデータを通常処理の中で実行されたもの
-        消し込み処理による作成 = 93  ' 画面に表示されるデータで、状態がブランクのデータ  中途解約のデータを作成するために設けている
-        消し込み_質問が残っていた状態を＝消し込み処理による作成 = 94
-
-        中途解約一括作成用_中途解約の売掛入金情報作成時 = 95 ' 消し込みレコードがないので新規追加している
-
-        '---------  画面の再表示にて作成 
-        振替月移動前_当月データ = 98
-        振替月移動前_当月データに移動した際に作成されたデータ = 99
-
-        '---------- 請求管理以外 ======== 質問ありデータ
-        明細から作成済み注意 = 100  ' 売掛入金管理から削除可能であり、再集計が必要
-        利用者請求書から作成済みで質問ありのデータ = 140
-        請求書を発行_請求管理から質問あり = 150  ' 請求管理画面Menuより実行
-        顧客名不一致可能性ありで残されたデータ = 199
-
-        請求管理Menuより入金消込アルメゾンより作成済み質問あり = 2088
-        請求管理Menuより入金消込_一括実施質問あり = 2080
-        請求管理Menuより入金消込_一括実施_領収書発行時に金額を集金代行業者_0基本と変更させた場合質問あり = 2081
-        請求管理Menuより入金消込_個別作成質問あり = 2092  ' 手動で作成した場合
-
-        '------
-        指定口座連動から作成 = 410
-        入園終了時に作成済み = 1030
-        入園終了時に作成済み_戻っていたデータだったもの = 1330
-    End Enum
-    ''' <summary>
-    ''' Stored as "number.name". For example, 振替依頼情報出力済み (61, the member after 60) is saved as
-    ''' "61.振替依頼情報出力済み". Unlike _p自動引落し_振替結果, this setter never sets Is更新あり.
+    ''' Stored as "number.name". For example, 振替依頼情報出力済み (2) is saved as
+    ''' "2.振替依頼情報出力済み". Unlike _p自動引落し_振替結果, this setter never sets Is更新あり.
     ''' </summary>
     Public Property _p状態() As en状態
         Get
@@ -196,13 +132,6 @@ Partial Public Class cV4_データ_売掛入金
     Public 更新抑止フラグ As Boolean
     Public 処理ログ As String
 
-    Enum en売掛入金処理ログ
-        エラーなし
-        エラーあり
-        警告
-        不明1
-        不明2
-    End Enum
     Public Property _p処理ログ() As en売掛入金処理ログ
         Get
             ' An empty log reads as エラーなし. Values use the same "number.name" form as 状態.
