@@ -3,17 +3,6 @@ Imports DataDynamics.ActiveReports
 Partial Public Class rpt訪問看護療養費明細書H26
     Inherits DataDynamics.ActiveReports.ActiveReport
 
-    Private WithEvents circle性別_男 As Shape
-    Private WithEvents circle性別_女 As Shape
-    Private WithEvents circle生年月日_明治 As Shape
-    Private WithEvents circle生年月日_大正 As Shape
-    Private WithEvents circle生年月日_昭和 As Shape
-    Private WithEvents circle生年月日_平成 As Shape
-    Private WithEvents circle給付_10割 As Shape
-    Private WithEvents circle給付_9割 As Shape
-    Private WithEvents circle給付_8割 As Shape
-    Private WithEvents circle給付_7割 As Shape
-
     ''' <summary>
     ''' Builds one fee line: name, unit price × day count, then the total and the two public-fund
     ''' amounts. Each column goes through a fixed-width formatter so that lines stack into aligned
@@ -218,7 +207,7 @@ Partial Public Class rpt訪問看護療養費明細書H26
     ''' <summary>
     ''' Same rule as draw給付割合, for any set of circles.
     ''' </summary>
-    Private Sub drawCircleByIntValue(ByVal value As Integer, ByVal targetCirles() As Shape)
+    Private Sub drawCircleByIntValue(ByVal value As Integer, ByVal ParamArray targetCirles() As Shape)
         For Each s As Shape In targetCirles
             s.Visible = CInt(s.Tag) = value
         Next
