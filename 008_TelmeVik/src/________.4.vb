@@ -119,13 +119,6 @@ Partial Public Class c請求_利用者情報
 
    End Class
 
-   Private Class 特地加算行_データ
-      Public intサービス種類 As Integer
-      Public FK_事業所 As String
-      Public 加算サービスコード As String
-      Public 請求_データ As c請求_基本
-   End Class
-
    ''' <summary>
    ''' For the plan sheet sort, x must be a c請求_基本 and T must have a public field 利用提供票用集計キー. The
    ''' keys are compared with String.CompareTo, which is culture-sensitive.
