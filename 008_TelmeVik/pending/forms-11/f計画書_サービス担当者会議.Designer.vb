@@ -1,0 +1,340 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class f計画書_サービス担当者会議
+    Inherits System.Windows.Forms.Form
+
+    'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Windows フォーム デザイナで必要です。
+    Private components As System.ComponentModel.IContainer
+
+    'メモ: 以下のプロシージャは Windows フォーム デザイナーで必要です。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.My利用者パネル1 = New TelmeVik.My利用者パネル()
+        Me.cmb会議作成日 = New System.Windows.Forms.ComboBox()
+        Me.My居宅_計画書PageButton1 = New TelmeVik.My居宅_計画書PageButton()
+        Me.lbl計画書1作成日 = New System.Windows.Forms.Label()
+        Me.cmb出席者1 = New System.Windows.Forms.ComboBox()
+        Me.cmb出席者2 = New System.Windows.Forms.ComboBox()
+        Me.cmb出席者3 = New System.Windows.Forms.ComboBox()
+        Me.cmb出席者4 = New System.Windows.Forms.ComboBox()
+        Me.cmb出席者5 = New System.Windows.Forms.ComboBox()
+        Me.cmb出席者6 = New System.Windows.Forms.ComboBox()
+        Me.cmb出席者7 = New System.Windows.Forms.ComboBox()
+        Me.cmb出席者8 = New System.Windows.Forms.ComboBox()
+        Me.cmb出席者9 = New System.Windows.Forms.ComboBox()
+        Me.btn印刷 = New System.Windows.Forms.Button()
+        Me.txt出席者 = New TelmeVik.TransTextbox()
+        Me.chkFK_計画_基準 = New System.Windows.Forms.CheckBox()
+        Me.chk回数 = New System.Windows.Forms.CheckBox()
+        Me.chk場所 = New System.Windows.Forms.CheckBox()
+        Me.chk姓名 = New System.Windows.Forms.CheckBox()
+        Me.chk所属 = New System.Windows.Forms.CheckBox()
+        Me.chk検討した項目 = New System.Windows.Forms.CheckBox()
+        Me.ttb検討内容 = New TelmeVik.TransTextbox()
+        Me.ttb残された課題 = New TelmeVik.TransTextbox()
+        Me.date終了時間 = New TelmeVik.MyDate()
+        Me.chk結論 = New System.Windows.Forms.CheckBox()
+        Me.chk計画書番号 = New System.Windows.Forms.CheckBox()
+        Me.date開催日 = New TelmeVik.MyDate()
+        Me.date開始時間 = New TelmeVik.MyDate()
+        Me.SuspendLayout()
+        '
+        'My利用者パネル1
+        '
+        Me.Controls.Add(Me.My利用者パネル1)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
+        Me.My利用者パネル1.Name = "My利用者パネル1"
+        Me.My利用者パネル1.Size = New System.Drawing.Size(712, 56)
+        '
+        'cmb会議作成日
+        '
+        Me.Controls.Add(Me.cmb会議作成日)
+        Me.cmb会議作成日.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.cmb会議作成日.Location = New System.Drawing.Point(839, 83)
+        Me.cmb会議作成日.Name = "cmb会議作成日"
+        Me.cmb会議作成日.Size = New System.Drawing.Size(145, 20)
+        '
+        'btn印刷
+        '
+        Me.Controls.Add(Me.btn印刷)
+        Me.btn印刷.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.btn印刷.Location = New System.Drawing.Point(860, 47)
+        Me.btn印刷.Name = "btn印刷"
+        Me.btn印刷.Size = New System.Drawing.Size(59, 22)
+        Me.btn印刷.Text = "印刷"
+        '
+        'My居宅_計画書PageButton1
+        '
+        Me.Controls.Add(Me.My居宅_計画書PageButton1)
+        Me.My居宅_計画書PageButton1.Location = New System.Drawing.Point(10, 150)
+        Me.My居宅_計画書PageButton1.Name = "My居宅_計画書PageButton1"
+        Me.My居宅_計画書PageButton1.Size = New System.Drawing.Size(150, 20)
+        Me.My居宅_計画書PageButton1.Text = "My居宅_計画書PageButton1"
+        '
+        'lbl計画書1作成日
+        '
+        Me.Controls.Add(Me.lbl計画書1作成日)
+        Me.lbl計画書1作成日.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl計画書1作成日.AutoSize = True
+        Me.lbl計画書1作成日.Location = New System.Drawing.Point(168, 150)
+        Me.lbl計画書1作成日.Name = "lbl計画書1作成日"
+        Me.lbl計画書1作成日.Size = New System.Drawing.Size(120, 12)
+        Me.lbl計画書1作成日.Text = "計画書1作成日"
+        '
+        'cmb出席者1
+        '
+        Me.Controls.Add(Me.cmb出席者1)
+        Me.cmb出席者1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.cmb出席者1.Location = New System.Drawing.Point(296, 150)
+        Me.cmb出席者1.Name = "cmb出席者1"
+        Me.cmb出席者1.Size = New System.Drawing.Size(150, 20)
+        '
+        'cmb出席者2
+        '
+        Me.Controls.Add(Me.cmb出席者2)
+        Me.cmb出席者2.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.cmb出席者2.Location = New System.Drawing.Point(454, 150)
+        Me.cmb出席者2.Name = "cmb出席者2"
+        Me.cmb出席者2.Size = New System.Drawing.Size(150, 20)
+        '
+        'cmb出席者3
+        '
+        Me.Controls.Add(Me.cmb出席者3)
+        Me.cmb出席者3.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.cmb出席者3.Location = New System.Drawing.Point(612, 150)
+        Me.cmb出席者3.Name = "cmb出席者3"
+        Me.cmb出席者3.Size = New System.Drawing.Size(150, 20)
+        '
+        'cmb出席者4
+        '
+        Me.Controls.Add(Me.cmb出席者4)
+        Me.cmb出席者4.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.cmb出席者4.Location = New System.Drawing.Point(770, 150)
+        Me.cmb出席者4.Name = "cmb出席者4"
+        Me.cmb出席者4.Size = New System.Drawing.Size(150, 20)
+        '
+        'cmb出席者5
+        '
+        Me.Controls.Add(Me.cmb出席者5)
+        Me.cmb出席者5.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.cmb出席者5.Location = New System.Drawing.Point(10, 176)
+        Me.cmb出席者5.Name = "cmb出席者5"
+        Me.cmb出席者5.Size = New System.Drawing.Size(150, 20)
+        '
+        'cmb出席者6
+        '
+        Me.Controls.Add(Me.cmb出席者6)
+        Me.cmb出席者6.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.cmb出席者6.Location = New System.Drawing.Point(168, 176)
+        Me.cmb出席者6.Name = "cmb出席者6"
+        Me.cmb出席者6.Size = New System.Drawing.Size(150, 20)
+        '
+        'cmb出席者7
+        '
+        Me.Controls.Add(Me.cmb出席者7)
+        Me.cmb出席者7.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.cmb出席者7.Location = New System.Drawing.Point(326, 176)
+        Me.cmb出席者7.Name = "cmb出席者7"
+        Me.cmb出席者7.Size = New System.Drawing.Size(150, 20)
+        '
+        'cmb出席者8
+        '
+        Me.Controls.Add(Me.cmb出席者8)
+        Me.cmb出席者8.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.cmb出席者8.Location = New System.Drawing.Point(484, 176)
+        Me.cmb出席者8.Name = "cmb出席者8"
+        Me.cmb出席者8.Size = New System.Drawing.Size(150, 20)
+        '
+        'cmb出席者9
+        '
+        Me.Controls.Add(Me.cmb出席者9)
+        Me.cmb出席者9.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.cmb出席者9.Location = New System.Drawing.Point(642, 176)
+        Me.cmb出席者9.Name = "cmb出席者9"
+        Me.cmb出席者9.Size = New System.Drawing.Size(150, 20)
+        '
+        'txt出席者
+        '
+        Me.Controls.Add(Me.txt出席者)
+        Me.txt出席者.Location = New System.Drawing.Point(10, 202)
+        Me.txt出席者.Name = "txt出席者"
+        Me.txt出席者.Size = New System.Drawing.Size(420, 60)
+        Me.txt出席者.Tag = "出席者,varchar"
+        '
+        'chkFK_計画_基準
+        '
+        Me.Controls.Add(Me.chkFK_計画_基準)
+        Me.chkFK_計画_基準.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.chkFK_計画_基準.AutoSize = True
+        Me.chkFK_計画_基準.Location = New System.Drawing.Point(438, 202)
+        Me.chkFK_計画_基準.Name = "chkFK_計画_基準"
+        Me.chkFK_計画_基準.Size = New System.Drawing.Size(180, 16)
+        Me.chkFK_計画_基準.Tag = "FK_計画_基準,varchar"
+        Me.chkFK_計画_基準.Text = "FK_計画_基準"
+        '
+        'chk回数
+        '
+        Me.Controls.Add(Me.chk回数)
+        Me.chk回数.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.chk回数.AutoSize = True
+        Me.chk回数.Location = New System.Drawing.Point(626, 202)
+        Me.chk回数.Name = "chk回数"
+        Me.chk回数.Size = New System.Drawing.Size(180, 16)
+        Me.chk回数.Tag = "回数,varchar"
+        Me.chk回数.Text = "回数"
+        '
+        'chk場所
+        '
+        Me.Controls.Add(Me.chk場所)
+        Me.chk場所.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.chk場所.AutoSize = True
+        Me.chk場所.Location = New System.Drawing.Point(10, 268)
+        Me.chk場所.Name = "chk場所"
+        Me.chk場所.Size = New System.Drawing.Size(180, 16)
+        Me.chk場所.Tag = "場所,varchar"
+        Me.chk場所.Text = "場所"
+        '
+        'chk姓名
+        '
+        Me.Controls.Add(Me.chk姓名)
+        Me.chk姓名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.chk姓名.AutoSize = True
+        Me.chk姓名.Location = New System.Drawing.Point(198, 268)
+        Me.chk姓名.Name = "chk姓名"
+        Me.chk姓名.Size = New System.Drawing.Size(180, 16)
+        Me.chk姓名.Tag = "姓名,varchar"
+        Me.chk姓名.Text = "姓名"
+        '
+        'chk所属
+        '
+        Me.Controls.Add(Me.chk所属)
+        Me.chk所属.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.chk所属.AutoSize = True
+        Me.chk所属.Location = New System.Drawing.Point(386, 268)
+        Me.chk所属.Name = "chk所属"
+        Me.chk所属.Size = New System.Drawing.Size(180, 16)
+        Me.chk所属.Tag = "所属,varchar"
+        Me.chk所属.Text = "所属"
+        '
+        'chk検討した項目
+        '
+        Me.Controls.Add(Me.chk検討した項目)
+        Me.chk検討した項目.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.chk検討した項目.AutoSize = True
+        Me.chk検討した項目.Location = New System.Drawing.Point(574, 268)
+        Me.chk検討した項目.Name = "chk検討した項目"
+        Me.chk検討した項目.Size = New System.Drawing.Size(180, 16)
+        Me.chk検討した項目.Tag = "検討した項目,varchar"
+        Me.chk検討した項目.Text = "検討した項目"
+        '
+        'ttb検討内容
+        '
+        Me.Controls.Add(Me.ttb検討内容)
+        Me.ttb検討内容.Location = New System.Drawing.Point(10, 290)
+        Me.ttb検討内容.Name = "ttb検討内容"
+        Me.ttb検討内容.Size = New System.Drawing.Size(420, 60)
+        Me.ttb検討内容.Tag = "検討内容,varchar"
+        '
+        'ttb残された課題
+        '
+        Me.Controls.Add(Me.ttb残された課題)
+        Me.ttb残された課題.Location = New System.Drawing.Point(438, 290)
+        Me.ttb残された課題.Name = "ttb残された課題"
+        Me.ttb残された課題.Size = New System.Drawing.Size(420, 60)
+        Me.ttb残された課題.Tag = "残された課題,varchar"
+        '
+        'date終了時間
+        '
+        Me.Controls.Add(Me.date終了時間)
+        Me.date終了時間.Location = New System.Drawing.Point(10, 356)
+        Me.date終了時間.Name = "date終了時間"
+        Me.date終了時間.Size = New System.Drawing.Size(125, 19)
+        Me.date終了時間.Tag = "終了時間,datetime"
+        '
+        'chk結論
+        '
+        Me.Controls.Add(Me.chk結論)
+        Me.chk結論.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.chk結論.AutoSize = True
+        Me.chk結論.Location = New System.Drawing.Point(143, 356)
+        Me.chk結論.Name = "chk結論"
+        Me.chk結論.Size = New System.Drawing.Size(180, 16)
+        Me.chk結論.Tag = "結論,varchar"
+        Me.chk結論.Text = "結論"
+        '
+        'chk計画書番号
+        '
+        Me.Controls.Add(Me.chk計画書番号)
+        Me.chk計画書番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.chk計画書番号.AutoSize = True
+        Me.chk計画書番号.Location = New System.Drawing.Point(331, 356)
+        Me.chk計画書番号.Name = "chk計画書番号"
+        Me.chk計画書番号.Size = New System.Drawing.Size(180, 16)
+        Me.chk計画書番号.Tag = "計画書番号,varchar"
+        Me.chk計画書番号.Text = "計画書番号"
+        '
+        'date開催日
+        '
+        Me.Controls.Add(Me.date開催日)
+        Me.date開催日.Location = New System.Drawing.Point(519, 356)
+        Me.date開催日.Name = "date開催日"
+        Me.date開催日.Size = New System.Drawing.Size(125, 19)
+        Me.date開催日.Tag = "開催日,datetime"
+        '
+        'date開始時間
+        '
+        Me.Controls.Add(Me.date開始時間)
+        Me.date開始時間.Location = New System.Drawing.Point(652, 356)
+        Me.date開始時間.Name = "date開始時間"
+        Me.date開始時間.Size = New System.Drawing.Size(125, 19)
+        Me.date開始時間.Tag = "開始時間,datetime"
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScroll = True
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer))
+        Me.ClientSize = New System.Drawing.Size(1014, 664)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.Name = "f計画書_サービス担当者会議"
+        Me.Text = "f計画書_サービス担当者会議"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+    Friend WithEvents My利用者パネル1 As TelmeVik.My利用者パネル
+    Friend WithEvents cmb会議作成日 As System.Windows.Forms.ComboBox
+    Friend WithEvents My居宅_計画書PageButton1 As TelmeVik.My居宅_計画書PageButton
+    Friend WithEvents lbl計画書1作成日 As System.Windows.Forms.Label
+    Friend WithEvents cmb出席者1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmb出席者2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmb出席者3 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmb出席者4 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmb出席者5 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmb出席者6 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmb出席者7 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmb出席者8 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmb出席者9 As System.Windows.Forms.ComboBox
+    Friend WithEvents btn印刷 As System.Windows.Forms.Button
+    Friend WithEvents txt出席者 As TelmeVik.TransTextbox
+    Friend WithEvents chkFK_計画_基準 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk回数 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk場所 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk姓名 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk所属 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk検討した項目 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb検討内容 As TelmeVik.TransTextbox
+    Friend WithEvents ttb残された課題 As TelmeVik.TransTextbox
+    Friend WithEvents date終了時間 As TelmeVik.MyDate
+    Friend WithEvents chk結論 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk計画書番号 As System.Windows.Forms.CheckBox
+    Friend WithEvents date開催日 As TelmeVik.MyDate
+    Friend WithEvents date開始時間 As TelmeVik.MyDate
+End Class
