@@ -3,6 +3,7 @@ Imports System.Drawing
 Imports TelmeVik
 
 ' 008: user controls the screens place (text box that grows, pie graph, date panel, reading from typed kana).
+<Xunit.Collection("WinForms")>
 Public Class ControlsTests
 
     ' The box grows with its typed lines past 行数 + 1 lines and shrinks back; with _hasMaxHeight it stays.

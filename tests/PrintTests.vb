@@ -1,4 +1,5 @@
 ' 008 printing: report classes run on the reporting stand-in (stubs/ActiveReports); values read back from the pages.
+<Xunit.Collection("WinForms")>
 Public Class PrintTests
 
     Private Shared Function Marks(ParamArray dayAndMarks As Object()) As List(Of String)()

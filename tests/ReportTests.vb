@@ -1,4 +1,5 @@
 ' 006: reports built on the reporting stand-in (stubs/ActiveReports), run as 008 runs them through the preview classes.
+<Xunit.Collection("WinForms")>
 Public Class ReportTests
 
     Private Shared Function Layout(ParamArray columns As String()) As FcReports.c印刷関連.テーブル_レイアウト

@@ -2,6 +2,7 @@ Imports System.Windows.Forms
 Imports TelmeVik
 Imports Xunit
 
+<Xunit.Collection("WinForms")>
 Public Class ScreenTests
 
     Private Shared Function Def(ByVal tag As String) As cサイドボタン_定義
