@@ -5,34 +5,19 @@ Public Class FaxServiceFixture
     Private ReadOnly _proc As Process
 
     Public Sub New()
-        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        l.Start()
-        Dim port = CType(l.LocalEndpoint, Net.IPEndPoint).Port
-        l.Stop()
-        Dim exe = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(FaxServiceFixture).Assembly.Location), "FaxService.exe")
-        _proc = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" {1} ""{2}""", exe, port, DataDir)) With {.UseShellExecute = False})
+        Dim port As Integer
+        _proc = StandIns.Start("FaxService.exe", port, DataDir)
         ' point 004's service URL setting at the stand-in
         Dim settings = GetType(FcFaxProvider.FaximoProvider).Assembly.GetType("FcFaxProvider.My.MySettings")
         Dim s = CType(settings.GetProperty("Default").GetValue(Nothing), Configuration.ApplicationSettingsBase)
         s("FcFaxProvider_faximoAPIFS_faximoAPIService") = String.Format("http://127.0.0.1:{0}/faximoAPI", port)
         s("FaxServerLogRootDir") = IO.Path.Combine(DataDir, "log")
         FcFaxProvider.FaximoProvider.LogEnabled = True
-        For i = 1 To 100
-            Try
-                Using c As New Net.Sockets.TcpClient("127.0.0.1", port)
-                    Exit For
-                End Using
-            Catch ex As Net.Sockets.SocketException
-                Threading.Thread.Sleep(100)
-            End Try
-        Next
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         FcFaxProvider.FaximoProvider.LogEnabled = False
-        If Not _proc.HasExited Then _proc.Kill()
-        _proc.WaitForExit()
-        IO.Directory.Delete(DataDir, True)
+        StandIns.Stop(_proc, DataDir)
     End Sub
 End Class
 

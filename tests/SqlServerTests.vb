@@ -8,21 +8,9 @@ Public Class SqlServerFixture
     Private ReadOnly _proc As Process
 
     Public Sub New()
-        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        l.Start()
-        Port = CType(l.LocalEndpoint, Net.IPEndPoint).Port
-        l.Stop()
-        Dim exe = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(SqlServerFixture).Assembly.Location), "SqlServer.exe")
-        _proc = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" {1} ""{2}""", exe, Port, DataDir)) With {.UseShellExecute = False})
-        For i = 1 To 100
-            Try
-                Using c As New Net.Sockets.TcpClient("127.0.0.1", Port)
-                    Exit For
-                End Using
-            Catch ex As Net.Sockets.SocketException
-                Threading.Thread.Sleep(100)
-            End Try
-        Next
+        Dim p As Integer
+        _proc = StandIns.Start("SqlServer.exe", p, DataDir)
+        Port = p
         Using c = Open("")
             Run(c, "CREATE DATABASE [" & Db & "]")
         End Using
@@ -49,9 +37,7 @@ Public Class SqlServerFixture
 
     Public Sub Dispose() Implements IDisposable.Dispose
         SqlClient.SqlConnection.ClearAllPools()
-        If Not _proc.HasExited Then _proc.Kill()
-        _proc.WaitForExit()
-        IO.Directory.Delete(DataDir, True)
+        StandIns.Stop(_proc, DataDir)
     End Sub
 End Class
 
@@ -172,3 +158,31 @@ Public Class SqlServerTests
         End Using
     End Sub
 End Class
+
+''' <summary>Starts a stand-in (stubs/) from the test folder on a free loopback port, with its data folder and further arguments, and waits until it accepts connections.</summary>
+Public Module StandIns
+    Public Function Start(exe As String, ByRef port As Integer, ParamArray args As String()) As Process
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        l.Start()
+        port = CType(l.LocalEndpoint, Net.IPEndPoint).Port
+        l.Stop()
+        Dim path = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(StandIns).Assembly.Location), exe)
+        Dim p = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" {1} {2}", path, port, String.Join(" ", args.Select(Function(a) """" & a & """")))) With {.UseShellExecute = False})
+        For i = 1 To 100
+            Try
+                Using c As New Net.Sockets.TcpClient("127.0.0.1", port)
+                    Exit For
+                End Using
+            Catch ex As Net.Sockets.SocketException
+                Threading.Thread.Sleep(100)
+            End Try
+        Next
+        Return p
+    End Function
+
+    Public Sub [Stop](p As Process, dataDir As String)
+        If Not p.HasExited Then p.Kill()
+        p.WaitForExit()
+        IO.Directory.Delete(dataDir, True)
+    End Sub
+End Module

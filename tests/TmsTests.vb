@@ -15,12 +15,8 @@ Public Class TmsFixture
             Next
             Run(c, "Insert Into [K_管理情報] ([クラウドID]) Values ('C0001')")
         End Using
-        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        l.Start()
-        Dim tmsPort = CType(l.LocalEndpoint, Net.IPEndPoint).Port
-        l.Stop()
-        Dim exe = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(TmsFixture).Assembly.Location), "TmsService.exe")
-        _proc = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" {1} ""{2}"" C0001", exe, tmsPort, TmsDir)) With {.UseShellExecute = False})
+        Dim tmsPort As Integer
+        _proc = StandIns.Start("TmsService.exe", tmsPort, TmsDir, "C0001")
         IO.Directory.CreateDirectory(TmsDir)
         Dim ini = IO.Path.Combine(TmsDir, "FirstCare.ini")
         IO.File.WriteAllText(ini, "[MSEE]" & vbCrLf & "ds=127.0.0.1," & Port & vbCrLf & "instance=" & vbCrLf & "db=" & Db & vbCrLf)
@@ -28,21 +24,10 @@ Public Class TmsFixture
         Dim s = CType(settings.GetProperty("Default").GetValue(Nothing), Configuration.ApplicationSettingsBase)
         s("TmgServiceUrl") = String.Format("http://127.0.0.1:{0}/tms/", tmsPort)
         s("IniFile") = ini
-        For i = 1 To 100
-            Try
-                Using tc As New Net.Sockets.TcpClient("127.0.0.1", tmsPort)
-                    Exit For
-                End Using
-            Catch ex As Net.Sockets.SocketException
-                Threading.Thread.Sleep(100)
-            End Try
-        Next
     End Sub
 
     Public Sub DisposeTms() Implements IDisposable.Dispose
-        If Not _proc.HasExited Then _proc.Kill()
-        _proc.WaitForExit()
-        IO.Directory.Delete(TmsDir, True)
+        StandIns.Stop(_proc, TmsDir)
         Dispose()
     End Sub
 End Class
