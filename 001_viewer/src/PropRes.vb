@@ -297,6 +297,12 @@ Public Module PropRes
     Public DlgPrintDeviceName As String
     Public DlgPrintDirection As Boolean
     Public DlgPrintPaper As Boolean
+    Public DlgPrintケアマネ_氏名 As String = ""
+    Public DlgPrint利用提供票_福祉用具で商品名を印刷 As Boolean
+    Public DlgPrint利用提供票別表_印刷部数 As Integer
+    Public DlgPrint月間予定表 As Boolean
+    Public Is小多機能サービス種別表示 As Boolean
+    Public Is提供サービス計画書_介護予防印刷 As Boolean
 
     Public DlgPrintMode As Boolean             'PJI FALSE=フェースシート画面　True＝一覧印刷画面
 

@@ -131,7 +131,7 @@ Public Class cCsvFile
     ''' <param name="pbar進行状況"></param>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Shared Function WriteAll_NoBuffering(ByVal adoObj As cAdo, _
+    Shared Function WriteAll_NoBuffering(ByVal adoObj As Object, _
                                          ByRef columnList() As String, _
                                          ByVal csvFileNamePtn As String, _
                                          ByVal csvFileName As String, _

@@ -98,6 +98,11 @@ Public Module mAdo
         Return isNullDate(d.ToString)
     End Function
 
+    ''' <summary>True when the date carries no calendar day: unset (year 1, the null year 1899, 1900-01-01) at any time of day, or a weekly-plan time on the 2099 base day.</summary>
+    Public Function isNull_YMD_WeekYMD(ByVal d As Date) As Boolean
+        Return d.Year = 1 OrElse d.Year = NULL_DATE_YEAR OrElse (d.Year = 1900 AndAlso d.Month = 1 AndAlso d.Day = 1) OrElse d.Year = 2099
+    End Function
+
     Public Function isNullDate(ByVal d As String) As Boolean
 
         If IsDate(d) = False Then

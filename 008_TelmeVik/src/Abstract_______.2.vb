@@ -78,7 +78,7 @@ Public Class c印刷_日常業務_ケア記録
         End If
     End Sub
 
-    Public Overrides Sub DoPrint()
+    Protected Overrides Sub DoPrint印刷後()
         Me.DbUpdate()
         Dim rpt As New cケア記録_印刷("ケア記録", mCashManager.Get利用者情報(Me.mSelected利用者Key), mCashManager.Get利用者情報(Me.mSelected利用者Key).GetHokensyoInf(Date.MinValue, False, "").Yokaigodo, PropRes.LoginUserName, Microsoft.VisualBasic.Now, Me.GetSelected事業所名称, "ケア記録", Me.mList印刷用Impケア記録, Me.mケア記録_検索条件, Me.m印刷ダイアログ.txtタイトル.Text, Me.m印刷ダイアログ.txt日付.Text)
         rpt.rpt印刷("ケア記録", mCashManager.Get利用者情報(Me.mSelected利用者Key), mCashManager.Get利用者情報(Me.mSelected利用者Key).GetHokensyoInf(Date.MinValue, False, "").Yokaigodo, PropRes.LoginUserName, Microsoft.VisualBasic.Now, Me.GetSelected事業所名称, "ケア記録")

@@ -21,15 +21,18 @@ Public MustInherit Class Abstract印刷_ダイアログ
     ''' The dialog is disposed after either result, so each call runs Init印刷Dialog again before
     ''' showing it.
     ''' </summary>
-    Public Overloads Sub DoPrint() Implements I印刷_計画書系_基本.DoPrint
+    Public Overrides Sub DoPrint() Implements I印刷_計画書系_基本.DoPrint
         Init印刷Dialog()
         Me.Dlg印刷.ShowDialog(mParentForm)
         If Me.Dlg印刷.DialogResult = Windows.Forms.DialogResult.OK Then
-            ' The cast reaches the base DoPrint, which opens the preview. Calling Me.DoPrint here
-            ' would reopen this dialog instead.
-            CType(Me, Abstract印刷).DoPrint()
+            ' What a print does once the dialog closes with OK; by default the base DoPrint opens the preview.
+            DoPrint印刷後()
         End If
         Me.Dlg印刷.Dispose()
+    End Sub
+
+    Protected Overridable Sub DoPrint印刷後()
+        MyBase.DoPrint()
     End Sub
 
     Protected Overridable Function Ger表示利用者氏名(ByVal argFK_利用者 As String) As String

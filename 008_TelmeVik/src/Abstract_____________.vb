@@ -187,7 +187,7 @@ Public MustInherit Class Abstractアセスメント_ガイドライン
 
         ' 表示
         With 画面_クライアントForm
-            hWindows.m利用者パネル情報.Set利用者パネル情報(画面_利用者パネル, cr)
+            m利用者パネル情報.Set利用者パネル情報(画面_利用者パネル, cr)
         End With
 
     End Sub

@@ -339,7 +339,7 @@ Public MustInherit Class Abstract印刷_サービス計画_居宅サービス計
     ''' Both flags are reread on every print. The older-print data list is recreated each time so
     ''' pages from an earlier print are not shown again.
     ''' </summary>
-    Public Overrides Sub DoPrint()
+    Protected Overrides Sub DoPrint印刷後()
         mIsActiveReports印刷 = PropIni.Is居宅サービス計画書_AR印刷
         mIs旧式印刷 = PropIni.Is居宅サービス計画書_通常印刷
 

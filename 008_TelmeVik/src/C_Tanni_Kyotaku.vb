@@ -549,7 +549,7 @@ Public Class c介護保険_77複合型サービス
                     End If
                     ' Types 4 and 5 skip this, so their prorated reduction is never written from
                     ' here.
-                    io月単位情報.set__p日割も考慮_医療訪問看護減算(sDate, eDate, Me._p月単位_医療訪問看護減算)
+                    io月単位情報._p日割も考慮_医療訪問看護減算(sDate, eDate) = Me._p月単位_医療訪問看護減算
                 End If
 
                 If "" <> Me._p13看護系_緊急時訪問看護加算_月単位情報_FK_事業所 Then

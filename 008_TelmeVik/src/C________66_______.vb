@@ -581,7 +581,7 @@ Public Class c吹き出し_月間_66_予防通所リハ
 
             ' The public-expense check runs first and the overlap check runs only when it passed,
             ' so at most one message is shown.
-            If c吹き出し_画面_共通.f_Check公費月途中と月額サービス(請求_利用者情報, .Is日割タイプ, mData.スケジュールデータ.intサービス種類) = False Then
+            If c吹き出し_画面_共通.f_Check公費月途中と月額サービス(請求_利用者情報, .Is日割タイプ, mData.スケジュールデータ.intサービス種類, "") = False Then
                 errMsg = c吹き出し_画面_共通.f_Show公費が月途中と月額サービス_メッセージ(請求_利用者情報)
 
             End If

@@ -469,8 +469,8 @@ Partial Public Class cデータ_利用者情報_認定調査票
                 part2_sentenceList = New List(Of m印刷処理.c複数行)
                 sentence2 = New m印刷処理.c複数行
                 'Level_3
-                sentence2.見出し = ModePrint.m印刷処理.MakeSentence(str_Section2(i需給計画名称)(Kei, 0), 10, vbCrLf, False)
-                sentence2.本文 = ModePrint.m印刷処理.MakeSentence(str_Section2(i需給計画名称)(Kei, 1), 45, vbCrLf, False)
+                sentence2.見出し = m印刷処理.MakeSentence(str_Section2(i需給計画名称)(Kei, 0), 10, vbCrLf, False)
+                sentence2.本文 = m印刷処理.MakeSentence(str_Section2(i需給計画名称)(Kei, 1), 45, vbCrLf, False)
 
                 ' Both arrays are resized to the same bound, 行数, so heading and body have matching
                 ' row counts.
@@ -492,8 +492,8 @@ Partial Public Class cデータ_利用者情報_認定調査票
                 part2_sentenceList = New List(Of m印刷処理.c複数行)
                 sentence2 = New m印刷処理.c複数行
                 'Level_3
-                sentence2.見出し = ModePrint.m印刷処理.MakeSentence("（　　　　）", 10, vbCrLf, False)
-                sentence2.本文 = ModePrint.m印刷処理.MakeSentence("", 45, vbCrLf, False)
+                sentence2.見出し = m印刷処理.MakeSentence("（　　　　）", 10, vbCrLf, False)
+                sentence2.本文 = m印刷処理.MakeSentence("", 45, vbCrLf, False)
 
                 ReDim Preserve sentence2.見出し(sentence2.行数)
                 ReDim Preserve sentence2.本文(sentence2.行数)
@@ -507,7 +507,7 @@ Partial Public Class cデータ_利用者情報_認定調査票
             全を改ページして返す = m印刷処理.ChangePageList(TokkiJikou_SentenceList, 55 - pageNum, 55, True)
 
             TimeCount = 0
-            Dim ページ分 As List(Of List(Of List(Of m印刷処理.c複数行)))
+            Dim ページ分 As List(Of List(Of m印刷処理.c複数行))
             For Each ページ分 In 全を改ページして返す
                 ' A new page with the header starts for the first chapter and for every page after
                 ' the first within a chapter. Otherwise a chapter continues on the page where the
@@ -530,7 +530,7 @@ Partial Public Class cデータ_利用者情報_認定調査票
                     isPrintOK = True
                 End If
 
-                Dim Cell個 As List(Of List(Of m印刷処理.c複数行))
+                Dim Cell個 As List(Of m印刷処理.c複数行)
                 For Each Cell個 In ページ分
                     printTokkiJikouBody(PrintDataList, PrintWidth, rowCount, Cell個)
 
@@ -727,7 +727,7 @@ Partial Public Class cデータ_利用者情報_認定調査票
         End With
         ' Index 1 holds the first wrapped line. The width of 55 matches the page line budget used
         ' in PrintData.
-        strMidashiLine = ModePrint.m印刷処理.MakeSentence(Str_t2, 55, vbCrLf, False)
+        strMidashiLine = m印刷処理.MakeSentence(Str_t2, 55, vbCrLf, False)
         printCell = printCell.CellCopy(printCell, pdList, en.印刷セル_コピー方向.下, 1)
         With printCell
             .FontBold = False   '   太字

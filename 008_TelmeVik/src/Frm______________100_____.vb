@@ -64,14 +64,13 @@ Partial Public Class c画面_請求_医療保険請求
     End Sub
 
     Private Sub クライアントForm_btn医療自社情報を取得_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        With mCashManager
-            Dim jigyo As cCashJigyosyo = .Get_サービス事業所情報_PK_Key(.認証適用後のサービス種類別自社FK_事業所List(Comlib.FC_サービス種類_医療看護.医療看護))
+            Dim jigyo As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.認証適用後のサービス種類別自社FK_事業所List(en.保険請求対象サービス.医療_訪問看護))
 
             With クライアントForm
                 ' The per-service name for medical nursing wins; the general name is used only
                 ' when that name is empty.
-                If "" <> jigyo.KobetuMeisyo(Comlib.FC_サービス種類_医療看護.医療看護) Then
-                    .txt医療印刷用_ステーション名称.Text = jigyo.KobetuMeisyo(Comlib.FC_サービス種類_医療看護.医療看護)
+                If "" <> jigyo.GetKobetuMeisyo(en.保険請求対象サービス.医療_訪問看護) Then
+                    .txt医療印刷用_ステーション名称.Text = jigyo.GetKobetuMeisyo(en.保険請求対象サービス.医療_訪問看護)
                 Else
                     .txt医療印刷用_ステーション名称.Text = jigyo.名称
                 End If
@@ -84,7 +83,6 @@ Partial Public Class c画面_請求_医療保険請求
                 .txt医療印刷用_法人名.Text = jigyo.正式名称
                 .txt医療印刷用_事業者氏名.Text = jigyo.詳細_訪問看護_医療_事業者名
             End With
-        End With
     End Sub
 
     Private Sub AddHandler_Sub()

@@ -19,6 +19,8 @@ Public Class MyPictureボタン
     Public Property _Myボタンタイプ As en.ButtonType = en.ButtonType.コマンド_ボタン動作
     Public Property _Myキャプション_通常色 As Color = Color.Black
     Public Property _Myキャプション_クリック色 As Color = Color.Black
+    ''' <summary>Caption colour while the pointer is over the button; empty keeps the normal colour.</summary>
+    Public Property _Myキャプション_フォーカス色 As Color = Color.Empty
     Public Property _Myキャプション_選択色 As Color = Color.Black
     Public Property _Myキャプション_無効色 As Color = Color.Gray
     Public Property _Myキャプション_フォント名 As String = "ＭＳ Ｐゴシック"
@@ -66,6 +68,16 @@ Public Class MyPictureボタン
         Set(ByVal value As String)
             If mToolTip Is Nothing Then mToolTip = New ToolTip
             mToolTip.SetToolTip(Me, value)
+        End Set
+    End Property
+
+    ''' <summary>True while the button shows its selected state; False puts it back to normal.</summary>
+    Public Property _MyIs選択状態 As Boolean
+        Get
+            Return m状態 = en.ボタン_表示状態.選択
+        End Get
+        Set(ByVal value As Boolean)
+            _Myボタン現在状態 = If(value, en.ボタン_表示状態.選択, en.ボタン_表示状態.通常)
         End Set
     End Property
 
@@ -126,6 +138,7 @@ Public Class MyPictureボタン
 
     Protected Function 状態のキャプション色(ByVal 状態 As en.ボタン_表示状態) As Color
         Select Case 状態
+            Case en.ボタン_表示状態.フォーカス : If Not _Myキャプション_フォーカス色.IsEmpty Then Return _Myキャプション_フォーカス色
             Case en.ボタン_表示状態.クリック : Return _Myキャプション_クリック色
             Case en.ボタン_表示状態.選択 : Return _Myキャプション_選択色
             Case en.ボタン_表示状態.無効 : Return _Myキャプション_無効色

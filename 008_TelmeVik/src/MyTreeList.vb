@@ -1094,6 +1094,42 @@ Partial Public Class MyTreeList
         End If
     End Sub
 
+    ''' <summary>
+    ''' Paints row VScrollBar1.Value + Tag - 1 as MySelectList does: _MyPainting lets the owner draw
+    ''' (IsNoDisp skips the default); otherwise each text piece of the row, marker included, is
+    ''' added to g3dList in the colours of the button's state.
+    ''' </summary>
+    Private Sub MyButton1_MyBeforePaint(ByVal sender As MyButton, ByVal g As System.Drawing.Graphics, ByVal Status As en.ボタン_表示状態, ByRef IsNoDisp As Boolean, ByRef g3dList As Microsoft.VisualBasic.Collection)
+        If mIsNoInvalidateFlag Then Exit Sub
+        Dim Index As Integer = VScrollBar1.Value + fc.ToInt(CStr(sender.Tag), False) - 1
+        If Index < 0 OrElse List.Count <= Index Then Exit Sub
+        Dim cd As cComboData = List(Index)
+        RaiseEvent _MyPainting(sender, g, Status, cd, IsNoDisp, g3dList)
+        If IsNoDisp Then Exit Sub
+        For Each ci As cComboData.ComboTextItem In cd.表示テキスト情報
+            Dim d As xData.g3D_Data
+            d.文字列 = ci.表示テキスト
+            d.文字表示X座標 = ci.表示位置
+            d.文字表示位置 = en.表示位置.左寄せ
+            d.文字フォント = sender._My文字列フォント
+            Select Case Status
+                Case en.ボタン_表示状態.選択
+                    d.文字色 = sender._My選択中_文字色 : d.表面色 = sender._My選択中_表面色
+                    d.明影色 = sender._My選択中_左上枠色 : d.暗影色 = sender._My選択中_右下枠色
+                Case en.ボタン_表示状態.フォーカス
+                    d.文字色 = ci.表示色 : d.表面色 = sender._Myフォーカス_表面色
+                    d.明影色 = sender._Myフォーカス_左上枠色 : d.暗影色 = sender._Myフォーカス_右下枠色
+                Case en.ボタン_表示状態.無効
+                    d.文字色 = sender._My無効_文字色 : d.表面色 = sender._My無効_表面色
+                    d.明影色 = sender._My無効_左上枠色 : d.暗影色 = sender._My無効_右下枠色
+                Case Else
+                    d.文字色 = ci.表示色 : d.表面色 = sender._My通常_表面色
+                    d.明影色 = sender._My通常_左上枠色 : d.暗影色 = sender._My通常_右下枠色
+            End Select
+            g3dList.Add(d)
+        Next
+    End Sub
+
 
     ''' <summary>
     ''' At run time mItems is replaced on Load, so items given to Items earlier are dropped from

@@ -494,7 +494,7 @@ Partial Public Class Myビュー_提供票
                     Dim r保険外 As cデータ_登録_保険外サービス
                     ' Out-of-insurance rows show the charge name from the 保険外 info. An empty 課金コード
                     ' there is shown as *削除済み*.
-                    If en.保険対象種類.保険外サービス = fc.ToInt(.サービス種類, False) Then
+                    If en.サービス種類.保険外 = fc.ToInt(.サービス種類, False) Then
                         r保険外 = mCashManager.Get保険外サービス情報(wサービス.保険外コード)
                         サービス名称 = r保険外.課金名称
                         If "" = r保険外.課金コード Then サービス名称 = "*削除済み*"
@@ -630,7 +630,7 @@ Partial Public Class Myビュー_提供票
                                     c色 = PropIni.SS_FaceColor(en.サービス種類.訪問介護, en.定義_透明度.不透明, False)
 
                                 ElseIf .Is小規模多機能_提供票ビュー用_サービス種別_宿泊 Then
-                                    c色 = PropIni.SS_FaceColor(en.サービス種類.短期入所生活介護, en.定義_透明度.不透明, False)
+                                    c色 = PropIni.SS_FaceColor(en.サービス種類.短期生活, en.定義_透明度.不透明, False)
                                 End If
                             End If
                         End If

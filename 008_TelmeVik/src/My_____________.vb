@@ -366,8 +366,8 @@ Public Class Myビュー_月間_スケジュール
         ' is 17 pixels.
         Dim aHeight As Double = (Me._MyTimeHeight * 24 * 1) / (60 * 24)
 
-        Dim start時間top As Integer = aHeight * (DateDiff(DateInterval.Minute, "0:0", start時間))
-        Dim 描画開始top As Integer = aHeight * (DateDiff(DateInterval.Minute, "0:0", Me._MyTop時間 & ":0"))
+        Dim start時間top As Integer = aHeight * (DateDiff(DateInterval.Minute, CDate("0:0"), start時間))
+        Dim 描画開始top As Integer = aHeight * (DateDiff(DateInterval.Minute, CDate("0:0"), CDate(Me._MyTop時間 & ":0")))
         Dim height As Integer = with1.height
         Dim top As Integer = with1.top
         Dim left As Integer = with1.left

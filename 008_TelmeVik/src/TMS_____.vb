@@ -41,7 +41,7 @@ Public Class cTMS_請求計算
             ' always pass.
             If mWelnolio_PropIni.IsDebug_訪問看護_医療保険 Then
                 CRiyoHi_N = CRiyo.GetHokensyoInf_IryoN(i対象年月日)
-                cKohi = CRiyo.Get医療公費_n件分リスト(i対象年月日)
+                cKohi = CRiyo.Get医療公費_n件分リスト(i対象年月日, Date.MinValue)
             End If
 
             Dim 自J事業所番号 As String = ""
@@ -201,7 +201,7 @@ Public Class cTMS_請求計算
 
         If mWelnolio_PropIni.IsDebug_訪問看護_医療保険 Then
             ' In debug mode visiting nursing is always calculated.
-            b計算対象サービス種類(en.介護サービス基本_種類.訪問看護) = True
+            b計算対象サービス種類(en.サービス種類.訪問看護) = True
         End If
 
         '請求計算実行

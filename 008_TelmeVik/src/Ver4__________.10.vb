@@ -343,7 +343,7 @@ Codeの検索へ:
     Public Sub InitServiceCodeTable_76()
 
         ' This list is fetched without a date, unlike the lookup in Get_76_ServiceCode.
-        Dim tbl As String() = Get介護保険マスタList(Nothing, 76)
+        Dim tbl As String() = Get介護保険マスタList(CType(Nothing, Date), 76)
 
         Dim i As Integer = 0
         ' The scan and its failure case are the same as in the 03 table: with no 加算 row, i equals

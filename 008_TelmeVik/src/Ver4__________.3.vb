@@ -233,7 +233,7 @@ Partial Module Ver4対応_サービスコード
 
         Dim list() As String
         ' Nothing passed as a Date arrives as Date's default value, not as a real service date.
-        list = Get介護保険マスタList(Nothing, 11)
+        list = Get介護保険マスタList(CType(Nothing, Date), 11)
         Dim ix As Integer = 0
         ' If no entry contains "加算", ix ends at list.Length and reading list(ix) throws.
         For ix = 0 To list.Length - 1
@@ -343,7 +343,7 @@ Partial Module Ver4対応_サービスコード
         Dim key As String
 
         ' The lookup always uses the default date, whatever the start and end times are.
-        For Each key In Get介護保険マスタList(Nothing, 12)
+        For Each key In Get介護保険マスタList(CType(Nothing, Date), 12)
             If sample = Mid(key, 12) Then
                 oCode = Mid(key, 1, 4)
                 oMeisyo = sample
@@ -359,7 +359,7 @@ Partial Module Ver4対応_サービスコード
     Public Sub InitServiceCodeTable_12()
 
         Dim list() As String
-        list = Get介護保険マスタList(Nothing, 12)
+        list = Get介護保険マスタList(CType(Nothing, Date), 12)
         Dim ix As Integer = 0
         For ix = 0 To list.Length - 1
             If InStr(list(ix), "加算") > 0 Then Exit For
@@ -417,7 +417,7 @@ Partial Module Ver4対応_サービスコード
 
         Dim key As String
 
-        For Each key In Get介護保険マスタList(Nothing, 62)
+        For Each key In Get介護保険マスタList(CType(Nothing, Date), 62)
             If sample = Mid(key, 12) Then
                 oCode = Mid(key, 1, 4)
                 oMeisyo = sample
@@ -433,7 +433,7 @@ Partial Module Ver4対応_サービスコード
     Public Sub InitServiceCodeTable_62()
 
         Dim list() As String
-        list = Get介護保険マスタList(Nothing, 62)
+        list = Get介護保険マスタList(CType(Nothing, Date), 62)
         Dim ix As Integer = 0
         For ix = 0 To list.Length - 1
             If InStr(list(ix), "加算") > 0 Then Exit For
@@ -511,7 +511,7 @@ Partial Module Ver4対応_サービスコード
         Dim key As String
 
         ' Unlike Get_13_ServiceCode, this lookup uses the default date rather than the visit date.
-        For Each key In Get介護保険マスタList(Nothing, 13)
+        For Each key In Get介護保険マスタList(CType(Nothing, Date), 13)
             If sample = Mid(key, 12) Then
                 oCode = Mid(key, 1, 4)
                 oMeisyo = sample

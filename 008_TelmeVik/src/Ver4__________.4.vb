@@ -8,7 +8,7 @@ Partial Module Ver4対応_サービスコード
     Public Sub InitServiceCodeTable_13()
 
         'マスタ取得
-        Dim mList() As String = Get介護保険マスタList(Nothing, 13)
+        Dim mList() As String = Get介護保険マスタList(CType(Nothing, Date), 13)
 
         Dim i As Integer = 0
 
@@ -392,7 +392,7 @@ Skip1:
     Public Sub InitServiceCodeTable_14()
 
         'マスタ取得
-        Dim mList() As String = Get介護保険マスタList(Nothing, 14)
+        Dim mList() As String = Get介護保険マスタList(CType(Nothing, Date), 14)
 
         Dim i As Integer = 0
 
@@ -753,7 +753,7 @@ Skip1:
     Public Sub InitServiceCodeTable_15()
 
         'マスタ取得
-        Dim mList() As String = Get介護保険マスタList(Nothing, 15)
+        Dim mList() As String = Get介護保険マスタList(CType(Nothing, Date), 15)
 
         Dim i As Integer = 0
 

@@ -50,7 +50,7 @@ Partial Module Ver4対応_サービスコード
     End Sub
 
     Public Sub InitServiceCodeTable_65()
-        Dim sList = Get介護保険マスタList(Nothing, 65)
+        Dim sList = Get介護保険マスタList(CType(Nothing, Date), 65)
         Dim i As Integer = 0
         ' Add-on codes are read by position. Starting at the first entry containing 加算, the next
         ' nineteen entries are assigned in this fixed order, so the master must list them in
@@ -144,7 +144,7 @@ Partial Module Ver4対応_サービスコード
     End Sub
 
     Public Sub InitServiceCodeTable_66()
-        Dim sList = Get介護保険マスタList(Nothing, 66)
+        Dim sList = Get介護保険マスタList(CType(Nothing, Date), 66)
         Dim i As Integer = 0
         For i = 0 To sList.Length - 1
             If InStr(sList(i), "加算") > 0 Then
@@ -230,7 +230,7 @@ Partial Module Ver4対応_サービスコード
     End Sub
 
     Public Sub InitServiceCodeTable_71()
-        Dim sList = Get介護保険マスタList(Nothing, 71)
+        Dim sList = Get介護保険マスタList(CType(Nothing, Date), 71)
         Dim i As Integer = 0
         For i = 0 To sList.Length - 1
             If InStr(sList(i), "加算") > 0 Then
@@ -413,7 +413,7 @@ Partial Module Ver4対応_サービスコード
     End Sub
 
     Public Sub InitServiceCodeTable_72()
-        Dim sList = Get介護保険マスタList(Nothing, 72)
+        Dim sList = Get介護保険マスタList(CType(Nothing, Date), 72)
         Dim i As Integer = 0
         For i = 0 To sList.Length - 1
             If InStr(sList(i), "加算") > 0 Then

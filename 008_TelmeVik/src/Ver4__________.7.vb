@@ -456,7 +456,7 @@ Partial Module Ver4対応_サービスコード
         Dim i As Integer
         Dim ArrList As String()
         ' Nothing passed as a Date becomes Date.MinValue.
-        ArrList = Get介護保険マスタList(Nothing, 23)
+        ArrList = Get介護保険マスタList(CType(Nothing, Date), 23)
         For i = 0 To ArrList.Length - 1
             If InStr(ArrList(i), "加算") > 0 Then Exit For
         Next

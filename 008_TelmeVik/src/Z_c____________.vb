@@ -282,7 +282,7 @@ Public MustInherit Class Z_c提供サービス計画書_基本
             ' one.
             If Windows.Forms.MessageBox.Show("「基本情報」から家族図を取得しますか？", "FirstCare", Windows.Forms.MessageBoxButtons.YesNo, Windows.Forms.MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 '家族図
-                ﾀﾞﾐｰData = Get家族構成図From基本情報(mFirstCare_共通情報.Selected利用者Key)
+                Dim ﾀﾞﾐｰData As String = Get家族構成図From基本情報(mFirstCare_共通情報.Selected利用者Key)
                 .My家族図_画面用1.Data2Screen(ﾀﾞﾐｰData, False)
             End If
 

@@ -1002,7 +1002,7 @@ Public Class cデータ_苦情処理
         Dim 年月日 As String = "（　　　　　　　　）"
         ' The processed date is shown whenever it is set, even when 処理済 is off. Otherwise an empty
         ' bracket is left for hand entry.
-        If pの.処理済_年月日.IsNullDate = False Then
+        If mAdo.isNullDate(pの.処理済_年月日) = False Then
             年月日 = String.Format("（{0}）", fc.d日付関係.和暦YMD(pの.処理済_年月日, False))
         End If
 

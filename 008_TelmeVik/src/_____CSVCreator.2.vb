@@ -18,7 +18,7 @@ Public Class 国保連請求CSVCreator
         Dim o計算結果_利用者リスト As New List(Of c請求_利用者情報), o計算エラー_利用者リスト As New List(Of cデータ_請求手順_利用者別)
         Dim 請求計算エラーメッセージ_リスト As New List(Of String)
         Dim m国保連データ_リスト As New List(Of cデータ_請求_国保連)
-        Dim mデータ_請求手順定義 As cデータ_請求手順定義() = cデータ_基本.MakeList(Of cデータ_請求手順定義)("T_請求管理_請求手順_定義")
+        Dim mデータ_請求手順定義 As cデータ_請求手順定義() = cデータ_基本.MakeList(Of cデータ_請求手順定義)("T_請求管理_請求手順_定義", "", "")
         For Each rec As cデータ_請求手順定義 In mデータ_請求手順定義
             ' All jobs add to the same 国保連 list, so data for one office accumulates across jobs.
             calc請求計算(rec, o計算結果_利用者リスト, o計算エラー_利用者リスト, m国保連データ_リスト, 請求計算エラーメッセージ_リスト, mIs包括支援_データ出力)
@@ -53,7 +53,7 @@ Public Class 国保連請求CSVCreator
     ''' 請求計算する
     ''' </summary>
     Private Sub calc請求計算(ByVal job As cデータ_請求手順定義, ByRef o計算結果_利用者リスト As List(Of c請求_利用者情報), ByRef o計算エラー_利用者リスト As List(Of cデータ_請求手順_利用者別), ByRef m国保連データ_リスト As List(Of cデータ_請求_国保連), ByRef 請求計算エラーメッセージ_リスト As List(Of String), ByVal mIs包括支援_データ出力 As Boolean)
-        Dim mデータ_請求手順_利用者別() As cデータ_請求手順_利用者別 = cデータ_基本.MakeList(Of cデータ_請求手順_利用者別)("T_請求管理_請求手順_利用者別", String.Format("[作成番号] = '{0}'", job.作成番号))
+        Dim mデータ_請求手順_利用者別() As cデータ_請求手順_利用者別 = cデータ_基本.MakeList(Of cデータ_請求手順_利用者別)("T_請求管理_請求手順_利用者別", String.Format("[作成番号] = '{0}'", job.作成番号), "")
         Dim index As Integer = -1
         Dim keys(mデータ_請求手順_利用者別.Length - 1) As String
         For Each rec As cデータ_請求手順_利用者別 In mデータ_請求手順_利用者別
@@ -223,6 +223,6 @@ SGoto:
             End If
         End If
         tmpStr1 = "Testバックアップ_" & fc.d日付関係.和暦YMDHMS(fc.d日付関係.当日) & "_" & tmpStr & ".TB_"
-        mBackup.DoExtBackup("\FirstCareバックアップ\" & tmpStr1)
+        mBackup.DoExtBackup("\FirstCareバックアップ\" & tmpStr1, Nothing, Nothing)
     End Sub
 End Class

@@ -88,13 +88,13 @@ Public Class c施設利用管理_New加算見直し_入所期間管理
             Dim bItem As New Myビュー_施設利用管理_空床管理.Myビュー_日常業務デイ_施設系_Data()
 
             For Each aAdo As cAdo In New SelectAll("M_登録情報_部屋", "", "", Nothing)
-                Dim コード As String = DecodeChar(aAdo.GetString("コード"), True)
-                Dim 部屋名称 As String = DecodeChar(aAdo.GetString("部屋名称"), True)
+                Dim コード As String = fc.s文字関係.DecodeChar(aAdo.GetString("コード"), True)
+                Dim 部屋名称 As String = fc.s文字関係.DecodeChar(aAdo.GetString("部屋名称"), True)
                 Dim ベッド区分() As String = { _
-                        DecodeChar(aAdo.GetString("ベッド区分1"), True), _
-                        DecodeChar(aAdo.GetString("ベッド区分2"), True), _
-                        DecodeChar(aAdo.GetString("ベッド区分3"), True), _
-                        DecodeChar(aAdo.GetString("ベッド区分4"), True)}
+                        fc.s文字関係.DecodeChar(aAdo.GetString("ベッド区分1"), True), _
+                        fc.s文字関係.DecodeChar(aAdo.GetString("ベッド区分2"), True), _
+                        fc.s文字関係.DecodeChar(aAdo.GetString("ベッド区分3"), True), _
+                        fc.s文字関係.DecodeChar(aAdo.GetString("ベッド区分4"), True)}
 
                 ' Each bed key is the room code, a dot and the 1-based slot, e.g. code "X12" with
                 ' index 0 gives "X12.1". Slots with an empty bed category are skipped, so keys can

@@ -1,6 +1,5 @@
 Option Strict On
 
-Imports System.ComponentModel.INotifyPropertyChanged
 
 Partial Public Class c請求_利用者情報
    '請求画面 利用者毎情報
@@ -70,7 +69,7 @@ Partial Public Class c請求_利用者情報
       Public Overrides Function ToString() As String
          Dim s As c請求_基本
          ' On the actual-management tab the actual row is preferred.
-         s = Me.予定または実績データ(is実績優先:=Run.MajorNo = en.タブボタン_番号.実績管理)
+         s = Me.Item(is実績優先:=Run.MajorNo = en.タブボタン_番号.実績管理)
          If s Is Nothing Then Return "(予定・実績 なし)"
          Return s.ToString
       End Function
@@ -92,7 +91,7 @@ Partial Public Class c請求_利用者情報
       Public ReadOnly Property _pソート用_開始時間_String As String
          Get
             Dim s As c請求_基本
-            s = Me.予定または実績データ(False)
+            s = Me.Item(False)
             Return s._pソート用_開始時間_String
          End Get
       End Property
@@ -100,7 +99,7 @@ Partial Public Class c請求_利用者情報
       ''' The plan row is returned whenever it has an office, unless the actual row is preferred and
       ''' has one. Otherwise the actual row is returned, even if it is Nothing or has no office.
       ''' </summary>
-      Public ReadOnly Property 予定または実績データ(Optional ByVal is実績優先 As Boolean = False) As c請求_基本
+      Default Public ReadOnly Property Item(ByVal is実績優先 As Boolean) As c請求_基本
          Get
             Dim sOption As c請求_基本
             sOption = 実績_提供票

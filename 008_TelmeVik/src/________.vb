@@ -323,49 +323,47 @@ jjV2_詳細_介護予防地域密着通所介護_施設区分 As String)
 
 
         '加算の項まで飛ばす
-        Arr = Get介護保険マスタList(Nothing, 73)
+        Arr = Get介護保険マスタList(CType(Nothing, Date), 73)
         ' The add-on block starts at the first master entry containing "加算", and codes are
         ' assigned by position. The master order must match this field order exactly, and the
         ' entries must exist, or Arr(i) goes out of range.
         For i = 0 To Arr.Length - 1
             If InStr(Arr(i), "加算") > 0 Then Exit For
         Next
-        With c月間スケジュール73_小規模多機能
-            .Codeサービス提供体制加算Ⅰ = Mid(Arr(i), 1, 4) : i += 1
-            .Codeサービス提供体制加算Ⅱ = Mid(Arr(i), 1, 4) : i += 1
-            .Codeサービス提供体制加算Ⅲ = Mid(Arr(i), 1, 4) : i += 1
-            .Code処遇改善加算Ⅰ = Mid(Arr(i), 1, 4) : i += 1
-            .Code処遇改善加算Ⅱ = Mid(Arr(i), 1, 4) : i += 1
-            .Code処遇改善加算Ⅲ = Mid(Arr(i), 1, 4) : i += 1
-            .Code認知症加算Ⅰ = Mid(Arr(i), 1, 4) : i += 1
-            .Code認知症加算Ⅱ = Mid(Arr(i), 1, 4) : i += 1
-            .Code看護職員配置加算Ⅰ = Mid(Arr(i), 1, 4) : i += 1
-            .Code看護職員配置加算Ⅱ = Mid(Arr(i), 1, 4) : i += 1
-            .Code事業開始時支援加算 = Mid(Arr(i), 1, 4) : i += 1
-            .Code初期加算 = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール73_小規模多機能.Codeサービス提供体制加算Ⅰ = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール73_小規模多機能.Codeサービス提供体制加算Ⅱ = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール73_小規模多機能.Codeサービス提供体制加算Ⅲ = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール73_小規模多機能.Code処遇改善加算Ⅰ = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール73_小規模多機能.Code処遇改善加算Ⅱ = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール73_小規模多機能.Code処遇改善加算Ⅲ = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール73_小規模多機能.Code認知症加算Ⅰ = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール73_小規模多機能.Code認知症加算Ⅱ = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール73_小規模多機能.Code看護職員配置加算Ⅰ = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール73_小規模多機能.Code看護職員配置加算Ⅱ = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール73_小規模多機能.Code事業開始時支援加算 = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール73_小規模多機能.Code初期加算 = Mid(Arr(i), 1, 4) : i += 1
             ' Each municipal add-on skips the following entry. The reads fall at offsets 12, 14 …
             ' 50 from the first 加算 entry.
-            .Code市町村独自加算１ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
-            .Code市町村独自加算２ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
-            .Code市町村独自加算３ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
-            .Code市町村独自加算４ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
-            .Code市町村独自加算５ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
-            .Code市町村独自加算６ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
-            .Code市町村独自加算７ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
-            .Code市町村独自加算８ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
-            .Code市町村独自加算９ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
-            .Code市町村独自加算１０ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
-            .Code市町村独自加算１１ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
-            .Code市町村独自加算１２ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
-            .Code市町村独自加算１３ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
-            .Code市町村独自加算１４ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
-            .Code市町村独自加算１５ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
-            .Code市町村独自加算１６ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
-            .Code市町村独自加算１７ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
-            .Code市町村独自加算１８ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
-            .Code市町村独自加算１９ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
-            .Code市町村独自加算２０ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
-        End With
+            c月間スケジュール73_小規模多機能.Code市町村独自加算１ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
+            c月間スケジュール73_小規模多機能.Code市町村独自加算２ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
+            c月間スケジュール73_小規模多機能.Code市町村独自加算３ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
+            c月間スケジュール73_小規模多機能.Code市町村独自加算４ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
+            c月間スケジュール73_小規模多機能.Code市町村独自加算５ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
+            c月間スケジュール73_小規模多機能.Code市町村独自加算６ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
+            c月間スケジュール73_小規模多機能.Code市町村独自加算７ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
+            c月間スケジュール73_小規模多機能.Code市町村独自加算８ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
+            c月間スケジュール73_小規模多機能.Code市町村独自加算９ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
+            c月間スケジュール73_小規模多機能.Code市町村独自加算１０ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
+            c月間スケジュール73_小規模多機能.Code市町村独自加算１１ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
+            c月間スケジュール73_小規模多機能.Code市町村独自加算１２ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
+            c月間スケジュール73_小規模多機能.Code市町村独自加算１３ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
+            c月間スケジュール73_小規模多機能.Code市町村独自加算１４ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
+            c月間スケジュール73_小規模多機能.Code市町村独自加算１５ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
+            c月間スケジュール73_小規模多機能.Code市町村独自加算１６ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
+            c月間スケジュール73_小規模多機能.Code市町村独自加算１７ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
+            c月間スケジュール73_小規模多機能.Code市町村独自加算１８ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
+            c月間スケジュール73_小規模多機能.Code市町村独自加算１９ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
+            c月間スケジュール73_小規模多機能.Code市町村独自加算２０ = Mid(Arr(i), 1, 4) : i += 1 : i += 1
 
     End Sub
 
@@ -644,31 +642,30 @@ L20:
 
 
         '加算の項まで飛ばす
-        Arr = Get介護保険マスタList(Nothing, 21)
+        Arr = Get介護保険マスタList(CType(Nothing, Date), 21)
         For i = 0 To Arr.Length - 1
             If InStr(Arr(i), "加算") > 0 Then Exit For
         Next
-        With c月間スケジュール21_短期生活
-            .Code機能訓練体制加算 = Mid(Arr(i), 1, 4) : i += 1
-            .Codeサービス提供体制加算Ⅰ = Mid(Arr(i), 1, 4) : i += 1
-            .Codeサービス提供体制加算Ⅱ = Mid(Arr(i), 1, 4) : i += 1
-            .Codeサービス提供体制加算Ⅲ = Mid(Arr(i), 1, 4) : i += 1
-            .Code処遇改善加算Ⅰ = Mid(Arr(i), 1, 4) : i += 1
-            .Code処遇改善加算Ⅱ = Mid(Arr(i), 1, 4) : i += 1
-            .Code処遇改善加算Ⅲ = Mid(Arr(i), 1, 4) : i += 1
-            .Code若年性認知症利用者受入加算 = Mid(Arr(i), 1, 4) : i += 1
-            .Code看護体制加算Ⅰ = Mid(Arr(i), 1, 4) : i += 1
-            .Code看護体制加算Ⅱ = Mid(Arr(i), 1, 4) : i += 1
-            .Code夜勤職員配置加算Ⅰ = Mid(Arr(i), 1, 4) : i += 1
-            .Code夜勤職員配置加算Ⅱ = Mid(Arr(i), 1, 4) : i += 1
-            .Code認知症緊急対応加算 = Mid(Arr(i), 1, 4) : i += 1
-            .Code療養食加算 = Mid(Arr(i), 1, 4) : i += 1
-            .Code在宅中重度受入加算１ = Mid(Arr(i), 1, 4) : i += 1
-            .Code在宅中重度受入加算２ = Mid(Arr(i), 1, 4) : i += 1
-            .Code在宅中重度受入加算３ = Mid(Arr(i), 1, 4) : i += 1
-            .Code在宅中重度受入加算４ = Mid(Arr(i), 1, 4) : i += 1
-            .Code緊急短期入所体制確保加算 = Mid(Arr(i), 1, 4) : i += 1
-            .Code緊急短期入所受入加算 = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール21_短期生活.Code機能訓練体制加算 = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール21_短期生活.Codeサービス提供体制加算Ⅰ = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール21_短期生活.Codeサービス提供体制加算Ⅱ = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール21_短期生活.Codeサービス提供体制加算Ⅲ = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール21_短期生活.Code処遇改善加算Ⅰ = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール21_短期生活.Code処遇改善加算Ⅱ = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール21_短期生活.Code処遇改善加算Ⅲ = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール21_短期生活.Code若年性認知症利用者受入加算 = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール21_短期生活.Code看護体制加算Ⅰ = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール21_短期生活.Code看護体制加算Ⅱ = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール21_短期生活.Code夜勤職員配置加算Ⅰ = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール21_短期生活.Code夜勤職員配置加算Ⅱ = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール21_短期生活.Code認知症緊急対応加算 = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール21_短期生活.Code療養食加算 = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール21_短期生活.Code在宅中重度受入加算１ = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール21_短期生活.Code在宅中重度受入加算２ = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール21_短期生活.Code在宅中重度受入加算３ = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール21_短期生活.Code在宅中重度受入加算４ = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール21_短期生活.Code緊急短期入所体制確保加算 = Mid(Arr(i), 1, 4) : i += 1
+            c月間スケジュール21_短期生活.Code緊急短期入所受入加算 = Mid(Arr(i), 1, 4) : i += 1
 
             ' After the 20 consecutive codes, entries are skipped up to the next one containing
             ' "加算", and that entry is read as 送迎加算. The search starts at the current entry, so it
@@ -676,8 +673,7 @@ L20:
             For i = i To Arr.Length - 1
                 If InStr(Arr(i), "加算") > 0 Then Exit For
             Next
-            .Code送迎加算 = Mid(Arr(i), 1, 4) : i += 1
-        End With
+            c月間スケジュール21_短期生活.Code送迎加算 = Mid(Arr(i), 1, 4) : i += 1
 
 
     End Sub

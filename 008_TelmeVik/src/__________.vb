@@ -58,7 +58,7 @@ Partial Module Ver4対応_サービスコード
       End If
     End If
     Dim cdRec As String
-    For Each cdRec In Get介護保険マスタList(iStartTime, INS_SRVC.複合型サービス)
+    For Each cdRec In Get介護保険マスタList(iStartTime, EnumサービスKind.複合型サービス)
       ' A master record holds the 4-digit code in characters 1-4 and the service name from
       ' character 12, so the built name must match exactly, suffix order included.
       If basSvcName77 = Mid(cdRec, 12) Then
@@ -71,7 +71,7 @@ Partial Module Ver4対応_サービスコード
   End Sub
 
   Public Sub InitServiceCodeTable_77()
-    Dim sr() As String = Get介護保険マスタList(Nothing, INS_SRVC.複合型サービス)
+    Dim sr() As String = Get介護保険マスタList(CType(Nothing, Date), EnumサービスKind.複合型サービス)
     Dim i As Integer = 0
     ' Finds the first add-on record. The master must hold one, or sr(i) below is out of range.
     For i = 0 To sr.Length - 1
@@ -242,7 +242,7 @@ Partial Module Ver4対応_サービスコード
         basSvcName &= "３人以上"
       End If
       ' If nothing matches, oCode and oMsg both stay empty.
-      Dim r() As String = get医療訪問看護サービスコードリスト(iDate)
+      Dim r() As String = 国保連サービスコード.get医療訪問看護サービスコードリスト(iDate)
       Dim i As Integer
       For i = 0 To r.Length - 1
         ' The name is the text after the last comma; the code is the first 4 characters.
@@ -258,7 +258,7 @@ Partial Module Ver4対応_サービスコード
     End If
   End Sub
   Public Function get医療サービス名称Byコード(serviceCode As String) As String
-    Dim sr() As String = dictServiceCodeTable_03医療(serviceCode)
+    Dim sr() As String = 国保連サービスコード.dictServiceCodeTable_03医療(serviceCode)
     ' Pads a shorter record so index 2 exists; the name is then Nothing.
     ReDim Preserve sr(2)
     Return sr(2)

@@ -13,13 +13,13 @@ Public Class cサービス計画_基本調査票
     End Sub
     Public Overrides ReadOnly Property 画面_クライアントForm() As System.Windows.Forms.Form
         Get
-            Return cサービス計画_基本調査票.クライアントForm
+            Return Me.クライアントForm
 
         End Get
     End Property
     Public Overrides ReadOnly Property 画面_利用者パネル() As My利用者パネル
         Get
-            Return cサービス計画_基本調査票.クライアントForm.My利用者パネル1
+            Return Me.クライアントForm.My利用者パネル1
         End Get
     End Property
 
@@ -37,7 +37,7 @@ Public Class cサービス計画_基本調査票
 
         'クライアントFormのイベントハンドラ追加
         Call AddHandler_Sub()
-        Run.クライアントForm = cサービス計画_基本調査票.クライアントForm
+        Run.クライアントForm = Me.クライアントForm
         Run.クライアントFormLoadCompeted = True
 
         ' The same control list goes to both the context menu and the data object, so both are
@@ -57,7 +57,7 @@ Public Class cサービス計画_基本調査票
     Public Overrides Sub AddHandler_Sub()
         MyBase.AddHandler_Sub()
 
-        AddHandler cサービス計画_基本調査票.クライアントForm.btn複写.Click, AddressOf クライアントForm_現在情報複写Click
+        AddHandler Me.クライアントForm.btn複写.Click, AddressOf クライアントForm_現在情報複写Click
 
     End Sub
 
@@ -144,7 +144,7 @@ Public Class cサービス計画_基本調査票
     Protected Overrides Sub Create印刷処理クラスインスタンス()
         ' The print class is given the selected client key and the current 更新キー, so it must be
         ' created after the record has been loaded.
-        m印刷処理クラス = New c印刷_サービス計画_基本調査票(cサービス計画_基本調査票.クライアントForm, mFirstCare_共通情報.Selected利用者Key, mData, mData.更新キー)
+        m印刷処理クラス = New c印刷_サービス計画_基本調査票(Me.クライアントForm, mFirstCare_共通情報.Selected利用者Key, mData, mData.更新キー)
 
     End Sub
 
@@ -183,9 +183,9 @@ Public Class cサービス計画_基本調査票
 
     End Sub
     Public Overrides Sub 新規作成のデータ複写後の処理()
-        With cサービス計画_基本調査票.クライアントForm
+        With Me.クライアントForm
             mData.基本調査票_作成日 = NewDate
-            cサービス計画_基本調査票.クライアントForm.MyDate3._My日付 = NewDate
+            Me.クライアントForm.MyDate3._My日付 = NewDate
             IsUpdate = False
         End With
     End Sub
@@ -235,7 +235,7 @@ Public Class cサービス計画_基本調査票
 
     Private Sub クライアントForm_現在情報複写Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        With cサービス計画_基本調査票.クライアントForm
+        With Me.クライアントForm
             Dim c As cCashRiyosya = mCashManager.Get利用者情報(mFirstCare_共通情報.Selected利用者Key)
             Dim h As cCashHokensyo = c.GetHokensyoInf(#12/31/2099#, False, "")
             Dim s As cComboData

@@ -103,7 +103,7 @@ Partial Public Class c画面_請求_医療保険請求
                 prt.PrintDataListOfList.Add(c印刷_Cell.ConvertForActiveReports(printDataList))
             Next
 
-            prt.ModifyDocument = New Action(Of DataDynamics.ActiveReports.Document.Document)(AddressOf ee)
+            prt.ModifyDocument = New Action(Of DataDynamics.ActiveReports.Document.Document)(AddressOf m様式第四_H26ページ挿入)
 
             prt.Show(0, prt.PrintDataListOfList.Count - 1)
 

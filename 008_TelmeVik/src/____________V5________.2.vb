@@ -81,9 +81,9 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
         End If
 
         If Not m更新キーList_月単位情報.IsEmpty Then
-            For Each rec As cAdo In New SelectUpdate("T_実績管理_月単位情報", m更新キーList_月単位情報.Text(c月単位情報._Fld_更新キー, False, False), adoObj)
+            For Each rec As cAdo In New SelectUpdate("T_実績管理_月単位情報", m更新キーList_月単位情報.Text(c請求_月単位情報._Fld_更新キー, False, False), adoObj)
                 For Each m月データ積上 As c一覧表示_データクラス In m全利用者_一覧リスト
-                    If rec.GetString(c月単位情報._Fld_更新キー) = m月データ積上.月単位情報.更新キー Then
+                    If rec.GetString(c請求_月単位情報._Fld_更新キー) = m月データ積上.月単位情報.更新キー Then
                         m月データ積上.月単位情報.SaveData_Ado(rec, en.プランまたは実績.実績)
                         Exit For
                     End If
@@ -319,6 +319,14 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
         Public スケジュール_プロパティ名 As String
         Public 選択値List As String()
 
+        ' Run.PageNo of this screen's four tabs (the same order as en画面ID).
+        Public Enum enPageNo As Integer
+            日別対象者確認 = 0
+            利用者別設定_期間入力 = 1
+            月別表示_日付毎 = 2
+            月別表示_利用者毎 = 3
+        End Enum
+
         Public Shadows Function ToString() As String
             Dim ret As String = ""
             ret = ret & "<" & 見出し列名 & "> 居宅:" & CStr(IIf(0 = サービス種類_居宅, "X ", サービス種類_居宅)) & " 予防:" & CStr(IIf(0 = サービス種類_予防, "X ", サービス種類_予防)) & " 【" & スケジュール_プロパティ名 & "】"
@@ -344,6 +352,9 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
         名称 = 1
         初回 = 2
         一月 = 3
+        コンボ = 4
+        チェック = 5
+        コンボ_起算日 = 6
     End Enum
 
     Private Enum en画面ID As Integer
@@ -351,6 +362,12 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
         利用者別設定_基準年月 = 1
         月別表示_日付毎 = 2
         月別表示_利用者毎 = 3
+    End Enum
+
+    ' 対象_13_資格者区分 is "00.正看護師" or "01.准看護師"; its number 1 is the one that turns a
+    ' 定期巡回 code into its 准看 code (as in f_convert正看護師or准看護師コード_定期巡回がらみのサービス's other caller).
+    Private Enum en資格者区分 As Integer
+        看護師 = 1
     End Enum
 
     Private Enum en記録読込みオプション As Integer

@@ -274,7 +274,7 @@ Partial Public Class c予定管理_スケジュール画面
                                                 mAdo.AdoMakeSqlWhere("", False), VB.Replace(plan, "'", "''")), False)
                         target.ExecCmd(String.Format("Delete From [{0}] {1} [FK_メイン] = '{2}'", c医療_週間DB_データ._TBL名, _
                                                 mAdo.AdoMakeSqlWhere("", False), VB.Replace(plan, "'", "''")), False)
-                        target.ExecCmd(String.Format("Delete From [{0}] {1} [FK_メイン] = '{2}'", c医療_月間DB_データ.Get__TBL名(en.プランまたは実績.プラン), _
+                        target.ExecCmd(String.Format("Delete From [{0}] {1} [FK_メイン] = '{2}'", c医療_月間DB_データ._TBL名(en.プランまたは実績.プラン), _
                                                 mAdo.AdoMakeSqlWhere("", False), VB.Replace(plan, "'", "''")), False)
                     End If
                 End If
@@ -293,7 +293,7 @@ Partial Public Class c予定管理_スケジュール画面
                     If actualMainKey <> "" Then
                         target.ExecCmd(String.Format("Delete From [{0}] {1} [FK_メイン] Like '{2}'", c医療_請求_月単位情報.Get__TBL名(en.プランまたは実績.実績), _
                                                 mAdo.AdoMakeSqlWhere("", False), VB.Replace(actualMainKey2, "'", "''")), False)
-                        target.ExecCmd(String.Format("Delete From [{0}] {1} [FK_メイン] Like '{2}'", c医療_月間DB_データ.Get__TBL名(en.プランまたは実績.実績), _
+                        target.ExecCmd(String.Format("Delete From [{0}] {1} [FK_メイン] Like '{2}'", c医療_月間DB_データ._TBL名(en.プランまたは実績.実績), _
                                                 mAdo.AdoMakeSqlWhere("", False), VB.Replace(actualMainKey2, "'", "''")), False)
                     End If
                 End If

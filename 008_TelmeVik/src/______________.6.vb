@@ -61,7 +61,7 @@ Public Class c印刷_日常業務_報告連絡管理
         mData.Print報告連絡(GetSelected事業所名称, m印刷処理.PrintDataListOfList)
     End Sub
 
-    Public Overrides Sub DoPrint()
+    Protected Overrides Sub DoPrint印刷後()
 
         Dim mData As New c記録系データ_日常業務_報告連絡
         With m印刷ダイアログ

@@ -404,7 +404,7 @@ Public Class c吹き出し_月間_39_予防GH短期
 
         Dim strTemp As String
         Dim strCode As String
-        With Me.mData.スケジュールデータ
+        With CType(Me.mData.スケジュールデータ, c月間スケジュール39_予防GH短期)
             '夜間ケア加算
             strTemp = "1.なし"
 

@@ -250,13 +250,13 @@ Public Class cデータ_利用者請求書_医療費控除額チェック
         For i As Integer = 11 To 98
             If i = 11 AndAlso b認証(i) Then
                 '自社事業所情報はサービス種類11について参照する
-                m自社FK_事業所_訪問介護 = Run.mCashManager.認証適用後のサービス種類別自社FK_事業所List(11)
+                m自社FK_事業所_訪問介護 = mCashManager.認証適用後のサービス種類別自社FK_事業所List(11)
                 '訪問介護事業所は管理していればOK
                 m管理している事業所種類がある = True
                 m自社サービス種類リスト(i) = True
             ElseIf i = 17 AndAlso b認証(i) Then
                 '自社事業所情報はサービス種類17について参照する
-                m自社FK_事業所_福祉用具 = Run.mCashManager.認証適用後のサービス種類別自社FK_事業所List(17)
+                m自社FK_事業所_福祉用具 = mCashManager.認証適用後のサービス種類別自社FK_事業所List(17)
                 m自社サービス種類リスト(i) = True
             ElseIf i <> 43 AndAlso
                 i <> 46 AndAlso

@@ -67,12 +67,12 @@ Public Class cデータ_利用者請求書_訪問介護初回加算チェック
 
         Dim m自社FK_事業所_訪問介護 As String
 
-        m自社FK_事業所_訪問介護 = Run.mCashManager.認証適用後のサービス種類別自社FK_事業所List(11)
+        m自社FK_事業所_訪問介護 = mCashManager.認証適用後のサービス種類別自社FK_事業所List(11)
 
 
         Dim m自社FK_事業所_訪問看護 As String
 
-        m自社FK_事業所_訪問看護 = Run.mCashManager.認証適用後のサービス種類別自社FK_事業所List(61)
+        m自社FK_事業所_訪問看護 = mCashManager.認証適用後のサービス種類別自社FK_事業所List(61)
 
 
         If m自社FK_事業所_訪問介護 = "" AndAlso _

@@ -83,7 +83,7 @@ Public Class c実績管理_自社支援_推移グラフ
         '数値項目のデザイン値の記憶
         '               ver 2.0.0.7  追加
         '----------------------------------------------------
-        Clear数値項目_デザイン値(クライアントForm)
+        c統計情報.Clear数値項目_デザイン値(クライアントForm)
 
 
         'コントロールツールのコントロール_Itemデータの生成
@@ -175,7 +175,7 @@ Public Class c実績管理_自社支援_推移グラフ
 
     Private Sub initCombo()
 
-        Call MakeCombo基準年月(クライアントForm.cmb対象年月, 0)
+        Call c統計情報.MakeCombo基準年月(クライアントForm.cmb対象年月, 0)
 
     End Sub
 
@@ -459,7 +459,7 @@ Public Class c実績管理_自社支援_推移グラフ
                         ' member assigned to the user.
                         If "" = xタントウシャCODE Then xタントウシャCODE = xCash利用者.TantosyaId
                         'ケアマネージャ、担当者別レコード登録
-                        Call CreateCareManagerList(SD4, xCash利用者, xタントウシャCODE, xIdx, m自社PK_Jigyosyo _
+                        Call c統計情報.CreateCareManagerList(SD4, xCash利用者, xタントウシャCODE, xIdx, m自社PK_Jigyosyo _
                                                    , .GetString("居宅介護支援費") _
                                                    , xJissekiJisyo44(xIdx) _
                                                    , .GetString("H15_43_運営基準減算") _
@@ -579,7 +579,7 @@ NextRecord:
             Next
 
             .My折れ線グラフ1._My最大数値 = Me.m最高単位数
-            Draw折れ線グラフと統計情報(.My折れ線グラフ1, xYY, xColors, xPrices, .panel合計色.BackColor)
+            c統計情報.Draw折れ線グラフと統計情報(.My折れ線グラフ1, xYY, xColors, xPrices, .panel合計色.BackColor)
 
             '一覧表示
             mケアマネージャ別集計_リスト.Sort(New cソート_ケアマネージャ別集計_リスト())

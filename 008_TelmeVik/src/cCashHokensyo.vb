@@ -95,6 +95,99 @@ Public Class cCashHokensyo
         End Get
     End Property
     Public 認知症 As String = ""
+    ''' <summary>The period's start as kaisiBi gives it, for callers that index the certificate itself.</summary>
+    Default Public ReadOnly Property 期間開始(ByVal is内部の請求用期間を使用する As Boolean) As Date
+        Get
+            Return kaisiBi(is内部の請求用期間を使用する)
+        End Get
+    End Property
+    ' Other names the screens use for the period's start (kaisiBi) and end (syuryoBi).
+    Public ReadOnly Property 始期 As Date
+        Get
+            Return kaisiBi
+        End Get
+    End Property
+    Public ReadOnly Property 開始日 As Date
+        Get
+            Return kaisiBi
+        End Get
+    End Property
+    Public ReadOnly Property 認定有効期間_開始日 As Date
+        Get
+            Return kaisiBi
+        End Get
+    End Property
+    Public ReadOnly Property yukouKaisiBi As Date
+        Get
+            Return kaisiBi
+        End Get
+    End Property
+    Public ReadOnly Property HokenKikanFrom As Date
+        Get
+            Return kaisiBi
+        End Get
+    End Property
+    Public ReadOnly Property hihoAF開始日 As Date
+        Get
+            Return kaisiBi
+        End Get
+    End Property
+    Public ReadOnly Property 開始年月日(Optional ByVal is内部の請求用期間を使用する As Boolean = False) As Date
+        Get
+            Return kaisiBi(is内部の請求用期間を使用する)
+        End Get
+    End Property
+    Public ReadOnly Property Fr_from(Optional ByVal is内部の請求用期間を使用する As Boolean = False) As Date
+        Get
+            Return kaisiBi(is内部の請求用期間を使用する)
+        End Get
+    End Property
+    Public ReadOnly Property ShutokuBi(Optional ByVal is内部の請求用期間を使用する As Boolean = False) As Date
+        Get
+            Return kaisiBi(is内部の請求用期間を使用する)
+        End Get
+    End Property
+    Public ReadOnly Property Start_Date(Optional ByVal is内部の請求用期間を使用する As Boolean = False) As Date
+        Get
+            Return kaisiBi(is内部の請求用期間を使用する)
+        End Get
+    End Property
+    Public ReadOnly Property Limited(Optional ByVal is内部の請求用期間を使用する As Boolean = False) As Date
+        Get
+            Return kaisiBi(is内部の請求用期間を使用する)
+        End Get
+    End Property
+    Public ReadOnly Property ninteiBi_from(Optional ByVal is内部の請求用期間を使用する As Boolean = False) As Date
+        Get
+            Return kaisiBi(is内部の請求用期間を使用する)
+        End Get
+    End Property
+    Public ReadOnly Property 適用開始日V2(Optional ByVal is内部の請求用期間を使用する As Boolean = False) As Date
+        Get
+            Return kaisiBi(is内部の請求用期間を使用する)
+        End Get
+    End Property
+    Public ReadOnly Property 適用終了日V2(Optional ByVal is内部の請求用期間を使用する As Boolean = False) As Date
+        Get
+            Return syuryoBi(is内部の請求用期間を使用する)
+        End Get
+    End Property
+    Public ReadOnly Property 終了日Min As Date
+        Get
+            Return syuryoBi
+        End Get
+    End Property
+    Public ReadOnly Property 認定有効期間_終了日 As Date
+        Get
+            Return syuryoBi
+        End Get
+    End Property
+    ''' <summary>The certificate itself, read through its 適用開始日V2 / 適用終了日V2.</summary>
+    Public ReadOnly Property HihokensyaKihonInfoV2 As cCashHokensyo
+        Get
+            Return Me
+        End Get
+    End Property
     ''' <summary>The certificate the viewer's client cache picked, as 008's type (every field of the viewer's copy).</summary>
     Friend Shared Function From(ByVal v As _請求viewer.cCashHokensyo) As cCashHokensyo
         If v Is Nothing Then Return Nothing

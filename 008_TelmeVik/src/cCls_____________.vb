@@ -271,7 +271,7 @@ Partial Public Class c予定管理_スケジュール画面
                                 If which公費.Count = 0 Then
                                     w被保険者証 = cash利用者.GetHokensyoInf_Iryo(#12/31/2099#, False, "")
                                     MsgBox(d日付関係.和暦YMD(clickObj.サービス開始_日時, False) & "の医療被保険者証がありません" _
-                                             & IIf(w被保険者証.記号_番号 <> "", vbCr & " 最新の被保険者証(" & d日付関係.和暦YMD(w被保険者証(False), False) & " ～ " & d日付関係.和暦YMD(w被保険者証.syuryoBi(False), False) & ")", ""))
+                                             & IIf(w被保険者証.記号_番号 <> "", vbCr & " 最新の被保険者証(" & d日付関係.和暦YMD(w被保険者証.kaisiBi(False), False) & " ～ " & d日付関係.和暦YMD(w被保険者証.syuryoBi(False), False) & ")", ""))
                                     isCancel = True 'キャンセルにする。
                                 End If
                             End If
@@ -319,7 +319,7 @@ Partial Public Class c予定管理_スケジュール画面
                                 Dim w最新医療被保険者証 As cデータ_利用者_医療保険_被保 = cash利用者_介護.GetHokensyoInf_Iryo(#12/31/2099#, False, "")
                                 MsgBox(d日付関係.和暦YMD(clickObj.サービス開始_日時, False) & "の被保険者証がありません" _
                                          & IIf(w最新被保険者証.HihoNo <> "", vbCr & " 最新の被保険者証(" & d日付関係.和暦YMD(w最新被保険者証.hyojiKaisiBi, False) & " ～ " & d日付関係.和暦YMD(w最新被保険者証.hyojiSyuryoBi, False) & ")", "") _
-                                         & IIf(w最新医療被保険者証.記号_番号 <> "", vbCr & " 最新の医療被保険者証(" & d日付関係.和暦YMD(w最新医療被保険者証(False), False) & " ～ " & d日付関係.和暦YMD(w最新医療被保険者証.syuryoBi(False), False) & ")", ""))
+                                         & IIf(w最新医療被保険者証.記号_番号 <> "", vbCr & " 最新の医療被保険者証(" & d日付関係.和暦YMD(w最新医療被保険者証.kaisiBi(False), False) & " ～ " & d日付関係.和暦YMD(w最新医療被保険者証.syuryoBi(False), False) & ")", ""))
                                 isCancel = True 'キャンセルにする。
                             End If
                         End If

@@ -60,7 +60,7 @@ Partial Public Class c予定管理_スケジュール画面
     Private mIsNeedRefreshView As Boolean = True
     Private mSelected利用者Key As String = ""
     Private mプランの確定方法 As en.プランの確定方法 = en.プランの確定方法.なし
-    Private mOldSelected_Cmb対象年月 As c請求_月単位情報 = Nothing
+    Private mOldSelected_Cmb対象年月 As cComboData = Nothing
     Private mIsNeed請求計算_プラン As Boolean = True
     Private mIsNeed請求計算_実績 As Boolean = True
     Private WithEvents m請求計算情報 As New c請求_利用者情報(en.請求計算方式.利用提供票別表_方式)

@@ -85,7 +85,7 @@ Public Class cデータ_提供_経過記録
                                             , ByRef PrintDataListOfList As List(Of List(Of c印刷_Cell)))
         Dim c As m印刷処理.c複数行
         Dim i1 As Integer
-        Dim ConvListList As New List(Of List(Of List(Of m印刷処理.c複数行)))
+        Dim ConvListList As New List(Of List(Of m印刷処理.c複数行))
         Dim Str1Gyo As New List(Of m印刷処理.c複数行)
         c = New m印刷処理.c複数行
 
@@ -521,7 +521,7 @@ Public Class cデータ_提供_経過記録
                                             , ByRef PrintDataListOfList As List(Of List(Of c印刷_Cell)))
 
         Dim c As m印刷処理.c複数行
-        Dim ConvListList As New List(Of List(Of List(Of m印刷処理.c複数行)))
+        Dim ConvListList As New List(Of List(Of m印刷処理.c複数行))
         Dim Str1Gyo As New List(Of m印刷処理.c複数行)
         c = New m印刷処理.c複数行
         Dim arrLen() As Integer

@@ -189,7 +189,7 @@ Public Class cDlg印刷_売掛入金管理一覧
             .Width = mWidth
             .Height = Me.mHeight
 
-            センタリング_ウィンドウ(クライアントForm)
+            fc.aシステム関係.センタリング_ウィンドウ(クライアントForm)
             mIs初期化中 = False
 
             ' Both combos are built around the last chosen end month, which the shared field keeps

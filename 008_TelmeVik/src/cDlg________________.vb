@@ -171,7 +171,7 @@ Public Class cDlg印刷_売掛入金管理_年額レポート
             .Width = mWidth
             .Height = Me.mHeight
 
-            センタリング_ウィンドウ(クライアントForm)
+            fc.aシステム関係.センタリング_ウィンドウ(クライアントForm)
             mIs初期化中 = False
 
             Dim def_対象年月1日のIndex As Integer = -1

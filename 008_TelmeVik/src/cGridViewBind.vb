@@ -159,10 +159,10 @@ Public Class cGridViewBind(Of T)
             If lastSortedColumn Is column Then
                 ' Clicking the same column again toggles the order: ascending becomes
                 ' descending, and any other state becomes ascending.
-                orderAscending = IIf(lastSortedColumn.HeaderCell.SortGlyphDirection = SortOrder.Ascending, False, True)
+                orderAscending = IIf(lastSortedColumn.HeaderCell.SortGlyphDirection = System.Windows.Forms.SortOrder.Ascending, False, True)
             Else
 
-                lastSortedColumn.HeaderCell.SortGlyphDirection = SortOrder.None
+                lastSortedColumn.HeaderCell.SortGlyphDirection = System.Windows.Forms.SortOrder.None
             End If
         End If
 
@@ -174,7 +174,7 @@ Public Class cGridViewBind(Of T)
 
         lastSortedColumn = column
 
-        lastSortedColumn.HeaderCell.SortGlyphDirection = CType(IIf(orderAscending, SortOrder.Ascending, SortOrder.Descending), SortOrder)
+        lastSortedColumn.HeaderCell.SortGlyphDirection = CType(IIf(orderAscending, System.Windows.Forms.SortOrder.Ascending, System.Windows.Forms.SortOrder.Descending), System.Windows.Forms.SortOrder)
 
         ' List(Of T) raises no change notifications, so the sorted order shows only after a
         ' repaint.

@@ -86,7 +86,7 @@ Public Class cV4_日常業務_外出外泊
             With .cmbフロア.Items
                 .Clear()
                 ' Index 0 is always the all-floors entry and is selected first.
-                .Add(New cComboData("(全フロア)"))
+                .Add(New cComboData("(全フロア)", ""))
                 For Each a In Myビュー_日常業務_外出外泊管理.Myビュー_部屋情報_Data.Makeフロア情報リスト(クライアントForm.Myビュー_日常業務_外出外泊.Items)
                     .Add(a)
                 Next
@@ -316,7 +316,7 @@ Public Class cV4_日常業務_外出外泊
                     If obj外出外泊.Is面会 Then strValue = "面会"
                     ' The last argument is the column's start position: type 1, period 32, name
                     ' 200, destination 307, comment 444, report time 785.
-                    aComboData._MyAddItem(strValue, , haikei色, 1) '種別
+                    aComboData._MyAddItem(strValue, True, haikei色, 1) '種別
 
                     strValue = ""
                     ' Shows the period as MM/DD time ～ MM/DD time, e.g. 04/03 10:00 ～ 04/05 15:30.
@@ -328,34 +328,34 @@ Public Class cV4_日常業務_外出外泊
                                 Format(fc.d日付関係.日付D_Int(obj外出外泊.終了日時), "00") & " " & _
                                 fc.d日付関係.時間HM(obj外出外泊.終了日時)
 
-                    aComboData._MyAddItem(strValue, , haikei色, 32) '開始
+                    aComboData._MyAddItem(strValue, True, haikei色, 32) '開始
 
                     strValue = fc.s文字関係.Mid_半角文字数指定(obj外出外泊.本人_氏名, 15, False)
-                    aComboData._MyAddItem(strValue, , haikei色, 200) '利用者名
+                    aComboData._MyAddItem(strValue, True, haikei色, 200) '利用者名
 
                     strValue = fc.s文字関係.Mid_半角文字数指定(obj外出外泊.外出外泊先, 20, False)
-                    aComboData._MyAddItem(strValue, , haikei色, 307) '外泊先
+                    aComboData._MyAddItem(strValue, True, haikei色, 307) '外泊先
 
                     Dim コメント開始位置 As Integer = 444
 
                     If obj外出外泊.Is部屋予約情報と矛盾 Then
                         strValue = "【--------- 部屋情報が存在しません ---------】"
-                        aComboData._MyAddItem(strValue, , Color.FromArgb(&HC0, &H0, &H0), コメント開始位置) 'コメント
+                        aComboData._MyAddItem(strValue, True, Color.FromArgb(&HC0, &H0, &H0), コメント開始位置) 'コメント
                     Else
                         ' Only the first line of the comment is shown, cut to 52 half-width units.
                         ' Split on an empty or Nothing string returns one empty element, so
                         ' comm(0) always exists.
                         Dim comm As String() = Split(obj外出外泊.コメント, vbCrLf)
                         strValue = fc.s文字関係.Mid_半角文字数指定(comm(0), 40 + 12, False)
-                        aComboData._MyAddItem(strValue, , haikei色, コメント開始位置) 'コメント
+                        aComboData._MyAddItem(strValue, True, haikei色, コメント開始位置) 'コメント
                     End If
 
                     strValue = ""
                     strValue &= Format(fc.d日付関係.西暦M_Int(obj外出外泊.報告日時), "00") & "/" & _
                                 Format(fc.d日付関係.日付D_Int(obj外出外泊.報告日時), "00") & " " & _
                                 fc.d日付関係.時間HM(obj外出外泊.報告日時)
-                    aComboData._MyAddItem(strValue, , haikei色, 785) '報告日時
-                    .MyGradSelectList1.ListAdd(aComboData)
+                    aComboData._MyAddItem(strValue, True, haikei色, 785) '報告日時
+                    クライアントForm.MyGradSelectList1.ListAdd(aComboData)
                     ' After a rebuild, the row whose key matches the last clicked entry is
                     ' selected again.
                     If key = mSelObj Then

@@ -485,7 +485,7 @@ Public Class cV4_日常業務_バイタル_一覧設定
         End If
 
         '-------------------------------------------------------------
-        Me.InvokeSaveData()
+        Me.InvokeSaveData(False)
         Me.IsUpdate = False
         ' Clears the edit flags, so the next save writes only rows edited after this point.
         cデータ_バイタル.Reset更新あり(Me.m全利用者分_バイタルデータリスト)
@@ -502,7 +502,7 @@ Public Class cV4_日常業務_バイタル_一覧設定
             ' The list entry chosen before the save is rebuilt with its own sequence number and
             ' the saved time. Events are ignored meanwhile, so replacing the selected entry does
             ' not reload the list or ask to save again.
-            Dim iRirekino As Integer = fc.ToInt(CType(.cmb記録日時.Items(Me.mクリック直前_cmb記録日時SelectedIndex), cComboData).表示テキスト情報(0).表示テキスト())
+            Dim iRirekino As Integer = fc.ToInt(CType(.cmb記録日時.Items(Me.mクリック直前_cmb記録日時SelectedIndex), cComboData).表示テキスト情報(0).表示テキスト)
             '------------------------------------------------
             Me.mIsIgnoreEvent = True
             .cmb記録日時.Items.Item(Me.mクリック直前_cmb記録日時SelectedIndex) = Me.editCmb記録日時_行(iRirekino, d)
@@ -511,7 +511,7 @@ Public Class cV4_日常業務_バイタル_一覧設定
     End Sub
 #End Region
 #Region " Public Overrides Sub InvokeSaveData() "
-    Public Overrides Function InvokeSaveData(Optional ByVal isNew As Boolean = False) As Boolean
+    Public Overrides Function InvokeSaveData(ByVal isNew As Boolean) As Boolean
         Dim adoObj As cAdo = fc.AdoObj_Upd
         Return adoObj.LockありのDB更新(New cAdo.updateProc(AddressOf Me.updateProc))
     End Function
@@ -1313,7 +1313,7 @@ Public Class cV4_日常業務_バイタル_一覧設定
                             .cmb記録日時.SelectedIndex = Math.Min(.cmb記録日時.Items.Count - 1, iSelectedIndex - 1)
                         End If
                     Else
-                        Call DispatchPage(en.タブボタン_番号.健康管理, en.タブシート_番号.健康管理_バイタル)
+                        Call DispatchPage(en.タブボタン_番号.健康管理, en.タブシート_番号.健康管理_バイタル, PageNo)
                     End If
                 End If
             End If

@@ -188,7 +188,7 @@ Public Class c同報FAX
                 If Not result.Success Then
                     Dim emg As New System.Text.StringBuilder
                     emg.AppendLine()
-                    For Each err In result.Erros
+                    For Each err As KeyValuePair(Of String, String) In result.Erros
                         emg.AppendFormat("{0}：{1}", err.Key, err.Value)
                         emg.AppendLine()
                     Next

@@ -49,6 +49,22 @@ Public Class c印刷_Cell
   Public AdjTextLeft As Integer
   Public ArOffset As System.Drawing.Point
 
+  ''' <summary>The cell itself, so a `With New c印刷_Cell` block can add and return the new cell.</summary>
+  Public ReadOnly Property This As c印刷_Cell
+    Get
+      Return Me
+    End Get
+  End Property
+  ''' <summary>Pen widths for FrameBold: Bold is the thick frame around a boxed section.</summary>
+  Public Enum FrameBoldParam
+    Normal = 1
+    Bold = 4
+  End Enum
+  ''' <summary>Circle radii for WithCircle: ラインのみ rings a short word such as あり/なし.</summary>
+  Public Enum EN_丸囲み種別
+    ラインのみ = 20
+  End Enum
+
   ''' <summary>
   ''' Adds one frameless cell per character, stacked downward; an empty string adds none, and
   ''' pDataList must not be empty. Each copy starts at the previous cell's bottom and then gets

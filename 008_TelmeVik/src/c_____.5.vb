@@ -6,7 +6,7 @@ Imports System.Collections.Generic
 Partial Public Class c請求_基本
 
 
-	Public Shared Sub Add明細行_日付リスト(ByRef i明細行 As c請求_基本, ByVal iサービス開始日 As Date, ByVal iサービス終了日 As Date, ByVal i残り最大_回数 As Integer, ByRef i公費リスト As List(Of c請求_公費情報), Optional ByVal is開始終了日時をセットする As Boolean = True, Optional ByVal iAdd回数 As Integer = 1, Optional ByVal Is月n回限定_回数セット可 As Boolean = False, Optional ByVal i送迎加算区分 As en.送迎加算_タイプ = en.送迎加算_タイプ.なし, Optional ByVal i短期老健専用_日付リスト As String = "")
+	Public Shared Sub Add明細行_日付リスト(ByRef i明細行 As c請求_基本, ByVal iサービス開始日 As Date, ByVal iサービス終了日 As Date, Optional ByVal i残り最大_回数 As Integer = mAdo.NULL_INT, Optional ByRef i公費リスト As List(Of c請求_公費情報) = Nothing, Optional ByVal is開始終了日時をセットする As Boolean = True, Optional ByVal iAdd回数 As Integer = 1, Optional ByVal Is月n回限定_回数セット可 As Boolean = False, Optional ByVal i送迎加算区分 As en.送迎加算_タイプ = en.送迎加算_タイプ.なし, Optional ByVal i短期老健専用_日付リスト As String = "")
 		'多機能で複数回算定を容易に追加できるように　2015. 12月　記
 
 		If i公費リスト Is Nothing Then i公費リスト = New List(Of c請求_公費情報)
@@ -223,6 +223,11 @@ Partial Public Class c請求_基本
 			c請求_基本.calc明細行_回数およびサービス単位数金額まで(i明細行, i公費リスト, Is月n回限定_回数セット可)
 
 		End With
+	End Sub
+
+	''' <summary>Adds this row's days from iサービス開始日 to iサービス終了日 (see the shared Add明細行_日付リスト).</summary>
+	Public Sub Add明細行_日付リスト(ByVal iサービス開始日 As Date, ByVal iサービス終了日 As Date, Optional ByVal i残り最大_回数 As Integer = mAdo.NULL_INT, Optional ByRef i公費リスト As List(Of c請求_公費情報) = Nothing, Optional ByVal is開始終了日時をセットする As Boolean = True)
+		Add明細行_日付リスト(Me, iサービス開始日, iサービス終了日, i残り最大_回数, i公費リスト, is開始終了日時をセットする)
 	End Sub
 
     Public Shared Sub Add日付リスト(ByRef i明細行 As c請求_基本, ByRef i日付リスト As c請求_基本.c請求_日付, ByVal i残り最大_回数 As Integer, ByRef i公費リスト As List(Of c請求_公費情報))

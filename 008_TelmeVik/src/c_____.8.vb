@@ -308,7 +308,7 @@ Partial Public Class c請求_基本
                                         '分子と分母の両方がなくなるため、日割り、平均などの、利用票へサービス単位数や回数を作成するとき除数の計算にエラーになる場合がある
                                         '他の特地加算類のオプション加算行の処理を邪魔したくないので、サービスコード（単位による）で回避した。
                                         For dd As Integer = 1 To 31
-                                            If .Item(dd) Then
+                                            If .prop中山間利用者加算_対象外_日付(dd) Then
                                                 If 0 < .公費含む回数(0) Then
                                                     For k_cnt As Integer = en.保険分と公費分.保険分 To 8
                                                         If 0 < .公費含む回数(k_cnt) Then
@@ -325,7 +325,7 @@ Partial Public Class c請求_基本
                                         Next
                                     ElseIf .Is地域密着型_7X_減算独立行 Then
                                         For dd As Integer = 1 To 31
-                                            If .Item(dd) Then
+                                            If .prop中山間利用者加算_対象外_日付(dd) Then
                                                 If 0 < .公費含む回数(0) Then
                                                     For k_cnt As Integer = en.保険分と公費分.保険分 To 8
                                                         If 0 < .公費含む回数(k_cnt) Then
@@ -367,7 +367,7 @@ Partial Public Class c請求_基本
                                                     Dim is単位数を含めない As Boolean = False
                                                     For gCnt As Integer = .日割_サービス開始日付 To .日割_サービス終了日付
                                                         If 0 < .日付リスト.サービス日(0, gCnt) Then
-                                                            If .Item(gCnt) = False Then
+                                                            If .prop中山間利用者加算_対象外_日付(gCnt) = False Then
                                                                 is単位数を含めない = True
                                                                 Exit For
                                                             End If
@@ -385,7 +385,7 @@ Partial Public Class c請求_基本
                                             End If
                                         Else
                                             For dd As Integer = 1 To 31
-                                                If .Item(dd) Then
+                                                If .prop中山間利用者加算_対象外_日付(dd) Then
                                                     If 0 < .公費含む回数(0) Then
                                                         For k_cnt As Integer = en.保険分と公費分.保険分 To 8
                                                             If 0 < .公費含む回数(k_cnt) Then

@@ -190,7 +190,7 @@ Public Class c介護保険_13訪問看護_定期巡回
 
         For Each wサービススケジュール In iサービス種類と事業所で絞込み後のリスト
             If 1 = fc.ToInt(wサービススケジュール.対象_13_サービス種別, False) Then
-                If cVal.Isあり(wサービススケジュール.対象_13_介護連携強化加算) Then Return True
+                If cVal.Isあり(wサービススケジュール.hh) Then Return True
             End If
         Next
         Return False
@@ -200,7 +200,7 @@ Public Class c介護保険_13訪問看護_定期巡回
 
         For Each wサービススケジュール In iサービス種類と事業所で絞込み後のリスト
             If 1 = fc.ToInt(wサービススケジュール.対象_13_サービス種別, False) Then
-                If cVal.Isあり(wサービススケジュール.対象_13_介護連携強化加算) Then Return True
+                If cVal.Isあり(wサービススケジュール.hi) Then Return True
             End If
         Next
         Return False
@@ -247,7 +247,7 @@ Public Class c介護保険_13訪問看護_定期巡回
         With io月間スケジュール
             .対象_13_サービス種別 = Me.dbサービス種別
             .対象_13_資格者区分 = Me.db資格者区分
-            .対象_13_介護連携強化加算 = Me.db介護連携強化加算
+            .hh = Me.db介護連携強化加算
             .対象_13_介護連携強化加算_出席日 = Me.db出席日
             .対象_13_初回加算 = Me.db初回加算
 
@@ -261,7 +261,7 @@ Public Class c介護保険_13訪問看護_定期巡回
         With io週間スケジュール
             .対象_13_サービス種別 = Me.dbサービス種別
             .対象_13_資格者区分 = Me.db資格者区分
-            .対象_13_介護連携強化加算 = Me.db介護連携強化加算
+            .hi = Me.db介護連携強化加算
             .対象_13_介護連携強化加算_出席日 = Me.db出席日
             .対象_13_初回加算 = Me.db初回加算
 
@@ -371,7 +371,7 @@ Public Class c介護保険_13訪問看護_定期巡回
                 ' schedule of this type and office, so they match across the month;
                 ' qualification and service type stay per schedule.
                 .対象_13_初回加算 = w介護保険情報_訪看定期巡回.db初回加算
-                .対象_13_介護連携強化加算 = w介護保険情報_訪看定期巡回.db介護連携強化加算
+                .hh = w介護保険情報_訪看定期巡回.db介護連携強化加算
                 .対象_13_介護連携強化加算_出席日 = w介護保険情報_訪看定期巡回.db出席日
             End With
         Next w月間スケジュール
@@ -381,7 +381,7 @@ Public Class c介護保険_13訪問看護_定期巡回
         For Each w週間スケジュール In w週間スケジュール_リスト
             With w週間スケジュール
                 .対象_13_初回加算 = w介護保険情報_訪看定期巡回.db初回加算
-                .対象_13_介護連携強化加算 = w介護保険情報_訪看定期巡回.db介護連携強化加算
+                .hi = w介護保険情報_訪看定期巡回.db介護連携強化加算
                 .対象_13_介護連携強化加算_出席日 = w介護保険情報_訪看定期巡回.db出席日
             End With
         Next

@@ -100,7 +100,7 @@ Public Class c医療_月間DB_データ
         Dim w月末日 As DateTime = d日付関係.月末(w週初日)
         '範囲比較する。
         Dim wFK_ProcessMain As String = Mid(Me.FK_メイン, 1, 9) & d日付関係.西暦YM_Int(w週初日)
-        Dim w請求TBL月 As String = c医療_請求_月単位情報._TBL名(i予定or実績)
+        Dim w請求TBL月 As String = c医療_請求_月単位情報.get__TBL名(i予定or実績)
         Dim wスケTBL月 As String = c医療_月間DB_データ._TBL名(i予定or実績)
         ' Visits count only when their month's billing row is not in the 試算 state. Both that row
         ' and the visit must have no レコード削除情報.
@@ -623,7 +623,7 @@ Public Class c医療_月間DB_データ
         ret.FK_XXメイン = r.FK_メイン
 
         ret.FK_利用者 = r.FK_利用者
-        ret.FK_サービス事業所 = mCashManager.認証適用後のサービス種類別自社FK_事業所List()(en.保険請求対象サービス.医療_訪問看護)
+        ret.FK_サービス事業所 = mCashManager.認証適用後のサービス種類別自社FK_事業所List(en.保険請求対象サービス.医療_訪問看護)
 
         ret.対象_サービス種類 = c請求_基本.Getサービス種類名称(en.保険請求対象サービス.医療_訪問看護, en.Getサービス種類名称_オプション.番号つき)
         ret.サービス開始日時 = r.サービス開始日時
@@ -840,7 +840,7 @@ Public Class c医療_月間DB_データ
         End Get
     End Property
 
-    Public ReadOnly Property is精神30分未満(ByVal serviceCode As String) As Boolean
+    Default Public ReadOnly Property is精神30分未満(ByVal serviceCode As String) As Boolean
         Get
             ' Checks the passed code, not this record's own 対象_サービスコード.
             Select Case serviceCode

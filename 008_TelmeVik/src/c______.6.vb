@@ -1105,11 +1105,11 @@ Public Class c担当職員管理
                         Dim sc2 As Integer = 73
                         If fc.Is複合型サービス版_認証済み Then
                             sc2 = 77
-                            cSqlS.Add(sc2, "'", ",", mCashManager.認証適用後のサービス種類別自社FK_事業所List(sc2))
+                            cSqlS.Add(CStr(sc2), "'", ",", mCashManager.認証適用後のサービス種類別自社FK_事業所List(sc2))
                         Else
                             sc = 75
-                            cSqlS.Add(sc2, "'", ",", mCashManager.認証適用後のサービス種類別自社FK_事業所List(sc2))
-                            cSqlS.Add(sc, "'", ",", mCashManager.認証適用後のサービス種類別自社FK_事業所List(sc))
+                            cSqlS.Add(CStr(sc2), "'", ",", mCashManager.認証適用後のサービス種類別自社FK_事業所List(sc2))
+                            cSqlS.Add(CStr(sc), "'", ",", mCashManager.認証適用後のサービス種類別自社FK_事業所List(sc))
                         End If
 
                         If 全サービス表示 OrElse _
@@ -1121,25 +1121,25 @@ Public Class c担当職員管理
                                 cSqlS = New cSqlString
                             End If
 
-                            cSqlS.Add(99, "'", ",", mCashManager.認証適用後のサービス種類別自社FK_事業所List(99))
+                            cSqlS.Add(CStr(99), "'", ",", mCashManager.認証適用後のサービス種類別自社FK_事業所List(99))
                         End If
                         Exit For
                     Else
                         FK_Service = mCashManager.認証適用後のサービス種類別自社FK_事業所List(Idx)
                         If 全サービス表示 Then
                             If "" <> FK_Service Then
-                                cSqlS.Add(Idx, "'", ",", mCashManager.認証適用後のサービス種類別自社FK_事業所List(Idx))
+                                cSqlS.Add(CStr(Idx), "'", ",", mCashManager.認証適用後のサービス種類別自社FK_事業所List(Idx))
                             End If
                         Else
 
                             ' Without a licence, a chosen service type also brings in its
                             ' preventive counterpart, but only when an office exists for it.
                             If Idx = Me.クライアントForm.Myサービス種類ボタン1._選択済み_サービス種類 Then
-                                cSqlS.Add(Idx, "'", ",", mCashManager.認証適用後のサービス種類別自社FK_事業所List(Idx))
+                                cSqlS.Add(CStr(Idx), "'", ",", mCashManager.認証適用後のサービス種類別自社FK_事業所List(Idx))
 
                                 sc = c請求_基本.Get居宅To予防_サービス種類(Idx)
                                 If "" <> mCashManager.認証適用後のサービス種類別自社FK_事業所List(sc) Then
-                                    cSqlS.Add(sc, "'", ",", mCashManager.認証適用後のサービス種類別自社FK_事業所List(sc))
+                                    cSqlS.Add(CStr(sc), "'", ",", mCashManager.認証適用後のサービス種類別自社FK_事業所List(sc))
                                 End If
 
                             End If

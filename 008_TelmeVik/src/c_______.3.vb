@@ -886,6 +886,73 @@ Partial Public Class c提供票印刷送信
 
     End Sub
 
+    ''' <summary>
+    ''' One fax per office in 送信先事業所番号リスト (the offices still ticked in the dialog): the office's
+    ''' cover pages, then the pages of every key that maps to it. The subject carries the metadata
+    ''' the send history reads: cloud code, fax kind, target month (yyMM), office PK and user count.
+    ''' Errors are collected per office and shown once; the result is False when any office failed.
+    ''' </summary>
+    Private Function SendFax(Of TKey)(ByVal doc As DataDynamics.ActiveReports.Document.Document, _
+                                      ByVal 送信先事業所番号リスト As List(Of String), _
+                                      ByVal pageIndexesByKey As IEnumerable(Of KeyValuePair(Of TKey, Integer())), _
+                                      ByVal 送信票PageIndexesBy事業所番号 As PairList(Of String, Integer()), _
+                                      ByVal lotName As String, _
+                                      ByVal FAX種別 As String, _
+                                      ByVal get事業所番号 As Func(Of TKey, String), _
+                                      ByVal get事業所情報 As Func(Of TKey, cCashJigyosyo), _
+                                      ByVal get請求利用者情報 As Func(Of TKey, c請求_利用者情報)) As Boolean
+
+        Dim formid = String.Format("{0}{1}", PropDB.FC_クラウドコード1.PadLeft(4, "0"c), PropDB.FC_クラウドコード2.PadLeft(4, "0"c))
+        Dim 対象年月 = c印刷_利用提供票_別表.一括印刷_対象年月_YMD.ToString("yyMM")
+        Dim errors As New Dictionary(Of String, String)
+        Dim paramList As New List(Of FcFaxProvider.FaxSendParameter)
+
+        Try
+            For Each 事業所番号 In 送信先事業所番号リスト
+                Dim no = 事業所番号
+                Dim entries = pageIndexesByKey.Where(Function(p) get事業所番号(p.Key) = no).ToList()
+                If entries.Count = 0 Then Continue For
+
+                Dim pages As New List(Of Integer)
+                Dim 送信票Indexes As Integer() = Nothing
+                If 送信票PageIndexesBy事業所番号 IsNot Nothing AndAlso 送信票PageIndexesBy事業所番号.TryGetValue(no, 送信票Indexes) Then
+                    pages.AddRange(送信票Indexes)
+                End If
+                pages.AddRange(entries.SelectMany(Function(p) p.Value))
+
+                Dim 事業所 = get事業所情報(entries(0).Key)
+                Dim 利用者数 = entries.Select(Function(p) get請求利用者情報(p.Key).FK_利用者).Distinct().Count()
+
+                Dim param As New FcFaxProvider.FaxSendParameter
+                paramList.Add(param)
+                Dim fileName = EscapeInvalidFileNameChars(String.Format("{0}{1}_{2}.pdf", If(String.IsNullOrEmpty(lotName), "", lotName & "_"), FAX種別, no))
+                param.AddFile(FcReports.c印刷関連.ExportPagesToTempPdfFile(doc, pages.ToArray), fileName, pages.Count)
+                param.FaxNumbers = {事業所.FAX}
+                param.Subject = String.Format("{0}|{1}|{2}|{3}|{4}", formid, FAX種別, 対象年月, 事業所.PK_サービス事業者, 利用者数)
+                param.UserKey = formid
+                param.HeaderText = "@d@ @t@  To: @T@  p.@p@"
+                param.RetryCount = 3
+                param.ResultMailAddress = ""
+
+                Dim result = CreateFaximoProvider().SendFax(param)
+                If Not result.Success Then
+                    errors.Add(no, String.Join(" ", result.Erros.Select(Function(err) err.Key & "：" & err.Value)))
+                End If
+            Next
+        Finally
+            For Each param In paramList
+                param.DeleteFiles()
+            Next
+        End Try
+
+        If errors.Count > 0 Then
+            ShowFaxSendError(errors)
+            Return False
+        End If
+        Return True
+
+    End Function
+
     Protected Function ShowMessage(ByVal message As String) As MsgBoxResult
         Return Me.ShowMessage(message, MsgBoxStyle.OkOnly)
     End Function

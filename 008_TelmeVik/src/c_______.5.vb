@@ -47,7 +47,7 @@ Public Class c実績管理_一覧
             With Me
                 If (.mクライアントForm Is Nothing) Then
 
-                    画面_基準年月 = fc.d日付関係.西暦YM_Int2Date月初(.mFirstCare_共通情報.Selected基準年月)
+                    画面_基準年月 = fc.d日付関係.西暦YM_Int2Date月初(mFirstCare_共通情報.Selected基準年月)
 
                     Select Case .実績一覧画面ID
                         Case en.実績一覧画面.利用者別一覧
@@ -913,7 +913,7 @@ Public Class c実績管理_一覧
         With Me
             If 実績一覧画面ID <> en.実績一覧画面.事業者_利用者別 Then
                 '事業者_利用者別のリスト click は利用者キーではない
-                .mFirstCare_共通情報.Selected利用者Key = obj.内部キー
+                mFirstCare_共通情報.Selected利用者Key = obj.内部キー
             End If
         End With
     End Sub

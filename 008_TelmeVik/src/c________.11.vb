@@ -1,5 +1,7 @@
 Public Class cデータ_入浴記録
 	Inherits cデータ_基本
+	Public Shared ReadOnly Property _Fld_FK_利用者 As String = "FK_利用者"
+	Public Shared ReadOnly Property _Fld_対象年月日 As String = "対象年月日"
 	Public FK_利用者 As String
 	Public 氏名 As String
 	Public 設定画面ID As String

@@ -413,7 +413,7 @@ Partial Public Class c請求_利用者情報
 
             Dim Data日数 As Integer = DateDiff(DateInterval.Day, data開始, 前月の月末)
             If Data日数 < 40 Then
-                Dim data前月からのすう As Integer = DateDiff(DateInterval.Day, fc.d日付関係.西暦YMD(data終了), 前月の月末)
+                Dim data前月からのすう As Integer = DateDiff(DateInterval.Day, CDate(fc.d日付関係.西暦YMD(data終了)), 前月の月末)
                 For index As Integer = Data日数 To data前月からのすう Step -1
                     Dim dataSvType As Integer = ToInt(cAdoObj.GetString("対象_サービス種類"), False)
                     If 0 < day日付(index) AndAlso day日付(index) = dataSvType Then

@@ -31,7 +31,7 @@ Public Class c共通_各サービス
 
             ' The first two characters of the code are the service type. For any type other than
             ' these three, 要介護度 stays empty and the label ends in "・", e.g. "通い・".
-            If fc.ToInt(Mid(iサービスコード, 1, 2), False) = en.サービス種類.小規模多機能 Then
+            If fc.ToInt(Mid(iサービスコード, 1, 2), False) = en.サービス種類.小規模多 Then
                 要介護度 = Get要介護度(iサービス名称)
             ElseIf fc.ToInt(Mid(iサービスコード, 1, 2), False) = en.サービス種類.予防小規模多機能 Then
                 要介護度 = "予" & Get要介護度(iサービス名称)
@@ -122,7 +122,7 @@ Public Class c共通_各サービス
         Public Shared Function Get小規模多機能サービス名_略称(ByVal サービス種類 As Integer, ByVal 小規模多機能_サービス種別 As en.小規模多機能サービス種別) As String
             Dim 小規模多機能_略称 As String = ""
 
-            If サービス種類 = en.サービス種類.小規模多機能 OrElse 77 = サービス種類 Then
+            If サービス種類 = en.サービス種類.小規模多 OrElse 77 = サービス種類 Then
                 Select Case 小規模多機能_サービス種別
                     Case en.小規模多機能サービス種別.通所
                         小規模多機能_略称 = "小(通い)"
@@ -176,7 +176,7 @@ Public Class c共通_各サービス
         ''' </summary>
         Public Shared Function 予定管理色サービス種類To小規模多機能サービス種別(ByVal 色判定用サービス種類 As Integer) As en.小規模多機能サービス種別
 
-            If en.サービス種類.小規模多機能 = 色判定用サービス種類 OrElse en.サービス種類.予防小規模多機能 = 色判定用サービス種類 Then
+            If en.サービス種類.小規模多 = 色判定用サービス種類 OrElse en.サービス種類.予防小規模多機能 = 色判定用サービス種類 Then
                 Return en.小規模多機能サービス種別.初期加算
 
             ElseIf en.サービス種類.訪問介護 = 色判定用サービス種類 OrElse en.サービス種類.介護予防訪問介護 = 色判定用サービス種類 Then
@@ -188,7 +188,7 @@ Public Class c共通_各サービス
             ElseIf en.サービス種類.通所介護 = 色判定用サービス種類 OrElse en.サービス種類.介護予防通所介護 = 色判定用サービス種類 Then
                 Return en.小規模多機能サービス種別.通所
 
-            ElseIf en.サービス種類.短期入所生活介護 = 色判定用サービス種類 OrElse en.サービス種類.介護予防短期入所生活介護 = 色判定用サービス種類 Then
+            ElseIf en.サービス種類.短期生活 = 色判定用サービス種類 OrElse en.サービス種類.介護予防短期入所生活介護 = 色判定用サービス種類 Then
                 Return en.小規模多機能サービス種別.宿泊
             Else
                 ' Nothing converts to the enum's zero value, so an unmatched service type cannot
@@ -205,7 +205,7 @@ Public Class c共通_各サービス
             ' returned for 減算 is not mapped back by 予定管理色サービス種類To小規模多機能サービス種別.
             Select Case 小規模多機能サービス種別
                 Case en.小規模多機能サービス種別.初期加算
-                    Return en.サービス種類.小規模多機能
+                    Return en.サービス種類.小規模多
                 Case en.小規模多機能サービス種別.訪問
                     Return en.サービス種類.訪問介護
                 Case en.小規模多機能サービス種別.複合型サービス_訪問看護
@@ -213,11 +213,11 @@ Public Class c共通_各サービス
                 Case en.小規模多機能サービス種別.通所
                     Return en.サービス種類.通所介護
                 Case en.小規模多機能サービス種別.宿泊
-                    Return en.サービス種類.短期入所生活介護
+                    Return en.サービス種類.短期生活
                 Case en.小規模多機能サービス種別.訪問看護特別指示減算
                     Return 77
                 Case Else
-                    Return en.サービス種類.小規模多機能
+                    Return en.サービス種類.小規模多
             End Select
         End Function
 
@@ -227,8 +227,8 @@ Public Class c共通_各サービス
         Public Shared Function 予定管理色サービス種類Toサービス種類(ByVal サービス種類 As Integer) As Integer
             ' Any value not listed, including the preventive types, falls to 予防小規模多機能.
             Select Case サービス種類
-                Case en.サービス種類.小規模多機能, en.サービス種類.訪問介護, en.サービス種類.通所介護, en.サービス種類.短期入所生活介護, en.サービス種類.訪問看護
-                    Return en.サービス種類.小規模多機能
+                Case en.サービス種類.小規模多, en.サービス種類.訪問介護, en.サービス種類.通所介護, en.サービス種類.短期生活, en.サービス種類.訪問看護
+                    Return en.サービス種類.小規模多
                 Case 77
                     Return 77
                 Case Else

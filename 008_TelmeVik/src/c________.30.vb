@@ -392,7 +392,7 @@ Partial Public Class c登録_事業所画面
             End If
 
             ' Index 99 is copied here explicitly before the base transfer runs.
-            mData.サービス種類_enable(99) = .chkサービス99.Checked
+            mData.サービス種類(99) = .chkサービス99.Checked
             mData.サービス種類nn_名称(99) = .txtサービス種類別事業所名99.Text
 
         End With

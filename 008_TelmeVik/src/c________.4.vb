@@ -525,7 +525,7 @@ labelSkipValidation口座振替:
         For Each 自社の事業_List As cCashJigyosyo In mCashManager.mJigyosyoJoho_V2
             If 自社の事業_List Is Nothing Then Continue For
             With 自社の事業_List
-                If .GetTantoService(en.サービス種類.訪問診療_31) = False Then Continue For
+                If .GetTantoService(en.サービス種類.療養指導) = False Then Continue For
                 ReDim Preserve m病院or薬局リスト(UBound(m病院or薬局リスト) + 1)
                 m病院or薬局リスト(UBound(m病院or薬局リスト)) = New cComboData(.名称, .PK_サービス事業者)
             End With

@@ -87,14 +87,14 @@ Public Class c吹き出し_月間_03_医療訪問看護_H26
         selected事業所情報_機能強化型_区分 = arg事業所情報.詳細_訪問看護_医療_機能強化型_区分
 
         'ｽｹｼﾞｭｰﾙデータの表示
-        With mData.スケジュールデータ._医療_訪問看護スケジュール
+        With DirectCast(mData.スケジュールデータ, c月間スケジュール13_訪問看護)._医療_訪問看護スケジュール
             クライアントFormH26.chk精神科複数回訪問加算.Checked = .精神科複数回訪問加算
             クライアントFormH26.chk精神科重症患者早期集中支援管理連携加算.Checked = .精神科重症患者早期集中支援管理連携加算
         End With
 
 
         'Ⅱ.月単位情報入力
-        If String.IsNullOrEmpty(mData.スケジュールデータ._医療_訪問看護スケジュール.更新キー) And
+        If String.IsNullOrEmpty(DirectCast(mData.スケジュールデータ, c月間スケジュール13_訪問看護)._医療_訪問看護スケジュール.更新キー) And
             String.IsNullOrEmpty(m月単位情報.機能強化型訪問看護管理療養費_区分) Then
 
             '新規入力時
@@ -120,7 +120,7 @@ Public Class c吹き出し_月間_03_医療訪問看護_H26
 
     Protected Overrides Sub extractInvokeScreen2Data()
         'Action
-        With mData.スケジュールデータ._医療_訪問看護スケジュール
+        With DirectCast(mData.スケジュールデータ, c月間スケジュール13_訪問看護)._医療_訪問看護スケジュール
             .精神科複数回訪問加算 = クライアントFormH26.chk精神科複数回訪問加算.Checked
             .精神科重症患者早期集中支援管理連携加算 = クライアントFormH26.chk精神科重症患者早期集中支援管理連携加算.Checked
         End With

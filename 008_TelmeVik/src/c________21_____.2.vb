@@ -274,7 +274,7 @@ Public Class c月間スケジュール21_短期生活
         Dim k処遇改善加算対象 As String = ""
         ' The facility class, unit-care, vacancy and night-shift details passed to the lookup come
         ' from this record, and a different set is read for each type.
-        Dim s事業所 As cCashJigyosyo_サービス事業所情報 = mCashManager.Get_サービス事業所情報_PK_Key(iCash事業所情報.PK_サービス事業者)
+        Dim s事業所 As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(iCash事業所情報.PK_サービス事業者)
 
         If Not 介護 Then
             Call Ver4対応_サービスコード.Get_21_ServiceCode(Me.サービス開始_日時, Me.居住の種類, Me.対象_XX_減算指定, Me.要介護度, Me.夜勤勤務条件基準外, Me.ユニットケア体制未整備, k名称, kサービスコード, kErrMsg, s事業所.詳細_短期生活_施設区分, s事業所.詳細_短期生活_ユニットケア体制, s事業所.詳細_短期生活_職員欠員, s事業所.詳細_短期生活_夜間勤務条件)

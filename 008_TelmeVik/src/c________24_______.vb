@@ -447,7 +447,7 @@ Public Class c吹き出し_月間_24_予防短期生活
 		Dim t_機能訓練_body As String
 		Dim wServiceCode As String
 
-		With mData.スケジュールデータ
+		With CType(mData.スケジュールデータ, c月間スケジュール24_予防短期生活)
 
 			t_機能訓練_body = "1.なし"
 			wServiceCode = ""

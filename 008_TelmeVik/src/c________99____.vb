@@ -33,7 +33,7 @@ Public Class c吹き出し_月間_99_保険外
         AddHandler_Sub()
 
 
-        mData = New c吹き出し_データ_共通(CreateControlList(), riyosyaInf, iスケジュールデータ, Nothing)
+        mData = New c吹き出し_データ_共通(CreateControlList(), riyosyaInf, DirectCast(iスケジュールデータ, c請求_基本), Nothing)
 
         クライアントForm.lbl通所日付別コメント.Visible = False
         Dim dev As c月間スケジュール99_保険外 = CType(mData.スケジュールデータ, c月間スケジュール99_保険外)

@@ -327,7 +327,7 @@ Public Class c日常業務_業務日誌
             ' In browse mode every row control is made read-only after filling.
             If mBrivariaModule.m日誌作成モード = 0 Then
                 For Each ctl As System.Windows.Forms.Control In .My日常業務_日誌_パネル1.画面_Pnl追加行.Controls
-                    Dim pnl As PageList.My日常業務_日誌_行 = TryCast(ctl, PageList.My日常業務_日誌_行)
+                    Dim pnl As My日常業務_日誌_行 = TryCast(ctl, My日常業務_日誌_行)
                     If pnl IsNot Nothing Then
                         pnl._MyReadOnly = True
                     End If
@@ -341,7 +341,7 @@ Public Class c日常業務_業務日誌
                 Dim r As Integer
                 r = 0
                 For Each ctl As System.Windows.Forms.Control In .My日常業務_日誌_パネル1.画面_Pnl追加行.Controls
-                    Dim pnl As PageList.My日常業務_日誌_行 = TryCast(ctl, PageList.My日常業務_日誌_行)
+                    Dim pnl As My日常業務_日誌_行 = TryCast(ctl, My日常業務_日誌_行)
                     pnl.項目.ComboBox1.Text = mData.詳細_日常業務_日誌行データ(r).項目
                     pnl.内容._MyText = mData.詳細_日常業務_日誌行データ(r).内容
                     r = r + 1

@@ -165,6 +165,7 @@ End Class
 Public Class cデータ_サービス開始終了記録
     Inherits cデータ_基本
     Implements Iデータ_ケア記録
+    Public Shared ReadOnly Property _Fld_記録区分 As String = "記録区分"
     Public FK_利用者 As String
     Public 氏名 As String
     Public 設定画面ID As String

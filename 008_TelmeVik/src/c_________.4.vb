@@ -1197,7 +1197,7 @@ Public Class c印刷_実績一覧印刷
             .TextAlignH = en.印刷セル_テキスト印刷位置.左寄せ
 
             ' The footer shows the company's own office name and contact for this service type.
-            .Text1 = mCashManager.Get自社情報().Get_事業所名称(Syurui)
+            .Text1 = mCashManager.Get自社情報().自己_事業所名称リスト(Syurui)
             .top = .top + 10
             .height = 30
             .width = 170

@@ -45,7 +45,7 @@ Public Class cデータ_様式第十一
 
             With o様式第十一
                 If i請求利用者データ.FK_利用者 = .FK_利用者 Then
-                    For i行 = en.様式第十一_行.明細先頭行 To en.様式第十一_行.明細終端行
+                    For i行 = en.様式第十一_行.明細先頭行 To en.様式第十一_行.明細最終行
                         ' Unset cells are Nothing, and VB string "=" treats Nothing as "", so
                         ' untouched rows count as empty. The empty test runs before the match
                         ' test, which keeps filled rows contiguous.
@@ -94,7 +94,7 @@ Public Class cデータ_様式第十一
             If fc.Is小規模多機能版_認証済み = False AndAlso i請求利用者データ.保険証情報.Is予防 Then
                 .作成区分 = "3" '予防
                 If m認証.Is包括支援版 Then
-                    Dim oサービス事業所情報 As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.認証適用後のサービス種類別自社FK_事業所List(E介護サービス.介護予防居宅介護支援))
+                    Dim oサービス事業所情報 As cCashJigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.認証適用後のサービス種類別自社FK_事業所List(EnumサービスKind.予防居宅介護支援))
                     Dim o自社職員 As cデータ_ログイン = mCashManager.Get職員情報(mCashManager.Get利用者情報(i請求利用者データ.FK_利用者).TantosyaId)
                     .支援事業所番号 = oサービス事業所情報.事業所番号
                     If o自社職員.委託先_介護支援専門員 Then
@@ -121,7 +121,7 @@ Public Class cデータ_様式第十一
                 If m認証.Is包括支援版 Then
                     Dim s事業所PK As String = ""
                     Dim s事業所情報 As String = ""
-                    mCashManager.Get_サービス事業所情報_JigyosyoNo(E介護サービス.介護予防居宅介護支援, i請求利用者データ.保険証情報.月末の居宅サービス計画_事業所番号, s事業所PK, s事業所情報, False, "", "")
+                    mCashManager.Get_サービス事業所情報_JigyosyoNo(EnumサービスKind.予防居宅介護支援, i請求利用者データ.保険証情報.月末の居宅サービス計画_事業所番号, s事業所PK, s事業所情報, False, "", "")
                     If mCashManager.Get_サービス事業所情報_PK_Key(s事業所PK).詳細_介護予防居宅介護支援_委託先 Then
                         委託である = True
                     Else
@@ -320,7 +320,7 @@ Public Class cデータ_様式第十一
                 Dim i並べ替え用(100) As en.様式第十一_行
                 Dim iサービス種類(100) As String
 
-                For i行 = en.様式第十一_行.明細先頭行 To en.様式第十一_行.明細終端行
+                For i行 = en.様式第十一_行.明細先頭行 To en.様式第十一_行.明細最終行
                     If "" = .明細行(i行, 1) Then
                         Exit For
                     End If

@@ -267,7 +267,7 @@ Public Class c月間スケジュール16_通所リハ
 
         ' One adjusted public-expense list is shared by the base row and every option row.
         Dim L公費リスト As List(Of c請求_公費情報) = c請求_基本.Adj公費リスト(iサービス種類_番号, i公費リスト)
-        Me.Add明細行_日付リスト(Me.サービス開始_日時, Me.サービス終了_日時, , L公費リスト, , , , en.送迎加算_タイプ.なし)
+        Add明細行_日付リスト(Me, Me.サービス開始_日時, Me.サービス終了_日時, Integer.MinValue, L公費リスト, , , , en.送迎加算_タイプ.なし)
 
         ' The aggregation key is office number, ".1.1.", service type, code, start time and
         ' end time, joined by dots. Visits differ in key only when their code or times differ.
@@ -291,13 +291,13 @@ Public Class c月間スケジュール16_通所リハ
             Me.オプション行リスト.Add(New c請求_基本(Me, sオプションコード, Me.事業所番号 & Sオプションキー & Me.サービス種類 & "." & sオプションコード, en.スケジュール_算定単位.一回につき))
             ' Count - 1 addresses the row just added, so each Add must come before its detail
             ' and remarks are set.
-            Me.オプション行リスト(Me.オプション行リスト.Count - 1).Add明細行_日付リスト(Me.サービス開始_日時, Me.サービス終了_日時, , L公費リスト, , , , en.送迎加算_タイプ.なし)
+            Add明細行_日付リスト(Me.オプション行リスト(Me.オプション行リスト.Count - 1), Me.サービス開始_日時, Me.サービス終了_日時, Integer.MinValue, L公費リスト, , , , en.送迎加算_タイプ.なし)
         End If
 
         If "2" = Mid(Me.有無_入浴介助, 1, 1) Then
             sオプションコード = Code入浴介助加算
             Me.オプション行リスト.Add(New c請求_基本(Me, sオプションコード, Me.事業所番号 & Sオプションキー & Me.サービス種類 & "." & sオプションコード, en.スケジュール_算定単位.一回につき))
-            Me.オプション行リスト(Me.オプション行リスト.Count - 1).Add明細行_日付リスト(Me.サービス開始_日時, Me.サービス終了_日時, , L公費リスト, , , , en.送迎加算_タイプ.なし)
+            Add明細行_日付リスト(Me.オプション行リスト(Me.オプション行リスト.Count - 1), Me.サービス開始_日時, Me.サービス終了_日時, Integer.MinValue, L公費リスト, , , , en.送迎加算_タイプ.なし)
         End If
 
         If "2" = Mid(Me.有無_訪問指導, 1, 1) Then
@@ -305,13 +305,13 @@ Public Class c月間スケジュール16_通所リハ
             ' Visit guidance and rehab management are counted per month. Nutrition and oral
             ' care are limited to twice a month. The others are counted per visit.
             Me.オプション行リスト.Add(New c請求_基本(Me, sオプションコード, Me.事業所番号 & Sオプションキー & Me.サービス種類 & "." & sオプションコード, en.スケジュール_算定単位.一月につき))
-            Me.オプション行リスト(Me.オプション行リスト.Count - 1).Add明細行_日付リスト(Me.サービス開始_日時, Me.サービス終了_日時, , L公費リスト, , , , en.送迎加算_タイプ.なし)
+            Add明細行_日付リスト(Me.オプション行リスト(Me.オプション行リスト.Count - 1), Me.サービス開始_日時, Me.サービス終了_日時, Integer.MinValue, L公費リスト, , , , en.送迎加算_タイプ.なし)
         End If
 
         If "2" = Mid(Me.有無_リハビリ管理, 1, 1) Then
             sオプションコード = Codeリハビリマネジメント加算
             Me.オプション行リスト.Add(New c請求_基本(Me, sオプションコード, Me.事業所番号 & Sオプションキー & Me.サービス種類 & "." & sオプションコード, en.スケジュール_算定単位.一月につき))
-            Me.オプション行リスト(Me.オプション行リスト.Count - 1).Add明細行_日付リスト(Me.サービス開始_日時, Me.サービス終了_日時, , L公費リスト, , , , en.送迎加算_タイプ.なし)
+            Add明細行_日付リスト(Me.オプション行リスト(Me.オプション行リスト.Count - 1), Me.サービス開始_日時, Me.サービス終了_日時, Integer.MinValue, L公費リスト, , , , en.送迎加算_タイプ.なし)
         End If
         ' A value of "2" selects add-on 1 and "3" selects add-on 2. When a discharge date is
         ' set, it goes into the remarks as YYYYMMDD.
@@ -320,7 +320,7 @@ Public Class c月間スケジュール16_通所リハ
             If "2" = Mid(Me.短期集中リハビリ, 1, 1) Then
                 sオプションコード = Code短期集中リハ加算１
                 Me.オプション行リスト.Add(New c請求_基本(Me, sオプションコード, Me.事業所番号 & Sオプションキー & Me.サービス種類 & "." & sオプションコード, en.スケジュール_算定単位.一回につき))
-                Me.オプション行リスト(Me.オプション行リスト.Count - 1).Add明細行_日付リスト(Me.サービス開始_日時, Me.サービス終了_日時, , L公費リスト, , , , en.送迎加算_タイプ.なし)
+                Add明細行_日付リスト(Me.オプション行リスト(Me.オプション行リスト.Count - 1), Me.サービス開始_日時, Me.サービス終了_日時, Integer.MinValue, L公費リスト, , , , en.送迎加算_タイプ.なし)
                 If Not mAdo.isNullDate(Me.退院日) Then
                     Me.オプション行リスト(Me.オプション行リスト.Count - 1).摘要 = fc.d日付関係.__西暦YYYYMMDD_内部用(Me.退院日)
                 End If
@@ -328,7 +328,7 @@ Public Class c月間スケジュール16_通所リハ
             If "3" = Mid(Me.短期集中リハビリ, 1, 1) Then
                 sオプションコード = Code短期集中リハ加算２
                 Me.オプション行リスト.Add(New c請求_基本(Me, sオプションコード, Me.事業所番号 & Sオプションキー & Me.サービス種類 & "." & sオプションコード, en.スケジュール_算定単位.一回につき))
-                Me.オプション行リスト(Me.オプション行リスト.Count - 1).Add明細行_日付リスト(Me.サービス開始_日時, Me.サービス終了_日時, , L公費リスト, , , , en.送迎加算_タイプ.なし)
+                Add明細行_日付リスト(Me.オプション行リスト(Me.オプション行リスト.Count - 1), Me.サービス開始_日時, Me.サービス終了_日時, Integer.MinValue, L公費リスト, , , , en.送迎加算_タイプ.なし)
                 If Not mAdo.isNullDate(Me.退院日) Then
                     Me.オプション行リスト(Me.オプション行リスト.Count - 1).摘要 = fc.d日付関係.__西暦YYYYMMDD_内部用(Me.退院日)
                 End If
@@ -337,12 +337,12 @@ Public Class c月間スケジュール16_通所リハ
         If "2" = Mid(Me.有無_栄養マネジメント, 1, 1) Then
             sオプションコード = Code栄養改善加算
             Me.オプション行リスト.Add(New c請求_基本(Me, sオプションコード, Me.事業所番号 & Sオプションキー & Me.サービス種類 & "." & sオプションコード, en.スケジュール_算定単位.月2回限度))
-            Me.オプション行リスト(Me.オプション行リスト.Count - 1).Add明細行_日付リスト(Me.サービス開始_日時, Me.サービス終了_日時, , L公費リスト, , , , en.送迎加算_タイプ.なし)
+            Add明細行_日付リスト(Me.オプション行リスト(Me.オプション行リスト.Count - 1), Me.サービス開始_日時, Me.サービス終了_日時, Integer.MinValue, L公費リスト, , , , en.送迎加算_タイプ.なし)
         End If
         If "2" = Mid(Me.有無_口腔機能向上, 1, 1) Then
             sオプションコード = Code口腔機能向上加算
             Me.オプション行リスト.Add(New c請求_基本(Me, sオプションコード, Me.事業所番号 & Sオプションキー & Me.サービス種類 & "." & sオプションコード, en.スケジュール_算定単位.月2回限度))
-            Me.オプション行リスト(Me.オプション行リスト.Count - 1).Add明細行_日付リスト(Me.サービス開始_日時, Me.サービス終了_日時, , L公費リスト, , , , en.送迎加算_タイプ.なし)
+            Add明細行_日付リスト(Me.オプション行リスト(Me.オプション行リスト.Count - 1), Me.サービス開始_日時, Me.サービス終了_日時, Integer.MinValue, L公費リスト, , , , en.送迎加算_タイプ.なし)
         End If
 
         If 2 <= fc.ToInt(Me.回数_個別リハビリ) Then
@@ -369,20 +369,20 @@ Public Class c月間スケジュール16_通所リハ
             Me.オプション行リスト.Add(New c請求_基本(Me, sオプションコード, Me.事業所番号 & Sオプションキー & Me.サービス種類 & "." & sオプションコード, Tこの加算の算定単位))
             ' The count passed on is 回数_個別リハビリ minus one, so "3" gives 2 and "2" gives 1. This
             ' is the only option row that passes this argument.
-            Me.オプション行リスト(Me.オプション行リスト.Count - 1).Add明細行_日付リスト(Me.サービス開始_日時, Me.サービス終了_日時, , L公費リスト, , fc.ToInt(Me.回数_個別リハビリ) - 1, , en.送迎加算_タイプ.なし)
+            Add明細行_日付リスト(Me.オプション行リスト(Me.オプション行リスト.Count - 1), Me.サービス開始_日時, Me.サービス終了_日時, Integer.MinValue, L公費リスト, , fc.ToInt(Me.回数_個別リハビリ) - 1, , en.送迎加算_タイプ.なし)
 
         End If
 
         If "2" = Mid(Me.有無_認知症短期集中リハビリ, 1, 1) Then
             sオプションコード = Code認知症短期集中リハ加算
             Me.オプション行リスト.Add(New c請求_基本(Me, sオプションコード, Me.事業所番号 & Sオプションキー & Me.サービス種類 & "." & sオプションコード, en.スケジュール_算定単位.一回につき))
-            Me.オプション行リスト(Me.オプション行リスト.Count - 1).Add明細行_日付リスト(Me.サービス開始_日時, Me.サービス終了_日時, , L公費リスト, , , , en.送迎加算_タイプ.なし)
+            Add明細行_日付リスト(Me.オプション行リスト(Me.オプション行リスト.Count - 1), Me.サービス開始_日時, Me.サービス終了_日時, Integer.MinValue, L公費リスト, , , , en.送迎加算_タイプ.なし)
         End If
 
         If "2" = Mid(Me.対象_XX_若年性認知症利用者受入加算, 1, 1) Then
             sオプションコード = Code若年性認知症利用者受入加算
             Me.オプション行リスト.Add(New c請求_基本(Me, sオプションコード, Me.事業所番号 & Sオプションキー & Me.サービス種類 & "." & sオプションコード, en.スケジュール_算定単位.一回につき))
-            Me.オプション行リスト(Me.オプション行リスト.Count - 1).Add明細行_日付リスト(Me.サービス開始_日時, Me.サービス終了_日時, , L公費リスト, , , , en.送迎加算_タイプ.なし)
+            Add明細行_日付リスト(Me.オプション行リスト(Me.オプション行リスト.Count - 1), Me.サービス開始_日時, Me.サービス終了_日時, Integer.MinValue, L公費リスト, , , , en.送迎加算_タイプ.なし)
         End If
 
         ' A value of "2" selects level Ⅰ and "3" selects level Ⅱ, so at most one of the two
@@ -390,19 +390,19 @@ Public Class c月間スケジュール16_通所リハ
         If "2" = Mid(Me.対象_XX_サービス提供体制強化, 1, 1) Then
             sオプションコード = Codeサービス提供体制加算Ⅰ
             Me.オプション行リスト.Add(New c請求_基本(Me, sオプションコード, Me.事業所番号 & Sオプションキー & Me.サービス種類 & "." & sオプションコード, en.スケジュール_算定単位.一回につき))
-            Me.オプション行リスト(Me.オプション行リスト.Count - 1).Add明細行_日付リスト(Me.サービス開始_日時, Me.サービス終了_日時, , L公費リスト, , , , en.送迎加算_タイプ.なし)
+            Add明細行_日付リスト(Me.オプション行リスト(Me.オプション行リスト.Count - 1), Me.サービス開始_日時, Me.サービス終了_日時, Integer.MinValue, L公費リスト, , , , en.送迎加算_タイプ.なし)
         End If
 
         If "3" = Mid(Me.対象_XX_サービス提供体制強化, 1, 1) Then
             sオプションコード = Codeサービス提供体制加算Ⅱ
             Me.オプション行リスト.Add(New c請求_基本(Me, sオプションコード, Me.事業所番号 & Sオプションキー & Me.サービス種類 & "." & sオプションコード, en.スケジュール_算定単位.一回につき))
-            Me.オプション行リスト(Me.オプション行リスト.Count - 1).Add明細行_日付リスト(Me.サービス開始_日時, Me.サービス終了_日時, , L公費リスト, , , , en.送迎加算_タイプ.なし)
+            Add明細行_日付リスト(Me.オプション行リスト(Me.オプション行リスト.Count - 1), Me.サービス開始_日時, Me.サービス終了_日時, Integer.MinValue, L公費リスト, , , , en.送迎加算_タイプ.なし)
         End If
 
         If "2" = Mid(Me.有無_重度療養管理加算, 1, 1) Then
             sオプションコード = Code重度療養管理加算
             Me.オプション行リスト.Add(New c請求_基本(Me, sオプションコード, Me.事業所番号 & Sオプションキー & Me.サービス種類 & "." & sオプションコード, en.スケジュール_算定単位.一回につき))
-            Me.オプション行リスト(Me.オプション行リスト.Count - 1).Add明細行_日付リスト(Me.サービス開始_日時, Me.サービス終了_日時, , L公費リスト, , , , en.送迎加算_タイプ.なし)
+            Add明細行_日付リスト(Me.オプション行リスト(Me.オプション行リスト.Count - 1), Me.サービス開始_日時, Me.サービス終了_日時, Integer.MinValue, L公費リスト, , , , en.送迎加算_タイプ.なし)
             ' Only the first character of the user-state text is kept, turned half-width, so
             ' "１" becomes "1".
             Me.オプション行リスト(Me.オプション行リスト.Count - 1).摘要 = StrConv(Mid(摘要_重度療養加算_利用者の状態, 1, 1), VbStrConv.Narrow)
@@ -412,7 +412,7 @@ Public Class c月間スケジュール16_通所リハ
         If "2" = Mid(Me.対象_XX_通所_送迎減算, 1, 1) Then
             sオプションコード = Code送迎減算
             Me.オプション行リスト.Add(New c請求_基本(Me, sオプションコード, Me.事業所番号 & Sオプションキー & Me.サービス種類 & "." & sオプションコード, en.スケジュール_算定単位.一回につき))
-            Me.オプション行リスト(Me.オプション行リスト.Count - 1).Add明細行_日付リスト(Me.サービス開始_日時, Me.サービス終了_日時, , L公費リスト, , , , en.送迎加算_タイプ.なし)
+            Add明細行_日付リスト(Me.オプション行リスト(Me.オプション行リスト.Count - 1), Me.サービス開始_日時, Me.サービス終了_日時, Integer.MinValue, L公費リスト, , , , en.送迎加算_タイプ.なし)
         End If
 
 

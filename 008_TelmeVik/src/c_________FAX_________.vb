@@ -322,7 +322,7 @@ Public Class cデータ_日常業務_FAX連絡票_検索印刷用
         PhcCell = PhcCell.CellCopy(CellList, en.印刷セル_コピー方向.右)
         With PhcCell
             .left = 1000
-            .Text1 = fc.和暦YMD(年月日, False)
+            .Text1 = fc.d日付関係.和暦YMD(年月日, False)
             .Fontsize = 14
 
         End With

@@ -770,7 +770,7 @@ OK:
                 .FontSet(12, "ＭＳ ゴシック", False)
                 ' Every personal value on this panel passes through ConvertSecretString,
                 ' following the PropRes.IsDlgPrintSecretType setting.
-                .Text1 = " " & m印刷処理.ConvertSecretString(PropRes.IsDlgPrintSecretType, 被保険者番号, 0)
+                .Text1 = " " & m印刷処理.ConvertSecretString(CType(PropRes.IsDlgPrintSecretType, en.印刷_セキュリティ考慮), 被保険者番号, 0)
             End With
 
             wY = wY * 4
@@ -801,7 +801,7 @@ OK:
                 .height = 30
                 .top = .top + 50
                 If "" <> Me.住所_郵便番号 Then
-                    .Text1 = " 〒" & m印刷処理.ConvertSecretString(PropRes.IsDlgPrintSecretType, Me.住所_郵便番号, 0)
+                    .Text1 = " 〒" & m印刷処理.ConvertSecretString(CType(PropRes.IsDlgPrintSecretType, en.印刷_セキュリティ考慮), Me.住所_郵便番号, 0)
                 End If
             End With
 
@@ -816,7 +816,7 @@ OK:
 
             For i As Integer = 1 To wAddress.Length - 1 - 1
                 wRec = wRec.CellCopy(pdList, en.印刷セル_コピー方向.下)
-                wRec.Text1 = " " & m印刷処理.ConvertSecretString(PropRes.IsDlgPrintSecretType, wAddress(i), 0)
+                wRec.Text1 = " " & m印刷処理.ConvertSecretString(CType(PropRes.IsDlgPrintSecretType, en.印刷_セキュリティ考慮), wAddress(i), 0)
             Next
 
             If "" <> wAddress(wAddress.Length - 1) Then
@@ -844,7 +844,7 @@ OK:
             End With
             wRec = wRec.CellCopy(pdList, en.印刷セル_コピー方向.右)
             With wRec
-                .Text1 = " " & m印刷処理.ConvertSecretString(PropRes.IsDlgPrintSecretType, wData_利用者.simeiKana, 0)
+                .Text1 = " " & m印刷処理.ConvertSecretString(CType(PropRes.IsDlgPrintSecretType, en.印刷_セキュリティ考慮), wData_利用者.simeiKana, 0)
                 .FontSet(10, "ＭＳ ゴシック", False)
             End With
 
@@ -867,7 +867,7 @@ OK:
             End With
             wRec = wRec.CellCopy(pdList, en.印刷セル_コピー方向.右)
             With wRec
-                .Text1 = " " & m印刷処理.ConvertSecretString(PropRes.IsDlgPrintSecretType, wData_利用者.simei, 0)
+                .Text1 = " " & m印刷処理.ConvertSecretString(CType(PropRes.IsDlgPrintSecretType, en.印刷_セキュリティ考慮), wData_利用者.simei, 0)
                 .FontSet(10, "ＭＳ ゴシック", False)
             End With
             wStr = fc.d日付関係.__和暦YMD_MyDate内部用(wData_利用者.birth, "")
@@ -1003,7 +1003,7 @@ OK:
 
             '保険者番号
             Dim wH保険者番号 As String
-            wH保険者番号 = m印刷処理.ConvertSecretString(PropRes.IsDlgPrintSecretType, 保険者番号, 0)
+            wH保険者番号 = m印刷処理.ConvertSecretString(CType(PropRes.IsDlgPrintSecretType, en.印刷_セキュリティ考慮), 保険者番号, 0)
             Dim wRec_Top保険者番号 As c印刷_Cell = wRec
             ' The insurer number is printed one character per box in six boxes. Mid returns an
             ' empty string past the end, so a shorter number leaves the last boxes blank. The
@@ -1035,7 +1035,7 @@ OK:
             With wRec
                 .NoFrame = True
                 .top = .top + 10
-                .Text1 = m印刷処理.ConvertSecretString(PropRes.IsDlgPrintSecretType, wData_保険者.保険者名, 0)
+                .Text1 = m印刷処理.ConvertSecretString(CType(PropRes.IsDlgPrintSecretType, en.印刷_セキュリティ考慮), wData_保険者.保険者名, 0)
                 .TextAlignH = en.印刷セル_テキスト印刷位置.左寄せ
                 .FontSet(10, "ＭＳ ゴシック", False)
             End With

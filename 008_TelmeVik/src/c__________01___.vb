@@ -5,6 +5,8 @@
 Public Class cデータ_機能訓練記録01_基本
     Inherits cデータ_基本
     Implements Iデータ_ケア記録
+    Public Shared ReadOnly Property _Fld_FK_利用者 As String = "FK_利用者"
+    Public Shared ReadOnly Property _Fld_対象年月日 As String = "対象年月日"
 
     Public PK_機能訓練記録_基本 As Integer
     Public FK_機能訓練計画書_基本 As Integer

@@ -335,8 +335,8 @@ Public Class cデータ_ガイドライン04_住居の状況
 
         ' The floor number is shown whenever it is filled in, even if "other" is not the ticked
         ' floor.
-        If 居室等の状況_イ_コンボ <> "" Then
-            c.Text1 = k & "その他(" & 居室等の状況_イ_コンボ & ")階"
+        If c04居室等の状況_イ_コンボ <> "" Then
+            c.Text1 = k & "その他(" & c04居室等の状況_イ_コンボ & ")階"
         Else
             c.Text1 = k & "その他(　　)階"
         End If

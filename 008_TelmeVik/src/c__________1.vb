@@ -398,7 +398,7 @@ Public Class c予防計画書_基本情報1
     Private Sub CreateInfo()
         ' Client and insurer data are re-read from the cache on every call, so each copy button
         ' uses the current cached values.
-        cr = FcCashManager.mCashManager.Get利用者情報(mFirstCare_共通情報.Selected利用者Key)
+        cr = mCashManager.Get利用者情報(mFirstCare_共通情報.Selected利用者Key)
         ch = cr.GetHokensyoInf(#12/31/2099#, False, "")
 
         ' The office lookup key is the office number followed by "_0".

@@ -1927,11 +1927,10 @@ Public Class c付帯サービス設定と表示
 #Region "印刷"
 
 	Public Overrides Function InvokePrintData() As Boolean
-		MyBase.m印刷処理.PrintDataListOfList = New System.Collections.Generic.List(Of List(Of c印刷_Cell))
+		m印刷処理.PrintDataListOfList = New System.Collections.Generic.List(Of List(Of c印刷_Cell))
 
 		Dim PrintView As New c印刷プレビュー(en.印刷_方向.よこ, "付帯サービス一覧表")
-		With m印刷処理
-			Dim PrintWidth As Integer = .PrintableSize.Width
+			Dim PrintWidth As Integer = m印刷処理.PrintableSize.Width
 
 			Dim 選択中分類 As String = CType(クライアントForm.cmb分類.SelectedItem, cComboData).内部キー
 			Dim 選択中サービス種類 As Integer = クライアントForm.Myサービス種類ボタン1._選択済み_サービス種類
@@ -1963,9 +1962,8 @@ Public Class c付帯サービス設定と表示
 				 m月別表示_利用者毎_表示用List)
 			End If
 
-			PrintView.Show(0, .PrintDataListOfList.Count - 1)
+			PrintView.Show(0, m印刷処理.PrintDataListOfList.Count - 1)
 			Return False
-		End With
 	End Function
 
 	Private Sub Print利用者日付別(ByVal PageNo As Integer, ByVal PrintWidth As Integer, ByVal Selected分類 As String _

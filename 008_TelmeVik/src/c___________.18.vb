@@ -62,7 +62,7 @@ Partial Public Class c医療_請求_利用者情報
                     ' The message shows the period of the latest card passed in by the caller, not
                     ' of any card for this month.
                     .ErrMsg = .ErrMsg + "(" _
-                    + fc.d日付関係.__和暦HYY年MM月DD日_内部用(i最新被保証情報(False)) + " ～ " _
+                    + fc.d日付関係.__和暦HYY年MM月DD日_内部用(i最新被保証情報.kaisiBi(False)) + " ～ " _
                     + fc.d日付関係.__和暦HYY年MM月DD日_内部用(i最新被保証情報.syuryoBi(False)) + ")"
                 End With
                 b利用者_削除 = True

@@ -212,9 +212,9 @@ Public Class c医療_請求_月単位情報
 
 
     ''' <summary>
-    ''' Used only inside the class, for the field-list probe and the snapshot.
+    ''' Empty record, filled by LoadData_Ado (also used for the field-list probe and the snapshot).
     ''' </summary>
-    Private Sub New()
+    Public Sub New()
     End Sub
     ''' <summary>
     ''' 氏名 always comes from the patient cache, here and again on save.

@@ -216,9 +216,9 @@ Partial Public Class c印刷_利用提供票_別表
             '***********************************************
             '印刷分類のgroupキーを格納する場合
             If Not groupKeysBy印刷CellList Is Nothing Then
-                Dim w帳票種別 As 帳票種別 = 帳票種別.帳票種別_誰もが分かる提供票
+                Dim w帳票種別 As 帳票種別 = 帳票種別.提供票
                 If is利用票または提供票 = en.利用票または提供票.利用票 Then
-                    w帳票種別 = 帳票種別.帳票種別_誰もが分かる利用票
+                    w帳票種別 = 帳票種別.利用票
                 End If
                 ' Every page of this client gets the same key values; each page is a new list, so
                 ' the dictionary never sees a duplicate key.

@@ -412,11 +412,11 @@ Public Class c一覧表示_サービス計画_提供サービス計画
         If InStr(mサービス種別ボタンController.クリック状態ボタン.Name, "11") > 0 Then
             printObj = New c提供サービス計画書_印刷_訪問介護(クライアントForm, mFirstCare_共通情報.Selected利用者Key, Make作成状況リスト(Of cデータ_提供サービス計画書_基本情報_訪問介護)(11), c提供サービス計画書_基本情報_訪問介護計画書.訪問介護作成状況ComboLastSelectedIndex)
         ElseIf InStr(mサービス種別ボタンController.クリック状態ボタン.Name, "13") > 0 Then
-            printObj = New c提供サービス計画書_印刷_訪問看護_基本情報(クライアントForm, mFirstCare_共通情報.Selected利用者Key, Make作成状況リスト(Of cデータ_提供サービス計画書_基本情報_訪問看護)(13), c提供サービス計画書_基本情報_訪問看護.訪問看護作成状況ComboLastSelectedIndex)
+            printObj = New c提供サービス計画書_印刷_訪問看護_基本情報(クライアントForm, mFirstCare_共通情報.Selected利用者Key, Make作成状況リスト(Of cデータ_提供サービス計画書_基本情報_訪問看護)(13), c提供サービス計画書_基本情報_訪問看護.訪問看護作成状況ComboLastSelectedIndex, Nothing, 0, Nothing)
         ElseIf InStr(mサービス種別ボタンController.クリック状態ボタン.Name, "15") > 0 Then
-            printObj = New c提供サービス計画書_印刷_通所介護(クライアントForm, mFirstCare_共通情報.Selected利用者Key, Make作成状況リスト(Of cデータ_提供サービス計画書_基本情報_通所介護)(15), c提供サービス計画書_基本情報_通所介護計画書.通所介護作成状況ComboLastSelectedIndex)
+            printObj = New c提供サービス計画書_印刷_通所介護(クライアントForm, mFirstCare_共通情報.Selected利用者Key, Make作成状況リスト(Of cデータ_提供サービス計画書_基本情報_通所介護)(15), c提供サービス計画書_基本情報_通所介護計画書.通所介護作成状況ComboLastSelectedIndex, Nothing, 0)
         ElseIf InStr(mサービス種別ボタンController.クリック状態ボタン.Name, "16") > 0 Then
-            printObj = New c提供サービス計画書_印刷_通所リハビリ(クライアントForm, mFirstCare_共通情報.Selected利用者Key, Make作成状況リスト(Of cデータ_提供サービス計画書_基本情報_通所リハビリ)(16), c提供サービス計画書_基本情報_通所リハビリ.通所リハビリ作成状況ComboLastSelectedIndex)
+            printObj = New c提供サービス計画書_印刷_通所リハビリ(クライアントForm, mFirstCare_共通情報.Selected利用者Key, Make作成状況リスト(Of cデータ_提供サービス計画書_基本情報_通所リハビリ)(16), c提供サービス計画書_基本情報_通所リハビリ.通所リハビリ作成状況ComboLastSelectedIndex, Nothing, 0)
         ElseIf InStr(mサービス種別ボタンController.クリック状態ボタン.Name, "17") > 0 Then
             ' Welfare equipment plans come from their own table, newest plan number first. The
             ' single quotes in the key are doubled for the SQL literal.
@@ -428,7 +428,7 @@ Public Class c一覧表示_サービス計画_提供サービス計画
                 sp.選定福祉用具リスト.LoadDataByFK_親キー(sp.PK_福祉用具貸与計画書)
                 sp.課題と目標リスト.LoadDataByFK_親キー(sp.PK_福祉用具貸与計画書)
             Next
-            printObj = New c印刷_サービス計画_提供サービス計画書_福祉用具(クライアントForm, mFirstCare_共通情報.Selected利用者Key, sps, 0)
+            printObj = New c印刷_サービス計画_提供サービス計画書_福祉用具(クライアントForm, mFirstCare_共通情報.Selected利用者Key, sps, 0, Nothing, 0)
         End If
 
         If Not printObj Is Nothing Then
@@ -447,7 +447,7 @@ Public Class c一覧表示_サービス計画_提供サービス計画
     ''' 11 ->JC_介護(訪問介護) 12 ->JC_入浴介援, 13 ->JC_(訪問看護),  機能訓練
     ''' 15 ->JC_介護(通所介護) 16 ->JC_ (通所リハビリテーション) 20 ->JC_介護(外泊時在宅サービス) 
     ''' </param>
-    Private Function Make作成状況リスト(Of T As New)(ByVal argサービス番号 As Integer) As cデータ_基本()
+    Private Function Make作成状況リスト(Of T As {cデータ_基本, New})(ByVal argサービス番号 As Integer) As cデータ_基本()
 
         ' Starts as a zero-length array, so no matching record returns an empty array rather than
         ' Nothing.

@@ -11,7 +11,7 @@ Partial Public Class c画面_請求_医療保険請求
     ''' because a month's pages are printed as soon as the next record's month differs. An empty
     ''' list prints nothing.
     ''' </summary>
-    Public Sub Print様式第一(ByVal i医療請求データリスト As List(Of TelmeVik.cデータ_医療_保険請求), ByRef pdList As List(Of FcReports.c印刷_Cell), ByRef pdListOfList As List(Of List(Of FcReports.c印刷_Cell)))
+    Public Sub Print様式第一(ByVal i医療請求データリスト As List(Of TelmeVik.cデータ_医療_保険請求), ByRef pdList As List(Of c印刷_Cell), ByRef pdListOfList As List(Of List(Of c印刷_Cell)))
 
         ' Indexed by the first two digits of the insurer number. Duty-related claims are moved up
         ' by 100, so the highest key used is 134, which fits in 0..205.
@@ -66,7 +66,7 @@ Partial Public Class c画面_請求_医療保険請求
         ' previous month to compare.
         Dim i開始Flg As Integer = 0
 
-        pdList = New List(Of FcReports.c印刷_Cell)
+        pdList = New List(Of c印刷_Cell)
 
 
         '改ページで使うデータを準備する
@@ -88,7 +88,7 @@ Partial Public Class c画面_請求_医療保険請求
 
                 pageカウント += 1
 
-                pdList = New List(Of FcReports.c印刷_Cell)
+                pdList = New List(Of c印刷_Cell)
 
 
                 Call Print様式第一_P2_Header(i前回読込み請求情報, pdList)
@@ -132,7 +132,7 @@ Partial Public Class c画面_請求_医療保険請求
                 Next
 
                 i医療請求様式データ_表100Index = 0
-                pdList = New List(Of FcReports.c印刷_Cell)
+                pdList = New List(Of c印刷_Cell)
 
                 社保_リアルな請求金額 = 0
 
@@ -300,7 +300,7 @@ Partial Public Class c画面_請求_医療保険請求
             ' later record exists.
             If i開始Flg = i医療請求データリスト.Count Then
 
-                pdList = New List(Of FcReports.c印刷_Cell)
+                pdList = New List(Of c印刷_Cell)
 
                 Me.Print様式第一_P1_Header(i医療請求情報, pdList)
 
@@ -316,7 +316,7 @@ Partial Public Class c画面_請求_医療保険請求
 
                 pageカウント += 1
 
-                pdList = New List(Of FcReports.c印刷_Cell)
+                pdList = New List(Of c印刷_Cell)
 
                 Call Print様式第一_P2_Header(i医療請求情報, pdList)
                 Dim i柱計_医保 As 医療請求様式データ = 医療請求様式データ.get合計_医保(i医療請求様式データ_表700_集計, _
@@ -346,11 +346,11 @@ Partial Public Class c画面_請求_医療保険請求
     ''' Builds the first page's header: the page frame, the month, the title, the station code, the
     ''' address, the operator name, phone and date. All positions are offsets from the mA4 fields.
     ''' </summary>
-    Private Sub Print様式第一_P1_Header(ByVal i医療請求データリスト As TelmeVik.cデータ_医療_保険請求, ByRef pdList As List(Of FcReports.c印刷_Cell))
-        Dim p現行データ As New FcReports.c印刷_Cell
+    Private Sub Print様式第一_P1_Header(ByVal i医療請求データリスト As TelmeVik.cデータ_医療_保険請求, ByRef pdList As List(Of c印刷_Cell))
+        Dim p現行データ As New c印刷_Cell
 
         'まず最初に上端、左端、幅、高さ、枠の太さを決める
-        p現行データ = New FcReports.c印刷_Cell(pdList)
+        p現行データ = New c印刷_Cell(pdList)
 
         ' The first cell is the bold frame around the whole page. The later cells are copied from
         ' the one before.
@@ -380,7 +380,7 @@ Partial Public Class c画面_請求_医療保険請求
 
         End With
 
-        Dim ci01_哺育者_住所_届出年月日 As FcReports.c印刷_Cell
+        Dim ci01_哺育者_住所_届出年月日 As c印刷_Cell
 
         ' The month cell is kept as the anchor, so the station code label can be placed directly
         ' below it.

@@ -77,7 +77,7 @@ Public Class cデータ_利用者_注意事項
         mPrintRiyosyaIsAll = RiyosyaIsAll
         mPrintBunreiSitei = BunreiSitei
 
-        Dim PrintReportList As New List(Of List(Of List(Of m印刷処理.c複数行)))
+        Dim PrintReportList As New List(Of List(Of m印刷処理.c複数行))
         Dim PrintPageReportList As New List(Of m印刷処理.c複数行)
         Dim Sentence As New m印刷処理.c複数行
 
@@ -633,7 +633,7 @@ Public Class cデータ_利用者_注意事項
         mPrintRiyosyaIsAll = RiyosyaIsAll
         mPrintBunreiSitei = BunreiSitei
 
-        Dim PrintReportList As New List(Of List(Of List(Of m印刷処理.c複数行)))
+        Dim PrintReportList As New List(Of List(Of m印刷処理.c複数行))
         Dim PrintPageReportList As New List(Of m印刷処理.c複数行)
         Dim Sentence As New m印刷処理.c複数行
 

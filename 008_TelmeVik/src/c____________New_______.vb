@@ -61,8 +61,7 @@ Public Class c実績管理_居宅介護支援_New加算設定と表示
     '----------------------------------------------------------
     Public Overrides Function InvokePrintData() As Boolean
         Dim XX As Boolean
-        With m印刷処理
-            .PrintDataListOfList = New List(Of List(Of c印刷_Cell))
+            m印刷処理.PrintDataListOfList = New List(Of List(Of c印刷_Cell))
             Dim i As Integer
             Dim p As c印刷プレビュー = New c印刷プレビュー(en.印刷_方向.よこ, "居宅介護支援 加算設定一覧表")
             Dim RowCount As Integer
@@ -73,7 +72,7 @@ Public Class c実績管理_居宅介護支援_New加算設定と表示
             Dim renkeiNo As Integer
 
             Const pageMax As Integer = 28    '1ページの最大行数
-            Dim PrintWidth As Integer = .PrintableSize.Width
+            Dim PrintWidth As Integer = m印刷処理.PrintableSize.Width
             Dim renketuNo As Integer = 0
 
             PrintDataList = New List(Of c印刷_Cell)()
@@ -108,7 +107,6 @@ Public Class c実績管理_居宅介護支援_New加算設定と表示
                 m印刷処理.PrintDataListOfList.Add(PrintDataList)
             End If
             p.Show(0, m印刷処理.PrintDataListOfList.Count - 1)
-        End With
         Return XX
     End Function
     Private Sub PrintHeader(ByVal PageNo As Integer, ByRef RefTop As Integer, ByVal PrintDataList As List(Of c印刷_Cell), ByVal PrintWidth As Integer, _

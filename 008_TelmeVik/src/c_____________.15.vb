@@ -17,7 +17,7 @@ Partial Public Class c予定管理_スケジュール画面
         Return dateList
 
     End Function
-    Private Sub クライアントForm_Delete提供票スケジュール(sender As Object, clickObj As c請求_基本) Handles クライアントForm.Delete提供票スケジュール
+    Private Sub クライアントForm_Delete提供票スケジュール(sender As Object, clickObj As c請求_基本)
 
         Dim スケジュールリスト = m請求計算情報.DB月間プラン_リスト
 
@@ -194,7 +194,7 @@ Partial Public Class c予定管理_スケジュール画面
         End If
     End Sub
 
-    Private Sub クライアントForm_Delete月間スケジュール(sender As Object, delList As List(Of c表示用スケジュール_共通)) Handles クライアントForm.Delete月間スケジュール
+    Private Sub クライアントForm_Delete月間スケジュール(sender As Object, delList As List(Of c表示用スケジュール_共通))
 
         Dim view上の削除件数 As Integer = 0
         Select Case mView表示形式
@@ -396,7 +396,7 @@ Partial Public Class c予定管理_スケジュール画面
 
     End Sub
 
-    Private Sub クライアントForm_Click月間スケジュール(sender As Object, clickObj As c表示用スケジュール_共通) Handles クライアントForm.Click月間スケジュール
+    Private Sub クライアントForm_Click月間スケジュール(sender As Object, clickObj As c表示用スケジュール_共通)
 
         With クライアントForm
 
@@ -452,7 +452,7 @@ Partial Public Class c予定管理_スケジュール画面
 
 
     End Sub
-    Private Sub クライアントForm_Changed月間スケジュール(sender As Object, ByRef 変更スケジュール As c表示用スケジュール_共通) Handles クライアントForm.Changed月間スケジュール
+    Private Sub クライアントForm_Changed月間スケジュール(sender As Object, ByRef 変更スケジュール As c表示用スケジュール_共通)
 
 
         Dim chg_対象_サービス種類 As Integer = 変更スケジュール.intサービス種類

@@ -48,12 +48,10 @@ Partial Public Class c予定管理_スケジュール画面
 
 
                         Dim my予定または実績 As en.プランまたは実績
-                        With PropRes
                             my予定または実績 = en.プランまたは実績.プラン
                             If Is実績 Then my予定または実績 = en.プランまたは実績.実績
                             Dim mC印刷_利用提供票_別表 = New c印刷_利用提供票_別表
                             mC印刷_利用提供票_別表.個別_オプション指定による印刷処理(my予定または実績, en.印刷_ソート順.氏名順, Me.m請求計算情報, Nothing)
-                        End With
                     Else
                         mTitle = "提供票（実績報告）"
                         Dim m印刷_提供票_実績報告 = New c印刷_提供票_実績報告

@@ -133,7 +133,7 @@ Public Class cデータ_登録_保険外サービス
 
 
     'サービス毎
-    Public ReadOnly Property Is対象_サービス種類(ByVal syurui As Integer) As Boolean
+    Default Public ReadOnly Property Is対象_サービス種類(ByVal syurui As Integer) As Boolean
         Get
             ' Each 6x code shares its flag with the matching 1x code, 34 with 31, 74 with 72 and
             ' 75 with 73; 71, 76 and 77 match only themselves, and any other code, including 99,

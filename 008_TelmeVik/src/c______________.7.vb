@@ -984,74 +984,71 @@ Public Class c実績管理_事業者_推移グラフ
     ''' 61..67, 21..23 to 24..26, 31 to 34, 38 to 39, 72 to 74 and 73 to 75.
     ''' </summary>
     Private Sub initIconサービス種類()
-        Dim arrIcon_通常(18) As System.Drawing.Image : With My.Resources
-            arrIcon_通常(0) = .アイコン_サービス事業所_43_通常
-            arrIcon_通常(1) = .アイコン_サービス事業所_46_通常
-            arrIcon_通常(2) = .アイコン_サービス事業所_11_通常
-            arrIcon_通常(3) = .アイコン_サービス事業所_12_通常
-            arrIcon_通常(4) = .アイコン_サービス事業所_13_通常
-            arrIcon_通常(5) = .アイコン_サービス事業所_14_通常
-            arrIcon_通常(6) = .アイコン_サービス事業所_15_通常
-            arrIcon_通常(7) = .アイコン_サービス事業所_16_通常
-            arrIcon_通常(8) = .アイコン_サービス事業所_17_通常
-            arrIcon_通常(9) = .アイコン_サービス事業所_21_通常
-            arrIcon_通常(10) = .アイコン_サービス事業所_22_通常
-            arrIcon_通常(11) = .アイコン_サービス事業所_23_通常
-            arrIcon_通常(12) = .アイコン_サービス事業所_38_通常
-            arrIcon_通常(13) = .特定施設_短期利用
-            arrIcon_通常(14) = .地域密着型特定施設
+        Dim arrIcon_通常(18) As System.Drawing.Image
+            arrIcon_通常(0) = My.Resources.アイコン_サービス事業所_43_通常
+            arrIcon_通常(1) = My.Resources.アイコン_サービス事業所_46_通常
+            arrIcon_通常(2) = My.Resources.アイコン_サービス事業所_11_通常
+            arrIcon_通常(3) = My.Resources.アイコン_サービス事業所_12_通常
+            arrIcon_通常(4) = My.Resources.アイコン_サービス事業所_13_通常
+            arrIcon_通常(5) = My.Resources.アイコン_サービス事業所_14_通常
+            arrIcon_通常(6) = My.Resources.アイコン_サービス事業所_15_通常
+            arrIcon_通常(7) = My.Resources.アイコン_サービス事業所_16_通常
+            arrIcon_通常(8) = My.Resources.アイコン_サービス事業所_17_通常
+            arrIcon_通常(9) = My.Resources.アイコン_サービス事業所_21_通常
+            arrIcon_通常(10) = My.Resources.アイコン_サービス事業所_22_通常
+            arrIcon_通常(11) = My.Resources.アイコン_サービス事業所_23_通常
+            arrIcon_通常(12) = My.Resources.アイコン_サービス事業所_38_通常
+            arrIcon_通常(13) = My.Resources.特定施設_短期利用
+            arrIcon_通常(14) = My.Resources.地域密着型特定施設
 
-            arrIcon_通常(15) = .アイコン_サービス事業所_31_通常
-            arrIcon_通常(16) = .アイコン_サービス事業所_71_通常
-            arrIcon_通常(17) = .アイコン_サービス事業所_72_通常
-            arrIcon_通常(18) = .アイコン_サービス事業所_73_通常
-        End With
+            arrIcon_通常(15) = My.Resources.アイコン_サービス事業所_31_通常
+            arrIcon_通常(16) = My.Resources.アイコン_サービス事業所_71_通常
+            arrIcon_通常(17) = My.Resources.アイコン_サービス事業所_72_通常
+            arrIcon_通常(18) = My.Resources.アイコン_サービス事業所_73_通常
 
-        Dim arrIcon_MO(18) As System.Drawing.Image : With My.Resources
-            arrIcon_MO(0) = .アイコン_サービス事業所_43_MO
-            arrIcon_MO(1) = .アイコン_サービス事業所_46_MO
-            arrIcon_MO(2) = .アイコン_サービス事業所_11_MO
-            arrIcon_MO(3) = .アイコン_サービス事業所_12_MO
-            arrIcon_MO(4) = .アイコン_サービス事業所_13_MO
-            arrIcon_MO(5) = .アイコン_サービス事業所_14_MO
-            arrIcon_MO(6) = .アイコン_サービス事業所_15_MO
-            arrIcon_MO(7) = .アイコン_サービス事業所_16_MO
-            arrIcon_MO(8) = .アイコン_サービス事業所_17_MO
-            arrIcon_MO(9) = .アイコン_サービス事業所_21_MO
-            arrIcon_MO(10) = .アイコン_サービス事業所_22_MO
-            arrIcon_MO(11) = .アイコン_サービス事業所_23_MO
-            arrIcon_MO(12) = .アイコン_サービス事業所_38_MO
-            arrIcon_MO(13) = .特定施設_短期利用_MO
-            arrIcon_MO(14) = .地域密着型特定施設_MO
-            arrIcon_MO(15) = .アイコン_サービス事業所_31_MO
-            arrIcon_MO(16) = .アイコン_サービス事業所_71_MO
-            arrIcon_MO(17) = .アイコン_サービス事業所_72_MO
-            arrIcon_MO(18) = .アイコン_サービス事業所_73_MO
-        End With
+        Dim arrIcon_MO(18) As System.Drawing.Image
+            arrIcon_MO(0) = My.Resources.アイコン_サービス事業所_43_MO
+            arrIcon_MO(1) = My.Resources.アイコン_サービス事業所_46_MO
+            arrIcon_MO(2) = My.Resources.アイコン_サービス事業所_11_MO
+            arrIcon_MO(3) = My.Resources.アイコン_サービス事業所_12_MO
+            arrIcon_MO(4) = My.Resources.アイコン_サービス事業所_13_MO
+            arrIcon_MO(5) = My.Resources.アイコン_サービス事業所_14_MO
+            arrIcon_MO(6) = My.Resources.アイコン_サービス事業所_15_MO
+            arrIcon_MO(7) = My.Resources.アイコン_サービス事業所_16_MO
+            arrIcon_MO(8) = My.Resources.アイコン_サービス事業所_17_MO
+            arrIcon_MO(9) = My.Resources.アイコン_サービス事業所_21_MO
+            arrIcon_MO(10) = My.Resources.アイコン_サービス事業所_22_MO
+            arrIcon_MO(11) = My.Resources.アイコン_サービス事業所_23_MO
+            arrIcon_MO(12) = My.Resources.アイコン_サービス事業所_38_MO
+            arrIcon_MO(13) = My.Resources.特定施設_短期利用_MO
+            arrIcon_MO(14) = My.Resources.地域密着型特定施設_MO
+            arrIcon_MO(15) = My.Resources.アイコン_サービス事業所_31_MO
+            arrIcon_MO(16) = My.Resources.アイコン_サービス事業所_71_MO
+            arrIcon_MO(17) = My.Resources.アイコン_サービス事業所_72_MO
+            arrIcon_MO(18) = My.Resources.アイコン_サービス事業所_73_MO
 
 
-        Dim arrIcon_選択(18) As System.Drawing.Image : With My.Resources
-            arrIcon_選択(0) = .アイコン_サービス事業所_43_選択
-            arrIcon_選択(1) = .アイコン_サービス事業所_46_選択
-            arrIcon_選択(2) = .アイコン_サービス事業所_11_選択
-            arrIcon_選択(3) = .アイコン_サービス事業所_12_選択
-            arrIcon_選択(4) = .アイコン_サービス事業所_13_選択
-            arrIcon_選択(5) = .アイコン_サービス事業所_14_選択
-            arrIcon_選択(6) = .アイコン_サービス事業所_15_選択
-            arrIcon_選択(7) = .アイコン_サービス事業所_16_選択
-            arrIcon_選択(8) = .アイコン_サービス事業所_17_選択
-            arrIcon_選択(9) = .アイコン_サービス事業所_21_選択
-            arrIcon_選択(10) = .アイコン_サービス事業所_22_選択
-            arrIcon_選択(11) = .アイコン_サービス事業所_23_選択
-            arrIcon_選択(12) = .アイコン_サービス事業所_38_選択
-            arrIcon_選択(13) = .特定施設_短期利用_選択
-            arrIcon_選択(14) = .地域密着型特定施設_選択
+        Dim arrIcon_選択(18) As System.Drawing.Image
+            arrIcon_選択(0) = My.Resources.アイコン_サービス事業所_43_選択
+            arrIcon_選択(1) = My.Resources.アイコン_サービス事業所_46_選択
+            arrIcon_選択(2) = My.Resources.アイコン_サービス事業所_11_選択
+            arrIcon_選択(3) = My.Resources.アイコン_サービス事業所_12_選択
+            arrIcon_選択(4) = My.Resources.アイコン_サービス事業所_13_選択
+            arrIcon_選択(5) = My.Resources.アイコン_サービス事業所_14_選択
+            arrIcon_選択(6) = My.Resources.アイコン_サービス事業所_15_選択
+            arrIcon_選択(7) = My.Resources.アイコン_サービス事業所_16_選択
+            arrIcon_選択(8) = My.Resources.アイコン_サービス事業所_17_選択
+            arrIcon_選択(9) = My.Resources.アイコン_サービス事業所_21_選択
+            arrIcon_選択(10) = My.Resources.アイコン_サービス事業所_22_選択
+            arrIcon_選択(11) = My.Resources.アイコン_サービス事業所_23_選択
+            arrIcon_選択(12) = My.Resources.アイコン_サービス事業所_38_選択
+            arrIcon_選択(13) = My.Resources.特定施設_短期利用_選択
+            arrIcon_選択(14) = My.Resources.地域密着型特定施設_選択
 
-            arrIcon_選択(15) = .アイコン_サービス事業所_31_選択
-            arrIcon_選択(16) = .アイコン_サービス事業所_71_選択
-            arrIcon_選択(17) = .アイコン_サービス事業所_72_選択
-            arrIcon_選択(18) = .アイコン_サービス事業所_73_選択
-        End With
+            arrIcon_選択(15) = My.Resources.アイコン_サービス事業所_31_選択
+            arrIcon_選択(16) = My.Resources.アイコン_サービス事業所_71_選択
+            arrIcon_選択(17) = My.Resources.アイコン_サービス事業所_72_選択
+            arrIcon_選択(18) = My.Resources.アイコン_サービス事業所_73_選択
         Dim arrString() As String = { _
         "Iconサービス種類43", _
         "Iconサービス種類46", _

@@ -254,10 +254,10 @@ Public Class c居宅療養管理指導計画書_基本情報
             .Date有効TO._My日付 = Hoken.syuryoBi(False)
 
             For Each c In Me.クライアントForm.cmb事業所情報.Items
-                If mCashManager.Get自社情報.自己_PK_事業所_居宅 = c.内部キー Then Me.クライアントForm.cmb事業所情報.SelectedItem = c : Exit For
+                If mCashManager.Get自社情報.自己_PK_事業所_31 = c.内部キー Then Me.クライアントForm.cmb事業所情報.SelectedItem = c : Exit For
             Next
             '自社
-            jno = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.Get自社情報.自己_PK_事業所_居宅)
+            jno = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.Get自社情報.自己_PK_事業所_31)
 
             .zip自社._My郵便番号 = jno.住所_郵便番号
             .hist都道府県_自社._Myデータ取得または設定 = jno.住所_都道府県
@@ -279,7 +279,7 @@ Public Class c居宅療養管理指導計画書_基本情報
         ' chose to go on.
         If IsUpdate = True Then Me.Click_保存ボタン(Nothing, Nothing)
 
-        If mClick保存ボタン_ステータス = en.保存ボタン_ステータス.ユーザが処理続行 OrElse mClick保存ボタン_ステータス = mBrivariaModule.en.保存ボタン_ステータス.成功 Then
+        If mClick保存ボタン_ステータス = en.保存ボタン_ステータス.ユーザが処理続行 OrElse mClick保存ボタン_ステータス = en.保存ボタン_ステータス.成功 Then
             Dim is新規 As Boolean = True
             ' The dialog is given the number of existing entries. Its second option means copying
             ' the previous month.

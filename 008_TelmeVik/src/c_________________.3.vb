@@ -1569,7 +1569,7 @@ Public Class c提供サービス計画書_訪問看護指示書
             ' The kind chosen in the new-order dialog fixes the panel, the insurance and the
             ' label. s_Disable区分s then hides the selectors.
             Select Case m新規作成時の区分指定
-                Case en.提供新規作成時の区分指定.訪問看護指示書_介護保険
+                Case dlg提供サービス計画_訪問看護_新規作成.en指示書種類.通常_介護
                     クライアントForm_通常指示書Click(.btn通常指示書, Nothing)
                     .rdo介護_訪問看護指示書.Checked = True
                     .rdo医療_訪問看護指示書.Checked = False
@@ -1578,7 +1578,7 @@ Public Class c提供サービス計画書_訪問看護指示書
                     Me.クライアントForm_TextSizeChanged_Left(Nothing, Nothing)
                     Me.クライアントForm_TextSizeChanged_Right(Nothing, Nothing)
 
-                Case en.提供新規作成時の区分指定.訪問看護指示書_医療保険
+                Case dlg提供サービス計画_訪問看護_新規作成.en指示書種類.通常_医療
                     クライアントForm_通常指示書Click(.btn通常指示書, Nothing)
                     .rdo介護_訪問看護指示書.Checked = False
                     .rdo医療_訪問看護指示書.Checked = True
@@ -1587,7 +1587,7 @@ Public Class c提供サービス計画書_訪問看護指示書
                     Me.クライアントForm_TextSizeChanged_Left(Nothing, Nothing)
                     Me.クライアントForm_TextSizeChanged_Right(Nothing, Nothing)
 
-                Case en.提供新規作成時の区分指定.訪問看護指示書_特別
+                Case dlg提供サービス計画_訪問看護_新規作成.en指示書種類.特別
                     クライアントForm_特別指示書Click(.btn特別指示書, Nothing)
                     .rdo介護_訪問看護指示書.Checked = False
                     .rdo医療_訪問看護指示書.Checked = True
@@ -1596,7 +1596,7 @@ Public Class c提供サービス計画書_訪問看護指示書
                     Me.クライアントForm_TextSizeChanged_Left_特別(Nothing, Nothing)
                     Me.クライアントForm_TextSizeChanged_Right_特別(Nothing, Nothing)
 
-                Case en.提供新規作成時の区分指定.訪問看護指示書_精神
+                Case dlg提供サービス計画_訪問看護_新規作成.en指示書種類.精神
                     クライアントForm_精神指示書Click(.btn精神指示書, Nothing)
                     .rdo介護_訪問看護指示書.Checked = False
                     .rdo医療_訪問看護指示書.Checked = True

@@ -147,8 +147,8 @@ Public Class c印刷_サービス計画_予防サービス計画
         Dlg = Nothing
 
     End Sub
-    Public Overrides Sub DoPrint()
-        MyBase.DoPrint()
+    Protected Overrides Sub DoPrint印刷後()
+        MyBase.DoPrint印刷後()
         ' IsA3 is set from the dialog before printing, so it is reset here and the next print
         ' starts as A4.
         m印刷処理.IsA3 = False
@@ -300,7 +300,7 @@ Public Class c印刷_サービス計画_予防サービス計画
 
 
             ' IsA3 and the row-alignment setting change only when the support plan is enabled and
-            ' checked. Otherwise IsA3 keeps its value, which DoPrint resets to False.
+            ' checked. Otherwise IsA3 keeps its value, which DoPrint印刷後 resets to False.
             If .chk支援計画表.Enabled And .chk支援計画表.Checked Then
                 'A4でする場合も登録するとする
                 m印刷処理.IsA3 = .rb支援計画表印刷_A3.Checked

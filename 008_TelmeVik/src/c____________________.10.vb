@@ -279,12 +279,12 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
          DataGridViewContentAlignment.MiddleCenter, AddressOf f_showセル_付帯サービス, Me.is表示列_By初期値情報(strヘッダ名))
 
 
-        For i列ヘッダCounter As Integer = 0 To c一覧表示_基本クラス.cView列ヘッダ._pView列ヘッダ_リスト.Count - 1
+        For i列ヘッダCounter As Integer = 0 To cView列ヘッダ._pView列ヘッダ_リスト.Count - 1
             クライアントForm.zBase列ヘッダ.Controls.Add(cView列ヘッダ._pView列ヘッダ_リスト(i列ヘッダCounter))
             ' Only the first six headers in construction order, 利用者名 through 〆, are brought to the
             ' front. Adding a column before them changes which six these are.
             If i列ヘッダCounter < 6 Then
-                c一覧表示_基本クラス.cView列ヘッダ._pView列ヘッダ_リスト(i列ヘッダCounter).BringToFront()
+                cView列ヘッダ._pView列ヘッダ_リスト(i列ヘッダCounter).BringToFront()
             End If
 
             クライアントForm.view日付別利用者一覧.Columns(cView列ヘッダ._pView列ヘッダ_リスト(i列ヘッダCounter).Name).Width = cView列ヘッダ._pView列ヘッダ_リスト(i列ヘッダCounter).Width
@@ -293,10 +293,10 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
 
         '##合計##
         Dim bIs合計 As Boolean
-        For i列ヘッダCounter As Integer = 0 To c一覧表示_基本クラス.cView列ヘッダ._pView列ヘッダ_リスト.Count - 1
+        For i列ヘッダCounter As Integer = 0 To cView列ヘッダ._pView列ヘッダ_リスト.Count - 1
             bIs合計 = True
             ' One total cell is made per header, each with bIs合計 set to True.
-            Dim col5 As cView列フッタ = New cView列フッタ(c一覧表示_基本クラス.cView列ヘッダ._pView列ヘッダ_リスト(i列ヘッダCounter), クライアントForm.zBase合計.Height, bIs合計, Nothing)
+            Dim col5 As cView列フッタ = New cView列フッタ(cView列ヘッダ._pView列ヘッダ_リスト(i列ヘッダCounter), クライアントForm.zBase合計.Height, bIs合計, Nothing)
             クライアントForm.zBase合計.Controls.Add(col5)
             ' This follows the same first-six rule as the headers, but sends those total cells to
             ' the back.

@@ -212,7 +212,7 @@ Public Class c集金代行業者_汎用の集金代行会社
             Dim w As String
             With Me
 
-                w = MyBase._p振替結果エラー_メッセージ(i振替結果)
+                w = MyBase._p振替結果エラー_メッセージ変更(i振替結果)
                 ' Only these results keep the base message. Any other result is shown as a generic
                 ' error.
                 Select Case i振替結果

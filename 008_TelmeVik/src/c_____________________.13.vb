@@ -1309,7 +1309,7 @@ Public Class cサービス計画_提供サービス計画書_福祉用具 : Inhe
                 ' Only staff flagged as welfare equipment specialists with a valid login record
                 ' are listed. The key is the staff code compared in 新規作成時の処理.
                 .Items.Clear()
-                For Each k As cデータ_登録_職員 In cデータ_基本.MakeリストOf基本データ(Of cデータ_登録_職員)("M_登録情報_職員")
+                For Each k As cデータ_登録_職員 In cデータ_基本.MakeリストOf基本データ(Of cデータ_登録_職員)("M_登録情報_職員", "", "")
 
 
                     If k.担当業務_訪福祉用具専門相談員 = True Then

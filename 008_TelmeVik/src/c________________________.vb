@@ -149,7 +149,7 @@ Public Class c印刷_サービス計画_提供サービス計画書_福祉用具
         MyBase.Dlg印刷_btnOK_Click(sender, e)
     End Sub
 
-    Public Overrides Sub DoPrint()
+    Protected Overrides Sub DoPrint印刷後()
         ' PrintTargetData must be set and of the plan type here.
         Dim target = CType(Me.PrintTargetData, cデータ_サービス計画_提供サービス計画書_福祉用具)
         If target.エディション = 1 Then

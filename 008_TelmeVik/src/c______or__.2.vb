@@ -43,7 +43,7 @@ Partial Public Class c画面_国保連or包括
         ' non-empty index from 11 to 98 sets isKaigoJigyosyo13. Both flags can be true at
         ' once.
         For i As Integer = 11 To 98
-            If jD.s項目(i) = "" Then Continue For
+            If jD.自己_事業所番号リスト(i) = "" Then Continue For
 
             If i = 43 OrElse i = 46 Then
                 isSougouJigyosyo43 = True
@@ -387,7 +387,7 @@ Partial Public Class c画面_国保連or包括
         Dim isKaigoJigyosyo13 As Boolean = False '介護
 
         For i As Integer = 11 To 98
-            If jD.s項目(i) = "" Then Continue For
+            If jD.自己_事業所番号リスト(i) = "" Then Continue For
 
             If i = 43 OrElse i = 46 Then
                 isSougouJigyosyo43 = True

@@ -67,7 +67,7 @@ Partial Public Class c画面_請求_医療保険請求
         Dim 月内の行数カウント As Integer = 0
         pdList = New List(Of c印刷_Cell)
 
-        For Each data In i医療請求データリスト
+        For Each data As cデータ_医療_保険請求 In i医療請求データリスト
             ' Rows are grouped only while they are consecutive, so the input must already be
             ' ordered by 出力対象年月. A month that shows up again later gets its own separate pages.
             If 0 < 月内の行数カウント AndAlso year月 <> data.出力対象年月 Then
@@ -846,7 +846,7 @@ Partial Public Class c画面_請求_医療保険請求
             Dim slct_Kouhi As New List(Of Integer)
             Dim slct_Yametoku_Goki As New List(Of Integer)
 
-            For Each val In slct_A
+            For Each val As Integer In slct_A
                 If 81 <= val AndAlso 83 >= val Then
                     slct_Kouhi.Add(val)
                 Else
@@ -854,10 +854,10 @@ Partial Public Class c画面_請求_医療保険請求
                 End If
             Next
             slct_A = New List(Of Integer)
-            For Each str In slct_Kouhi
+            For Each str As Integer In slct_Kouhi
                 slct_A.Add(str)
             Next
-            For Each str In slct_Yametoku_Goki
+            For Each str As Integer In slct_Yametoku_Goki
                 slct_A.Add(str)
             Next
         End If

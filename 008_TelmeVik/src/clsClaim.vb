@@ -225,7 +225,7 @@ Partial Public Class c請求_基本
     Public ReadOnly Property Is通所系スケジュール() As Boolean
         Get
             If Me.Is保険外サービス Then
-                Dim c保険外サービス作業 As cデータ_登録_保険外サービス = gc.Get保険外サービス情報(Me.保険外コード)
+                Dim c保険外サービス作業 As cデータ_登録_保険外サービス = mCashManager.Get保険外サービス情報(Me.保険外コード)
                 Return (c保険外サービス作業.通所日付別で表示対象とする)
             Else
                 Return (Is通所系OrNot(Me.intサービス種類))

@@ -178,7 +178,7 @@ Public Class cデータ_予防計画書_サービス評価表
     ''' seven columns, wrapped at 10, 6, 16, 3, 13, 13 and 22 characters.
     ''' </summary>
     Public Sub PrintKeikakusyo(ByVal printType As Integer, ByRef PrintDataListOfList As List(Of List(Of c印刷_Cell)), ByVal K1Data As cデータ_予防計画書_基本情報1)
-        Dim VdRowList As New List(Of List(Of List(Of m印刷処理.c複数行)))
+        Dim VdRowList As New List(Of List(Of m印刷処理.c複数行))
         Dim MvLine As New List(Of m印刷処理.c複数行)
         Dim mKomoku As New m印刷処理.c複数行
         '印刷データを作成する

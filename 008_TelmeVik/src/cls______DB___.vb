@@ -47,8 +47,8 @@ Public Class c通所系記録からのスケジュール更新確認
 
     Public Function f_Is指定日の出欠席データはキャンセルまたは欠席(ByVal i月間DBデータ As c月間DB_データ) As Boolean
         If True = i月間DBデータ.Is通所系スケジュール Then
-            If "" <> mCashManager.認証適用後のサービス種類別自社FK_事業所List.Item(i月間DBデータ.Intサービス種類) Then
-                If i月間DBデータ.FK_サービス事業所 = mCashManager.認証適用後のサービス種類別自社FK_事業所List.Item(i月間DBデータ.Intサービス種類) Then
+            If "" <> mCashManager.認証適用後のサービス種類別自社FK_事業所List(i月間DBデータ.Intサービス種類) Then
+                If i月間DBデータ.FK_サービス事業所 = mCashManager.認証適用後のサービス種類別自社FK_事業所List(i月間DBデータ.Intサービス種類) Then
                     Return False
                 End If
 
@@ -88,8 +88,8 @@ Public Class c通所系記録からのスケジュール更新確認
 
     Private Function f_Is指定日の入浴記録は実施または未実施(ByVal i月間DBデータ As c月間DB_データ, ByVal is実施 As Boolean) As Boolean
         If i月間DBデータ.Is通所系スケジュール Then
-            If "" <> mCashManager.認証適用後のサービス種類別自社FK_事業所List.Item(i月間DBデータ.Intサービス種類) Then
-                If i月間DBデータ.FK_サービス事業所 = mCashManager.認証適用後のサービス種類別自社FK_事業所List.Item(i月間DBデータ.Intサービス種類) Then
+            If "" <> mCashManager.認証適用後のサービス種類別自社FK_事業所List(i月間DBデータ.Intサービス種類) Then
+                If i月間DBデータ.FK_サービス事業所 = mCashManager.認証適用後のサービス種類別自社FK_事業所List(i月間DBデータ.Intサービス種類) Then
                     Return False
                 End If
 

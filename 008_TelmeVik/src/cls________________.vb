@@ -543,7 +543,7 @@ Public Class cデータ_利用者_スケジュール情報
                 End If
                 ' An empty initial value for this billing code marks a free item. Those days are
                 ' counted in ret, which is returned only when no paid day was seen.
-                If "" = w予約ひとつ.f_GetString初期値項目(cデータ_予約情報.enum項目ID.課金コード, i課金コード, Nothing, Nothing) Then
+                If "" = w予約ひとつ.f_GetString初期値項目(cデータ_予約情報.enum項目ID.居住, i課金コード, Nothing, Nothing) Then
                     '無料サービス。居住日数はカウントする。
                     w有料サービス = cデータ_登録_有料サービス.Find(i課金コード)
                     ret += 1

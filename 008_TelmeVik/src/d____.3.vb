@@ -679,7 +679,7 @@ Public Class d外出外泊
     ''' The lists are stored by reference. OK inserts into and removes from the caller's entry list,
     ''' and Delete also adds to the caller's deleted list.
     ''' </summary>
-    Public Sub New(ByVal i選択_外出外泊などの種類 As String, ByVal i外出外泊データ As cデータ_外出外泊, ByVal i全利用者_外泊外出リスト As List(Of cデータ_外出外泊), ByVal i削除済み_外泊外出リスト As List(Of cデータ_外出外泊), ByVal i全利用者_部屋情報リスト As List(Of cデータ_予約情報), ByVal is削除可能 As Boolean, ByVal iデフォルト日付 As Date)
+    Public Sub New(ByVal i選択_外出外泊などの種類 As String, ByVal i外出外泊データ As cデータ_外出外泊, ByVal i全利用者_外泊外出リスト As List(Of cデータ_外出外泊), ByVal i削除済み_外泊外出リスト As List(Of cデータ_外出外泊), ByVal i全利用者_部屋情報リスト As List(Of cデータ_予約情報), ByVal is削除可能 As Boolean, Optional ByVal iデフォルト日付 As Date = Nothing)
         Me.New()
 
         Me.m選択_外出外泊などの種類 = i選択_外出外泊などの種類

@@ -1191,7 +1191,7 @@ Public Class dスケジュールの一括月展開_居宅版専用
                         i請求_利用者情報.calc請求計算_医療()
                         i請求_利用者情報.Calc医療_請求計算_利用者請求書など(en.プランまたは実績.実績)
 
-                        For Each adoRow As cAdo In New SelectUpdate(c医療_請求_月単位情報._TBL名(en.プランまたは実績.実績), _
+                        For Each adoRow As cAdo In New SelectUpdate(c医療_請求_月単位情報.get__TBL名(en.プランまたは実績.実績), _
                                                                      String.Format("[FK_メイン] = '{0}'", Replace(月単位情報FK_メイン, "'", "''")), _
                                                                      ado更新)
 
@@ -1284,8 +1284,8 @@ Public Class dスケジュールの一括月展開_居宅版専用
                              New String() {"T_予定管理_単位数管理", "FK_メイン"}, _
                              New String() {"T_実績管理_単位数管理", "FK_メイン"}, _
                              New String() {c医療_週間DB_データ._TBL名, "FK_メイン"}, _
-                             New String() {c医療_請求_月単位情報._TBL名(en.プランまたは実績.プラン), "FK_メイン"}, _
-                             New String() {c医療_請求_月単位情報._TBL名(en.プランまたは実績.実績), "FK_メイン"}, _
+                             New String() {c医療_請求_月単位情報.get__TBL名(en.プランまたは実績.プラン), "FK_メイン"}, _
+                             New String() {c医療_請求_月単位情報.get__TBL名(en.プランまたは実績.実績), "FK_メイン"}, _
                              New String() {c医療_月間DB_データ._TBL名(en.プランまたは実績.プラン), "FK_メイン"}, _
                              New String() {c医療_月間DB_データ._TBL名(en.プランまたは実績.実績), "FK_メイン"}}
 
@@ -1306,7 +1306,7 @@ Public Class dスケジュールの一括月展開_居宅版専用
                                 sql削除 += FK_NOT_IN_for_FK
                             End If
                         End If
-                    ElseIf current(0) = c医療_請求_月単位情報._TBL名(en.プランまたは実績.プラン) OrElse _
+                    ElseIf current(0) = c医療_請求_月単位情報.get__TBL名(en.プランまたは実績.プラン) OrElse _
                            current(0) = c医療_月間DB_データ._TBL名(en.プランまたは実績.プラン) OrElse _
                            current(0) = c医療_週間DB_データ._TBL名 Then
                         If adoSelect.IsEmpty = False Then

@@ -91,8 +91,8 @@ Partial Public Class dlg利用者追加
     Private Sub set72認知症通所介護_事業所情報(adoObj As cAdo, ByVal iサービス種類 As Integer, ByVal i事業所情報 As cデータ_登録_事業所,
                             i事業所名 As String, ByVal i施設区分 As String)
         With i事業所情報
-            .is利用可能サービス種類nn(iサービス種類) = True
-            .set_サービス種類nn_名称(iサービス種類, c請求_基本.Getサービス種類名称(iサービス種類, en.Getサービス種類名称_オプション.短縮名) & i事業所名)
+            .サービス種類(iサービス種類) = True
+            .サービス種類nn_名称(iサービス種類) = c請求_基本.Getサービス種類名称(iサービス種類, en.Getサービス種類名称_オプション.短縮名) & i事業所名
 
             .詳細_地域密着通所介護_施設区分 = i施設区分
             .詳細_地域密着通所介護_職員欠員 = cVal._1なし
@@ -127,8 +127,8 @@ Partial Public Class dlg利用者追加
     Private Sub set74予防認知症通所介護_事業所情報(adoObj As cAdo, ByVal iサービス種類 As Integer, ByVal i事業所情報 As cデータ_登録_事業所,
                             i事業所名 As String, ByVal i施設区分 As String)
         With i事業所情報
-            .is利用可能サービス種類nn(iサービス種類) = True
-            .set_サービス種類nn_名称(iサービス種類, c請求_基本.Getサービス種類名称(iサービス種類, en.Getサービス種類名称_オプション.短縮名) & i事業所名)
+            .サービス種類(iサービス種類) = True
+            .サービス種類nn_名称(iサービス種類) = c請求_基本.Getサービス種類名称(iサービス種類, en.Getサービス種類名称_オプション.短縮名) & i事業所名
 
             .詳細_介護予防地域密着通所介護_施設区分 = i施設区分
             .詳細_介護予防地域密着通所介護_職員欠員 = cVal._1なし
@@ -163,8 +163,8 @@ Partial Public Class dlg利用者追加
     Private Sub set66予防通所リハビリ_事業所情報(adoObj As cAdo, ByVal iサービス種類 As Integer, ByVal i事業所情報 As cデータ_登録_事業所,
                             i事業所名 As String, ByVal i施設区分 As String)
         With i事業所情報
-            .is利用可能サービス種類nn(iサービス種類) = True
-            .set_サービス種類nn_名称(iサービス種類, c請求_基本.Getサービス種類名称(iサービス種類, en.Getサービス種類名称_オプション.短縮名) & i事業所名)
+            .サービス種類(iサービス種類) = True
+            .サービス種類nn_名称(iサービス種類) = c請求_基本.Getサービス種類名称(iサービス種類, en.Getサービス種類名称_オプション.短縮名) & i事業所名
 
             .詳細_介護予防通所リハ_施設区分_病院または老健 = i施設区分
             .詳細_介護予防通所リハ_職員欠員 = cVal._1なし
@@ -198,8 +198,8 @@ Partial Public Class dlg利用者追加
     Private Sub set16通所リハビリ_事業所情報(adoObj As cAdo, ByVal iサービス種類 As Integer, ByVal i事業所情報 As cデータ_登録_事業所,
                             i事業所名 As String, ByVal i施設区分 As String, ByVal i施設規模 As String)
         With i事業所情報
-            .is利用可能サービス種類nn(iサービス種類) = True
-            .set_サービス種類nn_名称(iサービス種類, c請求_基本.Getサービス種類名称(iサービス種類, en.Getサービス種類名称_オプション.短縮名) & i事業所名)
+            .サービス種類(iサービス種類) = True
+            .サービス種類nn_名称(iサービス種類) = c請求_基本.Getサービス種類名称(iサービス種類, en.Getサービス種類名称_オプション.短縮名) & i事業所名
 
             .詳細_通所リハ_施設区分_病院または老健 = i施設区分
             .詳細_通所リハ_平成25年度_施設区分 = i施設規模
@@ -237,8 +237,8 @@ Partial Public Class dlg利用者追加
     Private Sub set15通所介護_事業所情報(adoObj As cAdo, ByVal iサービス種類 As Integer, ByVal i事業所情報 As cデータ_登録_事業所,
                                     i事業所名 As String, ByVal i施設区分 As String)
         With i事業所情報
-            .is利用可能サービス種類nn(iサービス種類) = True
-            .set_サービス種類nn_名称(iサービス種類, c請求_基本.Getサービス種類名称(iサービス種類, en.Getサービス種類名称_オプション.短縮名) & i事業所名)
+            .サービス種類(iサービス種類) = True
+            .サービス種類nn_名称(iサービス種類) = c請求_基本.Getサービス種類名称(iサービス種類, en.Getサービス種類名称_オプション.短縮名) & i事業所名
 
             .詳細_通所介護_平成25年度_施設区分 = i施設区分
             .詳細_通所介護_平成26年度_施設区分 = .詳細_通所介護_平成25年度_施設区分
@@ -277,8 +277,8 @@ Partial Public Class dlg利用者追加
     Private Sub set23短期医療_事業所情報(adoObj As cAdo, ByVal iサービス種類 As Integer, ByVal i事業所情報 As cデータ_登録_事業所,
                             i事業所名 As String, ByVal i施設区分 As String, ByVal i人員区分 As String)
         With i事業所情報
-            .is利用可能サービス種類nn(iサービス種類) = True
-            .set_サービス種類nn_名称(iサービス種類, c請求_基本.Getサービス種類名称(iサービス種類, en.Getサービス種類名称_オプション.短縮名) & i事業所名)
+            .サービス種類(iサービス種類) = True
+            .サービス種類nn_名称(iサービス種類) = c請求_基本.Getサービス種類名称(iサービス種類, en.Getサービス種類名称_オプション.短縮名) & i事業所名
 
             .詳細_短期医療_施設区分 = i施設区分
             .詳細_短期医療_人員区分 = i人員区分
@@ -318,8 +318,8 @@ Partial Public Class dlg利用者追加
     Private Sub set26予防短期医療_事業所情報(adoObj As cAdo, ByVal iサービス種類 As Integer, ByVal i事業所情報 As cデータ_登録_事業所,
                             i事業所名 As String, ByVal i施設区分 As String, ByVal i人員区分 As String)
         With i事業所情報
-            .is利用可能サービス種類nn(iサービス種類) = True
-            .set_サービス種類nn_名称(iサービス種類, c請求_基本.Getサービス種類名称(iサービス種類, en.Getサービス種類名称_オプション.短縮名) & i事業所名)
+            .サービス種類(iサービス種類) = True
+            .サービス種類nn_名称(iサービス種類) = c請求_基本.Getサービス種類名称(iサービス種類, en.Getサービス種類名称_オプション.短縮名) & i事業所名
 
             .詳細_介護予防短期医療_施設区分 = i施設区分
             .詳細_介護予防短期医療_人員区分 = i人員区分
@@ -359,8 +359,8 @@ Partial Public Class dlg利用者追加
     Private Sub set22短期老健_事業所情報(adoObj As cAdo, ByVal iサービス種類 As Integer, ByVal i事業所情報 As cデータ_登録_事業所,
                             i事業所名 As String, ByVal i施設区分 As String, ByVal i人員区分 As String)
         With i事業所情報
-            .is利用可能サービス種類nn(iサービス種類) = True
-            .set_サービス種類nn_名称(iサービス種類, c請求_基本.Getサービス種類名称(iサービス種類, en.Getサービス種類名称_オプション.短縮名) & i事業所名)
+            .サービス種類(iサービス種類) = True
+            .サービス種類nn_名称(iサービス種類) = c請求_基本.Getサービス種類名称(iサービス種類, en.Getサービス種類名称_オプション.短縮名) & i事業所名
 
             .詳細_短期老健_施設区分 = i施設区分
             .詳細_短期老健_人員区分 = i人員区分
@@ -402,8 +402,8 @@ Partial Public Class dlg利用者追加
     Private Sub set25予防短期老健_事業所情報(adoObj As cAdo, ByVal iサービス種類 As Integer, ByVal i事業所情報 As cデータ_登録_事業所,
                             i事業所名 As String, ByVal i施設区分 As String, ByVal i人員区分 As String)
         With i事業所情報
-            .is利用可能サービス種類nn(iサービス種類) = True
-            .set_サービス種類nn_名称(iサービス種類, c請求_基本.Getサービス種類名称(iサービス種類, en.Getサービス種類名称_オプション.短縮名) & i事業所名)
+            .サービス種類(iサービス種類) = True
+            .サービス種類nn_名称(iサービス種類) = c請求_基本.Getサービス種類名称(iサービス種類, en.Getサービス種類名称_オプション.短縮名) & i事業所名
 
             .詳細_介護予防短期老健_施設区分 = i施設区分
             .詳細_介護予防短期老健_人員区分 = i人員区分
@@ -444,8 +444,8 @@ Partial Public Class dlg利用者追加
     Private Sub set21短期生活_事業所情報(adoObj As cAdo, ByVal iサービス種類 As Integer, ByVal i事業所情報 As cデータ_登録_事業所,
                             i事業所名 As String, ByVal i施設区分 As String)
         With i事業所情報
-            .is利用可能サービス種類nn(iサービス種類) = True
-            .set_サービス種類nn_名称(iサービス種類, c請求_基本.Getサービス種類名称(iサービス種類, en.Getサービス種類名称_オプション.短縮名) & i事業所名)
+            .サービス種類(iサービス種類) = True
+            .サービス種類nn_名称(iサービス種類) = c請求_基本.Getサービス種類名称(iサービス種類, en.Getサービス種類名称_オプション.短縮名) & i事業所名
 
             .詳細_短期生活_施設区分 = i施設区分
 
@@ -484,8 +484,8 @@ Partial Public Class dlg利用者追加
     Private Sub set24予防短期生活_事業所情報(adoObj As cAdo, ByVal iサービス種類 As Integer, ByVal i事業所情報 As cデータ_登録_事業所,
                             i事業所名 As String, ByVal i施設区分 As String)
         With i事業所情報
-            .is利用可能サービス種類nn(iサービス種類) = True
-            .set_サービス種類nn_名称(iサービス種類, c請求_基本.Getサービス種類名称(iサービス種類, en.Getサービス種類名称_オプション.短縮名) & i事業所名)
+            .サービス種類(iサービス種類) = True
+            .サービス種類nn_名称(iサービス種類) = c請求_基本.Getサービス種類名称(iサービス種類, en.Getサービス種類名称_オプション.短縮名) & i事業所名
 
             .詳細_介護予防短期生活_施設区分 = i施設区分
 

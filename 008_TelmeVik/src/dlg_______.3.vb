@@ -217,11 +217,11 @@ Public Class dlgおたより帳印刷
             Return True
         End If
         ' A client is selectable when any 中止, キャンセル, 欠席, 終了 or 開始 record exists for its PK_Key.
-        Dim cnt As Integer = c日常業務_サービス提供_通所系日付別設定.c通所系日付別設定DataSet.f_Find出欠席記録リスト(item.利用者キャッシュ.PK_Key, en.サービス開始終了記録.中止, en.サービス開始終了記録.キャンセル, en.サービス開始終了記録.欠席, en.サービス開始終了記録.終了).Count
+        Dim cnt As Integer = c日常業務_サービス提供_通所系日付別設定.c通所系日付別設定DataSet.f_Find出欠席記録リスト(item.利用者キャッシュ.PK_Key, New en.サービス開始終了記録() {en.サービス開始終了記録.中止, en.サービス開始終了記録.キャンセル, en.サービス開始終了記録.欠席, en.サービス開始終了記録.終了}).Count
         If 0 < cnt Then
             Return True
         Else
-            Dim cnt開始 As Integer = c日常業務_サービス提供_通所系日付別設定.c通所系日付別設定DataSet.f_Find出欠席記録リスト(item.利用者キャッシュ.PK_Key, en.サービス開始終了記録.開始).Count
+            Dim cnt開始 As Integer = c日常業務_サービス提供_通所系日付別設定.c通所系日付別設定DataSet.f_Find出欠席記録リスト(item.利用者キャッシュ.PK_Key, New en.サービス開始終了記録() {en.サービス開始終了記録.開始}).Count
             If 0 < cnt開始 Then
                 Return True
             End If
@@ -231,11 +231,11 @@ Public Class dlgおたより帳印刷
 
     Private Function isデフォルト選択可能データ(ByVal item As c日常業務_サービス提供_通所系日付別設定.c通所系日付別設定DataSet) As Boolean
 
-        Dim utyu As Integer = c日常業務_サービス提供_通所系日付別設定.c通所系日付別設定DataSet.f_Find出欠席記録リスト(item.利用者キャッシュ.PK_Key, en.サービス開始終了記録.終了).Count
+        Dim utyu As Integer = c日常業務_サービス提供_通所系日付別設定.c通所系日付別設定DataSet.f_Find出欠席記録リスト(item.利用者キャッシュ.PK_Key, New en.サービス開始終了記録() {en.サービス開始終了記録.終了}).Count
         If utyu > 0 Then
             Return True
         End If
-        Dim cnt開始 As Integer = c日常業務_サービス提供_通所系日付別設定.c通所系日付別設定DataSet.f_Find出欠席記録リスト(item.利用者キャッシュ.PK_Key, en.サービス開始終了記録.開始).Count
+        Dim cnt開始 As Integer = c日常業務_サービス提供_通所系日付別設定.c通所系日付別設定DataSet.f_Find出欠席記録リスト(item.利用者キャッシュ.PK_Key, New en.サービス開始終了記録() {en.サービス開始終了記録.開始}).Count
         If 0 < cnt開始 Then
             Return True
         End If

@@ -120,7 +120,7 @@ Public Class dlg個別_通所系設定
         ' メール送信機能準備
         Dim l連絡メール_グループ_リスト As List(Of cデータ_連絡メール_グループ.cリスト_連絡メール_グループ) = _
                 cデータ_連絡メール_グループ.Get連絡メール_グループ_リスト(Nothing, "")
-        Call cデータ_連絡メール_グループ.MakeメールグループCombo(cmb連絡メール_グループ, l連絡メール_グループ_リスト)
+        Call cデータ_連絡メール_グループ.MakeメールグループCombo(cmb連絡メール_グループ, l連絡メール_グループ_リスト, "", True)
         連絡メール_グループ_リスト = l連絡メール_グループ_リスト
 
         ' * 反映する内容初期値なし
@@ -766,7 +766,7 @@ Public Class dlg個別_通所系設定
 
             Dim 開始よりも未来の記録があるか As Boolean = False
             ' 記録間チェック
-            Dim cFor As New cFor(Of cデータ_サービス開始終了記録)(m記録データ_リスト, cFor(Of cデータ_サービス開始終了記録).en処理順.先頭から)
+            Dim cFor As New cFor(Of cデータ_サービス開始終了記録)(m記録データ_リスト, TelmeVik.cFor(Of cデータ_サービス開始終了記録).en処理順.先頭から)
             Dim as〆 As cデータ_サービス開始終了記録 = Nothing
             Dim as開始 As cデータ_サービス開始終了記録 = Nothing
             For Each as記録 As cデータ_サービス開始終了記録 In cFor

@@ -17,7 +17,7 @@ Public Partial Class dlg週間からのスケジュール複写
     Private Sub dlg週間からのスケジュール複写_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         For Each ado As cAdo In New SelectSQL( _
             String.Format("Select Distinct [FK_プラン_メイン] From [{0}] {1} [FK_利用者] = '{2}' " + _
-                                "Order By [FK_プラン_メイン] desc", "T_予定管理_居宅週間", mAdo.AdoMakeSqlWhere("", False), Replace(FK_利用者, "'", "''")), Nothing)
+                                "Order By [FK_プラン_メイン] desc", "T_予定管理_居宅週間", mAdo.AdoMakeSqlWhere("", False), Replace(FK_利用者, "'", "''")), CType(Nothing, cAdo))
             With Me.cmb対象年月.Items
                 Dim strプラン As String = ado.GetString("FK_プラン_メイン")
                 Dim arrプラン As String() = Split(strプラン, "_")

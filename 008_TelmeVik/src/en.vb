@@ -47,6 +47,10 @@ Public Class en
         公費2と公費3
         公費1と公費2と公費3
         実サービス回数用
+        ''' <summary>Loop ends: the per-payer arrays have slots 0 to 8, so loops run up to the last slot.</summary>
+        Max_ENum = 実サービス回数用
+        合計 = 実サービス回数用
+        公費４ = 実サービス回数用
     End Enum
 
     Public Enum 公費情報取得タイプ
@@ -278,6 +282,10 @@ Public Class en
         通常の訪問看護
         訪問
         訪問看護特別指示減算
+        _看護_看護師介護職員定期巡回型訪問介護看護
+        _看護_訪問看護サービスII
+        _看護_定期巡回時間外対応サービス
+        _看護_一体_訪問看護
     End Enum
 
     ''' <summary>
@@ -299,6 +307,8 @@ Public Class en
     ''' <summary>
     ''' Values are explicit and not in declaration order: 居宅介護支援 = 43 comes before 訪問介護 = 11.
     ''' Enum.GetValues returns them sorted by value, so iteration order differs from this listing.
+    ''' Each code has one name only, since enumToString stores "code.name" and a second name for the
+    ''' same code would make the stored name unpredictable.
     ''' </summary>
     Public Enum サービス種類
         非選択 = 0
@@ -325,6 +335,26 @@ Public Class en
         定期巡回 = 76
         複合型サービス = 77
         保険外 = 99
+        介護予防短期入所生活介護 = 24
+        介護予防短期入所療養介護_老健 = 25
+        介護予防短期入所療養介護_医療 = 26
+        特定施設入所者生活介護 = 27
+        地域密着特定施設入所者生活介護 = 28
+        認知症対応型共同生活介護の短期利用共同生活介護 = 32
+        介護予防居宅療養管理指導費_医師 = 34
+        介護予防認知症対応型共同生活介護_短期利用 = 37
+        認知症対応型共同生活介護 = 38
+        予防認知症対応型共同生活介護 = 39
+        日常生活支援総合事業の短期利用総合事業 = 51
+        介護予防訪問介護 = 61
+        介護予防訪問入浴 = 62
+        介護予防訪問看護 = 63
+        介護予防訪問リハ = 64
+        介護予防通所介護 = 65
+        介護予防通所リハ = 66
+        介護予防福祉用具貸与 = 67
+        予防認知症対応型通所介護 = 74
+        予防小規模多機能 = 75
     End Enum
 
     Public Enum 請求計算方式
@@ -1155,6 +1185,160 @@ Public Class en
     Public Enum 上位ページ
         提供 = 0
         居住 = 1
+    End Enum
+
+    ''' <summary>
+    ''' Service kind codes of the long-term-care insurance (サービス種類コード). 医療訪問看護 is 3, the slot of
+    ''' medical-insurance visiting nursing in the per-kind office lists; 介護用品以外 is 46, the preventive
+    ''' support office a preventive rental report is addressed to.
+    ''' </summary>
+    Public Enum 介護保険サービス種類
+        医療訪問看護 = 3
+        訪問介護 = 11
+        訪問入浴介護 = 12
+        訪問看護 = 13
+        訪問リハビリ = 14
+        通所介護 = 15
+        通所リハビリ = 16
+        福祉用具貸与 = 17
+        短期入所生活 = 21
+        居宅療養管理指導 = 31
+        介護用品以外 = 46
+        介護予防訪問介護 = 61
+        介護予防訪問入浴介護 = 62
+        介護予防訪問看護 = 63
+        介護予防訪問リハビリ = 64
+        介護予防通所介護 = 65
+        介護予防通所リハビリ = 66
+        介護予防福祉用具貸与 = 67
+        介護予防居宅療養管理指導 = 34
+        夜間対応型訪問介護 = 71
+        認知症対応型通所介護 = 72
+        小規模多機能型居宅介護 = 73
+        介護予防認知症対応型通所介護 = 74
+        介護予防小規模多機能型居宅介護 = 75
+        定期巡回 = 76
+        複合型サービス = 77
+    End Enum
+
+    Public Enum 介護保険サービス_種類
+        短期入所療養介護 = 23
+    End Enum
+
+    ''' <summary>Service kind codes as the weekly-plan service dialog compares them; 99 is a paid (自費) service.</summary>
+    Public Enum 請求_サービス種類
+        訪問介護 = 11
+        通所介護 = 15
+        通所リハビリテーション = 16
+        認知症対応型通所介護 = 72
+        小規模多機能型居宅介護 = 73
+        介護予防認知症対応型通所介護 = 74
+        小規模多機能型居宅介護_介護予防 = 75
+        複合型サービス = 77
+        その他自費サービス = 99
+    End Enum
+
+    ''' <summary>Service kind codes that pick the monthly schedule class (c月間スケジュールNN_…) of a code.</summary>
+    Public Enum サービスコード種類ENUM
+        訪問介護 = 11
+        訪問入浴 = 12
+        訪問看護 = 13
+        訪問リハ = 14
+        通所介護 = 15
+        通所リハ = 16
+        療養指導 = 31
+        予防療養指導 = 34
+        予防訪問介護 = 61
+        予防訪問入浴 = 62
+        予防訪問看護 = 63
+        予防訪問リハ = 64
+        予防通所介護 = 65
+        予防通所リハ = 66
+        夜間訪問介護 = 71
+        認知症通所介護 = 72
+        小規模多機能 = 73
+        予防認知症通所介護 = 74
+        予防小規模多機能 = 75
+        保険外 = 99
+    End Enum
+
+    ''' <summary>
+    ''' Kind codes bounding the client-billing filter: it walks 11 to F99 and skips the care-plan kinds 43
+    ''' and 46, whose rows are not provided services.
+    ''' </summary>
+    Public Enum サービス区分
+        F43訪問看護緊急時 = 43
+        F46訪問看護終日療養 = 46
+        F99その他_上限額管理区分内 = 99
+    End Enum
+
+    ''' <summary>Slot of medical-insurance visiting nursing in the per-kind office lists (as 介護保険サービス種類.医療訪問看護).</summary>
+    Public Enum 保険請求対象サービス
+        医療_訪問看護 = 3
+    End Enum
+
+    ''' <summary>Kind code of the care-plan office (居宅介護支援) looked up for an office's own details.</summary>
+    Public Enum 事業所区分
+        居宅_サービス計画作成 = 43
+    End Enum
+
+    ''' <summary>Kind code of the care-plan office a preventive client's support is delegated to (居宅介護支援, 43).</summary>
+    Public Enum 介護サービス情報公表_サービス種類
+        居宅介護支援事業所_予防 = 43
+    End Enum
+
+    ''' <summary>介護内容区分 of visiting care: 2 is boarding/alighting for a hospital visit, which may have no duration.</summary>
+    Public Enum 請求サービス_12_13_介護内容区分
+        通院乗降 = 2
+    End Enum
+
+    ''' <summary>Layouts of the visiting-nurse plan header: 0 is the record sheet, 初回 and 更新 the plans that start lower on page 1.</summary>
+    Public Enum 訪問看護計画書印刷枠種別
+        記録書 = 0
+        初回 = 1
+        更新 = 2
+    End Enum
+
+    ''' <summary>Size of the statistics panel on the TOP screens, in pixels (as the other TOP screens set it).</summary>
+    Public Enum LenSetteingValue
+        TOP画面_幅 = 1020
+        TOP画面_縦 = 667
+    End Enum
+
+    ''' <summary>Pen widths of printed frames (c印刷_Cell.FrameBold, drawn at least 1 wide).</summary>
+    Public Enum 印刷セル_枠の太さ
+        外枠のみ = 2
+        外枠 = 3
+    End Enum
+
+    Public Enum 枠種類
+        点線 = 0
+        標準 = 1
+    End Enum
+
+    Public Enum 印刷セル_罫線の太さ
+        細 = 1
+    End Enum
+
+    Public Enum 印刷セル_罫線
+        単罫3 = 3
+    End Enum
+
+    Public Enum 印刷_枠線_太さ
+        中 = 2
+    End Enum
+
+    Public Enum 印刷_枠有りの場合の太さ
+        細い細い = 1
+    End Enum
+
+    ''' <summary>Pen widths of the underline drawn under a cell's first text line (c印刷_Cell.WithUnderLine, 0 = none).</summary>
+    Public Enum 印刷セル_アンダーライン
+        右 = 1
+    End Enum
+
+    Public Enum WithUnderLine_傍線の位置情報
+        傍線位置_下 = 1
     End Enum
 
 End Class

@@ -16,7 +16,7 @@ Partial Class f基本調査票
         Me.Label28 = New System.Windows.Forms.Label
         Me.hist市区町村_利用者住所 = New TelmeVik.MyHistoryCombo
         Me.hist都道府県_利用者住所 = New TelmeVik.MyHistoryCombo
-        Me.zip利用者住所 = New fcZipCode.cMy郵便番号
+        Me.zip利用者住所 = New cMy郵便番号
         Me.txt利用者_住所 = New System.Windows.Forms.TextBox
         Me.Label25 = New System.Windows.Forms.Label
         Me.MyDate3 = New TelmeVik.MyDate
@@ -226,7 +226,7 @@ Partial Class f基本調査票
         Me.Label29 = New System.Windows.Forms.Label
         Me.hist市区町村_主治医 = New TelmeVik.MyHistoryCombo
         Me.hist都道府県_主治医 = New TelmeVik.MyHistoryCombo
-        Me.zip主治医 = New fcZipCode.cMy郵便番号
+        Me.zip主治医 = New cMy郵便番号
         Me.txt主治医住所 = New System.Windows.Forms.TextBox
         Me.txt主治医TEL = New TelmeVik.MyTel
         Me.cmb主治医名 = New TelmeVik.MyHistoryCombo
@@ -271,7 +271,7 @@ Partial Class f基本調査票
         Me.Label27 = New System.Windows.Forms.Label
         Me.hist市区町村_緊急 = New TelmeVik.MyHistoryCombo
         Me.hist都道府県_緊急 = New TelmeVik.MyHistoryCombo
-        Me.Zip緊急連絡先 = New fcZipCode.cMy郵便番号
+        Me.Zip緊急連絡先 = New cMy郵便番号
         Me.txt緊急住所 = New System.Windows.Forms.TextBox
         Me.txt緊急TEL = New TelmeVik.MyTel
         Me.Label2 = New System.Windows.Forms.Label

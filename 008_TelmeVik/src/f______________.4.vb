@@ -158,11 +158,11 @@ Partial Public Class c予定管理_スケジュール画面
 
         ' An office key under any of types 13, 76 or 77 in the current plan or actual month
         ' record means the surcharge is already set.
-        If (Not "" = m請求計算情報._p予定または実績_月単位情報DBデータ.get__pターミナルケア加算_FK_事業所(13)) _
-        OrElse (Not "" = m請求計算情報._p予定または実績_月単位情報DBデータ.get__pターミナルケア加算_FK_事業所(76)) Then
+        If (Not "" = m請求計算情報._p予定または実績_月単位情報DBデータ._pターミナルケア加算_FK_事業所(13)) _
+        OrElse (Not "" = m請求計算情報._p予定または実績_月単位情報DBデータ._pターミナルケア加算_FK_事業所(76)) Then
             'ターミナルケアをすでに算定していないかチェックする。
             dataは算定済み = True
-        ElseIf Not "" = m請求計算情報._p予定または実績_月単位情報DBデータ.get__pターミナルケア加算_FK_事業所(77) Then
+        ElseIf Not "" = m請求計算情報._p予定または実績_月単位情報DBデータ._pターミナルケア加算_FK_事業所(77) Then
             dataは算定済み = True
         End If
 

@@ -1153,4 +1153,11 @@ Module fc
         My.Computer.FileSystem.WriteAllText(aシステム関係.実行時のEXEパスを追加した完全パスを作成(ファイルパス), sBuff, False, System.Text.Encoding.Default)
     End Sub
 
+    ''' <summary>Pen widths of printed rules (c印刷_Cell.FrameBold): 下 is the rule drawn under a row.</summary>
+    Public Class 印刷
+        Public Enum 枠太種類
+            下 = 2
+        End Enum
+    End Class
+
 End Module

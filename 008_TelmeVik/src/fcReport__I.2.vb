@@ -21,8 +21,8 @@ Friend Module fcReport印刷
                     .フッターレイアウト = FcReports.レポート_base.レポート_Baseレイアウト.em_フッターレイアウト.なし
 
                 Case fcReport印刷.fc_レイアウトパターン.ノーマル_作成者なし
-                    .ヘッダーレイアウト = FcReports.レポート_base.レポート_Baseレイアウト.em_ヘッダーレイアウト.ノーマル
-                    .フッターレイアウト = FcReports.レポート_base.レポート_Baseレイアウト.em_フッターレイアウト.ノーマル
+                    .ヘッダーレイアウト = FcReports.レポート_base.レポート_Baseレイアウト.em_ヘッダーレイアウト.通常
+                    .フッターレイアウト = FcReports.レポート_base.レポート_Baseレイアウト.em_フッターレイアウト.通常
                     .Txtヘッダ中央.Text = 帳票名
 
                     .Txtフッタ左.Text = mCashManager.Get自社情報.事業所名称

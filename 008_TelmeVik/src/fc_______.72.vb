@@ -55,7 +55,7 @@ Private Delegate Function bankListProc( ByVal iCode As String ) As String
       Return bankSub(i支店コード, iTbl)
    End Function
 
-   Private Function bankSub(ByVal i支店コード As String, ByVal iTbl() As String) As String
+   Private Function bankSub(ByVal i支店コード As String, ByVal ParamArray iTbl() As String) As String
       Dim i, k As Integer
       Dim buf As String
 

@@ -877,7 +877,7 @@ Module mBackup
                                             End If
                                         End If
 
-                                        If targetTBL = c医療_請求_月単位情報._TBL名(en.プランまたは実績.プラン) Then
+                                        If targetTBL = c医療_請求_月単位情報.get__TBL名(en.プランまたは実績.プラン) Then
                                             If dbFieldList(cvtIDX) = "FK_メイン" Then
                                                 If 0 < InStr(valueData(cvtIDX), "201203") Then
                                                 Else

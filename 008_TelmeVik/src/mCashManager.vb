@@ -20,6 +20,8 @@ Module mCashManager
     ''' not authorized stay empty.
     ''' </summary>
     Public 認証適用後のサービス種類別自社FK_事業所List(99) As String
+    ''' <summary>The facility office key an office lookup by number leaves for the rental results print.</summary>
+    Public GetShisetPrimaryKey As String = ""
     Public mDicRoom As New Dictionary(Of String, cデータ_NewType_登録_部屋情報)
 
     ''' <summary>
@@ -1633,6 +1635,7 @@ End_Of_line:
                 cCashRiyosya.LoadData_付帯サービスと担当者情報(adoObj, riyosyaSqlInf, mRiyosya)
 
                 cCashRiyosya.LoadData_居宅療養管理指導計画書(adoObj, riyosyaSqlInf, mRiyosya)
+                cCashRiyosya.LoadData_提供書類(adoObj, riyosyaSqlInf, mRiyosya)
                 cCashRiyosya.LoadData_Hiho_Iryo(adoObj, riyosyaSqlInf, mRiyosya)
                 cCashRiyosya.LoadData_Kohi_Iryo(adoObj, riyosyaSqlInf, mRiyosya, DateTime.MinValue)
             End If
@@ -1669,6 +1672,7 @@ End_Of_line:
                 cCashRiyosya.LoadData_付帯サービスと担当者情報(adoObj, riyosyaSqlInf, mRiyosya)
 
                 cCashRiyosya.LoadData_居宅療養管理指導計画書(adoObj, riyosyaSqlInf, mRiyosya)
+                cCashRiyosya.LoadData_提供書類(adoObj, riyosyaSqlInf, mRiyosya)
                 cCashRiyosya.LoadData_Hiho_Iryo(adoObj, riyosyaSqlInf, mRiyosya)
                 cCashRiyosya.LoadData_Kohi_Iryo(adoObj, riyosyaSqlInf, mRiyosya, DateTime.MinValue)
             End If

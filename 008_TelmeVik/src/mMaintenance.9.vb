@@ -272,7 +272,7 @@ Partial Module mMaintenance
                 ' Only an empty service type is set, and entered values are kept.
                 If "" = cData有料.対象_サービス種類 Then
                     ' 高齢者は"サービス種類" = "居住費"
-                    cData有料.対象_サービス種類 = en提供サービス.居住費
+                    cData有料.対象_サービス種類 = en.サービス種類.高齢者住宅
                     conRiyousya.Save_1レコード(cData有料, Nothing)
                 End If
             Next
@@ -363,7 +363,7 @@ Partial Module mMaintenance
                     End If
                     ' Each collected month is converted from its six-digit text. Billing is then
                     ' recalculated for every collected user for that month.
-                    Dim cfor As New cFor(Of String)(sqlYoteigetudo_Nendo.List, cFor(Of String).en処理順.先頭から)
+                    Dim cfor As New cFor(Of String)(sqlYoteigetudo_Nendo.List, TelmeVik.cFor(Of String).en処理順.先頭から)
                     For Each strYm As String In cfor
                         Dim targetDate As Date
                         targetDate = fc.d日付関係.西暦YM_Int2Date月初(fc.ToInt(strYm, False))

@@ -354,7 +354,7 @@ Module m用具貸与リスト
 
         Dim y As Integer = 2, c As Color = Color.Black
         Dim sTmp As String = f.商品名
-        fc.gグラフィック関係.draw文字列(g, x, y, sTmp, c, , , False)
+        fc.gグラフィック関係.draw文字列(g, x, y, sTmp, c, "", 0, False)
 
         x = 0
         sTmp = ""

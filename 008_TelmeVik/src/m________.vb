@@ -4,15 +4,15 @@ Module m利用者パネル情報
         With myPanel
             .Left = 18
             .Top = 45
-            .MyMajorNo = MajorNo
-            .My氏名_姓 = cr.Sei
-            .My氏名_姓_カナ = cr.KanaSei
-            .My氏名_名 = cr.Mei
-            .My氏名_名_カナ = cr.KanaMei
-            .My性別 = cr.seibetu
-            .My生年月日 = cr.birth
-            .Myケアマネージャ = cr.TantosyaSimei
-            .My認定有効期間_文字色 = Color.Black
+            ._MyMajorNo = MajorNo
+            ._My氏名_姓 = cr.Sei
+            ._My氏名_姓_カナ = cr.KanaSei
+            ._My氏名_名 = cr.Mei
+            ._My氏名_名_カナ = cr.KanaMei
+            ._My性別 = cr.seibetu
+            ._My生年月日 = cr.birth
+            ._Myケアマネージャ = cr.TantosyaSimei
+            ._My認定有効期間_文字色 = Color.Black
             ' An omitted date arrives as the default DateTime. When isNullDate treats it as empty,
             ' today is used.
             If isNullDate(対象年月日) Then 対象年月日 = fc.d日付関係.当日()
@@ -25,10 +25,10 @@ Module m利用者パネル情報
             If hoken.HihoNo <> "" Then
                 ' Mid from position 3 drops the first two characters of SinseiKubun. The same cut
                 ' is used wherever the application type is shown.
-                .My申請区分 = Mid(hoken.SinseiKubun, 3)
-                .My認定有効期間_開始日 = hoken.認定有効期間_開始日
-                .My認定有効期間_終了日 = hoken.認定有効期間_終了日
-                .My要介護度 = hoken.Yokaigodo
+                ._My申請区分 = Mid(hoken.SinseiKubun, 3)
+                ._My認定有効期間_開始日 = hoken.認定有効期間_開始日
+                ._My認定有効期間_終了日 = hoken.認定有効期間_終了日
+                ._My要介護度 = hoken.Yokaigodo
             Else
                 ' No certificate covers the target month, so the record with the latest period is
                 ' fetched instead. hoken now holds that record, and the other-office fields below
@@ -42,24 +42,24 @@ Module m利用者パネル情報
                         ' Dark red marks a period that does not cover the target month. For a 自立
                         ' recipient the fields are left unset, and the care level falls to "自立"
                         ' further down.
-                        .My認定有効期間_文字色 = Color.FromArgb(192, 0, 0)
-                        .My申請区分 = Mid(hoken.SinseiKubun, 3)
-                        .My認定有効期間_開始日 = hoken.認定有効期間_開始日
-                        .My認定有効期間_終了日 = hoken.認定有効期間_終了日
-                        .My要介護度 = hoken.Yokaigodo
+                        ._My認定有効期間_文字色 = Color.FromArgb(192, 0, 0)
+                        ._My申請区分 = Mid(hoken.SinseiKubun, 3)
+                        ._My認定有効期間_開始日 = hoken.認定有効期間_開始日
+                        ._My認定有効期間_終了日 = hoken.認定有効期間_終了日
+                        ._My要介護度 = hoken.Yokaigodo
                     End If
                 Else
-                    .My要介護度 = ""
-                    .My申請区分 = ""
+                    ._My要介護度 = ""
+                    ._My申請区分 = ""
                     ' With no certificate at all, the care manager is cleared as well, not only
                     ' the level and application type.
-                    .Myケアマネージャ = ""
+                    ._Myケアマネージャ = ""
                 End If
             End If
             ' This covers both a missing certificate and a 自立 recipient whose only certificate
             ' lies outside the target month.
-            If .My要介護度 = "" AndAlso cr.Is自立 Then
-                .My要介護度 = "自立"
+            If ._My要介護度 = "" AndAlso cr.Is自立 Then
+                ._My要介護度 = "自立"
             End If
 
             Dim JCK_KohiSeido As String = cr.システム当月_KohiSeido
@@ -73,7 +73,7 @@ Module m利用者パネル情報
             End Select
             ' The flag needs both a recipient key and a non-empty subsidy value. An empty key
             ' hides the icon even if a subsidy is present.
-            .MyIs公費あり = Not (cr.PK_Key = "" OrElse JCK_KohiSeido = "")
+            ._MyIs公費あり = Not (cr.PK_Key = "" OrElse JCK_KohiSeido = "")
 
             ' 負担額減額制度情報 
             JCK_KohiSeido = cr.システム当月_FutanSeido
@@ -83,11 +83,11 @@ Module m利用者パネル情報
                     JCK_KohiSeido = cr.プラン対象年月_FutanSeido
                 Case Else
             End Select
-            .MyIs負担額減額あり = Not (cr.PK_Key = "" OrElse JCK_KohiSeido = "")
+            ._MyIs負担額減額あり = Not (cr.PK_Key = "" OrElse JCK_KohiSeido = "")
 
             '------------------ 他支援事業所 -------------------------------------
-            .MyIs他支援事業所 = If(hoken.IsTajigyosyo, True, False)
-            .My他支援事業所番号 = hoken.SiteiJigyosyoNo43_Jno
+            ._MyIs他支援事業所 = If(hoken.IsTajigyosyo, True, False)
+            ._My他支援事業所番号 = hoken.SiteiJigyosyoNo43_Jno
 
             Dim 事業所番号 As String = "", 事業所名 As String = "", 法人名 As String = ""
             Dim 通所託児 As Boolean = False
@@ -96,7 +96,7 @@ Module m利用者パネル情報
             ' 事業所名 starts empty, so an unmatched office number leaves it "" and triggers the
             ' fallback below.
             Get_サービス事業所情報_JigyosyoNo(en.介護サービス情報公表_サービス種類.居宅介護支援事業所_予防, hoken.SiteiJigyosyoNo43_Jno, 事業所番号, 事業所名, 通所託児, 地域区分, 事業所種類)
-            .My他支援事業所名 = 事業所名
+            ._My他支援事業所名 = 事業所名
 
             Dim jj As cCashJigyosyo = Get_サービス事業所情報_PK_Key(hoken.HokatuJigyosyoNo)
             法人名 = jj.GetKobetuMeisyo(46)
@@ -105,11 +105,11 @@ Module m利用者パネル情報
             ' HokatuJigyosyoNo and GetKobetuMeisyo(46) of that provider. The contact name is still
             ' taken from SiteiJigyosyoNo43_Tanto.
             If 事業所名 = "" Then
-                .My他支援事業所番号 = hoken.HokatuJigyosyoNo
-                .My他支援事業所名 = 法人名
+                ._My他支援事業所番号 = hoken.HokatuJigyosyoNo
+                ._My他支援事業所名 = 法人名
             End If
 
-            .My他支援事業所_担当者名 = hoken.SiteiJigyosyoNo43_Tanto
+            ._My他支援事業所_担当者名 = hoken.SiteiJigyosyoNo43_Tanto
 
 
             '------------------------  利用者連絡先ツールチップ --------------------------------
@@ -130,7 +130,7 @@ Module m利用者パネル情報
                 rtn &= " 携帯："
                 If cr.Renraku1_TEL_Keitai <> "" Then rtn &= cr.Renraku1_TEL_Keitai Else rtn &= "(なし)"
             End If
-            .My利用者連絡先ツールチップ情報 = rtn
+            ._My利用者連絡先ツールチップ情報 = rtn
             '---------------------------------------------------------------------
         End With
     End Sub
@@ -488,25 +488,25 @@ Module m利用者パネル情報
     Public Sub Set利用者パネル情報_問合せ管理画面(myPanel As My利用者パネル, simei As String, kana As String)
         With myPanel
             .Label1.Text = ""
-            .My氏名_姓 = ""
-            .My氏名_名 = ""
-            .My氏名_姓_カナ = ""
-            .My氏名_名_カナ = ""
+            ._My氏名_姓 = ""
+            ._My氏名_名 = ""
+            ._My氏名_姓_カナ = ""
+            ._My氏名_名_カナ = ""
             simei = Replace(simei, "　", " ")
             kana = Replace(kana, "　", " ")
 
             If 0 < InStr(kana, " ") Then
-                .My氏名_姓_カナ = Mid(kana, 1, InStr(kana, " ") - 1)
-                .My氏名_名_カナ = Mid(kana, InStr(kana, " ") + 1)
+                ._My氏名_姓_カナ = Mid(kana, 1, InStr(kana, " ") - 1)
+                ._My氏名_名_カナ = Mid(kana, InStr(kana, " ") + 1)
             Else
-                .My氏名_姓_カナ = kana
+                ._My氏名_姓_カナ = kana
             End If
 
             If 0 < InStr(simei, " ") Then
-                .My氏名_姓 = Mid(simei, 1, InStr(simei, " ") - 1)
-                .My氏名_名 = Mid(simei, InStr(simei, " ") + 1)
+                ._My氏名_姓 = Mid(simei, 1, InStr(simei, " ") - 1)
+                ._My氏名_名 = Mid(simei, InStr(simei, " ") + 1)
             Else
-                .My氏名_姓 = simei
+                ._My氏名_姓 = simei
             End If
 
         End With

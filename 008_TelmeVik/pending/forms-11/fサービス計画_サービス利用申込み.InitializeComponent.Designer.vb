@@ -290,8 +290,8 @@ Partial Class fサービス計画_サービス利用申込み
         Me.btn連絡先1 = New System.Windows.Forms.Button()
         Me.cmbサービス事業所 = New System.Windows.Forms.ComboBox()
         Me.Date申込日 = New TelmeVik.MyDate()
-        Me.cmb申込者_氏名 = New System.Windows.Forms.ComboBox()
-        Me.cmb申込者_続柄 = New System.Windows.Forms.ComboBox()
+        Me.cmb申込者_氏名 = New TelmeVik.MyHistoryCombo()
+        Me.cmb申込者_続柄 = New TelmeVik.MyHistoryCombo()
         Me.zip本人 = New TelmeVik.cMy郵便番号()
         Me.hist都道府県_申込者 = New TelmeVik.MyHistoryCombo()
         Me.hist市区町村_申込者 = New TelmeVik.MyHistoryCombo()
@@ -800,8 +800,8 @@ Partial Class fサービス計画_サービス利用申込み
     Friend WithEvents btn連絡先1 As System.Windows.Forms.Button
     Friend WithEvents cmbサービス事業所 As System.Windows.Forms.ComboBox
     Friend WithEvents Date申込日 As TelmeVik.MyDate
-    Friend WithEvents cmb申込者_氏名 As System.Windows.Forms.ComboBox
-    Friend WithEvents cmb申込者_続柄 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmb申込者_氏名 As TelmeVik.MyHistoryCombo
+    Friend WithEvents cmb申込者_続柄 As TelmeVik.MyHistoryCombo
     Friend WithEvents zip本人 As TelmeVik.cMy郵便番号
     Friend WithEvents hist都道府県_申込者 As TelmeVik.MyHistoryCombo
     Friend WithEvents hist市区町村_申込者 As TelmeVik.MyHistoryCombo

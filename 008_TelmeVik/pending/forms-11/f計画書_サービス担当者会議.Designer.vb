@@ -21,15 +21,15 @@ Partial Class f計画書_サービス担当者会議
         Me.cmb会議作成日 = New System.Windows.Forms.ComboBox()
         Me.My居宅_計画書PageButton1 = New TelmeVik.My居宅_計画書PageButton()
         Me.lbl計画書1作成日 = New System.Windows.Forms.Label()
-        Me.cmb出席者1 = New System.Windows.Forms.ComboBox()
-        Me.cmb出席者2 = New System.Windows.Forms.ComboBox()
-        Me.cmb出席者3 = New System.Windows.Forms.ComboBox()
-        Me.cmb出席者4 = New System.Windows.Forms.ComboBox()
-        Me.cmb出席者5 = New System.Windows.Forms.ComboBox()
-        Me.cmb出席者6 = New System.Windows.Forms.ComboBox()
-        Me.cmb出席者7 = New System.Windows.Forms.ComboBox()
-        Me.cmb出席者8 = New System.Windows.Forms.ComboBox()
-        Me.cmb出席者9 = New System.Windows.Forms.ComboBox()
+        Me.cmb出席者1 = New TelmeVik.MyHistoryCombo()
+        Me.cmb出席者2 = New TelmeVik.MyHistoryCombo()
+        Me.cmb出席者3 = New TelmeVik.MyHistoryCombo()
+        Me.cmb出席者4 = New TelmeVik.MyHistoryCombo()
+        Me.cmb出席者5 = New TelmeVik.MyHistoryCombo()
+        Me.cmb出席者6 = New TelmeVik.MyHistoryCombo()
+        Me.cmb出席者7 = New TelmeVik.MyHistoryCombo()
+        Me.cmb出席者8 = New TelmeVik.MyHistoryCombo()
+        Me.cmb出席者9 = New TelmeVik.MyHistoryCombo()
         Me.btn印刷 = New System.Windows.Forms.Button()
         Me.txt出席者 = New TelmeVik.TransTextbox()
         Me.chkFK_計画_基準 = New System.Windows.Forms.CheckBox()
@@ -313,15 +313,15 @@ Partial Class f計画書_サービス担当者会議
     Friend WithEvents cmb会議作成日 As System.Windows.Forms.ComboBox
     Friend WithEvents My居宅_計画書PageButton1 As TelmeVik.My居宅_計画書PageButton
     Friend WithEvents lbl計画書1作成日 As System.Windows.Forms.Label
-    Friend WithEvents cmb出席者1 As System.Windows.Forms.ComboBox
-    Friend WithEvents cmb出席者2 As System.Windows.Forms.ComboBox
-    Friend WithEvents cmb出席者3 As System.Windows.Forms.ComboBox
-    Friend WithEvents cmb出席者4 As System.Windows.Forms.ComboBox
-    Friend WithEvents cmb出席者5 As System.Windows.Forms.ComboBox
-    Friend WithEvents cmb出席者6 As System.Windows.Forms.ComboBox
-    Friend WithEvents cmb出席者7 As System.Windows.Forms.ComboBox
-    Friend WithEvents cmb出席者8 As System.Windows.Forms.ComboBox
-    Friend WithEvents cmb出席者9 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmb出席者1 As TelmeVik.MyHistoryCombo
+    Friend WithEvents cmb出席者2 As TelmeVik.MyHistoryCombo
+    Friend WithEvents cmb出席者3 As TelmeVik.MyHistoryCombo
+    Friend WithEvents cmb出席者4 As TelmeVik.MyHistoryCombo
+    Friend WithEvents cmb出席者5 As TelmeVik.MyHistoryCombo
+    Friend WithEvents cmb出席者6 As TelmeVik.MyHistoryCombo
+    Friend WithEvents cmb出席者7 As TelmeVik.MyHistoryCombo
+    Friend WithEvents cmb出席者8 As TelmeVik.MyHistoryCombo
+    Friend WithEvents cmb出席者9 As TelmeVik.MyHistoryCombo
     Friend WithEvents btn印刷 As System.Windows.Forms.Button
     Friend WithEvents txt出席者 As TelmeVik.TransTextbox
     Friend WithEvents chkFK_計画_基準 As System.Windows.Forms.CheckBox

@@ -390,7 +390,6 @@ Partial Class fサービス計画_提供サービス計画書_福祉用具
         '
         'Tab福祉用具計画書
         '
-        Me.Tab福祉用具計画書.AutoScroll = True
         Me.Tab福祉用具計画書.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Tab福祉用具計画書.Location = New System.Drawing.Point(16, 150)
         Me.Tab福祉用具計画書.Name = "Tab福祉用具計画書"

@@ -24,6 +24,16 @@ Module m利用者リスト
     Public RiyosyaListOption作成日順 As Boolean = False
     Private mOldOptions As String = Nothing
     Private m全利用者数 As Integer
+    ''' <summary>How many clients the list holds (header rows not counted), as its footer shows.</summary>
+    Public ReadOnly Property RiyosyaList全利用者数 As Integer
+        Get
+            Return m全利用者数
+        End Get
+    End Property
+    ''' <summary>True when the list follows a chosen base month.</summary>
+    Public Function Is基準年月あり_利用者リスト() As Boolean
+        Return Not mAdo.isNullDate(RiyosyaListOptionNengetu)
+    End Function
 
     Public mClick利用者_内部キー As String = ""
     Public クリックされようとしているFK_利用者 As String = ""

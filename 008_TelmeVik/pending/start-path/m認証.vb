@@ -110,6 +110,16 @@ Public Module m認証
             Return Is認証済み
         End Get
     End Property
+    Public ReadOnly Property IsVer5一般ユーザ() As Boolean
+        Get
+            Return Is認証済み
+        End Get
+    End Property
+    Public ReadOnly Property IsVer5特別顧客ユーザ() As Boolean
+        Get
+            Return Is認証済み
+        End Get
+    End Property
     Public ReadOnly Property IsFax送信サービス() As Boolean
         Get
             Return Is認証済み

@@ -1,0 +1,13 @@
+''' <summary>
+''' Weekly form of c吹き出し_月間_71_夜間訪問介護: built with no provision-sheet day list, then the weekday goes
+''' on the schedule data and the popup switches to weekly mode.
+''' </summary>
+Public Class c吹き出し_週間_71_夜間訪問介護
+    Inherits c吹き出し_月間_71_夜間訪問介護
+
+    Public Sub New(ByVal i曜日 As String, ByRef iスケジュールデータ As c月間スケジュール71_夜間訪問介護, ByRef riyosyaInf As c請求_利用者情報, ByVal is新規スケジュール As Boolean)
+        MyBase.New(iスケジュールデータ, riyosyaInf, Nothing, is新規スケジュール)
+        iスケジュールデータ.週間データ用_曜日 = i曜日
+        データ_週間or月間 = en.吹き出し_週間or月間.週間
+    End Sub
+End Class
