@@ -1,5 +1,12 @@
 Partial Public Class Ver5平成24年4月度対応_サービスコード表
 
+    ''' <summary>008 reads the lists without building the viewer's code tables first: the first read builds them.</summary>
+    Shared Sub New()
+        If 介護保険マスタList Is Nothing Then
+            Dim tables As New 国保連サービスコード()
+        End If
+    End Sub
+
     ''' <summary>
     ''' The master list of each service kind is that kind's 国保連 code table (the same "code,units,name"
     ''' lines), indexed by the two-digit kind.

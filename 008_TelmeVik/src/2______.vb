@@ -2,8 +2,8 @@ Option Strict Off
 Option Explicit On
 
 
-Imports JigyoSyo = _請求viewer.cCashJigyosyo
-Imports Riyosya = _請求viewer.cCashRiyosya
+Imports JigyoSyo = TelmeVik.cCashJigyosyo
+Imports Riyosya = TelmeVik.cCashRiyosya
 Imports Hokeninfo = TelmeVik.cCashHokenInfo
 Imports ConvList = System.Collections.Generic.List(Of Short)
 

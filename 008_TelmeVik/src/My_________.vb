@@ -340,9 +340,9 @@ Public Class Myビュー_カレンダー
             gg3D = New xData.g3D_Data
 
             If fc.Is小規模多機能版_認証済み _
-                    AndAlso (stService = en.サービス種類.小規模_訪問介護看護Ⅰ _
-                        OrElse stService = en.サービス種類.小規模_訪問介護看護Ⅱ _
-                        OrElse stService = en.サービス種類.小規模_訪問看護) Then
+                    AndAlso (stService = en.サービス種類.小規模多 _
+                        OrElse stService = en.サービス種類.予防小規模多機能 _
+                        OrElse stService = en.サービス種類.複合型サービス) Then
 
                 Select Case sd.小規模多機能_サービス種別
                     Case en.小規模多機能サービス種別.初期加算
@@ -446,9 +446,9 @@ Public Class Myビュー_カレンダー
 
 
             If fc.Is小規模多機能版_認証済み _
-                    AndAlso (stService = en.サービス種類.小規模_訪問介護看護Ⅰ _
-                        OrElse stService = en.サービス種類.小規模_訪問介護看護Ⅱ _
-                        OrElse stService = en.サービス種類.小規模_訪問看護) Then
+                    AndAlso (stService = en.サービス種類.小規模多 _
+                        OrElse stService = en.サービス種類.予防小規模多機能 _
+                        OrElse stService = en.サービス種類.複合型サービス) Then
 
                 Dim w予定管理色サービス種類 As Integer
                 w予定管理色サービス種類 = c共通_各サービス.小規模多機能.小規模多機能サービス種別To予定管理色サービス種類(sd.小規模多機能_サービス種別)

@@ -63,4 +63,9 @@ Partial Public Class Ver5平成26年4月度対応_サービスコード表
     ''' </summary>
     Public Shared 介護保険マスタList As String()()
 
+    ''' <summary>The project holds one set of 国保連 code tables, the viewer's; they serve from April 2014 on too.</summary>
+    Shared Sub New()
+        介護保険マスタList = Ver5平成24年4月度対応_サービスコード表.介護保険マスタList
+    End Sub
+
 End Class

@@ -484,7 +484,7 @@ Partial Public Class c請求_月単位情報
         For Each r地域密着型 As c月間DB_データ In i月間DBデータ_リスト
             If r地域密着型.Is地域密着型_7X_減算独立行 Then '地域密着型訪問介護看護/介護予防訪問介護看護の日割りデータ行 - 通所利用減算などの日割データ行であるか
                 ' Reduction rows of other service types are skipped.
-                If en.サービス種類.定期巡回 = r地域密着型.Intサービス種類 Then
+                If en事業所種類.定期巡回随時訪問介護看護 = r地域密着型.Intサービス種類 Then
                 Else
                     Continue For
                 End If

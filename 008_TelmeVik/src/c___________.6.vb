@@ -410,7 +410,7 @@ Public Class c一覧表示_サービス計画_提供サービス計画
     Private Sub クライアントForm_計画書印刷_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim printObj As Abstract印刷_計画書関連_作成リストあり = Nothing
         If InStr(mサービス種別ボタンController.クリック状態ボタン.Name, "11") > 0 Then
-            printObj = New c提供サービス計画書_印刷_訪問介護(クライアントForm, mFirstCare_共通情報.Selected利用者Key, Make作成状況リスト(Of cデータ_提供サービス計画書_基本情報_訪問介護)(11), c提供サービス計画書_基本情報_訪問介護計画書.訪問介護作成状況ComboLastSelectedIndex)
+            printObj = New c提供サービス計画書_印刷_訪問介護(クライアントForm, mFirstCare_共通情報.Selected利用者Key, Make作成状況リスト(Of cデータ_提供サービス計画書_基本情報_訪問介護)(11), c提供サービス計画書_基本情報_訪問介護計画書.訪問介護作成状況ComboLastSelectedIndex, Nothing, 0)
         ElseIf InStr(mサービス種別ボタンController.クリック状態ボタン.Name, "13") > 0 Then
             printObj = New c提供サービス計画書_印刷_訪問看護_基本情報(クライアントForm, mFirstCare_共通情報.Selected利用者Key, Make作成状況リスト(Of cデータ_提供サービス計画書_基本情報_訪問看護)(13), c提供サービス計画書_基本情報_訪問看護.訪問看護作成状況ComboLastSelectedIndex, Nothing, 0, Nothing)
         ElseIf InStr(mサービス種別ボタンController.クリック状態ボタン.Name, "15") > 0 Then

@@ -24,7 +24,7 @@ Partial Public Class c画面_請求_医療保険請求
         pdList.Add(pCell)
 
         With pCell
-            .FrameBold = fc.印刷.枠太種類.下
+            .FrameBold = fc帳票罫線タイプ.太い下
             .FontName = "ＭＳ ゴシック"
             .FontSet(F_FSS, "ＭＳ ゴシック", False)
             .Text1 = "合" & vbCrLf & vbCrLf & "計"

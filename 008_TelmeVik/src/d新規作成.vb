@@ -9,21 +9,29 @@ Public Class d新規作成
     Public RadioButton2 As New RadioButton With {.Text = "表示中の内容を複写して作成する", .AutoSize = True}
 
     Public Sub New()
-        Me.Text = "新規作成"
-        Me.FormBorderStyle = FormBorderStyle.FixedDialog
-        Me.MaximizeBox = False : Me.MinimizeBox = False : Me.ShowInTaskbar = False
-        Me.StartPosition = FormStartPosition.CenterParent
-        Me.AutoSize = True : Me.AutoSizeMode = AutoSizeMode.GrowAndShrink
-        Me.Padding = New Padding(16)
+        組み立て(Me, "新規作成", RadioButton1, RadioButton2)
+    End Sub
+
+    ''' <summary>
+    ''' Lays a small fixed dialog out top-down: the given rows, then OK and キャンセル as its Accept and
+    ''' Cancel buttons. The other choice dialogs are built the same way.
+    ''' </summary>
+    Friend Shared Sub 組み立て(ByVal f As Form, ByVal title As String, ByVal ParamArray rows() As Control)
+        f.Text = title
+        f.FormBorderStyle = FormBorderStyle.FixedDialog
+        f.MaximizeBox = False : f.MinimizeBox = False : f.ShowInTaskbar = False
+        f.StartPosition = FormStartPosition.CenterParent
+        f.AutoSize = True : f.AutoSizeMode = AutoSizeMode.GrowAndShrink
+        f.Padding = New Padding(16)
         Dim p As New FlowLayoutPanel With {.FlowDirection = FlowDirection.TopDown, .AutoSize = True}
-        p.Controls.AddRange(New Control() {RadioButton1, RadioButton2})
+        p.Controls.AddRange(rows)
         Dim bp As New FlowLayoutPanel With {.AutoSize = True}
         Dim btnOK As New Button With {.Name = "OK_Button", .Text = "OK", .DialogResult = DialogResult.OK}
         Dim btnCancel As New Button With {.Name = "Cancel_Button", .Text = "キャンセル", .DialogResult = DialogResult.Cancel}
         bp.Controls.AddRange(New Control() {btnOK, btnCancel})
         p.Controls.Add(bp)
-        Me.AcceptButton = btnOK
-        Me.CancelButton = btnCancel
-        Me.Controls.Add(p)
+        f.AcceptButton = btnOK
+        f.CancelButton = btnCancel
+        f.Controls.Add(p)
     End Sub
 End Class

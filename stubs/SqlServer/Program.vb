@@ -20,6 +20,8 @@ Module Program
         DataDir = Path.GetFullPath(args(1))
         Directory.CreateDirectory(DataDir)
         Functions.Register()
+        ' As SQL Server's setup does, the data folder of the instance is registered: 008 looks it up before it offers to create its database.
+        Microsoft.Win32.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Microsoft SQL Server\FirstCareV3\Setup", "SQLPath", DataDir)
         Dim listener As New TcpListener(IPAddress.Any, TcpPort)
         listener.Start()
         Dim browserPort = If(args.Length > 2, CInt(args(2)), 1434)

@@ -1,0 +1,601 @@
+﻿<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class f利用管理_居住利用_個人別
+    Inherits System.Windows.Forms.Form
+
+    'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Windows フォーム デザイナーで必要です。
+    Private components As System.ComponentModel.IContainer
+
+    'メモ: 以下のプロシージャは Windows フォーム デザイナーで必要です。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Me.My日付表示パネル1 = New TelmeVik.My日付表示パネル
+        Me.lbl基準年月 = New System.Windows.Forms.Label
+        Me.cmb基準年月 = New System.Windows.Forms.ComboBox
+        Me.Myサービス種類ボタン1 = New TelmeVik.Myサービス種類ボタン
+        Me.btn保存 = New System.Windows.Forms.Button
+        Me.btn印刷 = New System.Windows.Forms.Button
+        Me.lbl姓_かな = New System.Windows.Forms.Label
+        Me.lbl名_かな = New System.Windows.Forms.Label
+        Me.lbl姓 = New System.Windows.Forms.Label
+        Me.lbl名 = New System.Windows.Forms.Label
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.lblタイトル部屋情報 = New System.Windows.Forms.Label
+        Me.radio一括設定 = New System.Windows.Forms.RadioButton
+        Me.radio一括解除 = New System.Windows.Forms.RadioButton
+        Me.lbl外出_外泊状況 = New System.Windows.Forms.Label
+        Me.Button1 = New System.Windows.Forms.Button
+        Me.Button2 = New System.Windows.Forms.Button
+        Me.Label28 = New System.Windows.Forms.Label
+        Me.Label29 = New System.Windows.Forms.Label
+        Me.Label32 = New System.Windows.Forms.Label
+        Me.Label34 = New System.Windows.Forms.Label
+        Me.Label33 = New System.Windows.Forms.Label
+        Me.Label4 = New System.Windows.Forms.Label
+        Me.btn一括設定1 = New System.Windows.Forms.Button
+        Me.btn一括設定2 = New System.Windows.Forms.Button
+        Me.btn一括設定3 = New System.Windows.Forms.Button
+        Me.btn一括設定4 = New System.Windows.Forms.Button
+        Me.btn一括設定5 = New System.Windows.Forms.Button
+        Me.btn一括設定0 = New System.Windows.Forms.Button
+        Me.My一覧SelectListコントロール付き1 = New TelmeVik.My一覧SelectListコントロール付き
+        Me.Label15 = New System.Windows.Forms.Label
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.Label6 = New System.Windows.Forms.Label
+        Me.Label10 = New System.Windows.Forms.Label
+        Me.Label40 = New System.Windows.Forms.Label
+        Me.Label42 = New System.Windows.Forms.Label
+        Me.Label11 = New System.Windows.Forms.Label
+        Me.Label22 = New System.Windows.Forms.Label
+        Me.Label21 = New System.Windows.Forms.Label
+        Me.Label18 = New System.Windows.Forms.Label
+        Me.Label38 = New System.Windows.Forms.Label
+        Me.Label41 = New System.Windows.Forms.Label
+        Me.Label16 = New System.Windows.Forms.Label
+        Me.lbl表示件数 = New System.Windows.Forms.Label
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'My日付表示パネル1
+        '
+        Me.My日付表示パネル1._MyMajorNo = TelmeVik.en.タブボタン_番号.利用管理
+        Me.My日付表示パネル1._My表示パターン = TelmeVik.My日付表示パネル.en日付表示パネル_表示パターン.年月
+        Me.My日付表示パネル1.Location = New System.Drawing.Point(18, 45)
+        Me.My日付表示パネル1.Name = "My日付表示パネル1"
+        Me.My日付表示パネル1.Size = New System.Drawing.Size(712, 56)
+        Me.My日付表示パネル1.TabIndex = 0
+        '
+        'lbl基準年月
+        '
+        Me.lbl基準年月.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl基準年月.AutoSize = True
+        Me.lbl基準年月.Location = New System.Drawing.Point(440, 69)
+        Me.lbl基準年月.Name = "lbl基準年月"
+        Me.lbl基準年月.Size = New System.Drawing.Size(52, 12)
+        Me.lbl基準年月.TabIndex = 1
+        Me.lbl基準年月.Text = "基準年月"
+        '
+        'cmb基準年月
+        '
+        Me.cmb基準年月.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmb基準年月.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.cmb基準年月.Location = New System.Drawing.Point(500, 65)
+        Me.cmb基準年月.Name = "cmb基準年月"
+        Me.cmb基準年月.Size = New System.Drawing.Size(120, 20)
+        Me.cmb基準年月.TabIndex = 2
+        '
+        'Myサービス種類ボタン1
+        '
+        Me.Myサービス種類ボタン1.Location = New System.Drawing.Point(745, 4)
+        Me.Myサービス種類ボタン1.Name = "Myサービス種類ボタン1"
+        Me.Myサービス種類ボタン1.Size = New System.Drawing.Size(230, 108)
+        Me.Myサービス種類ボタン1.TabIndex = 3
+        '
+        'btn保存
+        '
+        Me.btn保存.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.btn保存.Location = New System.Drawing.Point(599, 112)
+        Me.btn保存.Name = "btn保存"
+        Me.btn保存.Size = New System.Drawing.Size(59, 22)
+        Me.btn保存.TabIndex = 4
+        Me.btn保存.Text = "保存"
+        '
+        'btn印刷
+        '
+        Me.btn印刷.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.btn印刷.Location = New System.Drawing.Point(660, 112)
+        Me.btn印刷.Name = "btn印刷"
+        Me.btn印刷.Size = New System.Drawing.Size(59, 22)
+        Me.btn印刷.TabIndex = 5
+        Me.btn印刷.Text = "印刷"
+        '
+        'lbl姓_かな
+        '
+        Me.lbl姓_かな.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl姓_かな.Location = New System.Drawing.Point(20, 108)
+        Me.lbl姓_かな.Name = "lbl姓_かな"
+        Me.lbl姓_かな.Size = New System.Drawing.Size(60, 12)
+        Me.lbl姓_かな.TabIndex = 6
+        Me.lbl姓_かな.Text = ""
+        '
+        'lbl名_かな
+        '
+        Me.lbl名_かな.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl名_かな.Location = New System.Drawing.Point(84, 108)
+        Me.lbl名_かな.Name = "lbl名_かな"
+        Me.lbl名_かな.Size = New System.Drawing.Size(60, 12)
+        Me.lbl名_かな.TabIndex = 7
+        Me.lbl名_かな.Text = ""
+        '
+        'lbl姓
+        '
+        Me.lbl姓.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl姓.Location = New System.Drawing.Point(20, 122)
+        Me.lbl姓.Name = "lbl姓"
+        Me.lbl姓.Size = New System.Drawing.Size(60, 18)
+        Me.lbl姓.TabIndex = 8
+        Me.lbl姓.Text = ""
+        '
+        'lbl名
+        '
+        Me.lbl名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl名.Location = New System.Drawing.Point(84, 122)
+        Me.lbl名.Name = "lbl名"
+        Me.lbl名.Size = New System.Drawing.Size(60, 18)
+        Me.lbl名.TabIndex = 9
+        Me.lbl名.Text = ""
+        '
+        'Label1
+        '
+        Me.Label1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(160, 108)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(28, 12)
+        Me.Label1.TabIndex = 10
+        Me.Label1.Text = "居室"
+        '
+        'lblタイトル部屋情報
+        '
+        Me.lblタイトル部屋情報.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblタイトル部屋情報.Location = New System.Drawing.Point(160, 124)
+        Me.lblタイトル部屋情報.Name = "lblタイトル部屋情報"
+        Me.lblタイトル部屋情報.Size = New System.Drawing.Size(150, 12)
+        Me.lblタイトル部屋情報.TabIndex = 11
+        Me.lblタイトル部屋情報.Text = ""
+        '
+        'radio一括設定
+        '
+        Me.radio一括設定.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.radio一括設定.AutoSize = True
+        Me.radio一括設定.Location = New System.Drawing.Point(330, 122)
+        Me.radio一括設定.Name = "radio一括設定"
+        Me.radio一括設定.Size = New System.Drawing.Size(52, 12)
+        Me.radio一括設定.TabIndex = 12
+        Me.radio一括設定.Text = "一括設定"
+        '
+        'radio一括解除
+        '
+        Me.radio一括解除.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.radio一括解除.AutoSize = True
+        Me.radio一括解除.Location = New System.Drawing.Point(420, 122)
+        Me.radio一括解除.Name = "radio一括解除"
+        Me.radio一括解除.Size = New System.Drawing.Size(52, 12)
+        Me.radio一括解除.TabIndex = 13
+        Me.radio一括解除.Text = "一括解除"
+        '
+        'lbl外出_外泊状況
+        '
+        Me.lbl外出_外泊状況.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl外出_外泊状況.AutoSize = True
+        Me.lbl外出_外泊状況.Location = New System.Drawing.Point(20, 146)
+        Me.lbl外出_外泊状況.Name = "lbl外出_外泊状況"
+        Me.lbl外出_外泊状況.Size = New System.Drawing.Size(88, 12)
+        Me.lbl外出_外泊状況.TabIndex = 14
+        Me.lbl外出_外泊状況.Text = "外出・外泊状況"
+        '
+        'Button1
+        '
+        Me.Button1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Button1.Location = New System.Drawing.Point(254, 141)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(22, 22)
+        Me.Button1.TabIndex = 15
+        Me.Button1.Text = "<"
+        '
+        'Button2
+        '
+        Me.Button2.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Button2.Location = New System.Drawing.Point(975, 141)
+        Me.Button2.Name = "Button2"
+        Me.Button2.Size = New System.Drawing.Size(22, 22)
+        Me.Button2.TabIndex = 16
+        Me.Button2.Text = ">"
+        '
+        'Label28
+        '
+        Me.Label28.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label28.Location = New System.Drawing.Point(270, 146)
+        Me.Label28.Name = "Label28"
+        Me.Label28.Size = New System.Drawing.Size(90, 12)
+        Me.Label28.TabIndex = 17
+        Me.Label28.Text = ""
+        '
+        'Label29
+        '
+        Me.Label29.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label29.Location = New System.Drawing.Point(361, 146)
+        Me.Label29.Name = "Label29"
+        Me.Label29.Size = New System.Drawing.Size(90, 12)
+        Me.Label29.TabIndex = 18
+        Me.Label29.Text = ""
+        '
+        'Label32
+        '
+        Me.Label32.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label32.Location = New System.Drawing.Point(452, 146)
+        Me.Label32.Name = "Label32"
+        Me.Label32.Size = New System.Drawing.Size(90, 12)
+        Me.Label32.TabIndex = 19
+        Me.Label32.Text = ""
+        '
+        'Label34
+        '
+        Me.Label34.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label34.Location = New System.Drawing.Point(543, 146)
+        Me.Label34.Name = "Label34"
+        Me.Label34.Size = New System.Drawing.Size(90, 12)
+        Me.Label34.TabIndex = 20
+        Me.Label34.Text = ""
+        '
+        'Label33
+        '
+        Me.Label33.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label33.Location = New System.Drawing.Point(634, 146)
+        Me.Label33.Name = "Label33"
+        Me.Label33.Size = New System.Drawing.Size(90, 12)
+        Me.Label33.TabIndex = 21
+        Me.Label33.Text = ""
+        '
+        'Label4
+        '
+        Me.Label4.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label4.Location = New System.Drawing.Point(725, 146)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(90, 12)
+        Me.Label4.TabIndex = 22
+        Me.Label4.Text = ""
+        '
+        'btn一括設定1
+        '
+        Me.btn一括設定1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.btn一括設定1.Location = New System.Drawing.Point(308, 162)
+        Me.btn一括設定1.Name = "btn一括設定1"
+        Me.btn一括設定1.Size = New System.Drawing.Size(78, 20)
+        Me.btn一括設定1.TabIndex = 23
+        Me.btn一括設定1.Text = "一括設定"
+        '
+        'btn一括設定2
+        '
+        Me.btn一括設定2.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.btn一括設定2.Location = New System.Drawing.Point(399, 162)
+        Me.btn一括設定2.Name = "btn一括設定2"
+        Me.btn一括設定2.Size = New System.Drawing.Size(78, 20)
+        Me.btn一括設定2.TabIndex = 24
+        Me.btn一括設定2.Text = "一括設定"
+        '
+        'btn一括設定3
+        '
+        Me.btn一括設定3.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.btn一括設定3.Location = New System.Drawing.Point(490, 162)
+        Me.btn一括設定3.Name = "btn一括設定3"
+        Me.btn一括設定3.Size = New System.Drawing.Size(78, 20)
+        Me.btn一括設定3.TabIndex = 25
+        Me.btn一括設定3.Text = "一括設定"
+        '
+        'btn一括設定4
+        '
+        Me.btn一括設定4.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.btn一括設定4.Location = New System.Drawing.Point(581, 162)
+        Me.btn一括設定4.Name = "btn一括設定4"
+        Me.btn一括設定4.Size = New System.Drawing.Size(78, 20)
+        Me.btn一括設定4.TabIndex = 26
+        Me.btn一括設定4.Text = "一括設定"
+        '
+        'btn一括設定5
+        '
+        Me.btn一括設定5.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.btn一括設定5.Location = New System.Drawing.Point(672, 162)
+        Me.btn一括設定5.Name = "btn一括設定5"
+        Me.btn一括設定5.Size = New System.Drawing.Size(78, 20)
+        Me.btn一括設定5.TabIndex = 27
+        Me.btn一括設定5.Text = "一括設定"
+        '
+        'btn一括設定0
+        '
+        Me.btn一括設定0.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.btn一括設定0.Location = New System.Drawing.Point(763, 162)
+        Me.btn一括設定0.Name = "btn一括設定0"
+        Me.btn一括設定0.Size = New System.Drawing.Size(78, 20)
+        Me.btn一括設定0.TabIndex = 28
+        Me.btn一括設定0.Text = "一括設定"
+        '
+        'My一覧SelectListコントロール付き1
+        '
+        Me.My一覧SelectListコントロール付き1._Button_X = 0
+        Me.My一覧SelectListコントロール付き1.Location = New System.Drawing.Point(16, 186)
+        Me.My一覧SelectListコントロール付き1.Name = "My一覧SelectListコントロール付き1"
+        Me.My一覧SelectListコントロール付き1.Size = New System.Drawing.Size(985, 398)
+        Me.My一覧SelectListコントロール付き1.TabIndex = 29
+        '
+        'Label15
+        '
+        Me.Label15.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.Label15.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label15.Location = New System.Drawing.Point(160, 610)
+        Me.Label15.Name = "Label15"
+        Me.Label15.Size = New System.Drawing.Size(90, 12)
+        Me.Label15.TabIndex = 30
+        Me.Label15.Text = ""
+        '
+        'Label3
+        '
+        Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.Label3.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label3.Location = New System.Drawing.Point(308, 592)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(78, 12)
+        Me.Label3.TabIndex = 31
+        Me.Label3.Text = ""
+        '
+        'Label6
+        '
+        Me.Label6.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.Label6.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label6.Location = New System.Drawing.Point(399, 592)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(78, 12)
+        Me.Label6.TabIndex = 32
+        Me.Label6.Text = ""
+        '
+        'Label10
+        '
+        Me.Label10.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.Label10.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label10.Location = New System.Drawing.Point(490, 592)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Size = New System.Drawing.Size(78, 12)
+        Me.Label10.TabIndex = 33
+        Me.Label10.Text = ""
+        '
+        'Label40
+        '
+        Me.Label40.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.Label40.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label40.Location = New System.Drawing.Point(581, 592)
+        Me.Label40.Name = "Label40"
+        Me.Label40.Size = New System.Drawing.Size(78, 12)
+        Me.Label40.TabIndex = 34
+        Me.Label40.Text = ""
+        '
+        'Label42
+        '
+        Me.Label42.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.Label42.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label42.Location = New System.Drawing.Point(672, 592)
+        Me.Label42.Name = "Label42"
+        Me.Label42.Size = New System.Drawing.Size(78, 12)
+        Me.Label42.TabIndex = 35
+        Me.Label42.Text = ""
+        '
+        'Label11
+        '
+        Me.Label11.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.Label11.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label11.Location = New System.Drawing.Point(763, 592)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Size = New System.Drawing.Size(78, 12)
+        Me.Label11.TabIndex = 36
+        Me.Label11.Text = ""
+        '
+        'Label22
+        '
+        Me.Label22.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.Label22.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label22.Location = New System.Drawing.Point(308, 610)
+        Me.Label22.Name = "Label22"
+        Me.Label22.Size = New System.Drawing.Size(78, 12)
+        Me.Label22.TabIndex = 37
+        Me.Label22.Text = ""
+        '
+        'Label21
+        '
+        Me.Label21.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.Label21.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label21.Location = New System.Drawing.Point(399, 610)
+        Me.Label21.Name = "Label21"
+        Me.Label21.Size = New System.Drawing.Size(78, 12)
+        Me.Label21.TabIndex = 38
+        Me.Label21.Text = ""
+        '
+        'Label18
+        '
+        Me.Label18.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.Label18.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label18.Location = New System.Drawing.Point(490, 610)
+        Me.Label18.Name = "Label18"
+        Me.Label18.Size = New System.Drawing.Size(78, 12)
+        Me.Label18.TabIndex = 39
+        Me.Label18.Text = ""
+        '
+        'Label38
+        '
+        Me.Label38.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.Label38.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label38.Location = New System.Drawing.Point(581, 610)
+        Me.Label38.Name = "Label38"
+        Me.Label38.Size = New System.Drawing.Size(78, 12)
+        Me.Label38.TabIndex = 40
+        Me.Label38.Text = ""
+        '
+        'Label41
+        '
+        Me.Label41.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.Label41.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label41.Location = New System.Drawing.Point(672, 610)
+        Me.Label41.Name = "Label41"
+        Me.Label41.Size = New System.Drawing.Size(78, 12)
+        Me.Label41.TabIndex = 41
+        Me.Label41.Text = ""
+        '
+        'Label16
+        '
+        Me.Label16.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.Label16.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label16.Location = New System.Drawing.Point(763, 610)
+        Me.Label16.Name = "Label16"
+        Me.Label16.Size = New System.Drawing.Size(78, 12)
+        Me.Label16.TabIndex = 42
+        Me.Label16.Text = ""
+        '
+        'lbl表示件数
+        '
+        Me.lbl表示件数.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl表示件数.AutoSize = True
+        Me.lbl表示件数.Location = New System.Drawing.Point(880, 630)
+        Me.lbl表示件数.Name = "lbl表示件数"
+        Me.lbl表示件数.Size = New System.Drawing.Size(88, 12)
+        Me.lbl表示件数.TabIndex = 43
+        Me.lbl表示件数.Text = ""
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.Image = My.Resources.Resources.背景_5_実績
+        Me.PictureBox1.BackColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer))
+        Me.PictureBox1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PictureBox1.Location = New System.Drawing.Point(0, 0)
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Size = New System.Drawing.Size(1014, 664)
+        Me.PictureBox1.TabIndex = 44
+        Me.PictureBox1.TabStop = False
+        '
+        'f利用管理_居住利用_個人別
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer))
+        Me.ClientSize = New System.Drawing.Size(1014, 664)
+        Me.Controls.Add(Me.My日付表示パネル1)
+        Me.Controls.Add(Me.lbl基準年月)
+        Me.Controls.Add(Me.cmb基準年月)
+        Me.Controls.Add(Me.Myサービス種類ボタン1)
+        Me.Controls.Add(Me.btn保存)
+        Me.Controls.Add(Me.btn印刷)
+        Me.Controls.Add(Me.lbl姓_かな)
+        Me.Controls.Add(Me.lbl名_かな)
+        Me.Controls.Add(Me.lbl姓)
+        Me.Controls.Add(Me.lbl名)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.lblタイトル部屋情報)
+        Me.Controls.Add(Me.radio一括設定)
+        Me.Controls.Add(Me.radio一括解除)
+        Me.Controls.Add(Me.lbl外出_外泊状況)
+        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.Label28)
+        Me.Controls.Add(Me.Label29)
+        Me.Controls.Add(Me.Label32)
+        Me.Controls.Add(Me.Label34)
+        Me.Controls.Add(Me.Label33)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.btn一括設定1)
+        Me.Controls.Add(Me.btn一括設定2)
+        Me.Controls.Add(Me.btn一括設定3)
+        Me.Controls.Add(Me.btn一括設定4)
+        Me.Controls.Add(Me.btn一括設定5)
+        Me.Controls.Add(Me.btn一括設定0)
+        Me.Controls.Add(Me.My一覧SelectListコントロール付き1)
+        Me.Controls.Add(Me.Label15)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.Label6)
+        Me.Controls.Add(Me.Label10)
+        Me.Controls.Add(Me.Label40)
+        Me.Controls.Add(Me.Label42)
+        Me.Controls.Add(Me.Label11)
+        Me.Controls.Add(Me.Label22)
+        Me.Controls.Add(Me.Label21)
+        Me.Controls.Add(Me.Label18)
+        Me.Controls.Add(Me.Label38)
+        Me.Controls.Add(Me.Label41)
+        Me.Controls.Add(Me.Label16)
+        Me.Controls.Add(Me.lbl表示件数)
+        Me.Controls.Add(Me.PictureBox1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.Name = "f利用管理_居住利用_個人別"
+        Me.Text = "利用管理_居住利用_個人別"
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents My日付表示パネル1 As TelmeVik.My日付表示パネル
+    Friend WithEvents lbl基準年月 As System.Windows.Forms.Label
+    Friend WithEvents cmb基準年月 As System.Windows.Forms.ComboBox
+    Friend WithEvents Myサービス種類ボタン1 As TelmeVik.Myサービス種類ボタン
+    Friend WithEvents btn保存 As System.Windows.Forms.Button
+    Friend WithEvents btn印刷 As System.Windows.Forms.Button
+    Friend WithEvents lbl姓_かな As System.Windows.Forms.Label
+    Friend WithEvents lbl名_かな As System.Windows.Forms.Label
+    Friend WithEvents lbl姓 As System.Windows.Forms.Label
+    Friend WithEvents lbl名 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lblタイトル部屋情報 As System.Windows.Forms.Label
+    Friend WithEvents radio一括設定 As System.Windows.Forms.RadioButton
+    Friend WithEvents radio一括解除 As System.Windows.Forms.RadioButton
+    Friend WithEvents lbl外出_外泊状況 As System.Windows.Forms.Label
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents btn一括設定1 As System.Windows.Forms.Button
+    Friend WithEvents btn一括設定2 As System.Windows.Forms.Button
+    Friend WithEvents btn一括設定3 As System.Windows.Forms.Button
+    Friend WithEvents btn一括設定4 As System.Windows.Forms.Button
+    Friend WithEvents btn一括設定5 As System.Windows.Forms.Button
+    Friend WithEvents btn一括設定0 As System.Windows.Forms.Button
+    Friend WithEvents My一覧SelectListコントロール付き1 As TelmeVik.My一覧SelectListコントロール付き
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents lbl表示件数 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+End Class
