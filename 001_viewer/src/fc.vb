@@ -101,7 +101,7 @@ Module fc
     ''' switched off. With no ds entry, the machine name is used. For example, machine PC1 with
     ''' instance SQLEXPRESS gives PC1\SQLEXPRESS.
     ''' </summary>
-    Private Sub get_DsDb(ByRef ds As String, ByRef db As String, Optional isSaveToPropRes As Boolean = True)
+    Friend Sub get_DsDb(ByRef ds As String, ByRef db As String, Optional isSaveToPropRes As Boolean = True)
         If PropRes.SQL_DbName = "" Or isSaveToPropRes = False Then
             ds = IniFc.GetString("MSEE", "ds")
             If ds = "" Then

@@ -147,8 +147,12 @@ Public Module mAdo
     ''' Returns False when it fails; isSilent leaves the failure unreported.
     ''' </summary>
     Public Function MSEE_CreateDataBase(ByVal dbName As String, ByVal isSilent As Boolean) As Boolean
-        Dim cnStr As String = String.Format("Data Source={0}\{1};Initial Catalog=master;user id=sa;password={2};", _
-                                            PropRes.SQL_ServerName, PropRes.SQL_Instance, "YOUR_SA_PASSWORD")
+        ' 008 creates its database from the login dialog, before any connection has cached the server in
+        ' PropRes and before the viewer's settings file is open: it is FirstCare.Ini beside the program.
+        If fc.IniFc Is Nothing Then fc.IniFc = New cIniFile(fc.s文字関係.AddTail(fc.aシステム関係.実行時のEXEパス(), "\") + "FirstCare.Ini")
+        Dim ds As String = "", db As String = ""
+        fc.get_DsDb(ds, db)
+        Dim cnStr As String = String.Format("Data Source={0};Initial Catalog=master;user id=sa;password={1};", ds, "YOUR_SA_PASSWORD")
         Try
             Using cn As New System.Data.SqlClient.SqlConnection(cnStr)
                 cn.Open()

@@ -2,7 +2,7 @@
 ''' Reads and writes the management record in K_管理情報. Some FC_ properties cache in the m fields
 ''' above until InitDBデータ runs. Others, and all Patch properties, query on every call.
 ''' </summary>
-Module PropDB
+Public Module PropDB
 
     Public 更新履歴内容 As String
     Private mFC_プログラムアップロード日付 As Date

@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 
-Module fc
+Public Module fc
 
     Public Const 初期値_食事おやつ_午後のみ As String = "午後のみ"
     Public Const 初期値_食事おやつ_午前と午後 As String = "午前と午後"

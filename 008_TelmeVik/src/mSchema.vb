@@ -4,7 +4,7 @@ Imports System.Text
 ''' Holds the table definitions parsed from a definition text. Slot 0 of SchemaAllTables is never
 ''' filled by parsing, so parsed tables start at index 1.
 ''' </summary>
-Module mSchema
+Public Module mSchema
     ''' <summary>
     ''' A line containing this marker followed by a table name copies that earlier table's columns
     ''' into the current table.

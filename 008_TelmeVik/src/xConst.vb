@@ -7,7 +7,7 @@ Imports System.Drawing
 ''' 定数
 ''' 　ユーティリティにあるような単純な関数も定数として取扱う
 ''' </summary>
-Module xConst
+Public Module xConst
 
 #Region "旧　定数"
     ''' <summary>データベース関連</summary>
