@@ -51,7 +51,7 @@ Public Class cデータ_登録_有料サービス
     End Enum
 
     ''' <summary>The code the room rent goes under; no master row may take it.</summary>
-    Public Const 家賃コード As String = "000000"
+    Public Shared ReadOnly Property 家賃コード As String = "000000"
 
     Public Shared ReadOnly Property _TBL名 As String
         Get
