@@ -145,6 +145,9 @@ Module TSql
         If head.StartsWith("TRUNCATE TABLE ") Then t.RemoveRange(0, 2) : t.InsertRange(0, {"DELETE", "FROM"})
         If t.Count > 1 AndAlso Up(t(0)) = "DELETE" AndAlso Up(t(1)) <> "FROM" Then t.Insert(1, "FROM")
         If t.Count > 1 AndAlso Up(t(0)) = "INSERT" AndAlso Up(t(1)) <> "INTO" Then t.Insert(1, "INTO")
+        For k = t.Count - 4 To 2 Step -1            ' UPDATE T SET T.col = ...: SQLite takes the bare column
+            If Up(t(0)) = "UPDATE" AndAlso (Up(t(k - 1)) = "SET" OrElse t(k - 1) = ",") AndAlso t(k + 1) = "." AndAlso t(k + 3) = "=" AndAlso Up(Unquote(t(k))) = Up(Unquote(t(1))) Then t.RemoveRange(k, 2)
+        Next
         If head.StartsWith("ALTER TABLE ") AndAlso t.Count > 4 Then
             If Up(t(3)) = "ALTER" Then Return result
             Dim k = t.FindIndex(Function(x) Up(x) = "DEFAULT")
