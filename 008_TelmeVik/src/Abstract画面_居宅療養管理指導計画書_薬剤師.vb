@@ -42,7 +42,8 @@ Public MustInherit Class Abstract画面_居宅療養管理指導計画書_薬剤
 
     ''' <summary>This page's records of the selected client, newest month first, shown as a month list.</summary>
     Public Overrides Sub InvokeMakeList(Optional ByVal findStr As String = "", Optional ByVal key1 As String = "", Optional ByVal key2 As String = "", Optional ByVal key3 As String = "", Optional ByVal key4 As String = "", Optional ByVal orderStr As String = "")
-        mViewList = MakeListOfNew(PropData.SQL_TblName, String.Format("[FK_利用者] = '{0}'", Replace(CStr(mFirstCare_共通情報.Selected利用者Key), "'", "''")), "[対象年月] desc")
+        fc.AdoObj_Seq.パラメータ("@利用者", CStr(mFirstCare_共通情報.Selected利用者Key))    'MakeListOfNew reads through AdoObj_Seq
+        mViewList = MakeListOfNew(PropData.SQL_TblName, "[FK_利用者] = @利用者", "[対象年月] desc")
         make基準年月コンボ(画面_DataSelectList, Nothing, mViewList)
         With 画面_DataSelectList
             If .SelectedIndex < 0 AndAlso mBrivariaModule.m居宅療養管理指導SelIndex < .Items.Count Then .SelectedIndex = mBrivariaModule.m居宅療養管理指導SelIndex

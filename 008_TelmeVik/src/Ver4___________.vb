@@ -1,4 +1,10 @@
+''' <summary>
+''' 008's start-up build of the 国保連 code tables: the viewer's class (the base) builds the tables both
+''' parts read, then 008's loaders fill 008's own lists, the medical visiting-nursing ones among them.
+''' </summary>
 Public Class 国保連サービスコード
+    Inherits _請求viewer.国保連サービスコード
+
     Public Sub New()
         'ひとまず固定で。
         'S_INIT_KIHON_VALUE()　より必要ななルーチンをコピー

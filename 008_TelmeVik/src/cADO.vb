@@ -384,6 +384,18 @@ L0:     '------------------
     '==============================================================================
     'SELECT処理
 
+    Private mパラメータ As Object()     '次のGetRsが渡す名前と値
+
+    ''' <summary>
+    ''' Takes name/value pairs ("@名前", 値, "@名前", 値 …) that the next GetRs of this object sends as
+    ''' parameters of its statement, also when GetRs is reached through GetRs_SelectAll, SelectAll or a
+    ''' helper handed this object. Returns this object, so the call can go on from it.
+    ''' </summary>
+    Public Function パラメータ(ParamArray 名前と値() As Object) As cAdo
+        mパラメータ = 名前と値
+        Return Me
+    End Function
+
     Public Function GetRs(sqlText As Text.StringBuilder) As Common.DbDataReader
         Return GetRs(sqlText.ToString())
     End Function
@@ -439,6 +451,7 @@ L0:     '----------------------------------------------------
                 cmd.CommandText = sqlText
                 cmd.Connection = con
                 cmd.CommandType = CommandType.Text
+                パラメータを渡す(cmd)
                 If "" <> ini_TimeOut秒数 Then
                     cmd.CommandTimeout = fc.ToInt(ini_TimeOut秒数, False)
                 End If
@@ -458,6 +471,7 @@ L0:     '----------------------------------------------------
                 cmd = mFactory.CreateCommand()
                 cmd.Connection = con
                 cmd.CommandText = sqlText
+                パラメータを渡す(cmd)
                 If "" <> ini_TimeOut秒数 Then
                     cmd.CommandTimeout = fc.ToInt(ini_TimeOut秒数, False)
                 End If
@@ -507,6 +521,7 @@ L0:     '----------------------------------------------------
         If EOFチェック Then
             GoTo L0
         End If
+        mパラメータ = Nothing
 
         If "" <> strMsg Then
             fc._Exception(strMsg)
@@ -514,6 +529,18 @@ L0:     '----------------------------------------------------
         PropLog.SqlLogPut("GetRS_Seq OK>" & sqlText, False)
         Return dr
     End Function
+
+    'トランザクション中の共有コマンドに前の値を残さない
+    Private Sub パラメータを渡す(cmd As Common.DbCommand)
+        cmd.Parameters.Clear()
+        If mパラメータ Is Nothing Then Return
+        For i As Integer = 0 To UBound(mパラメータ) - 1 Step 2
+            Dim p As Common.DbParameter = cmd.CreateParameter()
+            p.ParameterName = CStr(mパラメータ(i))
+            p.Value = If(mパラメータ(i + 1), DBNull.Value)
+            cmd.Parameters.Add(p)
+        Next
+    End Sub
 
     '------------
 

@@ -268,15 +268,20 @@ Public Class cCashRiyosya
 
     ''' <summary>
     ''' The medical subsidies; DateTime.MinValue takes all, another date those not ended before its month
-    ''' (picked here rather than in the SQL text, which cAdo cannot pass values to). Returns the rows read.
+    ''' (an end before 1900/01/02 is an empty one). Returns the rows read.
     ''' </summary>
     Public Shared Function LoadData_Kohi_Iryo(ByVal adoObj As cAdo, ByVal updateRiyosyaIndexList() As Integer, ByVal riyosyaList() As cCashRiyosya, ByVal 対象月 As Date) As Integer
-        Return 行を読む(adoObj, "M_利用者情報_公費_医療", "", "[有効期間_開始]", updateRiyosyaIndexList, riyosyaList,
+        Dim 条件 As String = ""
+        If Not mAdo.isNullDate(対象月) Then
+            条件 = "([有効期間_終了] Is Null Or [有効期間_終了] < '1900/01/02' Or [有効期間_終了] >= @月初)"
+            adoObj.パラメータ("@月初", 月初(対象月))
+        End If
+        Return 行を読む(adoObj, "M_利用者情報_公費_医療", 条件, "[有効期間_開始]", updateRiyosyaIndexList, riyosyaList,
             Sub(r As cCashRiyosya, ado As cAdo)
                 If ado Is Nothing Then r.医療公費.Clear() : Return
                 Dim d As New cデータ_利用者_医療保険_公費
                 d.LoadData_Ado(ado)
-                If mAdo.isNullDate(対象月) OrElse mAdo.isNullDate(d.有効期間_終了) OrElse 月初(対象月) <= d.有効期間_終了.Date Then r.医療公費.Add(d)
+                r.医療公費.Add(d)
             End Sub)
     End Function
 

@@ -116,7 +116,7 @@ Public Class cデータ_予防計画書_基本情報1
     Public Overrides Function SaveData_Lock直後(ByVal adoObj As cAdo, ByVal isNew As Boolean) As Boolean
         If isNew Then
             PK_計画_基準 = Get最大_計画基準番号_改(adoObj, TBL, "PK_計画_基準", True, "")
-            計画書番号 = Get最大_計画基準番号_改(adoObj, TBL, "計画書番号", False, String.Format("[FK_利用者] = '{0}'", Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''")))
+            計画書番号 = Get最大_計画基準番号_改(adoObj.パラメータ("@利用者", mFirstCare_共通情報.Selected利用者Key), TBL, "計画書番号", False, "[FK_利用者] = @利用者")
         End If
         Return True
     End Function

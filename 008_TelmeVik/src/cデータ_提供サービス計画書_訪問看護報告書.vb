@@ -121,7 +121,8 @@ Public Class cデータ_提供サービス計画書_訪問看護報告書
             Me.PK_報告書基準 = Get最大_計画基準番号_改(adoObj, TBL名, "PK_報告書基準", True, "")
             Dim where As String = ""
             If Me._pBase指示書情報 IsNot Nothing Then
-                where = String.Format("[FK_利用者] = '{0}' And [FK_指示書基準] ='{1}'", Replace(Selected利用者Key, "'", "''"), Me._pBase指示書情報.PK_指示書基準)
+                where = "[FK_利用者] = @利用者 And [FK_指示書基準] = @指示書基準"
+                adoObj.パラメータ("@利用者", Selected利用者Key, "@指示書基準", Me._pBase指示書情報.PK_指示書基準)
             End If
             Me.報告書番号 = Get最大_計画基準番号_改(adoObj, TBL名, "報告書番号", False, where)
         End If

@@ -125,12 +125,12 @@ Public Class c予定管理_一覧
     Dim sSql As String = String.Format(
       "Select M.[FK_利用者] As [利用者], M.[ケアプラン_状態], M.[ケアプラン_担当者コード], K.[訪通_当月単位数], K.[訪通_保険対象_当月単位数], K.[自費分振分け単位数] " &
       "From {0} M Left Outer Join {1} K On K.[レコード削除情報] Is Null And K.[年月] = M.[ケアプラン_対象年月] And K.[FK_利用者] = M.[FK_利用者] " &
-      "{2} M.[ケアプラン_状態] <> '試算' And M.[ケアプラン_対象年月] = '{3}' Order By M.[FK_利用者]",
-      "T_予定管理_月単位情報", "T_予定管理_単位数管理", mAdo.AdoMakeSqlWhere("M", False), fc.d日付関係.西暦YM_Int(Me.Option基準年月))
+      "{2} M.[ケアプラン_状態] <> '試算' And M.[ケアプラン_対象年月] = @対象年月 Order By M.[FK_利用者]",
+      "T_予定管理_月単位情報", "T_予定管理_単位数管理", mAdo.AdoMakeSqlWhere("M", False))
 
     Dim ado As cAdo = fc.AdoObj_Seq
     With ado
-      .GetRs(sSql)
+      .パラメータ("@対象年月", CStr(fc.d日付関係.西暦YM_Int(Me.Option基準年月))).GetRs(sSql)
       Dim row As c一覧表示_データクラス = Nothing
       Do While .EOF = False
         If rows.TryGetValue(.GetString("利用者"), row) Then

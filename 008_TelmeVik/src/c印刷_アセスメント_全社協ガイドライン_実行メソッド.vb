@@ -18,12 +18,14 @@ Public Class c印刷_アセスメント_全社協ガイドライン_実行メソ
 
     Public Sub PrintAt設定ダイアログあり(ByVal arg印刷データ As List(Of List(Of c印刷_Cell)))
         Dim 基準 As New cデータ_ガイドライン00_基準
-        基準.LoadData("", String.Format("[登録seq番号] = {0}", m登録seq番号), "")
+        fc.AdoObj_Seq.パラメータ("@seq", m登録seq番号)    'LoadData and MakeList read through AdoObj_Seq
+        基準.LoadData("", "[登録seq番号] = @seq", "")
         ' The footer shows at most 10 characters of the name, as the sheets' footer expects.
         基準.氏名 = Left(mCashManager.Get利用者情報(基準.FK_利用者).simei, 10)
 
         Dim 認定調査 As New cデータ_利用者情報_認定調査票
-        For Each d As cデータ_利用者情報_認定調査票 In cデータ_基本.MakeList(Of cデータ_利用者情報_認定調査票)("T_利用者情報_認定調査票", String.Format("[作成番号] = {0}", 基準.認定調査票No), "")
+        fc.AdoObj_Seq.パラメータ("@作成番号", 基準.認定調査票No)
+        For Each d As cデータ_利用者情報_認定調査票 In cデータ_基本.MakeList(Of cデータ_利用者情報_認定調査票)("T_利用者情報_認定調査票", "[作成番号] = @作成番号", "")
             If d IsNot Nothing AndAlso d.FK_利用者 = 基準.FK_利用者 Then 認定調査 = d
         Next
 

@@ -93,9 +93,9 @@ Public Class c提供サービス計画書_訪問介護計画書
     Public Overrides Sub InvokeMakeList(Optional ByVal findStr As String = "", Optional ByVal key1 As String = "",
                                         Optional ByVal key2 As String = "", Optional ByVal key3 As String = "",
                                         Optional ByVal key4 As String = "", Optional ByVal orderStr As String = "")
+        fc.AdoObj_Seq.パラメータ("@利用者", mFirstCare_共通情報.Selected利用者Key, "@区分", CInt(en.サービス種類.訪問介護))    'MakeList reads through AdoObj_Seq
         mViewList = cデータ_基本.MakeList(Of cデータ_提供サービス計画書_基本情報_訪問介護)("T_サービス計画_提供_基本情報",
-                                            String.Format("[FK_利用者] = '{0}' And [サービス区分] = {1}", Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''"), CInt(en.サービス種類.訪問介護)),
-                                            "[計画書番号] desc")
+                                            "[FK_利用者] = @利用者 And [サービス区分] = @区分", "[計画書番号] desc")
         MyBase.InvokeMakeList()
     End Sub
 

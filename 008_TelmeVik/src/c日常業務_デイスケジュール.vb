@@ -205,7 +205,8 @@ Public Class c日常業務_デイスケジュール
 
     ''' <summary>The day's reports and contacts, by time, coloured by their display colour.</summary>
     Private Sub Renewイベントリスト(ByVal 対象日 As Date)
-        mViewList = cデータ_基本.MakeList(Of cデータ_日常業務_報告と連絡)("T_日常業務_報告連絡", String.Format("[年月日] = '{0}'", fc.d日付関係.西暦YMD(対象日)), "[時刻], [Seq番号]")
+        fc.AdoObj_Seq.パラメータ("@年月日", 対象日.Date)    'MakeList reads through AdoObj_Seq
+        mViewList = cデータ_基本.MakeList(Of cデータ_日常業務_報告と連絡)("T_日常業務_報告連絡", "[年月日] = @年月日", "[時刻], [Seq番号]")
         With クライアントForm.MyGradSelectList1
             .ListIndex = -1
             .ListClear()

@@ -91,7 +91,8 @@ Public Class c計画書_居宅_計画書3
 
     ''' <summary>Lists the client's plans (sheet 1), highest plan number first, keyed by the plan key.</summary>
     Public Overrides Sub InvokeMakeList(Optional ByVal findStr As String = "", Optional ByVal key1 As String = "", Optional ByVal key2 As String = "", Optional ByVal key3 As String = "", Optional ByVal key4 As String = "", Optional ByVal orderStr As String = "")
-        Dim find利用者 As String = String.Format("[FK_利用者] = '{0}'", Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''"))
+        Dim find利用者 As String = "[FK_利用者] = @利用者"
+        fc.AdoObj_Seq.パラメータ("@利用者", mFirstCare_共通情報.Selected利用者Key)    'MakeList reads through AdoObj_Seq
         If mData.Is予防 Then
             mViewList = cデータ_基本.MakeList(Of cデータ_予防計画書_基本情報1)(TBL_計画書１, find利用者, "[計画書番号] desc", "")
         Else
