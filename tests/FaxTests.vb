@@ -21,6 +21,7 @@ Public Class FaxServiceFixture
     End Sub
 End Class
 
+<Xunit.Collection("viewer ini")>
 Public Class FaxTests
     Implements Xunit.IClassFixture(Of FaxServiceFixture)
 
@@ -121,5 +122,71 @@ Public Class FaxTests
         Xunit.Assert.True(resent.IsReSend)
         Xunit.Assert.Equal("0355556666", resent.FaxNumber)
         Xunit.Assert.Equal(_tag, resent.GetMetaInfo("id")("id"))
+    End Sub
+End Class
+
+''' <summary>008's fax job: c提供票印刷送信 sends each office its pages, and the send history (dlgFAX送信履歴) lists them, against the fax stand-in and 008's database on the SQL stand-in.</summary>
+<Xunit.Collection("viewer ini")>
+Public Class TelmeVikFaxTests
+    Implements Xunit.IClassFixture(Of FaxServiceFixture), Xunit.IClassFixture(Of TmsFixture)
+
+    Private Const Flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+    Private ReadOnly _db As TmsFixture
+
+    Public Sub New(fax As FaxServiceFixture, db As TmsFixture)
+        _db = db
+    End Sub
+
+    ''' <summary>The slip printer with its message box taken down instead of shown, as the class allows.</summary>
+    Private Class Sender
+        Inherits TelmeVik.c提供票印刷送信
+        Public ReadOnly Messages As New List(Of String)
+        Protected Overrides Function ShowMessage(message As String, Buttons As MsgBoxStyle) As MsgBoxResult
+            Messages.Add(message)
+            Return MsgBoxResult.Ok
+        End Function
+    End Class
+
+    <Xunit.Fact>
+    Public Sub ProvisionSlipsGoToEachOfficesFaxAndTheHistoryListsThem()
+        _db.Use008()
+        TelmeVik.PropDB.FC_クラウドコード1 = "12"
+        TelmeVik.PropDB.FC_クラウドコード2 = "345"
+        TelmeVik.c印刷_利用提供票_別表.一括印刷_対象年月_YMD = #5/1/2024#
+        Dim s = CType(GetType(TelmeVik.fc).Assembly.GetType("TelmeVik.My.MySettings").GetProperty("Default").GetValue(Nothing), Configuration.ApplicationSettingsBase)
+        s("FcFaxProvider_faximoAPIFS_UserId") = "office1"
+        s("FcFaxProvider_faximoAPIFS_Password") = FcFaxProvider.FaxCryptoProvider.Encrypt("secret")
+        Dim doc As New DataDynamics.ActiveReports.Document.Document
+        For i = 1 To 3
+            Dim p As New DataDynamics.ActiveReports.Document.Page
+            p.DrawText("提供票 " & i, 1, 1, 4, 1)
+            doc.Pages.Add(p)
+        Next
+        ' clients A and B use office 1470000001 (two pages), client C office 1470000002, whose fax number is missing
+        Dim offices As New Dictionary(Of String, TelmeVik.cCashJigyosyo) From {
+            {"1470000001", New TelmeVik.cCashJigyosyo With {.PK_サービス事業者 = "J1", .FAX = "03-1111-2222"}},
+            {"1470000002", New TelmeVik.cCashJigyosyo With {.PK_サービス事業者 = "J2", .FAX = ""}}}
+        Dim officeOf As New Dictionary(Of String, String) From {{"A", "1470000001"}, {"B", "1470000001"}, {"C", "1470000002"}}
+        Dim pages As New List(Of KeyValuePair(Of String, Integer())) From {
+            New KeyValuePair(Of String, Integer())("A", {0}), New KeyValuePair(Of String, Integer())("B", {1}), New KeyValuePair(Of String, Integer())("C", {2})}
+        Dim sender As New Sender
+        Dim sent = GetType(TelmeVik.c提供票印刷送信).GetMethod("SendFax", Flags).MakeGenericMethod(GetType(String)).Invoke(sender, {
+            doc, New List(Of String)(offices.Keys), pages, Nothing, "", "提",
+            New Func(Of String, String)(Function(k) officeOf(k)),
+            New Func(Of String, TelmeVik.cCashJigyosyo)(Function(k) offices(officeOf(k))),
+            New Func(Of String, TelmeVik.c請求_利用者情報)(Function(k) New TelmeVik.c請求_利用者情報(TelmeVik.en.請求計算方式.国保連請求_方式) With {.FK_利用者 = k})})
+        Xunit.Assert.False(CBool(sent))
+        Xunit.Assert.Equal("FAX送信でエラーが発生しました。" & Environment.NewLine & "1470000002：001100：フォーマットが不正です。" & Environment.NewLine, sender.Messages.Single())
+
+        Using dlg = TelmeVik.dlgFAX送信履歴.Create(Of TelmeVik.dlgFAX送信履歴.FAX種別提供票別表)()
+            Dim t = GetType(TelmeVik.dlgFAX送信履歴)
+            Dim items = t.GetMethod("GetSendItems", Flags).Invoke(dlg, {New ComponentModel.DoWorkEventArgs(Nothing), False})
+            Dim row = CType(t.GetMethod("CreateDataSource", Flags).Invoke(dlg, {items}), DataView).Cast(Of DataRowView)().Single()
+            Xunit.Assert.Equal({"提", "2024年05月", "J1", "0311112222"}, {row("FAX種別識別文字"), row("対象年月"), row("送信先事業所名"), row("送信先FAX番号")})
+            Xunit.Assert.Equal({2, 2}, {row("利用者数"), row("枚数")})
+            Xunit.Assert.False(CBool(row("結果エラー")))
+        End Using
+        TelmeVik.fc._AdoObj_CloseAll()
+        SqlClient.SqlConnection.ClearAllPools()
     End Sub
 End Class

@@ -75,3 +75,241 @@ Public Class TelmeVikScreenTests
     End Sub
 
 End Class
+
+''' <summary>008 on the SQL stand-in: a database holding every table of its CreateTable text, reached through 008's own ini reader and connections, with its cache loaded and an admin logged in.</summary>
+Public Class TelmeVikDbFixture
+    Inherits SqlServerFixture
+
+    Public Sub New()
+        Dim ini = IO.Path.Combine(DataDir, "FirstCare.ini")
+        IO.File.WriteAllText(ini, "[MSEE]" & vbCrLf & "ds=127.0.0.1," & Port & vbCrLf & "instance=" & vbCrLf & "db=" & Db & vbCrLf)
+        TelmeVik.fc.IniFc = New _請求viewer.cIniFile(ini)
+        _請求viewer.PropRes.SQL_DbName = ""
+        Assert.True(mSchema.CreateFirstCareTables())
+        TelmeVik.fc._AdoObj_ReNew()
+        ' A care-management office (kind 43) in the office master, which the card and own-office screens list.
+        Using c = Open(Db)
+            Run(c, "Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[有効フラグ],[種類43_サービス計画]) Values ('J43','1370000043','ケアプラン室','1','1');Update [K_管理情報] Set [サービス事業所情報_更新日] = GetDate()")
+        End Using
+        ' A new user's way in: the trial (as the licence dialog's trial button sets it).
+        TelmeVik.fc.Is体験版モード = True
+        _請求viewer.PropRes.IsUserAdmin = True
+        ' The program's main frame and its tab bar's clock (Friend), which each save tells to refresh the cache; not shown.
+        Dim asm = GetType(c画面_基本).Assembly
+        asm.GetType("TelmeVik.Run").GetField("メインフレームForm").SetValue(Nothing, Activator.CreateInstance(asm.GetType("TelmeVik._fプログラム開始"), True))
+        asm.GetType("TelmeVik.RunNew_タブボタン_タブシート").GetField("mタブボタン_時計", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, Activator.CreateInstance(asm.GetType("TelmeVik.MyPictureボタン"), True))
+        ' The message table the screens' checks show from, written beside the ini as the program's start does.
+        Dim msg = IO.Path.Combine(DataDir, "Message.Ini")
+        IO.File.WriteAllText(msg, CStr(asm.GetType("TelmeVik.My.Resources.Resources").GetProperty("Message_Ini", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)))
+        TelmeVik.fc.IniMsg = New _請求viewer.cIniFile(msg)
+        mCashManager.InitCashData()
+        mCashManager.ReloadCashData()
+    End Sub
+End Class
+
+<CollectionDefinition("008 database", DisableParallelization:=True)>
+Public Class TelmeVikDbCollection
+    Implements ICollectionFixture(Of TelmeVikDbFixture)
+End Class
+
+''' <summary>The client and master screens as the program joins them: client class, its form (off-screen), data class, SQL.</summary>
+<Collection("008 database")>
+Public Class TelmeVikClientScreenTests
+    Private ReadOnly _fx As TelmeVikDbFixture
+
+    Public Sub New(fx As TelmeVikDbFixture)
+        _fx = fx
+    End Sub
+
+    ''' <summary>The control of that name on a screen's form (the forms are the program's own, not public).</summary>
+    Friend Shared Function C(Of T As Control)(s As c画面_基本, name As String) As T
+        Return DirectCast(s.Getフォーム_クライアント().Controls.Find(name, True)(0), T)
+    End Function
+
+    ''' <summary>Adds a client through the basic screen's save path (which also selects the client); returns the client key.</summary>
+    Private Shared Function AddClient(sei As String, mei As String) As String
+        Dim s As New c利用者_基本画面
+        s.InvokeClearData()
+        C(Of TextBox)(s, "txt姓").Text = sei : C(Of TextBox)(s, "txt名").Text = mei
+        C(Of TextBox)(s, "txt姓_かな").Text = "やまだ" : C(Of TextBox)(s, "txt名_かな").Text = "はなこ"
+        C(Of RadioButton)(s, "RadioButton2").Checked = True
+        C(Of MyDate)(s, "date生年月日")._My日付 = #3/4/1935#
+        C(Of CheckBox)(s, "CheckBox16").Checked = True
+        C(Of TextBox)(s, "txt住所１_本人").Text = "本町1-2"
+        Assert.True(s.InvokeScreen2Data() AndAlso s.IsDataOK(True) AndAlso s.InvokeSaveData(True))
+        Return DirectCast(s.Getデータ_基本(), cデータ_利用者_基本).PK_利用者
+    End Function
+
+    ''' <summary>Selects the item of a list combo whose key is given.</summary>
+    Private Shared Sub Pick(cmb As ComboBox, key As String)
+        cmb.SelectedItem = cmb.Items.Cast(Of cComboData)().First(Function(i) i.内部キー = key)
+    End Sub
+
+    ''' <summary>A client entered on the basic screen is saved under the next client key, read back by the screen from the database, and is a valid client in the cache the client list shows.</summary>
+    <Fact>
+    Public Sub ClientBasic_NewClientSavedAndReadBack()
+        Dim key = AddClient("山田", "花子")
+        Assert.StartsWith("KY", key)
+
+        Dim s2 As New c利用者_基本画面
+        s2.InvokeLoadData("", key)
+        s2.InvokeData2Screen()
+        Assert.Equal("花子", C(Of TextBox)(s2, "txt名").Text)
+        Assert.Equal("やまだ", C(Of TextBox)(s2, "txt姓_かな").Text)
+        Assert.True(C(Of RadioButton)(s2, "RadioButton2").Checked)
+        Assert.Equal(#3/4/1935#, C(Of MyDate)(s2, "date生年月日")._My日付)
+        Assert.Equal("本町1-2", C(Of TextBox)(s2, "txt住所１_本人").Text)
+        Assert.False(C(Of CheckBox)(s2, "CheckBox1").Checked)
+        mCashManager.ReloadCashData()
+        Assert.True(mCashManager.Get利用者情報(key).IsYuko)
+    End Sub
+
+    ''' <summary>Adds an insurer through the insurer master screen's save path; returns its record key.</summary>
+    Private Shared Function AddInsurer(no As String, name As String) As String
+        Dim s As New c登録_保険者画面
+        s.InvokeClearData()
+        C(Of MyNumeric)(s, "txt保険者番号").Controls.Find("TextBox1", False)(0).Text = no : C(Of TextBox)(s, "txt保険者名").Text = name : C(Of TextBox)(s, "txtふりがな").Text = "ほけんしゃ"
+        Assert.True(s.InvokeScreen2Data() AndAlso s.IsDataOK(True) AndAlso s.InvokeSaveData(True))
+        Return s.Getデータ_基本().更新キー
+    End Function
+
+    ''' <summary>An insurer saved on the master screen is read back by the screen from its list key and reaches the cache the card screen lists.</summary>
+    <Fact>
+    Public Sub InsurerMaster_SavedAndReadBack()
+        Dim key = AddInsurer("131011", "千代田区")
+        Dim s As New c登録_保険者画面
+        s.カテゴリ別共通リスト_Click(key)
+        Assert.Equal("千代田区", C(Of TextBox)(s, "txt保険者名").Text)
+        Assert.Equal("131011", C(Of MyNumeric)(s, "txt保険者番号").Controls.Find("TextBox1", False)(0).Text)
+        mCashManager.ReloadCashData()
+        Assert.Contains(mCashManager.mHokensyaJoho, Function(h) h IsNot Nothing AndAlso h.保険者番号 = "131011")
+    End Sub
+
+    ''' <summary>A new insurance card entered for the selected client is saved, listed again when the screen reopens, and copied into the client's record.</summary>
+    <Fact>
+    Public Sub InsuranceCard_SavedListedAndCopiedToClient()
+        AddInsurer("141374", "麻生区")
+        mCashManager.ReloadCashData()
+        Dim key = AddClient("鈴木", "一郎")
+        Dim s As New c利用者_被保画面
+        s.クライアントForm_Myプログラム開始()
+        Pick(C(Of ComboBox)(s, "cmb保険者"), "141374")
+        C(Of TextBox)(s, "txt被保番号").Text = "0000012345"
+        Pick(C(Of ComboBox)(s, "cmb要介護度"), "要介護２")
+        Pick(C(Of ComboBox)(s, "cmb申請区分"), "4.認定済（新規）")
+        C(Of MyDate)(s, "date有効期間_開始")._My日付 = #4/1/2024#
+        C(Of MyDate)(s, "date有効期間_終了")._My日付 = #3/31/2026#
+        Pick(C(Of ComboBox)(s, "cmb支援事業者1"), "1370000043")
+        C(Of MyDate)(s, "date支援事業者_届出年月日1")._My日付 = #4/1/2024#
+        Assert.True(SaveWithMessages(s))
+
+        Dim s2 As New c利用者_被保画面
+        s2.クライアントForm_Myプログラム開始()
+        Assert.Equal(1, C(Of MyGradSelectList)(s2, "lst被保険者証").List.Count)
+        Using c = _fx.Open(SqlServerFixture.Db)
+            Dim r = SqlServerFixture.Rows(c, "Select [被保険者番号],[要介護状態区分等] From [M_利用者_個人] Where [PK_利用者] = '" & key & "'").Rows(0)
+            Assert.Equal("0000012345", r(0))
+            Assert.Equal("要介護２", r(1))
+        End Using
+    End Sub
+
+    ''' <summary>Runs a step of the program that ends in its own message boxes, answering each with its default button.</summary>
+    Private Shared Function Answered(Of T)(f As Func(Of T)) As T
+        Using tm As New Timer With {.Interval = 200}
+            AddHandler tm.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(m) m.GetType().Name.Contains("MessageBox")).ToList().ForEach(Sub(m) m.Close())
+            tm.Start()
+            Return f()
+        End Using
+    End Function
+
+    Private Shared Function SaveWithMessages(s As c画面_基本) As Boolean
+        Return Answered(Function() s.InvokeScreen2Data() AndAlso s.IsDataOK(True) AndAlso s.InvokeSaveData(True))
+    End Function
+
+    ''' <summary>A public-expense certificate (welfare, 制度 12) entered for the selected client is saved and listed when the screen reopens.</summary>
+    <Fact>
+    Public Sub PublicExpense_SavedAndListed()
+        AddClient("田中", "三郎")
+        Dim s As New c利用者_公費画面
+        s.クライアントForm_Myプログラム開始()
+        C(Of RadioButton)(s, "RadioButton17").PerformClick()
+        C(Of ComboBox)(s, "cmb負担者番号").Text = "12131010"
+        C(Of ComboBox)(s, "cmb受給者番号").Text = "1234567"
+        C(Of MyDate)(s, "date有効期間_開始")._My日付 = #4/1/2024#
+        C(Of MyDate)(s, "date有効期間_終了")._My日付 = #3/31/2025#
+        Assert.True(SaveWithMessages(s))
+        Assert.Equal("12:1", DirectCast(s.Getデータ_基本(), cデータ_利用者_公費).制度)
+
+        Dim s2 As New c利用者_公費画面
+        s2.クライアントForm_Myプログラム開始()
+        Assert.Equal(1, C(Of MyGradSelectList)(s2, "lst公費").List.Count)
+    End Sub
+
+
+    ''' <summary>The own office chosen for a service kind on the own-office screen is saved and shown again when the screen reopens.</summary>
+    <Fact>
+    Public Sub OwnOffice_OfficePerKindSavedAndReadBack()
+        Dim s As New c登録_自社情報画面
+        s.クライアントForm_Myプログラム開始()
+        Pick(C(Of ComboBox)(s, "cmb事業所43"), "J43")
+        Assert.True(Answered(Function() s.InvokeScreen2Data() AndAlso s.IsDataOK(True) AndAlso s.InvokeSaveData("" = s.Getデータ_基本().更新キー)))
+
+        Dim s2 As New c登録_自社情報画面
+        s2.クライアントForm_Myプログラム開始()
+        Assert.Equal("J43", DirectCast(C(Of ComboBox)(s2, "cmb事業所43").SelectedItem, cComboData).内部キー)
+    End Sub
+
+    ''' <summary>A holiday added on the holiday master (which starts with the national ones) is listed when the screen reopens and reaches the calendar the schedules ask.</summary>
+    <Fact>
+    Public Sub HolidayMaster_SavedListedAndInCalendar()
+        Dim s As New cV4_登録_祝祭日画面
+        s.クライアントForm_Myプログラム開始()
+        Dim before = C(Of MyGradSelectList)(s, "lst祝祭日").List.Count
+        s.Click_新規ボタン(C(Of Button)(s, "btn新規作成"), EventArgs.Empty)
+        C(Of MyDate)(s, "date年月日")._My日付 = #5/7/2024#
+        C(Of TextBox)(s, "txtコメント").Text = "創立記念日"
+        Assert.True(SaveWithMessages(s))
+
+        Dim s2 As New cV4_登録_祝祭日画面
+        s2.クライアントForm_Myプログラム開始()
+        Assert.Equal(before + 1, C(Of MyGradSelectList)(s2, "lst祝祭日").List.Count)
+        mCashManager.Load祝祭日情報()
+        Assert.True(mCashManager.Holiday.IsHoliday(#5/7/2024#))
+    End Sub
+
+    ''' <summary>A non-insured service saved on its master is read back from the list key and reaches the cache the schedules take it from.</summary>
+    <Fact>
+    Public Sub PaidServiceMaster_SavedAndReadBack()
+        Dim s As New c登録_保険外サービス画面
+        s.InvokeClearData()
+        C(Of TextBox)(s, "txt課金コード").Text = "S01" : C(Of TextBox)(s, "txt課金名称").Text = "おむつ代"
+        C(Of TextBox)(s, "txt金額").Text = "500"
+        Assert.True(SaveWithMessages(s))
+
+        Dim s2 As New c登録_保険外サービス画面
+        s2.カテゴリ別共通リスト_Click(s.Getデータ_基本().更新キー)
+        Assert.Equal("おむつ代", C(Of TextBox)(s2, "txt課金名称").Text)
+        Assert.False(C(Of CheckBox)(s2, "chk無効").Checked)
+        mCashManager.ReloadCashData()
+        Assert.Equal(500, mCashManager.Get保険外サービス情報("S01").金額)
+    End Sub
+
+    ''' <summary>A burden reduction (制度 3, 95 %, home help) entered for the selected client is saved and listed when the screen reopens.</summary>
+    <Fact>
+    Public Sub BurdenReduction_SavedAndListed()
+        AddClient("高橋", "四郎")
+        Dim s As New c利用者_負担画面
+        s.クライアントForm_Myプログラム開始()
+        C(Of RadioButton)(s, "RadioButton3").Checked = True
+        C(Of MyDate)(s, "date有効期間_開始")._My日付 = #4/1/2024#
+        C(Of MyDate)(s, "date有効期間_終了")._My日付 = #3/31/2025#
+        C(Of CheckBox)(s, "CheckBox1").Checked = True
+        C(Of TextBox)(s, "txt割合_小数点付き").Text = "95"
+        C(Of RadioButton)(s, "RadioButton6").Checked = True
+        Assert.True(SaveWithMessages(s))
+
+        Dim s2 As New c利用者_負担画面
+        s2.クライアントForm_Myプログラム開始()
+        Assert.Equal(1, C(Of MyGradSelectList)(s2, "lst負担額減額").List.Count)
+    End Sub
+End Class

@@ -80,3 +80,47 @@ Public Class TelmeVikTests
     End Sub
 
 End Class
+
+''' <summary>008's SQL written since the first commit hands its values to cAdo.パラメータ.</summary>
+<Xunit.Collection("008 database")>
+Public Class TelmeVikParameterTests
+    ''' <summary>A new preventive plan (第１表) takes the next number among the selected client's own, undeleted plans; a quote in the key (client keys start KY) is a plain character.</summary>
+    <Xunit.Fact>
+    Public Sub NewPreventivePlanNumberFollowsTheClientsOwnPlans()
+        Dim ado = TelmeVik.fc.AdoObj_Upd
+        ado.ExecCmd("Insert Into [T_サービス計画_予防_基本情報1] ([FK_利用者], [計画書番号]) Values ('KY小田''s_1', 2); " &
+                    "Insert Into [T_サービス計画_予防_基本情報1] ([FK_利用者], [計画書番号]) Values ('KY小田''s_1', 4); " &
+                    "Insert Into [T_サービス計画_予防_基本情報1] ([FK_利用者], [計画書番号], [レコード削除情報]) Values ('KY小田''s_1', 9, '2024/05/01'); " &
+                    "Insert Into [T_サービス計画_予防_基本情報1] ([FK_利用者], [計画書番号]) Values ('KY小田_2', 7)")
+        GetType(TelmeVik.fc).Assembly.GetType("TelmeVik.mFirstCare_共通情報").GetProperty("Selected利用者Key").SetValue(Nothing, "KY小田's_1")
+        Dim d As New TelmeVik.cデータ_予防計画書_基本情報1
+        Xunit.Assert.True(d.SaveData_Lock直後(ado, True))
+        Xunit.Assert.Equal(5, d.計画書番号)
+    End Sub
+End Class
+
+''' <summary>008's table-definition text as the program creates it on the SQL stand-in (TelmeVikDbFixture).</summary>
+<Xunit.Collection("008 database")>
+Public Class TelmeVikSchemaTests
+    ''' <summary>The start-up upgrade (mMaintenance.updateSqlSchema) reads every table's columns back through cAdo.GetColInf and adds or alters a column whose type or length differs from the text: on a new database it finds none.</summary>
+    <Xunit.Fact>
+    Public Sub NewDatabaseGivesTheUpgradeNothingToAdd()
+        Dim ado = TelmeVik.fc.AdoObj_Upd
+        Dim tables = ado.GetTableList()
+        Xunit.Assert.True(TelmeVik.mSchema.MakeSchemaList())
+        Dim diff As New List(Of String), n = 0
+        For Each t In TelmeVik.mSchema.SchemaAllTables
+            If t.TableName Is Nothing OrElse t.isOnlyExistOldVersion Then Continue For
+            If Not tables.Contains(t.TableName, StringComparer.OrdinalIgnoreCase) Then diff.Add(t.TableName) : Continue For
+            For Each c In t.cols
+                If c.colName Is Nothing Then Continue For
+                Dim type = "", len = 0
+                ado.GetColInf(t.TableName, 0, c.colName, type, len)
+                If type <> c.colType OrElse len <> c.colLen Then diff.Add(String.Format("{0}.{1} {2}({3}) read back as {4}({5})", t.TableName, c.colName, c.colType, c.colLen, type, len))
+                n += 1
+            Next
+        Next
+        Xunit.Assert.Empty(diff)
+        Xunit.Assert.True(n > 10000, n & " columns")
+    End Sub
+End Class

@@ -10,7 +10,7 @@ Public Class TmsFixture
         ' the tables as the program creates them from its schema text
         Dim schema = New Resources.ResourceManager("TelmeVik.Resources", Reflection.Assembly.Load("TelmeVik")).GetString("CreateTable_SQL_V5_居宅版")
         Using c = Open(Db)
-            For Each t In {"K_管理情報", "M_利用者_個人", "M_登録情報_職員"}
+            For Each t In {"K_管理情報", "M_利用者_個人", "M_登録情報_職員", "T_請求管理_売上情報CSV"}
                 Run(c, Text.RegularExpressions.Regex.Match(schema, "CREATE TABLE \[dbo\]\.\[" & t & "\] \(.*?\) ON \[PRIMARY\]", Text.RegularExpressions.RegexOptions.Singleline).Value)
             Next
             Run(c, "Insert Into [K_管理情報] ([クラウドID]) Values ('C0001')")
@@ -26,12 +26,20 @@ Public Class TmsFixture
         s("IniFile") = ini
     End Sub
 
+    ''' <summary>Points 008's own database access (its ini, PropRes and fc's ado objects) at the stand-in.</summary>
+    Public Sub Use008()
+        TelmeVik.fc.IniFc = New _請求viewer.cIniFile(IO.Path.Combine(TmsDir, "FirstCare.ini"))
+        _請求viewer.PropRes.SQL_DbName = ""
+        TelmeVik.fc._AdoObj_CloseAll()
+    End Sub
+
     Public Sub DisposeTms() Implements IDisposable.Dispose
         StandIns.Stop(_proc, TmsDir)
         Dispose()
     End Sub
 End Class
 
+<Xunit.Collection("viewer ini")>
 Public Class TmsTests
     Implements Xunit.IClassFixture(Of TmsFixture)
 
@@ -104,5 +112,56 @@ Public Class TmsTests
         Xunit.Assert.Equal(FcTmgProvider.TmgUploaderResult.クラウドID未登録, _uploader.CheckCloudId())
         Xunit.Assert.Equal(FcTmgProvider.TmgUploaderResult.クラウドID未登録, _uploader.UploadWith売上情報("""クラウドID""" & vbCrLf & """C9999"""))
         Xunit.Assert.False(IO.Directory.Exists(IO.Path.Combine(_fx.TmsDir, "C9999")))
+    End Sub
+    ''' <summary>Runs the worker of 008's TMS screen (c画面_TMS_アップロード) as its upload button starts it after the billing calculation, without the screen; returns the result it shows.</summary>
+    Private Function RunScreenJob(請求結果 As List(Of TelmeVik.cデータ_請求_利用者請求書)) As String
+        _fx.Use008()
+        Dim t = GetType(TelmeVik.c画面_TMS_アップロード), flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim job = Runtime.Serialization.FormatterServices.GetUninitializedObject(t)
+        t.GetField("dlg", flags).SetValue(job, New TelmeVik.dlgTMS_アップロード利用者一覧選択 With {.請求計算結果_利用者リスト = 請求結果})
+        t.GetField("m請求計算_対象年月YYYYMM_Int", flags).SetValue(job, 202405)
+        Dim e As New ComponentModel.DoWorkEventArgs(Nothing)
+        t.GetMethod("BackgroundWorker1_DoWork", flags).Invoke(job, {Nothing, e})
+        TelmeVik.fc._AdoObj_CloseAll()
+        SqlClient.SqlConnection.ClearAllPools()
+        Return CStr(e.Result)
+    End Function
+
+    Private Function History() As DataRow()
+        Using c = _fx.Open(SqlServerFixture.Db)
+            Return SqlServerFixture.Rows(c, "Select [対象年月],[実行結果],[CSVデータ] From [T_請求管理_売上情報CSV]").Select()
+        End Using
+    End Function
+
+    <Xunit.Fact>
+    Public Sub ScreenUploadsTheBilledMonthAndKeepsItInTheHistory()
+        TelmeVik.cデータ_請求_利用者請求書.請求対象年月 = #5/1/2024#
+        TelmeVik.cデータ_請求_利用者請求書.サービス提供_事業所番号 = "1470000001"
+        Dim 請求 As New TelmeVik.cデータ_請求_利用者請求書 With {.FK_利用者 = "K001", .氏名 = "山田　花子", .保険者番号 = "140001", .被保険者番号 = "0000012345", .TMS_有効フラグ = True, .医療費控除額 = 1200}
+        Xunit.Assert.Equal("成功：アップロードは完了しました。", RunScreenJob(New List(Of TelmeVik.cデータ_請求_利用者請求書) From {請求}))
+        Dim sent = Stored("sales_*.csv").Last().Split({vbCrLf}, StringSplitOptions.None)
+        Xunit.Assert.Equal(2, sent.Length)
+        Xunit.Assert.StartsWith("""クラウドID"",""FK_利用者"",""利用者名"",""対象年月"",""事業所番号""", sent(0))
+        Xunit.Assert.StartsWith("""C0001"",""K001"",""山田　花子"",""202405"",""""", sent(1))
+        Xunit.Assert.Contains("""医療費控除額""", sent(1))
+        Dim row = History().Single(Function(r) CStr(r("実行結果")).StartsWith("成功"))
+        Xunit.Assert.Equal(202405, CInt(row("対象年月")))
+        Xunit.Assert.Contains("K001", CStr(row("CSVデータ")))
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub ScreenRefusesAMonthWithNothingBilledAndLogsIt()
+        Dim before = Stored("sales_*.csv").Length
+        Xunit.Assert.Equal("失敗：アップロードするデータがありませんでした。", RunScreenJob(New List(Of TelmeVik.cデータ_請求_利用者請求書)))
+        Xunit.Assert.Equal(before, Stored("sales_*.csv").Length)
+        Xunit.Assert.Contains(History(), Function(r) CStr(r("実行結果")) = "失敗：アップロードするデータがありませんでした。")
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub BillingMonthChoicesStopAtAHundredWithoutAnEmptyOne()
+        ' April 2012 lies more than a hundred months back, so the list is cut at a hundred
+        Dim months = CType(GetType(TelmeVik.dlgTMS_アップロード利用者一覧選択).GetMethod("makeCmb対象年月", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing), TelmeVik.cComboData())
+        Xunit.Assert.Equal(100, months.Length)
+        Xunit.Assert.DoesNotContain(Nothing, months)
     End Sub
 End Class

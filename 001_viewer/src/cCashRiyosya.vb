@@ -309,7 +309,7 @@ Public Class cCashRiyosya
 
 		' 担当者名 is surname and given name joined by one space, and LoadData_Ado cuts it at that
 		' space.
-		sb.Append(String.Format(" ,(Select [■職員名称_姓] + ' ' + [■職員名称_名] From [{0}] {1} [■職員コード] = [担当者コード_利用者]) As [担当者名] ", _
+		sb.Append(String.Format(" ,(Select [職員名称_姓] + ' ' + [職員名称_名] From [{0}] {1} [職員コード] = [担当者コード_利用者]) As [担当者名] ", _
 								"M_登録情報_職員", AdoMakeSqlWhere("", False)))
 
 		If isAllData Then

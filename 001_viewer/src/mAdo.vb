@@ -54,7 +54,7 @@ Public Module mAdo
         End If
 
         ' The clause ends in "And " unless isSingle is set, so the caller must append a condition.
-        where = " Where [レコード削除情報] Is Null " & isAnd
+        where = " Where " & If(prefix <> "", prefix & ".", "") & "[レコード削除情報] Is Null " & isAnd
         Return where
     End Function
 

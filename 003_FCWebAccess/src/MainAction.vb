@@ -395,7 +395,7 @@ Module MainAction
                             CleanTempFolder(tempFolder & tempindex)
                             WriteTraceLog(tempFolder & tempindex & "移動開始", Nothing, "デバッグ", True)
                         End If
-                        fファイル関係.ファイルを移動(objFileinfo.FullName, tempFolder & tempindex & "\" & objFileinfo.Name)
+                        fファイル関係.ファイルを移動(objFileinfo.FullName, Path.Combine(tempFolder & tempindex, objFileinfo.Name))
                         fileindex += 1
                     Next
                     ' Flushes the last, partial batch. fileindex is 0 here only when no file was
@@ -542,14 +542,14 @@ Module MainAction
                              ByVal フォルダ名 As String, ByVal 作成日時 As DateTime) As Boolean
         Dim printFolder As String
         printFolder = My.Application.Info.DirectoryPath
-        Dim dirInfo As New DirectoryInfo(printFolder & "\" & フォルダ名)
+        Dim dirInfo As New DirectoryInfo(Path.Combine(printFolder, フォルダ名))
         Dim retint As Integer = 0
         Try
             Dim srcFolder As String = dirInfo.FullName
             Dim fz As New ICSharpCode.SharpZipLib.Zip.FastZip
             Dim zipfile_temp As String = jgNum & "_" & cId & "_" & 作成日時.ToString("yyyyMMddHHmmss") & ".zip"
-            Dim zipfile_srcpath As String = printFolder & "\" & zipfile_temp
-            Dim zipfile_dstpath As String = srcFolder & "\" & zipfile_temp
+            Dim zipfile_srcpath As String = Path.Combine(printFolder, zipfile_temp)
+            Dim zipfile_dstpath As String = Path.Combine(srcFolder, zipfile_temp)
             ' The zip is built in the application folder, outside srcFolder, so it cannot include
             ' itself. It is then moved into the folder it was made from.
             fz.CreateZip(zipfile_srcpath, srcFolder, True, CStr(Nothing), CStr(Nothing))
@@ -909,7 +909,7 @@ Module MainAction
             '認証種類を取得
             Dim strKomoku As String = m認証.Getエディション名(strFC_NINSHO, bln_enable_service)
             '「社会福祉法人」「管理者」はファイル化の対象とするため、施設版として統一する
-            If mFCLib.Is居宅版 Then
+            If Not fc.Is施設系 Then
                 xConst.SQL_DEFINE_TEXT = "CreateTable.SQL.V5_居宅版"
             Else
                 xConst.SQL_DEFINE_TEXT = "CreateTable.SQL.V5_施設版"
@@ -921,7 +921,7 @@ Module MainAction
             Else
                 '起動パスのファイルに対して情報を割り当てる
                 Dim fvi As System.Diagnostics.FileVersionInfo
-                If mFCLib.Is居宅版 Then
+                If Not fc.Is施設系 Then
                     fvi = System.Diagnostics.FileVersionInfo.GetVersionInfo(fc.aシステム関係.実行時のEXEパス() & "\TelmeVik.exe")
                 Else
                     fvi = System.Diagnostics.FileVersionInfo.GetVersionInfo(fc.aシステム関係.実行時のEXEパス() & "\TelmeVikS.exe")

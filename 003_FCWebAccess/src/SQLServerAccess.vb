@@ -42,9 +42,6 @@ Public Class SQLServerAccess
 
     Private mCn As SqlConnection = Nothing
 
-    Private Declare Function OpenProcess Lib "kernel32" (ByVal dwDesiredAccess As Integer, ByVal bInheritHandle As Integer, ByVal dwProcessId As Integer) As Integer
-    Private Declare Function WaitForSingleObject Lib "kernel32" (ByVal hHandle As Integer, ByVal dwMilliseconds As Integer) As Integer
-    Private Const WAIT_TIMEOUT As Integer = &H102
 
     '--------------------------------------------------------------------'
     '   機能：コンストラクタ
@@ -71,7 +68,7 @@ Public Class SQLServerAccess
 
             Dim 認証番号 As String = PropDB.FC_認証番号
             エディション名 = m認証.Getエディション名(認証番号, Nothing)
-            If mFCLib.Is居宅版 Then
+            If Not fc.Is施設系 Then
                 TBL_KEIKA = "T_サービス計画_介護支援経過"
             Else
                 TBL_KEIKA = "T_経過記録"
@@ -1346,19 +1343,8 @@ Public Class SQLServerAccess
 
         Try
             If (is終了するまで待つ) Then
-                Dim hProcess As Integer
-                Dim lretval As Integer
-                Dim RetVal As Integer
-                RetVal = Shell(プログラム名_フルパス, 起動後のウィンドウスタイル, False)
-
-                hProcess = OpenProcess(&H100000, True, RetVal)
-                Do
-                    lretval = WaitForSingleObject(hProcess, 500)
-
-                    System.Windows.Forms.Application.DoEvents()
-
-                Loop While lretval = WAIT_TIMEOUT
-
+                ' kernel32's process wait is not on Mono: the project's own starter waits while the screen keeps responding.
+                fc.aシステム関係.プログラムの起動(プログラム名_フルパス, True, 起動後のウィンドウスタイル)
             Else
                 Shell(プログラム名_フルパス, 起動後のウィンドウスタイル, False)
             End If
@@ -1561,6 +1547,8 @@ Public Class SQLServerAccess
                 End If
 
                 ' SQLサーバーサービスの開始を確認
+                ' The ini's SQLServer起動確認なし=1 skips the Windows-service check, as it does for TelmeVik.
+                If "1" = GetIni("MSEE", "SQLServer起動確認なし", "", My.Application.Info.DirectoryPath & "\" & INIfile) Then Return True
                 Dim npos As Integer = InStr(MSSQL_SERVICE_NAME, "$")
                 Dim SqlServerサービス名 As String = Mid(MSSQL_SERVICE_NAME, 1, npos)
                 SqlServerサービス名 = SqlServerサービス名 & SQLServer_Instance
@@ -1872,7 +1860,7 @@ Public Class SQLServerAccess
             '居宅とそれ以外でサービス名称が異なる
             Dim 更新ユーザー As String = SQLValue(konkai.Value(TableSchema.Columns.IndexOf(UpdDate_colName)), GetType(String)).Replace("'", "")
 
-            If mFCLib.Is居宅版 = False Then
+            If fc.Is施設系 Then
                 sql_where = ""
                 About_DateField = "サービス計画書_支援経過_最終更新日"
                 About_NoField = "サービス計画書_支援経過_回数"

@@ -54,7 +54,7 @@ Public Module mBackup
       End If
     Else
       For Each ad As cAdo In New SelectUpdate("K_管理情報", "", Nothing)
-        If Is居宅版 Then
+        If Not fc.Is施設系 Then
           Dim ver As System.Diagnostics.FileVersionInfo
           ver = System.Diagnostics.FileVersionInfo.GetVersionInfo(aシステム関係.実行時のEXEパス() & "\TelmeVik.exe")
           ad.SetString("バックアップ時のバージョン", ver.FileVersion)

@@ -214,7 +214,8 @@ Module Run
     ' The old form is closed and both references are cleared before the new screen is created, so
     ' nothing below sees the previous screen.
     If クライアントClass IsNot Nothing Then
-      If クライアントForm IsNot Nothing Then クライアントForm.Close()
+      ' Enabled again first: Mono's WinForms ignores a close request to a disabled form.
+      If クライアントForm IsNot Nothing Then クライアントForm.Enabled = True : クライアントForm.Close()
       クライアントClass.クライアントForm_Nothing()
 
       クライアントForm = Nothing : クライアントClass = Nothing

@@ -3,7 +3,7 @@ Option Strict On
 
 Imports System.Collections.Generic
 
-Partial Module Ver4対応_サービスコード
+Partial Public Module Ver4対応_サービスコード
 
     Public m国保連マスタ_V4 As 国保連サービスコード
 

@@ -524,16 +524,16 @@ Partial Public Class c請求_利用者情報
             Else
                 ' Example: 1000 units within the limit, 0 exempt, 200 over, and a price of
                 ' 1000. The total is 12000 and the insured part is 10000. With a benefit rate
-                ' of 0 and no truncation, the full self-pay is 2000. Otherwise it is 12000.
+                ' of 0 or truncation, the full self-pay is 12000. Otherwise it is 2000.
                 Dim i区分支給限度基準内と超単位数 As Integer = ur合.公費含む区分支給限度基準内単位数(0) +
                                                             ur合.公費含む区分支給限度対象外_単位数(0) +
                                                             ur合.区分支給限度基準を超える単位数
                 Dim i全額利用者負担金額 As Integer = Fix(i区分支給限度基準内と超単位数 * ur合.単位数単価 / 100.0)
                 Dim i利用者負担額_保険対象分 As Integer = CInt(Fix((i区分支給限度基準内と超単位数 - ur合.区分支給限度基準を超える単位数) * ur合.単位数単価 / 100.0))
-                If 0 <> ur合.保険給付率 OrElse is端数処理を切り捨てる Then
+                If 0 = ur合.保険給付率 OrElse is端数処理を切り捨てる Then
                     ur合.利用者負担額_全額自費分 = i全額利用者負担金額
                 Else
-                    ' A 30-day-over row at rate 0 keeps the full self-pay it already has.
+                    ' A 30-day-over row keeps the full self-pay it already has.
                     If ur合.Is30日超スケジュール Then
                     Else
                         ur合.利用者負担額_全額自費分 = i全額利用者負担金額 - i利用者負担額_保険対象分

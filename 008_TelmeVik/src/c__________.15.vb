@@ -58,6 +58,8 @@ Public Class cデータ_登録_保険者
     Sub New(ByVal itemList As List(Of cItemData), _
             ByVal tblName As String)
         MyBase.New(itemList, tblName)
+        ' The screen has no box for it: a new insurer is written valid (ClearData).
+        If itemList IsNot Nothing Then ModifyList("有効フラグ")
     End Sub
     'オーバーライドしたら必ず記述すること
     '-----------------------------------------------------------------------

@@ -30,6 +30,18 @@ Public Class cデータ_利用者_基本
     Public 住所_市区町村 As String
     Public 住所_その他 As String
     Public 住所_その他2 As String
+    Public 住所_郵便番号 As String
+    Public 電話番号 As String
+    Public 携帯番号 As String
+    Public FAX番号 As String
+    Public Email As String
+    Public 世帯類型 As String
+    Public 旧措置入所者 As Boolean
+    Public 制度改正直前の短期入所利用_日数 As Integer
+    Public 連絡先1_氏名, 連絡先1_関係, 連絡先1_郵便番号, 連絡先1_都道府県, 連絡先1_市区町村, 連絡先1_住所, 連絡先1_EMail As String
+    Public 連絡先2_氏名, 連絡先2_関係, 連絡先2_郵便番号, 連絡先2_都道府県, 連絡先2_市区町村, 連絡先2_住所, 連絡先2_EMail As String
+    Public 連絡先3_氏名, 連絡先3_関係, 連絡先3_郵便番号, 連絡先3_都道府県, 連絡先3_市区町村, 連絡先3_住所, 連絡先3_EMail As String
+    Public 主治医_郵便番号, 薬局_郵便番号, 医療情報3_郵便番号 As String
 
     Public 支払方法 As String
     Public 支払方法_その他 As String
@@ -93,6 +105,14 @@ Public Class cデータ_利用者_基本
     End Sub
     Public Sub New(ByVal itemList As List(Of cItemData), ByVal tblName As String)
         MyBase.New(itemList, tblName)
+        ' The screen binds no control to the key: it is written with the bound items.
+        If itemList IsNot Nothing Then ModifyList("PK_利用者")
+    End Sub
+
+    ''' <summary>A new client starts valid (the screen's box shows 無効 inverted).</summary>
+    Public Overrides Sub ClearData()
+        MyBase.ClearData()
+        有効フラグ = True
     End Sub
 
     Public Overrides Function GetDataClassType() As System.Type
@@ -102,12 +122,26 @@ Public Class cデータ_利用者_基本
     ''' <summary>The screen stores the client's photo under the key once the record is locked; a handler cancels the save by setting isCancel.</summary>
     Public Event _MySaveData_Lock直後(ByVal adoObj As cAdo, ByRef isCancel As Boolean)
 
-    ''' <summary>A new client gets its key from the name and a fresh GUID, before the screen's handler runs.</summary>
+    ''' <summary>A new client gets the next number of K_管理情報.登録番号 as its key ("KY000042", as the client lists expect), before the screen's handler runs.</summary>
     Public Overrides Function SaveData_Lock直後(ByVal adoObj As cAdo, ByVal isNew As Boolean) As Boolean
         If Not MyBase.SaveData_Lock直後(adoObj, isNew) Then Return False
-        If "" = PK_利用者 Then PK_利用者 = Mid(姓 & 名, 1, 8) & "_" & Mid(System.Guid.NewGuid.ToString, 1, 6)
+        If "" = PK_利用者 Then
+            For Each ado As cAdo In New SelectUpdate("K_管理情報", "", adoObj)
+                Dim no As Integer = mAdo.Null2Int(ado.GetInt("登録番号")) + 1
+                PK_利用者 = "KY" & Format(no, "000000")
+                ado.SetInt("登録番号", no)
+                ado.Update()
+            Next
+        End If
         Dim isCancel As Boolean = False
         RaiseEvent _MySaveData_Lock直後(adoObj, isCancel)
         Return Not isCancel
+    End Function
+
+    ''' <summary>After the row is written the cache's client stamp moves, so the client lists reload with this client.</summary>
+    Public Overrides Function SaveData_Ado(ByVal adoObj As cAdo, ByVal isNew As Boolean) As Boolean
+        If Not MyBase.SaveData_Ado(adoObj, isNew) Then Return False
+        mCashManager.Update管理情報_利用者基本(adoObj, PK_利用者, False)
+        Return True
     End Function
 End Class

@@ -26,6 +26,10 @@ Public Class cデータ_様式第二
     Public 居宅サービス計画_作成区分コード As String
     Public 居宅サービス計画_事業所番号 As String
     Public 保険給付率 As Integer
+    ''' <summary>The client's service start (not after the month) and a stop within the month with its reason code, from the client record.</summary>
+    Public 開始年月日 As DateTime
+    Public 中止年月日 As DateTime
+    Public 中止理由 As String = ""
 
     Public 明細行 As String(,) = New String(en.様式第二_明細_行.明細最終行, en.様式第二_明細_列.摘要) {}
     Public 明細行数 As Integer
@@ -53,15 +57,15 @@ Public Class cデータ_様式第二
             ' Only the own office of the kind claims; other providers' rows of the table are theirs.
             If "" = o.事業所番号 OrElse "" = o.FK_事業所 OrElse o.FK_事業所 <> mCashManager.認証適用後のサービス種類別自社FK_事業所List(i種類) Then Continue For
             Dim r As cデータ_様式第二 = Find(rd, o.事業所番号, Get交換情報識別番号(i種類, rd.保険証情報.Is予防), o国保連データ_リスト)
-            If o.Is合計行 Then
-                If r.集計行数 > en.様式第二_集計_行.集計最終行 Then Continue For
+            ' A kind with a single code has one row that is both its detail and its total: it gives both records.
+            If (o.Is明細行 OrElse Not o.Is合計行) AndAlso r.明細行数 <= en.様式第二_明細_行.明細最終行 Then
+                r.Set明細行(r.明細行数, i種類, o)
+                r.明細行数 += 1
+            End If
+            If o.Is合計行 AndAlso r.集計行数 <= en.様式第二_集計_行.集計最終行 Then
                 r.Set集計行(r.集計行数, i種類, o)
                 r.Add様式第一(r.集計行数, o.事業所番号, o国保連データ_リスト, rd)
                 r.集計行数 += 1
-            Else
-                If r.明細行数 > en.様式第二_明細_行.明細最終行 Then Continue For
-                r.Set明細行(r.明細行数, i種類, o)
-                r.明細行数 += 1
             End If
             added = True
         Next
@@ -112,6 +116,13 @@ Public Class cデータ_様式第二
             Else
                 .居宅サービス計画_作成区分コード = "2"
                 .居宅サービス計画_事業所番号 = ""
+            End If
+            Dim c As cCashRiyosya = mCashManager.Get利用者情報(rd.FK_利用者)
+            Dim 月末 As Date = fc.d日付関係.月末(rd.請求年月_月初)
+            If Not mAdo.isNullDate(c.serviceKaisiBi) AndAlso c.serviceKaisiBi <= 月末 Then .開始年月日 = c.serviceKaisiBi
+            If Not mAdo.isNullDate(c.ServiceSyuryoBi) AndAlso rd.請求年月_月初 <= c.ServiceSyuryoBi AndAlso c.ServiceSyuryoBi <= 月末 Then
+                .中止年月日 = c.ServiceSyuryoBi
+                .中止理由 = Left(fc.s文字関係.Null2String(c.serviceSyuryoRiyu), 1)
             End If
             Dim i As Integer = 0
             For Each k As c請求_公費情報 In rd.公費リスト
@@ -203,12 +214,13 @@ Public Class cデータ_様式第二
         集計行(i行, en.様式第二_集計_列.保険単位数合計) = CStr(対象 + 対象外)
         集計行(i行, en.様式第二_集計_列.単位数単価) = CStr(c地域区分_単価.f_Get地域区分_単価(i種類, o.地域区分))
         集計行(i行, en.様式第二_集計_列.保険請求額) = CStr(o.公費計算用_データ.保険分請求額)
-        集計行(i行, en.様式第二_集計_列.利用者負担額) = CStr(o.公費含む利用者負担額(en.保険分と公費分.保険分))
+        ' The calculation leaves the user's share of the insured part (less what the funds claim) and each fund's claim and own payment on the row.
+        集計行(i行, en.様式第二_集計_列.利用者負担額) = CStr(o.利用者負担額_保険対象分 - o.公費請求額(0) - o.公費請求額(1) - o.公費請求額(2))
         For n As Integer = 1 To 3
             Dim c As Integer = en.様式第二_集計_列.公費1単位数 + (n - 1) * 3
             集計行(i行, c) = CStr(o.公費含む区分支給限度基準内単位数(n) + o.公費含む区分支給限度対象外_単位数(n))
-            集計行(i行, c + 1) = CStr(o.公費含む公費別請求額(n))
-            集計行(i行, c + 2) = CStr(o.公費含む利用者負担額(n))
+            集計行(i行, c + 1) = CStr(o.公費請求額(n - 1))
+            集計行(i行, c + 2) = CStr(o.公費本人負担額(n - 1))
         Next
     End Sub
 
@@ -237,7 +249,7 @@ Public Class cデータ_様式第二
                 r.公費負担者番号(0), r.公費受給者番号(0), r.公費負担者番号(1), r.公費受給者番号(1), r.公費負担者番号(2), r.公費受給者番号(2),
                 日付(r.生年月日), cデータ_請求_国保連.伝送編集_性別コード(r.性別), cデータ_請求_国保連.伝送編集_要介護状態区分(r.要介護状態区分), "1",
                 日付(r.認定有効期間_開始), 日付(r.認定有効期間_終了), r.居宅サービス計画_作成区分コード, r.居宅サービス計画_事業所番号,
-                "", "", "", "", "", "", "", "",
+                日付(r.開始年月日), 日付(r.中止年月日), r.中止理由, "", "", "", "", "",
                 CStr(r.保険給付率), 給付率(r.公費給付率(0)), 給付率(r.公費給付率(1)), 給付率(r.公費給付率(2)),
                 CStr(合計(0, 0)), CStr(合計(0, 1)), CStr(合計(0, 2)), "0", "0", "0"}
             For n As Integer = 1 To 3

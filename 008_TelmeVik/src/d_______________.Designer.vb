@@ -20,8 +20,8 @@ Partial Public Class dダイアログ_バックアップと復旧
 	'Windows フォーム デザイナを使用して変更できます。  
 	'コード エディタを使って変更しないでください。
 	Friend WithEvents Panel1 As System.Windows.Forms.Panel
-	Friend WithEvents lblMsg As System.Windows.Forms.Label
-	Friend WithEvents pbar進行状況 As System.Windows.Forms.ProgressBar
+	Public WithEvents lblMsg As System.Windows.Forms.Label
+	Public WithEvents pbar進行状況 As System.Windows.Forms.ProgressBar
 	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
 		Me.Panel1 = New System.Windows.Forms.Panel
 		Me.lblMsg = New System.Windows.Forms.Label

@@ -396,7 +396,7 @@ Public Class dlgTMS_アップロード利用者一覧選択
         Loop
 
         ' Trims the array to the entries actually filled.
-        ReDim Preserve w対象YMコンボデータ配列(wCnt)
+        ReDim Preserve w対象YMコンボデータ配列(Math.Min(wCnt, 99))
 
         Return w対象YMコンボデータ配列
     End Function

@@ -583,6 +583,8 @@ Public Module fc
         ' Once PropRes.SQL_DbName is set, the INI is no longer read unless the caller passes
         ' isSaveToPropRes = False.
         If PropRes.SQL_DbName = "" Or Not isSaveToPropRes Then
+            ' A program without TelmeVik's start (the web helper) reads the ini beside it on first use.
+            If IniFc Is Nothing Then s_initIniFile() : IniFc = New cIniFile(mEXEと同じフォルダIniファイル名)
             ds = IniFc.GetString("MSEE", "ds")
             If ds = "" Then
                 ' An empty "ds" means the local machine. Example: machine "PC01" with instance

@@ -198,6 +198,7 @@ Partial Class f予定管理_スケジュール_画面
         Me.Controls.Add(Me.btn印刷)
         Me.btn印刷.Location = New System.Drawing.Point(824, 77)
         Me.btn印刷.Name = "btn印刷"
+        Me.btn印刷.Tag = "印刷"
         Me.btn印刷.Size = New System.Drawing.Size(74, 22)
         Me.btn印刷.TabIndex = 3
         Me.btn印刷.Text = "印刷"

@@ -148,6 +148,7 @@ Partial Class f利用管理_居住利用_共通_全利用者
         Me.btn印刷.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.btn印刷.Location = New System.Drawing.Point(660, 112)
         Me.btn印刷.Name = "btn印刷"
+        Me.btn印刷.Tag = "印刷"
         Me.btn印刷.Size = New System.Drawing.Size(59, 22)
         Me.btn印刷.TabIndex = 8
         Me.btn印刷.Text = "印刷"

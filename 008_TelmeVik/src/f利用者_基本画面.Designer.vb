@@ -265,6 +265,7 @@ Partial Class f利用者_基本画面
         Me.Controls.Add(Me.MyHistoryCombo8)
         Me.MyHistoryCombo8.Location = New System.Drawing.Point(394, 150)
         Me.MyHistoryCombo8.Name = "MyHistoryCombo8"
+        Me.MyHistoryCombo8.Tag = "連絡先3_関係,varchar"
         Me.MyHistoryCombo8.Size = New System.Drawing.Size(200, 20)
         '
         'Label18
@@ -293,6 +294,7 @@ Partial Class f利用者_基本画面
         Me.TextBox1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.TextBox1.Location = New System.Drawing.Point(10, 176)
         Me.TextBox1.Name = "TextBox1"
+        Me.TextBox1.Tag = "連絡先3_氏名,varchar"
         Me.TextBox1.Size = New System.Drawing.Size(300, 19)
         '
         'Label20
@@ -331,6 +333,7 @@ Partial Class f利用者_基本画面
         Me.txt住所１_連絡先3.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txt住所１_連絡先3.Location = New System.Drawing.Point(10, 201)
         Me.txt住所１_連絡先3.Name = "txt住所１_連絡先3"
+        Me.txt住所１_連絡先3.Tag = "連絡先3_住所,varchar"
         Me.txt住所１_連絡先3.Size = New System.Drawing.Size(300, 19)
         '
         'Label23
@@ -362,6 +365,7 @@ Partial Class f利用者_基本画面
         Me.TextBox8.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.TextBox8.Location = New System.Drawing.Point(106, 18)
         Me.TextBox8.Name = "TextBox8"
+        Me.TextBox8.Tag = "連絡先1_EMail,varchar"
         Me.TextBox8.Size = New System.Drawing.Size(300, 19)
         '
         'hist市区町村_連絡先1
@@ -406,6 +410,7 @@ Partial Class f利用者_基本画面
         Me.GroupBox5.Controls.Add(Me.MyHistoryCombo5)
         Me.MyHistoryCombo5.Location = New System.Drawing.Point(8, 97)
         Me.MyHistoryCombo5.Name = "MyHistoryCombo5"
+        Me.MyHistoryCombo5.Tag = "連絡先1_関係,varchar"
         Me.MyHistoryCombo5.Size = New System.Drawing.Size(200, 20)
         '
         'Label17
@@ -434,6 +439,7 @@ Partial Class f利用者_基本画面
         Me.TextBox13.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.TextBox13.Location = New System.Drawing.Point(136, 123)
         Me.TextBox13.Name = "TextBox13"
+        Me.TextBox13.Tag = "連絡先1_氏名,varchar"
         Me.TextBox13.Size = New System.Drawing.Size(300, 19)
         '
         'Label13
@@ -472,6 +478,7 @@ Partial Class f利用者_基本画面
         Me.txt住所１_連絡先1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txt住所１_連絡先1.Location = New System.Drawing.Point(8, 166)
         Me.txt住所１_連絡先1.Name = "txt住所１_連絡先1"
+        Me.txt住所１_連絡先1.Tag = "連絡先1_住所,varchar"
         Me.txt住所１_連絡先1.Size = New System.Drawing.Size(300, 19)
         '
         'Label16
@@ -508,6 +515,7 @@ Partial Class f利用者_基本画面
         Me.txt写真Key名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txt写真Key名.Location = New System.Drawing.Point(8, 217)
         Me.txt写真Key名.Name = "txt写真Key名"
+        Me.txt写真Key名.Tag = "写真データKey,varchar"
         Me.txt写真Key名.Size = New System.Drawing.Size(300, 19)
         Me.GroupBox5.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.GroupBox5.Location = New System.Drawing.Point(10, 230)
@@ -620,6 +628,7 @@ Partial Class f利用者_基本画面
         Me.TextBox20.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.TextBox20.Location = New System.Drawing.Point(8, 36)
         Me.TextBox20.Name = "TextBox20"
+        Me.TextBox20.Tag = "預金者名_カナ,varchar"
         Me.TextBox20.Size = New System.Drawing.Size(300, 19)
         '
         'MyHistoryCombo9
@@ -627,6 +636,7 @@ Partial Class f利用者_基本画面
         Me.GroupBox1.Controls.Add(Me.MyHistoryCombo9)
         Me.MyHistoryCombo9.Location = New System.Drawing.Point(8, 61)
         Me.MyHistoryCombo9.Name = "MyHistoryCombo9"
+        Me.MyHistoryCombo9.Tag = "引落とし銀行支店名_カナ,varchar"
         Me.MyHistoryCombo9.Size = New System.Drawing.Size(200, 20)
         '
         'MyHistoryCombo3
@@ -634,6 +644,7 @@ Partial Class f利用者_基本画面
         Me.GroupBox1.Controls.Add(Me.MyHistoryCombo3)
         Me.MyHistoryCombo3.Location = New System.Drawing.Point(216, 61)
         Me.MyHistoryCombo3.Name = "MyHistoryCombo3"
+        Me.MyHistoryCombo3.Tag = "引落とし銀行名_カナ,varchar"
         Me.MyHistoryCombo3.Size = New System.Drawing.Size(200, 20)
         '
         'cmb預金科目
@@ -669,6 +680,7 @@ Partial Class f利用者_基本画面
         Me.zBase口座振替.Controls.Add(Me.MyDate5)
         Me.MyDate5.Location = New System.Drawing.Point(136, 18)
         Me.MyDate5.Name = "MyDate5"
+        Me.MyDate5.Tag = "口座振替_開始日,datetime"
         Me.MyDate5.Size = New System.Drawing.Size(125, 19)
         '
         'Label57
@@ -696,6 +708,7 @@ Partial Class f利用者_基本画面
         Me.zBase口座振替.Controls.Add(Me.MyDate6)
         Me.MyDate6.Location = New System.Drawing.Point(136, 43)
         Me.MyDate6.Name = "MyDate6"
+        Me.MyDate6.Tag = "口座振替_終了日,datetime"
         Me.MyDate6.Size = New System.Drawing.Size(125, 19)
         '
         'MyHistoryCombo6
@@ -703,6 +716,7 @@ Partial Class f利用者_基本画面
         Me.zBase口座振替.Controls.Add(Me.MyHistoryCombo6)
         Me.MyHistoryCombo6.Location = New System.Drawing.Point(8, 68)
         Me.MyHistoryCombo6.Name = "MyHistoryCombo6"
+        Me.MyHistoryCombo6.Tag = "引落とし銀行支店番号,varchar"
         Me.MyHistoryCombo6.Size = New System.Drawing.Size(200, 20)
         '
         'MyHistoryCombo4
@@ -710,6 +724,7 @@ Partial Class f利用者_基本画面
         Me.zBase口座振替.Controls.Add(Me.MyHistoryCombo4)
         Me.MyHistoryCombo4.Location = New System.Drawing.Point(216, 68)
         Me.MyHistoryCombo4.Name = "MyHistoryCombo4"
+        Me.MyHistoryCombo4.Tag = "引落とし銀行番号,varchar"
         Me.MyHistoryCombo4.Size = New System.Drawing.Size(200, 20)
         '
         'btn設定のクリア
@@ -726,6 +741,7 @@ Partial Class f利用者_基本画面
         Me.zBase口座振替.Controls.Add(Me.histお支払い方法_その他)
         Me.histお支払い方法_その他.Location = New System.Drawing.Point(106, 94)
         Me.histお支払い方法_その他.Name = "histお支払い方法_その他"
+        Me.histお支払い方法_その他.Tag = "支払方法_その他,varchar"
         Me.histお支払い方法_その他.Size = New System.Drawing.Size(200, 20)
         Me.zBase口座振替.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.zBase口座振替.Location = New System.Drawing.Point(485, 457)
@@ -758,6 +774,7 @@ Partial Class f利用者_基本画面
         Me.TextBox16.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.TextBox16.Location = New System.Drawing.Point(8, 18)
         Me.TextBox16.Name = "TextBox16"
+        Me.TextBox16.Tag = "預金者名,varchar"
         Me.TextBox16.Size = New System.Drawing.Size(300, 19)
         '
         'TextBox15
@@ -766,6 +783,7 @@ Partial Class f利用者_基本画面
         Me.TextBox15.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.TextBox15.Location = New System.Drawing.Point(8, 43)
         Me.TextBox15.Name = "TextBox15"
+        Me.TextBox15.Tag = "口座番号,varchar"
         Me.TextBox15.Size = New System.Drawing.Size(300, 19)
         '
         'MyHistoryCombo2
@@ -773,6 +791,7 @@ Partial Class f利用者_基本画面
         Me.Panel6.Controls.Add(Me.MyHistoryCombo2)
         Me.MyHistoryCombo2.Location = New System.Drawing.Point(8, 68)
         Me.MyHistoryCombo2.Name = "MyHistoryCombo2"
+        Me.MyHistoryCombo2.Tag = "引落とし銀行支店名,varchar"
         Me.MyHistoryCombo2.Size = New System.Drawing.Size(200, 20)
         '
         'MyHistoryCombo1
@@ -780,6 +799,7 @@ Partial Class f利用者_基本画面
         Me.Panel6.Controls.Add(Me.MyHistoryCombo1)
         Me.MyHistoryCombo1.Location = New System.Drawing.Point(216, 68)
         Me.MyHistoryCombo1.Name = "MyHistoryCombo1"
+        Me.MyHistoryCombo1.Tag = "引落とし銀行名,varchar"
         Me.MyHistoryCombo1.Size = New System.Drawing.Size(200, 20)
         '
         'Label41
@@ -819,6 +839,7 @@ Partial Class f利用者_基本画面
         Me.radioお支払い方法_その他.AutoSize = True
         Me.radioお支払い方法_その他.Location = New System.Drawing.Point(8, 112)
         Me.radioお支払い方法_その他.Name = "radioお支払い方法_その他"
+        Me.radioお支払い方法_その他.Tag = "支払方法,varchar,255,その他"
         Me.radioお支払い方法_その他.Size = New System.Drawing.Size(120, 16)
         Me.radioお支払い方法_その他.Text = "radioお支払い方法_その他"
         '
@@ -849,6 +870,7 @@ Partial Class f利用者_基本画面
         Me.radioお支払い方法_口座自動引落.AutoSize = True
         Me.radioお支払い方法_口座自動引落.Location = New System.Drawing.Point(8, 134)
         Me.radioお支払い方法_口座自動引落.Name = "radioお支払い方法_口座自動引落"
+        Me.radioお支払い方法_口座自動引落.Tag = "支払方法,varchar,255,自動引落し"
         Me.radioお支払い方法_口座自動引落.Size = New System.Drawing.Size(120, 16)
         Me.radioお支払い方法_口座自動引落.Text = "radioお支払い方法_口座自動引落"
         '
@@ -859,6 +881,7 @@ Partial Class f利用者_基本画面
         Me.radioお支払い方法_指定口座振込.AutoSize = True
         Me.radioお支払い方法_指定口座振込.Location = New System.Drawing.Point(136, 134)
         Me.radioお支払い方法_指定口座振込.Name = "radioお支払い方法_指定口座振込"
+        Me.radioお支払い方法_指定口座振込.Tag = "支払方法,varchar,255,口座振込み"
         Me.radioお支払い方法_指定口座振込.Size = New System.Drawing.Size(120, 16)
         Me.radioお支払い方法_指定口座振込.Text = "radioお支払い方法_指定口座振込"
         '
@@ -869,6 +892,7 @@ Partial Class f利用者_基本画面
         Me.radioお支払い方法_集金.AutoSize = True
         Me.radioお支払い方法_集金.Location = New System.Drawing.Point(264, 134)
         Me.radioお支払い方法_集金.Name = "radioお支払い方法_集金"
+        Me.radioお支払い方法_集金.Tag = "支払方法,varchar,255,現金集金"
         Me.radioお支払い方法_集金.Size = New System.Drawing.Size(120, 16)
         Me.radioお支払い方法_集金.Text = "radioお支払い方法_集金"
         '
@@ -877,6 +901,7 @@ Partial Class f利用者_基本画面
         Me.Panel6.Controls.Add(Me.MyCombo職員情報1)
         Me.MyCombo職員情報1.Location = New System.Drawing.Point(8, 156)
         Me.MyCombo職員情報1.Name = "MyCombo職員情報1"
+        Me.MyCombo職員情報1.Tag = "担当者コード_利用者,varchar"
         Me.MyCombo職員情報1.Size = New System.Drawing.Size(150, 20)
         Me.MyCombo職員情報1.Text = "MyCombo職員情報1"
         '
@@ -916,6 +941,7 @@ Partial Class f利用者_基本画面
         Me.Panel6.Controls.Add(Me.zip本人)
         Me.zip本人.Location = New System.Drawing.Point(324, 182)
         Me.zip本人.Name = "zip本人"
+        Me.zip本人.Tag = "住所_郵便番号,varchar"
         Me.zip本人.Size = New System.Drawing.Size(80, 19)
         '
         'zip連絡先2
@@ -1000,6 +1026,7 @@ Partial Class f利用者_基本画面
         Me.TextBox21.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.TextBox21.Location = New System.Drawing.Point(8, 280)
         Me.TextBox21.Name = "TextBox21"
+        Me.TextBox21.Tag = "顧客番号,varchar"
         Me.TextBox21.Size = New System.Drawing.Size(300, 19)
         '
         'MyButton1
@@ -1017,8 +1044,9 @@ Partial Class f利用者_基本画面
         Me.CheckBox16.AutoSize = True
         Me.CheckBox16.Location = New System.Drawing.Point(166, 305)
         Me.CheckBox16.Name = "CheckBox16"
+        Me.CheckBox16.Tag = "自立,varchar"
         Me.CheckBox16.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox16.Text = "CheckBox16"
+        Me.CheckBox16.Text = "自立"
         '
         'chk定期巡回の利用者
         '
@@ -1048,35 +1076,39 @@ Partial Class f利用者_基本画面
         Me.CheckBox1.AutoSize = True
         Me.CheckBox1.Location = New System.Drawing.Point(8, 353)
         Me.CheckBox1.Name = "CheckBox1"
+        Me.CheckBox1.Tag = "有効フラグ,varchar,,反"
         Me.CheckBox1.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = "無効の利用者"
         '
         'Button3
         '
-        Me.Panel6.Controls.Add(Me.Button3)
+        Me.Controls.Add(Me.Button3)
         Me.Button3.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Button3.Location = New System.Drawing.Point(196, 353)
+        Me.Button3.Location = New System.Drawing.Point(760, 45)
         Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(90, 22)
-        Me.Button3.Text = "Button3"
+        Me.Button3.Size = New System.Drawing.Size(74, 22)
+        Me.Button3.Tag = "保存"
+        Me.Button3.Text = "保存"
         '
         'Button2
         '
-        Me.Panel6.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.Button2)
         Me.Button2.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Button2.Location = New System.Drawing.Point(294, 353)
+        Me.Button2.Location = New System.Drawing.Point(840, 45)
         Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(90, 22)
-        Me.Button2.Text = "Button2"
+        Me.Button2.Size = New System.Drawing.Size(74, 22)
+        Me.Button2.Tag = "削除"
+        Me.Button2.Text = "削除"
         '
         'btn新規作成
         '
-        Me.Panel6.Controls.Add(Me.btn新規作成)
+        Me.Controls.Add(Me.btn新規作成)
         Me.btn新規作成.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.btn新規作成.Location = New System.Drawing.Point(8, 381)
+        Me.btn新規作成.Location = New System.Drawing.Point(680, 45)
         Me.btn新規作成.Name = "btn新規作成"
-        Me.btn新規作成.Size = New System.Drawing.Size(90, 22)
-        Me.btn新規作成.Text = "新規作成"
+        Me.btn新規作成.Size = New System.Drawing.Size(74, 22)
+        Me.btn新規作成.Tag = "新規"
+        Me.btn新規作成.Text = "新規"
         '
         'txt名_かな
         '
@@ -1084,6 +1116,7 @@ Partial Class f利用者_基本画面
         Me.txt名_かな.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txt名_かな.Location = New System.Drawing.Point(106, 381)
         Me.txt名_かな.Name = "txt名_かな"
+        Me.txt名_かな.Tag = "名_ﾌﾘｶﾞﾅ,varchar"
         Me.txt名_かな.Size = New System.Drawing.Size(300, 19)
         '
         'txt姓_かな
@@ -1092,6 +1125,7 @@ Partial Class f利用者_基本画面
         Me.txt姓_かな.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txt姓_かな.Location = New System.Drawing.Point(8, 409)
         Me.txt姓_かな.Name = "txt姓_かな"
+        Me.txt姓_かな.Tag = "姓_ﾌﾘｶﾞﾅ,varchar"
         Me.txt姓_かな.Size = New System.Drawing.Size(300, 19)
         '
         'txt名
@@ -1100,6 +1134,7 @@ Partial Class f利用者_基本画面
         Me.txt名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txt名.Location = New System.Drawing.Point(8, 434)
         Me.txt名.Name = "txt名"
+        Me.txt名.Tag = "名,varchar"
         Me.txt名.Size = New System.Drawing.Size(300, 19)
         '
         'txt姓
@@ -1163,6 +1198,7 @@ Partial Class f利用者_基本画面
         Me.cmb中止理由.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb中止理由.Location = New System.Drawing.Point(8, 43)
         Me.cmb中止理由.Name = "cmb中止理由"
+        Me.cmb中止理由.Tag = "サービス終了理由,varchar"
         Me.cmb中止理由.Size = New System.Drawing.Size(150, 20)
         '
         'cmb世帯類型
@@ -1209,8 +1245,9 @@ Partial Class f利用者_基本画面
         Me.RadioButton1.AutoSize = True
         Me.RadioButton1.Location = New System.Drawing.Point(8, 18)
         Me.RadioButton1.Name = "RadioButton1"
+        Me.RadioButton1.Tag = "性別,varchar,10,男性"
         Me.RadioButton1.Size = New System.Drawing.Size(120, 16)
-        Me.RadioButton1.Text = "RadioButton1"
+        Me.RadioButton1.Text = "男性"
         '
         'RadioButton2
         '
@@ -1219,8 +1256,9 @@ Partial Class f利用者_基本画面
         Me.RadioButton2.AutoSize = True
         Me.RadioButton2.Location = New System.Drawing.Point(136, 18)
         Me.RadioButton2.Name = "RadioButton2"
+        Me.RadioButton2.Tag = "性別,varchar,10,女性"
         Me.RadioButton2.Size = New System.Drawing.Size(120, 16)
-        Me.RadioButton2.Text = "RadioButton2"
+        Me.RadioButton2.Text = "女性"
         '
         '生年月日
         '
@@ -1304,6 +1342,7 @@ Partial Class f利用者_基本画面
         Me.txt住所2_本人.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txt住所2_本人.Location = New System.Drawing.Point(8, 36)
         Me.txt住所2_本人.Name = "txt住所2_本人"
+        Me.txt住所2_本人.Tag = "住所_その他2,varchar"
         Me.txt住所2_本人.Size = New System.Drawing.Size(300, 19)
         '
         'txt住所１_本人
@@ -1312,6 +1351,7 @@ Partial Class f利用者_基本画面
         Me.txt住所１_本人.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txt住所１_本人.Location = New System.Drawing.Point(8, 61)
         Me.txt住所１_本人.Name = "txt住所１_本人"
+        Me.txt住所１_本人.Tag = "住所_その他,varchar"
         Me.txt住所１_本人.Size = New System.Drawing.Size(300, 19)
         '
         'Label3
@@ -1329,6 +1369,7 @@ Partial Class f利用者_基本画面
         Me.住所.Controls.Add(Me.MyTel3)
         Me.MyTel3.Location = New System.Drawing.Point(8, 86)
         Me.MyTel3.Name = "MyTel3"
+        Me.MyTel3.Tag = "FAX番号,varchar"
         Me.MyTel3.Size = New System.Drawing.Size(120, 19)
         '
         'MyTel2
@@ -1336,6 +1377,7 @@ Partial Class f利用者_基本画面
         Me.住所.Controls.Add(Me.MyTel2)
         Me.MyTel2.Location = New System.Drawing.Point(136, 86)
         Me.MyTel2.Name = "MyTel2"
+        Me.MyTel2.Tag = "携帯番号,varchar"
         Me.MyTel2.Size = New System.Drawing.Size(120, 19)
         '
         'MyTel1
@@ -1343,6 +1385,7 @@ Partial Class f利用者_基本画面
         Me.住所.Controls.Add(Me.MyTel1)
         Me.MyTel1.Location = New System.Drawing.Point(264, 86)
         Me.MyTel1.Name = "MyTel1"
+        Me.MyTel1.Tag = "電話番号,varchar"
         Me.MyTel1.Size = New System.Drawing.Size(120, 19)
         '
         'hist市区町村_本人
@@ -1350,6 +1393,7 @@ Partial Class f利用者_基本画面
         Me.住所.Controls.Add(Me.hist市区町村_本人)
         Me.hist市区町村_本人.Location = New System.Drawing.Point(8, 111)
         Me.hist市区町村_本人.Name = "hist市区町村_本人"
+        Me.hist市区町村_本人.Tag = "住所_市区町村,varchar"
         Me.hist市区町村_本人.Size = New System.Drawing.Size(200, 20)
         '
         'hist都道府県_本人
@@ -1357,6 +1401,7 @@ Partial Class f利用者_基本画面
         Me.住所.Controls.Add(Me.hist都道府県_本人)
         Me.hist都道府県_本人.Location = New System.Drawing.Point(216, 111)
         Me.hist都道府県_本人.Name = "hist都道府県_本人"
+        Me.hist都道府県_本人.Tag = "住所_都道府県,varchar"
         Me.hist都道府県_本人.Size = New System.Drawing.Size(200, 20)
         '
         'MyDate3
@@ -1364,6 +1409,7 @@ Partial Class f利用者_基本画面
         Me.住所.Controls.Add(Me.MyDate3)
         Me.MyDate3.Location = New System.Drawing.Point(8, 137)
         Me.MyDate3.Name = "MyDate3"
+        Me.MyDate3.Tag = "サービス終了日,datetime"
         Me.MyDate3.Size = New System.Drawing.Size(125, 19)
         '
         'MyDate2
@@ -1371,6 +1417,7 @@ Partial Class f利用者_基本画面
         Me.住所.Controls.Add(Me.MyDate2)
         Me.MyDate2.Location = New System.Drawing.Point(141, 137)
         Me.MyDate2.Name = "MyDate2"
+        Me.MyDate2.Tag = "サービス開始日,datetime"
         Me.MyDate2.Size = New System.Drawing.Size(125, 19)
         '
         'date生年月日
@@ -1575,6 +1622,7 @@ Partial Class f利用者_基本画面
         Me.TextBox2.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.TextBox2.Location = New System.Drawing.Point(8, 189)
         Me.TextBox2.Name = "TextBox2"
+        Me.TextBox2.Tag = "Email,varchar"
         Me.TextBox2.Size = New System.Drawing.Size(300, 19)
         '
         'btnEmail_本人
@@ -1750,8 +1798,9 @@ Partial Class f利用者_基本画面
         Me.CheckBox24.AutoSize = True
         Me.CheckBox24.Location = New System.Drawing.Point(8, 44)
         Me.CheckBox24.Name = "CheckBox24"
+        Me.CheckBox24.Tag = "高齢者住宅版_入居の利用者,varchar"
         Me.CheckBox24.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox24.Text = "CheckBox24"
+        Me.CheckBox24.Text = "入居の利用者"
         '
         'btn施設住所から複写
         '
@@ -1833,6 +1882,7 @@ Partial Class f利用者_基本画面
         Me.TextBox10.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.TextBox10.Location = New System.Drawing.Point(106, 46)
         Me.TextBox10.Name = "TextBox10"
+        Me.TextBox10.Tag = "連絡先2_EMail,varchar"
         Me.TextBox10.Size = New System.Drawing.Size(300, 19)
         '
         'TextBox9
@@ -1841,6 +1891,7 @@ Partial Class f利用者_基本画面
         Me.TextBox9.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.TextBox9.Location = New System.Drawing.Point(8, 74)
         Me.TextBox9.Name = "TextBox9"
+        Me.TextBox9.Tag = "連絡先3_EMail,varchar"
         Me.TextBox9.Size = New System.Drawing.Size(300, 19)
         '
         'hist都道府県_連絡先2
@@ -1865,6 +1916,7 @@ Partial Class f利用者_基本画面
         Me.txt住所１_連絡先2.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txt住所１_連絡先2.Location = New System.Drawing.Point(8, 125)
         Me.txt住所１_連絡先2.Name = "txt住所１_連絡先2"
+        Me.txt住所１_連絡先2.Tag = "連絡先2_住所,varchar"
         Me.txt住所１_連絡先2.Size = New System.Drawing.Size(300, 19)
         '
         'MyHistoryCombo7
@@ -1872,6 +1924,7 @@ Partial Class f利用者_基本画面
         Me.GroupBox13.Controls.Add(Me.MyHistoryCombo7)
         Me.MyHistoryCombo7.Location = New System.Drawing.Point(8, 150)
         Me.MyHistoryCombo7.Name = "MyHistoryCombo7"
+        Me.MyHistoryCombo7.Tag = "連絡先2_関係,varchar"
         Me.MyHistoryCombo7.Size = New System.Drawing.Size(200, 20)
         '
         'hist都道府県_連絡先3
@@ -1896,6 +1949,7 @@ Partial Class f利用者_基本画面
         Me.TextBox19.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.TextBox19.Location = New System.Drawing.Point(8, 202)
         Me.TextBox19.Name = "TextBox19"
+        Me.TextBox19.Tag = "連絡先2_氏名,varchar"
         Me.TextBox19.Size = New System.Drawing.Size(300, 19)
         Me.GroupBox13.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.GroupBox13.Location = New System.Drawing.Point(485, 1337)

@@ -259,6 +259,7 @@ Partial Class f利用者_被保画面
         Me.cmb保険者.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb保険者.Location = New System.Drawing.Point(389, 162)
         Me.cmb保険者.Name = "cmb保険者"
+        Me.cmb保険者.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb保険者.Size = New System.Drawing.Size(200, 20)
         Me.cmb保険者.TabIndex = 17
         Me.cmb保険者.Tag = "保険者番号,varchar,255"
@@ -301,6 +302,7 @@ Partial Class f利用者_被保画面
         Me.cmb申請区分.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb申請区分.Location = New System.Drawing.Point(413, 188)
         Me.cmb申請区分.Name = "cmb申請区分"
+        Me.cmb申請区分.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb申請区分.Size = New System.Drawing.Size(200, 20)
         Me.cmb申請区分.TabIndex = 21
         Me.cmb申請区分.Tag = "認定申請_状態,varchar,255"
@@ -362,6 +364,7 @@ Partial Class f利用者_被保画面
         Me.cmb支援事業者1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb支援事業者1.Location = New System.Drawing.Point(698, 214)
         Me.cmb支援事業者1.Name = "cmb支援事業者1"
+        Me.cmb支援事業者1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb支援事業者1.Size = New System.Drawing.Size(200, 20)
         Me.cmb支援事業者1.TabIndex = 27
         Me.cmb支援事業者1.Tag = "支援事業者_番号1,varchar,255"
@@ -443,6 +446,7 @@ Partial Class f利用者_被保画面
         Me.cmb支援事業者3.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb支援事業者3.Location = New System.Drawing.Point(742, 265)
         Me.cmb支援事業者3.Name = "cmb支援事業者3"
+        Me.cmb支援事業者3.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb支援事業者3.Size = New System.Drawing.Size(200, 20)
         Me.cmb支援事業者3.TabIndex = 35
         Me.cmb支援事業者3.Tag = "支援事業者_番号3,varchar,255"
@@ -464,6 +468,7 @@ Partial Class f利用者_被保画面
         Me.cmb支援事業者2.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb支援事業者2.Location = New System.Drawing.Point(437, 291)
         Me.cmb支援事業者2.Name = "cmb支援事業者2"
+        Me.cmb支援事業者2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb支援事業者2.Size = New System.Drawing.Size(200, 20)
         Me.cmb支援事業者2.TabIndex = 37
         Me.cmb支援事業者2.Tag = "支援事業者_番号2,varchar,255"
@@ -485,6 +490,7 @@ Partial Class f利用者_被保画面
         Me.cmb包括支援センター.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb包括支援センター.Location = New System.Drawing.Point(493, 317)
         Me.cmb包括支援センター.Name = "cmb包括支援センター"
+        Me.cmb包括支援センター.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb包括支援センター.Size = New System.Drawing.Size(200, 20)
         Me.cmb包括支援センター.TabIndex = 39
         Me.cmb包括支援センター.Tag = "地域包括支援センター事業者番号,varchar,255"
@@ -539,6 +545,7 @@ Partial Class f利用者_被保画面
         Me.cmb要介護度.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb要介護度.Location = New System.Drawing.Point(545, 343)
         Me.cmb要介護度.Name = "cmb要介護度"
+        Me.cmb要介護度.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb要介護度.Size = New System.Drawing.Size(200, 20)
         Me.cmb要介護度.TabIndex = 44
         Me.cmb要介護度.Tag = "要介護状態区分等,varchar,255"

@@ -69,6 +69,7 @@ Partial Class f日常業務_日誌
         Me.btn印刷.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.btn印刷.Location = New System.Drawing.Point(860, 47)
         Me.btn印刷.Name = "btn印刷"
+        Me.btn印刷.Tag = "印刷"
         Me.btn印刷.Size = New System.Drawing.Size(59, 22)
         Me.btn印刷.Text = "印刷"
         '

@@ -183,7 +183,7 @@ Partial Class f登録_保険外サービス画面
         '
         Me.cmb介護保険サービス種類との関連.Tag = "介護保険サービス種類との関連,varchar"
         Me.cmb介護保険サービス種類との関連.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmb介護保険サービス種類との関連.Items.AddRange(New Object() {"1.なし", "2.あり"})
+        Me.cmb介護保険サービス種類との関連.Items.AddRange(New Object() {New cComboData("1.なし", "1.なし"), New cComboData("2.あり", "2.あり")})
         Me.cmb介護保険サービス種類との関連.Location = New System.Drawing.Point(140, 270)
         Me.cmb介護保険サービス種類との関連.Name = "cmb介護保険サービス種類との関連"
         Me.cmb介護保険サービス種類との関連.Size = New System.Drawing.Size(120, 20)

@@ -646,6 +646,7 @@ Partial Class f登録_職員画面
         Me.TextBox1.Size = New System.Drawing.Size(125, 19)
         Me.TextBox1.TabIndex = 0
         Me.TextBox1.Tag = "介護支援専門員番号,varchar,8"
+        Me.TextBox1.ImeMode = System.Windows.Forms.ImeMode.Disable
         '
         'MyDate2
         '

@@ -201,6 +201,7 @@ Partial Class f登録_自社情報画面
         Me.cmb集金代行会社.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb集金代行会社.Location = New System.Drawing.Point(432, 80)
         Me.cmb集金代行会社.Name = "cmb集金代行会社"
+        Me.cmb集金代行会社.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb集金代行会社.Size = New System.Drawing.Size(200, 20)
         Me.cmb集金代行会社.TabIndex = 7
         Me.cmb集金代行会社.Tag = "集金代行会社,varchar,255"
@@ -232,6 +233,7 @@ Partial Class f登録_自社情報画面
         Me.cmb集金代行業者_汎用_コード区分.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb集金代行業者_汎用_コード区分.Location = New System.Drawing.Point(178, 18)
         Me.cmb集金代行業者_汎用_コード区分.Name = "cmb集金代行業者_汎用_コード区分"
+        Me.cmb集金代行業者_汎用_コード区分.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb集金代行業者_汎用_コード区分.Size = New System.Drawing.Size(200, 20)
         Me.cmb集金代行業者_汎用_コード区分.TabIndex = 10
         Me.cmb集金代行業者_汎用_コード区分.Tag = "集金代行会社_汎用_コード区分,varchar,255"
@@ -253,6 +255,7 @@ Partial Class f登録_自社情報画面
         Me.cmb集金代行業者_汎用_新規コード.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb集金代行業者_汎用_新規コード.Location = New System.Drawing.Point(558, 18)
         Me.cmb集金代行業者_汎用_新規コード.Name = "cmb集金代行業者_汎用_新規コード"
+        Me.cmb集金代行業者_汎用_新規コード.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb集金代行業者_汎用_新規コード.Size = New System.Drawing.Size(200, 20)
         Me.cmb集金代行業者_汎用_新規コード.TabIndex = 12
         Me.cmb集金代行業者_汎用_新規コード.Tag = "集金代行会社_汎用_新規コード,varchar,255"
@@ -407,6 +410,7 @@ Partial Class f登録_自社情報画面
         Me.cmb預金科目.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb預金科目.Location = New System.Drawing.Point(62, 18)
         Me.cmb預金科目.Name = "cmb預金科目"
+        Me.cmb預金科目.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb預金科目.Size = New System.Drawing.Size(200, 20)
         Me.cmb預金科目.TabIndex = 27
         Me.cmb預金科目.Tag = "預金科目,varchar,255"
@@ -677,6 +681,7 @@ Partial Class f登録_自社情報画面
         Me.cmb事業所71.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb事業所71.Location = New System.Drawing.Point(122, 4)
         Me.cmb事業所71.Name = "cmb事業所71"
+        Me.cmb事業所71.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb事業所71.Size = New System.Drawing.Size(200, 20)
         Me.cmb事業所71.TabIndex = 53
         Me.cmb事業所71.Tag = "自己_PK_事業所_71,varchar,255"
@@ -698,6 +703,7 @@ Partial Class f登録_自社情報画面
         Me.cmb事業所11.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb事業所11.Location = New System.Drawing.Point(386, 4)
         Me.cmb事業所11.Name = "cmb事業所11"
+        Me.cmb事業所11.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb事業所11.Size = New System.Drawing.Size(200, 20)
         Me.cmb事業所11.TabIndex = 55
         Me.cmb事業所11.Tag = "自己_PK_事業所_11,varchar,255"
@@ -719,6 +725,7 @@ Partial Class f登録_自社情報画面
         Me.cmb事業所12.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb事業所12.Location = New System.Drawing.Point(650, 4)
         Me.cmb事業所12.Name = "cmb事業所12"
+        Me.cmb事業所12.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb事業所12.Size = New System.Drawing.Size(200, 20)
         Me.cmb事業所12.TabIndex = 57
         Me.cmb事業所12.Tag = "自己_PK_事業所_12,varchar,255"
@@ -740,6 +747,7 @@ Partial Class f登録_自社情報画面
         Me.cmb事業所13.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb事業所13.Location = New System.Drawing.Point(62, 30)
         Me.cmb事業所13.Name = "cmb事業所13"
+        Me.cmb事業所13.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb事業所13.Size = New System.Drawing.Size(200, 20)
         Me.cmb事業所13.TabIndex = 59
         Me.cmb事業所13.Tag = "自己_PK_事業所_13,varchar,255"
@@ -761,6 +769,7 @@ Partial Class f登録_自社情報画面
         Me.cmb事業所14.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb事業所14.Location = New System.Drawing.Point(326, 30)
         Me.cmb事業所14.Name = "cmb事業所14"
+        Me.cmb事業所14.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb事業所14.Size = New System.Drawing.Size(200, 20)
         Me.cmb事業所14.TabIndex = 61
         Me.cmb事業所14.Tag = "自己_PK_事業所_14,varchar,255"
@@ -782,6 +791,7 @@ Partial Class f登録_自社情報画面
         Me.cmb事業所15.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb事業所15.Location = New System.Drawing.Point(590, 30)
         Me.cmb事業所15.Name = "cmb事業所15"
+        Me.cmb事業所15.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb事業所15.Size = New System.Drawing.Size(200, 20)
         Me.cmb事業所15.TabIndex = 63
         Me.cmb事業所15.Tag = "自己_PK_事業所_15,varchar,255"
@@ -803,6 +813,7 @@ Partial Class f登録_自社情報画面
         Me.cmb事業所16.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb事業所16.Location = New System.Drawing.Point(62, 56)
         Me.cmb事業所16.Name = "cmb事業所16"
+        Me.cmb事業所16.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb事業所16.Size = New System.Drawing.Size(200, 20)
         Me.cmb事業所16.TabIndex = 65
         Me.cmb事業所16.Tag = "自己_PK_事業所_16,varchar,255"
@@ -824,6 +835,7 @@ Partial Class f登録_自社情報画面
         Me.cmb事業所17.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb事業所17.Location = New System.Drawing.Point(350, 56)
         Me.cmb事業所17.Name = "cmb事業所17"
+        Me.cmb事業所17.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb事業所17.Size = New System.Drawing.Size(200, 20)
         Me.cmb事業所17.TabIndex = 67
         Me.cmb事業所17.Tag = "自己_PK_事業所_17,varchar,255"
@@ -845,6 +857,7 @@ Partial Class f登録_自社情報画面
         Me.cmb事業所31.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb事業所31.Location = New System.Drawing.Point(662, 56)
         Me.cmb事業所31.Name = "cmb事業所31"
+        Me.cmb事業所31.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb事業所31.Size = New System.Drawing.Size(200, 20)
         Me.cmb事業所31.TabIndex = 69
         Me.cmb事業所31.Tag = "自己_PK_事業所_31,varchar,255"
@@ -866,6 +879,7 @@ Partial Class f登録_自社情報画面
         Me.cmb事業所72.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb事業所72.Location = New System.Drawing.Point(134, 82)
         Me.cmb事業所72.Name = "cmb事業所72"
+        Me.cmb事業所72.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb事業所72.Size = New System.Drawing.Size(200, 20)
         Me.cmb事業所72.TabIndex = 71
         Me.cmb事業所72.Tag = "自己_PK_事業所_72,varchar,255"
@@ -887,6 +901,7 @@ Partial Class f登録_自社情報画面
         Me.cmb事業所73.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb事業所73.Location = New System.Drawing.Point(482, 82)
         Me.cmb事業所73.Name = "cmb事業所73"
+        Me.cmb事業所73.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb事業所73.Size = New System.Drawing.Size(200, 20)
         Me.cmb事業所73.TabIndex = 73
         Me.cmb事業所73.Tag = "自己_PK_事業所_73,varchar,255"
@@ -908,6 +923,7 @@ Partial Class f登録_自社情報画面
         Me.cmb事業所43.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb事業所43.Location = New System.Drawing.Point(86, 108)
         Me.cmb事業所43.Name = "cmb事業所43"
+        Me.cmb事業所43.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb事業所43.Size = New System.Drawing.Size(200, 20)
         Me.cmb事業所43.TabIndex = 75
         Me.cmb事業所43.Tag = "自己_PK_事業所_43,varchar,255"
@@ -929,6 +945,7 @@ Partial Class f登録_自社情報画面
         Me.cmb事業所46.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb事業所46.Location = New System.Drawing.Point(374, 108)
         Me.cmb事業所46.Name = "cmb事業所46"
+        Me.cmb事業所46.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb事業所46.Size = New System.Drawing.Size(200, 20)
         Me.cmb事業所46.TabIndex = 77
         Me.cmb事業所46.Tag = "自己_PK_事業所_46,varchar,255"
@@ -950,6 +967,7 @@ Partial Class f登録_自社情報画面
         Me.cmb事業所61.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb事業所61.Location = New System.Drawing.Point(662, 108)
         Me.cmb事業所61.Name = "cmb事業所61"
+        Me.cmb事業所61.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb事業所61.Size = New System.Drawing.Size(200, 20)
         Me.cmb事業所61.TabIndex = 79
         Me.cmb事業所61.Tag = "自己_PK_事業所_61,varchar,255"
@@ -971,6 +989,7 @@ Partial Class f登録_自社情報画面
         Me.cmb事業所62.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb事業所62.Location = New System.Drawing.Point(86, 134)
         Me.cmb事業所62.Name = "cmb事業所62"
+        Me.cmb事業所62.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb事業所62.Size = New System.Drawing.Size(200, 20)
         Me.cmb事業所62.TabIndex = 81
         Me.cmb事業所62.Tag = "自己_PK_事業所_62,varchar,255"
@@ -992,6 +1011,7 @@ Partial Class f登録_自社情報画面
         Me.cmb事業所63.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb事業所63.Location = New System.Drawing.Point(374, 134)
         Me.cmb事業所63.Name = "cmb事業所63"
+        Me.cmb事業所63.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb事業所63.Size = New System.Drawing.Size(200, 20)
         Me.cmb事業所63.TabIndex = 83
         Me.cmb事業所63.Tag = "自己_PK_事業所_63,varchar,255"
@@ -1013,6 +1033,7 @@ Partial Class f登録_自社情報画面
         Me.cmb事業所64.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb事業所64.Location = New System.Drawing.Point(662, 134)
         Me.cmb事業所64.Name = "cmb事業所64"
+        Me.cmb事業所64.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb事業所64.Size = New System.Drawing.Size(200, 20)
         Me.cmb事業所64.TabIndex = 85
         Me.cmb事業所64.Tag = "自己_PK_事業所_64,varchar,255"
@@ -1034,6 +1055,7 @@ Partial Class f登録_自社情報画面
         Me.cmb事業所65.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb事業所65.Location = New System.Drawing.Point(86, 160)
         Me.cmb事業所65.Name = "cmb事業所65"
+        Me.cmb事業所65.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb事業所65.Size = New System.Drawing.Size(200, 20)
         Me.cmb事業所65.TabIndex = 87
         Me.cmb事業所65.Tag = "自己_PK_事業所_65,varchar,255"
@@ -1055,6 +1077,7 @@ Partial Class f登録_自社情報画面
         Me.cmb事業所66.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb事業所66.Location = New System.Drawing.Point(374, 160)
         Me.cmb事業所66.Name = "cmb事業所66"
+        Me.cmb事業所66.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb事業所66.Size = New System.Drawing.Size(200, 20)
         Me.cmb事業所66.TabIndex = 89
         Me.cmb事業所66.Tag = "自己_PK_事業所_66,varchar,255"
@@ -1076,6 +1099,7 @@ Partial Class f登録_自社情報画面
         Me.cmb事業所67.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb事業所67.Location = New System.Drawing.Point(686, 160)
         Me.cmb事業所67.Name = "cmb事業所67"
+        Me.cmb事業所67.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb事業所67.Size = New System.Drawing.Size(200, 20)
         Me.cmb事業所67.TabIndex = 91
         Me.cmb事業所67.Tag = "自己_PK_事業所_67,varchar,255"
@@ -1097,6 +1121,7 @@ Partial Class f登録_自社情報画面
         Me.cmb事業所34.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb事業所34.Location = New System.Drawing.Point(134, 186)
         Me.cmb事業所34.Name = "cmb事業所34"
+        Me.cmb事業所34.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb事業所34.Size = New System.Drawing.Size(200, 20)
         Me.cmb事業所34.TabIndex = 93
         Me.cmb事業所34.Tag = "自己_PK_事業所_34,varchar,255"
@@ -1118,6 +1143,7 @@ Partial Class f登録_自社情報画面
         Me.cmb事業所74.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb事業所74.Location = New System.Drawing.Point(494, 186)
         Me.cmb事業所74.Name = "cmb事業所74"
+        Me.cmb事業所74.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb事業所74.Size = New System.Drawing.Size(200, 20)
         Me.cmb事業所74.TabIndex = 95
         Me.cmb事業所74.Tag = "自己_PK_事業所_74,varchar,255"
@@ -1139,6 +1165,7 @@ Partial Class f登録_自社情報画面
         Me.cmb事業所75.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb事業所75.Location = New System.Drawing.Point(170, 212)
         Me.cmb事業所75.Name = "cmb事業所75"
+        Me.cmb事業所75.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb事業所75.Size = New System.Drawing.Size(200, 20)
         Me.cmb事業所75.TabIndex = 97
         Me.cmb事業所75.Tag = "自己_PK_事業所_75,varchar,255"
@@ -1160,6 +1187,7 @@ Partial Class f登録_自社情報画面
         Me.cmb事業所99.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb事業所99.Location = New System.Drawing.Point(430, 212)
         Me.cmb事業所99.Name = "cmb事業所99"
+        Me.cmb事業所99.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb事業所99.Size = New System.Drawing.Size(200, 20)
         Me.cmb事業所99.TabIndex = 99
         Me.cmb事業所99.Tag = "自己_PK_事業所_99,varchar,255"
@@ -1181,6 +1209,7 @@ Partial Class f登録_自社情報画面
         Me.cmb事業所77.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb事業所77.Location = New System.Drawing.Point(98, 238)
         Me.cmb事業所77.Name = "cmb事業所77"
+        Me.cmb事業所77.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb事業所77.Size = New System.Drawing.Size(200, 20)
         Me.cmb事業所77.TabIndex = 101
         Me.cmb事業所77.Tag = "自己_PK_事業所_77,varchar,255"
@@ -1202,6 +1231,7 @@ Partial Class f登録_自社情報画面
         Me.cmb事業所76.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb事業所76.Location = New System.Drawing.Point(478, 238)
         Me.cmb事業所76.Name = "cmb事業所76"
+        Me.cmb事業所76.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb事業所76.Size = New System.Drawing.Size(200, 20)
         Me.cmb事業所76.TabIndex = 103
         Me.cmb事業所76.Tag = "自己_PK_事業所_76,varchar,255"

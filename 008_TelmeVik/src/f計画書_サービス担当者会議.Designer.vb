@@ -69,6 +69,7 @@ Partial Class f計画書_サービス担当者会議
         Me.btn印刷.Location = New System.Drawing.Point(860, 47)
         Me.btn印刷.Name = "btn印刷"
         Me.btn印刷.Size = New System.Drawing.Size(59, 22)
+        Me.btn印刷.Tag = "印刷"
         Me.btn印刷.Text = "印刷"
         '
         'My居宅_計画書PageButton1

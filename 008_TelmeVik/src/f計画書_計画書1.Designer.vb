@@ -54,33 +54,19 @@ Partial Class f計画書_計画書1
         Me.Op申請中 = New System.Windows.Forms.RadioButton()
         Me.Chk初回 = New System.Windows.Forms.CheckBox()
         Me.Cmb要介護度 = New System.Windows.Forms.ComboBox()
-        Me.chkFK_計画_基準 = New System.Windows.Forms.CheckBox()
         Me.dateMDSアセスメント作成更新日 = New TelmeVik.MyDate()
         Me.dateアセスメント作成更新日 = New TelmeVik.MyDate()
-        Me.ttbケアマネ特記 = New TelmeVik.TransTextbox()
-        Me.ttb介護利用状況_紹介 = New TelmeVik.TransTextbox()
-        Me.ttb介護利用状況_継続 = New TelmeVik.TransTextbox()
-        Me.chk介護区分 = New System.Windows.Forms.CheckBox()
-        Me.chk保険者番号 = New System.Windows.Forms.CheckBox()
+        Me.ttb介護利用状況_紹介 = New System.Windows.Forms.CheckBox()
+        Me.ttb介護利用状況_継続 = New System.Windows.Forms.CheckBox()
         Me.date全社協アセスメント作成更新日 = New TelmeVik.MyDate()
-        Me.chk利用者_性別 = New System.Windows.Forms.CheckBox()
-        Me.chk利用者_氏名 = New System.Windows.Forms.CheckBox()
-        Me.chk利用者_郵便番号 = New System.Windows.Forms.CheckBox()
-        Me.ttb区分認定状況 = New TelmeVik.TransTextbox()
-        Me.chk姓名 = New System.Windows.Forms.CheckBox()
-        Me.chk支援事業所_FAX = New System.Windows.Forms.CheckBox()
-        Me.chk支援事業所_番号 = New System.Windows.Forms.CheckBox()
-        Me.chk支援事業所_電話番号 = New System.Windows.Forms.CheckBox()
         Me.date有効FROM = New TelmeVik.MyDate()
         Me.date有効TO = New TelmeVik.MyDate()
-        Me.chk有効アセスメント方式 = New System.Windows.Forms.CheckBox()
+        Me.chk有効アセスメント方式 = New System.Windows.Forms.TextBox()
         Me.date標準アセスメント作成更新日 = New TelmeVik.MyDate()
         Me.ttb生活援助中心 = New TelmeVik.TransTextbox()
         Me.ttb生活援助中心その他 = New TelmeVik.TransTextbox()
-        Me.chk計画作成者_職種 = New System.Windows.Forms.CheckBox()
-        Me.chk計画作成者コード = New System.Windows.Forms.CheckBox()
+        Me.chk計画作成者_職種 = New System.Windows.Forms.TextBox()
         Me.date計画基準日 = New TelmeVik.MyDate()
-        Me.chk計画書番号 = New System.Windows.Forms.CheckBox()
         Me.date認定日 = New TelmeVik.MyDate()
         Me.gb小規模多機能.SuspendLayout()
         Me.gb意向.SuspendLayout()
@@ -111,7 +97,16 @@ Partial Class f計画書_計画書1
         Me.btn印刷.Location = New System.Drawing.Point(860, 47)
         Me.btn印刷.Name = "btn印刷"
         Me.btn印刷.Size = New System.Drawing.Size(59, 22)
+        Me.btn印刷.Tag = "印刷"
         Me.btn印刷.Text = "印刷"
+        '
+        'btn新規, btn保存, btn削除
+        '
+        Me.btn新規 = New System.Windows.Forms.Button() : Me.btn保存 = New System.Windows.Forms.Button() : Me.btn削除 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn新規) : Me.Controls.Add(Me.btn保存) : Me.Controls.Add(Me.btn削除)
+        Me.btn新規.SetBounds(736, 47, 59, 22) : Me.btn新規.Name = "btn新規" : Me.btn新規.Tag = "新規" : Me.btn新規.Text = "新規"
+        Me.btn保存.SetBounds(798, 47, 59, 22) : Me.btn保存.Name = "btn保存" : Me.btn保存.Tag = "保存" : Me.btn保存.Text = "保存"
+        Me.btn削除.SetBounds(922, 47, 59, 22) : Me.btn削除.Name = "btn削除" : Me.btn削除.Tag = "削除" : Me.btn削除.Text = "削除"
         '
         'My居宅_計画書PageButton1
         '
@@ -132,6 +127,7 @@ Partial Class f計画書_計画書1
         Me.CheckBox1.AutoSize = True
         Me.CheckBox1.Location = New System.Drawing.Point(8, 18)
         Me.CheckBox1.Name = "CheckBox1"
+        Me.CheckBox1.Tag = "Is小規模多機能計画,varchar"
         Me.CheckBox1.Size = New System.Drawing.Size(180, 16)
         Me.CheckBox1.Text = "CheckBox1"
         '
@@ -141,6 +137,7 @@ Partial Class f計画書_計画書1
         Me.cmb支援事業所名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb支援事業所名.Location = New System.Drawing.Point(196, 18)
         Me.cmb支援事業所名.Name = "cmb支援事業所名"
+        Me.cmb支援事業所名.Tag = "支援事業所_番号,varchar"
         Me.cmb支援事業所名.Size = New System.Drawing.Size(150, 20)
         '
         'btn複写
@@ -154,30 +151,34 @@ Partial Class f計画書_計画書1
         '
         'txt居宅S計画1_方針
         '
-        Me.gb小規模多機能.Controls.Add(Me.txt居宅S計画1_方針)
-        Me.txt居宅S計画1_方針.Location = New System.Drawing.Point(8, 46)
+        Me.gb方針.Controls.Add(Me.txt居宅S計画1_方針)
+        Me.txt居宅S計画1_方針.Location = New System.Drawing.Point(8, 14)
         Me.txt居宅S計画1_方針.Name = "txt居宅S計画1_方針"
+        Me.txt居宅S計画1_方針.Tag = "方針,varchar"
         Me.txt居宅S計画1_方針.Size = New System.Drawing.Size(420, 60)
         '
         'txt居宅S計画1_意見
         '
-        Me.gb小規模多機能.Controls.Add(Me.txt居宅S計画1_意見)
-        Me.txt居宅S計画1_意見.Location = New System.Drawing.Point(8, 112)
+        Me.gb意見.Controls.Add(Me.txt居宅S計画1_意見)
+        Me.txt居宅S計画1_意見.Location = New System.Drawing.Point(8, 14)
         Me.txt居宅S計画1_意見.Name = "txt居宅S計画1_意見"
+        Me.txt居宅S計画1_意見.Tag = "意見,varchar"
         Me.txt居宅S計画1_意見.Size = New System.Drawing.Size(420, 60)
         '
         'txt居宅S計画1_意向
         '
-        Me.gb小規模多機能.Controls.Add(Me.txt居宅S計画1_意向)
-        Me.txt居宅S計画1_意向.Location = New System.Drawing.Point(8, 178)
+        Me.gb意向.Controls.Add(Me.txt居宅S計画1_意向)
+        Me.txt居宅S計画1_意向.Location = New System.Drawing.Point(8, 14)
         Me.txt居宅S計画1_意向.Name = "txt居宅S計画1_意向"
+        Me.txt居宅S計画1_意向.Tag = "意向,varchar"
         Me.txt居宅S計画1_意向.Size = New System.Drawing.Size(420, 60)
         '
         'txt居宅S計画1_ケアマネ特記
         '
-        Me.gb小規模多機能.Controls.Add(Me.txt居宅S計画1_ケアマネ特記)
-        Me.txt居宅S計画1_ケアマネ特記.Location = New System.Drawing.Point(8, 244)
+        Me.gb特記事項.Controls.Add(Me.txt居宅S計画1_ケアマネ特記)
+        Me.txt居宅S計画1_ケアマネ特記.Location = New System.Drawing.Point(8, 14)
         Me.txt居宅S計画1_ケアマネ特記.Name = "txt居宅S計画1_ケアマネ特記"
+        Me.txt居宅S計画1_ケアマネ特記.Tag = "ケアマネ特記,varchar"
         Me.txt居宅S計画1_ケアマネ特記.Size = New System.Drawing.Size(420, 60)
         '
         'lbl_Name
@@ -196,6 +197,7 @@ Partial Class f計画書_計画書1
         Me.cmb計画作成者.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb計画作成者.Location = New System.Drawing.Point(136, 310)
         Me.cmb計画作成者.Name = "cmb計画作成者"
+        Me.cmb計画作成者.Tag = "計画作成者コード,varchar"
         Me.cmb計画作成者.Size = New System.Drawing.Size(150, 20)
         '
         'DateS計画変更日
@@ -229,6 +231,7 @@ Partial Class f計画書_計画書1
         Me.txt利用者氏名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txt利用者氏名.Location = New System.Drawing.Point(8, 361)
         Me.txt利用者氏名.Name = "txt利用者氏名"
+        Me.txt利用者氏名.Tag = "利用者_氏名,varchar"
         Me.txt利用者氏名.Size = New System.Drawing.Size(300, 19)
         '
         'rb男性
@@ -238,6 +241,7 @@ Partial Class f計画書_計画書1
         Me.rb男性.AutoSize = True
         Me.rb男性.Location = New System.Drawing.Point(316, 361)
         Me.rb男性.Name = "rb男性"
+        Me.rb男性.Tag = "利用者_性別,varchar,10,男性"
         Me.rb男性.Size = New System.Drawing.Size(120, 16)
         Me.rb男性.Text = "男性"
         '
@@ -248,6 +252,7 @@ Partial Class f計画書_計画書1
         Me.rb女性.AutoSize = True
         Me.rb女性.Location = New System.Drawing.Point(8, 386)
         Me.rb女性.Name = "rb女性"
+        Me.rb女性.Tag = "利用者_性別,varchar,10,女性"
         Me.rb女性.Size = New System.Drawing.Size(120, 16)
         Me.rb女性.Text = "女性"
         '
@@ -264,6 +269,7 @@ Partial Class f計画書_計画書1
         Me.gb小規模多機能.Controls.Add(Me.zip利用者住所)
         Me.zip利用者住所.Location = New System.Drawing.Point(269, 386)
         Me.zip利用者住所.Name = "zip利用者住所"
+        Me.zip利用者住所.Tag = "利用者_郵便番号,varchar"
         Me.zip利用者住所.Size = New System.Drawing.Size(80, 19)
         '
         'hist都道府県_利用者住所
@@ -302,25 +308,25 @@ Partial Class f計画書_計画書1
         Me.gb意向.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.gb意向.Location = New System.Drawing.Point(485, 180)
         Me.gb意向.Name = "gb意向"
-        Me.gb意向.Size = New System.Drawing.Size(465, 24)
+        Me.gb意向.Size = New System.Drawing.Size(465, 75)
         Me.gb意向.Text = "意向"
         '
         'gb意見
         '
         Me.Controls.Add(Me.gb意見)
         Me.gb意見.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.gb意見.Location = New System.Drawing.Point(485, 212)
+        Me.gb意見.Location = New System.Drawing.Point(485, 260)
         Me.gb意見.Name = "gb意見"
-        Me.gb意見.Size = New System.Drawing.Size(465, 24)
+        Me.gb意見.Size = New System.Drawing.Size(465, 75)
         Me.gb意見.Text = "意見"
         '
         'gb方針
         '
         Me.Controls.Add(Me.gb方針)
         Me.gb方針.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.gb方針.Location = New System.Drawing.Point(485, 244)
+        Me.gb方針.Location = New System.Drawing.Point(485, 340)
         Me.gb方針.Name = "gb方針"
-        Me.gb方針.Size = New System.Drawing.Size(465, 24)
+        Me.gb方針.Size = New System.Drawing.Size(465, 75)
         Me.gb方針.Text = "方針"
         '
         'gb特記事項
@@ -329,63 +335,65 @@ Partial Class f計画書_計画書1
         '
         'zip支援事業所
         '
-        Me.gb特記事項.Controls.Add(Me.zip支援事業所)
-        Me.zip支援事業所.Location = New System.Drawing.Point(8, 18)
+        Me.Controls.Add(Me.zip支援事業所)
+        Me.zip支援事業所.Location = New System.Drawing.Point(493, 518)
         Me.zip支援事業所.Name = "zip支援事業所"
         Me.zip支援事業所.Size = New System.Drawing.Size(80, 19)
         Me.zip支援事業所.Tag = "支援事業所_郵便番号,varchar"
         '
         'hist支援事業所_都道府県
         '
-        Me.gb特記事項.Controls.Add(Me.hist支援事業所_都道府県)
-        Me.hist支援事業所_都道府県.Location = New System.Drawing.Point(96, 18)
+        Me.Controls.Add(Me.hist支援事業所_都道府県)
+        Me.hist支援事業所_都道府県.Location = New System.Drawing.Point(581, 518)
         Me.hist支援事業所_都道府県.Name = "hist支援事業所_都道府県"
         Me.hist支援事業所_都道府県.Size = New System.Drawing.Size(200, 20)
         Me.hist支援事業所_都道府県.Tag = "支援事業所_都道府県,varchar"
         '
         'hist支援事業所_市区町村
         '
-        Me.gb特記事項.Controls.Add(Me.hist支援事業所_市区町村)
-        Me.hist支援事業所_市区町村.Location = New System.Drawing.Point(8, 44)
+        Me.Controls.Add(Me.hist支援事業所_市区町村)
+        Me.hist支援事業所_市区町村.Location = New System.Drawing.Point(493, 544)
         Me.hist支援事業所_市区町村.Name = "hist支援事業所_市区町村"
         Me.hist支援事業所_市区町村.Size = New System.Drawing.Size(200, 20)
         Me.hist支援事業所_市区町村.Tag = "支援事業所_市区町村,varchar"
         '
         'txt住所
         '
-        Me.gb特記事項.Controls.Add(Me.txt住所)
+        Me.Controls.Add(Me.txt住所)
         Me.txt住所.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt住所.Location = New System.Drawing.Point(8, 70)
+        Me.txt住所.Location = New System.Drawing.Point(493, 570)
         Me.txt住所.Name = "txt住所"
         Me.txt住所.Size = New System.Drawing.Size(300, 19)
         Me.txt住所.Tag = "支援事業所_住所,varchar"
         '
         'op認定済
         '
-        Me.gb特記事項.Controls.Add(Me.op認定済)
+        Me.Controls.Add(Me.op認定済)
         Me.op認定済.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.op認定済.AutoSize = True
-        Me.op認定済.Location = New System.Drawing.Point(316, 70)
+        Me.op認定済.Location = New System.Drawing.Point(801, 570)
         Me.op認定済.Name = "op認定済"
+        Me.op認定済.Tag = "区分認定状況,varchar,10,認定済"
         Me.op認定済.Size = New System.Drawing.Size(120, 16)
         Me.op認定済.Text = "op認定済"
         '
         'Op申請中
         '
-        Me.gb特記事項.Controls.Add(Me.Op申請中)
+        Me.Controls.Add(Me.Op申請中)
         Me.Op申請中.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Op申請中.AutoSize = True
-        Me.Op申請中.Location = New System.Drawing.Point(8, 95)
+        Me.Op申請中.Location = New System.Drawing.Point(493, 595)
         Me.Op申請中.Name = "Op申請中"
+        Me.Op申請中.Tag = "区分認定状況,varchar,10,申請中"
         Me.Op申請中.Size = New System.Drawing.Size(120, 16)
         Me.Op申請中.Text = "Op申請中"
         '
         'Chk初回
         '
-        Me.gb特記事項.Controls.Add(Me.Chk初回)
+        Me.Controls.Add(Me.Chk初回)
         Me.Chk初回.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Chk初回.AutoSize = True
-        Me.Chk初回.Location = New System.Drawing.Point(136, 95)
+        Me.Chk初回.Location = New System.Drawing.Point(621, 595)
         Me.Chk初回.Name = "Chk初回"
         Me.Chk初回.Size = New System.Drawing.Size(180, 16)
         Me.Chk初回.Tag = "介護利用状況_初回,varchar"
@@ -393,198 +401,76 @@ Partial Class f計画書_計画書1
         '
         'Cmb要介護度
         '
-        Me.gb特記事項.Controls.Add(Me.Cmb要介護度)
+        Me.Controls.Add(Me.Cmb要介護度)
         Me.Cmb要介護度.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Cmb要介護度.Location = New System.Drawing.Point(8, 117)
+        Me.Cmb要介護度.Location = New System.Drawing.Point(493, 617)
         Me.Cmb要介護度.Name = "Cmb要介護度"
+        Me.Cmb要介護度.Tag = "介護区分,varchar"
         Me.Cmb要介護度.Size = New System.Drawing.Size(150, 20)
-        '
-        'chkFK_計画_基準
-        '
-        Me.gb特記事項.Controls.Add(Me.chkFK_計画_基準)
-        Me.chkFK_計画_基準.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chkFK_計画_基準.AutoSize = True
-        Me.chkFK_計画_基準.Location = New System.Drawing.Point(166, 117)
-        Me.chkFK_計画_基準.Name = "chkFK_計画_基準"
-        Me.chkFK_計画_基準.Size = New System.Drawing.Size(180, 16)
-        Me.chkFK_計画_基準.Tag = "FK_計画_基準,varchar"
-        Me.chkFK_計画_基準.Text = "FK_計画_基準"
         '
         'dateMDSアセスメント作成更新日
         '
-        Me.gb特記事項.Controls.Add(Me.dateMDSアセスメント作成更新日)
-        Me.dateMDSアセスメント作成更新日.Location = New System.Drawing.Point(8, 143)
+        Me.Controls.Add(Me.dateMDSアセスメント作成更新日)
+        Me.dateMDSアセスメント作成更新日.Location = New System.Drawing.Point(493, 643)
         Me.dateMDSアセスメント作成更新日.Name = "dateMDSアセスメント作成更新日"
         Me.dateMDSアセスメント作成更新日.Size = New System.Drawing.Size(125, 19)
         Me.dateMDSアセスメント作成更新日.Tag = "MDSアセスメント作成更新日,datetime"
         '
         'dateアセスメント作成更新日
         '
-        Me.gb特記事項.Controls.Add(Me.dateアセスメント作成更新日)
-        Me.dateアセスメント作成更新日.Location = New System.Drawing.Point(141, 143)
+        Me.Controls.Add(Me.dateアセスメント作成更新日)
+        Me.dateアセスメント作成更新日.Location = New System.Drawing.Point(626, 643)
         Me.dateアセスメント作成更新日.Name = "dateアセスメント作成更新日"
         Me.dateアセスメント作成更新日.Size = New System.Drawing.Size(125, 19)
         '
-        'ttbケアマネ特記
-        '
-        Me.gb特記事項.Controls.Add(Me.ttbケアマネ特記)
-        Me.ttbケアマネ特記.Location = New System.Drawing.Point(8, 168)
-        Me.ttbケアマネ特記.Name = "ttbケアマネ特記"
-        Me.ttbケアマネ特記.Size = New System.Drawing.Size(420, 60)
-        Me.ttbケアマネ特記.Tag = "ケアマネ特記,varchar"
-        '
         'ttb介護利用状況_紹介
         '
-        Me.gb特記事項.Controls.Add(Me.ttb介護利用状況_紹介)
-        Me.ttb介護利用状況_紹介.Location = New System.Drawing.Point(8, 234)
+        Me.Controls.Add(Me.ttb介護利用状況_紹介)
+        Me.ttb介護利用状況_紹介.Location = New System.Drawing.Point(493, 734)
         Me.ttb介護利用状況_紹介.Name = "ttb介護利用状況_紹介"
+        Me.ttb介護利用状況_紹介.Text = "紹介"
         Me.ttb介護利用状況_紹介.Size = New System.Drawing.Size(420, 60)
         Me.ttb介護利用状況_紹介.Tag = "介護利用状況_紹介,varchar"
         '
         'ttb介護利用状況_継続
         '
-        Me.gb特記事項.Controls.Add(Me.ttb介護利用状況_継続)
-        Me.ttb介護利用状況_継続.Location = New System.Drawing.Point(8, 300)
+        Me.Controls.Add(Me.ttb介護利用状況_継続)
+        Me.ttb介護利用状況_継続.Location = New System.Drawing.Point(493, 800)
         Me.ttb介護利用状況_継続.Name = "ttb介護利用状況_継続"
+        Me.ttb介護利用状況_継続.Text = "継続"
         Me.ttb介護利用状況_継続.Size = New System.Drawing.Size(420, 60)
         Me.ttb介護利用状況_継続.Tag = "介護利用状況_継続,varchar"
         '
-        'chk介護区分
-        '
-        Me.gb特記事項.Controls.Add(Me.chk介護区分)
-        Me.chk介護区分.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk介護区分.AutoSize = True
-        Me.chk介護区分.Location = New System.Drawing.Point(8, 366)
-        Me.chk介護区分.Name = "chk介護区分"
-        Me.chk介護区分.Size = New System.Drawing.Size(180, 16)
-        Me.chk介護区分.Tag = "介護区分,varchar"
-        Me.chk介護区分.Text = "介護区分"
-        '
-        'chk保険者番号
-        '
-        Me.gb特記事項.Controls.Add(Me.chk保険者番号)
-        Me.chk保険者番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk保険者番号.AutoSize = True
-        Me.chk保険者番号.Location = New System.Drawing.Point(196, 366)
-        Me.chk保険者番号.Name = "chk保険者番号"
-        Me.chk保険者番号.Size = New System.Drawing.Size(180, 16)
-        Me.chk保険者番号.Tag = "保険者番号,varchar"
-        Me.chk保険者番号.Text = "保険者番号"
-        '
         'date全社協アセスメント作成更新日
         '
-        Me.gb特記事項.Controls.Add(Me.date全社協アセスメント作成更新日)
-        Me.date全社協アセスメント作成更新日.Location = New System.Drawing.Point(8, 388)
+        Me.Controls.Add(Me.date全社協アセスメント作成更新日)
+        Me.date全社協アセスメント作成更新日.Location = New System.Drawing.Point(493, 888)
         Me.date全社協アセスメント作成更新日.Name = "date全社協アセスメント作成更新日"
         Me.date全社協アセスメント作成更新日.Size = New System.Drawing.Size(125, 19)
         Me.date全社協アセスメント作成更新日.Tag = "全社協アセスメント作成更新日,datetime"
         '
-        'chk利用者_性別
-        '
-        Me.gb特記事項.Controls.Add(Me.chk利用者_性別)
-        Me.chk利用者_性別.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk利用者_性別.AutoSize = True
-        Me.chk利用者_性別.Location = New System.Drawing.Point(141, 388)
-        Me.chk利用者_性別.Name = "chk利用者_性別"
-        Me.chk利用者_性別.Size = New System.Drawing.Size(180, 16)
-        Me.chk利用者_性別.Tag = "利用者_性別,varchar"
-        Me.chk利用者_性別.Text = "利用者_性別"
-        '
-        'chk利用者_氏名
-        '
-        Me.gb特記事項.Controls.Add(Me.chk利用者_氏名)
-        Me.chk利用者_氏名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk利用者_氏名.AutoSize = True
-        Me.chk利用者_氏名.Location = New System.Drawing.Point(8, 413)
-        Me.chk利用者_氏名.Name = "chk利用者_氏名"
-        Me.chk利用者_氏名.Size = New System.Drawing.Size(180, 16)
-        Me.chk利用者_氏名.Tag = "利用者_氏名,varchar"
-        Me.chk利用者_氏名.Text = "利用者_氏名"
-        '
-        'chk利用者_郵便番号
-        '
-        Me.gb特記事項.Controls.Add(Me.chk利用者_郵便番号)
-        Me.chk利用者_郵便番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk利用者_郵便番号.AutoSize = True
-        Me.chk利用者_郵便番号.Location = New System.Drawing.Point(196, 413)
-        Me.chk利用者_郵便番号.Name = "chk利用者_郵便番号"
-        Me.chk利用者_郵便番号.Size = New System.Drawing.Size(180, 16)
-        Me.chk利用者_郵便番号.Tag = "利用者_郵便番号,varchar"
-        Me.chk利用者_郵便番号.Text = "利用者_郵便番号"
-        '
-        'ttb区分認定状況
-        '
-        Me.gb特記事項.Controls.Add(Me.ttb区分認定状況)
-        Me.ttb区分認定状況.Location = New System.Drawing.Point(8, 435)
-        Me.ttb区分認定状況.Name = "ttb区分認定状況"
-        Me.ttb区分認定状況.Size = New System.Drawing.Size(420, 60)
-        Me.ttb区分認定状況.Tag = "区分認定状況,varchar"
-        '
-        'chk姓名
-        '
-        Me.gb特記事項.Controls.Add(Me.chk姓名)
-        Me.chk姓名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk姓名.AutoSize = True
-        Me.chk姓名.Location = New System.Drawing.Point(8, 501)
-        Me.chk姓名.Name = "chk姓名"
-        Me.chk姓名.Size = New System.Drawing.Size(180, 16)
-        Me.chk姓名.Tag = "姓名,varchar"
-        Me.chk姓名.Text = "姓名"
-        '
-        'chk支援事業所_FAX
-        '
-        Me.gb特記事項.Controls.Add(Me.chk支援事業所_FAX)
-        Me.chk支援事業所_FAX.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk支援事業所_FAX.AutoSize = True
-        Me.chk支援事業所_FAX.Location = New System.Drawing.Point(196, 501)
-        Me.chk支援事業所_FAX.Name = "chk支援事業所_FAX"
-        Me.chk支援事業所_FAX.Size = New System.Drawing.Size(180, 16)
-        Me.chk支援事業所_FAX.Tag = "支援事業所_FAX,varchar"
-        Me.chk支援事業所_FAX.Text = "支援事業所_FAX"
-        '
-        'chk支援事業所_番号
-        '
-        Me.gb特記事項.Controls.Add(Me.chk支援事業所_番号)
-        Me.chk支援事業所_番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk支援事業所_番号.AutoSize = True
-        Me.chk支援事業所_番号.Location = New System.Drawing.Point(8, 523)
-        Me.chk支援事業所_番号.Name = "chk支援事業所_番号"
-        Me.chk支援事業所_番号.Size = New System.Drawing.Size(180, 16)
-        Me.chk支援事業所_番号.Text = "支援事業所_番号"
-        '
-        'chk支援事業所_電話番号
-        '
-        Me.gb特記事項.Controls.Add(Me.chk支援事業所_電話番号)
-        Me.chk支援事業所_電話番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk支援事業所_電話番号.AutoSize = True
-        Me.chk支援事業所_電話番号.Location = New System.Drawing.Point(196, 523)
-        Me.chk支援事業所_電話番号.Name = "chk支援事業所_電話番号"
-        Me.chk支援事業所_電話番号.Size = New System.Drawing.Size(180, 16)
-        Me.chk支援事業所_電話番号.Tag = "支援事業所_電話番号,varchar"
-        Me.chk支援事業所_電話番号.Text = "支援事業所_電話番号"
-        '
         'date有効FROM
         '
-        Me.gb特記事項.Controls.Add(Me.date有効FROM)
-        Me.date有効FROM.Location = New System.Drawing.Point(8, 545)
+        Me.Controls.Add(Me.date有効FROM)
+        Me.date有効FROM.Location = New System.Drawing.Point(493, 1045)
         Me.date有効FROM.Name = "date有効FROM"
         Me.date有効FROM.Size = New System.Drawing.Size(125, 19)
         Me.date有効FROM.Tag = "有効FROM,datetime"
         '
         'date有効TO
         '
-        Me.gb特記事項.Controls.Add(Me.date有効TO)
-        Me.date有効TO.Location = New System.Drawing.Point(141, 545)
+        Me.Controls.Add(Me.date有効TO)
+        Me.date有効TO.Location = New System.Drawing.Point(626, 1045)
         Me.date有効TO.Name = "date有効TO"
         Me.date有効TO.Size = New System.Drawing.Size(125, 19)
         Me.date有効TO.Tag = "有効TO,datetime"
         '
         'chk有効アセスメント方式
         '
-        Me.gb特記事項.Controls.Add(Me.chk有効アセスメント方式)
+        Me.Controls.Add(Me.chk有効アセスメント方式)
         Me.chk有効アセスメント方式.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.chk有効アセスメント方式.AutoSize = True
-        Me.chk有効アセスメント方式.Location = New System.Drawing.Point(8, 570)
+        Me.chk有効アセスメント方式.Location = New System.Drawing.Point(493, 1070)
         Me.chk有効アセスメント方式.Name = "chk有効アセスメント方式"
         Me.chk有効アセスメント方式.Size = New System.Drawing.Size(180, 16)
         Me.chk有効アセスメント方式.Tag = "有効アセスメント方式,varchar"
@@ -592,80 +478,58 @@ Partial Class f計画書_計画書1
         '
         'date標準アセスメント作成更新日
         '
-        Me.gb特記事項.Controls.Add(Me.date標準アセスメント作成更新日)
-        Me.date標準アセスメント作成更新日.Location = New System.Drawing.Point(196, 570)
+        Me.Controls.Add(Me.date標準アセスメント作成更新日)
+        Me.date標準アセスメント作成更新日.Location = New System.Drawing.Point(681, 1070)
         Me.date標準アセスメント作成更新日.Name = "date標準アセスメント作成更新日"
         Me.date標準アセスメント作成更新日.Size = New System.Drawing.Size(125, 19)
         Me.date標準アセスメント作成更新日.Tag = "標準アセスメント作成更新日,datetime"
         '
         'ttb生活援助中心
         '
-        Me.gb特記事項.Controls.Add(Me.ttb生活援助中心)
-        Me.ttb生活援助中心.Location = New System.Drawing.Point(8, 595)
+        Me.Controls.Add(Me.ttb生活援助中心)
+        Me.ttb生活援助中心.Location = New System.Drawing.Point(493, 1095)
         Me.ttb生活援助中心.Name = "ttb生活援助中心"
         Me.ttb生活援助中心.Size = New System.Drawing.Size(420, 60)
         Me.ttb生活援助中心.Tag = "生活援助中心,varchar"
         '
         'ttb生活援助中心その他
         '
-        Me.gb特記事項.Controls.Add(Me.ttb生活援助中心その他)
-        Me.ttb生活援助中心その他.Location = New System.Drawing.Point(8, 661)
+        Me.Controls.Add(Me.ttb生活援助中心その他)
+        Me.ttb生活援助中心その他.Location = New System.Drawing.Point(493, 1161)
         Me.ttb生活援助中心その他.Name = "ttb生活援助中心その他"
         Me.ttb生活援助中心その他.Size = New System.Drawing.Size(420, 60)
         Me.ttb生活援助中心その他.Tag = "生活援助中心その他,varchar"
         '
         'chk計画作成者_職種
         '
-        Me.gb特記事項.Controls.Add(Me.chk計画作成者_職種)
+        Me.Controls.Add(Me.chk計画作成者_職種)
         Me.chk計画作成者_職種.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.chk計画作成者_職種.AutoSize = True
-        Me.chk計画作成者_職種.Location = New System.Drawing.Point(8, 727)
+        Me.chk計画作成者_職種.Location = New System.Drawing.Point(493, 1227)
         Me.chk計画作成者_職種.Name = "chk計画作成者_職種"
         Me.chk計画作成者_職種.Size = New System.Drawing.Size(180, 16)
         Me.chk計画作成者_職種.Tag = "計画作成者_職種,varchar"
         Me.chk計画作成者_職種.Text = "計画作成者_職種"
         '
-        'chk計画作成者コード
-        '
-        Me.gb特記事項.Controls.Add(Me.chk計画作成者コード)
-        Me.chk計画作成者コード.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk計画作成者コード.AutoSize = True
-        Me.chk計画作成者コード.Location = New System.Drawing.Point(196, 727)
-        Me.chk計画作成者コード.Name = "chk計画作成者コード"
-        Me.chk計画作成者コード.Size = New System.Drawing.Size(180, 16)
-        Me.chk計画作成者コード.Tag = "計画作成者コード,varchar"
-        Me.chk計画作成者コード.Text = "計画作成者コード"
-        '
         'date計画基準日
         '
-        Me.gb特記事項.Controls.Add(Me.date計画基準日)
-        Me.date計画基準日.Location = New System.Drawing.Point(8, 749)
+        Me.Controls.Add(Me.date計画基準日)
+        Me.date計画基準日.Location = New System.Drawing.Point(493, 1249)
         Me.date計画基準日.Name = "date計画基準日"
         Me.date計画基準日.Size = New System.Drawing.Size(125, 19)
         Me.date計画基準日.Tag = "計画基準日,datetime"
         '
-        'chk計画書番号
-        '
-        Me.gb特記事項.Controls.Add(Me.chk計画書番号)
-        Me.chk計画書番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk計画書番号.AutoSize = True
-        Me.chk計画書番号.Location = New System.Drawing.Point(141, 749)
-        Me.chk計画書番号.Name = "chk計画書番号"
-        Me.chk計画書番号.Size = New System.Drawing.Size(180, 16)
-        Me.chk計画書番号.Tag = "計画書番号,varchar"
-        Me.chk計画書番号.Text = "計画書番号"
-        '
         'date認定日
         '
-        Me.gb特記事項.Controls.Add(Me.date認定日)
-        Me.date認定日.Location = New System.Drawing.Point(8, 774)
+        Me.Controls.Add(Me.date認定日)
+        Me.date認定日.Location = New System.Drawing.Point(493, 1274)
         Me.date認定日.Name = "date認定日"
         Me.date認定日.Size = New System.Drawing.Size(125, 19)
         Me.date認定日.Tag = "認定日,datetime"
         Me.gb特記事項.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.gb特記事項.Location = New System.Drawing.Point(485, 276)
+        Me.gb特記事項.Location = New System.Drawing.Point(485, 420)
         Me.gb特記事項.Name = "gb特記事項"
-        Me.gb特記事項.Size = New System.Drawing.Size(465, 801)
+        Me.gb特記事項.Size = New System.Drawing.Size(465, 75)
         Me.gb特記事項.Text = "特記事項"
         Me.gb小規模多機能.ResumeLayout(False)
         Me.gb小規模多機能.PerformLayout()
@@ -704,6 +568,9 @@ Partial Class f計画書_計画書1
     Friend WithEvents lbl_Name As System.Windows.Forms.Label
     Friend WithEvents cmb計画作成者 As System.Windows.Forms.ComboBox
     Friend WithEvents btn印刷 As System.Windows.Forms.Button
+    Friend WithEvents btn新規 As System.Windows.Forms.Button
+    Friend WithEvents btn保存 As System.Windows.Forms.Button
+    Friend WithEvents btn削除 As System.Windows.Forms.Button
     Friend WithEvents DateS計画変更日 As TelmeVik.MyDate
     Friend WithEvents Date初回計画作成日 As TelmeVik.MyDate
     Friend WithEvents txt被保険者番号 As System.Windows.Forms.TextBox
@@ -727,32 +594,18 @@ Partial Class f計画書_計画書1
     Friend WithEvents Op申請中 As System.Windows.Forms.RadioButton
     Friend WithEvents Chk初回 As System.Windows.Forms.CheckBox
     Friend WithEvents Cmb要介護度 As System.Windows.Forms.ComboBox
-    Friend WithEvents chkFK_計画_基準 As System.Windows.Forms.CheckBox
     Friend WithEvents dateMDSアセスメント作成更新日 As TelmeVik.MyDate
     Friend WithEvents dateアセスメント作成更新日 As TelmeVik.MyDate
-    Friend WithEvents ttbケアマネ特記 As TelmeVik.TransTextbox
-    Friend WithEvents ttb介護利用状況_紹介 As TelmeVik.TransTextbox
-    Friend WithEvents ttb介護利用状況_継続 As TelmeVik.TransTextbox
-    Friend WithEvents chk介護区分 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk保険者番号 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb介護利用状況_紹介 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb介護利用状況_継続 As System.Windows.Forms.CheckBox
     Friend WithEvents date全社協アセスメント作成更新日 As TelmeVik.MyDate
-    Friend WithEvents chk利用者_性別 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk利用者_氏名 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk利用者_郵便番号 As System.Windows.Forms.CheckBox
-    Friend WithEvents ttb区分認定状況 As TelmeVik.TransTextbox
-    Friend WithEvents chk姓名 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk支援事業所_FAX As System.Windows.Forms.CheckBox
-    Friend WithEvents chk支援事業所_番号 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk支援事業所_電話番号 As System.Windows.Forms.CheckBox
     Friend WithEvents date有効FROM As TelmeVik.MyDate
     Friend WithEvents date有効TO As TelmeVik.MyDate
-    Friend WithEvents chk有効アセスメント方式 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk有効アセスメント方式 As System.Windows.Forms.TextBox
     Friend WithEvents date標準アセスメント作成更新日 As TelmeVik.MyDate
     Friend WithEvents ttb生活援助中心 As TelmeVik.TransTextbox
     Friend WithEvents ttb生活援助中心その他 As TelmeVik.TransTextbox
-    Friend WithEvents chk計画作成者_職種 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk計画作成者コード As System.Windows.Forms.CheckBox
+    Friend WithEvents chk計画作成者_職種 As System.Windows.Forms.TextBox
     Friend WithEvents date計画基準日 As TelmeVik.MyDate
-    Friend WithEvents chk計画書番号 As System.Windows.Forms.CheckBox
     Friend WithEvents date認定日 As TelmeVik.MyDate
 End Class

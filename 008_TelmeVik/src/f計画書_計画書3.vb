@@ -135,6 +135,7 @@ Public Class f計画書_計画書3
         '
         Me.txt週単位以外のサービス.Location = New System.Drawing.Point(18, 612)
         Me.txt週単位以外のサービス.Name = "txt週単位以外のサービス"
+        Me.txt週単位以外のサービス.Tag = "週単位以外のサービス,varchar"
         Me.txt週単位以外のサービス.Size = New System.Drawing.Size(967, 44)
         Me.txt週単位以外のサービス.TabIndex = 10
         Me.txt週単位以外のサービス.Multiline = True

@@ -6,7 +6,7 @@ Option Explicit On
 ''' レコード更新情報 loaded and is compared with the matching K_管理情報 stamp. The first call of each Load
 ''' method always reads the whole table.
 ''' </summary>
-Module mCashManager
+Public Module mCashManager
     Public mDicRiyosya As New Dictionary(Of String, cCashRiyosya)
     Public EmptyCashRiyosya As cCashRiyosya
     Public EmptyCashJigyosyo As cCashJigyosyo

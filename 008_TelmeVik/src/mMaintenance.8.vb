@@ -1,4 +1,4 @@
-Partial Module mMaintenance
+Public Partial Module mMaintenance
 
     '----------------------------------------------------
     Private Sub Patch_v5移行後_親テーブルが削除されているレコードを検索(Optional ByVal lblMsg As Label = Nothing, Optional ByVal pbar As ProgressBar = Nothing)

@@ -1,4 +1,4 @@
-Module mSQLServerサービス開始確認
+Public Module mSQLServerサービス開始確認
    ''' <summary>
    ''' Returns True only when the service ends up Running. False covers both a failed start and any
    ''' exception.

@@ -132,9 +132,11 @@ Public Module mSchema
         Try
             Dim lstDefTbl As New List(Of String)
 
+            If MakeSchemaList() = False Then Return False
             ' The version line goes first so a recovery parse sets DbVersion from it.
             lstDefTbl.Add(DbVerStatement)
             For Each tbl As SCHEMA_TBLS In SchemaAllTables
+                If "" = tbl.TableName Then Continue For
                 Dim lstTableCreateSQL As New List(Of String) '各テーブルデータを一度退避
                 lstDefTbl.Add(constCreateTable文 & tbl.TableName & "] (")
                 Dim strFields As String = ""

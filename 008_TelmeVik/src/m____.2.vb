@@ -579,6 +579,8 @@ Public Module m印刷処理
         If printerName <> "" Then pd.PrinterSettings.PrinterName = printerName
         pd.DefaultPageSettings.Landscape = (方向 = en.印刷_方向.よこ)
         Dim area As RectangleF = pd.DefaultPageSettings.PrintableArea
+        ' Mono's printer settings report an empty printable area: the whole sheet is taken then.
+        If area.IsEmpty Then area = New RectangleF(0, 0, pd.DefaultPageSettings.PaperSize.Width, pd.DefaultPageSettings.PaperSize.Height)
         If pd.DefaultPageSettings.Landscape <> (area.Width > area.Height) Then
             area = New RectangleF(area.Y, area.X, area.Height, area.Width)
         End If

@@ -19,6 +19,8 @@ Public Module xConst
     ''' </summary>
     Public Const DB_SECTION_NAME As String = "MSEE"
     Public Const DB_PASSWORD As String = "YOUR_DB_PASSWORD"
+    ''' <summary>Name of the table-definition text a backup carries; the web helper sets it by edition.</summary>
+    Public SQL_DEFINE_TEXT As String = "CreateTable.SQL.V5_居宅版"
 
     ''' <summary>
     ''' 平成２６年度　制度改正対応

@@ -84,7 +84,7 @@ Module Program
             Dim numbers = sd.Elements(X + "sendto").Select(Function(e) e.Value).ToList()
             Dim files = sd.Elements(X + "Attachment").ToList()
             Dim code = CheckNumbers(numbers, "021")
-            If numbers.Count = 0 OrElse files.Count = 0 Then code = "001100"
+            If numbers.Count = 0 OrElse numbers.Contains("") OrElse files.Count = 0 Then code = "001100"
             If code <> OK Then
                 result.Add(Accepted(Nothing, code))
                 Continue For

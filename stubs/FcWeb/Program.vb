@@ -51,7 +51,9 @@ Module Program
         Dim pfx As String = Path.Combine(DataDir, "server.pfx")
         If Not File.Exists(pfx) Then
             Dim key As String = Path.Combine(DataDir, "server.key"), crt As String = Path.Combine(DataDir, "server.crt")
-            Run("openssl", "req -x509 -newkey rsa:2048 -nodes -days 3650 -subj /CN=127.0.0.1 -addext subjectAltName=IP:127.0.0.1 " &
+            ' A subject of its own: Mono keeps trusted roots under their subject's hash, so a second
+            ' certificate named only CN=127.0.0.1 would take the first one's file, and cert-sync drops both.
+            Run("openssl", "req -x509 -newkey rsa:2048 -nodes -days 3650 -subj /CN=127.0.0.1/O=FcWeb-" & Guid.NewGuid().ToString("N") & " -addext subjectAltName=IP:127.0.0.1 " &
                     "-addext basicConstraints=critical,CA:TRUE -keyout """ & key & """ -out """ & crt & """")
             Run("openssl", "pkcs12 -export -passout pass: -keypbe PBE-SHA1-3DES -certpbe PBE-SHA1-3DES -macalg sha1 -in """ & crt &
                     """ -inkey """ & key & """ -out """ & pfx & """")

@@ -335,6 +335,8 @@ Class Session
             End Using
         ElseIf head.StartsWith("BEGIN TRAN") OrElse head.StartsWith("COMMIT") OrElse head.StartsWith("ROLLBACK") Then
             Transaction(head.Split(" "c)(0), w)
+        ElseIf head.StartsWith("BACKUP ") OrElse head.StartsWith("RESTORE ") Then
+            BackupRestore.Run(st, pars, w)
         ElseIf Not head.StartsWith("SET ") Then
             Dim count As Long = -1
             For Each sqlite In TSql.Translate(st, _db)

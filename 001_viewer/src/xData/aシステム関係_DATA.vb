@@ -21,8 +21,14 @@ Namespace xData
         Public Function 実行時のEXE名() As String
             Return IO.Path.GetFileNameWithoutExtension(実行中のEXE())
         End Function
+        ''' <summary>The program folder, "\" and inPath; a file name that differs only in case ("TelmeVik.EXE") gets the name the file has.</summary>
         Public Function 実行時のEXEパスを追加した完全パスを作成(ByVal inPath As String) As String
-            Return 実行時のEXEパス() & If(inPath.StartsWith("\"), "", "\") & inPath
+            Dim dir As String = 実行時のEXEパス()
+            Dim name As String = If(inPath.StartsWith("\"), inPath.Substring(1), inPath)
+            If Not IO.File.Exists(IO.Path.Combine(dir, name)) AndAlso IO.Directory.Exists(dir) Then
+                name = If(IO.Directory.GetFiles(dir).Select(Function(f) IO.Path.GetFileName(f)).FirstOrDefault(Function(f) String.Equals(f, name, StringComparison.OrdinalIgnoreCase)), name)
+            End If
+            Return dir & "\" & name
         End Function
         Public ReadOnly Property downloadフォルダ内のexePath As String
             Get
@@ -83,7 +89,8 @@ Namespace xData
                 file = If(p < 0, コマンドライン, コマンドライン.Substring(0, p))
                 args = If(p < 0, "", コマンドライン.Substring(p).Trim)
             End If
-            Dim psi As New ProcessStartInfo(file, args) With {.UseShellExecute = False}
+            ' Windows paths ("C:\dir\prog.exe", also in the arguments) name the same files with this system's separator.
+            Dim psi As New ProcessStartInfo(file.Replace("\"c, IO.Path.DirectorySeparatorChar), args.Replace("\"c, IO.Path.DirectorySeparatorChar)) With {.UseShellExecute = False}
             If スタイル = AppWinStyle.Hide Then psi.WindowStyle = ProcessWindowStyle.Hidden : psi.CreateNoWindow = True
             If スタイル = AppWinStyle.MinimizedFocus OrElse スタイル = AppWinStyle.MinimizedNoFocus Then psi.WindowStyle = ProcessWindowStyle.Minimized
             Try
@@ -110,6 +117,21 @@ Namespace xData
         ''' <summary>Ends the process at once.</summary>
         Public Sub 強制終了()
             Environment.Exit(0)
+        End Sub
+        ''' <summary>Where _アウトプット sends a message: a message box, or (Web, a program without a window) the _evLog event.</summary>
+        Public Enum _アウトプット_出力形式_enum
+            画面
+            Web
+        End Enum
+        Public Shared _アウトプット_出力形式 As _アウトプット_出力形式_enum = _アウトプット_出力形式_enum.画面
+        Public Shared Event _evLog(ByVal msg As String, ByVal ex As Exception)
+        Public Shared Event _evEnd()
+        Public Sub _アウトプット(ByVal msg As String, Optional ByVal title As String = "")
+            If _アウトプット_出力形式 = _アウトプット_出力形式_enum.Web Then
+                RaiseEvent _evLog(If(title = "", "", title & "：") & msg, Nothing)
+            Else
+                MsgBox(msg, MsgBoxStyle.OKOnly, title)
+            End If
         End Sub
         ''' <summary>Closes all forms and ends the message loop.</summary>
         Public Sub 終了処理()

@@ -20,7 +20,8 @@ Namespace xData
         Private Shared Function 先頭に空(ByVal names() As String) As String()
             Dim ret(names.Length) As String
             ret(0) = ""
-            names.CopyTo(ret, 1)
+            ' Names as the callers parse them on Windows, with "\" between folder and name (Mono gives "/").
+            For i As Integer = 0 To names.Length - 1 : ret(i + 1) = names(i).Replace(Path.DirectorySeparatorChar, "\"c) : Next
             Return ret
         End Function
         Public Function ファイル名の全取得(ByVal フォルダフルパス As String, Optional ByVal ワイルドカード As String = "*.*") As String()

@@ -41,7 +41,8 @@ Namespace xData
         Public Function drawフォント作成(ByVal 名前 As String, ByVal サイズ As Single, ByVal スタイル As Object) As Font
             Dim st As FontStyle = If(TypeOf スタイル Is Boolean, If(CBool(スタイル), FontStyle.Bold, FontStyle.Regular), CType(CInt(スタイル), FontStyle))
             mFont = New Font(If(名前 = "", "ＭＳ ゴシック", 名前), If(サイズ <= 0, 9, サイズ), st)
-            Return mFont
+            ' The caller owns (and may dispose) what it gets; the current font stays usable.
+            Return CType(mFont.Clone(), Font)
         End Function
         Private Function 現在のフォント() As Font
             If mFont Is Nothing Then Init()

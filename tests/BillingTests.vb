@@ -1,0 +1,170 @@
+' 008's 国保連 claim of one month: the program's tables in the SQL stand-in, its caches, its calculation and transfer file.
+
+''' <summary>
+''' The SQL stand-in holding 008's tables (made by the program's own schema code), with 008's connection,
+''' code tables and caches pointing at it: an own bathing-visit office (12, 1級地) and care-management office
+''' (43), and client R1 on 要介護１ whose certificate names the care-management office. The program runs in its
+''' trial mode (K_管理情報's install date), as a new user's does.
+''' </summary>
+Public Class BillingFixture
+    Inherits SqlServerFixture
+    Public ReadOnly OutDir As String = IO.Path.Combine(DataDir, "out")
+
+    Public Sub New()
+        Dim ini = IO.Path.Combine(DataDir, "FirstCare.ini")
+        IO.File.WriteAllText(ini, "[MSEE]" & vbCrLf & "ds=127.0.0.1," & Port & vbCrLf & "instance=" & vbCrLf & "db=" & Db & vbCrLf)
+        TelmeVik.fc.IniFc = New _請求viewer.cIniFile(ini)
+        Xunit.Assert.True(TelmeVik.mSchema.CreateFirstCareTables())
+        TelmeVik.fc._AdoObj_ReNew()
+        _請求viewer.PropRes.IsSQL_Server_ログイン成功 = True ' as the login dialog sets it once the database opened
+        Sql("Update [K_管理情報] Set [インストール日時] = '2024/04/01'",
+            "Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[地域区分],[有効フラグ],[種類12_訪問入浴],[詳細_訪問入浴_特別地域]) Values ('J12','1370000012','入浴ステーション','1級地','1','1','1.なし')",
+            "Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[地域区分],[有効フラグ],[種類43_サービス計画]) Values ('J43','1370000043','ケアプラン室','1級地','1','1')",
+            "Insert Into [M_登録情報_自社] ([自己_PK_事業所_12],[自己_PK_事業所_43]) Values ('J12','J43')",
+            "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[性別],[生年月日],[有効フラグ]) Values ('R1','山田','花子','女','1940/02/03','1')",
+            "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[PK_被保険者証],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了],[支援事業者_番号1],[支援事業者_名称1_届出年月日]) Values ('R1','HK1','131011','0000012345','要介護１','2024/04/01','2027/03/31','2024/04/01','2027/03/31','1370000043','2024/04/01')")
+        TelmeVik.Ver4対応_サービスコード.m国保連マスタ_V4 = New TelmeVik.国保連サービスコード() ' the code tables fc._Init builds at start
+        Reload()
+    End Sub
+
+    ''' <summary>Stamps the masters as changed and reloads the program's caches whole (as its refresh does).</summary>
+    Public Sub Reload()
+        Sql("Update [K_管理情報] Set [自社情報_更新日] = GetDate(), [サービス事業所情報_更新日] = GetDate(), [利用者_基本_更新日] = GetDate(), [初期値情報_更新日] = GetDate()")
+        TelmeVik.mCashManager.InitCashData()
+        TelmeVik.mCashManager.ReloadCashData(True)
+        TelmeVik.mCashManager.Set認証適用後の自社のFK_サービス提供事業所List(Nothing)
+    End Sub
+
+    Public Sub Sql(ParamArray statements As String())
+        Using c = Open(Db)
+            For Each st In statements
+                Run(c, st)
+            Next
+        End Using
+    End Sub
+End Class
+
+<Xunit.Collection("viewer ini")>
+Public Class BillingTests
+    Implements Xunit.IClassFixture(Of BillingFixture)
+
+    Private ReadOnly _fx As BillingFixture
+
+    Public Sub New(fx As BillingFixture)
+        _fx = fx
+    End Sub
+
+    ''' <summary>R1's actual bathing visits of May 2024 (day, code, code name) in a settled month, and the billing job that claims it.</summary>
+    Private Sub Month(ParamArray visits As String()())
+        _fx.Sql("Delete From [T_実績管理_居宅_月間]", "Delete From [T_実績管理_月単位情報]", "Delete From [T_請求管理_請求手順_定義]", "Delete From [T_請求管理_請求手順_利用者別]",
+                "Insert Into [T_実績管理_月単位情報] ([FK_利用者],[PK_実績_メイン],[実績_対象年月],[実績_状態]) Values ('R1','M1','202405','確定')",
+                "Insert Into [T_請求管理_請求手順_定義] ([作成番号],[対象年月]) Values ('1','202405')",
+                "Insert Into [T_請求管理_請求手順_利用者別] ([作成番号],[FK_利用者],[氏名],[保険者番号],[被保険者番号],[請求区分_様式１１_タイプ],[請求区分_様式２_区分],[請求区分_様式７_区分]) Values ('1','R1','山田 花子','131011','0000012345','1.新規','1','1')")
+        For Each v In visits
+            _fx.Sql(String.Format("Insert Into [T_実績管理_居宅_月間] ([FK_利用者],[FK_実績_メイン],[PK_実績_居宅月間],[FK_サービス事業所],[対象_サービス種類],[対象_サービスコード],[対象_サービスコード名称],[サービス開始日時],[サービス終了日時]) Values ('R1','M1','V{0}','J12','12','{1}','{2}','2024/05/{0} 10:00','2024/05/{0} 11:00')", v(0), v(1), v(2)))
+        Next
+    End Sub
+
+    ''' <summary>The program's headless claim run (国保連請求CSVCreator) of the jobs; the lines of the bathing office's claim file, headed by its path (none when it wrote none).</summary>
+    Private Function Claim() As String()
+        If IO.Directory.Exists(_fx.OutDir) Then IO.Directory.Delete(_fx.OutDir, True)
+        IO.Directory.CreateDirectory(_fx.OutDir)
+        Call New TelmeVik.国保連請求CSVCreator().execute(False, _fx.OutDir, #6/10/2024#, False)
+        Dim f = IO.Path.Combine(_fx.OutDir, "J13700000120", "H0605_00.csv")
+        If Not IO.File.Exists(f) Then Return {}
+        Return {f.Substring(_fx.OutDir.Length + 1)}.Concat(IO.File.ReadAllLines(f, Text.Encoding.GetEncoding(932))).ToArray()
+    End Function
+
+    ''' <summary>R1's month as the claim screen calculates it: Sum単位数_金額's totals of its statement rows (units used, over the limit, cost, insurance, user share, full self-pay).</summary>
+    Private Function Calc() As Integer()
+        Dim k As New TelmeVik.c請求_利用者情報(TelmeVik.en.請求計算方式.国保連請求_方式)
+        k.請求年月_月初 = #5/1/2024#
+        k.InitLoad("R1", k.請求年月_月初, TelmeVik.en.請求_初期DB読込み_オプション.暫定または確定の実績のみ, True)
+        k.Make公費情報(k.請求年月_月末)
+        k.Make負担額減額(k.請求年月_月末)
+        For Each rec In k.DB月間実績_リスト
+            k.Makeサービス種類別スケジュール_リスト追加(k.DB月単位情報_実績, rec, TelmeVik.en.プランまたは実績.実績)
+        Next
+        k.Makeサービス種類別単位数リスト初期化(k.DB月間実績_リスト, k.DB月単位情報_実績, k.DB単位数管理実績_リスト)
+        k.Make提供票リスト(TelmeVik.en.ソート_請求_基本.印刷用_事業所別_時間順_短期系_用具_特地加算, TelmeVik.en.プランまたは実績.実績, False)
+        Dim rows = k.Make別表リスト(TelmeVik.en.プランまたは実績.実績, False, False)
+        Dim s(13) As Integer, types(99) As Integer, mgmt As List(Of TelmeVik.c単位数管理DB_データ) = Nothing
+        k.Sum単位数_金額(rows, types, mgmt, s(0), s(1), s(2), s(3), s(4), s(5), s(6), s(7), s(8), s(9), s(10))
+        Return {s(0), s(3), s(6), s(7), s(9), s(10)}
+    End Function
+
+    Private Shared Function Visits(ByVal n As Integer, ByVal code As String, ByVal name As String) As String()()
+        Return Enumerable.Range(1, n).Select(Function(d) {CStr(d), code, name}).ToArray()
+    End Function
+
+    ''' <summary>
+    ''' The claim job: the office's file H0605_00.csv (令和6年5月) in its J folder holds the control record, the
+    ''' claim summary (7111), and the statement (7131): basic record 01, one detail 02 per code (units x times),
+    ''' the total 10 (3 days, 3375 units at 11.26 yen: 38002 yen, the insurer's 90% 34201, the user's 3801), end record.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub ClaimFileOfTheMonth()
+        Month({"2", "1111", "訪問入浴"}, {"9", "1111", "訪問入浴"}, {"16", "1112", "訪問入浴・部分浴"})
+        Dim head = """7131"",""{0}"",""202405"",""1370000012"",""131011"",""0000012345"","
+        Xunit.Assert.Equal({IO.Path.Combine("J13700000120", "H0605_00.csv"),
+            "1,1,0,5,711,00,000000,1370000012,00,1,202406,0",
+            "2,2,""7111"",""202405"",""1370000012"",""1"",""00"",""01"",""000001"",""00000003375"",""000000038002"",""000000034201"",""000000000000"",""000000003801"",""000000"","""",""000000000000"",""000000000000"",""000000000000"",""000000000000""",
+            "2,3," & String.Format(head, "01") & """"","""","""","""","""","""",""19400203"",""2"",""21"",""1"",""20240401"",""20270331"",""1"",""1370000043"","""","""","""","""","""","""","""","""",""90"","""","""","""",""3375"",""34201"",""3801""" & String.Concat(Enumerable.Repeat(",""0""", 21)),
+            "2,4," & String.Format(head, "02") & """12"",""1111"",""1250"",""2"",""0"",""0"",""0"",""2500"",""0"",""0"",""0"",""""",
+            "2,5," & String.Format(head, "02") & """12"",""1112"",""875"",""1"",""0"",""0"",""0"",""875"",""0"",""0"",""0"",""""",
+            "2,6," & String.Format(head, "10") & """12"",""3"",""3375"",""3375"",""0"","""","""",""3375"",""1126"",""34201"",""3801""" & String.Concat(Enumerable.Repeat(",""0""", 9)) & String.Concat(Enumerable.Repeat(",""""", 12)),
+            "3,7"}, Claim())
+    End Sub
+
+    ''' <summary>
+    ''' 14 visits (17500 units) pass 要介護１'s limit of 16692: the claim and the user's 10% rest on 16692 units, and the
+    ''' 808 units over it are the user's own in full (the cost of all units less that of the insured ones).
+    ''' A kind with a single code still has its detail record.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub UnitsOverTheLimitAreTheUsersOwn()
+        Month(Visits(14, "1111", "訪問入浴"))
+        Dim lines = Claim()
+        Xunit.Assert.EndsWith("""12"",""1111"",""1250"",""14"",""0"",""0"",""0"",""17500"",""0"",""0"",""0"",""""", lines(4))
+        Xunit.Assert.Contains("""12"",""14"",""16692"",""16692"",""0"","""","""",""16692"",""1126"",""169155"",""18796"",", lines(5))
+        ' used, over the limit, cost, insurance, user's share, full self-pay
+        Xunit.Assert.Equal({17500, 808, 187951, 169155, 18796, 9099}, Calc())
+    End Sub
+
+    ''' <summary>A benefit restriction on the certificate (給付率 70 for May) sets the insurer's part and the user's share.</summary>
+    <Xunit.Fact>
+    Public Sub CertificateBenefitRateSetsTheShare()
+        Month({"2", "1111", "訪問入浴"}, {"9", "1111", "訪問入浴"}, {"16", "1112", "訪問入浴・部分浴"})
+        _fx.Sql("Update [M_利用者情報_被保険者証] Set [給付制限_区分1] = '給付率引下げ', [給付制限_給付率1] = '70', [給付制限_内容1開始日付] = '2024/05/01', [給付制限_内容1終了日付] = '2024/05/31'")
+        _fx.Reload()
+        Try
+            Dim lines = Claim()
+            Xunit.Assert.Contains(""",""70"","""","""","""",""3375"",""26601"",""11401"",", lines(3))
+            Xunit.Assert.Contains(""",""3375"",""1126"",""26601"",""11401"",", lines(6))
+        Finally
+            _fx.Sql("Update [M_利用者情報_被保険者証] Set [給付制限_区分1] = NULL, [給付制限_給付率1] = NULL, [給付制限_内容1開始日付] = NULL, [給付制限_内容1終了日付] = NULL")
+            _fx.Reload()
+        End Try
+    End Sub
+
+    ''' <summary>The client's service start and a stop in the month with its reason go into the statement's basic record (01).</summary>
+    <Xunit.Fact>
+    Public Sub ServiceStartAndStopOfTheMonth()
+        Month({"2", "1111", "訪問入浴"})
+        _fx.Sql("Update [M_利用者_個人] Set [サービス開始日] = '2024/05/02', [サービス終了日] = '2024/05/20', [サービス終了理由] = '3.医療機関入院'")
+        _fx.Reload()
+        Try
+            Xunit.Assert.Contains("""1"",""1370000043"",""20240502"",""20240520"",""3"","""",", Claim()(3))
+        Finally
+            _fx.Sql("Update [M_利用者_個人] Set [サービス開始日] = NULL, [サービス終了日] = NULL, [サービス終了理由] = NULL")
+            _fx.Reload()
+        End Try
+    End Sub
+
+    ''' <summary>A client of the job without actual services of the month gives no claim file.</summary>
+    <Xunit.Fact>
+    Public Sub NoServicesNoClaimFile()
+        Month()
+        Xunit.Assert.Empty(Claim())
+    End Sub
+End Class
