@@ -10,6 +10,7 @@ Public Class BackupFixture
         Dim ini = IO.Path.Combine(DataDir, "FirstCare.ini")
         IO.File.WriteAllText(ini, String.Format("[MSEE]{0}ds=127.0.0.1,{1}{0}instance={0}db={2}{0}", vbCrLf, Port, Db))
         fc.IniFc = New _請求viewer.cIniFile(ini)
+        _請求viewer.PropRes.SQL_DbName = "" ' the server another fixture left cached is read from the ini again
         Xunit.Assert.True(mSchema.CreateFirstCareTables())
         fc._AdoObj_ReNew()
     End Sub

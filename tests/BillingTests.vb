@@ -7,15 +7,10 @@
 ''' trial mode (K_管理情報's install date), as a new user's does.
 ''' </summary>
 Public Class BillingFixture
-    Inherits SqlServerFixture
+    Inherits BackupFixture
     Public ReadOnly OutDir As String = IO.Path.Combine(DataDir, "out")
 
     Public Sub New()
-        Dim ini = IO.Path.Combine(DataDir, "FirstCare.ini")
-        IO.File.WriteAllText(ini, "[MSEE]" & vbCrLf & "ds=127.0.0.1," & Port & vbCrLf & "instance=" & vbCrLf & "db=" & Db & vbCrLf)
-        TelmeVik.fc.IniFc = New _請求viewer.cIniFile(ini)
-        Xunit.Assert.True(TelmeVik.mSchema.CreateFirstCareTables())
-        TelmeVik.fc._AdoObj_ReNew()
         _請求viewer.PropRes.IsSQL_Server_ログイン成功 = True ' as the login dialog sets it once the database opened
         Sql("Update [K_管理情報] Set [インストール日時] = '2024/04/01'",
             "Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[地域区分],[有効フラグ],[種類12_訪問入浴],[詳細_訪問入浴_特別地域]) Values ('J12','1370000012','入浴ステーション','1級地','1','1','1.なし')",

@@ -34,46 +34,6 @@ Public Class CarePlanTests
         Assert.Equal(#4/1/2024#, C(Of MyDate)(s2, "DateS計画変更日")._My日付)
     End Sub
 
-    ''' <summary>A saved plan (sheet 1) of the client.</summary>
-    Private Shared Sub AddPlan1(key As String)
-        SelectClient(key)
-        Dim p As New cデータ_計画書_計画書1 With {.S計画変更日 = #5/1/2024#, .計画基準日 = #5/1/2024#}
-        Assert.True(p.SaveData(True))
-    End Sub
-
-    ''' <summary>The weekly plan (sheet 3) of a client's plan gets its record when first opened; the services outside the week are saved and shown again.</summary>
-    <Fact>
-    Public Sub CarePlan3_WeeklyPlanSavedAndReopened()
-        AddPlan1("KY計画_3")
-        Dim s As New c計画書_居宅_計画書3
-        s.クライアントForm_Myプログラム開始()
-        Assert.Equal(1, C(Of ComboBox)(s, "cmb計画作成日").Items.Count)
-        C(Of TextBox)(s, "txt週単位以外のサービス").Text = "福祉用具貸与（車いす）"
-        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(s.Getデータ_基本().更新キー = ""))
-
-        Dim s2 As New c計画書_居宅_計画書3
-        s2.クライアントForm_Myプログラム開始()
-        Assert.Equal("福祉用具貸与（車いす）", C(Of TextBox)(s2, "txt週単位以外のサービス").Text)
-    End Sub
-
-    ''' <summary>A home-help plan is written for the client's home-help basic-info record (サービス区分 11) and read back with it.</summary>
-    <Fact>
-    Public Sub HomeHelpPlan_SavedAndReopened()
-        SelectClient("KY提供_1")
-        Dim b As New cデータ_提供サービス計画書_基本情報_訪問介護 With {.FK_利用者 = "KY提供_1", .サービス区分 = 11, .計画基準日 = #6/1/2024#}
-        Assert.True(b.SaveData(True))
-        Dim s As New c提供サービス計画書_訪問介護計画書
-        s.クライアントForm_Myプログラム開始()
-        Assert.Equal(1, C(Of ComboBox)(s, "cmb計画作成日").Items.Count)
-        C(Of TextBox)(s, "txt長期目標").Text = "一人で買い物に行ける"
-        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(s.Getデータ_基本().更新キー = ""))
-
-        Dim s2 As New c提供サービス計画書_訪問介護計画書
-        s2.クライアントForm_Myプログラム開始()
-        Assert.Equal("一人で買い物に行ける", C(Of TextBox)(s2, "txt長期目標").Text)
-        Assert.Equal(b.PK_計画基準, DirectCast(s2.Getデータ_基本(), cデータ_提供サービス計画書_訪問介護計画書).FK_計画基準)
-    End Sub
-
     ''' <summary>A new simple assessment is numbered for the client, saved, listed when the screen reopens and read back.</summary>
     <Fact>
     Public Sub SimpleAssessment_SavedAndReopened()

@@ -1,4 +1,4 @@
-' 008 printing: report classes run on the reporting stand-in (stubs/ActiveReports); values read back from the pages.
+' 008 printing: report classes run on the reporting stand-in (stubs/ActiveReports), and the print jobs from dialog to preview; values read back from the pages.
 <Xunit.Collection("WinForms")>
 Public Class PrintTests
     Private Shared Function Marks(ParamArray dayAndMarks As Object()) As List(Of String)()
@@ -57,12 +57,11 @@ Public Class PrintJobTests
         If _added Then Return
         _added = True
         Using c = _fx.Open(SqlServerFixture.Db)
-            SqlServerFixture.Run(c, "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[名_ﾌﾘｶﾞﾅ],[性別],[生年月日],[有効フラグ],[レコード作成情報],[レコード更新情報]) Values ('K0001','山田','花子','ﾔﾏﾀﾞ','ﾊﾅｺ','2','1940/05/06','1',GetDate(),GetDate())")
+            SqlServerFixture.Run(c, "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[名_ﾌﾘｶﾞﾅ],[性別],[生年月日],[有効フラグ],[レコード作成情報],[レコード更新情報]) Values ('K0001','佐藤','久子','ｻﾄｳ','ﾋｻｺ','2','1940/05/06','1',GetDate(),GetDate())")
             SqlServerFixture.Run(c, "Insert Into [M_利用者情報_被保険者証] ([PK_被保険者証],[FK_利用者],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了],[レコード作成情報],[レコード更新情報]) Values ('H1','K0001','140004','0000012345','22','2024/01/01','2099/12/31','2024/01/01','2099/12/31',GetDate(),GetDate())")
             If SqlServerFixture.Rows(c, "Select * From [M_初期値情報]").Rows.Count = 0 Then SqlServerFixture.Run(c, "Insert Into [M_初期値情報] ([レコード作成情報]) Values (GetDate())")
             SqlServerFixture.Run(c, "Update [K_管理情報] Set [利用者_基本_更新日] = GetDate()")
         End Using
-        TelmeVik.mCashManager.InitCashData()
         TelmeVik.mCashManager.ReloadCashData()
     End Sub
 
@@ -75,15 +74,15 @@ Public Class PrintJobTests
         TelmeVik.m印刷処理.PrintDataListOfList = New List(Of List(Of TelmeVik.c印刷_Cell))
         Call New TelmeVik.c印刷_利用者一覧().Exec利用者一覧印刷()
         Dim t = CellTexts()
-        Xunit.Assert.Contains(t, Function(s) s.Contains("山田"))
+        Xunit.Assert.Contains(t, Function(s) s.Contains("佐藤"))
         Xunit.Assert.Contains(t, Function(s) s.Contains("0000012345"))
     End Sub
 
-    ''' <summary>Runs a print as the user does: OK on each print dialog, then takes the text of the preview's pages (reports) and closes it; a message box fails the test.</summary>
     Private Shared _cells As List(Of TelmeVik.c印刷_Cell)
     Private Shared Function Friendly(o As Object, name As String) As Object
         Return o.GetType().GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(o)
     End Function
+    ''' <summary>Runs a print as the user does: OK on each print dialog, then takes the text of the preview's pages (reports) and closes it; a message box fails the test.</summary>
     Private Shared Function Preview(start As Action, ParamArray checks As String()) As List(Of String)
         Dim texts As New List(Of String)
         Dim t As New Timer With {.Interval = 300}
@@ -120,19 +119,19 @@ Public Class PrintJobTests
         TelmeVik.c印刷_利用者台帳.選択利用者Key = "K0001"
         Call New TelmeVik.c印刷_利用者台帳().Exec利用者台帳印刷()
         Xunit.Assert.Equal(1, TelmeVik.m印刷処理.PrintDataListOfList.Count)
-        Xunit.Assert.Contains(CellTexts(), Function(s) s.Contains("山田") AndAlso s.Contains("花子"))
+        Xunit.Assert.Contains(CellTexts(), Function(s) s.Contains("佐藤") AndAlso s.Contains("久子"))
         Xunit.Assert.Contains("被保険者番号：　0000012345", CellTexts())
     End Sub
 
     <Xunit.Fact>
     Public Sub CarePlan123_PreviewShowsTheClientsPlan()
         Using c = _fx.Open(SqlServerFixture.Db)
-            SqlServerFixture.Run(c, "Insert Into [T_サービス計画_居宅_計画書1] ([FK_利用者],[FK_計画_基準],[計画書番号],[利用者_氏名],[被保険者番号],[意向],[方針],[S計画変更日],[レコード作成情報],[レコード更新情報]) Values ('K0001','1','1','山田 花子','0000012345','自宅で暮らしたい','通所で入浴','2024/04/01','2024/04/01','2024/04/01')")
+            SqlServerFixture.Run(c, "Insert Into [T_サービス計画_居宅_計画書1] ([FK_利用者],[FK_計画_基準],[計画書番号],[利用者_氏名],[被保険者番号],[意向],[方針],[S計画変更日],[レコード作成情報],[レコード更新情報]) Values ('K0001','1','1','佐藤 久子','0000012345','自宅で暮らしたい','通所で入浴','2024/04/01','2024/04/01','2024/04/01')")
         End Using
         Dim plans = TelmeVik.cデータ_基本.MakeList(Of TelmeVik.cデータ_計画書_計画書1)("T_サービス計画_居宅_計画書1", "[FK_利用者] = 'K0001'", "[計画書番号] desc", "")
         Dim texts = Preview(Sub() Call New TelmeVik.c印刷_サービス計画_居宅サービス計画_1_2_3(Nothing, "K0001", plans, 0, TelmeVik.en.印刷_方向.よこ, Nothing, 0).DoPrint(), "chkサービス計画書1", "chkサービス計画書2")
         Xunit.Assert.Contains("居宅サービス計画書（１）", texts)
-        Xunit.Assert.Contains("山田 花子", texts)
+        Xunit.Assert.Contains("佐藤 久子", texts)
         Xunit.Assert.Contains(texts, Function(s) s.Contains("自宅で暮らしたい"))
     End Sub
 
@@ -142,7 +141,7 @@ Public Class PrintJobTests
             New TelmeVik.c記録系_基本 With {.FK_利用者 = "K0001", .年月日 = #4/10/2024#, .分類 = "電話", .内容 = "電話で体調を確認した", .印刷オプション = "1"},
             New TelmeVik.c記録系_基本 With {.FK_利用者 = "K0001", .年月日 = #4/11/2024#, .分類 = "訪問", .内容 = "印刷しない記録", .印刷オプション = ""}}
         Dim texts = Preview(Sub() Call New TelmeVik.c印刷_経過記録_居宅介護支援(Nothing, "K0001", rows).DoPrint())
-        Xunit.Assert.Contains(texts, Function(s) s.Contains("山田 花子"))
+        Xunit.Assert.Contains(texts, Function(s) s.Contains("佐藤 久子"))
         Xunit.Assert.Contains(texts, Function(s) s.Contains("電話で体調を確認した"))
         Xunit.Assert.DoesNotContain(texts, Function(s) s.Contains("印刷しない記録"))
     End Sub
@@ -154,7 +153,7 @@ Public Class PrintJobTests
         End Using
         Dim list = TelmeVik.cデータ_基本.MakeList(Of TelmeVik.cデータ_簡易アセスメント)("T_アセスメント_簡易アセスメント", "[FK_利用者] = 'K0001'", "[作成番号] desc", "")
         Dim texts = Preview(Sub() Call New TelmeVik.c印刷_アセスメント_簡易アセスメント(Nothing, "K0001", list, 0, Nothing, 0).DoPrint())
-        Xunit.Assert.Contains(texts, Function(s) s.Contains("山田"))
+        Xunit.Assert.Contains(texts, Function(s) s.Contains("佐藤"))
         Xunit.Assert.Contains(texts, Function(s) s.Contains("長女が同居で介護"))
         ' the title spans the sheet's width (Mono reports no printable area; the sheet is taken)
         Xunit.Assert.True(_cells.First(Function(c) c.Text1 = "簡易アセスメント").width > 1000)

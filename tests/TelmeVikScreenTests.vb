@@ -2,6 +2,7 @@ Imports Xunit
 Imports TelmeVik
 
 ''' <summary>Rules of 008's screens, data classes and licence check.</summary>
+<Collection("008 database")>
 Public Class TelmeVikScreenTests
     ''' <summary>A monthly charge with a day rate is charged by the day for a short stay; a full month or an as-needed charge is the amount.</summary>
     <Fact>
@@ -68,6 +69,7 @@ Public Class TelmeVikScreenTests
 
     <Xunit.Fact>
     Public Sub WithoutLicenceOrTrialNoServiceKindIsGranted()
+        PropDB.FC_体験版用インストール日時 = Nothing
         Dim services(100) As Boolean
         Xunit.Assert.Equal("居宅版", TelmeVik.m認証.Getエディション名("11-0000-0000-0000", services))
         Xunit.Assert.DoesNotContain(True, services)
@@ -91,8 +93,6 @@ Public Class TelmeVikDbFixture
         Using c = Open(Db)
             Run(c, "Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[有効フラグ],[種類43_サービス計画]) Values ('J43','1370000043','ケアプラン室','1','1');Update [K_管理情報] Set [サービス事業所情報_更新日] = GetDate()")
         End Using
-        ' A new user's way in: the trial (as the licence dialog's trial button sets it).
-        TelmeVik.fc.Is体験版モード = True
         _請求viewer.PropRes.IsUserAdmin = True
         ' The program's main frame and its tab bar's clock (Friend), which each save tells to refresh the cache; not shown.
         Dim asm = GetType(c画面_基本).Assembly
@@ -249,6 +249,8 @@ Public Class TelmeVikClientScreenTests
     ''' <summary>The own office chosen for a service kind on the own-office screen is saved and shown again when the screen reopens.</summary>
     <Fact>
     Public Sub OwnOffice_OfficePerKindSavedAndReadBack()
+        ' A new user's way in: the trial (as the licence dialog's trial button sets it), which licenses every kind.
+        TelmeVik.fc.Is体験版モード = True
         Dim s As New c登録_自社情報画面
         s.クライアントForm_Myプログラム開始()
         Pick(C(Of ComboBox)(s, "cmb事業所43"), "J43")
@@ -257,6 +259,7 @@ Public Class TelmeVikClientScreenTests
         Dim s2 As New c登録_自社情報画面
         s2.クライアントForm_Myプログラム開始()
         Assert.Equal("J43", DirectCast(C(Of ComboBox)(s2, "cmb事業所43").SelectedItem, cComboData).内部キー)
+        PropDB.FC_体験版用インストール日時 = Nothing
     End Sub
 
     ''' <summary>A holiday added on the holiday master (which starts with the national ones) is listed when the screen reopens and reaches the calendar the schedules ask.</summary>
@@ -311,5 +314,38 @@ Public Class TelmeVikClientScreenTests
         Dim s2 As New c利用者_負担画面
         s2.クライアントForm_Myプログラム開始()
         Assert.Equal(1, C(Of MyGradSelectList)(s2, "lst負担額減額").List.Count)
+    End Sub
+    ''' <summary>The staff screen's care-manager number box (inner boxes of its phone fields share the name TextBox1).</summary>
+    Private Shared Function CareManagerNo(s As c画面_基本) As Control
+        Return s.Getフォーム_クライアント().Controls.Find("TextBox1", True).First(Function(x) Convert.ToString(x.Tag).StartsWith("介護支援専門員番号"))
+    End Function
+
+    ''' <summary>A care manager saved on the staff screen is read back by the screen from the list and reaches the cache the client screens ask for a care manager.</summary>
+    <Fact>
+    Public Sub StaffMaster_CareManagerSavedAndReadBack()
+        Dim s As New c登録_職員画面
+        s.InvokeClearData()
+        C(Of TextBox)(s, "txt職員コード").Text = "000001"
+        C(Of TextBox)(s, "txt姓").Text = "佐藤" : C(Of TextBox)(s, "txt名").Text = "一郎"
+        C(Of TextBox)(s, "txt姓_かな").Text = "さとう" : C(Of TextBox)(s, "txt名_かな").Text = "いちろう"
+        C(Of RadioButton)(s, "RadioButton1").Checked = True
+        C(Of RadioButton)(s, "RadioButton9").Checked = True
+        C(Of CheckBox)(s, "CheckBox40").Checked = True
+        C(Of CheckBox)(s, "chk担当業務_ケアマネ").Checked = True
+        CareManagerNo(s).Text = "12345678"
+        Assert.True(SaveWithMessages(s))
+
+        Dim s2 As New c登録_職員画面
+        s2.カテゴリ別共通リスト_Click("000001")
+        Assert.Equal("佐藤", C(Of TextBox)(s2, "txt姓").Text)
+        Assert.Equal("12345678", CareManagerNo(s2).Text)
+        Assert.True(C(Of CheckBox)(s2, "CheckBox46").Checked)
+        Answered(Function()
+                     mCashManager.ReloadCashData()
+                     Return True
+                 End Function)
+        Dim cm = mCashManager.Get職員情報("000001")
+        Assert.Equal("常勤専従", cm.職員区分43)
+        Assert.True(cm.担当業務43_介護支援専門員)
     End Sub
 End Class

@@ -4,6 +4,7 @@
 ''' </summary>
 Public Class cデータ_提供サービス計画書_訪問介護計画書
     Inherits cデータ_基本
+    Implements Iデータ_計画書系_新規_複写_関連データ有
 
     Public FK_計画基準 As Integer
     Public 計画書番号 As Integer
@@ -22,6 +23,25 @@ Public Class cデータ_提供サービス計画書_訪問介護計画書
     End Sub
     Public Sub New(ByVal itemList As List(Of cItemData), ByVal tblName As String)
         MyBase.New(itemList, tblName)
+        ModifyList("FK_計画基準")
+        ModifyList("計画書番号")
+        ModifyList("FK_利用者")
+        ModifyList("利用者_氏名")
+    End Sub
+
+    Public Function Createデータインスタンス() As cデータ_基本 Implements Iデータ_計画書系_新規_複写_関連データ有.Createデータインスタンス
+        Return New cデータ_提供サービス計画書_訪問介護計画書
+    End Function
+
+    ''' <summary>Fills the keys from the parent base-info record when a new plan is created, as the day-care plan does.</summary>
+    Public Sub SetParamaterTo関連データAt新規作成時(ByVal ParentData As cデータ_基本) Implements Iデータ_計画書系_新規_複写_関連データ有.SetParamaterTo関連データAt新規作成時
+        Dim pkd = DirectCast(ParentData, Abstractデータ_提供サービス計画書_基本情報v5)
+        FK_計画基準 = pkd.PK_計画基準
+        計画書番号 = pkd.計画書番号
+        FK_利用者 = pkd.FK_利用者
+        利用者_氏名 = pkd.利用者_氏名
+        作成日 = pkd.計画基準日
+        作成者 = If("admin" = LCase(PropRes.LoginUserName), "", PropRes.LoginUserName)
     End Sub
 
     Public Overrides Function GetDataClassType() As System.Type

@@ -826,6 +826,7 @@ Partial Class f簡易アセスメント
         Me.btn保存.Location = New System.Drawing.Point(799, 47)
         Me.btn保存.Name = "btn保存"
         Me.btn保存.Size = New System.Drawing.Size(59, 22)
+        Me.btn保存.Tag = "保存"
         Me.btn保存.Text = "保存"
         '
         'btn新規
@@ -834,6 +835,7 @@ Partial Class f簡易アセスメント
         Me.btn新規.Location = New System.Drawing.Point(738, 47)
         Me.btn新規.Name = "btn新規"
         Me.btn新規.Size = New System.Drawing.Size(59, 22)
+        Me.btn新規.Tag = "新規"
         Me.btn新規.Text = "新規"
         '
         'cmbアセスメント作成日
@@ -858,6 +860,7 @@ Partial Class f簡易アセスメント
         Me.btn削除.Location = New System.Drawing.Point(921, 47)
         Me.btn削除.Name = "btn削除"
         Me.btn削除.Size = New System.Drawing.Size(59, 22)
+        Me.btn削除.Tag = "削除"
         Me.btn削除.Text = "削除"
         '
         'Label92
