@@ -97,6 +97,15 @@ Public Class BillingTests
     ''' claim summary (7111), and the statement (7131): basic record 01, one detail 02 per code (units x times),
     ''' the total 10 (3 days, 3375 units at 11.26 yen: 38002 yen, the insurer's 90% 34201, the user's 3801), end record.
     ''' </summary>
+    ''' <summary>A certificate naming the own care-management office is the office's own client, not another office's (the viewer's client cache asks 008 for its own offices).</summary>
+    <Xunit.Fact>
+    Public Sub OwnOfficesClientIsNotAnotherOffices()
+        _fx.Reload()
+        Dim h = TelmeVik.mCashManager.Get利用者情報("R1").GetHokensyoInf(New Date(2024, 5, 1), True, "")
+        Xunit.Assert.Equal("1370000043", h.SiteiJigyosyoNo43_Jno)
+        Xunit.Assert.False(h.IsTajigyosyo)
+    End Sub
+
     <Xunit.Fact>
     Public Sub ClaimFileOfTheMonth()
         Month({"2", "1111", "訪問入浴"}, {"9", "1111", "訪問入浴"}, {"16", "1112", "訪問入浴・部分浴"})

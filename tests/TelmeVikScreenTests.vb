@@ -214,7 +214,7 @@ Public Class TelmeVikClientScreenTests
     End Sub
 
     ''' <summary>Runs a step of the program that ends in its own message boxes, answering each with its default button.</summary>
-    Private Shared Function Answered(Of T)(f As Func(Of T)) As T
+    Friend Shared Function Answered(Of T)(f As Func(Of T)) As T
         Using tm As New Timer With {.Interval = 200}
             AddHandler tm.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(m) m.GetType().Name.Contains("MessageBox")).ToList().ForEach(Sub(m) m.Close())
             tm.Start()

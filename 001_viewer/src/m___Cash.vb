@@ -1,4 +1,4 @@
-Module m預り金Cash
+Public Module m預り金Cash
 	'■自社情報共通マスタテーブル	:	J_自社情報共通TBL
 	Private mJisyaJohoDate As DateTime	'カタログ最終更新日  
 	'■事業所情報共通マスタテーブル	:	J_事業所情報共通TBL
@@ -127,6 +127,11 @@ Module m預り金Cash
 		Return False
 	End Function
 
+	''' <summary>The own-office lookup of the program that keeps the own office's data (008 hands in its
+	''' mCashManager.Get自社情報_JigyosyoNo at start); the viewer alone has none.</summary>
+	Public Delegate Sub d自社情報_JigyosyoNo(ByVal iSyurui As Integer, ByRef oPK_Jigyosyo As String, ByRef oJigyosyoNo As String, ByRef oMeisyo As String)
+	Public 自社情報_JigyosyoNo As d自社情報_JigyosyoNo
+
 	'事業所番号から名称,PK_サービス事業所を得る
 	'未使用
 	Public Sub GetJisyaJoho_JigyosyoNo(ByVal iSyurui As Integer, ByRef oPK_Jigyosyo As String, ByRef oJigyosyoNo As String, ByRef oMeisyo As String _
@@ -138,7 +143,7 @@ Module m預り金Cash
 		oPK_Jigyosyo = ""
 		oJigyosyoNo = ""
 		oMeisyo = ""
-
+		If 自社情報_JigyosyoNo IsNot Nothing Then 自社情報_JigyosyoNo(iSyurui, oPK_Jigyosyo, oJigyosyoNo, oMeisyo)
 	End Sub
 	'DB日付がキャッシュに比べて新しい場合はキャッシュを更新
 	Private Function isUpdate(ByVal dbDate As DateTime, ByRef compareDate As DateTime) As Boolean

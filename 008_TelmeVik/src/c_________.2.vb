@@ -13,6 +13,19 @@ Public Class c日常業務_業務日誌
 
     Public Const DB_TBL_NAME As String = "T_日常業務_業務日誌_基本"
 
+    Public Sub New()
+        クライアントForm = New f日常業務_日誌()
+        Run.クライアントForm = クライアントForm
+        Run.クライアントFormLoadCompeted = True
+        mData = New cデータ_日常業務_日誌_基本(MyBase.CreateControlList(), DB_TBL_NAME)
+        With クライアントForm
+            AddHandler .btn日誌参照.Click, AddressOf btn日誌参照Click
+            AddHandler .btn日誌作成.Click, Sub(o, e) btn日誌入力Click(o, e)
+            AddHandler .btnひな型作成.Click, AddressOf btnひな型作成Click
+            AddHandler .Date対象年月日._MyTextChanged, AddressOf クライアントForm_Data対象日Changed
+        End With
+    End Sub
+
     Public Overrides Sub クライアントForm_Nothing()
         クライアントForm = Nothing
     End Sub

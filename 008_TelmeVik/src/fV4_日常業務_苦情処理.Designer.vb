@@ -61,31 +61,31 @@ Partial Class fV4_日常業務_苦情処理
         Me.chk処理済 = New System.Windows.Forms.CheckBox()
         Me.date処理済_年月日 = New TelmeVik.MyDate()
         Me.chk受付_担当者ID = New System.Windows.Forms.CheckBox()
-        Me.chk受付_担当者カナ = New System.Windows.Forms.CheckBox()
-        Me.chk受付_担当者名 = New System.Windows.Forms.CheckBox()
+        Me.chk受付_担当者カナ = New System.Windows.Forms.TextBox()
+        Me.chk受付_担当者名 = New System.Windows.Forms.TextBox()
         Me.date受付_日付 = New TelmeVik.MyDate()
         Me.date受付_時刻 = New TelmeVik.MyDate()
-        Me.chk問合せ_区分 = New System.Windows.Forms.CheckBox()
-        Me.chk本人_TEL = New System.Windows.Forms.CheckBox()
-        Me.chk本人_フリガナ = New System.Windows.Forms.CheckBox()
-        Me.chk本人_住所 = New System.Windows.Forms.CheckBox()
-        Me.chk本人_市区町村 = New System.Windows.Forms.CheckBox()
-        Me.chk本人_性別 = New System.Windows.Forms.CheckBox()
-        Me.chk本人_携帯 = New System.Windows.Forms.CheckBox()
-        Me.chk本人_氏名 = New System.Windows.Forms.CheckBox()
-        Me.chk本人_郵便番号 = New System.Windows.Forms.CheckBox()
-        Me.chk本人_都道府県 = New System.Windows.Forms.CheckBox()
+        Me.chk問合せ_区分 = New System.Windows.Forms.TextBox()
+        Me.chk本人_TEL = New System.Windows.Forms.TextBox()
+        Me.chk本人_フリガナ = New System.Windows.Forms.TextBox()
+        Me.chk本人_住所 = New System.Windows.Forms.TextBox()
+        Me.chk本人_市区町村 = New System.Windows.Forms.TextBox()
+        Me.chk本人_性別 = New System.Windows.Forms.TextBox()
+        Me.chk本人_携帯 = New System.Windows.Forms.TextBox()
+        Me.chk本人_氏名 = New System.Windows.Forms.TextBox()
+        Me.chk本人_郵便番号 = New System.Windows.Forms.TextBox()
+        Me.chk本人_都道府県 = New System.Windows.Forms.TextBox()
         Me.chk申立者と同居 = New System.Windows.Forms.CheckBox()
-        Me.chk相談者_TEL = New System.Windows.Forms.CheckBox()
-        Me.chk相談者_フリガナ = New System.Windows.Forms.CheckBox()
-        Me.chk相談者_住所 = New System.Windows.Forms.CheckBox()
-        Me.chk相談者_市区町村 = New System.Windows.Forms.CheckBox()
-        Me.chk相談者_性別 = New System.Windows.Forms.CheckBox()
-        Me.chk相談者_携帯 = New System.Windows.Forms.CheckBox()
+        Me.chk相談者_TEL = New System.Windows.Forms.TextBox()
+        Me.chk相談者_フリガナ = New System.Windows.Forms.TextBox()
+        Me.chk相談者_住所 = New System.Windows.Forms.TextBox()
+        Me.chk相談者_市区町村 = New System.Windows.Forms.TextBox()
+        Me.chk相談者_性別 = New System.Windows.Forms.TextBox()
+        Me.chk相談者_携帯 = New System.Windows.Forms.TextBox()
         Me.chk相談者_本人との関係 = New System.Windows.Forms.CheckBox()
-        Me.chk相談者_氏名 = New System.Windows.Forms.CheckBox()
-        Me.chk相談者_郵便番号 = New System.Windows.Forms.CheckBox()
-        Me.chk相談者_都道府県 = New System.Windows.Forms.CheckBox()
+        Me.chk相談者_氏名 = New System.Windows.Forms.TextBox()
+        Me.chk相談者_郵便番号 = New System.Windows.Forms.TextBox()
+        Me.chk相談者_都道府県 = New System.Windows.Forms.TextBox()
         Me.chk種類_11 = New System.Windows.Forms.CheckBox()
         Me.chk種類_12 = New System.Windows.Forms.CheckBox()
         Me.chk種類_13 = New System.Windows.Forms.CheckBox()
@@ -323,6 +323,7 @@ Partial Class fV4_日常業務_苦情処理
         Me.base居住用_サービス種類.Controls.Add(Me.MyHistoryCombo2)
         Me.MyHistoryCombo2.Location = New System.Drawing.Point(8, 115)
         Me.MyHistoryCombo2.Name = "MyHistoryCombo2"
+        Me.MyHistoryCombo2.Tag = "相談者_本人との関係,varchar"
         Me.MyHistoryCombo2.Size = New System.Drawing.Size(200, 20)
         '
         'hist都道府県
@@ -374,6 +375,7 @@ Partial Class fV4_日常業務_苦情処理
         Me.base居住用_サービス種類.Controls.Add(Me.MyDate2)
         Me.MyDate2.Location = New System.Drawing.Point(316, 218)
         Me.MyDate2.Name = "MyDate2"
+        Me.MyDate2.Tag = "受付_日付,datetime"
         Me.MyDate2.Size = New System.Drawing.Size(125, 19)
         '
         'radio連絡区分_電話
@@ -383,6 +385,7 @@ Partial Class fV4_日常業務_苦情処理
         Me.radio連絡区分_電話.AutoSize = True
         Me.radio連絡区分_電話.Location = New System.Drawing.Point(8, 243)
         Me.radio連絡区分_電話.Name = "radio連絡区分_電話"
+        Me.radio連絡区分_電話.Tag = "連絡区分,varchar,,電話"
         Me.radio連絡区分_電話.Size = New System.Drawing.Size(120, 16)
         Me.radio連絡区分_電話.Text = "radio連絡区分_電話"
         '
@@ -392,6 +395,8 @@ Partial Class fV4_日常業務_苦情処理
         Me.cmb受付担当.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb受付担当.Location = New System.Drawing.Point(136, 243)
         Me.cmb受付担当.Name = "cmb受付担当"
+        Me.cmb受付担当.Tag = "受付_担当者ID,varchar"
+        Me.cmb受付担当.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb受付担当.Size = New System.Drawing.Size(150, 20)
         '
         'ComboBox1
@@ -460,30 +465,25 @@ Partial Class fV4_日常業務_苦情処理
         Me.chk受付_担当者ID.Location = New System.Drawing.Point(141, 320)
         Me.chk受付_担当者ID.Name = "chk受付_担当者ID"
         Me.chk受付_担当者ID.Size = New System.Drawing.Size(180, 16)
-        Me.chk受付_担当者ID.Tag = "受付_担当者ID,varchar"
         Me.chk受付_担当者ID.Text = "受付_担当者ID"
         '
         'chk受付_担当者カナ
         '
         Me.base居住用_サービス種類.Controls.Add(Me.chk受付_担当者カナ)
         Me.chk受付_担当者カナ.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk受付_担当者カナ.AutoSize = True
         Me.chk受付_担当者カナ.Location = New System.Drawing.Point(8, 345)
         Me.chk受付_担当者カナ.Name = "chk受付_担当者カナ"
         Me.chk受付_担当者カナ.Size = New System.Drawing.Size(180, 16)
         Me.chk受付_担当者カナ.Tag = "受付_担当者カナ,varchar"
-        Me.chk受付_担当者カナ.Text = "受付_担当者カナ"
         '
         'chk受付_担当者名
         '
         Me.base居住用_サービス種類.Controls.Add(Me.chk受付_担当者名)
         Me.chk受付_担当者名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk受付_担当者名.AutoSize = True
         Me.chk受付_担当者名.Location = New System.Drawing.Point(196, 345)
         Me.chk受付_担当者名.Name = "chk受付_担当者名"
         Me.chk受付_担当者名.Size = New System.Drawing.Size(180, 16)
         Me.chk受付_担当者名.Tag = "受付_担当者名,varchar"
-        Me.chk受付_担当者名.Text = "受付_担当者名"
         '
         'date受付_日付
         '
@@ -491,125 +491,104 @@ Partial Class fV4_日常業務_苦情処理
         Me.date受付_日付.Location = New System.Drawing.Point(8, 367)
         Me.date受付_日付.Name = "date受付_日付"
         Me.date受付_日付.Size = New System.Drawing.Size(125, 19)
-        Me.date受付_日付.Tag = "受付_日付,datetime"
         '
         'date受付_時刻
         '
         Me.base居住用_サービス種類.Controls.Add(Me.date受付_時刻)
         Me.date受付_時刻.Location = New System.Drawing.Point(141, 367)
         Me.date受付_時刻.Name = "date受付_時刻"
-        Me.date受付_時刻.Size = New System.Drawing.Size(125, 19)
         Me.date受付_時刻.Tag = "受付_時刻,datetime"
+        Me.date受付_時刻.Size = New System.Drawing.Size(125, 19)
         '
         'chk問合せ_区分
         '
         Me.base居住用_サービス種類.Controls.Add(Me.chk問合せ_区分)
         Me.chk問合せ_区分.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk問合せ_区分.AutoSize = True
         Me.chk問合せ_区分.Location = New System.Drawing.Point(8, 392)
         Me.chk問合せ_区分.Name = "chk問合せ_区分"
         Me.chk問合せ_区分.Size = New System.Drawing.Size(180, 16)
         Me.chk問合せ_区分.Tag = "問合せ_区分,varchar"
-        Me.chk問合せ_区分.Text = "問合せ_区分"
         '
         'chk本人_TEL
         '
         Me.base居住用_サービス種類.Controls.Add(Me.chk本人_TEL)
         Me.chk本人_TEL.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk本人_TEL.AutoSize = True
         Me.chk本人_TEL.Location = New System.Drawing.Point(196, 392)
         Me.chk本人_TEL.Name = "chk本人_TEL"
         Me.chk本人_TEL.Size = New System.Drawing.Size(180, 16)
         Me.chk本人_TEL.Tag = "本人_TEL,varchar"
-        Me.chk本人_TEL.Text = "本人_TEL"
         '
         'chk本人_フリガナ
         '
         Me.base居住用_サービス種類.Controls.Add(Me.chk本人_フリガナ)
         Me.chk本人_フリガナ.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk本人_フリガナ.AutoSize = True
         Me.chk本人_フリガナ.Location = New System.Drawing.Point(8, 414)
         Me.chk本人_フリガナ.Name = "chk本人_フリガナ"
         Me.chk本人_フリガナ.Size = New System.Drawing.Size(180, 16)
         Me.chk本人_フリガナ.Tag = "本人_フリガナ,varchar"
-        Me.chk本人_フリガナ.Text = "本人_フリガナ"
         '
         'chk本人_住所
         '
         Me.base居住用_サービス種類.Controls.Add(Me.chk本人_住所)
         Me.chk本人_住所.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk本人_住所.AutoSize = True
         Me.chk本人_住所.Location = New System.Drawing.Point(196, 414)
         Me.chk本人_住所.Name = "chk本人_住所"
         Me.chk本人_住所.Size = New System.Drawing.Size(180, 16)
         Me.chk本人_住所.Tag = "本人_住所,varchar"
-        Me.chk本人_住所.Text = "本人_住所"
         '
         'chk本人_市区町村
         '
         Me.base居住用_サービス種類.Controls.Add(Me.chk本人_市区町村)
         Me.chk本人_市区町村.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk本人_市区町村.AutoSize = True
         Me.chk本人_市区町村.Location = New System.Drawing.Point(8, 436)
         Me.chk本人_市区町村.Name = "chk本人_市区町村"
         Me.chk本人_市区町村.Size = New System.Drawing.Size(180, 16)
         Me.chk本人_市区町村.Tag = "本人_市区町村,varchar"
-        Me.chk本人_市区町村.Text = "本人_市区町村"
         '
         'chk本人_性別
         '
         Me.base居住用_サービス種類.Controls.Add(Me.chk本人_性別)
         Me.chk本人_性別.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk本人_性別.AutoSize = True
         Me.chk本人_性別.Location = New System.Drawing.Point(196, 436)
         Me.chk本人_性別.Name = "chk本人_性別"
         Me.chk本人_性別.Size = New System.Drawing.Size(180, 16)
         Me.chk本人_性別.Tag = "本人_性別,varchar"
-        Me.chk本人_性別.Text = "本人_性別"
         '
         'chk本人_携帯
         '
         Me.base居住用_サービス種類.Controls.Add(Me.chk本人_携帯)
         Me.chk本人_携帯.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk本人_携帯.AutoSize = True
         Me.chk本人_携帯.Location = New System.Drawing.Point(8, 458)
         Me.chk本人_携帯.Name = "chk本人_携帯"
         Me.chk本人_携帯.Size = New System.Drawing.Size(180, 16)
         Me.chk本人_携帯.Tag = "本人_携帯,varchar"
-        Me.chk本人_携帯.Text = "本人_携帯"
         '
         'chk本人_氏名
         '
         Me.base居住用_サービス種類.Controls.Add(Me.chk本人_氏名)
         Me.chk本人_氏名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk本人_氏名.AutoSize = True
         Me.chk本人_氏名.Location = New System.Drawing.Point(196, 458)
         Me.chk本人_氏名.Name = "chk本人_氏名"
         Me.chk本人_氏名.Size = New System.Drawing.Size(180, 16)
         Me.chk本人_氏名.Tag = "本人_氏名,varchar"
-        Me.chk本人_氏名.Text = "本人_氏名"
         '
         'chk本人_郵便番号
         '
         Me.base居住用_サービス種類.Controls.Add(Me.chk本人_郵便番号)
         Me.chk本人_郵便番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk本人_郵便番号.AutoSize = True
         Me.chk本人_郵便番号.Location = New System.Drawing.Point(8, 480)
         Me.chk本人_郵便番号.Name = "chk本人_郵便番号"
         Me.chk本人_郵便番号.Size = New System.Drawing.Size(180, 16)
         Me.chk本人_郵便番号.Tag = "本人_郵便番号,varchar"
-        Me.chk本人_郵便番号.Text = "本人_郵便番号"
         '
         'chk本人_都道府県
         '
         Me.base居住用_サービス種類.Controls.Add(Me.chk本人_都道府県)
         Me.chk本人_都道府県.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk本人_都道府県.AutoSize = True
         Me.chk本人_都道府県.Location = New System.Drawing.Point(196, 480)
         Me.chk本人_都道府県.Name = "chk本人_都道府県"
         Me.chk本人_都道府県.Size = New System.Drawing.Size(180, 16)
         Me.chk本人_都道府県.Tag = "本人_都道府県,varchar"
-        Me.chk本人_都道府県.Text = "本人_都道府県"
         '
         'chk申立者と同居
         '
@@ -626,67 +605,55 @@ Partial Class fV4_日常業務_苦情処理
         '
         Me.base居住用_サービス種類.Controls.Add(Me.chk相談者_TEL)
         Me.chk相談者_TEL.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk相談者_TEL.AutoSize = True
         Me.chk相談者_TEL.Location = New System.Drawing.Point(196, 502)
         Me.chk相談者_TEL.Name = "chk相談者_TEL"
         Me.chk相談者_TEL.Size = New System.Drawing.Size(180, 16)
         Me.chk相談者_TEL.Tag = "相談者_TEL,varchar"
-        Me.chk相談者_TEL.Text = "相談者_TEL"
         '
         'chk相談者_フリガナ
         '
         Me.base居住用_サービス種類.Controls.Add(Me.chk相談者_フリガナ)
         Me.chk相談者_フリガナ.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk相談者_フリガナ.AutoSize = True
         Me.chk相談者_フリガナ.Location = New System.Drawing.Point(8, 524)
         Me.chk相談者_フリガナ.Name = "chk相談者_フリガナ"
         Me.chk相談者_フリガナ.Size = New System.Drawing.Size(180, 16)
         Me.chk相談者_フリガナ.Tag = "相談者_フリガナ,varchar"
-        Me.chk相談者_フリガナ.Text = "相談者_フリガナ"
         '
         'chk相談者_住所
         '
         Me.base居住用_サービス種類.Controls.Add(Me.chk相談者_住所)
         Me.chk相談者_住所.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk相談者_住所.AutoSize = True
         Me.chk相談者_住所.Location = New System.Drawing.Point(196, 524)
         Me.chk相談者_住所.Name = "chk相談者_住所"
         Me.chk相談者_住所.Size = New System.Drawing.Size(180, 16)
         Me.chk相談者_住所.Tag = "相談者_住所,varchar"
-        Me.chk相談者_住所.Text = "相談者_住所"
         '
         'chk相談者_市区町村
         '
         Me.base居住用_サービス種類.Controls.Add(Me.chk相談者_市区町村)
         Me.chk相談者_市区町村.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk相談者_市区町村.AutoSize = True
         Me.chk相談者_市区町村.Location = New System.Drawing.Point(8, 546)
         Me.chk相談者_市区町村.Name = "chk相談者_市区町村"
         Me.chk相談者_市区町村.Size = New System.Drawing.Size(180, 16)
         Me.chk相談者_市区町村.Tag = "相談者_市区町村,varchar"
-        Me.chk相談者_市区町村.Text = "相談者_市区町村"
         '
         'chk相談者_性別
         '
         Me.base居住用_サービス種類.Controls.Add(Me.chk相談者_性別)
         Me.chk相談者_性別.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk相談者_性別.AutoSize = True
         Me.chk相談者_性別.Location = New System.Drawing.Point(196, 546)
         Me.chk相談者_性別.Name = "chk相談者_性別"
         Me.chk相談者_性別.Size = New System.Drawing.Size(180, 16)
         Me.chk相談者_性別.Tag = "相談者_性別,varchar"
-        Me.chk相談者_性別.Text = "相談者_性別"
         '
         'chk相談者_携帯
         '
         Me.base居住用_サービス種類.Controls.Add(Me.chk相談者_携帯)
         Me.chk相談者_携帯.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk相談者_携帯.AutoSize = True
         Me.chk相談者_携帯.Location = New System.Drawing.Point(8, 568)
         Me.chk相談者_携帯.Name = "chk相談者_携帯"
         Me.chk相談者_携帯.Size = New System.Drawing.Size(180, 16)
         Me.chk相談者_携帯.Tag = "相談者_携帯,varchar"
-        Me.chk相談者_携帯.Text = "相談者_携帯"
         '
         'chk相談者_本人との関係
         '
@@ -696,41 +663,34 @@ Partial Class fV4_日常業務_苦情処理
         Me.chk相談者_本人との関係.Location = New System.Drawing.Point(196, 568)
         Me.chk相談者_本人との関係.Name = "chk相談者_本人との関係"
         Me.chk相談者_本人との関係.Size = New System.Drawing.Size(180, 16)
-        Me.chk相談者_本人との関係.Tag = "相談者_本人との関係,varchar"
         Me.chk相談者_本人との関係.Text = "相談者_本人との関係"
         '
         'chk相談者_氏名
         '
         Me.base居住用_サービス種類.Controls.Add(Me.chk相談者_氏名)
         Me.chk相談者_氏名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk相談者_氏名.AutoSize = True
         Me.chk相談者_氏名.Location = New System.Drawing.Point(8, 590)
         Me.chk相談者_氏名.Name = "chk相談者_氏名"
         Me.chk相談者_氏名.Size = New System.Drawing.Size(180, 16)
         Me.chk相談者_氏名.Tag = "相談者_氏名,varchar"
-        Me.chk相談者_氏名.Text = "相談者_氏名"
         '
         'chk相談者_郵便番号
         '
         Me.base居住用_サービス種類.Controls.Add(Me.chk相談者_郵便番号)
         Me.chk相談者_郵便番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk相談者_郵便番号.AutoSize = True
         Me.chk相談者_郵便番号.Location = New System.Drawing.Point(196, 590)
         Me.chk相談者_郵便番号.Name = "chk相談者_郵便番号"
         Me.chk相談者_郵便番号.Size = New System.Drawing.Size(180, 16)
         Me.chk相談者_郵便番号.Tag = "相談者_郵便番号,varchar"
-        Me.chk相談者_郵便番号.Text = "相談者_郵便番号"
         '
         'chk相談者_都道府県
         '
         Me.base居住用_サービス種類.Controls.Add(Me.chk相談者_都道府県)
         Me.chk相談者_都道府県.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk相談者_都道府県.AutoSize = True
         Me.chk相談者_都道府県.Location = New System.Drawing.Point(8, 612)
         Me.chk相談者_都道府県.Name = "chk相談者_都道府県"
         Me.chk相談者_都道府県.Size = New System.Drawing.Size(180, 16)
         Me.chk相談者_都道府県.Tag = "相談者_都道府県,varchar"
-        Me.chk相談者_都道府県.Text = "相談者_都道府県"
         '
         'chk種類_11
         '
@@ -938,7 +898,6 @@ Partial Class fV4_日常業務_苦情処理
         Me.chk連絡区分.Location = New System.Drawing.Point(196, 810)
         Me.chk連絡区分.Name = "chk連絡区分"
         Me.chk連絡区分.Size = New System.Drawing.Size(180, 16)
-        Me.chk連絡区分.Tag = "連絡区分,varchar"
         Me.chk連絡区分.Text = "連絡区分"
         '
         'chk非表示
@@ -1017,31 +976,31 @@ Partial Class fV4_日常業務_苦情処理
     Friend WithEvents chk処理済 As System.Windows.Forms.CheckBox
     Friend WithEvents date処理済_年月日 As TelmeVik.MyDate
     Friend WithEvents chk受付_担当者ID As System.Windows.Forms.CheckBox
-    Friend WithEvents chk受付_担当者カナ As System.Windows.Forms.CheckBox
-    Friend WithEvents chk受付_担当者名 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk受付_担当者カナ As System.Windows.Forms.TextBox
+    Friend WithEvents chk受付_担当者名 As System.Windows.Forms.TextBox
     Friend WithEvents date受付_日付 As TelmeVik.MyDate
     Friend WithEvents date受付_時刻 As TelmeVik.MyDate
-    Friend WithEvents chk問合せ_区分 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk本人_TEL As System.Windows.Forms.CheckBox
-    Friend WithEvents chk本人_フリガナ As System.Windows.Forms.CheckBox
-    Friend WithEvents chk本人_住所 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk本人_市区町村 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk本人_性別 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk本人_携帯 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk本人_氏名 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk本人_郵便番号 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk本人_都道府県 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk問合せ_区分 As System.Windows.Forms.TextBox
+    Friend WithEvents chk本人_TEL As System.Windows.Forms.TextBox
+    Friend WithEvents chk本人_フリガナ As System.Windows.Forms.TextBox
+    Friend WithEvents chk本人_住所 As System.Windows.Forms.TextBox
+    Friend WithEvents chk本人_市区町村 As System.Windows.Forms.TextBox
+    Friend WithEvents chk本人_性別 As System.Windows.Forms.TextBox
+    Friend WithEvents chk本人_携帯 As System.Windows.Forms.TextBox
+    Friend WithEvents chk本人_氏名 As System.Windows.Forms.TextBox
+    Friend WithEvents chk本人_郵便番号 As System.Windows.Forms.TextBox
+    Friend WithEvents chk本人_都道府県 As System.Windows.Forms.TextBox
     Friend WithEvents chk申立者と同居 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk相談者_TEL As System.Windows.Forms.CheckBox
-    Friend WithEvents chk相談者_フリガナ As System.Windows.Forms.CheckBox
-    Friend WithEvents chk相談者_住所 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk相談者_市区町村 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk相談者_性別 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk相談者_携帯 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk相談者_TEL As System.Windows.Forms.TextBox
+    Friend WithEvents chk相談者_フリガナ As System.Windows.Forms.TextBox
+    Friend WithEvents chk相談者_住所 As System.Windows.Forms.TextBox
+    Friend WithEvents chk相談者_市区町村 As System.Windows.Forms.TextBox
+    Friend WithEvents chk相談者_性別 As System.Windows.Forms.TextBox
+    Friend WithEvents chk相談者_携帯 As System.Windows.Forms.TextBox
     Friend WithEvents chk相談者_本人との関係 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk相談者_氏名 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk相談者_郵便番号 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk相談者_都道府県 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk相談者_氏名 As System.Windows.Forms.TextBox
+    Friend WithEvents chk相談者_郵便番号 As System.Windows.Forms.TextBox
+    Friend WithEvents chk相談者_都道府県 As System.Windows.Forms.TextBox
     Friend WithEvents chk種類_11 As System.Windows.Forms.CheckBox
     Friend WithEvents chk種類_12 As System.Windows.Forms.CheckBox
     Friend WithEvents chk種類_13 As System.Windows.Forms.CheckBox

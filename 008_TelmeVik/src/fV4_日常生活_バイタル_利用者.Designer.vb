@@ -44,15 +44,15 @@ Partial Class fV4_日常生活_バイタル_利用者
         Me.My一覧SelectList1 = New TelmeVik.My一覧SelectList()
         Me.My利用者パネル1 = New TelmeVik.My利用者パネル()
         Me.ttbコメント = New TelmeVik.TransTextbox()
-        Me.chkサービス種類 = New System.Windows.Forms.CheckBox()
-        Me.chk職員コード = New System.Windows.Forms.CheckBox()
-        Me.chk職員名 = New System.Windows.Forms.CheckBox()
-        Me.chk血圧_低 = New System.Windows.Forms.CheckBox()
-        Me.chk血圧_高 = New System.Windows.Forms.CheckBox()
+        Me.chkサービス種類 = New System.Windows.Forms.TextBox()
+        Me.chk職員コード = New System.Windows.Forms.TextBox()
+        Me.chk職員名 = New System.Windows.Forms.TextBox()
+        Me.chk血圧_低 = New System.Windows.Forms.TextBox()
+        Me.chk血圧_高 = New System.Windows.Forms.TextBox()
         Me.date記録日時 = New TelmeVik.MyDate()
         Me.ttb訪問看護記録書Ⅱキー = New TelmeVik.TransTextbox()
-        Me.chk設定画面ID = New System.Windows.Forms.CheckBox()
-        Me.chk連絡メール_グループ名 = New System.Windows.Forms.CheckBox()
+        Me.chk設定画面ID = New System.Windows.Forms.TextBox()
+        Me.chk連絡メール_グループ名 = New System.Windows.Forms.TextBox()
         Me.pnl色_明細_脈拍.SuspendLayout()
         Me.pnl色_明細_呼吸.SuspendLayout()
         Me.pnl色_明細_体温.SuspendLayout()
@@ -297,56 +297,46 @@ Partial Class fV4_日常生活_バイタル_利用者
         '
         Me.pnl色_明細_体重.Controls.Add(Me.chkサービス種類)
         Me.chkサービス種類.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chkサービス種類.AutoSize = True
         Me.chkサービス種類.Location = New System.Drawing.Point(8, 202)
         Me.chkサービス種類.Name = "chkサービス種類"
         Me.chkサービス種類.Size = New System.Drawing.Size(180, 16)
         Me.chkサービス種類.Tag = "サービス種類,varchar"
-        Me.chkサービス種類.Text = "サービス種類"
         '
         'chk職員コード
         '
         Me.pnl色_明細_体重.Controls.Add(Me.chk職員コード)
         Me.chk職員コード.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk職員コード.AutoSize = True
         Me.chk職員コード.Location = New System.Drawing.Point(196, 202)
         Me.chk職員コード.Name = "chk職員コード"
         Me.chk職員コード.Size = New System.Drawing.Size(180, 16)
         Me.chk職員コード.Tag = "職員コード,varchar"
-        Me.chk職員コード.Text = "職員コード"
         '
         'chk職員名
         '
         Me.pnl色_明細_体重.Controls.Add(Me.chk職員名)
         Me.chk職員名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk職員名.AutoSize = True
         Me.chk職員名.Location = New System.Drawing.Point(8, 224)
         Me.chk職員名.Name = "chk職員名"
         Me.chk職員名.Size = New System.Drawing.Size(180, 16)
         Me.chk職員名.Tag = "職員名,varchar"
-        Me.chk職員名.Text = "職員名"
         '
         'chk血圧_低
         '
         Me.pnl色_明細_体重.Controls.Add(Me.chk血圧_低)
         Me.chk血圧_低.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk血圧_低.AutoSize = True
         Me.chk血圧_低.Location = New System.Drawing.Point(196, 224)
         Me.chk血圧_低.Name = "chk血圧_低"
         Me.chk血圧_低.Size = New System.Drawing.Size(180, 16)
         Me.chk血圧_低.Tag = "血圧_低,varchar"
-        Me.chk血圧_低.Text = "血圧_低"
         '
         'chk血圧_高
         '
         Me.pnl色_明細_体重.Controls.Add(Me.chk血圧_高)
         Me.chk血圧_高.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk血圧_高.AutoSize = True
         Me.chk血圧_高.Location = New System.Drawing.Point(8, 246)
         Me.chk血圧_高.Name = "chk血圧_高"
         Me.chk血圧_高.Size = New System.Drawing.Size(180, 16)
         Me.chk血圧_高.Tag = "血圧_高,varchar"
-        Me.chk血圧_高.Text = "血圧_高"
         '
         'date記録日時
         '
@@ -368,23 +358,19 @@ Partial Class fV4_日常生活_バイタル_利用者
         '
         Me.pnl色_明細_体重.Controls.Add(Me.chk設定画面ID)
         Me.chk設定画面ID.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk設定画面ID.AutoSize = True
         Me.chk設定画面ID.Location = New System.Drawing.Point(8, 337)
         Me.chk設定画面ID.Name = "chk設定画面ID"
         Me.chk設定画面ID.Size = New System.Drawing.Size(180, 16)
         Me.chk設定画面ID.Tag = "設定画面ID,varchar"
-        Me.chk設定画面ID.Text = "設定画面ID"
         '
         'chk連絡メール_グループ名
         '
         Me.pnl色_明細_体重.Controls.Add(Me.chk連絡メール_グループ名)
         Me.chk連絡メール_グループ名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk連絡メール_グループ名.AutoSize = True
         Me.chk連絡メール_グループ名.Location = New System.Drawing.Point(196, 337)
         Me.chk連絡メール_グループ名.Name = "chk連絡メール_グループ名"
         Me.chk連絡メール_グループ名.Size = New System.Drawing.Size(180, 16)
         Me.chk連絡メール_グループ名.Tag = "連絡メール_グループ名,varchar"
-        Me.chk連絡メール_グループ名.Text = "連絡メール_グループ名"
         Me.pnl色_明細_体重.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.pnl色_明細_体重.Location = New System.Drawing.Point(485, 246)
         Me.pnl色_明細_体重.Name = "pnl色_明細_体重"
@@ -445,13 +431,13 @@ Partial Class fV4_日常生活_バイタル_利用者
     Friend WithEvents My一覧SelectList1 As TelmeVik.My一覧SelectList
     Friend WithEvents My利用者パネル1 As TelmeVik.My利用者パネル
     Friend WithEvents ttbコメント As TelmeVik.TransTextbox
-    Friend WithEvents chkサービス種類 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk職員コード As System.Windows.Forms.CheckBox
-    Friend WithEvents chk職員名 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk血圧_低 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk血圧_高 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkサービス種類 As System.Windows.Forms.TextBox
+    Friend WithEvents chk職員コード As System.Windows.Forms.TextBox
+    Friend WithEvents chk職員名 As System.Windows.Forms.TextBox
+    Friend WithEvents chk血圧_低 As System.Windows.Forms.TextBox
+    Friend WithEvents chk血圧_高 As System.Windows.Forms.TextBox
     Friend WithEvents date記録日時 As TelmeVik.MyDate
     Friend WithEvents ttb訪問看護記録書Ⅱキー As TelmeVik.TransTextbox
-    Friend WithEvents chk設定画面ID As System.Windows.Forms.CheckBox
-    Friend WithEvents chk連絡メール_グループ名 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk設定画面ID As System.Windows.Forms.TextBox
+    Friend WithEvents chk連絡メール_グループ名 As System.Windows.Forms.TextBox
 End Class

@@ -67,17 +67,17 @@ Partial Class fV4_日常生活_排泄管理_利用者
         Me.lbl摂取量7 = New System.Windows.Forms.Label()
         Me.警告一覧List = New TelmeVik.MyGradSelectList()
         Me.ttbコメント = New TelmeVik.TransTextbox()
-        Me.chkサービス種類 = New System.Windows.Forms.CheckBox()
-        Me.chkセットNo = New System.Windows.Forms.CheckBox()
-        Me.chk失禁 = New System.Windows.Forms.CheckBox()
-        Me.chk排便形態 = New System.Windows.Forms.CheckBox()
-        Me.chk排便量 = New System.Windows.Forms.CheckBox()
-        Me.chk排尿形態 = New System.Windows.Forms.CheckBox()
-        Me.chk排尿量 = New System.Windows.Forms.CheckBox()
-        Me.chk排泄用具 = New System.Windows.Forms.CheckBox()
+        Me.chkサービス種類 = New System.Windows.Forms.TextBox()
+        Me.chkセットNo = New System.Windows.Forms.TextBox()
+        Me.chk失禁 = New System.Windows.Forms.TextBox()
+        Me.chk排便形態 = New System.Windows.Forms.TextBox()
+        Me.chk排便量 = New System.Windows.Forms.TextBox()
+        Me.chk排尿形態 = New System.Windows.Forms.TextBox()
+        Me.chk排尿量 = New System.Windows.Forms.TextBox()
+        Me.chk排泄用具 = New System.Windows.Forms.TextBox()
         Me.date記録日時 = New TelmeVik.MyDate()
         Me.ttb記録者 = New TelmeVik.TransTextbox()
-        Me.chk設定画面ID = New System.Windows.Forms.CheckBox()
+        Me.chk設定画面ID = New System.Windows.Forms.TextBox()
         Me.SuspendLayout()
         '
         'btn新規
@@ -532,89 +532,73 @@ Partial Class fV4_日常生活_排泄管理_利用者
         '
         Me.Controls.Add(Me.chkサービス種類)
         Me.chkサービス種類.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chkサービス種類.AutoSize = True
         Me.chkサービス種類.Location = New System.Drawing.Point(596, 1106)
         Me.chkサービス種類.Name = "chkサービス種類"
         Me.chkサービス種類.Size = New System.Drawing.Size(180, 16)
         Me.chkサービス種類.Tag = "サービス種類,varchar"
-        Me.chkサービス種類.Text = "サービス種類"
         '
         'chkセットNo
         '
         Me.Controls.Add(Me.chkセットNo)
         Me.chkセットNo.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chkセットNo.AutoSize = True
         Me.chkセットNo.Location = New System.Drawing.Point(10, 1172)
         Me.chkセットNo.Name = "chkセットNo"
         Me.chkセットNo.Size = New System.Drawing.Size(180, 16)
-        Me.chkセットNo.Tag = "セットNo,varchar"
-        Me.chkセットNo.Text = "セットNo"
+        Me.chkセットNo.Tag = "セットNo,int"
         '
         'chk失禁
         '
         Me.Controls.Add(Me.chk失禁)
         Me.chk失禁.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk失禁.AutoSize = True
         Me.chk失禁.Location = New System.Drawing.Point(198, 1172)
         Me.chk失禁.Name = "chk失禁"
         Me.chk失禁.Size = New System.Drawing.Size(180, 16)
         Me.chk失禁.Tag = "失禁,varchar"
-        Me.chk失禁.Text = "失禁"
         '
         'chk排便形態
         '
         Me.Controls.Add(Me.chk排便形態)
         Me.chk排便形態.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk排便形態.AutoSize = True
         Me.chk排便形態.Location = New System.Drawing.Point(386, 1172)
         Me.chk排便形態.Name = "chk排便形態"
         Me.chk排便形態.Size = New System.Drawing.Size(180, 16)
         Me.chk排便形態.Tag = "排便形態,varchar"
-        Me.chk排便形態.Text = "排便形態"
         '
         'chk排便量
         '
         Me.Controls.Add(Me.chk排便量)
         Me.chk排便量.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk排便量.AutoSize = True
         Me.chk排便量.Location = New System.Drawing.Point(574, 1172)
         Me.chk排便量.Name = "chk排便量"
         Me.chk排便量.Size = New System.Drawing.Size(180, 16)
         Me.chk排便量.Tag = "排便量,varchar"
-        Me.chk排便量.Text = "排便量"
         '
         'chk排尿形態
         '
         Me.Controls.Add(Me.chk排尿形態)
         Me.chk排尿形態.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk排尿形態.AutoSize = True
         Me.chk排尿形態.Location = New System.Drawing.Point(762, 1172)
         Me.chk排尿形態.Name = "chk排尿形態"
         Me.chk排尿形態.Size = New System.Drawing.Size(180, 16)
         Me.chk排尿形態.Tag = "排尿形態,varchar"
-        Me.chk排尿形態.Text = "排尿形態"
         '
         'chk排尿量
         '
         Me.Controls.Add(Me.chk排尿量)
         Me.chk排尿量.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk排尿量.AutoSize = True
         Me.chk排尿量.Location = New System.Drawing.Point(10, 1194)
         Me.chk排尿量.Name = "chk排尿量"
         Me.chk排尿量.Size = New System.Drawing.Size(180, 16)
         Me.chk排尿量.Tag = "排尿量,varchar"
-        Me.chk排尿量.Text = "排尿量"
         '
         'chk排泄用具
         '
         Me.Controls.Add(Me.chk排泄用具)
         Me.chk排泄用具.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk排泄用具.AutoSize = True
         Me.chk排泄用具.Location = New System.Drawing.Point(198, 1194)
         Me.chk排泄用具.Name = "chk排泄用具"
         Me.chk排泄用具.Size = New System.Drawing.Size(180, 16)
         Me.chk排泄用具.Tag = "排泄用具,varchar"
-        Me.chk排泄用具.Text = "排泄用具"
         '
         'date記録日時
         '
@@ -636,12 +620,10 @@ Partial Class fV4_日常生活_排泄管理_利用者
         '
         Me.Controls.Add(Me.chk設定画面ID)
         Me.chk設定画面ID.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk設定画面ID.AutoSize = True
         Me.chk設定画面ID.Location = New System.Drawing.Point(10, 1260)
         Me.chk設定画面ID.Name = "chk設定画面ID"
         Me.chk設定画面ID.Size = New System.Drawing.Size(180, 16)
         Me.chk設定画面ID.Tag = "設定画面ID,varchar"
-        Me.chk設定画面ID.Text = "設定画面ID"
         Me.Controls.Add(Me.PictureBox1)
         Me.PictureBox1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PictureBox1.Name = "PictureBox1"
@@ -707,16 +689,16 @@ Partial Class fV4_日常生活_排泄管理_利用者
     Friend WithEvents lbl摂取量7 As System.Windows.Forms.Label
     Friend WithEvents 警告一覧List As TelmeVik.MyGradSelectList
     Friend WithEvents ttbコメント As TelmeVik.TransTextbox
-    Friend WithEvents chkサービス種類 As System.Windows.Forms.CheckBox
-    Friend WithEvents chkセットNo As System.Windows.Forms.CheckBox
-    Friend WithEvents chk失禁 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk排便形態 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk排便量 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk排尿形態 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk排尿量 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk排泄用具 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkサービス種類 As System.Windows.Forms.TextBox
+    Friend WithEvents chkセットNo As System.Windows.Forms.TextBox
+    Friend WithEvents chk失禁 As System.Windows.Forms.TextBox
+    Friend WithEvents chk排便形態 As System.Windows.Forms.TextBox
+    Friend WithEvents chk排便量 As System.Windows.Forms.TextBox
+    Friend WithEvents chk排尿形態 As System.Windows.Forms.TextBox
+    Friend WithEvents chk排尿量 As System.Windows.Forms.TextBox
+    Friend WithEvents chk排泄用具 As System.Windows.Forms.TextBox
     Friend WithEvents date記録日時 As TelmeVik.MyDate
     Friend WithEvents ttb記録者 As TelmeVik.TransTextbox
-    Friend WithEvents chk設定画面ID As System.Windows.Forms.CheckBox
+    Friend WithEvents chk設定画面ID As System.Windows.Forms.TextBox
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
 End Class

@@ -70,21 +70,21 @@ Partial Class fV4_日常生活_食事摂取_利用者
         Me.lbl表示件数 = New System.Windows.Forms.Label()
         Me.TextBox2 = New System.Windows.Forms.TextBox()
         Me.My利用者パネル1 = New TelmeVik.My利用者パネル()
-        Me.chkおやつ_おやつ = New System.Windows.Forms.CheckBox()
-        Me.chkおやつ_飲み物 = New System.Windows.Forms.CheckBox()
+        Me.chkおやつ_おやつ = New System.Windows.Forms.TextBox()
+        Me.chkおやつ_飲み物 = New System.Windows.Forms.TextBox()
         Me.dateその他水分摂取_時刻 = New TelmeVik.MyDate()
         Me.ttbその他水分摂取_水分 = New TelmeVik.TransTextbox()
-        Me.chkサービス種類 = New System.Windows.Forms.CheckBox()
-        Me.chk利用者名 = New System.Windows.Forms.CheckBox()
+        Me.chkサービス種類 = New System.Windows.Forms.TextBox()
+        Me.chk利用者名 = New System.Windows.Forms.TextBox()
         Me.date対象年月日 = New TelmeVik.MyDate()
-        Me.chk職員コード = New System.Windows.Forms.CheckBox()
-        Me.chk職員名 = New System.Windows.Forms.CheckBox()
-        Me.chk設定画面ID = New System.Windows.Forms.CheckBox()
-        Me.chk食事_お茶類 = New System.Windows.Forms.CheckBox()
-        Me.chk食事_主食 = New System.Windows.Forms.CheckBox()
-        Me.chk食事_副食 = New System.Windows.Forms.CheckBox()
-        Me.chk食事_汁物 = New System.Windows.Forms.CheckBox()
-        Me.chk食事摂取_区分 = New System.Windows.Forms.CheckBox()
+        Me.chk職員コード = New System.Windows.Forms.TextBox()
+        Me.chk職員名 = New System.Windows.Forms.TextBox()
+        Me.chk設定画面ID = New System.Windows.Forms.TextBox()
+        Me.chk食事_お茶類 = New System.Windows.Forms.TextBox()
+        Me.chk食事_主食 = New System.Windows.Forms.TextBox()
+        Me.chk食事_副食 = New System.Windows.Forms.TextBox()
+        Me.chk食事_汁物 = New System.Windows.Forms.TextBox()
+        Me.chk食事摂取_区分 = New System.Windows.Forms.TextBox()
         Me.date食事摂取_時刻 = New TelmeVik.MyDate()
         Me.zBase食事箋_連絡票情報.SuspendLayout()
         Me.zBase見出し.SuspendLayout()
@@ -545,23 +545,19 @@ Partial Class fV4_日常生活_食事摂取_利用者
         '
         Me.GroupBox10.Controls.Add(Me.chkおやつ_おやつ)
         Me.chkおやつ_おやつ.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chkおやつ_おやつ.AutoSize = True
         Me.chkおやつ_おやつ.Location = New System.Drawing.Point(8, 188)
         Me.chkおやつ_おやつ.Name = "chkおやつ_おやつ"
         Me.chkおやつ_おやつ.Size = New System.Drawing.Size(180, 16)
         Me.chkおやつ_おやつ.Tag = "おやつ_おやつ,varchar"
-        Me.chkおやつ_おやつ.Text = "おやつ_おやつ"
         '
         'chkおやつ_飲み物
         '
         Me.GroupBox10.Controls.Add(Me.chkおやつ_飲み物)
         Me.chkおやつ_飲み物.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chkおやつ_飲み物.AutoSize = True
         Me.chkおやつ_飲み物.Location = New System.Drawing.Point(196, 188)
         Me.chkおやつ_飲み物.Name = "chkおやつ_飲み物"
         Me.chkおやつ_飲み物.Size = New System.Drawing.Size(180, 16)
         Me.chkおやつ_飲み物.Tag = "おやつ_飲み物,varchar"
-        Me.chkおやつ_飲み物.Text = "おやつ_飲み物"
         '
         'dateその他水分摂取_時刻
         '
@@ -583,23 +579,19 @@ Partial Class fV4_日常生活_食事摂取_利用者
         '
         Me.GroupBox10.Controls.Add(Me.chkサービス種類)
         Me.chkサービス種類.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chkサービス種類.AutoSize = True
         Me.chkサービス種類.Location = New System.Drawing.Point(8, 301)
         Me.chkサービス種類.Name = "chkサービス種類"
         Me.chkサービス種類.Size = New System.Drawing.Size(180, 16)
         Me.chkサービス種類.Tag = "サービス種類,varchar"
-        Me.chkサービス種類.Text = "サービス種類"
         '
         'chk利用者名
         '
         Me.GroupBox10.Controls.Add(Me.chk利用者名)
         Me.chk利用者名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk利用者名.AutoSize = True
         Me.chk利用者名.Location = New System.Drawing.Point(196, 301)
         Me.chk利用者名.Name = "chk利用者名"
         Me.chk利用者名.Size = New System.Drawing.Size(180, 16)
         Me.chk利用者名.Tag = "利用者名,varchar"
-        Me.chk利用者名.Text = "利用者名"
         '
         'date対象年月日
         '
@@ -613,89 +605,73 @@ Partial Class fV4_日常生活_食事摂取_利用者
         '
         Me.GroupBox10.Controls.Add(Me.chk職員コード)
         Me.chk職員コード.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk職員コード.AutoSize = True
         Me.chk職員コード.Location = New System.Drawing.Point(141, 323)
         Me.chk職員コード.Name = "chk職員コード"
         Me.chk職員コード.Size = New System.Drawing.Size(180, 16)
         Me.chk職員コード.Tag = "職員コード,varchar"
-        Me.chk職員コード.Text = "職員コード"
         '
         'chk職員名
         '
         Me.GroupBox10.Controls.Add(Me.chk職員名)
         Me.chk職員名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk職員名.AutoSize = True
         Me.chk職員名.Location = New System.Drawing.Point(8, 348)
         Me.chk職員名.Name = "chk職員名"
         Me.chk職員名.Size = New System.Drawing.Size(180, 16)
         Me.chk職員名.Tag = "職員名,varchar"
-        Me.chk職員名.Text = "職員名"
         '
         'chk設定画面ID
         '
         Me.GroupBox10.Controls.Add(Me.chk設定画面ID)
         Me.chk設定画面ID.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk設定画面ID.AutoSize = True
         Me.chk設定画面ID.Location = New System.Drawing.Point(196, 348)
         Me.chk設定画面ID.Name = "chk設定画面ID"
         Me.chk設定画面ID.Size = New System.Drawing.Size(180, 16)
         Me.chk設定画面ID.Tag = "設定画面ID,varchar"
-        Me.chk設定画面ID.Text = "設定画面ID"
         '
         'chk食事_お茶類
         '
         Me.GroupBox10.Controls.Add(Me.chk食事_お茶類)
         Me.chk食事_お茶類.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk食事_お茶類.AutoSize = True
         Me.chk食事_お茶類.Location = New System.Drawing.Point(8, 370)
         Me.chk食事_お茶類.Name = "chk食事_お茶類"
         Me.chk食事_お茶類.Size = New System.Drawing.Size(180, 16)
         Me.chk食事_お茶類.Tag = "食事_お茶類,varchar"
-        Me.chk食事_お茶類.Text = "食事_お茶類"
         '
         'chk食事_主食
         '
         Me.GroupBox10.Controls.Add(Me.chk食事_主食)
         Me.chk食事_主食.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk食事_主食.AutoSize = True
         Me.chk食事_主食.Location = New System.Drawing.Point(196, 370)
         Me.chk食事_主食.Name = "chk食事_主食"
         Me.chk食事_主食.Size = New System.Drawing.Size(180, 16)
         Me.chk食事_主食.Tag = "食事_主食,varchar"
-        Me.chk食事_主食.Text = "食事_主食"
         '
         'chk食事_副食
         '
         Me.GroupBox10.Controls.Add(Me.chk食事_副食)
         Me.chk食事_副食.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk食事_副食.AutoSize = True
         Me.chk食事_副食.Location = New System.Drawing.Point(8, 392)
         Me.chk食事_副食.Name = "chk食事_副食"
         Me.chk食事_副食.Size = New System.Drawing.Size(180, 16)
         Me.chk食事_副食.Tag = "食事_副食,varchar"
-        Me.chk食事_副食.Text = "食事_副食"
         '
         'chk食事_汁物
         '
         Me.GroupBox10.Controls.Add(Me.chk食事_汁物)
         Me.chk食事_汁物.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk食事_汁物.AutoSize = True
         Me.chk食事_汁物.Location = New System.Drawing.Point(196, 392)
         Me.chk食事_汁物.Name = "chk食事_汁物"
         Me.chk食事_汁物.Size = New System.Drawing.Size(180, 16)
         Me.chk食事_汁物.Tag = "食事_汁物,varchar"
-        Me.chk食事_汁物.Text = "食事_汁物"
         '
         'chk食事摂取_区分
         '
         Me.GroupBox10.Controls.Add(Me.chk食事摂取_区分)
         Me.chk食事摂取_区分.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk食事摂取_区分.AutoSize = True
         Me.chk食事摂取_区分.Location = New System.Drawing.Point(8, 414)
         Me.chk食事摂取_区分.Name = "chk食事摂取_区分"
         Me.chk食事摂取_区分.Size = New System.Drawing.Size(180, 16)
         Me.chk食事摂取_区分.Tag = "食事摂取_区分,varchar"
-        Me.chk食事摂取_区分.Text = "食事摂取_区分"
         '
         'date食事摂取_時刻
         '
@@ -793,20 +769,20 @@ Partial Class fV4_日常生活_食事摂取_利用者
     Friend WithEvents lbl表示件数 As System.Windows.Forms.Label
     Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
     Friend WithEvents My利用者パネル1 As TelmeVik.My利用者パネル
-    Friend WithEvents chkおやつ_おやつ As System.Windows.Forms.CheckBox
-    Friend WithEvents chkおやつ_飲み物 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkおやつ_おやつ As System.Windows.Forms.TextBox
+    Friend WithEvents chkおやつ_飲み物 As System.Windows.Forms.TextBox
     Friend WithEvents dateその他水分摂取_時刻 As TelmeVik.MyDate
     Friend WithEvents ttbその他水分摂取_水分 As TelmeVik.TransTextbox
-    Friend WithEvents chkサービス種類 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk利用者名 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkサービス種類 As System.Windows.Forms.TextBox
+    Friend WithEvents chk利用者名 As System.Windows.Forms.TextBox
     Friend WithEvents date対象年月日 As TelmeVik.MyDate
-    Friend WithEvents chk職員コード As System.Windows.Forms.CheckBox
-    Friend WithEvents chk職員名 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk設定画面ID As System.Windows.Forms.CheckBox
-    Friend WithEvents chk食事_お茶類 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk食事_主食 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk食事_副食 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk食事_汁物 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk食事摂取_区分 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk職員コード As System.Windows.Forms.TextBox
+    Friend WithEvents chk職員名 As System.Windows.Forms.TextBox
+    Friend WithEvents chk設定画面ID As System.Windows.Forms.TextBox
+    Friend WithEvents chk食事_お茶類 As System.Windows.Forms.TextBox
+    Friend WithEvents chk食事_主食 As System.Windows.Forms.TextBox
+    Friend WithEvents chk食事_副食 As System.Windows.Forms.TextBox
+    Friend WithEvents chk食事_汁物 As System.Windows.Forms.TextBox
+    Friend WithEvents chk食事摂取_区分 As System.Windows.Forms.TextBox
     Friend WithEvents date食事摂取_時刻 As TelmeVik.MyDate
 End Class

@@ -69,20 +69,20 @@ Partial Class fケア記録
         '
         'lbl表示件数
         '
-        Me.pnl表示部_内.Controls.Add(Me.lbl表示件数)
+        Me.Controls.Add(Me.lbl表示件数)
         Me.lbl表示件数.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl表示件数.AutoSize = True
-        Me.lbl表示件数.Location = New System.Drawing.Point(8, 18)
+        Me.lbl表示件数.Location = New System.Drawing.Point(18, 140)
         Me.lbl表示件数.Name = "lbl表示件数"
         Me.lbl表示件数.Size = New System.Drawing.Size(120, 12)
         Me.lbl表示件数.Text = "表示件数"
         '
         'LinkLbl記録日時
         '
-        Me.pnl表示部_内.Controls.Add(Me.LinkLbl記録日時)
+        Me.Controls.Add(Me.LinkLbl記録日時)
         Me.LinkLbl記録日時.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.LinkLbl記録日時.AutoSize = True
-        Me.LinkLbl記録日時.Location = New System.Drawing.Point(136, 18)
+        Me.LinkLbl記録日時.Location = New System.Drawing.Point(146, 140)
         Me.LinkLbl記録日時.Name = "LinkLbl記録日時"
         Me.LinkLbl記録日時.Size = New System.Drawing.Size(150, 20)
         Me.LinkLbl記録日時.Text = "LinkLbl記録日時"

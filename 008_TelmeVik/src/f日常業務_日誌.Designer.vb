@@ -45,15 +45,15 @@ Partial Class f日常業務_日誌
         Me.Pnlひな型名称 = New System.Windows.Forms.Panel()
         Me.pnl作成状況 = New System.Windows.Forms.Panel()
         Me.gb認証欄名 = New System.Windows.Forms.GroupBox()
-        Me.chkひな型番号 = New System.Windows.Forms.CheckBox()
-        Me.chk作成番号 = New System.Windows.Forms.CheckBox()
+        Me.chkひな型番号 = New System.Windows.Forms.TextBox()
+        Me.chk作成番号 = New System.Windows.Forms.TextBox()
         Me.date年月日 = New TelmeVik.MyDate()
-        Me.chk登録Seq番号 = New System.Windows.Forms.CheckBox()
-        Me.chk職員コード = New System.Windows.Forms.CheckBox()
-        Me.chk認証欄名1 = New System.Windows.Forms.CheckBox()
-        Me.chk認証欄名2 = New System.Windows.Forms.CheckBox()
-        Me.chk認証欄名3 = New System.Windows.Forms.CheckBox()
-        Me.chk項目 = New System.Windows.Forms.CheckBox()
+        Me.chk登録Seq番号 = New System.Windows.Forms.TextBox()
+        Me.chk職員コード = New System.Windows.Forms.TextBox()
+        Me.chk認証欄名1 = New System.Windows.Forms.TextBox()
+        Me.chk認証欄名2 = New System.Windows.Forms.TextBox()
+        Me.chk認証欄名3 = New System.Windows.Forms.TextBox()
+        Me.chk項目 = New System.Windows.Forms.TextBox()
         Me.Pnl作成日.SuspendLayout()
         Me.gb作成ボックス.SuspendLayout()
         Me.Pnl対象日.SuspendLayout()
@@ -79,6 +79,7 @@ Partial Class f日常業務_日誌
         Me.btn削除.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.btn削除.Location = New System.Drawing.Point(921, 47)
         Me.btn削除.Name = "btn削除"
+        Me.btn削除.Tag = "削除"
         Me.btn削除.Size = New System.Drawing.Size(59, 22)
         Me.btn削除.Text = "削除"
         '
@@ -88,6 +89,7 @@ Partial Class f日常業務_日誌
         Me.btn新規.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.btn新規.Location = New System.Drawing.Point(738, 47)
         Me.btn新規.Name = "btn新規"
+        Me.btn新規.Tag = "新規"
         Me.btn新規.Size = New System.Drawing.Size(59, 22)
         Me.btn新規.Text = "新規"
         '
@@ -301,23 +303,19 @@ Partial Class f日常業務_日誌
         '
         Me.gb認証欄名.Controls.Add(Me.chkひな型番号)
         Me.chkひな型番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chkひな型番号.AutoSize = True
         Me.chkひな型番号.Location = New System.Drawing.Point(8, 18)
         Me.chkひな型番号.Name = "chkひな型番号"
         Me.chkひな型番号.Size = New System.Drawing.Size(180, 16)
-        Me.chkひな型番号.Tag = "ひな型番号,varchar"
-        Me.chkひな型番号.Text = "ひな型番号"
+        Me.chkひな型番号.Tag = "ひな型番号,int"
         '
         'chk作成番号
         '
         Me.gb認証欄名.Controls.Add(Me.chk作成番号)
         Me.chk作成番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk作成番号.AutoSize = True
         Me.chk作成番号.Location = New System.Drawing.Point(196, 18)
         Me.chk作成番号.Name = "chk作成番号"
         Me.chk作成番号.Size = New System.Drawing.Size(180, 16)
-        Me.chk作成番号.Tag = "作成番号,varchar"
-        Me.chk作成番号.Text = "作成番号"
+        Me.chk作成番号.Tag = "作成番号,int"
         '
         'date年月日
         '
@@ -331,67 +329,55 @@ Partial Class f日常業務_日誌
         '
         Me.gb認証欄名.Controls.Add(Me.chk登録Seq番号)
         Me.chk登録Seq番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk登録Seq番号.AutoSize = True
         Me.chk登録Seq番号.Location = New System.Drawing.Point(141, 40)
         Me.chk登録Seq番号.Name = "chk登録Seq番号"
         Me.chk登録Seq番号.Size = New System.Drawing.Size(180, 16)
-        Me.chk登録Seq番号.Tag = "登録Seq番号,varchar"
-        Me.chk登録Seq番号.Text = "登録Seq番号"
+        Me.chk登録Seq番号.Tag = "登録Seq番号,int"
         '
         'chk職員コード
         '
         Me.gb認証欄名.Controls.Add(Me.chk職員コード)
         Me.chk職員コード.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk職員コード.AutoSize = True
         Me.chk職員コード.Location = New System.Drawing.Point(8, 65)
         Me.chk職員コード.Name = "chk職員コード"
         Me.chk職員コード.Size = New System.Drawing.Size(180, 16)
         Me.chk職員コード.Tag = "職員コード,varchar"
-        Me.chk職員コード.Text = "職員コード"
         '
         'chk認証欄名1
         '
         Me.gb認証欄名.Controls.Add(Me.chk認証欄名1)
         Me.chk認証欄名1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk認証欄名1.AutoSize = True
         Me.chk認証欄名1.Location = New System.Drawing.Point(196, 65)
         Me.chk認証欄名1.Name = "chk認証欄名1"
         Me.chk認証欄名1.Size = New System.Drawing.Size(180, 16)
         Me.chk認証欄名1.Tag = "認証欄名1,varchar"
-        Me.chk認証欄名1.Text = "認証欄名1"
         '
         'chk認証欄名2
         '
         Me.gb認証欄名.Controls.Add(Me.chk認証欄名2)
         Me.chk認証欄名2.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk認証欄名2.AutoSize = True
         Me.chk認証欄名2.Location = New System.Drawing.Point(8, 87)
         Me.chk認証欄名2.Name = "chk認証欄名2"
         Me.chk認証欄名2.Size = New System.Drawing.Size(180, 16)
         Me.chk認証欄名2.Tag = "認証欄名2,varchar"
-        Me.chk認証欄名2.Text = "認証欄名2"
         '
         'chk認証欄名3
         '
         Me.gb認証欄名.Controls.Add(Me.chk認証欄名3)
         Me.chk認証欄名3.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk認証欄名3.AutoSize = True
         Me.chk認証欄名3.Location = New System.Drawing.Point(196, 87)
         Me.chk認証欄名3.Name = "chk認証欄名3"
         Me.chk認証欄名3.Size = New System.Drawing.Size(180, 16)
         Me.chk認証欄名3.Tag = "認証欄名3,varchar"
-        Me.chk認証欄名3.Text = "認証欄名3"
         '
         'chk項目
         '
         Me.gb認証欄名.Controls.Add(Me.chk項目)
         Me.chk項目.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk項目.AutoSize = True
         Me.chk項目.Location = New System.Drawing.Point(8, 109)
         Me.chk項目.Name = "chk項目"
         Me.chk項目.Size = New System.Drawing.Size(180, 16)
         Me.chk項目.Tag = "項目,varchar"
-        Me.chk項目.Text = "項目"
         Me.gb認証欄名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.gb認証欄名.Location = New System.Drawing.Point(10, 348)
         Me.gb認証欄名.Name = "gb認証欄名"
@@ -452,13 +438,13 @@ Partial Class f日常業務_日誌
     Friend WithEvents Pnlひな型名称 As System.Windows.Forms.Panel
     Friend WithEvents pnl作成状況 As System.Windows.Forms.Panel
     Friend WithEvents gb認証欄名 As System.Windows.Forms.GroupBox
-    Friend WithEvents chkひな型番号 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk作成番号 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkひな型番号 As System.Windows.Forms.TextBox
+    Friend WithEvents chk作成番号 As System.Windows.Forms.TextBox
     Friend WithEvents date年月日 As TelmeVik.MyDate
-    Friend WithEvents chk登録Seq番号 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk職員コード As System.Windows.Forms.CheckBox
-    Friend WithEvents chk認証欄名1 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk認証欄名2 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk認証欄名3 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk項目 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk登録Seq番号 As System.Windows.Forms.TextBox
+    Friend WithEvents chk職員コード As System.Windows.Forms.TextBox
+    Friend WithEvents chk認証欄名1 As System.Windows.Forms.TextBox
+    Friend WithEvents chk認証欄名2 As System.Windows.Forms.TextBox
+    Friend WithEvents chk認証欄名3 As System.Windows.Forms.TextBox
+    Friend WithEvents chk項目 As System.Windows.Forms.TextBox
 End Class

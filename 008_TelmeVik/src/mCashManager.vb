@@ -643,6 +643,8 @@ Public Module mCashManager
     ''' </summary>
     Public Sub Load自社情報()
         mJisyaJoho = New cデータ_登録_自社情報
+        ' the viewer's client cache asks this program for the own offices (kinds 43 and 46)
+        _請求viewer.m預り金Cash.自社情報_JigyosyoNo = Sub(i As Integer, ByRef pk As String, ByRef no As String, ByRef mei As String) Get自社情報_JigyosyoNo(i, pk, no, mei)
         mJisyaJoho.LoadData("", "", "")
         mJisyaJohoDate = mJisyaJoho.最終更新日
     End Sub

@@ -1,0 +1,74 @@
+Imports Xunit
+Imports TelmeVik
+
+''' <summary>The daily-work screens (mail, complaints, reports, diary, FAX sheet, care records, day schedule, vital/excretion/meal) as the program joins them: client class, its form (off-screen), data class, SQL.</summary>
+<Collection("008 database")>
+Public Class DailyWorkTests
+    Private ReadOnly _fx As TelmeVikDbFixture
+
+    Public Sub New(fx As TelmeVikDbFixture)
+        _fx = fx
+    End Sub
+
+    Private Shared Function C(Of T As Control)(s As c画面_基本, name As String) As T
+        Return TelmeVikClientScreenTests.C(Of T)(s, name)
+    End Function
+
+    ''' <summary>A complaint taken today by a staff member is saved, listed when the screen reopens and read back from the list.</summary>
+    <Fact>
+    Public Sub Complaint_SavedListedAndReadBack()
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [M_登録情報_職員] ([職員コード],[Sei],[Mei],[有効フラグ],[レコード作成情報]) Values ('S11','受付','花子','1','2024/04/01 09:00:00');Update [M_登録情報_職員] Set [レコード更新情報] = GetDate() Where [職員コード] = 'S11';Update [K_管理情報] Set [職員情報_更新日] = GetDate()")
+        End Using
+        mCashManager.ReloadCashData()
+        Dim s As cV4_日常業務_苦情処理 = Nothing
+        TelmeVikClientScreenTests.Answered(Function()
+                     s = New cV4_日常業務_苦情処理
+                     s.クライアントForm_Myプログラム開始()
+                     s.InvokeClearData()
+                     s.InvokeData2Screen()
+                     Return True
+                 End Function)
+        Dim cmb = C(Of ComboBox)(s, "cmb受付担当")
+        cmb.SelectedItem = cmb.Items.Cast(Of cComboData)().First(Function(i) i.内部キー = "S11")
+        C(Of CheckBox)(s, "chk要回答").Checked = True
+        C(Of TextBox)(s, "chk問合せ_区分").Text = "サービス内容"
+        C(Of TextBox)(s, "txt問合せ_内容").Text = "訪問が遅れた"
+        C(Of MyDate)(s, "date受付_時刻")._My日付 = Date.Today
+        Assert.True(s.InvokeScreen2Data())
+        Dim d = DirectCast(s.Getデータ_基本(), cデータ_苦情処理)
+        Assert.Equal("S11|電話|サービス内容|True|" & Date.Today, d.受付_担当者ID & "|" & d.連絡区分 & "|" & d.問合せ_区分 & "|" & d.要回答 & "|" & d.受付_日付)
+        Assert.True(TelmeVikClientScreenTests.Answered(Function() s.IsDataOK(True)))
+        Assert.True(TelmeVikClientScreenTests.Answered(Function() s.InvokeSaveData(True)))
+
+        Dim s2 As cV4_日常業務_苦情処理 = Nothing
+        TelmeVikClientScreenTests.Answered(Function()
+                     s2 = New cV4_日常業務_苦情処理
+                     s2.クライアントForm_Myプログラム開始()
+                     Return True
+                 End Function)
+        Dim lst = C(Of MyGradSelectList)(s2, "lst問合せ")
+        Assert.Equal(1, lst.List.Count)
+        s2.InvokeLoadData("[更新キー] = '{0}'", lst.List(0).内部キー)
+        s2.InvokeData2Screen()
+        Assert.Equal("訪問が遅れた", C(Of TextBox)(s2, "txt問合せ_内容").Text)
+        Assert.Equal("S11", DirectCast(C(Of ComboBox)(s2, "cmb受付担当").SelectedItem, cComboData).内部キー)
+        Assert.True(C(Of RadioButton)(s2, "radio連絡区分_電話").Checked)
+        Assert.Equal(Date.Today, C(Of MyDate)(s2, "MyDate2")._My日付)
+    End Sub
+
+    ''' <summary>The diary (its client class builds its own form and data) and the care-record screen (its row panel holds only rows) open and start without error.</summary>
+    <Fact>
+    Public Sub DiaryAndCareRecord_Open()
+        Dim diary As c日常業務_業務日誌 = Nothing, care As cケア記録 = Nothing
+        TelmeVikClientScreenTests.Answered(Function()
+                     diary = New c日常業務_業務日誌
+                     diary.クライアントForm_Myプログラム開始()
+                     care = New cケア記録
+                     care.クライアントForm_Myプログラム開始()
+                     Return True
+                 End Function)
+        Assert.IsType(Of cデータ_日常業務_日誌_基本)(diary.PropData)
+        Assert.Equal("全 0 件", C(Of Label)(care, "lbl表示件数").Text)
+    End Sub
+End Class
