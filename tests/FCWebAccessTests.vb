@@ -121,6 +121,15 @@ Public Class FCWebAccessTests
     End Sub
 
     <Fact>
+    Public Sub TableDefinitionsAreWrittenFromTheDatabase()
+        Dim file = Path.Combine(_fx.ExeDir, "ddl.txt")
+        _fx.Run("ddl", file)
+        Dim ddl = IO.File.ReadAllText(file, System.Text.Encoding.GetEncoding("shift_jis"))
+        Assert.Contains("CREATE TABLE [dbo].[K_管理情報] (", ddl)
+        Assert.Contains("[更新キー] [uniqueidentifier] Default(NewID()) NOT NULL ,", ddl)
+    End Sub
+
+    <Fact>
     Public Sub MailAddressIsStoredAndReadBack()
         _fx.Fresh()
         Assert.Equal("00000000", _fx.Run("pem", "1", "office@example.com"))

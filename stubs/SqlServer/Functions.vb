@@ -168,6 +168,11 @@ Class TypeFunction
         {"int", {56, 4}}, {"bigint", {127, 8}}, {"smallint", {52, 2}}, {"tinyint", {48, 1}}, {"bit", {104, 1}}, {"float", {62, 8}}, {"real", {59, 4}},
         {"decimal", {106, 17}}, {"numeric", {108, 17}}, {"money", {60, 8}}, {"datetime", {61, 8}}, {"smalldatetime", {58, 4}}, {"date", {40, 3}}, {"uniqueidentifier", {36, 16}}}
 
+    ''' <summary>systypes: each type's name and xtype.</summary>
+    Shared Function SysTypes() As String
+        Return "(" & String.Join(" UNION ALL ", Info.Select(Function(kv) String.Format("SELECT '{0}' AS name, {1} AS xtype", kv.Key, kv.Value(0)))) & ")"
+    End Function
+
     Public Overrides Function Invoke(args As Object()) As Object
         Dim t = TSql.SqlType(Convert.ToString(args(0)))
         If t.Item1 = "" Then Return DBNull.Value

@@ -261,7 +261,11 @@ Module TSql
         ElseIf nx <> "." AndAlso name = "SYSOBJECTS" Then
             Return "(SELECT rowid AS id, name COLLATE NOCASE AS name, CASE type WHEN 'view' THEN 'V' ELSE 'U' END AS xtype, CASE type WHEN 'view' THEN 'V' ELSE 'U' END AS type " & tables & ")"
         ElseIf nx <> "." AndAlso name = "SYSCOLUMNS" Then
-            Return "(SELECT m.rowid AS id, p.name COLLATE NOCASE AS name, p.cid + 1 AS colid, tsql_type(p.type, 'xtype') AS xtype, tsql_type(p.type, 'length') AS length " & columns & ")"
+            Return "(SELECT m.rowid AS id, p.name COLLATE NOCASE AS name, p.cid + 1 AS colid, tsql_type(p.type, 'xtype') AS xtype, tsql_type(p.type, 'length') AS length, CASE p.""notnull"" WHEN 0 THEN 1 ELSE 0 END AS isnullable " & columns & ")"
+        ElseIf nx <> "." AndAlso name = "SYSTYPES" Then
+            Return TypeFunction.SysTypes()
+        ElseIf nx <> "." AndAlso name = "SYSINDEXKEYS" Then
+            Return "(SELECT 0 AS id, 0 AS colid, 0 AS indid, 0 AS keyno WHERE 0)" ' the programs' tables have no index
         End If
         Return Nothing
     End Function
