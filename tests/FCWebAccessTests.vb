@@ -158,6 +158,14 @@ Public Class FCWebAccessTests
         Assert.Equal("81000000", _fx.Run("mbk", """" & archive & """", "0"))
     End Sub
 
+    ''' <summary>mbk with a .SB_ path backs the database up through the server's BACKUP into that file.</summary>
+    <Fact>
+    Public Sub ServerBackupGoesToTheNamedFile()
+        Dim file = _fx.ExeDir & "\work\server.SB_"
+        Assert.Equal("00000000 " & file, _fx.Run("mbk", """" & file & """", "0"))
+        Assert.True(IO.File.Exists(file.Replace("\"c, "/"c)))
+    End Sub
+
     <Fact>
     Public Sub ResetNeedsTheAdministrator()
         _fx.Fresh()

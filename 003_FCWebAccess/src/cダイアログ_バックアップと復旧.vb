@@ -30,6 +30,7 @@ Public Class cダイアログ_バックアップと復旧
     Public Sub クライアントForm_実行_BG()
         is実行中 = True
         クライアントForm.Text = "バックアップ中です..."
+        fc.AdoObj_Seq.Close() ' opens the database as TelmeVik's login does, which gives PropRes the server a .SB_ backup names
         Isバックアップ完了 = mBackup.DoExtBackup(mBackup.mBackupRestoreFullPath, クライアントForm.lblMsg, クライアントForm.pbar進行状況, is復旧前の強制バックアップ)
         is実行中 = False
         If Is画面表示 Then クライアントForm.Close()
