@@ -25,15 +25,7 @@ Public Class FCWebAccessFixture
             SqlServerFixture.Run(c, "Delete From [K_管理情報]; Insert Into [K_管理情報] ([更新キー], [事業所番号], [クラウドID]) Values ('" & Key & "', '1234567890', 'C0001'); Insert Into [M_初期値情報] ([更新キー]) Values (NewID())")
         End Using
         _web = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" ""{1}"" 443 111 admin secret", Path.Combine(bin, "FcWeb.exe"), WebDir)) With {.UseShellExecute = False})
-        For i = 1 To 100
-            Try
-                Using t As New Net.Sockets.TcpClient("127.0.0.1", 443)
-                    Exit For
-                End Using
-            Catch ex As Net.Sockets.SocketException
-                Threading.Thread.Sleep(100)
-            End Try
-        Next
+        StandIns.WaitFor(443)
     End Sub
 
     ''' <summary>FCtool.ini's web server, in the form ReadUploadURL reads (each character followed by 0).</summary>

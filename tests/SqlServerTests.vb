@@ -168,6 +168,12 @@ Public Module StandIns
         l.Stop()
         Dim path = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(StandIns).Assembly.Location), exe)
         Dim p = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" {1} {2}", path, port, String.Join(" ", args.Select(Function(a) """" & a & """")))) With {.UseShellExecute = False})
+        WaitFor(port)
+        Return p
+    End Function
+
+    ''' <summary>Waits (up to 10 s) until a stand-in accepts connections on the loopback port.</summary>
+    Public Sub WaitFor(port As Integer)
         For i = 1 To 100
             Try
                 Using c As New Net.Sockets.TcpClient("127.0.0.1", port)
@@ -177,8 +183,7 @@ Public Module StandIns
                 Threading.Thread.Sleep(100)
             End Try
         Next
-        Return p
-    End Function
+    End Sub
 
     Public Sub [Stop](p As Process, dataDir As String)
         If Not p.HasExited Then p.Kill()

@@ -1,7 +1,5 @@
 ' 008's start path: the client cache the list window and the billing screens read.
 ' The viewer's ini reader (fc.IniFc) is one global that the viewer's tests set as well.
-' The programs keep their ini, connection and caches in process-wide globals: no two tests run at once.
-<Assembly: Xunit.CollectionBehavior(DisableTestParallelization:=True)>
 <Xunit.CollectionDefinition("viewer ini", DisableParallelization:=True)>
 Public Class ViewerIniCollection
 End Class
