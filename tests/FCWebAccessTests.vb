@@ -125,7 +125,7 @@ Public Class FCWebAccessTests
     Public Sub MailAddressIsStoredAndReadBack()
         _fx.Fresh()
         Assert.Equal("00000000", _fx.Run("pem", "1", "office@example.com"))
-        Assert.Equal("0000,office@example.com", _fx.Run("gma"))
+        Assert.Equal("1,office@example.com", _fx.Run("gma"))
     End Sub
 
     <Fact>

@@ -185,6 +185,44 @@ Public Class TelmeVikFaxTests
             Xunit.Assert.Equal({"提", "2024年05月", "J1", "0311112222"}, {row("FAX種別識別文字"), row("対象年月"), row("送信先事業所名"), row("送信先FAX番号")})
             Xunit.Assert.Equal({2, 2}, {row("利用者数"), row("枚数")})
             Xunit.Assert.False(CBool(row("結果エラー")))
+
+            ' Its image button writes the fax's TIFF and opens it with the desktop's viewer (here a script on PATH that keeps it).
+            Dim bin = IO.Path.Combine(IO.Path.GetTempPath(), "t008fax_" & Guid.NewGuid().ToString("N"))
+            IO.Directory.CreateDirectory(bin)
+            IO.File.WriteAllText(IO.Path.Combine(bin, "xdg-open"), "#!/bin/sh" & vbLf & "cp ""$1"" """ & bin & "/shown.tif""" & vbLf)
+            Process.Start("chmod", "+x """ & bin & "/xdg-open""").WaitForExit()
+            Environment.SetEnvironmentVariable("PATH", bin & ":" & Environment.GetEnvironmentVariable("PATH"))
+            t.GetMethod("DownloadImage", Flags).Invoke(dlg, {row("送信キー"), row("送信サブキー"), row("FAX種別識別文字")})
+            Dim until = Now.AddSeconds(20)
+            Do Until IO.File.Exists(IO.Path.Combine(bin, "shown.tif")) OrElse Now > until
+                Threading.Thread.Sleep(100)
+            Loop
+            Using img = Image.FromFile(IO.Path.Combine(bin, "shown.tif"))
+                Xunit.Assert.Equal(2, img.GetFrameCount(Imaging.FrameDimension.Page))
+            End Using
+            IO.Directory.Delete(bin, True)
+
+            ' Its resend button asks first (answered Yes here), resends, says so and reloads the list.
+            Dim asked As New List(Of String)
+            Dim window = dlg.Handle ' the list reloads through the dialog's window, as the shown dialog has one
+            Using answer As New Windows.Forms.Timer With {.Interval = 200}
+                AddHandler answer.Tick, Sub()
+                                            For Each box In Windows.Forms.Application.OpenForms.Cast(Of Form)().Where(Function(w) w.GetType().Name = "MessageBoxForm").ToList()
+                                                asked.Add(CStr(box.GetType().GetField("msgbox_text", Flags).GetValue(box)))
+                                                box.DialogResult = DialogResult.Yes
+                                            Next
+                                        End Sub
+                answer.Start()
+                t.GetMethod("ReSendFax", Flags).Invoke(dlg, {row("送信キー"), row("送信サブキー")})
+                Dim worker = CType(t.GetProperty("bgWorker", Flags).GetValue(dlg), ComponentModel.BackgroundWorker)
+                Do While worker.IsBusy
+                    Windows.Forms.Application.DoEvents()
+                    Threading.Thread.Sleep(50)
+                Loop
+            End Using
+            Xunit.Assert.Equal({"FAXを再送信してよろしいですか？", "FAXの再送信依頼が完了しました。"}, asked)
+            Dim resent = New FcFaxProvider.FaximoProvider("office1", "secret").GetSendList(New FcFaxProvider.FaxGetSendListParameter With {.SendDateTo = Date.Now, .FaxNumber = "0311112222"}).Items.Where(Function(i) i.IsReSend)
+            Xunit.Assert.Equal(2, resent.Single().PageCount)
         End Using
         TelmeVik.fc._AdoObj_CloseAll()
         SqlClient.SqlConnection.ClearAllPools()

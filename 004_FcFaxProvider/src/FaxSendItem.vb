@@ -213,28 +213,22 @@ Public Class FaxSendDetailItem
         Dim frameDim = New FrameDimension(FrameDimension.Page.Guid)
 
         Using stream = New MemoryStream(FaxImage)
-            Using result = New MemoryStream()
 
                 Using img = Image.FromStream(stream)
                     Dim framecount = img.GetFrameCount(frameDim)
 
-                    img.RotateFlip(flipType)
-                    img.Save(result, tiffCodec, encoderParam)
-
-                    ' 2ページめ以降を処理
-                    encoderParam.Param(0) = New EncoderParameter(Encoder.SaveFlag, CLng(EncoderValue.FrameDimensionPage))
-
-                    For i As Integer = 1 To framecount - 1
-                        Using imgFrame = Image.FromStream(stream)
-                            imgFrame.SelectActiveFrame(frameDim, i)
-                            imgFrame.RotateFlip(flipType)
-                            img.SaveAdd(imgFrame, encoderParam)
-                        End Using
+                    ' Each page is turned in place and saved to a file, which gets them all: Mono's libgdiplus has
+                    ' no SaveAdd and writes only the first page of a TIFF saved to a stream.
+                    For i As Integer = framecount - 1 To 0 Step -1
+                        img.SelectActiveFrame(frameDim, i)
+                        img.RotateFlip(flipType)
                     Next
-                    Dim r = result.ToArray()
+                    Dim tiffFile As String = Path.GetTempFileName()
+                    img.Save(tiffFile, tiffCodec, encoderParam)
+                    Dim r = File.ReadAllBytes(tiffFile)
+                    File.Delete(tiffFile)
                     Return r
                 End Using
-            End Using
         End Using
     End Function
 End Class

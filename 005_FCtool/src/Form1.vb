@@ -376,7 +376,7 @@ Public Class Form1
 
                             Me.NotifyIcon1.BalloonTipText = "バックアップが完了しました。"
                             Me.NotifyIcon1.Visible = True
-                            Me.NotifyIcon1.ShowBalloonTip(500)
+                            Invoke(Sub() Me.NotifyIcon1.ShowBalloonTip(500))
                         End If
                     End If
 
@@ -543,7 +543,7 @@ Public Class Form1
             If BKUP実行(True) Then
                 Me.NotifyIcon1.BalloonTipText = "バックアップが完了しました。"
                 Me.NotifyIcon1.Visible = True
-                Me.NotifyIcon1.ShowBalloonTip(500)
+                Invoke(Sub() Me.NotifyIcon1.ShowBalloonTip(500))
             End If
 
         Catch ex As Exception
@@ -752,7 +752,7 @@ Public Class Form1
 
         NotifyIcon1.BalloonTipText = msg
         NotifyIcon1.Visible = True
-        NotifyIcon1.ShowBalloonTip(500)
+        Invoke(Sub() NotifyIcon1.ShowBalloonTip(500)) ' on the UI thread: Mono paints a balloon on the thread that shows it
 
         If 強制表示 Then
             If リセット表示 Then
@@ -1406,7 +1406,7 @@ Public Class Form1
 
                 .Close()
                 ' On success the settings dialog is closed as well.
-                m_設定Dlg.Close()
+                m_設定Dlg.DialogResult = System.Windows.Forms.DialogResult.Cancel ' ends its ShowDialog: Mono ignores Close on a disabled form under another modal one
             Else
                 .Enabled = True
                 MsgBox_Fctool("送信に失敗しました。(コード:" & ret2 & ")")

@@ -168,7 +168,8 @@ Module Program
                 acct.Store()
                 Return "0000"
             Case "getfaclinfo.php"
-                Return "0000," & acct("mail")
+                ' The notification flag pem stored (1 on, 2 off) and the address, as 005's mail dialog reads them.
+                Return acct("sendmail") & "," & acct("mail")
             Case "faclinfoset.php"
                 ' Ends in 1 when the update key differs from the one sent last time.
                 Dim changed As Boolean = acct("uk") <> "" AndAlso acct("uk") <> req.Field("uk")
