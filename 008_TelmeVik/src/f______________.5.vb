@@ -115,10 +115,11 @@ Partial Public Class c予定管理_スケジュール画面
                     m制限給付ボタン_List(index).Refresh()
 
                     With m実施チェックボックス_List(index)
-                        ' The checkbox is hidden before Checked is set. The CheckedChanged handler
-                        ' exits while the box is invisible, so redrawing a row never writes a
-                        ' check back to the data or sets IsUpdate.
-                        .Visible = False
+                        ' The checkbox is hidden before a changed Checked is set. The CheckedChanged
+                        ' handler exits while the box is invisible, so redrawing a row never writes a
+                        ' check back to the data or sets IsUpdate. An unchanged box stays shown: hiding
+                        ' it over the row repaints the row, which would hide it again.
+                        If .Checked <> If(Is居宅支援モード, wData.実施チェック, If(Me.Isプラン, wData.受取チェック, wData.サービス提供_実績確認)) Then .Visible = False
                         ' The checkbox source depends on the mode: the done check in support mode,
                         ' the receipt check for plans, and the actual confirmation otherwise.
                         If Is居宅支援モード Then
