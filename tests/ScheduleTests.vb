@@ -47,4 +47,89 @@ Public Class ScheduleTests
         Assert.Equal(main, r.FK_XXメイン)
         Assert.StartsWith(main & "_", r.PK_XX居宅月間)
     End Sub
+
+    Private Shared ReadOnly Asm As Reflection.Assembly = GetType(c画面_基本).Assembly
+
+    ''' <summary>A program form by name (most are not public), made as the screens make it.</summary>
+    Private Shared Function NewForm(name As String) As Form
+        Return DirectCast(Activator.CreateInstance(Asm.GetType("TelmeVik." & name), True), Form)
+    End Function
+
+    ''' <summary>The monthly schedule puts its drag image on the form at the hovered service button's Location, and takes the drop position against the view's base: both hold only while the service buttons sit on the form itself. The day header and the views start at the same x.</summary>
+    <Fact>
+    Public Sub ScheduleForm_ServiceButtonsSitOnTheFormTheDragImageIsAddedTo()
+        Using f = NewForm("f予定管理_スケジュール_画面")
+            For Each n In {"btn種類_11", "btn種類_12", "btn種類_99", "baseビュー"}
+                Assert.Same(f, f.Controls.Find(n, True)(0).Parent)
+            Next
+            ' The screen lays the day header at 18 and the monthly view at the weekly view's left: both start at the hour gauge's right edge.
+            Assert.Equal(18, f.Controls.Find("My週間ビュー1", True)(0).Left)
+            Assert.Equal(18, f.Controls.Find("picゲージ_24時間", True)(0).Width)
+        End Using
+    End Sub
+
+    ''' <summary>Every monthly service pop-up shows the office's service area in the first control of the panel its class names (its start and the office check cast that control to a Label).</summary>
+    <Fact>
+    Public Sub Popups_AreaPanelStartsWithItsLabel()
+        Dim n = 0
+        For Each t In Asm.GetTypes().Where(Function(x) x.IsSubclassOf(GetType(c吹き出し_画面_共通)) AndAlso Not x.IsAbstract AndAlso
+                                               x.GetProperty("画面_事業所提供地域", Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.DeclaredOnly) IsNot Nothing)
+            Dim c = Runtime.Serialization.FormatterServices.GetUninitializedObject(t)
+            Dim fp = t.GetProperty("クライアントForm", Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            If fp Is Nothing Then Continue For
+            fp.SetValue(c, Activator.CreateInstance(fp.PropertyType, True))
+            Dim panel = DirectCast(t.GetProperty("画面_事業所提供地域").GetValue(c), Panel)
+            If panel Is Nothing Then Continue For
+            Assert.True(TypeOf panel.Controls(0) Is Label, t.Name)
+            n += 1
+        Next
+        Assert.True(n >= 30, n.ToString())
+    End Sub
+
+    ''' <summary>The residence-use sheet changes page through its page bar: the pages on forms of their own (all residents, per resident) carry it too, so every page can be reached.</summary>
+    <Fact>
+    Public Sub ResidencePages_CarryThePageBar()
+        For Each name In {"f利用管理_居住利用_共通_全利用者", "f利用管理_居住利用_個人別", "f利用管理_居住利用_月毎_一覧"}
+            Using f = NewForm(name)
+                Assert.IsType(Of My利用管理_居住利用PageButton)(f.Controls.Find("My利用管理_居住利用PageButton1", True)(0))
+            End Using
+        Next
+    End Sub
+
+    ''' <summary>The monthly residence list per resident binds its grids with the hidden columns already gone, so the grids draw (Mono's grid kept the places of columns dropped from a bound table and failed to paint).</summary>
+    <Fact>
+    Public Sub ResidenceMonthlyPerResident_GridsDraw()
+        Dim s As New c利用管理_居住利用_月別利用者毎_一覧
+        s.クライアントForm_Myプログラム開始()
+        Dim f = s.Getフォーム_クライアント()
+        For Each n In {"MyGridDet", "MyGridHeader", "MyGridSum"}
+            Dim g = DirectCast(f.Controls.Find(n, True)(0), DataGridView)
+            Assert.DoesNotContain(g.Columns.Cast(Of DataGridViewColumn)(), Function(col) col.DataPropertyName = "氏名カナ")
+            Using b As New Drawing.Bitmap(Math.Max(1, g.Width), Math.Max(1, g.Height))
+                g.DrawToBitmap(b, New Drawing.Rectangle(0, 0, b.Width, b.Height))
+            End Using
+        Next
+    End Sub
+
+    ''' <summary>A repaint of a row of the actuals' office unit list leaves the row's 実施 checkbox shown while its check is unchanged (hiding the box, which lies over the row, made Mono paint the row again, which hid it again: choosing a client never returned).</summary>
+    <Fact>
+    Public Sub ActualsUnitList_RowRepaintLeavesAnUnchangedCheckShown()
+        fc.IniColor = New _請求viewer.cIniFile("Color.Ini")
+        Dim s As New c実績管理_スケジュール画面
+        Dim bf = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        GetType(c予定管理_スケジュール画面).GetField("m事業所別_表示用単位数リスト", bf).SetValue(s, {New c表示用_事業所別単位数 With {.サービス種類 = 12, .事業所名 = "", .事業所番号 = "", .短縮_サービス種類名 = "", .実施チェック = True, .受取チェック = True, .サービス提供_実績確認 = True}})
+        Dim box = DirectCast(GetType(c予定管理_スケジュール画面).GetField("m実施チェックボックス_List", bf).GetValue(s), CheckBox())(0)
+        Dim lst = DirectCast(s.Getフォーム_クライアント().Controls.Find("lst事業所別_単位数", True)(0), MyGradSelectList)
+        lst.ListAdd(New cComboData("", "0"))
+        Dim row = lst.Controls.Find("MyButton1", True)(0).Controls(0)
+        Dim changes = 0
+        AddHandler box.VisibleChanged, Sub() changes += 1
+        Using b As New Drawing.Bitmap(row.Width, row.Height)
+            row.DrawToBitmap(b, New Drawing.Rectangle(0, 0, b.Width, b.Height))
+            Assert.True(box.Checked)
+            changes = 0
+            row.DrawToBitmap(b, New Drawing.Rectangle(0, 0, b.Width, b.Height))
+        End Using
+        Assert.Equal(0, changes)
+    End Sub
 End Class

@@ -107,13 +107,13 @@ Public Class c利用管理_居住利用_月別利用者毎_一覧
         Else
             dt = Me.DisplayData.GetDispData_居室順
         End If
-        クライアントForm.MyGridDet.DataSource = dt.Copy()
-        クライアントForm.MyGridHeader.DataSource = dt.Clone()
-        クライアントForm.MyGridSum.DataSource = Me.DisplayData.GetSumTable.Copy()
-
-        RemoveColumn(DirectCast(クライアントForm.MyGridDet.DataSource, DataTable), False)
-        RemoveColumn(DirectCast(クライアントForm.MyGridSum.DataSource, DataTable), False)
-        RemoveColumn(DirectCast(クライアントForm.MyGridHeader.DataSource, DataTable), False)
+        ' The hidden columns leave the tables before they are bound (Mono's grid keeps the column
+        ' positions it bound to).
+        Dim dDet As DataTable = dt.Copy(), dHead As DataTable = dt.Clone(), dSum As DataTable = Me.DisplayData.GetSumTable.Copy()
+        RemoveColumn(dDet, False) : RemoveColumn(dSum, False) : RemoveColumn(dHead, False)
+        クライアントForm.MyGridDet.DataSource = dDet
+        クライアントForm.MyGridHeader.DataSource = dHead
+        クライアントForm.MyGridSum.DataSource = dSum
 
         ' This reads dt, not the bound copy, because the Yobo column has already been removed from
         ' the copy. Row i of dt must be row i of MyGridDet.
@@ -300,19 +300,17 @@ Public Class c利用管理_居住利用_月別利用者毎_一覧
             dtMain = Me.DisplayData.GetDispData_名前順
         End If
 
-        クライアントForm.MyGridDet.DataSource = dtMain.Copy()
-        クライアントForm.MyGridHeader.DataSource = dtMain.Clone()
         Dim dtSum As DataTable
         If mIs全エディション_ただし高齢者住宅版を除く Then
             dtSum = Me.DisplayData.GetSumTable_絞込あり
         Else
             dtSum = Me.DisplayData.GetSumTable
         End If
-        クライアントForm.MyGridSum.DataSource = dtSum.Copy()
-
-        RemoveColumn(DirectCast(クライアントForm.MyGridDet.DataSource, DataTable), False)
-        RemoveColumn(DirectCast(クライアントForm.MyGridSum.DataSource, DataTable), False)
-        RemoveColumn(DirectCast(クライアントForm.MyGridHeader.DataSource, DataTable), False)
+        Dim dDet As DataTable = dtMain.Copy(), dHead As DataTable = dtMain.Clone(), dSum As DataTable = dtSum.Copy()
+        RemoveColumn(dDet, False) : RemoveColumn(dSum, False) : RemoveColumn(dHead, False)
+        クライアントForm.MyGridDet.DataSource = dDet
+        クライアントForm.MyGridHeader.DataSource = dHead
+        クライアントForm.MyGridSum.DataSource = dSum
 
         SetYoboColor(dtMain)
 

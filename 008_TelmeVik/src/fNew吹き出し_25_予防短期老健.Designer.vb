@@ -7,6 +7,9 @@ Partial Public Class fNew吹き出し_25_予防短期老健
         Me.CheckBox2 = New System.Windows.Forms.CheckBox
         Me.MyCalendar1 = New TelmeVik.MyCalendar
         Me.Panel5 = New System.Windows.Forms.Panel
+        Dim _lArea As New System.Windows.Forms.Label
+        _lArea.AutoSize = True : _lArea.Location = New System.Drawing.Point(700, 0) : _lArea.Text = "地域内"
+        Me.Panel5.Controls.Add(_lArea)
         Me.RadioButton10 = New System.Windows.Forms.RadioButton
         Me.RadioButton11 = New System.Windows.Forms.RadioButton
         Me.RadioButton2 = New System.Windows.Forms.RadioButton

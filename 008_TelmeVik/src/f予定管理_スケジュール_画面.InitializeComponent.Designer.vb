@@ -133,7 +133,6 @@ Partial Class f予定管理_スケジュール_画面
         Me.lbl単位数_73_73 = New System.Windows.Forms.Label()
         Me.btn種類_73_73 = New TelmeVik.MyButton()
         Me.btn種類_73_15 = New TelmeVik.MyButton()
-        Me.Panel2 = New System.Windows.Forms.Panel()
         Me.btn確定ロック中 = New TelmeVik.MyButton()
         Me.tab一覧や単位数情報 = New System.Windows.Forms.TabControl()
         Me.TabPage1 = New System.Windows.Forms.TabPage()
@@ -160,7 +159,6 @@ Partial Class f予定管理_スケジュール_画面
         Me.base月間_スケジュール.SuspendLayout()
         Me.grp実績取り込み.SuspendLayout()
         Me.grp医療訪問看護情報.SuspendLayout()
-        Me.Panel2.SuspendLayout()
         Me.tab一覧や単位数情報.SuspendLayout()
         Me.TabPage1.SuspendLayout()
         Me.TabPage2.SuspendLayout()
@@ -340,20 +338,10 @@ Partial Class f予定管理_スケジュール_画面
         Me.btn確定ロック中.TabIndex = 18
         Me.btn確定ロック中._My文字列 = "ロック"
         '
-        'Panel2
-        '
-        Me.Controls.Add(Me.Panel2)
-        Me.Panel2.Location = New System.Drawing.Point(32, 144)
-        Me.Panel2.Name = "Panel2"
-        Me.Panel2.Size = New System.Drawing.Size(934, 60)
-        Me.Panel2.TabIndex = 19
-        Me.Panel2.AutoScroll = True
-        Me.Panel2.BackColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer))
-        '
         'btn種類_11
         '
-        Me.Panel2.Controls.Add(Me.btn種類_11)
-        Me.btn種類_11.Location = New System.Drawing.Point(4, 4)
+        Me.Controls.Add(Me.btn種類_11)
+        Me.btn種類_11.Location = New System.Drawing.Point(36, 148)
         Me.btn種類_11.Name = "btn種類_11"
         Me.btn種類_11.Size = New System.Drawing.Size(50, 24)
         Me.btn種類_11.TabIndex = 20
@@ -361,8 +349,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'lbl単位数_11
         '
-        Me.Panel2.Controls.Add(Me.lbl単位数_11)
-        Me.lbl単位数_11.Location = New System.Drawing.Point(4, 32)
+        Me.Controls.Add(Me.lbl単位数_11)
+        Me.lbl単位数_11.Location = New System.Drawing.Point(36, 176)
         Me.lbl単位数_11.Name = "lbl単位数_11"
         Me.lbl単位数_11.Size = New System.Drawing.Size(50, 14)
         Me.lbl単位数_11.TabIndex = 21
@@ -371,8 +359,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'btn種類_12
         '
-        Me.Panel2.Controls.Add(Me.btn種類_12)
-        Me.btn種類_12.Location = New System.Drawing.Point(58, 4)
+        Me.Controls.Add(Me.btn種類_12)
+        Me.btn種類_12.Location = New System.Drawing.Point(90, 148)
         Me.btn種類_12.Name = "btn種類_12"
         Me.btn種類_12.Size = New System.Drawing.Size(50, 24)
         Me.btn種類_12.TabIndex = 22
@@ -380,8 +368,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'lbl単位数_12
         '
-        Me.Panel2.Controls.Add(Me.lbl単位数_12)
-        Me.lbl単位数_12.Location = New System.Drawing.Point(58, 32)
+        Me.Controls.Add(Me.lbl単位数_12)
+        Me.lbl単位数_12.Location = New System.Drawing.Point(90, 176)
         Me.lbl単位数_12.Name = "lbl単位数_12"
         Me.lbl単位数_12.Size = New System.Drawing.Size(50, 14)
         Me.lbl単位数_12.TabIndex = 23
@@ -390,8 +378,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'btn種類_13
         '
-        Me.Panel2.Controls.Add(Me.btn種類_13)
-        Me.btn種類_13.Location = New System.Drawing.Point(112, 4)
+        Me.Controls.Add(Me.btn種類_13)
+        Me.btn種類_13.Location = New System.Drawing.Point(144, 148)
         Me.btn種類_13.Name = "btn種類_13"
         Me.btn種類_13.Size = New System.Drawing.Size(50, 24)
         Me.btn種類_13.TabIndex = 24
@@ -399,8 +387,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'lbl単位数_13
         '
-        Me.Panel2.Controls.Add(Me.lbl単位数_13)
-        Me.lbl単位数_13.Location = New System.Drawing.Point(112, 32)
+        Me.Controls.Add(Me.lbl単位数_13)
+        Me.lbl単位数_13.Location = New System.Drawing.Point(144, 176)
         Me.lbl単位数_13.Name = "lbl単位数_13"
         Me.lbl単位数_13.Size = New System.Drawing.Size(50, 14)
         Me.lbl単位数_13.TabIndex = 25
@@ -409,8 +397,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'btn種類_14
         '
-        Me.Panel2.Controls.Add(Me.btn種類_14)
-        Me.btn種類_14.Location = New System.Drawing.Point(166, 4)
+        Me.Controls.Add(Me.btn種類_14)
+        Me.btn種類_14.Location = New System.Drawing.Point(198, 148)
         Me.btn種類_14.Name = "btn種類_14"
         Me.btn種類_14.Size = New System.Drawing.Size(50, 24)
         Me.btn種類_14.TabIndex = 26
@@ -418,8 +406,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'lbl単位数_14
         '
-        Me.Panel2.Controls.Add(Me.lbl単位数_14)
-        Me.lbl単位数_14.Location = New System.Drawing.Point(166, 32)
+        Me.Controls.Add(Me.lbl単位数_14)
+        Me.lbl単位数_14.Location = New System.Drawing.Point(198, 176)
         Me.lbl単位数_14.Name = "lbl単位数_14"
         Me.lbl単位数_14.Size = New System.Drawing.Size(50, 14)
         Me.lbl単位数_14.TabIndex = 27
@@ -428,8 +416,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'btn種類_15
         '
-        Me.Panel2.Controls.Add(Me.btn種類_15)
-        Me.btn種類_15.Location = New System.Drawing.Point(220, 4)
+        Me.Controls.Add(Me.btn種類_15)
+        Me.btn種類_15.Location = New System.Drawing.Point(252, 148)
         Me.btn種類_15.Name = "btn種類_15"
         Me.btn種類_15.Size = New System.Drawing.Size(50, 24)
         Me.btn種類_15.TabIndex = 28
@@ -437,8 +425,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'lbl単位数_15
         '
-        Me.Panel2.Controls.Add(Me.lbl単位数_15)
-        Me.lbl単位数_15.Location = New System.Drawing.Point(220, 32)
+        Me.Controls.Add(Me.lbl単位数_15)
+        Me.lbl単位数_15.Location = New System.Drawing.Point(252, 176)
         Me.lbl単位数_15.Name = "lbl単位数_15"
         Me.lbl単位数_15.Size = New System.Drawing.Size(50, 14)
         Me.lbl単位数_15.TabIndex = 29
@@ -447,8 +435,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'btn種類_16
         '
-        Me.Panel2.Controls.Add(Me.btn種類_16)
-        Me.btn種類_16.Location = New System.Drawing.Point(274, 4)
+        Me.Controls.Add(Me.btn種類_16)
+        Me.btn種類_16.Location = New System.Drawing.Point(306, 148)
         Me.btn種類_16.Name = "btn種類_16"
         Me.btn種類_16.Size = New System.Drawing.Size(50, 24)
         Me.btn種類_16.TabIndex = 30
@@ -456,8 +444,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'lbl単位数_16
         '
-        Me.Panel2.Controls.Add(Me.lbl単位数_16)
-        Me.lbl単位数_16.Location = New System.Drawing.Point(274, 32)
+        Me.Controls.Add(Me.lbl単位数_16)
+        Me.lbl単位数_16.Location = New System.Drawing.Point(306, 176)
         Me.lbl単位数_16.Name = "lbl単位数_16"
         Me.lbl単位数_16.Size = New System.Drawing.Size(50, 14)
         Me.lbl単位数_16.TabIndex = 31
@@ -466,8 +454,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'btn種類_17
         '
-        Me.Panel2.Controls.Add(Me.btn種類_17)
-        Me.btn種類_17.Location = New System.Drawing.Point(328, 4)
+        Me.Controls.Add(Me.btn種類_17)
+        Me.btn種類_17.Location = New System.Drawing.Point(360, 148)
         Me.btn種類_17.Name = "btn種類_17"
         Me.btn種類_17.Size = New System.Drawing.Size(50, 24)
         Me.btn種類_17.TabIndex = 32
@@ -475,8 +463,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'lbl単位数_17
         '
-        Me.Panel2.Controls.Add(Me.lbl単位数_17)
-        Me.lbl単位数_17.Location = New System.Drawing.Point(328, 32)
+        Me.Controls.Add(Me.lbl単位数_17)
+        Me.lbl単位数_17.Location = New System.Drawing.Point(360, 176)
         Me.lbl単位数_17.Name = "lbl単位数_17"
         Me.lbl単位数_17.Size = New System.Drawing.Size(50, 14)
         Me.lbl単位数_17.TabIndex = 33
@@ -485,8 +473,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'btn種類_21
         '
-        Me.Panel2.Controls.Add(Me.btn種類_21)
-        Me.btn種類_21.Location = New System.Drawing.Point(382, 4)
+        Me.Controls.Add(Me.btn種類_21)
+        Me.btn種類_21.Location = New System.Drawing.Point(414, 148)
         Me.btn種類_21.Name = "btn種類_21"
         Me.btn種類_21.Size = New System.Drawing.Size(50, 24)
         Me.btn種類_21.TabIndex = 34
@@ -494,8 +482,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'lbl単位数_21
         '
-        Me.Panel2.Controls.Add(Me.lbl単位数_21)
-        Me.lbl単位数_21.Location = New System.Drawing.Point(382, 32)
+        Me.Controls.Add(Me.lbl単位数_21)
+        Me.lbl単位数_21.Location = New System.Drawing.Point(414, 176)
         Me.lbl単位数_21.Name = "lbl単位数_21"
         Me.lbl単位数_21.Size = New System.Drawing.Size(50, 14)
         Me.lbl単位数_21.TabIndex = 35
@@ -504,8 +492,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'btn種類_22
         '
-        Me.Panel2.Controls.Add(Me.btn種類_22)
-        Me.btn種類_22.Location = New System.Drawing.Point(436, 4)
+        Me.Controls.Add(Me.btn種類_22)
+        Me.btn種類_22.Location = New System.Drawing.Point(468, 148)
         Me.btn種類_22.Name = "btn種類_22"
         Me.btn種類_22.Size = New System.Drawing.Size(50, 24)
         Me.btn種類_22.TabIndex = 36
@@ -513,8 +501,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'lbl単位数_22
         '
-        Me.Panel2.Controls.Add(Me.lbl単位数_22)
-        Me.lbl単位数_22.Location = New System.Drawing.Point(436, 32)
+        Me.Controls.Add(Me.lbl単位数_22)
+        Me.lbl単位数_22.Location = New System.Drawing.Point(468, 176)
         Me.lbl単位数_22.Name = "lbl単位数_22"
         Me.lbl単位数_22.Size = New System.Drawing.Size(50, 14)
         Me.lbl単位数_22.TabIndex = 37
@@ -523,8 +511,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'btn種類_23
         '
-        Me.Panel2.Controls.Add(Me.btn種類_23)
-        Me.btn種類_23.Location = New System.Drawing.Point(490, 4)
+        Me.Controls.Add(Me.btn種類_23)
+        Me.btn種類_23.Location = New System.Drawing.Point(522, 148)
         Me.btn種類_23.Name = "btn種類_23"
         Me.btn種類_23.Size = New System.Drawing.Size(50, 24)
         Me.btn種類_23.TabIndex = 38
@@ -532,8 +520,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'lbl単位数_23
         '
-        Me.Panel2.Controls.Add(Me.lbl単位数_23)
-        Me.lbl単位数_23.Location = New System.Drawing.Point(490, 32)
+        Me.Controls.Add(Me.lbl単位数_23)
+        Me.lbl単位数_23.Location = New System.Drawing.Point(522, 176)
         Me.lbl単位数_23.Name = "lbl単位数_23"
         Me.lbl単位数_23.Size = New System.Drawing.Size(50, 14)
         Me.lbl単位数_23.TabIndex = 39
@@ -542,8 +530,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'btn種類_31
         '
-        Me.Panel2.Controls.Add(Me.btn種類_31)
-        Me.btn種類_31.Location = New System.Drawing.Point(544, 4)
+        Me.Controls.Add(Me.btn種類_31)
+        Me.btn種類_31.Location = New System.Drawing.Point(576, 148)
         Me.btn種類_31.Name = "btn種類_31"
         Me.btn種類_31.Size = New System.Drawing.Size(50, 24)
         Me.btn種類_31.TabIndex = 40
@@ -551,8 +539,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'lbl単位数_31
         '
-        Me.Panel2.Controls.Add(Me.lbl単位数_31)
-        Me.lbl単位数_31.Location = New System.Drawing.Point(544, 32)
+        Me.Controls.Add(Me.lbl単位数_31)
+        Me.lbl単位数_31.Location = New System.Drawing.Point(576, 176)
         Me.lbl単位数_31.Name = "lbl単位数_31"
         Me.lbl単位数_31.Size = New System.Drawing.Size(50, 14)
         Me.lbl単位数_31.TabIndex = 41
@@ -561,8 +549,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'btn種類_38
         '
-        Me.Panel2.Controls.Add(Me.btn種類_38)
-        Me.btn種類_38.Location = New System.Drawing.Point(598, 4)
+        Me.Controls.Add(Me.btn種類_38)
+        Me.btn種類_38.Location = New System.Drawing.Point(630, 148)
         Me.btn種類_38.Name = "btn種類_38"
         Me.btn種類_38.Size = New System.Drawing.Size(50, 24)
         Me.btn種類_38.TabIndex = 42
@@ -570,8 +558,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'lbl単位数_38
         '
-        Me.Panel2.Controls.Add(Me.lbl単位数_38)
-        Me.lbl単位数_38.Location = New System.Drawing.Point(598, 32)
+        Me.Controls.Add(Me.lbl単位数_38)
+        Me.lbl単位数_38.Location = New System.Drawing.Point(630, 176)
         Me.lbl単位数_38.Name = "lbl単位数_38"
         Me.lbl単位数_38.Size = New System.Drawing.Size(50, 14)
         Me.lbl単位数_38.TabIndex = 43
@@ -580,8 +568,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'btn種類_71
         '
-        Me.Panel2.Controls.Add(Me.btn種類_71)
-        Me.btn種類_71.Location = New System.Drawing.Point(652, 4)
+        Me.Controls.Add(Me.btn種類_71)
+        Me.btn種類_71.Location = New System.Drawing.Point(684, 148)
         Me.btn種類_71.Name = "btn種類_71"
         Me.btn種類_71.Size = New System.Drawing.Size(50, 24)
         Me.btn種類_71.TabIndex = 44
@@ -589,8 +577,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'lbl単位数_71
         '
-        Me.Panel2.Controls.Add(Me.lbl単位数_71)
-        Me.lbl単位数_71.Location = New System.Drawing.Point(652, 32)
+        Me.Controls.Add(Me.lbl単位数_71)
+        Me.lbl単位数_71.Location = New System.Drawing.Point(684, 176)
         Me.lbl単位数_71.Name = "lbl単位数_71"
         Me.lbl単位数_71.Size = New System.Drawing.Size(50, 14)
         Me.lbl単位数_71.TabIndex = 45
@@ -599,8 +587,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'btn種類_72
         '
-        Me.Panel2.Controls.Add(Me.btn種類_72)
-        Me.btn種類_72.Location = New System.Drawing.Point(706, 4)
+        Me.Controls.Add(Me.btn種類_72)
+        Me.btn種類_72.Location = New System.Drawing.Point(738, 148)
         Me.btn種類_72.Name = "btn種類_72"
         Me.btn種類_72.Size = New System.Drawing.Size(50, 24)
         Me.btn種類_72.TabIndex = 46
@@ -608,8 +596,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'lbl単位数_72
         '
-        Me.Panel2.Controls.Add(Me.lbl単位数_72)
-        Me.lbl単位数_72.Location = New System.Drawing.Point(706, 32)
+        Me.Controls.Add(Me.lbl単位数_72)
+        Me.lbl単位数_72.Location = New System.Drawing.Point(738, 176)
         Me.lbl単位数_72.Name = "lbl単位数_72"
         Me.lbl単位数_72.Size = New System.Drawing.Size(50, 14)
         Me.lbl単位数_72.TabIndex = 47
@@ -618,8 +606,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'btn種類_73
         '
-        Me.Panel2.Controls.Add(Me.btn種類_73)
-        Me.btn種類_73.Location = New System.Drawing.Point(760, 4)
+        Me.Controls.Add(Me.btn種類_73)
+        Me.btn種類_73.Location = New System.Drawing.Point(792, 148)
         Me.btn種類_73.Name = "btn種類_73"
         Me.btn種類_73.Size = New System.Drawing.Size(50, 24)
         Me.btn種類_73.TabIndex = 48
@@ -627,8 +615,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'lbl単位数_73
         '
-        Me.Panel2.Controls.Add(Me.lbl単位数_73)
-        Me.lbl単位数_73.Location = New System.Drawing.Point(760, 32)
+        Me.Controls.Add(Me.lbl単位数_73)
+        Me.lbl単位数_73.Location = New System.Drawing.Point(792, 176)
         Me.lbl単位数_73.Name = "lbl単位数_73"
         Me.lbl単位数_73.Size = New System.Drawing.Size(50, 14)
         Me.lbl単位数_73.TabIndex = 49
@@ -637,8 +625,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'btn種類_76
         '
-        Me.Panel2.Controls.Add(Me.btn種類_76)
-        Me.btn種類_76.Location = New System.Drawing.Point(814, 4)
+        Me.Controls.Add(Me.btn種類_76)
+        Me.btn種類_76.Location = New System.Drawing.Point(846, 148)
         Me.btn種類_76.Name = "btn種類_76"
         Me.btn種類_76.Size = New System.Drawing.Size(50, 24)
         Me.btn種類_76.TabIndex = 50
@@ -646,8 +634,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'lbl単位数_76
         '
-        Me.Panel2.Controls.Add(Me.lbl単位数_76)
-        Me.lbl単位数_76.Location = New System.Drawing.Point(814, 32)
+        Me.Controls.Add(Me.lbl単位数_76)
+        Me.lbl単位数_76.Location = New System.Drawing.Point(846, 176)
         Me.lbl単位数_76.Name = "lbl単位数_76"
         Me.lbl単位数_76.Size = New System.Drawing.Size(50, 14)
         Me.lbl単位数_76.TabIndex = 51
@@ -656,8 +644,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'btn種類_99
         '
-        Me.Panel2.Controls.Add(Me.btn種類_99)
-        Me.btn種類_99.Location = New System.Drawing.Point(868, 4)
+        Me.Controls.Add(Me.btn種類_99)
+        Me.btn種類_99.Location = New System.Drawing.Point(900, 148)
         Me.btn種類_99.Name = "btn種類_99"
         Me.btn種類_99.Size = New System.Drawing.Size(50, 24)
         Me.btn種類_99.TabIndex = 52
@@ -665,8 +653,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'lbl単位数_99
         '
-        Me.Panel2.Controls.Add(Me.lbl単位数_99)
-        Me.lbl単位数_99.Location = New System.Drawing.Point(868, 32)
+        Me.Controls.Add(Me.lbl単位数_99)
+        Me.lbl単位数_99.Location = New System.Drawing.Point(900, 176)
         Me.lbl単位数_99.Name = "lbl単位数_99"
         Me.lbl単位数_99.Size = New System.Drawing.Size(50, 14)
         Me.lbl単位数_99.TabIndex = 53
@@ -675,8 +663,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'btn種類_73_73
         '
-        Me.Panel2.Controls.Add(Me.btn種類_73_73)
-        Me.btn種類_73_73.Location = New System.Drawing.Point(922, 4)
+        Me.Controls.Add(Me.btn種類_73_73)
+        Me.btn種類_73_73.Location = New System.Drawing.Point(954, 148)
         Me.btn種類_73_73.Name = "btn種類_73_73"
         Me.btn種類_73_73.Size = New System.Drawing.Size(50, 24)
         Me.btn種類_73_73.TabIndex = 54
@@ -684,8 +672,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'lbl単位数_73_73
         '
-        Me.Panel2.Controls.Add(Me.lbl単位数_73_73)
-        Me.lbl単位数_73_73.Location = New System.Drawing.Point(922, 32)
+        Me.Controls.Add(Me.lbl単位数_73_73)
+        Me.lbl単位数_73_73.Location = New System.Drawing.Point(954, 176)
         Me.lbl単位数_73_73.Name = "lbl単位数_73_73"
         Me.lbl単位数_73_73.Size = New System.Drawing.Size(50, 14)
         Me.lbl単位数_73_73.TabIndex = 55
@@ -694,8 +682,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'btn種類_73_11
         '
-        Me.Panel2.Controls.Add(Me.btn種類_73_11)
-        Me.btn種類_73_11.Location = New System.Drawing.Point(976, 4)
+        Me.Controls.Add(Me.btn種類_73_11)
+        Me.btn種類_73_11.Location = New System.Drawing.Point(1008, 148)
         Me.btn種類_73_11.Name = "btn種類_73_11"
         Me.btn種類_73_11.Size = New System.Drawing.Size(50, 24)
         Me.btn種類_73_11.TabIndex = 56
@@ -703,8 +691,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'lbl単位数_73_11
         '
-        Me.Panel2.Controls.Add(Me.lbl単位数_73_11)
-        Me.lbl単位数_73_11.Location = New System.Drawing.Point(976, 32)
+        Me.Controls.Add(Me.lbl単位数_73_11)
+        Me.lbl単位数_73_11.Location = New System.Drawing.Point(1008, 176)
         Me.lbl単位数_73_11.Name = "lbl単位数_73_11"
         Me.lbl単位数_73_11.Size = New System.Drawing.Size(50, 14)
         Me.lbl単位数_73_11.TabIndex = 57
@@ -713,8 +701,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'btn種類_73_15
         '
-        Me.Panel2.Controls.Add(Me.btn種類_73_15)
-        Me.btn種類_73_15.Location = New System.Drawing.Point(1030, 4)
+        Me.Controls.Add(Me.btn種類_73_15)
+        Me.btn種類_73_15.Location = New System.Drawing.Point(1062, 148)
         Me.btn種類_73_15.Name = "btn種類_73_15"
         Me.btn種類_73_15.Size = New System.Drawing.Size(50, 24)
         Me.btn種類_73_15.TabIndex = 58
@@ -722,8 +710,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'lbl単位数_73_15
         '
-        Me.Panel2.Controls.Add(Me.lbl単位数_73_15)
-        Me.lbl単位数_73_15.Location = New System.Drawing.Point(1030, 32)
+        Me.Controls.Add(Me.lbl単位数_73_15)
+        Me.lbl単位数_73_15.Location = New System.Drawing.Point(1062, 176)
         Me.lbl単位数_73_15.Name = "lbl単位数_73_15"
         Me.lbl単位数_73_15.Size = New System.Drawing.Size(50, 14)
         Me.lbl単位数_73_15.TabIndex = 59
@@ -732,8 +720,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'btn種類_73_21
         '
-        Me.Panel2.Controls.Add(Me.btn種類_73_21)
-        Me.btn種類_73_21.Location = New System.Drawing.Point(1084, 4)
+        Me.Controls.Add(Me.btn種類_73_21)
+        Me.btn種類_73_21.Location = New System.Drawing.Point(1116, 148)
         Me.btn種類_73_21.Name = "btn種類_73_21"
         Me.btn種類_73_21.Size = New System.Drawing.Size(50, 24)
         Me.btn種類_73_21.TabIndex = 60
@@ -741,8 +729,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'lbl単位数_73_21
         '
-        Me.Panel2.Controls.Add(Me.lbl単位数_73_21)
-        Me.lbl単位数_73_21.Location = New System.Drawing.Point(1084, 32)
+        Me.Controls.Add(Me.lbl単位数_73_21)
+        Me.lbl単位数_73_21.Location = New System.Drawing.Point(1116, 176)
         Me.lbl単位数_73_21.Name = "lbl単位数_73_21"
         Me.lbl単位数_73_21.Size = New System.Drawing.Size(50, 14)
         Me.lbl単位数_73_21.TabIndex = 61
@@ -751,8 +739,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'btn種類_73_13
         '
-        Me.Panel2.Controls.Add(Me.btn種類_73_13)
-        Me.btn種類_73_13.Location = New System.Drawing.Point(1138, 4)
+        Me.Controls.Add(Me.btn種類_73_13)
+        Me.btn種類_73_13.Location = New System.Drawing.Point(1170, 148)
         Me.btn種類_73_13.Name = "btn種類_73_13"
         Me.btn種類_73_13.Size = New System.Drawing.Size(50, 24)
         Me.btn種類_73_13.TabIndex = 62
@@ -760,8 +748,8 @@ Partial Class f予定管理_スケジュール_画面
         '
         'lbl単位数_73_13
         '
-        Me.Panel2.Controls.Add(Me.lbl単位数_73_13)
-        Me.lbl単位数_73_13.Location = New System.Drawing.Point(1138, 32)
+        Me.Controls.Add(Me.lbl単位数_73_13)
+        Me.lbl単位数_73_13.Location = New System.Drawing.Point(1170, 176)
         Me.lbl単位数_73_13.Name = "lbl単位数_73_13"
         Me.lbl単位数_73_13.Size = New System.Drawing.Size(50, 14)
         Me.lbl単位数_73_13.TabIndex = 63
@@ -1149,7 +1137,7 @@ Partial Class f予定管理_スケジュール_画面
         'pic曜日_日付ゲージ
         '
         Me.baseビュー.Controls.Add(Me.pic曜日_日付ゲージ)
-        Me.pic曜日_日付ゲージ.Location = New System.Drawing.Point(34, 0)
+        Me.pic曜日_日付ゲージ.Location = New System.Drawing.Point(18, 0)
         Me.pic曜日_日付ゲージ.Name = "pic曜日_日付ゲージ"
         Me.pic曜日_日付ゲージ.Size = New System.Drawing.Size(532, 34)
         Me.pic曜日_日付ゲージ.TabIndex = 104
@@ -1159,13 +1147,13 @@ Partial Class f予定管理_スケジュール_画面
         Me.baseビュー.Controls.Add(Me.picゲージ_24時間)
         Me.picゲージ_24時間.Location = New System.Drawing.Point(0, 34)
         Me.picゲージ_24時間.Name = "picゲージ_24時間"
-        Me.picゲージ_24時間.Size = New System.Drawing.Size(34, 408)
+        Me.picゲージ_24時間.Size = New System.Drawing.Size(18, 408)
         Me.picゲージ_24時間.TabIndex = 105
         '
         'My週間ビュー1
         '
         Me.baseビュー.Controls.Add(Me.My週間ビュー1)
-        Me.My週間ビュー1.Location = New System.Drawing.Point(34, 34)
+        Me.My週間ビュー1.Location = New System.Drawing.Point(18, 34)
         Me.My週間ビュー1.Name = "My週間ビュー1"
         Me.My週間ビュー1.Size = New System.Drawing.Size(532, 408)
         Me.My週間ビュー1.TabIndex = 106
@@ -1189,7 +1177,7 @@ Partial Class f予定管理_スケジュール_画面
         'My月間_スケジュールビュー1
         '
         Me.baseビュー.Controls.Add(Me.My月間_スケジュールビュー1)
-        Me.My月間_スケジュールビュー1.Location = New System.Drawing.Point(34, 34)
+        Me.My月間_スケジュールビュー1.Location = New System.Drawing.Point(18, 34)
         Me.My月間_スケジュールビュー1.Name = "My月間_スケジュールビュー1"
         Me.My月間_スケジュールビュー1.Size = New System.Drawing.Size(652, 272)
         Me.My月間_スケジュールビュー1.TabIndex = 109
@@ -1198,7 +1186,7 @@ Partial Class f予定管理_スケジュール_画面
         'My月間_短期系_福祉用具ビュー1
         '
         Me.baseビュー.Controls.Add(Me.My月間_短期系_福祉用具ビュー1)
-        Me.My月間_短期系_福祉用具ビュー1.Location = New System.Drawing.Point(34, 307)
+        Me.My月間_短期系_福祉用具ビュー1.Location = New System.Drawing.Point(18, 307)
         Me.My月間_短期系_福祉用具ビュー1.Name = "My月間_短期系_福祉用具ビュー1"
         Me.My月間_短期系_福祉用具ビュー1.Size = New System.Drawing.Size(652, 52)
         Me.My月間_短期系_福祉用具ビュー1.TabIndex = 110
@@ -1534,8 +1522,6 @@ Partial Class f予定管理_スケジュール_画面
         Me.TabPage1.PerformLayout()
         Me.tab一覧や単位数情報.ResumeLayout(False)
         Me.tab一覧や単位数情報.PerformLayout()
-        Me.Panel2.ResumeLayout(False)
-        Me.Panel2.PerformLayout()
         Me.grp医療訪問看護情報.ResumeLayout(False)
         Me.grp医療訪問看護情報.PerformLayout()
         Me.grp実績取り込み.ResumeLayout(False)

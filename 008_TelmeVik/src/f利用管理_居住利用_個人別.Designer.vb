@@ -69,6 +69,11 @@ Partial Class f利用管理_居住利用_個人別
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
+        Me.My利用管理_居住利用PageButton1 = New TelmeVik.My利用管理_居住利用PageButton
+        Me.My利用管理_居住利用PageButton1.Location = New System.Drawing.Point(18, 628)
+        Me.My利用管理_居住利用PageButton1.Name = "My利用管理_居住利用PageButton1"
+        Me.My利用管理_居住利用PageButton1.Size = New System.Drawing.Size(722, 28)
+        Me.Controls.Add(Me.My利用管理_居住利用PageButton1)
         '
         'My日付表示パネル1
         '
@@ -553,6 +558,7 @@ Partial Class f利用管理_居住利用_個人別
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents My利用管理_居住利用PageButton1 As TelmeVik.My利用管理_居住利用PageButton
     Friend WithEvents My日付表示パネル1 As TelmeVik.My日付表示パネル
     Friend WithEvents lbl基準年月 As System.Windows.Forms.Label
     Friend WithEvents cmb基準年月 As System.Windows.Forms.ComboBox

@@ -9,6 +9,9 @@ Partial Public Class f吹き出し_14_訪問リハ
         Me.CheckBox4 = New System.Windows.Forms.CheckBox
         Me.CheckBox5 = New System.Windows.Forms.CheckBox
         Me.Panel2 = New System.Windows.Forms.Panel
+        Dim _lArea As New System.Windows.Forms.Label
+        _lArea.AutoSize = True : _lArea.Location = New System.Drawing.Point(445, 9) : _lArea.Text = "地域内"
+        Me.Panel2.Controls.Add(_lArea)
         Me.date退院日 = New TelmeVik.MyDate
         Me.radio短期集中加算_1月以内 = New System.Windows.Forms.RadioButton
         Me.radio短期集中加算_3月以内 = New System.Windows.Forms.RadioButton

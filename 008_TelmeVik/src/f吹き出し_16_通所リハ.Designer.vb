@@ -10,6 +10,9 @@ Partial Public Class f吹き出し_16_通所リハ
         Me.ComboBox1 = New System.Windows.Forms.ComboBox
         Me.ComboBox2 = New System.Windows.Forms.ComboBox
         Me.Panel5 = New System.Windows.Forms.Panel
+        Dim _lArea As New System.Windows.Forms.Label
+        _lArea.AutoSize = True : _lArea.Location = New System.Drawing.Point(700, 9) : _lArea.Text = "地域内"
+        Me.Panel5.Controls.Add(_lArea)
         Me.Panel7 = New System.Windows.Forms.Panel
         Me.RadioButton1 = New System.Windows.Forms.RadioButton
         Me.RadioButton2 = New System.Windows.Forms.RadioButton

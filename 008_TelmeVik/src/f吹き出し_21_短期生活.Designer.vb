@@ -9,6 +9,9 @@ Partial Public Class f吹き出し_21_短期生活
         Me.CheckBox4 = New System.Windows.Forms.CheckBox
         Me.CheckBox6 = New System.Windows.Forms.CheckBox
         Me.Panel5 = New System.Windows.Forms.Panel
+        Dim _lArea As New System.Windows.Forms.Label
+        _lArea.AutoSize = True : _lArea.Location = New System.Drawing.Point(445, 0) : _lArea.Text = "地域内"
+        Me.Panel5.Controls.Add(_lArea)
         Me.RadioButton10 = New System.Windows.Forms.RadioButton
         Me.RadioButton11 = New System.Windows.Forms.RadioButton
         Me.RadioButton2 = New System.Windows.Forms.RadioButton

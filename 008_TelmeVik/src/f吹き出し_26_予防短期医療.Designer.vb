@@ -5,6 +5,9 @@ Partial Public Class f吹き出し_26_予防短期医療
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.Panel5 = New System.Windows.Forms.Panel
+        Dim _lArea As New System.Windows.Forms.Label
+        _lArea.AutoSize = True : _lArea.Location = New System.Drawing.Point(445, 0) : _lArea.Text = "地域内"
+        Me.Panel5.Controls.Add(_lArea)
         Me.RadioButton10 = New System.Windows.Forms.RadioButton
         Me.RadioButton11 = New System.Windows.Forms.RadioButton
         Me.RadioButton12 = New System.Windows.Forms.RadioButton

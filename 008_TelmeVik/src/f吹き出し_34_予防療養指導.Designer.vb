@@ -8,6 +8,9 @@ Partial Public Class f吹き出し_34_予防療養指導
         Me.CheckBox5 = New System.Windows.Forms.CheckBox
         Me.GroupBox2 = New System.Windows.Forms.GroupBox
         Me.Panel2 = New System.Windows.Forms.Panel
+        Dim _lArea As New System.Windows.Forms.Label
+        _lArea.AutoSize = True : _lArea.Location = New System.Drawing.Point(445, 0) : _lArea.Text = "地域内"
+        Me.Panel2.Controls.Add(_lArea)
         Me.chk末期がん患者 = New System.Windows.Forms.CheckBox
         Me.chk薬学的管理指導加算 = New System.Windows.Forms.CheckBox
         Me.cmb資格者区分 = New System.Windows.Forms.ComboBox

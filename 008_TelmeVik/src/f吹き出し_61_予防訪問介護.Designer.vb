@@ -10,6 +10,9 @@ Partial Public Class f吹き出し_61_予防訪問介護
         Me.CheckBox4 = New System.Windows.Forms.CheckBox
         Me.CheckBox5 = New System.Windows.Forms.CheckBox
         Me.Panel2 = New System.Windows.Forms.Panel
+        Dim _lArea As New System.Windows.Forms.Label
+        _lArea.AutoSize = True : _lArea.Location = New System.Drawing.Point(445, 9) : _lArea.Text = "地域内"
+        Me.Panel2.Controls.Add(_lArea)
         Me.RadioButton1 = New System.Windows.Forms.RadioButton
         Me.RadioButton2 = New System.Windows.Forms.RadioButton
         Me.RadioButton3 = New System.Windows.Forms.RadioButton

@@ -9,6 +9,9 @@ Partial Public Class f吹き出し_63_予防訪問看護
         Me.CheckBox5 = New System.Windows.Forms.CheckBox
         Me.Label16 = New System.Windows.Forms.Label
         Me.Panel2 = New System.Windows.Forms.Panel
+        Dim _lArea As New System.Windows.Forms.Label
+        _lArea.AutoSize = True : _lArea.Location = New System.Drawing.Point(445, 9) : _lArea.Text = "地域内"
+        Me.Panel2.Controls.Add(_lArea)
         Me.chk1時間30分以上 = New System.Windows.Forms.CheckBox
         Me.chkサービス提供体制強化加算 = New System.Windows.Forms.CheckBox
         Me.chkリハビリ2超 = New System.Windows.Forms.CheckBox

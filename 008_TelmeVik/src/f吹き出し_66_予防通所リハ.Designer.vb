@@ -7,6 +7,9 @@ Partial Public Class f吹き出し_66_予防通所リハ
         Me.CheckBox4 = New System.Windows.Forms.CheckBox
         Me.CheckBox5 = New System.Windows.Forms.CheckBox
         Me.Panel5 = New System.Windows.Forms.Panel
+        Dim _lArea As New System.Windows.Forms.Label
+        _lArea.AutoSize = True : _lArea.Location = New System.Drawing.Point(445, 9) : _lArea.Text = "地域内"
+        Me.Panel5.Controls.Add(_lArea)
         Me.Panel7 = New System.Windows.Forms.Panel
         Me.RadioButton1 = New System.Windows.Forms.RadioButton
         Me.RadioButton2 = New System.Windows.Forms.RadioButton

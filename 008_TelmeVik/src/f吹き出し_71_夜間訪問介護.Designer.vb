@@ -7,6 +7,9 @@ Partial Public Class f吹き出し_71_夜間訪問介護
         Me.CheckBox3 = New System.Windows.Forms.CheckBox
         Me.CheckBox5 = New System.Windows.Forms.CheckBox
         Me.Panel5 = New System.Windows.Forms.Panel
+        Dim _lArea As New System.Windows.Forms.Label
+        _lArea.AutoSize = True : _lArea.Location = New System.Drawing.Point(445, 0) : _lArea.Text = "地域内"
+        Me.Panel5.Controls.Add(_lArea)
         Me.RadioButton10 = New System.Windows.Forms.RadioButton
         Me.RadioButton11 = New System.Windows.Forms.RadioButton
         Me.RadioButton8 = New System.Windows.Forms.RadioButton

@@ -6,6 +6,9 @@ Partial Public Class f吹き出し_72_認知症通所介護
     Private Sub InitializeComponent()
         Me.CheckBox5 = New System.Windows.Forms.CheckBox
         Me.Panel3 = New System.Windows.Forms.Panel
+        Dim _lArea As New System.Windows.Forms.Label
+        _lArea.AutoSize = True : _lArea.Location = New System.Drawing.Point(445, 0) : _lArea.Text = "地域内"
+        Me.Panel3.Controls.Add(_lArea)
         Me.RadioButton1 = New System.Windows.Forms.RadioButton
         Me.RadioButton2 = New System.Windows.Forms.RadioButton
         Me.RadioButton3 = New System.Windows.Forms.RadioButton

@@ -12,6 +12,9 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         Me.Label16 = New System.Windows.Forms.Label
         Me.Panel16 = New System.Windows.Forms.Panel
         Me.Panel5 = New System.Windows.Forms.Panel
+        Dim _lArea As New System.Windows.Forms.Label
+        _lArea.AutoSize = True : _lArea.Location = New System.Drawing.Point(700, 9) : _lArea.Text = "地域内"
+        Me.Panel5.Controls.Add(_lArea)
         Me.Panel8 = New System.Windows.Forms.Panel
         Me.RadioButton1 = New System.Windows.Forms.RadioButton
         Me.RadioButton10 = New System.Windows.Forms.RadioButton

@@ -14,6 +14,9 @@ Partial Public Class f吹き出し_77_複合型サービス
         Me.Panel2 = New System.Windows.Forms.Panel
         Me.Panel3 = New System.Windows.Forms.Panel
         Me.Panel5 = New System.Windows.Forms.Panel
+        Dim _lArea As New System.Windows.Forms.Label
+        _lArea.AutoSize = True : _lArea.Location = New System.Drawing.Point(700, 0) : _lArea.Text = "地域内"
+        Me.Panel5.Controls.Add(_lArea)
         Me.RadioButton1 = New System.Windows.Forms.RadioButton
         Me.RadioButton10 = New System.Windows.Forms.RadioButton
         Me.RadioButton11 = New System.Windows.Forms.RadioButton
