@@ -124,3 +124,22 @@ Public Class TelmeVikSchemaTests
         Xunit.Assert.True(n > 10000, n & " columns")
     End Sub
 End Class
+
+''' <summary>The licence flags (m認証) on a database with no licence number, as a trial runs.</summary>
+<Xunit.Collection("008 database")>
+Public Class TelmeVikLicenceTests
+    ''' <summary>The 実績管理 list asks Is医療訪問看護 for each row it walks on the shared connection: asking must leave the walk its rows (the number, read again while empty, took the connection over).</summary>
+    <Xunit.Fact>
+    Public Sub FlagsAskedInsideAWalkOfTheSharedConnectionLeaveItsRows()
+        _請求viewer.PropRes.IsSQL_Server_ログイン成功 = True
+        ' The program first asks them when its main frame lays out the sheet row (Is記録パッケージ版).
+        Xunit.Assert.False(TelmeVik.m認証.Is記録パッケージ版)
+        Dim ado = TelmeVik.fc.AdoObj_Seq, n = 0
+        ado.GetRs("Select 1 As [a] Union All Select 2 Union All Select 3")
+        While Not ado.EOF
+            Xunit.Assert.False(TelmeVik.m認証.Is医療訪問看護)
+            n += 1 : ado.MoveNext()
+        End While
+        Xunit.Assert.Equal(3, n)
+    End Sub
+End Class

@@ -17,9 +17,13 @@ Public Module m認証
         Return False
     End Function
 
+    ''' <summary>Read once: without a number PropDB reads K_管理情報 again on each call, through the shared
+    ''' connection a caller may be walking (the 実績管理 list asks these flags inside its loop).</summary>
+    Private m認証済み As Boolean?
     Private ReadOnly Property Is認証済み() As Boolean
         Get
-            Return "" <> PropDB.FC_認証番号 AndAlso Check認証番号の妥当性(PropDB.FC_認証時の事業所番号, PropDB.FC_認証番号)
+            If Not m認証済み.HasValue Then m認証済み = "" <> PropDB.FC_認証番号 AndAlso Check認証番号の妥当性(PropDB.FC_認証時の事業所番号, PropDB.FC_認証番号)
+            Return m認証済み.Value
         End Get
     End Property
 
