@@ -34,6 +34,80 @@ Public Class CarePlanTests
         Assert.Equal(#4/1/2024#, C(Of MyDate)(s2, "DateS計画変更日")._My日付)
     End Sub
 
+    ''' <summary>A saved plan (sheet 1) of the client.</summary>
+    Private Shared Function AddPlan1(key As String) As cデータ_計画書_計画書1
+        SelectClient(key)
+        AddPlan1 = New cデータ_計画書_計画書1 With {.S計画変更日 = #5/1/2024#, .計画基準日 = #5/1/2024#}
+        Assert.True(AddPlan1.SaveData(True))
+    End Function
+
+    ''' <summary>Sheet 2 of a plan opens with four blank need rows; a need entered in the first is saved with the plan and shown again.</summary>
+    <Fact>
+    Public Sub CarePlan2_NeedRowSavedAndReopened()
+        AddPlan1("KY計画_2")
+        Dim s As New c計画書_計画書2
+        s.クライアントForm_Myプログラム開始()
+        Dim rows = s.Getフォーム_クライアント().Controls.Find("ttb居宅_計画書2_課題", True)
+        Assert.Equal(4, rows.Length)
+        rows(0).Text = "一人で入浴できない"
+        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(False))
+
+        Dim s2 As New c計画書_計画書2
+        s2.クライアントForm_Myプログラム開始()
+        Assert.Equal("一人で入浴できない", C(Of TextBox)(s2, "ttb居宅_計画書2_課題").Text)
+    End Sub
+
+    ''' <summary>The weekly plan (sheet 3) of a client's plan gets its record when first opened, with no error box (its schedule table has the columns the weekly rows are read by); the services outside the week are saved and shown again.</summary>
+    <Fact>
+    Public Sub CarePlan3_WeeklyPlanSavedAndReopened()
+        AddPlan1("KY計画_3")
+        Dim s As New c計画書_居宅_計画書3
+        s.クライアントForm_Myプログラム開始()
+        Assert.Equal(1, C(Of ComboBox)(s, "cmb計画作成日").Items.Count)
+        C(Of TextBox)(s, "txt週単位以外のサービス").Text = "福祉用具貸与（車いす）"
+        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(s.Getデータ_基本().更新キー = ""))
+
+        Dim s2 As New c計画書_居宅_計画書3
+        s2.クライアントForm_Myプログラム開始()
+        Assert.Equal("福祉用具貸与（車いす）", C(Of TextBox)(s2, "txt週単位以外のサービス").Text)
+    End Sub
+
+    ''' <summary>A service staff meeting for the client's plan (sheet 4) opens, is saved with its place and read back when the screen reopens (its text columns sit in text boxes: a check box on one stopped the screen from opening).</summary>
+    <Fact>
+    Public Sub ServiceMeeting_SavedAndReopened()
+        Dim plan = AddPlan1("KY会議_1")
+        Dim s As New c計画書_サービス担当者会議
+        s.クライアントForm_Myプログラム開始()
+        s.InvokeClearData()
+        s.Invoke新規作成時DataSet(#5/10/2024#, plan, "", Nothing)
+        C(Of TextBox)(s, "chk場所").Text = "自宅"
+        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True))
+
+        Dim s2 As New c計画書_サービス担当者会議
+        s2.クライアントForm_Myプログラム開始()
+        Assert.Equal(1, C(Of ComboBox)(s2, "cmb会議作成日").Items.Count)
+        Assert.Equal("自宅", C(Of TextBox)(s2, "chk場所").Text)
+    End Sub
+
+    ''' <summary>The comprehensive programme's home-care review opens, is saved with its main carer and a ticked "other facility" wish, and both are read back (text columns in text boxes, yes/no columns in check boxes).</summary>
+    <Fact>
+    Public Sub HomeCareReview_SavedAndReopened()
+        SelectClient("KY包括_1")
+        Dim s As New c包括的自立支援プログラム_在宅の検討
+        s.クライアントForm_Myプログラム開始()
+        s.InvokeClearData()
+        s.Invoke新規作成時DataSet(#6/1/2024#, Nothing, "", Nothing)
+        s.InvokeData2Screen()
+        C(Of TextBox)(s, "chk主介護者").Text = "長女"
+        C(Of CheckBox)(s, "ttb利用意思_施設_その他").Checked = True
+        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True))
+
+        Dim s2 As New c包括的自立支援プログラム_在宅の検討
+        s2.クライアントForm_Myプログラム開始()
+        Assert.Equal("長女", C(Of TextBox)(s2, "chk主介護者").Text)
+        Assert.True(C(Of CheckBox)(s2, "ttb利用意思_施設_その他").Checked)
+    End Sub
+
     ''' <summary>A new simple assessment is numbered for the client, saved, listed when the screen reopens and read back.</summary>
     <Fact>
     Public Sub SimpleAssessment_SavedAndReopened()

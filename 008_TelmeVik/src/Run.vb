@@ -1013,6 +1013,7 @@ Module Run
 
       .Width = mクライアントForm_Width
       .Height = mクライアントForm_Height
+      .AutoScrollPosition = New Point(0, 0)   'shown at 1x1, a scrolling form has scrolled to its first control
 
       .Refresh()
       .SendToBack()

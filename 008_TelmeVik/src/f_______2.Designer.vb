@@ -54,7 +54,7 @@ Partial Class f計画書_計画書2
         '
         'lbl合計
         '
-        Me.lbl合計.AutoSize = True
+        Me.lbl合計.AutoSize = False
         Me.lbl合計.BackColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer))
         Me.lbl合計.Location = New System.Drawing.Point(912, 577)
         Me.lbl合計.Name = "lbl合計"

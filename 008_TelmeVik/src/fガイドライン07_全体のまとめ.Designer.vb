@@ -31,8 +31,7 @@ Partial Class fガイドライン07_全体のまとめ
         Me.gb権利擁護 = New System.Windows.Forms.GroupBox()
         Me.PanelMain = New System.Windows.Forms.Panel()
         Me.Panel1 = New System.Windows.Forms.Panel()
-        Me.chkisNeedClear = New System.Windows.Forms.CheckBox()
-        Me.chk現段階 = New System.Windows.Forms.CheckBox()
+        Me.chk現段階 = New System.Windows.Forms.TextBox()
         Me.ttb社会環境的状況 = New TelmeVik.TransTextbox()
         Me.ttb精神心理的状況 = New TelmeVik.TransTextbox()
         Me.ttb身体機能的状況 = New TelmeVik.TransTextbox()
@@ -43,6 +42,12 @@ Partial Class fガイドライン07_全体のまとめ
         Me.PanelMain.SuspendLayout()
         Me.Panel1.SuspendLayout()
         Me.SuspendLayout()
+        '
+        'btn保存
+        '
+        Me.btn保存 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn保存)
+        Me.btn保存.SetBounds(798, 47, 59, 22) : Me.btn保存.Name = "btn保存" : Me.btn保存.Tag = "保存" : Me.btn保存.Text = "保存"
         '
         'My利用者パネル1
         '
@@ -156,27 +161,16 @@ Partial Class fガイドライン07_全体のまとめ
         '
         Me.Panel1.Controls.Add(Me.PanelMain)
         '
-        'chkisNeedClear
         '
-        Me.PanelMain.Controls.Add(Me.chkisNeedClear)
-        Me.chkisNeedClear.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chkisNeedClear.AutoSize = True
-        Me.chkisNeedClear.Location = New System.Drawing.Point(8, 18)
-        Me.chkisNeedClear.Name = "chkisNeedClear"
-        Me.chkisNeedClear.Size = New System.Drawing.Size(180, 16)
-        Me.chkisNeedClear.Tag = "isNeedClear,varchar"
-        Me.chkisNeedClear.Text = "isNeedClear"
         '
         'chk現段階
         '
         Me.PanelMain.Controls.Add(Me.chk現段階)
         Me.chk現段階.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk現段階.AutoSize = True
         Me.chk現段階.Location = New System.Drawing.Point(196, 18)
         Me.chk現段階.Name = "chk現段階"
         Me.chk現段階.Size = New System.Drawing.Size(180, 16)
         Me.chk現段階.Tag = "現段階,varchar"
-        Me.chk現段階.Text = "現段階"
         '
         'ttb社会環境的状況
         '
@@ -243,9 +237,9 @@ Partial Class fガイドライン07_全体のまとめ
     Friend WithEvents gb権利擁護 As System.Windows.Forms.GroupBox
     Friend WithEvents PanelMain As System.Windows.Forms.Panel
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents chkisNeedClear As System.Windows.Forms.CheckBox
-    Friend WithEvents chk現段階 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk現段階 As System.Windows.Forms.TextBox
     Friend WithEvents ttb社会環境的状況 As TelmeVik.TransTextbox
     Friend WithEvents ttb精神心理的状況 As TelmeVik.TransTextbox
     Friend WithEvents ttb身体機能的状況 As TelmeVik.TransTextbox
+    Friend WithEvents btn保存 As System.Windows.Forms.Button
 End Class

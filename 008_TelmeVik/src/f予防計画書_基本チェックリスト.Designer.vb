@@ -28,14 +28,12 @@ Partial Class f予防計画書_基本チェックリスト
         Me.txt身長 = New System.Windows.Forms.TextBox()
         Me.txt体重 = New System.Windows.Forms.TextBox()
         Me.txtBMI = New System.Windows.Forms.TextBox()
-        Me.chkFK_計画_基準 = New System.Windows.Forms.CheckBox()
-        Me.chkうつ_数 = New System.Windows.Forms.CheckBox()
-        Me.chk口腔内_数 = New System.Windows.Forms.CheckBox()
-        Me.chk栄養改善_数 = New System.Windows.Forms.CheckBox()
-        Me.chk物忘れ_数 = New System.Windows.Forms.CheckBox()
-        Me.chk生活管理_数 = New System.Windows.Forms.CheckBox()
+        Me.chkうつ_数 = New System.Windows.Forms.TextBox()
+        Me.chk口腔内_数 = New System.Windows.Forms.TextBox()
+        Me.chk栄養改善_数 = New System.Windows.Forms.TextBox()
+        Me.chk物忘れ_数 = New System.Windows.Forms.TextBox()
+        Me.chk生活管理_数 = New System.Windows.Forms.TextBox()
         Me.date計画変更日 = New TelmeVik.MyDate()
-        Me.chk計画書番号 = New System.Windows.Forms.CheckBox()
         Me.ttb質問事項1 = New TelmeVik.TransTextbox()
         Me.ttb質問事項10 = New TelmeVik.TransTextbox()
         Me.ttb質問事項11 = New TelmeVik.TransTextbox()
@@ -61,9 +59,15 @@ Partial Class f予防計画書_基本チェックリスト
         Me.ttb質問事項7 = New TelmeVik.TransTextbox()
         Me.ttb質問事項8 = New TelmeVik.TransTextbox()
         Me.ttb質問事項9 = New TelmeVik.TransTextbox()
-        Me.chk運動不足_数 = New System.Windows.Forms.CheckBox()
-        Me.chk閉じこもり_数 = New System.Windows.Forms.CheckBox()
+        Me.chk運動不足_数 = New System.Windows.Forms.TextBox()
+        Me.chk閉じこもり_数 = New System.Windows.Forms.TextBox()
         Me.SuspendLayout()
+        '
+        'btn保存
+        '
+        Me.btn保存 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn保存)
+        Me.btn保存.SetBounds(798, 47, 59, 22) : Me.btn保存.Name = "btn保存" : Me.btn保存.Tag = "保存" : Me.btn保存.Text = "保存"
         '
         'My利用者パネル1
         '
@@ -93,9 +97,9 @@ Partial Class f予防計画書_基本チェックリスト
         'My予防_計画書PageButton1
         '
         Me.Controls.Add(Me.My予防_計画書PageButton1)
-        Me.My予防_計画書PageButton1.Location = New System.Drawing.Point(10, 150)
+        Me.My予防_計画書PageButton1.Location = New System.Drawing.Point(18, 103)
         Me.My予防_計画書PageButton1.Name = "My予防_計画書PageButton1"
-        Me.My予防_計画書PageButton1.Size = New System.Drawing.Size(150, 20)
+        Me.My予防_計画書PageButton1.Size = New System.Drawing.Size(620, 42)
         Me.My予防_計画書PageButton1.Text = "My予防_計画書PageButton1"
         '
         'mtb身長
@@ -160,71 +164,52 @@ Partial Class f予防計画書_基本チェックリスト
         Me.txtBMI.Size = New System.Drawing.Size(300, 19)
         Me.txtBMI.Tag = "BMI,varchar"
         '
-        'chkFK_計画_基準
         '
-        Me.Controls.Add(Me.chkFK_計画_基準)
-        Me.chkFK_計画_基準.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chkFK_計画_基準.AutoSize = True
-        Me.chkFK_計画_基準.Location = New System.Drawing.Point(10, 203)
-        Me.chkFK_計画_基準.Name = "chkFK_計画_基準"
-        Me.chkFK_計画_基準.Size = New System.Drawing.Size(180, 16)
-        Me.chkFK_計画_基準.Tag = "FK_計画_基準,varchar"
-        Me.chkFK_計画_基準.Text = "FK_計画_基準"
         '
         'chkうつ_数
         '
         Me.Controls.Add(Me.chkうつ_数)
         Me.chkうつ_数.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chkうつ_数.AutoSize = True
         Me.chkうつ_数.Location = New System.Drawing.Point(198, 203)
         Me.chkうつ_数.Name = "chkうつ_数"
         Me.chkうつ_数.Size = New System.Drawing.Size(180, 16)
-        Me.chkうつ_数.Tag = "うつ_数,varchar"
-        Me.chkうつ_数.Text = "うつ_数"
+        Me.chkうつ_数.Tag = "うつ_数,int"
         '
         'chk口腔内_数
         '
         Me.Controls.Add(Me.chk口腔内_数)
         Me.chk口腔内_数.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk口腔内_数.AutoSize = True
         Me.chk口腔内_数.Location = New System.Drawing.Point(386, 203)
         Me.chk口腔内_数.Name = "chk口腔内_数"
         Me.chk口腔内_数.Size = New System.Drawing.Size(180, 16)
-        Me.chk口腔内_数.Tag = "口腔内_数,varchar"
-        Me.chk口腔内_数.Text = "口腔内_数"
+        Me.chk口腔内_数.Tag = "口腔内_数,int"
         '
         'chk栄養改善_数
         '
         Me.Controls.Add(Me.chk栄養改善_数)
         Me.chk栄養改善_数.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk栄養改善_数.AutoSize = True
         Me.chk栄養改善_数.Location = New System.Drawing.Point(574, 203)
         Me.chk栄養改善_数.Name = "chk栄養改善_数"
         Me.chk栄養改善_数.Size = New System.Drawing.Size(180, 16)
-        Me.chk栄養改善_数.Tag = "栄養改善_数,varchar"
-        Me.chk栄養改善_数.Text = "栄養改善_数"
+        Me.chk栄養改善_数.Tag = "栄養改善_数,int"
         '
         'chk物忘れ_数
         '
         Me.Controls.Add(Me.chk物忘れ_数)
         Me.chk物忘れ_数.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk物忘れ_数.AutoSize = True
         Me.chk物忘れ_数.Location = New System.Drawing.Point(762, 203)
         Me.chk物忘れ_数.Name = "chk物忘れ_数"
         Me.chk物忘れ_数.Size = New System.Drawing.Size(180, 16)
-        Me.chk物忘れ_数.Tag = "物忘れ_数,varchar"
-        Me.chk物忘れ_数.Text = "物忘れ_数"
+        Me.chk物忘れ_数.Tag = "物忘れ_数,int"
         '
         'chk生活管理_数
         '
         Me.Controls.Add(Me.chk生活管理_数)
         Me.chk生活管理_数.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk生活管理_数.AutoSize = True
         Me.chk生活管理_数.Location = New System.Drawing.Point(10, 225)
         Me.chk生活管理_数.Name = "chk生活管理_数"
         Me.chk生活管理_数.Size = New System.Drawing.Size(180, 16)
-        Me.chk生活管理_数.Tag = "生活管理_数,varchar"
-        Me.chk生活管理_数.Text = "生活管理_数"
+        Me.chk生活管理_数.Tag = "生活管理_数,int"
         '
         'date計画変更日
         '
@@ -234,16 +219,7 @@ Partial Class f予防計画書_基本チェックリスト
         Me.date計画変更日.Size = New System.Drawing.Size(125, 19)
         Me.date計画変更日.Tag = "計画変更日,datetime"
         '
-        'chk計画書番号
         '
-        Me.Controls.Add(Me.chk計画書番号)
-        Me.chk計画書番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk計画書番号.AutoSize = True
-        Me.chk計画書番号.Location = New System.Drawing.Point(331, 225)
-        Me.chk計画書番号.Name = "chk計画書番号"
-        Me.chk計画書番号.Size = New System.Drawing.Size(180, 16)
-        Me.chk計画書番号.Tag = "計画書番号,varchar"
-        Me.chk計画書番号.Text = "計画書番号"
         '
         'ttb質問事項1
         '
@@ -449,23 +425,19 @@ Partial Class f予防計画書_基本チェックリスト
         '
         Me.Controls.Add(Me.chk運動不足_数)
         Me.chk運動不足_数.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk運動不足_数.AutoSize = True
         Me.chk運動不足_数.Location = New System.Drawing.Point(10, 1083)
         Me.chk運動不足_数.Name = "chk運動不足_数"
         Me.chk運動不足_数.Size = New System.Drawing.Size(180, 16)
-        Me.chk運動不足_数.Tag = "運動不足_数,varchar"
-        Me.chk運動不足_数.Text = "運動不足_数"
+        Me.chk運動不足_数.Tag = "運動不足_数,int"
         '
         'chk閉じこもり_数
         '
         Me.Controls.Add(Me.chk閉じこもり_数)
         Me.chk閉じこもり_数.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk閉じこもり_数.AutoSize = True
         Me.chk閉じこもり_数.Location = New System.Drawing.Point(198, 1083)
         Me.chk閉じこもり_数.Name = "chk閉じこもり_数"
         Me.chk閉じこもり_数.Size = New System.Drawing.Size(180, 16)
-        Me.chk閉じこもり_数.Tag = "閉じこもり_数,varchar"
-        Me.chk閉じこもり_数.Text = "閉じこもり_数"
+        Me.chk閉じこもり_数.Tag = "閉じこもり_数,int"
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
@@ -490,14 +462,12 @@ Partial Class f予防計画書_基本チェックリスト
     Friend WithEvents txt身長 As System.Windows.Forms.TextBox
     Friend WithEvents txt体重 As System.Windows.Forms.TextBox
     Friend WithEvents txtBMI As System.Windows.Forms.TextBox
-    Friend WithEvents chkFK_計画_基準 As System.Windows.Forms.CheckBox
-    Friend WithEvents chkうつ_数 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk口腔内_数 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk栄養改善_数 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk物忘れ_数 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk生活管理_数 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkうつ_数 As System.Windows.Forms.TextBox
+    Friend WithEvents chk口腔内_数 As System.Windows.Forms.TextBox
+    Friend WithEvents chk栄養改善_数 As System.Windows.Forms.TextBox
+    Friend WithEvents chk物忘れ_数 As System.Windows.Forms.TextBox
+    Friend WithEvents chk生活管理_数 As System.Windows.Forms.TextBox
     Friend WithEvents date計画変更日 As TelmeVik.MyDate
-    Friend WithEvents chk計画書番号 As System.Windows.Forms.CheckBox
     Friend WithEvents ttb質問事項1 As TelmeVik.TransTextbox
     Friend WithEvents ttb質問事項10 As TelmeVik.TransTextbox
     Friend WithEvents ttb質問事項11 As TelmeVik.TransTextbox
@@ -523,6 +493,7 @@ Partial Class f予防計画書_基本チェックリスト
     Friend WithEvents ttb質問事項7 As TelmeVik.TransTextbox
     Friend WithEvents ttb質問事項8 As TelmeVik.TransTextbox
     Friend WithEvents ttb質問事項9 As TelmeVik.TransTextbox
-    Friend WithEvents chk運動不足_数 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk閉じこもり_数 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk運動不足_数 As System.Windows.Forms.TextBox
+    Friend WithEvents chk閉じこもり_数 As System.Windows.Forms.TextBox
+    Friend WithEvents btn保存 As System.Windows.Forms.Button
 End Class

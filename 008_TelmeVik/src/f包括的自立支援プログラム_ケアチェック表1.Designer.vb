@@ -22,40 +22,40 @@ Partial Class f包括的自立支援プログラム_ケアチェック表1
         Me.My包括的自立支援プログラムPageButton1 = New TelmeVik.My包括的自立支援プログラムPageButton()
         Me.chk主食1 = New System.Windows.Forms.CheckBox()
         Me.chk主食2 = New System.Windows.Forms.CheckBox()
-        Me.ttb主食_その他 = New TelmeVik.TransTextbox()
+        Me.ttb主食_その他 = New System.Windows.Forms.CheckBox()
         Me.ttb主食_その他_内容 = New TelmeVik.TransTextbox()
         Me.ttb具体的内容 = New TelmeVik.TransTextbox()
         Me.chk副食1 = New System.Windows.Forms.CheckBox()
         Me.chk副食2 = New System.Windows.Forms.CheckBox()
         Me.chk副食3 = New System.Windows.Forms.CheckBox()
-        Me.ttb副食_その他 = New TelmeVik.TransTextbox()
+        Me.ttb副食_その他 = New System.Windows.Forms.CheckBox()
         Me.ttb副食_その他_内容 = New TelmeVik.TransTextbox()
         Me.ttb問題課題_有_1 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_有_10 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_有_11 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_有_12 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_有_13 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_有_2 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_有_3 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_有_4 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_有_5 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_有_6 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_有_7 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_有_8 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_有_9 = New TelmeVik.TransTextbox()
+        Me.ttb問題課題_有_10 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_有_11 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_有_12 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_有_13 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_有_2 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_有_3 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_有_4 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_有_5 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_有_6 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_有_7 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_有_8 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_有_9 = New System.Windows.Forms.CheckBox()
         Me.ttb問題課題_立案_1 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_立案_10 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_立案_11 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_立案_12 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_立案_13 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_立案_2 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_立案_3 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_立案_4 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_立案_5 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_立案_6 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_立案_7 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_立案_8 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_立案_9 = New TelmeVik.TransTextbox()
+        Me.ttb問題課題_立案_10 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_立案_11 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_立案_12 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_立案_13 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_立案_2 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_立案_3 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_立案_4 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_立案_5 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_立案_6 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_立案_7 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_立案_8 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_立案_9 = New System.Windows.Forms.CheckBox()
         Me.chk摂取介助1_予定 = New System.Windows.Forms.CheckBox()
         Me.chk摂取介助1_家族 = New System.Windows.Forms.CheckBox()
         Me.chk摂取介助1_提供 = New System.Windows.Forms.CheckBox()
@@ -140,22 +140,22 @@ Partial Class f包括的自立支援プログラム_ケアチェック表1
         Me.chk食事の区分1 = New System.Windows.Forms.CheckBox()
         Me.chk食事の区分2 = New System.Windows.Forms.CheckBox()
         Me.chk食事の区分3 = New System.Windows.Forms.CheckBox()
-        Me.chk食事の区分3_カロリー = New System.Windows.Forms.CheckBox()
+        Me.chk食事の区分3_カロリー = New System.Windows.Forms.TextBox()
         Me.chk食事の区分4 = New System.Windows.Forms.CheckBox()
-        Me.chk食事の区分4_グラム = New System.Windows.Forms.CheckBox()
-        Me.ttb食事の区分_その他 = New TelmeVik.TransTextbox()
+        Me.chk食事の区分4_グラム = New System.Windows.Forms.TextBox()
+        Me.ttb食事の区分_その他 = New System.Windows.Forms.CheckBox()
         Me.ttb食事の区分_その他_内容 = New TelmeVik.TransTextbox()
         Me.chk食事の場所1 = New System.Windows.Forms.CheckBox()
         Me.chk食事の場所2 = New System.Windows.Forms.CheckBox()
         Me.chk食事の場所3 = New System.Windows.Forms.CheckBox()
         Me.chk食事の場所4 = New System.Windows.Forms.CheckBox()
-        Me.ttb食事の場所_その他 = New TelmeVik.TransTextbox()
+        Me.ttb食事の場所_その他 = New System.Windows.Forms.CheckBox()
         Me.ttb食事の場所_その他_内容 = New TelmeVik.TransTextbox()
         Me.chk食事用具1 = New System.Windows.Forms.CheckBox()
         Me.chk食事用具2 = New System.Windows.Forms.CheckBox()
         Me.chk食事用具3 = New System.Windows.Forms.CheckBox()
         Me.chk食事用具4 = New System.Windows.Forms.CheckBox()
-        Me.ttb食事用具_その他 = New TelmeVik.TransTextbox()
+        Me.ttb食事用具_その他 = New System.Windows.Forms.CheckBox()
         Me.ttb食事用具_その他_内容 = New TelmeVik.TransTextbox()
         Me.chk食事用具_予備1 = New System.Windows.Forms.CheckBox()
         Me.ttb食事用具_予備1_内容 = New TelmeVik.TransTextbox()
@@ -168,6 +168,13 @@ Partial Class f包括的自立支援プログラム_ケアチェック表1
         Me.chk食事用具_自助具 = New System.Windows.Forms.CheckBox()
         Me.ttb食事用具_自助具_内容 = New TelmeVik.TransTextbox()
         Me.SuspendLayout()
+        '
+        'btn保存, btn印刷
+        '
+        Me.btn保存 = New System.Windows.Forms.Button() : Me.btn印刷 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn保存) : Me.Controls.Add(Me.btn印刷)
+        Me.btn保存.SetBounds(798, 47, 59, 22) : Me.btn保存.Name = "btn保存" : Me.btn保存.Tag = "保存" : Me.btn保存.Text = "保存"
+        Me.btn印刷.SetBounds(860, 47, 59, 22) : Me.btn印刷.Name = "btn印刷" : Me.btn印刷.Tag = "印刷" : Me.btn印刷.Text = "印刷"
         '
         'My利用者パネル1
         '
@@ -218,8 +225,9 @@ Partial Class f包括的自立支援プログラム_ケアチェック表1
         Me.Controls.Add(Me.ttb主食_その他)
         Me.ttb主食_その他.Location = New System.Drawing.Point(386, 150)
         Me.ttb主食_その他.Name = "ttb主食_その他"
-        Me.ttb主食_その他.Size = New System.Drawing.Size(420, 60)
+        Me.ttb主食_その他.Size = New System.Drawing.Size(180, 16)
         Me.ttb主食_その他.Tag = "主食_その他,varchar"
+        Me.ttb主食_その他.Text = "主食 その他"
         '
         'ttb主食_その他_内容
         '
@@ -275,8 +283,9 @@ Partial Class f包括的自立支援プログラム_ケアチェック表1
         Me.Controls.Add(Me.ttb副食_その他)
         Me.ttb副食_その他.Location = New System.Drawing.Point(10, 304)
         Me.ttb副食_その他.Name = "ttb副食_その他"
-        Me.ttb副食_その他.Size = New System.Drawing.Size(420, 60)
+        Me.ttb副食_その他.Size = New System.Drawing.Size(180, 16)
         Me.ttb副食_その他.Tag = "副食_その他,varchar"
+        Me.ttb副食_その他.Text = "副食 その他"
         '
         'ttb副食_その他_内容
         '
@@ -298,96 +307,108 @@ Partial Class f包括的自立支援プログラム_ケアチェック表1
         Me.Controls.Add(Me.ttb問題課題_有_10)
         Me.ttb問題課題_有_10.Location = New System.Drawing.Point(438, 370)
         Me.ttb問題課題_有_10.Name = "ttb問題課題_有_10"
-        Me.ttb問題課題_有_10.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_有_10.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_有_10.Tag = "問題課題_有_10,varchar"
+        Me.ttb問題課題_有_10.Text = "問題課題 有 10"
         '
         'ttb問題課題_有_11
         '
         Me.Controls.Add(Me.ttb問題課題_有_11)
         Me.ttb問題課題_有_11.Location = New System.Drawing.Point(10, 436)
         Me.ttb問題課題_有_11.Name = "ttb問題課題_有_11"
-        Me.ttb問題課題_有_11.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_有_11.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_有_11.Tag = "問題課題_有_11,varchar"
+        Me.ttb問題課題_有_11.Text = "問題課題 有 11"
         '
         'ttb問題課題_有_12
         '
         Me.Controls.Add(Me.ttb問題課題_有_12)
         Me.ttb問題課題_有_12.Location = New System.Drawing.Point(438, 436)
         Me.ttb問題課題_有_12.Name = "ttb問題課題_有_12"
-        Me.ttb問題課題_有_12.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_有_12.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_有_12.Tag = "問題課題_有_12,varchar"
+        Me.ttb問題課題_有_12.Text = "問題課題 有 12"
         '
         'ttb問題課題_有_13
         '
         Me.Controls.Add(Me.ttb問題課題_有_13)
         Me.ttb問題課題_有_13.Location = New System.Drawing.Point(10, 502)
         Me.ttb問題課題_有_13.Name = "ttb問題課題_有_13"
-        Me.ttb問題課題_有_13.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_有_13.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_有_13.Tag = "問題課題_有_13,varchar"
+        Me.ttb問題課題_有_13.Text = "問題課題 有 13"
         '
         'ttb問題課題_有_2
         '
         Me.Controls.Add(Me.ttb問題課題_有_2)
         Me.ttb問題課題_有_2.Location = New System.Drawing.Point(438, 502)
         Me.ttb問題課題_有_2.Name = "ttb問題課題_有_2"
-        Me.ttb問題課題_有_2.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_有_2.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_有_2.Tag = "問題課題_有_2,varchar"
+        Me.ttb問題課題_有_2.Text = "問題課題 有 2"
         '
         'ttb問題課題_有_3
         '
         Me.Controls.Add(Me.ttb問題課題_有_3)
         Me.ttb問題課題_有_3.Location = New System.Drawing.Point(10, 568)
         Me.ttb問題課題_有_3.Name = "ttb問題課題_有_3"
-        Me.ttb問題課題_有_3.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_有_3.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_有_3.Tag = "問題課題_有_3,varchar"
+        Me.ttb問題課題_有_3.Text = "問題課題 有 3"
         '
         'ttb問題課題_有_4
         '
         Me.Controls.Add(Me.ttb問題課題_有_4)
         Me.ttb問題課題_有_4.Location = New System.Drawing.Point(438, 568)
         Me.ttb問題課題_有_4.Name = "ttb問題課題_有_4"
-        Me.ttb問題課題_有_4.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_有_4.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_有_4.Tag = "問題課題_有_4,varchar"
+        Me.ttb問題課題_有_4.Text = "問題課題 有 4"
         '
         'ttb問題課題_有_5
         '
         Me.Controls.Add(Me.ttb問題課題_有_5)
         Me.ttb問題課題_有_5.Location = New System.Drawing.Point(10, 634)
         Me.ttb問題課題_有_5.Name = "ttb問題課題_有_5"
-        Me.ttb問題課題_有_5.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_有_5.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_有_5.Tag = "問題課題_有_5,varchar"
+        Me.ttb問題課題_有_5.Text = "問題課題 有 5"
         '
         'ttb問題課題_有_6
         '
         Me.Controls.Add(Me.ttb問題課題_有_6)
         Me.ttb問題課題_有_6.Location = New System.Drawing.Point(438, 634)
         Me.ttb問題課題_有_6.Name = "ttb問題課題_有_6"
-        Me.ttb問題課題_有_6.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_有_6.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_有_6.Tag = "問題課題_有_6,varchar"
+        Me.ttb問題課題_有_6.Text = "問題課題 有 6"
         '
         'ttb問題課題_有_7
         '
         Me.Controls.Add(Me.ttb問題課題_有_7)
         Me.ttb問題課題_有_7.Location = New System.Drawing.Point(10, 700)
         Me.ttb問題課題_有_7.Name = "ttb問題課題_有_7"
-        Me.ttb問題課題_有_7.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_有_7.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_有_7.Tag = "問題課題_有_7,varchar"
+        Me.ttb問題課題_有_7.Text = "問題課題 有 7"
         '
         'ttb問題課題_有_8
         '
         Me.Controls.Add(Me.ttb問題課題_有_8)
         Me.ttb問題課題_有_8.Location = New System.Drawing.Point(438, 700)
         Me.ttb問題課題_有_8.Name = "ttb問題課題_有_8"
-        Me.ttb問題課題_有_8.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_有_8.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_有_8.Tag = "問題課題_有_8,varchar"
+        Me.ttb問題課題_有_8.Text = "問題課題 有 8"
         '
         'ttb問題課題_有_9
         '
         Me.Controls.Add(Me.ttb問題課題_有_9)
         Me.ttb問題課題_有_9.Location = New System.Drawing.Point(10, 766)
         Me.ttb問題課題_有_9.Name = "ttb問題課題_有_9"
-        Me.ttb問題課題_有_9.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_有_9.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_有_9.Tag = "問題課題_有_9,varchar"
+        Me.ttb問題課題_有_9.Text = "問題課題 有 9"
         '
         'ttb問題課題_立案_1
         '
@@ -401,96 +422,108 @@ Partial Class f包括的自立支援プログラム_ケアチェック表1
         Me.Controls.Add(Me.ttb問題課題_立案_10)
         Me.ttb問題課題_立案_10.Location = New System.Drawing.Point(10, 832)
         Me.ttb問題課題_立案_10.Name = "ttb問題課題_立案_10"
-        Me.ttb問題課題_立案_10.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_立案_10.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_立案_10.Tag = "問題課題_立案_10,varchar"
+        Me.ttb問題課題_立案_10.Text = "問題課題 立案 10"
         '
         'ttb問題課題_立案_11
         '
         Me.Controls.Add(Me.ttb問題課題_立案_11)
         Me.ttb問題課題_立案_11.Location = New System.Drawing.Point(438, 832)
         Me.ttb問題課題_立案_11.Name = "ttb問題課題_立案_11"
-        Me.ttb問題課題_立案_11.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_立案_11.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_立案_11.Tag = "問題課題_立案_11,varchar"
+        Me.ttb問題課題_立案_11.Text = "問題課題 立案 11"
         '
         'ttb問題課題_立案_12
         '
         Me.Controls.Add(Me.ttb問題課題_立案_12)
         Me.ttb問題課題_立案_12.Location = New System.Drawing.Point(10, 898)
         Me.ttb問題課題_立案_12.Name = "ttb問題課題_立案_12"
-        Me.ttb問題課題_立案_12.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_立案_12.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_立案_12.Tag = "問題課題_立案_12,varchar"
+        Me.ttb問題課題_立案_12.Text = "問題課題 立案 12"
         '
         'ttb問題課題_立案_13
         '
         Me.Controls.Add(Me.ttb問題課題_立案_13)
         Me.ttb問題課題_立案_13.Location = New System.Drawing.Point(438, 898)
         Me.ttb問題課題_立案_13.Name = "ttb問題課題_立案_13"
-        Me.ttb問題課題_立案_13.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_立案_13.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_立案_13.Tag = "問題課題_立案_13,varchar"
+        Me.ttb問題課題_立案_13.Text = "問題課題 立案 13"
         '
         'ttb問題課題_立案_2
         '
         Me.Controls.Add(Me.ttb問題課題_立案_2)
         Me.ttb問題課題_立案_2.Location = New System.Drawing.Point(10, 964)
         Me.ttb問題課題_立案_2.Name = "ttb問題課題_立案_2"
-        Me.ttb問題課題_立案_2.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_立案_2.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_立案_2.Tag = "問題課題_立案_2,varchar"
+        Me.ttb問題課題_立案_2.Text = "問題課題 立案 2"
         '
         'ttb問題課題_立案_3
         '
         Me.Controls.Add(Me.ttb問題課題_立案_3)
         Me.ttb問題課題_立案_3.Location = New System.Drawing.Point(438, 964)
         Me.ttb問題課題_立案_3.Name = "ttb問題課題_立案_3"
-        Me.ttb問題課題_立案_3.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_立案_3.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_立案_3.Tag = "問題課題_立案_3,varchar"
+        Me.ttb問題課題_立案_3.Text = "問題課題 立案 3"
         '
         'ttb問題課題_立案_4
         '
         Me.Controls.Add(Me.ttb問題課題_立案_4)
         Me.ttb問題課題_立案_4.Location = New System.Drawing.Point(10, 1030)
         Me.ttb問題課題_立案_4.Name = "ttb問題課題_立案_4"
-        Me.ttb問題課題_立案_4.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_立案_4.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_立案_4.Tag = "問題課題_立案_4,varchar"
+        Me.ttb問題課題_立案_4.Text = "問題課題 立案 4"
         '
         'ttb問題課題_立案_5
         '
         Me.Controls.Add(Me.ttb問題課題_立案_5)
         Me.ttb問題課題_立案_5.Location = New System.Drawing.Point(438, 1030)
         Me.ttb問題課題_立案_5.Name = "ttb問題課題_立案_5"
-        Me.ttb問題課題_立案_5.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_立案_5.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_立案_5.Tag = "問題課題_立案_5,varchar"
+        Me.ttb問題課題_立案_5.Text = "問題課題 立案 5"
         '
         'ttb問題課題_立案_6
         '
         Me.Controls.Add(Me.ttb問題課題_立案_6)
         Me.ttb問題課題_立案_6.Location = New System.Drawing.Point(10, 1096)
         Me.ttb問題課題_立案_6.Name = "ttb問題課題_立案_6"
-        Me.ttb問題課題_立案_6.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_立案_6.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_立案_6.Tag = "問題課題_立案_6,varchar"
+        Me.ttb問題課題_立案_6.Text = "問題課題 立案 6"
         '
         'ttb問題課題_立案_7
         '
         Me.Controls.Add(Me.ttb問題課題_立案_7)
         Me.ttb問題課題_立案_7.Location = New System.Drawing.Point(438, 1096)
         Me.ttb問題課題_立案_7.Name = "ttb問題課題_立案_7"
-        Me.ttb問題課題_立案_7.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_立案_7.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_立案_7.Tag = "問題課題_立案_7,varchar"
+        Me.ttb問題課題_立案_7.Text = "問題課題 立案 7"
         '
         'ttb問題課題_立案_8
         '
         Me.Controls.Add(Me.ttb問題課題_立案_8)
         Me.ttb問題課題_立案_8.Location = New System.Drawing.Point(10, 1162)
         Me.ttb問題課題_立案_8.Name = "ttb問題課題_立案_8"
-        Me.ttb問題課題_立案_8.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_立案_8.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_立案_8.Tag = "問題課題_立案_8,varchar"
+        Me.ttb問題課題_立案_8.Text = "問題課題 立案 8"
         '
         'ttb問題課題_立案_9
         '
         Me.Controls.Add(Me.ttb問題課題_立案_9)
         Me.ttb問題課題_立案_9.Location = New System.Drawing.Point(438, 1162)
         Me.ttb問題課題_立案_9.Name = "ttb問題課題_立案_9"
-        Me.ttb問題課題_立案_9.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_立案_9.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_立案_9.Tag = "問題課題_立案_9,varchar"
+        Me.ttb問題課題_立案_9.Text = "問題課題 立案 9"
         '
         'chk摂取介助1_予定
         '
@@ -1420,12 +1453,10 @@ Partial Class f包括的自立支援プログラム_ケアチェック表1
         '
         Me.Controls.Add(Me.chk食事の区分3_カロリー)
         Me.chk食事の区分3_カロリー.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk食事の区分3_カロリー.AutoSize = True
         Me.chk食事の区分3_カロリー.Location = New System.Drawing.Point(762, 1580)
         Me.chk食事の区分3_カロリー.Name = "chk食事の区分3_カロリー"
         Me.chk食事の区分3_カロリー.Size = New System.Drawing.Size(180, 16)
         Me.chk食事の区分3_カロリー.Tag = "食事の区分3_カロリー,varchar"
-        Me.chk食事の区分3_カロリー.Text = "食事の区分3_カロリー"
         '
         'chk食事の区分4
         '
@@ -1442,20 +1473,19 @@ Partial Class f包括的自立支援プログラム_ケアチェック表1
         '
         Me.Controls.Add(Me.chk食事の区分4_グラム)
         Me.chk食事の区分4_グラム.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk食事の区分4_グラム.AutoSize = True
         Me.chk食事の区分4_グラム.Location = New System.Drawing.Point(198, 1602)
         Me.chk食事の区分4_グラム.Name = "chk食事の区分4_グラム"
         Me.chk食事の区分4_グラム.Size = New System.Drawing.Size(180, 16)
         Me.chk食事の区分4_グラム.Tag = "食事の区分4_グラム,varchar"
-        Me.chk食事の区分4_グラム.Text = "食事の区分4_グラム"
         '
         'ttb食事の区分_その他
         '
         Me.Controls.Add(Me.ttb食事の区分_その他)
         Me.ttb食事の区分_その他.Location = New System.Drawing.Point(386, 1602)
         Me.ttb食事の区分_その他.Name = "ttb食事の区分_その他"
-        Me.ttb食事の区分_その他.Size = New System.Drawing.Size(420, 60)
+        Me.ttb食事の区分_その他.Size = New System.Drawing.Size(180, 16)
         Me.ttb食事の区分_その他.Tag = "食事の区分_その他,varchar"
+        Me.ttb食事の区分_その他.Text = "食事の区分 その他"
         '
         'ttb食事の区分_その他_内容
         '
@@ -1514,8 +1544,9 @@ Partial Class f包括的自立支援プログラム_ケアチェック表1
         Me.Controls.Add(Me.ttb食事の場所_その他)
         Me.ttb食事の場所_その他.Location = New System.Drawing.Point(386, 1734)
         Me.ttb食事の場所_その他.Name = "ttb食事の場所_その他"
-        Me.ttb食事の場所_その他.Size = New System.Drawing.Size(420, 60)
+        Me.ttb食事の場所_その他.Size = New System.Drawing.Size(180, 16)
         Me.ttb食事の場所_その他.Tag = "食事の場所_その他,varchar"
+        Me.ttb食事の場所_その他.Text = "食事の場所 その他"
         '
         'ttb食事の場所_その他_内容
         '
@@ -1574,8 +1605,9 @@ Partial Class f包括的自立支援プログラム_ケアチェック表1
         Me.Controls.Add(Me.ttb食事用具_その他)
         Me.ttb食事用具_その他.Location = New System.Drawing.Point(386, 1866)
         Me.ttb食事用具_その他.Name = "ttb食事用具_その他"
-        Me.ttb食事用具_その他.Size = New System.Drawing.Size(420, 60)
+        Me.ttb食事用具_その他.Size = New System.Drawing.Size(180, 16)
         Me.ttb食事用具_その他.Tag = "食事用具_その他,varchar"
+        Me.ttb食事用具_その他.Text = "食事用具 その他"
         '
         'ttb食事用具_その他_内容
         '
@@ -1697,40 +1729,40 @@ Partial Class f包括的自立支援プログラム_ケアチェック表1
     Friend WithEvents My包括的自立支援プログラムPageButton1 As TelmeVik.My包括的自立支援プログラムPageButton
     Friend WithEvents chk主食1 As System.Windows.Forms.CheckBox
     Friend WithEvents chk主食2 As System.Windows.Forms.CheckBox
-    Friend WithEvents ttb主食_その他 As TelmeVik.TransTextbox
+    Friend WithEvents ttb主食_その他 As System.Windows.Forms.CheckBox
     Friend WithEvents ttb主食_その他_内容 As TelmeVik.TransTextbox
     Friend WithEvents ttb具体的内容 As TelmeVik.TransTextbox
     Friend WithEvents chk副食1 As System.Windows.Forms.CheckBox
     Friend WithEvents chk副食2 As System.Windows.Forms.CheckBox
     Friend WithEvents chk副食3 As System.Windows.Forms.CheckBox
-    Friend WithEvents ttb副食_その他 As TelmeVik.TransTextbox
+    Friend WithEvents ttb副食_その他 As System.Windows.Forms.CheckBox
     Friend WithEvents ttb副食_その他_内容 As TelmeVik.TransTextbox
     Friend WithEvents ttb問題課題_有_1 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_有_10 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_有_11 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_有_12 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_有_13 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_有_2 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_有_3 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_有_4 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_有_5 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_有_6 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_有_7 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_有_8 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_有_9 As TelmeVik.TransTextbox
+    Friend WithEvents ttb問題課題_有_10 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_有_11 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_有_12 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_有_13 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_有_2 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_有_3 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_有_4 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_有_5 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_有_6 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_有_7 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_有_8 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_有_9 As System.Windows.Forms.CheckBox
     Friend WithEvents ttb問題課題_立案_1 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_立案_10 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_立案_11 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_立案_12 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_立案_13 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_立案_2 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_立案_3 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_立案_4 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_立案_5 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_立案_6 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_立案_7 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_立案_8 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_立案_9 As TelmeVik.TransTextbox
+    Friend WithEvents ttb問題課題_立案_10 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_立案_11 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_立案_12 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_立案_13 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_立案_2 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_立案_3 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_立案_4 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_立案_5 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_立案_6 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_立案_7 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_立案_8 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_立案_9 As System.Windows.Forms.CheckBox
     Friend WithEvents chk摂取介助1_予定 As System.Windows.Forms.CheckBox
     Friend WithEvents chk摂取介助1_家族 As System.Windows.Forms.CheckBox
     Friend WithEvents chk摂取介助1_提供 As System.Windows.Forms.CheckBox
@@ -1815,22 +1847,22 @@ Partial Class f包括的自立支援プログラム_ケアチェック表1
     Friend WithEvents chk食事の区分1 As System.Windows.Forms.CheckBox
     Friend WithEvents chk食事の区分2 As System.Windows.Forms.CheckBox
     Friend WithEvents chk食事の区分3 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk食事の区分3_カロリー As System.Windows.Forms.CheckBox
+    Friend WithEvents chk食事の区分3_カロリー As System.Windows.Forms.TextBox
     Friend WithEvents chk食事の区分4 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk食事の区分4_グラム As System.Windows.Forms.CheckBox
-    Friend WithEvents ttb食事の区分_その他 As TelmeVik.TransTextbox
+    Friend WithEvents chk食事の区分4_グラム As System.Windows.Forms.TextBox
+    Friend WithEvents ttb食事の区分_その他 As System.Windows.Forms.CheckBox
     Friend WithEvents ttb食事の区分_その他_内容 As TelmeVik.TransTextbox
     Friend WithEvents chk食事の場所1 As System.Windows.Forms.CheckBox
     Friend WithEvents chk食事の場所2 As System.Windows.Forms.CheckBox
     Friend WithEvents chk食事の場所3 As System.Windows.Forms.CheckBox
     Friend WithEvents chk食事の場所4 As System.Windows.Forms.CheckBox
-    Friend WithEvents ttb食事の場所_その他 As TelmeVik.TransTextbox
+    Friend WithEvents ttb食事の場所_その他 As System.Windows.Forms.CheckBox
     Friend WithEvents ttb食事の場所_その他_内容 As TelmeVik.TransTextbox
     Friend WithEvents chk食事用具1 As System.Windows.Forms.CheckBox
     Friend WithEvents chk食事用具2 As System.Windows.Forms.CheckBox
     Friend WithEvents chk食事用具3 As System.Windows.Forms.CheckBox
     Friend WithEvents chk食事用具4 As System.Windows.Forms.CheckBox
-    Friend WithEvents ttb食事用具_その他 As TelmeVik.TransTextbox
+    Friend WithEvents ttb食事用具_その他 As System.Windows.Forms.CheckBox
     Friend WithEvents ttb食事用具_その他_内容 As TelmeVik.TransTextbox
     Friend WithEvents chk食事用具_予備1 As System.Windows.Forms.CheckBox
     Friend WithEvents ttb食事用具_予備1_内容 As TelmeVik.TransTextbox
@@ -1842,4 +1874,6 @@ Partial Class f包括的自立支援プログラム_ケアチェック表1
     Friend WithEvents ttb食事用具_予備4_内容 As TelmeVik.TransTextbox
     Friend WithEvents chk食事用具_自助具 As System.Windows.Forms.CheckBox
     Friend WithEvents ttb食事用具_自助具_内容 As TelmeVik.TransTextbox
+    Friend WithEvents btn保存 As System.Windows.Forms.Button
+    Friend WithEvents btn印刷 As System.Windows.Forms.Button
 End Class

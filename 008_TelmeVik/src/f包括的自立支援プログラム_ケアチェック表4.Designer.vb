@@ -42,7 +42,7 @@ Partial Class f包括的自立支援プログラム_ケアチェック表4
         Me.chk口腔清潔用具1 = New System.Windows.Forms.CheckBox()
         Me.chk口腔清潔用具2 = New System.Windows.Forms.CheckBox()
         Me.chk口腔清潔用具3 = New System.Windows.Forms.CheckBox()
-        Me.ttb口腔清潔用具_その他 = New TelmeVik.TransTextbox()
+        Me.ttb口腔清潔用具_その他 = New System.Windows.Forms.CheckBox()
         Me.ttb口腔清潔用具_その他_内容 = New TelmeVik.TransTextbox()
         Me.chk口腔清潔用具_予備1 = New System.Windows.Forms.CheckBox()
         Me.ttb口腔清潔用具_予備1_内容 = New TelmeVik.TransTextbox()
@@ -55,33 +55,33 @@ Partial Class f包括的自立支援プログラム_ケアチェック表4
         Me.chk口腔清潔用具_自助具 = New System.Windows.Forms.CheckBox()
         Me.ttb口腔清潔用具_自助具_内容 = New TelmeVik.TransTextbox()
         Me.ttb問題課題_有_1 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_有_10 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_有_11 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_有_12 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_有_13 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_有_14 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_有_2 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_有_3 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_有_4 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_有_5 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_有_6 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_有_7 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_有_8 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_有_9 = New TelmeVik.TransTextbox()
+        Me.ttb問題課題_有_10 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_有_11 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_有_12 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_有_13 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_有_14 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_有_2 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_有_3 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_有_4 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_有_5 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_有_6 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_有_7 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_有_8 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_有_9 = New System.Windows.Forms.CheckBox()
         Me.ttb問題課題_立案_1 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_立案_10 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_立案_11 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_立案_12 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_立案_13 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_立案_14 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_立案_2 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_立案_3 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_立案_4 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_立案_5 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_立案_6 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_立案_7 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_立案_8 = New TelmeVik.TransTextbox()
-        Me.ttb問題課題_立案_9 = New TelmeVik.TransTextbox()
+        Me.ttb問題課題_立案_10 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_立案_11 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_立案_12 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_立案_13 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_立案_14 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_立案_2 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_立案_3 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_立案_4 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_立案_5 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_立案_6 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_立案_7 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_立案_8 = New System.Windows.Forms.CheckBox()
+        Me.ttb問題課題_立案_9 = New System.Windows.Forms.CheckBox()
         Me.chk整容1_予定 = New System.Windows.Forms.CheckBox()
         Me.chk整容1_家族 = New System.Windows.Forms.CheckBox()
         Me.chk整容1_提供 = New System.Windows.Forms.CheckBox()
@@ -128,11 +128,11 @@ Partial Class f包括的自立支援プログラム_ケアチェック表4
         Me.chk洗面場所2 = New System.Windows.Forms.CheckBox()
         Me.chk洗面場所3 = New System.Windows.Forms.CheckBox()
         Me.chk洗面場所4 = New System.Windows.Forms.CheckBox()
-        Me.ttb洗面場所_その他 = New TelmeVik.TransTextbox()
+        Me.ttb洗面場所_その他 = New System.Windows.Forms.CheckBox()
         Me.ttb洗面場所_その他_内容 = New TelmeVik.TransTextbox()
         Me.chk洗面用具1 = New System.Windows.Forms.CheckBox()
         Me.chk洗面用具2 = New System.Windows.Forms.CheckBox()
-        Me.ttb洗面用具_その他 = New TelmeVik.TransTextbox()
+        Me.ttb洗面用具_その他 = New System.Windows.Forms.CheckBox()
         Me.ttb洗面用具_その他_内容 = New TelmeVik.TransTextbox()
         Me.chk洗面用具_予備1 = New System.Windows.Forms.CheckBox()
         Me.ttb洗面用具_予備1_内容 = New TelmeVik.TransTextbox()
@@ -141,6 +141,13 @@ Partial Class f包括的自立支援プログラム_ケアチェック表4
         Me.chk洗面用具_自助具 = New System.Windows.Forms.CheckBox()
         Me.ttb洗面用具_自助具_内容 = New TelmeVik.TransTextbox()
         Me.SuspendLayout()
+        '
+        'btn保存, btn印刷
+        '
+        Me.btn保存 = New System.Windows.Forms.Button() : Me.btn印刷 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn保存) : Me.Controls.Add(Me.btn印刷)
+        Me.btn保存.SetBounds(798, 47, 59, 22) : Me.btn保存.Name = "btn保存" : Me.btn保存.Tag = "保存" : Me.btn保存.Text = "保存"
+        Me.btn印刷.SetBounds(860, 47, 59, 22) : Me.btn印刷.Name = "btn印刷" : Me.btn印刷.Tag = "印刷" : Me.btn印刷.Text = "印刷"
         '
         'My利用者パネル1
         '
@@ -408,8 +415,9 @@ Partial Class f包括的自立支援プログラム_ケアチェック表4
         Me.Controls.Add(Me.ttb口腔清潔用具_その他)
         Me.ttb口腔清潔用具_その他.Location = New System.Drawing.Point(10, 304)
         Me.ttb口腔清潔用具_その他.Name = "ttb口腔清潔用具_その他"
-        Me.ttb口腔清潔用具_その他.Size = New System.Drawing.Size(420, 60)
+        Me.ttb口腔清潔用具_その他.Size = New System.Drawing.Size(180, 16)
         Me.ttb口腔清潔用具_その他.Tag = "口腔清潔用具_その他,varchar"
+        Me.ttb口腔清潔用具_その他.Text = "口腔清潔用具 その他"
         '
         'ttb口腔清潔用具_その他_内容
         '
@@ -526,104 +534,117 @@ Partial Class f包括的自立支援プログラム_ケアチェック表4
         Me.Controls.Add(Me.ttb問題課題_有_10)
         Me.ttb問題課題_有_10.Location = New System.Drawing.Point(10, 700)
         Me.ttb問題課題_有_10.Name = "ttb問題課題_有_10"
-        Me.ttb問題課題_有_10.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_有_10.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_有_10.Tag = "問題課題_有_10,varchar"
+        Me.ttb問題課題_有_10.Text = "問題課題 有 10"
         '
         'ttb問題課題_有_11
         '
         Me.Controls.Add(Me.ttb問題課題_有_11)
         Me.ttb問題課題_有_11.Location = New System.Drawing.Point(438, 700)
         Me.ttb問題課題_有_11.Name = "ttb問題課題_有_11"
-        Me.ttb問題課題_有_11.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_有_11.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_有_11.Tag = "問題課題_有_11,varchar"
+        Me.ttb問題課題_有_11.Text = "問題課題 有 11"
         '
         'ttb問題課題_有_12
         '
         Me.Controls.Add(Me.ttb問題課題_有_12)
         Me.ttb問題課題_有_12.Location = New System.Drawing.Point(10, 766)
         Me.ttb問題課題_有_12.Name = "ttb問題課題_有_12"
-        Me.ttb問題課題_有_12.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_有_12.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_有_12.Tag = "問題課題_有_12,varchar"
+        Me.ttb問題課題_有_12.Text = "問題課題 有 12"
         '
         'ttb問題課題_有_13
         '
         Me.Controls.Add(Me.ttb問題課題_有_13)
         Me.ttb問題課題_有_13.Location = New System.Drawing.Point(438, 766)
         Me.ttb問題課題_有_13.Name = "ttb問題課題_有_13"
-        Me.ttb問題課題_有_13.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_有_13.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_有_13.Tag = "問題課題_有_13,varchar"
+        Me.ttb問題課題_有_13.Text = "問題課題 有 13"
         '
         'ttb問題課題_有_14
         '
         Me.Controls.Add(Me.ttb問題課題_有_14)
         Me.ttb問題課題_有_14.Location = New System.Drawing.Point(10, 832)
         Me.ttb問題課題_有_14.Name = "ttb問題課題_有_14"
-        Me.ttb問題課題_有_14.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_有_14.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_有_14.Tag = "問題課題_有_14,varchar"
+        Me.ttb問題課題_有_14.Text = "問題課題 有 14"
         '
         'ttb問題課題_有_2
         '
         Me.Controls.Add(Me.ttb問題課題_有_2)
         Me.ttb問題課題_有_2.Location = New System.Drawing.Point(438, 832)
         Me.ttb問題課題_有_2.Name = "ttb問題課題_有_2"
-        Me.ttb問題課題_有_2.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_有_2.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_有_2.Tag = "問題課題_有_2,varchar"
+        Me.ttb問題課題_有_2.Text = "問題課題 有 2"
         '
         'ttb問題課題_有_3
         '
         Me.Controls.Add(Me.ttb問題課題_有_3)
         Me.ttb問題課題_有_3.Location = New System.Drawing.Point(10, 898)
         Me.ttb問題課題_有_3.Name = "ttb問題課題_有_3"
-        Me.ttb問題課題_有_3.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_有_3.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_有_3.Tag = "問題課題_有_3,varchar"
+        Me.ttb問題課題_有_3.Text = "問題課題 有 3"
         '
         'ttb問題課題_有_4
         '
         Me.Controls.Add(Me.ttb問題課題_有_4)
         Me.ttb問題課題_有_4.Location = New System.Drawing.Point(438, 898)
         Me.ttb問題課題_有_4.Name = "ttb問題課題_有_4"
-        Me.ttb問題課題_有_4.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_有_4.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_有_4.Tag = "問題課題_有_4,varchar"
+        Me.ttb問題課題_有_4.Text = "問題課題 有 4"
         '
         'ttb問題課題_有_5
         '
         Me.Controls.Add(Me.ttb問題課題_有_5)
         Me.ttb問題課題_有_5.Location = New System.Drawing.Point(10, 964)
         Me.ttb問題課題_有_5.Name = "ttb問題課題_有_5"
-        Me.ttb問題課題_有_5.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_有_5.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_有_5.Tag = "問題課題_有_5,varchar"
+        Me.ttb問題課題_有_5.Text = "問題課題 有 5"
         '
         'ttb問題課題_有_6
         '
         Me.Controls.Add(Me.ttb問題課題_有_6)
         Me.ttb問題課題_有_6.Location = New System.Drawing.Point(438, 964)
         Me.ttb問題課題_有_6.Name = "ttb問題課題_有_6"
-        Me.ttb問題課題_有_6.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_有_6.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_有_6.Tag = "問題課題_有_6,varchar"
+        Me.ttb問題課題_有_6.Text = "問題課題 有 6"
         '
         'ttb問題課題_有_7
         '
         Me.Controls.Add(Me.ttb問題課題_有_7)
         Me.ttb問題課題_有_7.Location = New System.Drawing.Point(10, 1030)
         Me.ttb問題課題_有_7.Name = "ttb問題課題_有_7"
-        Me.ttb問題課題_有_7.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_有_7.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_有_7.Tag = "問題課題_有_7,varchar"
+        Me.ttb問題課題_有_7.Text = "問題課題 有 7"
         '
         'ttb問題課題_有_8
         '
         Me.Controls.Add(Me.ttb問題課題_有_8)
         Me.ttb問題課題_有_8.Location = New System.Drawing.Point(438, 1030)
         Me.ttb問題課題_有_8.Name = "ttb問題課題_有_8"
-        Me.ttb問題課題_有_8.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_有_8.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_有_8.Tag = "問題課題_有_8,varchar"
+        Me.ttb問題課題_有_8.Text = "問題課題 有 8"
         '
         'ttb問題課題_有_9
         '
         Me.Controls.Add(Me.ttb問題課題_有_9)
         Me.ttb問題課題_有_9.Location = New System.Drawing.Point(10, 1096)
         Me.ttb問題課題_有_9.Name = "ttb問題課題_有_9"
-        Me.ttb問題課題_有_9.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_有_9.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_有_9.Tag = "問題課題_有_9,varchar"
+        Me.ttb問題課題_有_9.Text = "問題課題 有 9"
         '
         'ttb問題課題_立案_1
         '
@@ -637,104 +658,117 @@ Partial Class f包括的自立支援プログラム_ケアチェック表4
         Me.Controls.Add(Me.ttb問題課題_立案_10)
         Me.ttb問題課題_立案_10.Location = New System.Drawing.Point(10, 1162)
         Me.ttb問題課題_立案_10.Name = "ttb問題課題_立案_10"
-        Me.ttb問題課題_立案_10.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_立案_10.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_立案_10.Tag = "問題課題_立案_10,varchar"
+        Me.ttb問題課題_立案_10.Text = "問題課題 立案 10"
         '
         'ttb問題課題_立案_11
         '
         Me.Controls.Add(Me.ttb問題課題_立案_11)
         Me.ttb問題課題_立案_11.Location = New System.Drawing.Point(438, 1162)
         Me.ttb問題課題_立案_11.Name = "ttb問題課題_立案_11"
-        Me.ttb問題課題_立案_11.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_立案_11.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_立案_11.Tag = "問題課題_立案_11,varchar"
+        Me.ttb問題課題_立案_11.Text = "問題課題 立案 11"
         '
         'ttb問題課題_立案_12
         '
         Me.Controls.Add(Me.ttb問題課題_立案_12)
         Me.ttb問題課題_立案_12.Location = New System.Drawing.Point(10, 1228)
         Me.ttb問題課題_立案_12.Name = "ttb問題課題_立案_12"
-        Me.ttb問題課題_立案_12.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_立案_12.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_立案_12.Tag = "問題課題_立案_12,varchar"
+        Me.ttb問題課題_立案_12.Text = "問題課題 立案 12"
         '
         'ttb問題課題_立案_13
         '
         Me.Controls.Add(Me.ttb問題課題_立案_13)
         Me.ttb問題課題_立案_13.Location = New System.Drawing.Point(438, 1228)
         Me.ttb問題課題_立案_13.Name = "ttb問題課題_立案_13"
-        Me.ttb問題課題_立案_13.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_立案_13.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_立案_13.Tag = "問題課題_立案_13,varchar"
+        Me.ttb問題課題_立案_13.Text = "問題課題 立案 13"
         '
         'ttb問題課題_立案_14
         '
         Me.Controls.Add(Me.ttb問題課題_立案_14)
         Me.ttb問題課題_立案_14.Location = New System.Drawing.Point(10, 1294)
         Me.ttb問題課題_立案_14.Name = "ttb問題課題_立案_14"
-        Me.ttb問題課題_立案_14.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_立案_14.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_立案_14.Tag = "問題課題_立案_14,varchar"
+        Me.ttb問題課題_立案_14.Text = "問題課題 立案 14"
         '
         'ttb問題課題_立案_2
         '
         Me.Controls.Add(Me.ttb問題課題_立案_2)
         Me.ttb問題課題_立案_2.Location = New System.Drawing.Point(438, 1294)
         Me.ttb問題課題_立案_2.Name = "ttb問題課題_立案_2"
-        Me.ttb問題課題_立案_2.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_立案_2.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_立案_2.Tag = "問題課題_立案_2,varchar"
+        Me.ttb問題課題_立案_2.Text = "問題課題 立案 2"
         '
         'ttb問題課題_立案_3
         '
         Me.Controls.Add(Me.ttb問題課題_立案_3)
         Me.ttb問題課題_立案_3.Location = New System.Drawing.Point(10, 1360)
         Me.ttb問題課題_立案_3.Name = "ttb問題課題_立案_3"
-        Me.ttb問題課題_立案_3.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_立案_3.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_立案_3.Tag = "問題課題_立案_3,varchar"
+        Me.ttb問題課題_立案_3.Text = "問題課題 立案 3"
         '
         'ttb問題課題_立案_4
         '
         Me.Controls.Add(Me.ttb問題課題_立案_4)
         Me.ttb問題課題_立案_4.Location = New System.Drawing.Point(438, 1360)
         Me.ttb問題課題_立案_4.Name = "ttb問題課題_立案_4"
-        Me.ttb問題課題_立案_4.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_立案_4.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_立案_4.Tag = "問題課題_立案_4,varchar"
+        Me.ttb問題課題_立案_4.Text = "問題課題 立案 4"
         '
         'ttb問題課題_立案_5
         '
         Me.Controls.Add(Me.ttb問題課題_立案_5)
         Me.ttb問題課題_立案_5.Location = New System.Drawing.Point(10, 1426)
         Me.ttb問題課題_立案_5.Name = "ttb問題課題_立案_5"
-        Me.ttb問題課題_立案_5.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_立案_5.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_立案_5.Tag = "問題課題_立案_5,varchar"
+        Me.ttb問題課題_立案_5.Text = "問題課題 立案 5"
         '
         'ttb問題課題_立案_6
         '
         Me.Controls.Add(Me.ttb問題課題_立案_6)
         Me.ttb問題課題_立案_6.Location = New System.Drawing.Point(438, 1426)
         Me.ttb問題課題_立案_6.Name = "ttb問題課題_立案_6"
-        Me.ttb問題課題_立案_6.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_立案_6.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_立案_6.Tag = "問題課題_立案_6,varchar"
+        Me.ttb問題課題_立案_6.Text = "問題課題 立案 6"
         '
         'ttb問題課題_立案_7
         '
         Me.Controls.Add(Me.ttb問題課題_立案_7)
         Me.ttb問題課題_立案_7.Location = New System.Drawing.Point(10, 1492)
         Me.ttb問題課題_立案_7.Name = "ttb問題課題_立案_7"
-        Me.ttb問題課題_立案_7.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_立案_7.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_立案_7.Tag = "問題課題_立案_7,varchar"
+        Me.ttb問題課題_立案_7.Text = "問題課題 立案 7"
         '
         'ttb問題課題_立案_8
         '
         Me.Controls.Add(Me.ttb問題課題_立案_8)
         Me.ttb問題課題_立案_8.Location = New System.Drawing.Point(438, 1492)
         Me.ttb問題課題_立案_8.Name = "ttb問題課題_立案_8"
-        Me.ttb問題課題_立案_8.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_立案_8.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_立案_8.Tag = "問題課題_立案_8,varchar"
+        Me.ttb問題課題_立案_8.Text = "問題課題 立案 8"
         '
         'ttb問題課題_立案_9
         '
         Me.Controls.Add(Me.ttb問題課題_立案_9)
         Me.ttb問題課題_立案_9.Location = New System.Drawing.Point(10, 1558)
         Me.ttb問題課題_立案_9.Name = "ttb問題課題_立案_9"
-        Me.ttb問題課題_立案_9.Size = New System.Drawing.Size(420, 60)
+        Me.ttb問題課題_立案_9.Size = New System.Drawing.Size(180, 16)
         Me.ttb問題課題_立案_9.Tag = "問題課題_立案_9,varchar"
+        Me.ttb問題課題_立案_9.Text = "問題課題 立案 9"
         '
         'chk整容1_予定
         '
@@ -1247,8 +1281,9 @@ Partial Class f包括的自立支援プログラム_ケアチェック表4
         Me.Controls.Add(Me.ttb洗面場所_その他)
         Me.ttb洗面場所_その他.Location = New System.Drawing.Point(10, 1822)
         Me.ttb洗面場所_その他.Name = "ttb洗面場所_その他"
-        Me.ttb洗面場所_その他.Size = New System.Drawing.Size(420, 60)
+        Me.ttb洗面場所_その他.Size = New System.Drawing.Size(180, 16)
         Me.ttb洗面場所_その他.Tag = "洗面場所_その他,varchar"
+        Me.ttb洗面場所_その他.Text = "洗面場所 その他"
         '
         'ttb洗面場所_その他_内容
         '
@@ -1285,8 +1320,9 @@ Partial Class f包括的自立支援プログラム_ケアチェック表4
         Me.Controls.Add(Me.ttb洗面用具_その他)
         Me.ttb洗面用具_その他.Location = New System.Drawing.Point(386, 1888)
         Me.ttb洗面用具_その他.Name = "ttb洗面用具_その他"
-        Me.ttb洗面用具_その他.Size = New System.Drawing.Size(420, 60)
+        Me.ttb洗面用具_その他.Size = New System.Drawing.Size(180, 16)
         Me.ttb洗面用具_その他.Tag = "洗面用具_その他,varchar"
+        Me.ttb洗面用具_その他.Text = "洗面用具 その他"
         '
         'ttb洗面用具_その他_内容
         '
@@ -1390,7 +1426,7 @@ Partial Class f包括的自立支援プログラム_ケアチェック表4
     Friend WithEvents chk口腔清潔用具1 As System.Windows.Forms.CheckBox
     Friend WithEvents chk口腔清潔用具2 As System.Windows.Forms.CheckBox
     Friend WithEvents chk口腔清潔用具3 As System.Windows.Forms.CheckBox
-    Friend WithEvents ttb口腔清潔用具_その他 As TelmeVik.TransTextbox
+    Friend WithEvents ttb口腔清潔用具_その他 As System.Windows.Forms.CheckBox
     Friend WithEvents ttb口腔清潔用具_その他_内容 As TelmeVik.TransTextbox
     Friend WithEvents chk口腔清潔用具_予備1 As System.Windows.Forms.CheckBox
     Friend WithEvents ttb口腔清潔用具_予備1_内容 As TelmeVik.TransTextbox
@@ -1403,33 +1439,33 @@ Partial Class f包括的自立支援プログラム_ケアチェック表4
     Friend WithEvents chk口腔清潔用具_自助具 As System.Windows.Forms.CheckBox
     Friend WithEvents ttb口腔清潔用具_自助具_内容 As TelmeVik.TransTextbox
     Friend WithEvents ttb問題課題_有_1 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_有_10 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_有_11 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_有_12 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_有_13 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_有_14 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_有_2 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_有_3 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_有_4 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_有_5 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_有_6 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_有_7 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_有_8 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_有_9 As TelmeVik.TransTextbox
+    Friend WithEvents ttb問題課題_有_10 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_有_11 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_有_12 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_有_13 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_有_14 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_有_2 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_有_3 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_有_4 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_有_5 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_有_6 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_有_7 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_有_8 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_有_9 As System.Windows.Forms.CheckBox
     Friend WithEvents ttb問題課題_立案_1 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_立案_10 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_立案_11 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_立案_12 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_立案_13 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_立案_14 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_立案_2 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_立案_3 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_立案_4 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_立案_5 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_立案_6 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_立案_7 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_立案_8 As TelmeVik.TransTextbox
-    Friend WithEvents ttb問題課題_立案_9 As TelmeVik.TransTextbox
+    Friend WithEvents ttb問題課題_立案_10 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_立案_11 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_立案_12 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_立案_13 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_立案_14 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_立案_2 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_立案_3 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_立案_4 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_立案_5 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_立案_6 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_立案_7 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_立案_8 As System.Windows.Forms.CheckBox
+    Friend WithEvents ttb問題課題_立案_9 As System.Windows.Forms.CheckBox
     Friend WithEvents chk整容1_予定 As System.Windows.Forms.CheckBox
     Friend WithEvents chk整容1_家族 As System.Windows.Forms.CheckBox
     Friend WithEvents chk整容1_提供 As System.Windows.Forms.CheckBox
@@ -1476,11 +1512,11 @@ Partial Class f包括的自立支援プログラム_ケアチェック表4
     Friend WithEvents chk洗面場所2 As System.Windows.Forms.CheckBox
     Friend WithEvents chk洗面場所3 As System.Windows.Forms.CheckBox
     Friend WithEvents chk洗面場所4 As System.Windows.Forms.CheckBox
-    Friend WithEvents ttb洗面場所_その他 As TelmeVik.TransTextbox
+    Friend WithEvents ttb洗面場所_その他 As System.Windows.Forms.CheckBox
     Friend WithEvents ttb洗面場所_その他_内容 As TelmeVik.TransTextbox
     Friend WithEvents chk洗面用具1 As System.Windows.Forms.CheckBox
     Friend WithEvents chk洗面用具2 As System.Windows.Forms.CheckBox
-    Friend WithEvents ttb洗面用具_その他 As TelmeVik.TransTextbox
+    Friend WithEvents ttb洗面用具_その他 As System.Windows.Forms.CheckBox
     Friend WithEvents ttb洗面用具_その他_内容 As TelmeVik.TransTextbox
     Friend WithEvents chk洗面用具_予備1 As System.Windows.Forms.CheckBox
     Friend WithEvents ttb洗面用具_予備1_内容 As TelmeVik.TransTextbox
@@ -1488,4 +1524,6 @@ Partial Class f包括的自立支援プログラム_ケアチェック表4
     Friend WithEvents ttb洗面用具_予備2_内容 As TelmeVik.TransTextbox
     Friend WithEvents chk洗面用具_自助具 As System.Windows.Forms.CheckBox
     Friend WithEvents ttb洗面用具_自助具_内容 As TelmeVik.TransTextbox
+    Friend WithEvents btn保存 As System.Windows.Forms.Button
+    Friend WithEvents btn印刷 As System.Windows.Forms.Button
 End Class

@@ -21,30 +21,29 @@ Partial Class f包括的自立支援プログラム_在宅の検討
         Me.cmbアセスメント作成日 = New System.Windows.Forms.ComboBox()
         Me.My包括的自立支援プログラムPageButton1 = New TelmeVik.My包括的自立支援プログラムPageButton()
         Me.ttbその他の活動 = New TelmeVik.TransTextbox()
-        Me.chk主介護者 = New System.Windows.Forms.CheckBox()
-        Me.chk主治医 = New System.Windows.Forms.CheckBox()
-        Me.chk介護可能時間 = New System.Windows.Forms.CheckBox()
-        Me.chk介護意欲 = New System.Windows.Forms.CheckBox()
-        Me.chk介護方法の指導 = New System.Windows.Forms.CheckBox()
-        Me.chk介護期間_年 = New System.Windows.Forms.CheckBox()
-        Me.chk介護期間_月 = New System.Windows.Forms.CheckBox()
-        Me.chk付き合い = New System.Windows.Forms.CheckBox()
-        Me.chk住宅改修の必要性 = New System.Windows.Forms.CheckBox()
-        Me.chk住宅環境_家 = New System.Windows.Forms.CheckBox()
-        Me.chk住宅環境_種類 = New System.Windows.Forms.CheckBox()
-        Me.chk住宅環境_自室 = New System.Windows.Forms.CheckBox()
-        Me.chk住居環境_回数 = New System.Windows.Forms.CheckBox()
+        Me.chk主介護者 = New System.Windows.Forms.TextBox()
+        Me.chk主治医 = New System.Windows.Forms.TextBox()
+        Me.chk介護可能時間 = New System.Windows.Forms.TextBox()
+        Me.chk介護意欲 = New System.Windows.Forms.TextBox()
+        Me.chk介護方法の指導 = New System.Windows.Forms.TextBox()
+        Me.chk介護期間_年 = New System.Windows.Forms.TextBox()
+        Me.chk介護期間_月 = New System.Windows.Forms.TextBox()
+        Me.chk付き合い = New System.Windows.Forms.TextBox()
+        Me.chk住宅改修の必要性 = New System.Windows.Forms.TextBox()
+        Me.chk住宅環境_家 = New System.Windows.Forms.TextBox()
+        Me.chk住宅環境_種類 = New System.Windows.Forms.TextBox()
+        Me.chk住宅環境_自室 = New System.Windows.Forms.TextBox()
+        Me.chk住居環境_回数 = New System.Windows.Forms.TextBox()
         Me.date作成年月日 = New TelmeVik.MyDate()
-        Me.chk作成番号 = New System.Windows.Forms.CheckBox()
-        Me.chk健康状態 = New System.Windows.Forms.CheckBox()
-        Me.chk入院受入先 = New System.Windows.Forms.CheckBox()
-        Me.ttb利用意思_サービス_その他 = New TelmeVik.TransTextbox()
+        Me.chk健康状態 = New System.Windows.Forms.TextBox()
+        Me.chk入院受入先 = New System.Windows.Forms.TextBox()
+        Me.ttb利用意思_サービス_その他 = New System.Windows.Forms.CheckBox()
         Me.chk利用意思_介護療養型医療施設 = New System.Windows.Forms.CheckBox()
         Me.chk利用意思_介護老人保健施設 = New System.Windows.Forms.CheckBox()
         Me.chk利用意思_介護老人福祉施設 = New System.Windows.Forms.CheckBox()
         Me.chk利用意思_住宅改修 = New System.Windows.Forms.CheckBox()
         Me.chk利用意思_居宅療養管理指導 = New System.Windows.Forms.CheckBox()
-        Me.ttb利用意思_施設_その他 = New TelmeVik.TransTextbox()
+        Me.ttb利用意思_施設_その他 = New System.Windows.Forms.CheckBox()
         Me.chk利用意思_特定施設入所者生活介護 = New System.Windows.Forms.CheckBox()
         Me.chk利用意思_短期入所生活介護 = New System.Windows.Forms.CheckBox()
         Me.chk利用意思_短期入所療養介護 = New System.Windows.Forms.CheckBox()
@@ -57,19 +56,19 @@ Partial Class f包括的自立支援プログラム_在宅の検討
         Me.chk利用意思_認知症対応型共同生活介護 = New System.Windows.Forms.CheckBox()
         Me.chk利用意思_通所リハ = New System.Windows.Forms.CheckBox()
         Me.chk利用意思_通所介護 = New System.Windows.Forms.CheckBox()
-        Me.chk副介護者 = New System.Windows.Forms.CheckBox()
-        Me.chk外出外泊_回 = New System.Windows.Forms.CheckBox()
-        Me.chk外出外泊_期間 = New System.Windows.Forms.CheckBox()
-        Me.chk家族間の連絡網 = New System.Windows.Forms.CheckBox()
-        Me.chk家族関係 = New System.Windows.Forms.CheckBox()
-        Me.chk就労 = New System.Windows.Forms.CheckBox()
-        Me.ttb居住地域_サービス_その他 = New TelmeVik.TransTextbox()
+        Me.chk副介護者 = New System.Windows.Forms.TextBox()
+        Me.chk外出外泊_回 = New System.Windows.Forms.TextBox()
+        Me.chk外出外泊_期間 = New System.Windows.Forms.TextBox()
+        Me.chk家族間の連絡網 = New System.Windows.Forms.TextBox()
+        Me.chk家族関係 = New System.Windows.Forms.TextBox()
+        Me.chk就労 = New System.Windows.Forms.TextBox()
+        Me.ttb居住地域_サービス_その他 = New System.Windows.Forms.CheckBox()
         Me.chk居住地域_介護療養型医療施設 = New System.Windows.Forms.CheckBox()
         Me.chk居住地域_介護老人保健施設 = New System.Windows.Forms.CheckBox()
         Me.chk居住地域_介護老人福祉施設 = New System.Windows.Forms.CheckBox()
         Me.chk居住地域_住宅改修 = New System.Windows.Forms.CheckBox()
         Me.chk居住地域_居宅療養管理指導 = New System.Windows.Forms.CheckBox()
-        Me.ttb居住地域_施設_その他 = New TelmeVik.TransTextbox()
+        Me.ttb居住地域_施設_その他 = New System.Windows.Forms.CheckBox()
         Me.chk居住地域_特定施設入所者生活介護 = New System.Windows.Forms.CheckBox()
         Me.chk居住地域_短期入所生活介護 = New System.Windows.Forms.CheckBox()
         Me.chk居住地域_短期入所療養介護 = New System.Windows.Forms.CheckBox()
@@ -82,27 +81,36 @@ Partial Class f包括的自立支援プログラム_在宅の検討
         Me.chk居住地域_認知症対応型共同生活介護 = New System.Windows.Forms.CheckBox()
         Me.chk居住地域_通所リハ = New System.Windows.Forms.CheckBox()
         Me.chk居住地域_通所介護 = New System.Windows.Forms.CheckBox()
-        Me.chk散歩 = New System.Windows.Forms.CheckBox()
+        Me.chk散歩 = New System.Windows.Forms.TextBox()
         Me.ttb特記事項1 = New TelmeVik.TransTextbox()
         Me.ttb特記事項2 = New TelmeVik.TransTextbox()
         Me.ttb特記事項3 = New TelmeVik.TransTextbox()
         Me.ttb特記事項4 = New TelmeVik.TransTextbox()
         Me.ttb特記事項5 = New TelmeVik.TransTextbox()
         Me.ttb特記事項6 = New TelmeVik.TransTextbox()
-        Me.chk社会資源の利用方法 = New System.Windows.Forms.CheckBox()
-        Me.chk社会資源の利用費用 = New System.Windows.Forms.CheckBox()
-        Me.chk福祉用具の充足度 = New System.Windows.Forms.CheckBox()
-        Me.chk福祉用具の利用 = New System.Windows.Forms.CheckBox()
-        Me.chk精神的負担感 = New System.Windows.Forms.CheckBox()
-        Me.chk経済的負担感 = New System.Windows.Forms.CheckBox()
-        Me.chk老人クラブの参加 = New System.Windows.Forms.CheckBox()
-        Me.chk育児 = New System.Windows.Forms.CheckBox()
-        Me.chk買物 = New System.Windows.Forms.CheckBox()
-        Me.chk趣味 = New System.Windows.Forms.CheckBox()
-        Me.chk身体的負担感 = New System.Windows.Forms.CheckBox()
-        Me.chk面会の頻度_回 = New System.Windows.Forms.CheckBox()
-        Me.chk面会の頻度_期間 = New System.Windows.Forms.CheckBox()
+        Me.chk社会資源の利用方法 = New System.Windows.Forms.TextBox()
+        Me.chk社会資源の利用費用 = New System.Windows.Forms.TextBox()
+        Me.chk福祉用具の充足度 = New System.Windows.Forms.TextBox()
+        Me.chk福祉用具の利用 = New System.Windows.Forms.TextBox()
+        Me.chk精神的負担感 = New System.Windows.Forms.TextBox()
+        Me.chk経済的負担感 = New System.Windows.Forms.TextBox()
+        Me.chk老人クラブの参加 = New System.Windows.Forms.TextBox()
+        Me.chk育児 = New System.Windows.Forms.TextBox()
+        Me.chk買物 = New System.Windows.Forms.TextBox()
+        Me.chk趣味 = New System.Windows.Forms.TextBox()
+        Me.chk身体的負担感 = New System.Windows.Forms.TextBox()
+        Me.chk面会の頻度_回 = New System.Windows.Forms.TextBox()
+        Me.chk面会の頻度_期間 = New System.Windows.Forms.TextBox()
         Me.SuspendLayout()
+        '
+        'btn新規, btn保存, btn印刷, btn削除
+        '
+        Me.btn新規 = New System.Windows.Forms.Button() : Me.btn保存 = New System.Windows.Forms.Button() : Me.btn印刷 = New System.Windows.Forms.Button() : Me.btn削除 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn新規) : Me.Controls.Add(Me.btn保存) : Me.Controls.Add(Me.btn印刷) : Me.Controls.Add(Me.btn削除)
+        Me.btn新規.SetBounds(736, 47, 59, 22) : Me.btn新規.Name = "btn新規" : Me.btn新規.Tag = "新規" : Me.btn新規.Text = "新規"
+        Me.btn保存.SetBounds(798, 47, 59, 22) : Me.btn保存.Name = "btn保存" : Me.btn保存.Tag = "保存" : Me.btn保存.Text = "保存"
+        Me.btn印刷.SetBounds(860, 47, 59, 22) : Me.btn印刷.Name = "btn印刷" : Me.btn印刷.Tag = "印刷" : Me.btn印刷.Text = "印刷"
+        Me.btn削除.SetBounds(922, 47, 59, 22) : Me.btn削除.Name = "btn削除" : Me.btn削除.Tag = "削除" : Me.btn削除.Text = "削除"
         '
         'My利用者パネル1
         '
@@ -138,144 +146,118 @@ Partial Class f包括的自立支援プログラム_在宅の検討
         '
         Me.Controls.Add(Me.chk主介護者)
         Me.chk主介護者.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk主介護者.AutoSize = True
         Me.chk主介護者.Location = New System.Drawing.Point(438, 150)
         Me.chk主介護者.Name = "chk主介護者"
         Me.chk主介護者.Size = New System.Drawing.Size(180, 16)
         Me.chk主介護者.Tag = "主介護者,varchar"
-        Me.chk主介護者.Text = "主介護者"
         '
         'chk主治医
         '
         Me.Controls.Add(Me.chk主治医)
         Me.chk主治医.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk主治医.AutoSize = True
         Me.chk主治医.Location = New System.Drawing.Point(626, 150)
         Me.chk主治医.Name = "chk主治医"
         Me.chk主治医.Size = New System.Drawing.Size(180, 16)
         Me.chk主治医.Tag = "主治医,varchar"
-        Me.chk主治医.Text = "主治医"
         '
         'chk介護可能時間
         '
         Me.Controls.Add(Me.chk介護可能時間)
         Me.chk介護可能時間.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk介護可能時間.AutoSize = True
         Me.chk介護可能時間.Location = New System.Drawing.Point(10, 216)
         Me.chk介護可能時間.Name = "chk介護可能時間"
         Me.chk介護可能時間.Size = New System.Drawing.Size(180, 16)
         Me.chk介護可能時間.Tag = "介護可能時間,varchar"
-        Me.chk介護可能時間.Text = "介護可能時間"
         '
         'chk介護意欲
         '
         Me.Controls.Add(Me.chk介護意欲)
         Me.chk介護意欲.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk介護意欲.AutoSize = True
         Me.chk介護意欲.Location = New System.Drawing.Point(198, 216)
         Me.chk介護意欲.Name = "chk介護意欲"
         Me.chk介護意欲.Size = New System.Drawing.Size(180, 16)
         Me.chk介護意欲.Tag = "介護意欲,varchar"
-        Me.chk介護意欲.Text = "介護意欲"
         '
         'chk介護方法の指導
         '
         Me.Controls.Add(Me.chk介護方法の指導)
         Me.chk介護方法の指導.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk介護方法の指導.AutoSize = True
         Me.chk介護方法の指導.Location = New System.Drawing.Point(386, 216)
         Me.chk介護方法の指導.Name = "chk介護方法の指導"
         Me.chk介護方法の指導.Size = New System.Drawing.Size(180, 16)
         Me.chk介護方法の指導.Tag = "介護方法の指導,varchar"
-        Me.chk介護方法の指導.Text = "介護方法の指導"
         '
         'chk介護期間_年
         '
         Me.Controls.Add(Me.chk介護期間_年)
         Me.chk介護期間_年.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk介護期間_年.AutoSize = True
         Me.chk介護期間_年.Location = New System.Drawing.Point(574, 216)
         Me.chk介護期間_年.Name = "chk介護期間_年"
         Me.chk介護期間_年.Size = New System.Drawing.Size(180, 16)
         Me.chk介護期間_年.Tag = "介護期間_年,varchar"
-        Me.chk介護期間_年.Text = "介護期間_年"
         '
         'chk介護期間_月
         '
         Me.Controls.Add(Me.chk介護期間_月)
         Me.chk介護期間_月.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk介護期間_月.AutoSize = True
         Me.chk介護期間_月.Location = New System.Drawing.Point(762, 216)
         Me.chk介護期間_月.Name = "chk介護期間_月"
         Me.chk介護期間_月.Size = New System.Drawing.Size(180, 16)
         Me.chk介護期間_月.Tag = "介護期間_月,varchar"
-        Me.chk介護期間_月.Text = "介護期間_月"
         '
         'chk付き合い
         '
         Me.Controls.Add(Me.chk付き合い)
         Me.chk付き合い.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk付き合い.AutoSize = True
         Me.chk付き合い.Location = New System.Drawing.Point(10, 238)
         Me.chk付き合い.Name = "chk付き合い"
         Me.chk付き合い.Size = New System.Drawing.Size(180, 16)
         Me.chk付き合い.Tag = "付き合い,varchar"
-        Me.chk付き合い.Text = "付き合い"
         '
         'chk住宅改修の必要性
         '
         Me.Controls.Add(Me.chk住宅改修の必要性)
         Me.chk住宅改修の必要性.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk住宅改修の必要性.AutoSize = True
         Me.chk住宅改修の必要性.Location = New System.Drawing.Point(198, 238)
         Me.chk住宅改修の必要性.Name = "chk住宅改修の必要性"
         Me.chk住宅改修の必要性.Size = New System.Drawing.Size(180, 16)
         Me.chk住宅改修の必要性.Tag = "住宅改修の必要性,varchar"
-        Me.chk住宅改修の必要性.Text = "住宅改修の必要性"
         '
         'chk住宅環境_家
         '
         Me.Controls.Add(Me.chk住宅環境_家)
         Me.chk住宅環境_家.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk住宅環境_家.AutoSize = True
         Me.chk住宅環境_家.Location = New System.Drawing.Point(386, 238)
         Me.chk住宅環境_家.Name = "chk住宅環境_家"
         Me.chk住宅環境_家.Size = New System.Drawing.Size(180, 16)
         Me.chk住宅環境_家.Tag = "住宅環境_家,varchar"
-        Me.chk住宅環境_家.Text = "住宅環境_家"
         '
         'chk住宅環境_種類
         '
         Me.Controls.Add(Me.chk住宅環境_種類)
         Me.chk住宅環境_種類.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk住宅環境_種類.AutoSize = True
         Me.chk住宅環境_種類.Location = New System.Drawing.Point(574, 238)
         Me.chk住宅環境_種類.Name = "chk住宅環境_種類"
         Me.chk住宅環境_種類.Size = New System.Drawing.Size(180, 16)
         Me.chk住宅環境_種類.Tag = "住宅環境_種類,varchar"
-        Me.chk住宅環境_種類.Text = "住宅環境_種類"
         '
         'chk住宅環境_自室
         '
         Me.Controls.Add(Me.chk住宅環境_自室)
         Me.chk住宅環境_自室.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk住宅環境_自室.AutoSize = True
         Me.chk住宅環境_自室.Location = New System.Drawing.Point(762, 238)
         Me.chk住宅環境_自室.Name = "chk住宅環境_自室"
         Me.chk住宅環境_自室.Size = New System.Drawing.Size(180, 16)
         Me.chk住宅環境_自室.Tag = "住宅環境_自室,varchar"
-        Me.chk住宅環境_自室.Text = "住宅環境_自室"
         '
         'chk住居環境_回数
         '
         Me.Controls.Add(Me.chk住居環境_回数)
         Me.chk住居環境_回数.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk住居環境_回数.AutoSize = True
         Me.chk住居環境_回数.Location = New System.Drawing.Point(10, 260)
         Me.chk住居環境_回数.Name = "chk住居環境_回数"
         Me.chk住居環境_回数.Size = New System.Drawing.Size(180, 16)
         Me.chk住居環境_回数.Tag = "住居環境_回数,varchar"
-        Me.chk住居環境_回数.Text = "住居環境_回数"
         '
         'date作成年月日
         '
@@ -285,46 +267,34 @@ Partial Class f包括的自立支援プログラム_在宅の検討
         Me.date作成年月日.Size = New System.Drawing.Size(125, 19)
         Me.date作成年月日.Tag = "作成年月日,datetime"
         '
-        'chk作成番号
         '
-        Me.Controls.Add(Me.chk作成番号)
-        Me.chk作成番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk作成番号.AutoSize = True
-        Me.chk作成番号.Location = New System.Drawing.Point(331, 260)
-        Me.chk作成番号.Name = "chk作成番号"
-        Me.chk作成番号.Size = New System.Drawing.Size(180, 16)
-        Me.chk作成番号.Tag = "作成番号,varchar"
-        Me.chk作成番号.Text = "作成番号"
         '
         'chk健康状態
         '
         Me.Controls.Add(Me.chk健康状態)
         Me.chk健康状態.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk健康状態.AutoSize = True
         Me.chk健康状態.Location = New System.Drawing.Point(519, 260)
         Me.chk健康状態.Name = "chk健康状態"
         Me.chk健康状態.Size = New System.Drawing.Size(180, 16)
         Me.chk健康状態.Tag = "健康状態,varchar"
-        Me.chk健康状態.Text = "健康状態"
         '
         'chk入院受入先
         '
         Me.Controls.Add(Me.chk入院受入先)
         Me.chk入院受入先.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk入院受入先.AutoSize = True
         Me.chk入院受入先.Location = New System.Drawing.Point(707, 260)
         Me.chk入院受入先.Name = "chk入院受入先"
         Me.chk入院受入先.Size = New System.Drawing.Size(180, 16)
         Me.chk入院受入先.Tag = "入院受入先,varchar"
-        Me.chk入院受入先.Text = "入院受入先"
         '
         'ttb利用意思_サービス_その他
         '
         Me.Controls.Add(Me.ttb利用意思_サービス_その他)
         Me.ttb利用意思_サービス_その他.Location = New System.Drawing.Point(10, 285)
         Me.ttb利用意思_サービス_その他.Name = "ttb利用意思_サービス_その他"
-        Me.ttb利用意思_サービス_その他.Size = New System.Drawing.Size(420, 60)
+        Me.ttb利用意思_サービス_その他.Size = New System.Drawing.Size(180, 16)
         Me.ttb利用意思_サービス_その他.Tag = "利用意思_サービス_その他,varchar"
+        Me.ttb利用意思_サービス_その他.Text = "利用意思 サービス その他"
         '
         'chk利用意思_介護療養型医療施設
         '
@@ -386,8 +356,9 @@ Partial Class f包括的自立支援プログラム_在宅の検討
         Me.Controls.Add(Me.ttb利用意思_施設_その他)
         Me.ttb利用意思_施設_その他.Location = New System.Drawing.Point(10, 373)
         Me.ttb利用意思_施設_その他.Name = "ttb利用意思_施設_その他"
-        Me.ttb利用意思_施設_その他.Size = New System.Drawing.Size(420, 60)
+        Me.ttb利用意思_施設_その他.Size = New System.Drawing.Size(180, 16)
         Me.ttb利用意思_施設_その他.Tag = "利用意思_施設_その他,varchar"
+        Me.ttb利用意思_施設_その他.Text = "利用意思 施設 その他"
         '
         'chk利用意思_特定施設入所者生活介護
         '
@@ -525,75 +496,64 @@ Partial Class f包括的自立支援プログラム_在宅の検討
         '
         Me.Controls.Add(Me.chk副介護者)
         Me.chk副介護者.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk副介護者.AutoSize = True
         Me.chk副介護者.Location = New System.Drawing.Point(10, 483)
         Me.chk副介護者.Name = "chk副介護者"
         Me.chk副介護者.Size = New System.Drawing.Size(180, 16)
         Me.chk副介護者.Tag = "副介護者,varchar"
-        Me.chk副介護者.Text = "副介護者"
         '
         'chk外出外泊_回
         '
         Me.Controls.Add(Me.chk外出外泊_回)
         Me.chk外出外泊_回.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk外出外泊_回.AutoSize = True
         Me.chk外出外泊_回.Location = New System.Drawing.Point(198, 483)
         Me.chk外出外泊_回.Name = "chk外出外泊_回"
         Me.chk外出外泊_回.Size = New System.Drawing.Size(180, 16)
         Me.chk外出外泊_回.Tag = "外出外泊_回,varchar"
-        Me.chk外出外泊_回.Text = "外出外泊_回"
         '
         'chk外出外泊_期間
         '
         Me.Controls.Add(Me.chk外出外泊_期間)
         Me.chk外出外泊_期間.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk外出外泊_期間.AutoSize = True
         Me.chk外出外泊_期間.Location = New System.Drawing.Point(386, 483)
         Me.chk外出外泊_期間.Name = "chk外出外泊_期間"
         Me.chk外出外泊_期間.Size = New System.Drawing.Size(180, 16)
         Me.chk外出外泊_期間.Tag = "外出外泊_期間,varchar"
-        Me.chk外出外泊_期間.Text = "外出外泊_期間"
         '
         'chk家族間の連絡網
         '
         Me.Controls.Add(Me.chk家族間の連絡網)
         Me.chk家族間の連絡網.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk家族間の連絡網.AutoSize = True
         Me.chk家族間の連絡網.Location = New System.Drawing.Point(574, 483)
         Me.chk家族間の連絡網.Name = "chk家族間の連絡網"
         Me.chk家族間の連絡網.Size = New System.Drawing.Size(180, 16)
         Me.chk家族間の連絡網.Tag = "家族間の連絡網,varchar"
-        Me.chk家族間の連絡網.Text = "家族間の連絡網"
         '
         'chk家族関係
         '
         Me.Controls.Add(Me.chk家族関係)
         Me.chk家族関係.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk家族関係.AutoSize = True
         Me.chk家族関係.Location = New System.Drawing.Point(762, 483)
         Me.chk家族関係.Name = "chk家族関係"
         Me.chk家族関係.Size = New System.Drawing.Size(180, 16)
         Me.chk家族関係.Tag = "家族関係,varchar"
-        Me.chk家族関係.Text = "家族関係"
         '
         'chk就労
         '
         Me.Controls.Add(Me.chk就労)
         Me.chk就労.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk就労.AutoSize = True
         Me.chk就労.Location = New System.Drawing.Point(10, 505)
         Me.chk就労.Name = "chk就労"
         Me.chk就労.Size = New System.Drawing.Size(180, 16)
         Me.chk就労.Tag = "就労,varchar"
-        Me.chk就労.Text = "就労"
         '
         'ttb居住地域_サービス_その他
         '
         Me.Controls.Add(Me.ttb居住地域_サービス_その他)
         Me.ttb居住地域_サービス_その他.Location = New System.Drawing.Point(198, 505)
         Me.ttb居住地域_サービス_その他.Name = "ttb居住地域_サービス_その他"
-        Me.ttb居住地域_サービス_その他.Size = New System.Drawing.Size(420, 60)
+        Me.ttb居住地域_サービス_その他.Size = New System.Drawing.Size(180, 16)
         Me.ttb居住地域_サービス_その他.Tag = "居住地域_サービス_その他,varchar"
+        Me.ttb居住地域_サービス_その他.Text = "居住地域 サービス その他"
         '
         'chk居住地域_介護療養型医療施設
         '
@@ -655,8 +615,9 @@ Partial Class f包括的自立支援プログラム_在宅の検討
         Me.Controls.Add(Me.ttb居住地域_施設_その他)
         Me.ttb居住地域_施設_その他.Location = New System.Drawing.Point(10, 593)
         Me.ttb居住地域_施設_その他.Name = "ttb居住地域_施設_その他"
-        Me.ttb居住地域_施設_その他.Size = New System.Drawing.Size(420, 60)
+        Me.ttb居住地域_施設_その他.Size = New System.Drawing.Size(180, 16)
         Me.ttb居住地域_施設_その他.Tag = "居住地域_施設_その他,varchar"
+        Me.ttb居住地域_施設_その他.Text = "居住地域 施設 その他"
         '
         'chk居住地域_特定施設入所者生活介護
         '
@@ -794,12 +755,10 @@ Partial Class f包括的自立支援プログラム_在宅の検討
         '
         Me.Controls.Add(Me.chk散歩)
         Me.chk散歩.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk散歩.AutoSize = True
         Me.chk散歩.Location = New System.Drawing.Point(10, 703)
         Me.chk散歩.Name = "chk散歩"
         Me.chk散歩.Size = New System.Drawing.Size(180, 16)
         Me.chk散歩.Tag = "散歩,varchar"
-        Me.chk散歩.Text = "散歩"
         '
         'ttb特記事項1
         '
@@ -853,144 +812,118 @@ Partial Class f包括的自立支援プログラム_在宅の検討
         '
         Me.Controls.Add(Me.chk社会資源の利用方法)
         Me.chk社会資源の利用方法.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk社会資源の利用方法.AutoSize = True
         Me.chk社会資源の利用方法.Location = New System.Drawing.Point(438, 901)
         Me.chk社会資源の利用方法.Name = "chk社会資源の利用方法"
         Me.chk社会資源の利用方法.Size = New System.Drawing.Size(180, 16)
         Me.chk社会資源の利用方法.Tag = "社会資源の利用方法,varchar"
-        Me.chk社会資源の利用方法.Text = "社会資源の利用方法"
         '
         'chk社会資源の利用費用
         '
         Me.Controls.Add(Me.chk社会資源の利用費用)
         Me.chk社会資源の利用費用.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk社会資源の利用費用.AutoSize = True
         Me.chk社会資源の利用費用.Location = New System.Drawing.Point(626, 901)
         Me.chk社会資源の利用費用.Name = "chk社会資源の利用費用"
         Me.chk社会資源の利用費用.Size = New System.Drawing.Size(180, 16)
         Me.chk社会資源の利用費用.Tag = "社会資源の利用費用,varchar"
-        Me.chk社会資源の利用費用.Text = "社会資源の利用費用"
         '
         'chk福祉用具の充足度
         '
         Me.Controls.Add(Me.chk福祉用具の充足度)
         Me.chk福祉用具の充足度.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk福祉用具の充足度.AutoSize = True
         Me.chk福祉用具の充足度.Location = New System.Drawing.Point(10, 967)
         Me.chk福祉用具の充足度.Name = "chk福祉用具の充足度"
         Me.chk福祉用具の充足度.Size = New System.Drawing.Size(180, 16)
         Me.chk福祉用具の充足度.Tag = "福祉用具の充足度,varchar"
-        Me.chk福祉用具の充足度.Text = "福祉用具の充足度"
         '
         'chk福祉用具の利用
         '
         Me.Controls.Add(Me.chk福祉用具の利用)
         Me.chk福祉用具の利用.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk福祉用具の利用.AutoSize = True
         Me.chk福祉用具の利用.Location = New System.Drawing.Point(198, 967)
         Me.chk福祉用具の利用.Name = "chk福祉用具の利用"
         Me.chk福祉用具の利用.Size = New System.Drawing.Size(180, 16)
         Me.chk福祉用具の利用.Tag = "福祉用具の利用,varchar"
-        Me.chk福祉用具の利用.Text = "福祉用具の利用"
         '
         'chk精神的負担感
         '
         Me.Controls.Add(Me.chk精神的負担感)
         Me.chk精神的負担感.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk精神的負担感.AutoSize = True
         Me.chk精神的負担感.Location = New System.Drawing.Point(386, 967)
         Me.chk精神的負担感.Name = "chk精神的負担感"
         Me.chk精神的負担感.Size = New System.Drawing.Size(180, 16)
         Me.chk精神的負担感.Tag = "精神的負担感,varchar"
-        Me.chk精神的負担感.Text = "精神的負担感"
         '
         'chk経済的負担感
         '
         Me.Controls.Add(Me.chk経済的負担感)
         Me.chk経済的負担感.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk経済的負担感.AutoSize = True
         Me.chk経済的負担感.Location = New System.Drawing.Point(574, 967)
         Me.chk経済的負担感.Name = "chk経済的負担感"
         Me.chk経済的負担感.Size = New System.Drawing.Size(180, 16)
         Me.chk経済的負担感.Tag = "経済的負担感,varchar"
-        Me.chk経済的負担感.Text = "経済的負担感"
         '
         'chk老人クラブの参加
         '
         Me.Controls.Add(Me.chk老人クラブの参加)
         Me.chk老人クラブの参加.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk老人クラブの参加.AutoSize = True
         Me.chk老人クラブの参加.Location = New System.Drawing.Point(762, 967)
         Me.chk老人クラブの参加.Name = "chk老人クラブの参加"
         Me.chk老人クラブの参加.Size = New System.Drawing.Size(180, 16)
         Me.chk老人クラブの参加.Tag = "老人クラブの参加,varchar"
-        Me.chk老人クラブの参加.Text = "老人クラブの参加"
         '
         'chk育児
         '
         Me.Controls.Add(Me.chk育児)
         Me.chk育児.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk育児.AutoSize = True
         Me.chk育児.Location = New System.Drawing.Point(10, 989)
         Me.chk育児.Name = "chk育児"
         Me.chk育児.Size = New System.Drawing.Size(180, 16)
         Me.chk育児.Tag = "育児,varchar"
-        Me.chk育児.Text = "育児"
         '
         'chk買物
         '
         Me.Controls.Add(Me.chk買物)
         Me.chk買物.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk買物.AutoSize = True
         Me.chk買物.Location = New System.Drawing.Point(198, 989)
         Me.chk買物.Name = "chk買物"
         Me.chk買物.Size = New System.Drawing.Size(180, 16)
         Me.chk買物.Tag = "買物,varchar"
-        Me.chk買物.Text = "買物"
         '
         'chk趣味
         '
         Me.Controls.Add(Me.chk趣味)
         Me.chk趣味.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk趣味.AutoSize = True
         Me.chk趣味.Location = New System.Drawing.Point(386, 989)
         Me.chk趣味.Name = "chk趣味"
         Me.chk趣味.Size = New System.Drawing.Size(180, 16)
         Me.chk趣味.Tag = "趣味,varchar"
-        Me.chk趣味.Text = "趣味"
         '
         'chk身体的負担感
         '
         Me.Controls.Add(Me.chk身体的負担感)
         Me.chk身体的負担感.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk身体的負担感.AutoSize = True
         Me.chk身体的負担感.Location = New System.Drawing.Point(574, 989)
         Me.chk身体的負担感.Name = "chk身体的負担感"
         Me.chk身体的負担感.Size = New System.Drawing.Size(180, 16)
         Me.chk身体的負担感.Tag = "身体的負担感,varchar"
-        Me.chk身体的負担感.Text = "身体的負担感"
         '
         'chk面会の頻度_回
         '
         Me.Controls.Add(Me.chk面会の頻度_回)
         Me.chk面会の頻度_回.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk面会の頻度_回.AutoSize = True
         Me.chk面会の頻度_回.Location = New System.Drawing.Point(762, 989)
         Me.chk面会の頻度_回.Name = "chk面会の頻度_回"
         Me.chk面会の頻度_回.Size = New System.Drawing.Size(180, 16)
         Me.chk面会の頻度_回.Tag = "面会の頻度_回,varchar"
-        Me.chk面会の頻度_回.Text = "面会の頻度_回"
         '
         'chk面会の頻度_期間
         '
         Me.Controls.Add(Me.chk面会の頻度_期間)
         Me.chk面会の頻度_期間.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk面会の頻度_期間.AutoSize = True
         Me.chk面会の頻度_期間.Location = New System.Drawing.Point(10, 1011)
         Me.chk面会の頻度_期間.Name = "chk面会の頻度_期間"
         Me.chk面会の頻度_期間.Size = New System.Drawing.Size(180, 16)
         Me.chk面会の頻度_期間.Tag = "面会の頻度_期間,varchar"
-        Me.chk面会の頻度_期間.Text = "面会の頻度_期間"
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
@@ -1008,30 +941,29 @@ Partial Class f包括的自立支援プログラム_在宅の検討
     Friend WithEvents cmbアセスメント作成日 As System.Windows.Forms.ComboBox
     Friend WithEvents My包括的自立支援プログラムPageButton1 As TelmeVik.My包括的自立支援プログラムPageButton
     Friend WithEvents ttbその他の活動 As TelmeVik.TransTextbox
-    Friend WithEvents chk主介護者 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk主治医 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk介護可能時間 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk介護意欲 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk介護方法の指導 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk介護期間_年 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk介護期間_月 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk付き合い As System.Windows.Forms.CheckBox
-    Friend WithEvents chk住宅改修の必要性 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk住宅環境_家 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk住宅環境_種類 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk住宅環境_自室 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk住居環境_回数 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk主介護者 As System.Windows.Forms.TextBox
+    Friend WithEvents chk主治医 As System.Windows.Forms.TextBox
+    Friend WithEvents chk介護可能時間 As System.Windows.Forms.TextBox
+    Friend WithEvents chk介護意欲 As System.Windows.Forms.TextBox
+    Friend WithEvents chk介護方法の指導 As System.Windows.Forms.TextBox
+    Friend WithEvents chk介護期間_年 As System.Windows.Forms.TextBox
+    Friend WithEvents chk介護期間_月 As System.Windows.Forms.TextBox
+    Friend WithEvents chk付き合い As System.Windows.Forms.TextBox
+    Friend WithEvents chk住宅改修の必要性 As System.Windows.Forms.TextBox
+    Friend WithEvents chk住宅環境_家 As System.Windows.Forms.TextBox
+    Friend WithEvents chk住宅環境_種類 As System.Windows.Forms.TextBox
+    Friend WithEvents chk住宅環境_自室 As System.Windows.Forms.TextBox
+    Friend WithEvents chk住居環境_回数 As System.Windows.Forms.TextBox
     Friend WithEvents date作成年月日 As TelmeVik.MyDate
-    Friend WithEvents chk作成番号 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk健康状態 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk入院受入先 As System.Windows.Forms.CheckBox
-    Friend WithEvents ttb利用意思_サービス_その他 As TelmeVik.TransTextbox
+    Friend WithEvents chk健康状態 As System.Windows.Forms.TextBox
+    Friend WithEvents chk入院受入先 As System.Windows.Forms.TextBox
+    Friend WithEvents ttb利用意思_サービス_その他 As System.Windows.Forms.CheckBox
     Friend WithEvents chk利用意思_介護療養型医療施設 As System.Windows.Forms.CheckBox
     Friend WithEvents chk利用意思_介護老人保健施設 As System.Windows.Forms.CheckBox
     Friend WithEvents chk利用意思_介護老人福祉施設 As System.Windows.Forms.CheckBox
     Friend WithEvents chk利用意思_住宅改修 As System.Windows.Forms.CheckBox
     Friend WithEvents chk利用意思_居宅療養管理指導 As System.Windows.Forms.CheckBox
-    Friend WithEvents ttb利用意思_施設_その他 As TelmeVik.TransTextbox
+    Friend WithEvents ttb利用意思_施設_その他 As System.Windows.Forms.CheckBox
     Friend WithEvents chk利用意思_特定施設入所者生活介護 As System.Windows.Forms.CheckBox
     Friend WithEvents chk利用意思_短期入所生活介護 As System.Windows.Forms.CheckBox
     Friend WithEvents chk利用意思_短期入所療養介護 As System.Windows.Forms.CheckBox
@@ -1044,19 +976,19 @@ Partial Class f包括的自立支援プログラム_在宅の検討
     Friend WithEvents chk利用意思_認知症対応型共同生活介護 As System.Windows.Forms.CheckBox
     Friend WithEvents chk利用意思_通所リハ As System.Windows.Forms.CheckBox
     Friend WithEvents chk利用意思_通所介護 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk副介護者 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk外出外泊_回 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk外出外泊_期間 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk家族間の連絡網 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk家族関係 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk就労 As System.Windows.Forms.CheckBox
-    Friend WithEvents ttb居住地域_サービス_その他 As TelmeVik.TransTextbox
+    Friend WithEvents chk副介護者 As System.Windows.Forms.TextBox
+    Friend WithEvents chk外出外泊_回 As System.Windows.Forms.TextBox
+    Friend WithEvents chk外出外泊_期間 As System.Windows.Forms.TextBox
+    Friend WithEvents chk家族間の連絡網 As System.Windows.Forms.TextBox
+    Friend WithEvents chk家族関係 As System.Windows.Forms.TextBox
+    Friend WithEvents chk就労 As System.Windows.Forms.TextBox
+    Friend WithEvents ttb居住地域_サービス_その他 As System.Windows.Forms.CheckBox
     Friend WithEvents chk居住地域_介護療養型医療施設 As System.Windows.Forms.CheckBox
     Friend WithEvents chk居住地域_介護老人保健施設 As System.Windows.Forms.CheckBox
     Friend WithEvents chk居住地域_介護老人福祉施設 As System.Windows.Forms.CheckBox
     Friend WithEvents chk居住地域_住宅改修 As System.Windows.Forms.CheckBox
     Friend WithEvents chk居住地域_居宅療養管理指導 As System.Windows.Forms.CheckBox
-    Friend WithEvents ttb居住地域_施設_その他 As TelmeVik.TransTextbox
+    Friend WithEvents ttb居住地域_施設_その他 As System.Windows.Forms.CheckBox
     Friend WithEvents chk居住地域_特定施設入所者生活介護 As System.Windows.Forms.CheckBox
     Friend WithEvents chk居住地域_短期入所生活介護 As System.Windows.Forms.CheckBox
     Friend WithEvents chk居住地域_短期入所療養介護 As System.Windows.Forms.CheckBox
@@ -1069,24 +1001,28 @@ Partial Class f包括的自立支援プログラム_在宅の検討
     Friend WithEvents chk居住地域_認知症対応型共同生活介護 As System.Windows.Forms.CheckBox
     Friend WithEvents chk居住地域_通所リハ As System.Windows.Forms.CheckBox
     Friend WithEvents chk居住地域_通所介護 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk散歩 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk散歩 As System.Windows.Forms.TextBox
     Friend WithEvents ttb特記事項1 As TelmeVik.TransTextbox
     Friend WithEvents ttb特記事項2 As TelmeVik.TransTextbox
     Friend WithEvents ttb特記事項3 As TelmeVik.TransTextbox
     Friend WithEvents ttb特記事項4 As TelmeVik.TransTextbox
     Friend WithEvents ttb特記事項5 As TelmeVik.TransTextbox
     Friend WithEvents ttb特記事項6 As TelmeVik.TransTextbox
-    Friend WithEvents chk社会資源の利用方法 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk社会資源の利用費用 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk福祉用具の充足度 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk福祉用具の利用 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk精神的負担感 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk経済的負担感 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk老人クラブの参加 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk育児 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk買物 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk趣味 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk身体的負担感 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk面会の頻度_回 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk面会の頻度_期間 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk社会資源の利用方法 As System.Windows.Forms.TextBox
+    Friend WithEvents chk社会資源の利用費用 As System.Windows.Forms.TextBox
+    Friend WithEvents chk福祉用具の充足度 As System.Windows.Forms.TextBox
+    Friend WithEvents chk福祉用具の利用 As System.Windows.Forms.TextBox
+    Friend WithEvents chk精神的負担感 As System.Windows.Forms.TextBox
+    Friend WithEvents chk経済的負担感 As System.Windows.Forms.TextBox
+    Friend WithEvents chk老人クラブの参加 As System.Windows.Forms.TextBox
+    Friend WithEvents chk育児 As System.Windows.Forms.TextBox
+    Friend WithEvents chk買物 As System.Windows.Forms.TextBox
+    Friend WithEvents chk趣味 As System.Windows.Forms.TextBox
+    Friend WithEvents chk身体的負担感 As System.Windows.Forms.TextBox
+    Friend WithEvents chk面会の頻度_回 As System.Windows.Forms.TextBox
+    Friend WithEvents chk面会の頻度_期間 As System.Windows.Forms.TextBox
+    Friend WithEvents btn新規 As System.Windows.Forms.Button
+    Friend WithEvents btn保存 As System.Windows.Forms.Button
+    Friend WithEvents btn印刷 As System.Windows.Forms.Button
+    Friend WithEvents btn削除 As System.Windows.Forms.Button
 End Class

@@ -32,17 +32,14 @@ Partial Class f計画書_サービス担当者会議
         Me.cmb出席者9 = New TelmeVik.MyHistoryCombo()
         Me.btn印刷 = New System.Windows.Forms.Button()
         Me.txt出席者 = New TelmeVik.TransTextbox()
-        Me.chkFK_計画_基準 = New System.Windows.Forms.CheckBox()
-        Me.chk回数 = New System.Windows.Forms.CheckBox()
-        Me.chk場所 = New System.Windows.Forms.CheckBox()
-        Me.chk姓名 = New System.Windows.Forms.CheckBox()
-        Me.chk所属 = New System.Windows.Forms.CheckBox()
-        Me.chk検討した項目 = New System.Windows.Forms.CheckBox()
+        Me.chk回数 = New System.Windows.Forms.TextBox()
+        Me.chk場所 = New System.Windows.Forms.TextBox()
+        Me.chk所属 = New System.Windows.Forms.TextBox()
+        Me.chk検討した項目 = New System.Windows.Forms.TextBox()
         Me.ttb検討内容 = New TelmeVik.TransTextbox()
         Me.ttb残された課題 = New TelmeVik.TransTextbox()
         Me.date終了時間 = New TelmeVik.MyDate()
-        Me.chk結論 = New System.Windows.Forms.CheckBox()
-        Me.chk計画書番号 = New System.Windows.Forms.CheckBox()
+        Me.chk結論 = New System.Windows.Forms.TextBox()
         Me.date開催日 = New TelmeVik.MyDate()
         Me.date開始時間 = New TelmeVik.MyDate()
         Me.SuspendLayout()
@@ -72,12 +69,20 @@ Partial Class f計画書_サービス担当者会議
         Me.btn印刷.Tag = "印刷"
         Me.btn印刷.Text = "印刷"
         '
+        'btn新規, btn保存, btn削除
+        '
+        Me.btn新規 = New System.Windows.Forms.Button() : Me.btn保存 = New System.Windows.Forms.Button() : Me.btn削除 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn新規) : Me.Controls.Add(Me.btn保存) : Me.Controls.Add(Me.btn削除)
+        Me.btn新規.SetBounds(736, 47, 59, 22) : Me.btn新規.Name = "btn新規" : Me.btn新規.Tag = "新規" : Me.btn新規.Text = "新規"
+        Me.btn保存.SetBounds(798, 47, 59, 22) : Me.btn保存.Name = "btn保存" : Me.btn保存.Tag = "保存" : Me.btn保存.Text = "保存"
+        Me.btn削除.SetBounds(922, 47, 59, 22) : Me.btn削除.Name = "btn削除" : Me.btn削除.Tag = "削除" : Me.btn削除.Text = "削除"
+        '
         'My居宅_計画書PageButton1
         '
         Me.Controls.Add(Me.My居宅_計画書PageButton1)
-        Me.My居宅_計画書PageButton1.Location = New System.Drawing.Point(10, 150)
+        Me.My居宅_計画書PageButton1.Location = New System.Drawing.Point(18, 103)
         Me.My居宅_計画書PageButton1.Name = "My居宅_計画書PageButton1"
-        Me.My居宅_計画書PageButton1.Size = New System.Drawing.Size(150, 20)
+        Me.My居宅_計画書PageButton1.Size = New System.Drawing.Size(618, 42)
         Me.My居宅_計画書PageButton1.Text = "My居宅_計画書PageButton1"
         '
         'lbl計画書1作成日
@@ -170,71 +175,45 @@ Partial Class f計画書_サービス担当者会議
         Me.txt出席者.Size = New System.Drawing.Size(420, 60)
         Me.txt出席者.Tag = "出席者,varchar"
         '
-        'chkFK_計画_基準
         '
-        Me.Controls.Add(Me.chkFK_計画_基準)
-        Me.chkFK_計画_基準.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chkFK_計画_基準.AutoSize = True
-        Me.chkFK_計画_基準.Location = New System.Drawing.Point(438, 202)
-        Me.chkFK_計画_基準.Name = "chkFK_計画_基準"
-        Me.chkFK_計画_基準.Size = New System.Drawing.Size(180, 16)
-        Me.chkFK_計画_基準.Tag = "FK_計画_基準,varchar"
-        Me.chkFK_計画_基準.Text = "FK_計画_基準"
         '
         'chk回数
         '
         Me.Controls.Add(Me.chk回数)
         Me.chk回数.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk回数.AutoSize = True
         Me.chk回数.Location = New System.Drawing.Point(626, 202)
         Me.chk回数.Name = "chk回数"
         Me.chk回数.Size = New System.Drawing.Size(180, 16)
-        Me.chk回数.Tag = "回数,varchar"
-        Me.chk回数.Text = "回数"
+        Me.chk回数.Tag = "回数,int"
         '
         'chk場所
         '
         Me.Controls.Add(Me.chk場所)
         Me.chk場所.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk場所.AutoSize = True
         Me.chk場所.Location = New System.Drawing.Point(10, 268)
         Me.chk場所.Name = "chk場所"
         Me.chk場所.Size = New System.Drawing.Size(180, 16)
         Me.chk場所.Tag = "場所,varchar"
-        Me.chk場所.Text = "場所"
         '
-        'chk姓名
         '
-        Me.Controls.Add(Me.chk姓名)
-        Me.chk姓名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk姓名.AutoSize = True
-        Me.chk姓名.Location = New System.Drawing.Point(198, 268)
-        Me.chk姓名.Name = "chk姓名"
-        Me.chk姓名.Size = New System.Drawing.Size(180, 16)
-        Me.chk姓名.Tag = "姓名,varchar"
-        Me.chk姓名.Text = "姓名"
         '
         'chk所属
         '
         Me.Controls.Add(Me.chk所属)
         Me.chk所属.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk所属.AutoSize = True
         Me.chk所属.Location = New System.Drawing.Point(386, 268)
         Me.chk所属.Name = "chk所属"
         Me.chk所属.Size = New System.Drawing.Size(180, 16)
         Me.chk所属.Tag = "所属,varchar"
-        Me.chk所属.Text = "所属"
         '
         'chk検討した項目
         '
         Me.Controls.Add(Me.chk検討した項目)
         Me.chk検討した項目.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk検討した項目.AutoSize = True
         Me.chk検討した項目.Location = New System.Drawing.Point(574, 268)
         Me.chk検討した項目.Name = "chk検討した項目"
         Me.chk検討した項目.Size = New System.Drawing.Size(180, 16)
         Me.chk検討した項目.Tag = "検討した項目,varchar"
-        Me.chk検討した項目.Text = "検討した項目"
         '
         'ttb検討内容
         '
@@ -264,23 +243,12 @@ Partial Class f計画書_サービス担当者会議
         '
         Me.Controls.Add(Me.chk結論)
         Me.chk結論.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk結論.AutoSize = True
         Me.chk結論.Location = New System.Drawing.Point(143, 356)
         Me.chk結論.Name = "chk結論"
         Me.chk結論.Size = New System.Drawing.Size(180, 16)
         Me.chk結論.Tag = "結論,varchar"
-        Me.chk結論.Text = "結論"
         '
-        'chk計画書番号
         '
-        Me.Controls.Add(Me.chk計画書番号)
-        Me.chk計画書番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk計画書番号.AutoSize = True
-        Me.chk計画書番号.Location = New System.Drawing.Point(331, 356)
-        Me.chk計画書番号.Name = "chk計画書番号"
-        Me.chk計画書番号.Size = New System.Drawing.Size(180, 16)
-        Me.chk計画書番号.Tag = "計画書番号,varchar"
-        Me.chk計画書番号.Text = "計画書番号"
         '
         'date開催日
         '
@@ -324,18 +292,18 @@ Partial Class f計画書_サービス担当者会議
     Friend WithEvents cmb出席者8 As TelmeVik.MyHistoryCombo
     Friend WithEvents cmb出席者9 As TelmeVik.MyHistoryCombo
     Friend WithEvents btn印刷 As System.Windows.Forms.Button
+    Friend WithEvents btn新規 As System.Windows.Forms.Button
+    Friend WithEvents btn保存 As System.Windows.Forms.Button
+    Friend WithEvents btn削除 As System.Windows.Forms.Button
     Friend WithEvents txt出席者 As TelmeVik.TransTextbox
-    Friend WithEvents chkFK_計画_基準 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk回数 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk場所 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk姓名 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk所属 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk検討した項目 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk回数 As System.Windows.Forms.TextBox
+    Friend WithEvents chk場所 As System.Windows.Forms.TextBox
+    Friend WithEvents chk所属 As System.Windows.Forms.TextBox
+    Friend WithEvents chk検討した項目 As System.Windows.Forms.TextBox
     Friend WithEvents ttb検討内容 As TelmeVik.TransTextbox
     Friend WithEvents ttb残された課題 As TelmeVik.TransTextbox
     Friend WithEvents date終了時間 As TelmeVik.MyDate
-    Friend WithEvents chk結論 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk計画書番号 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk結論 As System.Windows.Forms.TextBox
     Friend WithEvents date開催日 As TelmeVik.MyDate
     Friend WithEvents date開始時間 As TelmeVik.MyDate
 End Class

@@ -111,9 +111,9 @@ Partial Class f計画書_計画書1
         'My居宅_計画書PageButton1
         '
         Me.Controls.Add(Me.My居宅_計画書PageButton1)
-        Me.My居宅_計画書PageButton1.Location = New System.Drawing.Point(10, 150)
+        Me.My居宅_計画書PageButton1.Location = New System.Drawing.Point(18, 103)
         Me.My居宅_計画書PageButton1.Name = "My居宅_計画書PageButton1"
-        Me.My居宅_計画書PageButton1.Size = New System.Drawing.Size(150, 20)
+        Me.My居宅_計画書PageButton1.Size = New System.Drawing.Size(618, 42)
         Me.My居宅_計画書PageButton1.Text = "My居宅_計画書PageButton1"
         '
         'gb小規模多機能
@@ -183,63 +183,63 @@ Partial Class f計画書_計画書1
         '
         'lbl_Name
         '
-        Me.gb小規模多機能.Controls.Add(Me.lbl_Name)
+        Me.Controls.Add(Me.lbl_Name)
         Me.lbl_Name.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl_Name.AutoSize = True
-        Me.lbl_Name.Location = New System.Drawing.Point(8, 310)
+        Me.lbl_Name.Location = New System.Drawing.Point(18, 490)
         Me.lbl_Name.Name = "lbl_Name"
         Me.lbl_Name.Size = New System.Drawing.Size(120, 12)
         Me.lbl_Name.Text = "Name"
         '
         'cmb計画作成者
         '
-        Me.gb小規模多機能.Controls.Add(Me.cmb計画作成者)
+        Me.Controls.Add(Me.cmb計画作成者)
         Me.cmb計画作成者.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.cmb計画作成者.Location = New System.Drawing.Point(136, 310)
+        Me.cmb計画作成者.Location = New System.Drawing.Point(146, 490)
         Me.cmb計画作成者.Name = "cmb計画作成者"
         Me.cmb計画作成者.Tag = "計画作成者コード,varchar"
         Me.cmb計画作成者.Size = New System.Drawing.Size(150, 20)
         '
         'DateS計画変更日
         '
-        Me.gb小規模多機能.Controls.Add(Me.DateS計画変更日)
-        Me.DateS計画変更日.Location = New System.Drawing.Point(294, 310)
+        Me.Controls.Add(Me.DateS計画変更日)
+        Me.DateS計画変更日.Location = New System.Drawing.Point(304, 490)
         Me.DateS計画変更日.Name = "DateS計画変更日"
         Me.DateS計画変更日.Size = New System.Drawing.Size(125, 19)
         Me.DateS計画変更日.Tag = "S計画変更日,datetime"
         '
         'Date初回計画作成日
         '
-        Me.gb小規模多機能.Controls.Add(Me.Date初回計画作成日)
-        Me.Date初回計画作成日.Location = New System.Drawing.Point(8, 336)
+        Me.Controls.Add(Me.Date初回計画作成日)
+        Me.Date初回計画作成日.Location = New System.Drawing.Point(18, 516)
         Me.Date初回計画作成日.Name = "Date初回計画作成日"
         Me.Date初回計画作成日.Size = New System.Drawing.Size(125, 19)
         Me.Date初回計画作成日.Tag = "初回計画作成日,datetime"
         '
         'txt被保険者番号
         '
-        Me.gb小規模多機能.Controls.Add(Me.txt被保険者番号)
+        Me.Controls.Add(Me.txt被保険者番号)
         Me.txt被保険者番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt被保険者番号.Location = New System.Drawing.Point(141, 336)
+        Me.txt被保険者番号.Location = New System.Drawing.Point(151, 516)
         Me.txt被保険者番号.Name = "txt被保険者番号"
         Me.txt被保険者番号.Size = New System.Drawing.Size(300, 19)
         Me.txt被保険者番号.Tag = "被保険者番号,varchar"
         '
         'txt利用者氏名
         '
-        Me.gb小規模多機能.Controls.Add(Me.txt利用者氏名)
+        Me.Controls.Add(Me.txt利用者氏名)
         Me.txt利用者氏名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt利用者氏名.Location = New System.Drawing.Point(8, 361)
+        Me.txt利用者氏名.Location = New System.Drawing.Point(18, 541)
         Me.txt利用者氏名.Name = "txt利用者氏名"
         Me.txt利用者氏名.Tag = "利用者_氏名,varchar"
         Me.txt利用者氏名.Size = New System.Drawing.Size(300, 19)
         '
         'rb男性
         '
-        Me.gb小規模多機能.Controls.Add(Me.rb男性)
+        Me.Controls.Add(Me.rb男性)
         Me.rb男性.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.rb男性.AutoSize = True
-        Me.rb男性.Location = New System.Drawing.Point(316, 361)
+        Me.rb男性.Location = New System.Drawing.Point(326, 541)
         Me.rb男性.Name = "rb男性"
         Me.rb男性.Tag = "利用者_性別,varchar,10,男性"
         Me.rb男性.Size = New System.Drawing.Size(120, 16)
@@ -247,10 +247,10 @@ Partial Class f計画書_計画書1
         '
         'rb女性
         '
-        Me.gb小規模多機能.Controls.Add(Me.rb女性)
+        Me.Controls.Add(Me.rb女性)
         Me.rb女性.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.rb女性.AutoSize = True
-        Me.rb女性.Location = New System.Drawing.Point(8, 386)
+        Me.rb女性.Location = New System.Drawing.Point(18, 566)
         Me.rb女性.Name = "rb女性"
         Me.rb女性.Tag = "利用者_性別,varchar,10,女性"
         Me.rb女性.Size = New System.Drawing.Size(120, 16)
@@ -258,48 +258,48 @@ Partial Class f計画書_計画書1
         '
         'date生年月日
         '
-        Me.gb小規模多機能.Controls.Add(Me.date生年月日)
-        Me.date生年月日.Location = New System.Drawing.Point(136, 386)
+        Me.Controls.Add(Me.date生年月日)
+        Me.date生年月日.Location = New System.Drawing.Point(146, 566)
         Me.date生年月日.Name = "date生年月日"
         Me.date生年月日.Size = New System.Drawing.Size(125, 19)
         Me.date生年月日.Tag = "利用者_生年月日,datetime"
         '
         'zip利用者住所
         '
-        Me.gb小規模多機能.Controls.Add(Me.zip利用者住所)
-        Me.zip利用者住所.Location = New System.Drawing.Point(269, 386)
+        Me.Controls.Add(Me.zip利用者住所)
+        Me.zip利用者住所.Location = New System.Drawing.Point(279, 566)
         Me.zip利用者住所.Name = "zip利用者住所"
         Me.zip利用者住所.Tag = "利用者_郵便番号,varchar"
         Me.zip利用者住所.Size = New System.Drawing.Size(80, 19)
         '
         'hist都道府県_利用者住所
         '
-        Me.gb小規模多機能.Controls.Add(Me.hist都道府県_利用者住所)
-        Me.hist都道府県_利用者住所.Location = New System.Drawing.Point(8, 411)
+        Me.Controls.Add(Me.hist都道府県_利用者住所)
+        Me.hist都道府県_利用者住所.Location = New System.Drawing.Point(18, 591)
         Me.hist都道府県_利用者住所.Name = "hist都道府県_利用者住所"
         Me.hist都道府県_利用者住所.Size = New System.Drawing.Size(200, 20)
         Me.hist都道府県_利用者住所.Tag = "利用者住所_都道府県,varchar"
         '
         'hist市区町村_利用者住所
         '
-        Me.gb小規模多機能.Controls.Add(Me.hist市区町村_利用者住所)
-        Me.hist市区町村_利用者住所.Location = New System.Drawing.Point(216, 411)
+        Me.Controls.Add(Me.hist市区町村_利用者住所)
+        Me.hist市区町村_利用者住所.Location = New System.Drawing.Point(226, 591)
         Me.hist市区町村_利用者住所.Name = "hist市区町村_利用者住所"
         Me.hist市区町村_利用者住所.Size = New System.Drawing.Size(200, 20)
         Me.hist市区町村_利用者住所.Tag = "利用者住所_市区町村,varchar"
         '
         'txt利用者_住所
         '
-        Me.gb小規模多機能.Controls.Add(Me.txt利用者_住所)
+        Me.Controls.Add(Me.txt利用者_住所)
         Me.txt利用者_住所.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt利用者_住所.Location = New System.Drawing.Point(8, 437)
+        Me.txt利用者_住所.Location = New System.Drawing.Point(18, 617)
         Me.txt利用者_住所.Name = "txt利用者_住所"
         Me.txt利用者_住所.Size = New System.Drawing.Size(300, 19)
         Me.txt利用者_住所.Tag = "利用者_住所,varchar"
         Me.gb小規模多機能.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.gb小規模多機能.Location = New System.Drawing.Point(10, 180)
         Me.gb小規模多機能.Name = "gb小規模多機能"
-        Me.gb小規模多機能.Size = New System.Drawing.Size(465, 464)
+        Me.gb小規模多機能.Size = New System.Drawing.Size(465, 50)
         Me.gb小規模多機能.Text = "小規模多機能"
         '
         'gb意向
