@@ -171,4 +171,48 @@ Public Class BillingTests
         Month()
         Xunit.Assert.Empty(Claim())
     End Sub
+
+    ''' <summary>The billing calculation of the TMS upload (cTMS_請求計算) gives R1's month: its sales rows carry the bathing office's totals and the plan fee.</summary>
+    <Xunit.Fact>
+    Public Sub TmsBillingCalculationOfTheMonth()
+        Month({"2", "1111", "訪問入浴"}, {"9", "1111", "訪問入浴"}, {"16", "1112", "訪問入浴・部分浴"})
+        Dim billed As New List(Of TelmeVik.cデータ_請求_利用者請求書)
+        Dim tab = GetType(TelmeVik.cTMS_請求計算).Assembly.GetType("TelmeVik.Run").GetField("MinorNo")
+        tab.SetValue(Nothing, TelmeVik.en.タブシート_番号.請求_TMS_アップロード) ' the TMS screen's tab is open, as the calculation checks
+        TelmeVik.cTMS_請求計算.s_Calc請求計算(TelmeVik.cTMS_請求計算.f_Create請求計算_対象利用者_全員のリスト(#5/1/2024#), 202405, billed, True)
+        tab.SetValue(Nothing, TelmeVik.en.タブシート_番号.TOP)
+        Dim lines = New TelmeVik.cデータ_TMS_アップロード用_売上情報データ("C0001", billed).f_MakeTMS_CSVファイル_行イメージ()
+        Xunit.Assert.Contains(lines, Function(l) l.StartsWith("""C0001"",""R1"",") AndAlso l.Contains("""1.介護保険"",12,"""",""訪問入浴介護"",1,3375,11.26,0,38002,34201,0,3801,"))
+        ' the care-management office's plan fee at its own unit price (1級地, 11.26 yen)
+        Xunit.Assert.Contains(lines, Function(l) l.Contains("""J43"",") AndAlso l.Contains("""1.介護保険"",43,"""",""計画費"",1,1000,11.26,0,11260,11260,"))
+    End Sub
+
+    ''' <summary>008 takes the bathing add-on codes by their place in the kind-12 master (InitServiceCodeTable_12): each is the code of its own add-on.</summary>
+    <Xunit.Fact>
+    Public Sub BathingAddOnCodesAreTheirOwn()
+        Xunit.Assert.Equal({"6101", "6102", "6103", "6104", "8000", "8100", "8110"}, {TelmeVik.c月間スケジュール12_訪問入浴.Codeサービス提供体制強化加算,
+            TelmeVik.c月間スケジュール12_訪問入浴.Code処遇改善加算Ⅰ, TelmeVik.c月間スケジュール12_訪問入浴.Code処遇改善加算Ⅱ, TelmeVik.c月間スケジュール12_訪問入浴.Code処遇改善加算Ⅲ,
+            TelmeVik.c月間スケジュール12_訪問入浴.Code特別地域加算, TelmeVik.c月間スケジュール12_訪問入浴.Code中山間地域事業所加算, TelmeVik.c月間スケジュール12_訪問入浴.Code中山間地域利用者加算})
+    End Sub
+
+    ''' <summary>The claim screen's month list is cut at a hundred months without an empty entry (which made the screen fail on start).</summary>
+    <Xunit.Fact>
+    Public Sub ClaimScreenMonthChoicesHaveNoEmptyOne()
+        Dim t = GetType(TelmeVik.c画面_国保連or包括)
+        Dim months = CType(t.GetMethod("makeCmb対象年月", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Runtime.Serialization.FormatterServices.GetUninitializedObject(t), Nothing), TelmeVik.cComboData())
+        Xunit.Assert.Equal(100, months.Length)
+        Xunit.Assert.DoesNotContain(Nothing, months)
+    End Sub
+
+    ''' <summary>A 社会福祉法人軽減 certificate (25%) for bathing: the statement gets its reduction record (12) after the totals, 25% of the user's 3801 yen.</summary>
+    <Xunit.Fact>
+    Public Sub SocialWelfareReductionRecord()
+        Month({"2", "1111", "訪問入浴"}, {"9", "1111", "訪問入浴"}, {"16", "1112", "訪問入浴・部分浴"})
+        _fx.Sql("Insert Into [T_利用者情報_負担額] ([FK_利用者],[制度],[有効期間_開始],[有効期間_終了],[利用者負担割合_小数点付き],[種類12_訪問入浴]) Values ('R1','2.社会福祉法人軽減','2024/05/01','2024/05/31','25','1')")
+        Try
+            Xunit.Assert.Equal("2,7,""7131"",""12"",""202405"",""1370000012"",""131011"",""0000012345"",""25"",""12"",""3801"",""950"",""2851"",""""", Claim()(7))
+        Finally
+            _fx.Sql("Delete From [T_利用者情報_負担額]")
+        End Try
+    End Sub
 End Class

@@ -127,6 +127,7 @@ Public Class cデータ_様式第七
         End With
         Dim rec As cデータ_請求_国保連 = cデータ_請求_国保連.Add(rd, o国保連データ_リスト)
         rec.様式第七_リスト.Add(r)
+        rec.居宅介護支援_単位数単価 = r.単位数単価
         ' The claim summary (様式第一): the care-management insurance row, or the welfare row of a
         ' welfare-only person, whose whole fee goes to the fund.
         Dim 行 As Integer = If("" = r.公費負担者番号, CInt(en.様式第一_行.保険請求_居宅介護支援), cデータ_様式第二.公費行(r.公費負担者番号, True))

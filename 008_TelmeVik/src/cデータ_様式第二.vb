@@ -1,7 +1,8 @@
 ''' <summary>
 ''' One user's statement of the services an own office provided in a month, as the 国保連 file
-''' carries it: a basic record (01), one detail record per service line of the month's table (02)
-''' and one total record per service kind (10). The home-service statement (様式第二, exchange ID
+''' carries it: a basic record (01), one detail record per service line of the month's table (02),
+''' one total record per service kind (10) and a 社会福祉法人軽減 record (12) per kind the client's
+''' 社福 certificate covers. The home-service statement (様式第二, exchange ID
 ''' 7131/7132 for preventive) holds every insured kind but the short stays, which go on their own
 ''' statements (様式第三 7143/7144 for 短期入所生活介護 21/24, 様式第四 7155/7156 for the nursing short
 ''' stays 22/23/25/26). The statement is filed under the providing office's claim record.
@@ -35,8 +36,9 @@ Public Class cデータ_様式第二
     Public 明細行数 As Integer
     Public 集計行 As String(,) = New String(en.様式第二_集計_行.集計最終行, en.様式第二_集計_列.公費3本人負担額) {}
     Public 集計行数 As Integer
-    ''' <summary>Reductions by social-welfare corporations; the month's table carries none, so no row is filled.</summary>
+    ''' <summary>Reductions by social-welfare corporations: one row a kind that the client's 社福 certificate covers.</summary>
     Public 社会福祉法人行 As String(,) = New String(en.様式第二_社会福祉法人_行.集計最終行, en.様式第二_社会福祉法人_列.備考) {}
+    Public 社福行数 As Integer
 
     Private Shared Function Is短期入所(ByVal i種類 As Integer) As Boolean
         Return 21 <= i種類 AndAlso i種類 <= 26
@@ -65,6 +67,7 @@ Public Class cデータ_様式第二
             If o.Is合計行 AndAlso r.集計行数 <= en.様式第二_集計_行.集計最終行 Then
                 r.Set集計行(r.集計行数, i種類, o)
                 r.Add様式第一(r.集計行数, o.事業所番号, o国保連データ_リスト, rd)
+                r.Set社会福祉法人行(r.集計行数, i種類, rd)
                 r.集計行数 += 1
             End If
             added = True
@@ -186,6 +189,19 @@ Public Class cデータ_様式第二
     End Sub
     Private ReadOnly m公費計上済み() As Boolean = {False, False, False}
 
+    ''' <summary>A kind's 社福 reduction: the certificate's rate (a percentage) of the user's share, rounded as the certificate says.</summary>
+    Private Sub Set社会福祉法人行(ByVal i行 As Integer, ByVal i種類 As Integer, ByVal rd As c請求_利用者情報)
+        Dim s As c請求_負担額減額 = c請求_負担額減額.Get社会福祉法人確認証(rd.負担額減額リスト, rd.請求年月_月初, i種類, True)
+        If "2" <> Left(s.制度, 1) OrElse 社福行数 > en.様式第二_社会福祉法人_行.集計最終行 Then Return
+        Dim 総額 As Integer = fc.ToInt(集計行(i行, en.様式第二_集計_列.利用者負担額), False)
+        Dim 軽減額 As Integer = CInt(Fix(s._p小数点以下調整値 + 総額 * s.率 / 100))
+        Dim 行() As String = {Format(i種類, "00"), 集計行(i行, en.様式第二_集計_列.サービス種類名称), CStr(s.率), CStr(総額), CStr(軽減額), CStr(総額 - 軽減額), ""}
+        For c As Integer = 0 To 行.Length - 1
+            社会福祉法人行(社福行数, c) = 行(c)
+        Next
+        社福行数 += 1
+    End Sub
+
     Private Sub Set明細行(ByVal i行 As Integer, ByVal i種類 As Integer, ByVal o As c請求_基本)
         Dim 単位数 As Integer = If(0 < o.割引後単位数, o.割引後単位数, o.サービス単位数)
         明細行(i行, en.様式第二_明細_列.サービスコード名称) = o.サービス名称
@@ -281,6 +297,9 @@ Public Class cデータ_様式第二
                     集計.Add("")
                 Next
                 o出力リスト.Add(CSV行(頭, "10", 集計))
+            Next
+            For i As Integer = 0 To r.社福行数 - 1
+                o出力リスト.Add(CSV行(頭, "12", New List(Of String) From {r.社会福祉法人行(i, 2), r.社会福祉法人行(i, 0), r.社会福祉法人行(i, 3), r.社会福祉法人行(i, 4), r.社会福祉法人行(i, 5), r.社会福祉法人行(i, 6)}))
             Next
         Next
     End Sub

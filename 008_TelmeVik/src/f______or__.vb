@@ -315,7 +315,7 @@ Partial Public Class c画面_国保連or包括
                 Exit Do
             End If
         Loop
-        ReDim Preserve aryData(cnt) 'Do文を抜けた段階で cntはarrayMax indexで有る
+        ReDim Preserve aryData(Math.Min(cnt, 99)) 'Do文を抜けた段階で cntはarrayMax indexで有る
 
         Return aryData
     End Function

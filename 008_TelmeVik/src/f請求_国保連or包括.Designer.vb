@@ -373,7 +373,7 @@ Partial Class f請求_国保連or包括
         Me.radioでんそう君ソフトへ引き継ぎ.Location = New System.Drawing.Point(136, 270)
         Me.radioでんそう君ソフトへ引き継ぎ.Name = "radioでんそう君ソフトへ引き継ぎ"
         Me.radioでんそう君ソフトへ引き継ぎ.Size = New System.Drawing.Size(120, 16)
-        Me.radioでんそう君ソフトへ引き継ぎ.Text = "radioでんそう君ソフトへ引き継ぎ"
+        Me.radioでんそう君ソフトへ引き継ぎ.Text = "でんそう君ソフトへ引き継ぎ（）"
         '
         'radioCD_R用データ作成
         '
