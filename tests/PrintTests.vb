@@ -158,4 +158,129 @@ Public Class PrintJobTests
         ' the title spans the sheet's width (Mono reports no printable area; the sheet is taken)
         Xunit.Assert.True(_cells.First(Function(c) c.Text1 = "簡易アセスメント").width > 1000)
     End Sub
+    ''' <summary>The rehabilitation plan screen: a new plan is saved under the client and numbered, listed when the screen reopens, and its print (dialog, then pages) holds the plan under its client.</summary>
+    <Xunit.Fact>
+    Public Sub RehabPlanScreen_SavedPlanIsListedAndPrintsTheClient()
+        ' the client picked in the client list, as the list does it
+        Dim Pick = Sub(screen As TelmeVik.c画面_基本)
+                       GetType(TelmeVik.fc).Assembly.GetType("TelmeVik.mFirstCare_共通情報").GetProperty("Selected利用者Key").SetValue(Nothing, "KY印刷_1")
+                       screen.カテゴリ別共通リスト_Click("KY印刷_1")
+                   End Sub
+        Month()
+        Dim s As New TelmeVik.cリハビリテーション実施計画書
+        s.クライアントForm_Myプログラム開始()
+        Pick(s)
+        s.InvokeClearData()
+        s.Invoke新規作成時DataSet(#4/5/2024#, Nothing, "", Nothing)
+        s.InvokeData2Screen()
+        Xunit.Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True))
+
+        Dim s2 As New TelmeVik.cリハビリテーション実施計画書
+        s2.クライアントForm_Myプログラム開始()
+        Pick(s2)
+        Xunit.Assert.Equal(1, s2.画面_DataSelectList.Items.Count)
+        Xunit.Assert.Equal(1, DirectCast(s2.Getデータ_基本(), TelmeVik.cデータ_リハビリテーション実施計画書).作成番号)
+        Dim texts = Preview(Sub() s2.InvokePrintData())
+        Xunit.Assert.Contains(texts, Function(t) t.StartsWith("リハビリテーション実施計画書"))
+        Xunit.Assert.Equal("KY印刷_1", texts(texts.IndexOf("FK_利用者") + 1))
+    End Sub
+
+    ''' <summary>The schedule list's client management table: a row per client of the care manager.</summary>
+    <Xunit.Fact>
+    Public Sub ClientManagementTable_RowHoldsTheClient()
+        TelmeVik.m印刷処理.PrintDataListOfList = New List(Of List(Of TelmeVik.c印刷_Cell))
+        TelmeVik.c印刷_利用者管理表.指定年月日 = #5/1/2024#
+        TelmeVik.c印刷_利用者管理表.ケアマネージャ_Key = ""
+        Call New TelmeVik.c印刷_利用者管理表().Exec利用者管理表印刷()
+        Xunit.Assert.Contains(CellTexts(), Function(s) s.Contains("佐藤"))
+    End Sub
+
+    ''' <summary>KY印刷_1's May 2024 month, planned and actual: three bathing visits; the bathing office J12 and the care-plan office J43 are the own ones.</summary>
+    Private Shared _month As Boolean
+    Private Sub Month()
+        If _month Then Return
+        _month = True
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[地域区分],[有効フラグ],[種類12_訪問入浴],[詳細_訪問入浴_特別地域]) Values ('J12','1370000012','入浴ステーション','1級地','1','1','1.なし')")
+            SqlServerFixture.Run(c, "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[名_ﾌﾘｶﾞﾅ],[性別],[生年月日],[有効フラグ],[レコード作成情報],[レコード更新情報]) Values ('KY印刷_1','山田','花子','ﾔﾏﾀﾞ','ﾊﾅｺ','女','1940/02/03','1',GetDate(),GetDate())")
+            SqlServerFixture.Run(c, "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[PK_被保険者証],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了],[支援事業者_番号1],[支援事業者_名称1_届出年月日]) Values ('KY印刷_1','H2','131011','0000067890','要介護１','2024/04/01','2027/03/31','2024/04/01','2027/03/31','1370000043','2024/04/01')")
+            SqlServerFixture.Run(c, "Insert Into [T_予定管理_月単位情報] ([FK_利用者],[PK_プラン_メイン],[ケアプラン_対象年月],[ケアプラン_状態]) Values ('KY印刷_1','P1','202405','確定')")
+            SqlServerFixture.Run(c, "Insert Into [T_実績管理_月単位情報] ([FK_利用者],[PK_実績_メイン],[実績_対象年月],[実績_状態]) Values ('KY印刷_1','M1','202405','確定')")
+            For Each d In {2, 9, 16}
+                SqlServerFixture.Run(c, String.Format("Insert Into [T_予定管理_居宅月間] ([FK_利用者],[FK_プラン_メイン],[PK_プラン_居宅月間],[FK_サービス事業所],[対象_サービス種類],[対象_サービスコード],[対象_サービスコード名称],[サービス開始日時],[サービス終了日時]) Values ('KY印刷_1','P1','P1_{0}','J12','12','1111','訪問入浴','2024/05/{0} 10:00','2024/05/{0} 11:00')", d))
+                SqlServerFixture.Run(c, String.Format("Insert Into [T_実績管理_居宅_月間] ([FK_利用者],[FK_実績_メイン],[PK_実績_居宅月間],[FK_サービス事業所],[対象_サービス種類],[対象_サービスコード],[対象_サービスコード名称],[サービス開始日時],[サービス終了日時]) Values ('KY印刷_1','M1','M1_{0}','J12','12','1111','訪問入浴','2024/05/{0} 10:00','2024/05/{0} 11:00')", d))
+            Next
+            SqlServerFixture.Run(c, "Insert Into [M_登録情報_自社] ([自己_PK_事業所_12],[自己_PK_事業所_43]) Values ('J12','J43');Update [K_管理情報] Set [サービス事業所情報_更新日] = GetDate(), [利用者_基本_更新日] = GetDate(), [自社情報_更新日] = GetDate()")
+        End Using
+        ' The trial (a new user's way in) licenses every kind: J43 counts as the own care-plan office.
+        TelmeVik.fc.Is体験版モード = True
+        TelmeVik.mCashManager.InitCashData()
+        TelmeVik.mCashManager.ReloadCashData(True)
+        TelmeVik.mCashManager.Set認証適用後の自社のFK_サービス提供事業所List(Nothing)
+    End Sub
+
+    ''' <summary>The monthly schedule and actuals screens' print: the month loaded as the screen loads it, the use and provision slips with their attachments.</summary>
+    <Xunit.Theory>
+    <Xunit.InlineData(TelmeVik.en.プランまたは実績.プラン)>
+    <Xunit.InlineData(TelmeVik.en.プランまたは実績.実績)>
+    Public Sub ProvisionSlip_PagesHoldTheMonthsVisits(kind As TelmeVik.en.プランまたは実績)
+        Month()
+        Dim k As New TelmeVik.c請求_利用者情報(TelmeVik.en.請求計算方式.利用提供票別表_方式)
+        k.InitLoad("KY印刷_1", #5/1/2024#, TelmeVik.en.請求_初期DB読込み_オプション.暫定または確定の全てのデータ, True)
+        k.Make公費情報(#5/1/2024#, Nothing)
+        k.Make負担額減額(#5/1/2024#, Nothing)
+        _請求viewer.PropRes.DlgPrintRiyohyo = 1 : _請求viewer.PropRes.DlgPrintRiyoBepyo = 1
+        _請求viewer.PropRes.DlgPrintTeikyohyo = 1 : _請求viewer.PropRes.DlgPrintTeikyoBepyo = 1
+        TelmeVik.m印刷処理.PrintDataListOfList = New List(Of List(Of TelmeVik.c印刷_Cell))
+        Call New TelmeVik.c印刷_利用提供票_別表().個別_オプション指定による印刷処理(kind, TelmeVik.en.印刷_ソート順.氏名順, k, Nothing)
+        Dim pages = TelmeVik.m印刷処理.PrintDataListOfList.Select(Function(p) p.Select(Function(c) c.Text1).ToList()).ToList()
+        Xunit.Assert.Equal(4, pages.Count) ' use slip, its attachment, provision slip, its attachment
+        Xunit.Assert.All(pages, Sub(p) Xunit.Assert.Contains("ﾔﾏﾀﾞ ﾊﾅｺ", p))
+        Xunit.Assert.Contains("0 日", pages(0)) ' no short stays before: none entered reads as 0
+        Xunit.Assert.Equal({"入浴ステーション", "1370000012", "訪問入浴", "121111"}, pages(3).SkipWhile(Function(t) t <> "入浴ステーション").Take(4).ToArray())
+    End Sub
+
+    ''' <summary>The actuals list's batch print of the month's use and provision slips (the dialog's choices as it hands them over): the client's pages with the certificate.</summary>
+    <Xunit.Fact>
+    Public Sub ProvisionSlipBatch_PagesHoldTheMonthsClient()
+        Month()
+        TelmeVik.c印刷_利用提供票_別表.一括印刷_対象年月_YMD = #5/1/2024#
+        _請求viewer.PropRes.DlgPrintRiyohyo = 1 : _請求viewer.PropRes.DlgPrintRiyoBepyo = 0
+        _請求viewer.PropRes.DlgPrintTeikyohyo = 0 : _請求viewer.PropRes.DlgPrintTeikyoBepyo = 0
+        TelmeVik.m印刷処理.PrintDataListOfList = New List(Of List(Of TelmeVik.c印刷_Cell))
+        Dim dlg As New TelmeVik.d印刷中
+        Call New TelmeVik.c印刷_利用提供票_別表().Exec利用提供票_別表印刷(TelmeVik.en.プランまたは実績.実績, dlg, Nothing, Nothing)
+        Dim page = TelmeVik.m印刷処理.PrintDataListOfList.Single().Select(Function(c) c.Text1).ToList()
+        Xunit.Assert.Contains("ﾔﾏﾀﾞ ﾊﾅｺ", page)
+        Xunit.Assert.Contains("0000067890", page)
+        Xunit.Assert.Contains("入浴ステーション", page)
+    End Sub
+
+    ''' <summary>The actuals list's monthly actuals list (provider mode): a row per visit of the own bathing office in the month.</summary>
+    <Xunit.Fact>
+    Public Sub MonthlyActualsList_RowsHoldTheOwnOfficesVisits()
+        Month()
+        GetType(TelmeVik.c画面_基本).Assembly.GetType("TelmeVik.mFirstCare_共通情報").GetField("Selected基準年月").SetValue(Nothing, 202405) ' the month the list shows
+        TelmeVik.c印刷_実績一覧印刷.選択利用者Key = "KY印刷_1"
+        TelmeVik.c印刷_実績一覧印刷.Is訪問入浴 = True
+        TelmeVik.m印刷処理.PrintDataListOfList = New List(Of List(Of TelmeVik.c印刷_Cell))
+        Dim dlg As New TelmeVik.d印刷中
+        Call New TelmeVik.c印刷_実績一覧印刷().Exec実績一覧印刷(dlg, dlg.lblMsg, dlg.pbar進行状況)
+        Dim t = CellTexts()
+        Xunit.Assert.Contains(t, Function(s) s.Contains("山田"))
+        Xunit.Assert.Equal(3, t.Count(Function(s) s.StartsWith("1111") AndAlso s.EndsWith("訪問入浴")))
+    End Sub
+
+    ''' <summary>Each preview renders all its pages, from the first: the page counter the last preview left past its end is not carried over.</summary>
+    <Xunit.Fact>
+    Public Sub Preview_SecondPreviewRendersAllItsPages()
+        For i = 1 To 2
+            TelmeVik.m印刷処理.PrintDataListOfList = New List(Of List(Of TelmeVik.c印刷_Cell)) From {New List(Of TelmeVik.c印刷_Cell), New List(Of TelmeVik.c印刷_Cell)}
+            Dim pv As New TelmeVik.c印刷プレビュー(TelmeVik.en.印刷_方向.よこ, "プレビュー")
+            Dim ctl As New Printing.PreviewPrintController
+            pv.dForm.PrintDocument1.PrintController = ctl
+            pv.dForm.PrintDocument1.Print()
+            Xunit.Assert.Equal(2, ctl.GetPreviewPageInfo().Length)
+        Next
+    End Sub
 End Class

@@ -566,7 +566,19 @@ Public Class cデータ_リハビリテーション実施計画書
 
     Public Sub New(ByVal itemList As List(Of cItemData), ByVal tblName As String)
         MyBase.New(itemList, tblName)
+        ModifyList("FK_利用者")
+        ModifyList("作成番号")
+        ModifyList("登録seq番号")
     End Sub
+
+    ''' <summary>A new plan takes the next 登録seq番号 of the table and the next 作成番号 among the selected client's.</summary>
+    Public Overrides Function SaveData_Lock直後(ByVal adoObj As cAdo, ByVal isNew As Boolean) As Boolean
+        If isNew Then
+            登録seq番号 = Get最大_計画基準番号_改(adoObj, SQL_TblName, "登録seq番号", True, "")
+            作成番号 = Get最大_計画基準番号_改(adoObj.パラメータ("@利用者", mFirstCare_共通情報.Selected利用者Key), SQL_TblName, "作成番号", False, "[FK_利用者] = @利用者")
+        End If
+        Return True
+    End Function
 
     Public Overrides Function GetDataClassType() As System.Type
         Return Me.GetType()

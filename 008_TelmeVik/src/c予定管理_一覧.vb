@@ -32,6 +32,8 @@ Public Class c予定管理_一覧
           m画面_lbl表示件数 = .lbl表示件数
           ' The page buttons (利用者別 / 利用者・事業者別) exist only in service-provision mode.
           .My予定管理_提供モード_一覧PageButton1.Visible = fc.Isサービス提供モード
+          AddHandler .btn利用提供票別表印刷.Click, AddressOf クライアントForm_利用提供票別表印刷Click
+          AddHandler .btn利用者管理表印刷.Click, AddressOf クライアントForm_利用者管理表印刷Click
         End With
       End If
       Return mクライアントForm
@@ -176,5 +178,35 @@ Public Class c予定管理_一覧
   Public Overrides Function 選択タブとカテゴリ別_共通リスト表示() As en.XXリスト表示
     Return en.XXリスト表示.リスト表示なし
   End Function
+
+  ' Which print the dialog opened by the list's print buttons leads to on OK.
+  Private m印刷タイプ As String = ""
+
+  Private Sub クライアントForm_利用提供票別表印刷Click(ByVal sender As Object, ByVal e As EventArgs)
+    m印刷タイプ = "利用提供票・別表"
+    Run.Show利用者一覧リスト付き_ダイアログ(New c印刷ダイアログ_一括_提供票や別表など, True, False, False)
+  End Sub
+
+  Private Sub クライアントForm_利用者管理表印刷Click(ByVal sender As Object, ByVal e As EventArgs)
+    m印刷タイプ = "利用者管理表"
+    Run.Show利用者一覧リスト付き_ダイアログ(New c印刷ダイアログ_利用者管理表, False, False, False)
+  End Sub
+
+  ''' <summary>On OK the chosen month's planned slips (or the client management table) go to the preview.</summary>
+  Public Overrides Sub 利用者一覧リスト付き_ダイアログ_Closed()
+    If Run.利用者一覧リスト付き_ダイアログ_戻り値 <> en.吹き出し_戻り値.OK Then Return
+    m印刷処理.PrintDataListOfList = New List(Of List(Of c印刷_Cell))
+    If "利用者管理表" = m印刷タイプ Then
+      Call New c印刷_利用者管理表().Exec利用者管理表印刷()
+    Else
+      Dim dlg As New d印刷中
+      dlg.InitContors("印刷中です...", "印刷準備をしています...")
+      dlg.Show()
+      Call New c印刷_利用提供票_別表().Exec利用提供票_別表印刷(en.プランまたは実績.プラン, dlg, dlg.lblMsg, dlg.pbar進行状況)
+      dlg.Close()
+      If dlg.Isキャンセル Then Return
+    End If
+    Call New c印刷プレビュー(en.印刷_方向.よこ, m印刷タイプ).Show(0, m印刷処理.PrintDataListOfList.Count - 1)
+  End Sub
 
 End Class

@@ -52,6 +52,8 @@ Public Class c印刷プレビュー
             ' 0.85 matches the " 85%" item at index 1, the default selection.
             .PrintPreviewControl1.Zoom = 0.85
             .PrintPreviewControl1.StartPage = 0
+            ' The new preview renders from its first page; the last job left PrintCurPageNo past its end.
+            m印刷処理.PrintCurPageNo = 0
             .numページ.Enabled = False
             ' Item order matters because the stored setting is an index. Val reads the leading
             ' number, so " 50%" gives 50.
