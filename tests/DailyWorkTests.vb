@@ -71,4 +71,102 @@ Public Class DailyWorkTests
         Assert.IsType(Of cデータ_日常業務_日誌_基本)(diary.PropData)
         Assert.Equal("全 0 件", C(Of Label)(care, "lbl表示件数").Text)
     End Sub
+
+    ''' <summary>A report entered in a new row of the report/contact screen is saved and shows again when the screen reopens.</summary>
+    <Fact>
+    Public Sub Report_SavedAndShownAgain()
+        Dim s As cV4_New報告_連絡画面 = Nothing
+        TelmeVikClientScreenTests.Answered(Function()
+                     s = New cV4_New報告_連絡画面
+                     s.クライアントForm_Myプログラム開始()
+                     s.btn行追加Click(Nothing, EventArgs.Empty)
+                     Return True
+                 End Function)
+        Dim row = DirectCast(C(Of Panel)(s, "Panel追加行").Controls.Find("行_1", False)(0), My記録系_行_基本)
+        row.画面_内容.Text = "家族から連絡あり"
+        Assert.True(TelmeVikClientScreenTests.Answered(Function() s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True)))
+
+        Dim s2 As cV4_New報告_連絡画面 = Nothing
+        TelmeVikClientScreenTests.Answered(Function()
+                     s2 = New cV4_New報告_連絡画面
+                     s2.クライアントForm_Myプログラム開始()
+                     Return True
+                 End Function)
+        Assert.Contains(C(Of Panel)(s2, "Panel追加行").Controls.Cast(Of My記録系_行_基本)(), Function(r) r.画面_内容.Text = "家族から連絡あり")
+    End Sub
+
+    ''' <summary>In template mode the diary lists the stored templates and shows the selected one's name and rows (its list selection loads the entry).</summary>
+    <Fact>
+    Public Sub DiaryTemplate_ListedAndShown()
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [T_日常業務_業務日誌_基本] ([更新キー],[ひな型名],[ひな型番号],[作成番号],[登録Seq番号]) Values ('6f1d2c3b-0000-4000-8000-000000000001','朝の記録',1,0,0);Insert Into [T_日常業務_業務日誌_詳細] ([更新キー],[ひな型番号],[詳細番号],[項目],[内容]) Values ('6f1d2c3b-0000-4000-8000-000000000002',1,1,'送迎','')")
+        End Using
+        Dim s As c日常業務_業務日誌 = Nothing
+        TelmeVikClientScreenTests.Answered(Function()
+                     s = New c日常業務_業務日誌
+                     s.クライアントForm_Myプログラム開始()
+                     GetType(c日常業務_業務日誌).GetMethod("btnひな型作成Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, {Nothing, EventArgs.Empty})
+                     Return True
+                 End Function)
+        Assert.Equal("朝の記録", C(Of TextBox)(s, "txtひな形名称").Text)
+        Dim row = C(Of My日常業務_日誌_パネル)(s, "My日常業務_日誌_パネル1").画面_Pnl追加行.Controls(0)
+        Assert.Equal("送迎", row.Controls.Find("ComboBox1", True)(0).Text)
+    End Sub
+
+    ''' <summary>The vital screen's graph check boxes only choose the lines drawn: ticking one leaves the screen without unsaved edits.</summary>
+    <Fact>
+    Public Sub VitalGraphChoice_IsNoEdit()
+        Dim s As cV4_日常業務_バイタル_利用者 = Nothing
+        TelmeVikClientScreenTests.Answered(Function()
+                     s = New cV4_日常業務_バイタル_利用者
+                     s.クライアントForm_Myプログラム開始()
+                     Return True
+                 End Function)
+        s.Getフォーム_クライアント().Show()
+        s.IsUpdate = False
+        C(Of CheckBox)(s, "chk脈拍").Checked = True
+        Assert.False(s.IsUpdate)
+    End Sub
+
+    ''' <summary>The diary's print dialog holds its office-name list (the daily-work dialog base lays out its own controls).</summary>
+    <Fact>
+    Public Sub DiaryPrintDialog_HasOfficeList()
+        Using d As New Dlg印刷_日常業務_業務日誌
+            Assert.Single(d.Controls.Find("MyComboBox自社事業所名称リスト1", True))
+        End Using
+    End Sub
+
+    ''' <summary>A FAX contact sheet written in a new row is saved and shows again when the screen reopens.</summary>
+    <Fact>
+    Public Sub FaxSheet_SavedAndShownAgain()
+        _請求viewer.PropRes.LoginUserId = "admin" ' the administrator sees every sheet, whoever wrote it
+        Dim s As c日常業務_FAX連絡票 = Nothing
+        TelmeVikClientScreenTests.Answered(Function()
+                     s = New c日常業務_FAX連絡票
+                     s.クライアントForm_Myプログラム開始()
+                     s.btn行追加Click(Nothing, EventArgs.Empty)
+                     Return True
+                 End Function)
+        DirectCast(C(Of Panel)(s, "Panel追加行").Controls.Find("行_1", False)(0), My記録系_行_基本).画面_内容.MyText = "資料を送ります"
+        Assert.True(TelmeVikClientScreenTests.Answered(Function() s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True)))
+
+        Dim s2 As c日常業務_FAX連絡票 = Nothing
+        TelmeVikClientScreenTests.Answered(Function()
+                     s2 = New c日常業務_FAX連絡票
+                     s2.クライアントForm_Myプログラム開始()
+                     Return True
+                 End Function)
+        Assert.Contains(C(Of Panel)(s2, "Panel追加行").Controls.Cast(Of My記録系_行_基本)(), Function(r) r.画面_内容.MyText = "資料を送ります")
+    End Sub
+
+    ''' <summary>The per-resident meal screen starts: its input combos sit in the input group boxes that its list refresh clears.</summary>
+    <Fact>
+    Public Sub MealIntake_Opens()
+        Dim s As cV4_日常業務_食事摂取_利用者 = Nothing
+        TelmeVikClientScreenTests.Answered(Function()
+                     s = New cV4_日常業務_食事摂取_利用者
+                     Return True
+                 End Function)
+        Assert.IsType(Of GroupBox)(C(Of Control)(s, "MyComboButton1").Parent)
+    End Sub
 End Class

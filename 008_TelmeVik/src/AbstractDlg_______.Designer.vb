@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AbstractDlg印刷_日常業務
     Inherits TelmeVik.AbstractDlg印刷_ダイアログ
 

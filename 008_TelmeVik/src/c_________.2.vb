@@ -17,11 +17,20 @@ Public Class c日常業務_業務日誌
         クライアントForm = New f日常業務_日誌()
         Run.クライアントForm = クライアントForm
         Run.クライアントFormLoadCompeted = True
+        AddHandler_Sub()
         mData = New cデータ_日常業務_日誌_基本(MyBase.CreateControlList(), DB_TBL_NAME)
+        m現在選択ユーザデータ = mCashManager.Get職員情報(PropRes.LoginUserId)
         With クライアントForm
-            AddHandler .btn日誌参照.Click, AddressOf btn日誌参照Click
-            AddHandler .btn日誌作成.Click, Sub(o, e) btn日誌入力Click(o, e)
-            AddHandler .btnひな型作成.Click, AddressOf btnひな型作成Click
+            AddHandler .btn日誌参照._MyClick, AddressOf btn日誌参照Click
+            AddHandler .btn日誌作成._MyClick, Sub(o, e) btn日誌入力Click(o, e)
+            AddHandler .btnひな型作成._MyClick, AddressOf btnひな型作成Click
+            AddHandler .btn日誌参照._MyClicking, AddressOf btn作成モードClicking
+            AddHandler .btn日誌作成._MyClicking, AddressOf btn作成モードClicking
+            AddHandler .btnひな型作成._MyClicking, AddressOf btn作成モードClicking
+            AddHandler .btn上移動.Click, AddressOf クライアントForm_btn上移動Click
+            AddHandler .btn下移動.Click, AddressOf クライアントForm_btn下移動Click
+            m対象日上段位置 = .pnl作成状況.Location
+            m対象日下段位置 = .Pnl作成日.Location
             AddHandler .Date対象年月日._MyTextChanged, AddressOf クライアントForm_Data対象日Changed
         End With
     End Sub

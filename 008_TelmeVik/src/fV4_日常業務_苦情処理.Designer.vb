@@ -26,6 +26,8 @@ Partial Class fV4_日常業務_苦情処理
         Me.chk全表示 = New System.Windows.Forms.CheckBox()
         Me.txt本人氏名 = New System.Windows.Forms.TextBox()
         Me.btn印刷 = New System.Windows.Forms.Button()
+        Me.btn新規 = New System.Windows.Forms.Button()
+        Me.btn保存 = New System.Windows.Forms.Button()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.lblサービス種類 = New System.Windows.Forms.Label()
         Me.lbl見出し_サービス種類 = New System.Windows.Forms.Label()
@@ -120,6 +122,26 @@ Partial Class fV4_日常業務_苦情処理
         Me.btn印刷.Tag = "印刷"
         Me.btn印刷.Size = New System.Drawing.Size(59, 22)
         Me.btn印刷.Text = "印刷"
+        '
+        'btn新規
+        '
+        Me.Controls.Add(Me.btn新規)
+        Me.btn新規.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.btn新規.Location = New System.Drawing.Point(738, 47)
+        Me.btn新規.Name = "btn新規"
+        Me.btn新規.Tag = "新規"
+        Me.btn新規.Size = New System.Drawing.Size(59, 22)
+        Me.btn新規.Text = "新規"
+        '
+        'btn保存
+        '
+        Me.Controls.Add(Me.btn保存)
+        Me.btn保存.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.btn保存.Location = New System.Drawing.Point(799, 47)
+        Me.btn保存.Name = "btn保存"
+        Me.btn保存.Tag = "保存"
+        Me.btn保存.Size = New System.Drawing.Size(59, 22)
+        Me.btn保存.Text = "保存"
         Me.Controls.Add(Me.Panel1)
         Me.Panel1.AutoScroll = True
         Me.Panel1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
@@ -941,6 +963,8 @@ Partial Class fV4_日常業務_苦情処理
     Friend WithEvents chk全表示 As System.Windows.Forms.CheckBox
     Friend WithEvents txt本人氏名 As System.Windows.Forms.TextBox
     Friend WithEvents btn印刷 As System.Windows.Forms.Button
+    Friend WithEvents btn新規 As System.Windows.Forms.Button
+    Friend WithEvents btn保存 As System.Windows.Forms.Button
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents lblサービス種類 As System.Windows.Forms.Label
     Friend WithEvents lbl見出し_サービス種類 As System.Windows.Forms.Label

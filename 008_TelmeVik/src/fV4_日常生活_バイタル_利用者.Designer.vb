@@ -185,7 +185,6 @@ Partial Class fV4_日常生活_バイタル_利用者
         Me.chk脈拍.Location = New System.Drawing.Point(8, 18)
         Me.chk脈拍.Name = "chk脈拍"
         Me.chk脈拍.Size = New System.Drawing.Size(180, 16)
-        Me.chk脈拍.Tag = "脈拍,varchar"
         Me.chk脈拍.Text = "脈拍"
         '
         'chk呼吸
@@ -196,7 +195,6 @@ Partial Class fV4_日常生活_バイタル_利用者
         Me.chk呼吸.Location = New System.Drawing.Point(196, 18)
         Me.chk呼吸.Name = "chk呼吸"
         Me.chk呼吸.Size = New System.Drawing.Size(180, 16)
-        Me.chk呼吸.Tag = "呼吸,varchar"
         Me.chk呼吸.Text = "呼吸"
         '
         'chk血圧
@@ -217,7 +215,6 @@ Partial Class fV4_日常生活_バイタル_利用者
         Me.chk体温.Location = New System.Drawing.Point(196, 40)
         Me.chk体温.Name = "chk体温"
         Me.chk体温.Size = New System.Drawing.Size(180, 16)
-        Me.chk体温.Tag = "体温,varchar"
         Me.chk体温.Text = "体温"
         '
         'chk酸素
@@ -228,7 +225,6 @@ Partial Class fV4_日常生活_バイタル_利用者
         Me.chk酸素.Location = New System.Drawing.Point(8, 62)
         Me.chk酸素.Name = "chk酸素"
         Me.chk酸素.Size = New System.Drawing.Size(180, 16)
-        Me.chk酸素.Tag = "酸素,varchar"
         Me.chk酸素.Text = "酸素"
         '
         'chk体重
@@ -239,7 +235,6 @@ Partial Class fV4_日常生活_バイタル_利用者
         Me.chk体重.Location = New System.Drawing.Point(196, 62)
         Me.chk体重.Name = "chk体重"
         Me.chk体重.Size = New System.Drawing.Size(180, 16)
-        Me.chk体重.Tag = "体重,varchar"
         Me.chk体重.Text = "体重"
         '
         'lbl利用者共通の正常値範囲

@@ -86,6 +86,9 @@ Partial Class fV4_日常生活_食事摂取_利用者
         Me.chk食事_汁物 = New System.Windows.Forms.TextBox()
         Me.chk食事摂取_区分 = New System.Windows.Forms.TextBox()
         Me.date食事摂取_時刻 = New TelmeVik.MyDate()
+        Me.pnl食事一覧 = New System.Windows.Forms.Panel()
+        Me.pnl食事ボタン = New System.Windows.Forms.Panel()
+        Me.pnl食事箋 = New System.Windows.Forms.Panel()
         Me.zBase食事箋_連絡票情報.SuspendLayout()
         Me.zBase見出し.SuspendLayout()
         Me.zBase備考.SuspendLayout()
@@ -104,16 +107,16 @@ Partial Class fV4_日常生活_食事摂取_利用者
         '
         'lst食事一覧
         '
-        Me.Controls.Add(Me.lst食事一覧)
-        Me.lst食事一覧.Location = New System.Drawing.Point(10, 150)
+        Me.pnl食事一覧.Controls.Add(Me.lst食事一覧)
+        Me.lst食事一覧.Location = New System.Drawing.Point(0, 0)
         Me.lst食事一覧.Name = "lst食事一覧"
-        Me.lst食事一覧.Size = New System.Drawing.Size(150, 20)
+        Me.lst食事一覧.Size = New System.Drawing.Size(460, 500)
         '
         'cmb基準年月
         '
         Me.Controls.Add(Me.cmb基準年月)
         Me.cmb基準年月.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.cmb基準年月.Location = New System.Drawing.Point(168, 150)
+        Me.cmb基準年月.Location = New System.Drawing.Point(10, 110)
         Me.cmb基準年月.Name = "cmb基準年月"
         Me.cmb基準年月.Size = New System.Drawing.Size(150, 20)
         '
@@ -121,7 +124,7 @@ Partial Class fV4_日常生活_食事摂取_利用者
         '
         Me.Controls.Add(Me.Button1)
         Me.Button1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Button1.Location = New System.Drawing.Point(326, 150)
+        Me.Button1.Location = New System.Drawing.Point(740, 78)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(90, 22)
         Me.Button1.Text = "Button1"
@@ -129,218 +132,218 @@ Partial Class fV4_日常生活_食事摂取_利用者
         'btn一覧設定
         '
         Me.Controls.Add(Me.btn一覧設定)
-        Me.btn一覧設定.Location = New System.Drawing.Point(424, 150)
+        Me.btn一覧設定.Location = New System.Drawing.Point(740, 50)
         Me.btn一覧設定.Name = "btn一覧設定"
-        Me.btn一覧設定.Size = New System.Drawing.Size(150, 20)
+        Me.btn一覧設定.Size = New System.Drawing.Size(120, 22)
         Me.btn一覧設定.Text = "一覧設定"
         '
         'btn利用者別設定
         '
         Me.Controls.Add(Me.btn利用者別設定)
-        Me.btn利用者別設定.Location = New System.Drawing.Point(582, 150)
+        Me.btn利用者別設定.Location = New System.Drawing.Point(865, 50)
         Me.btn利用者別設定.Name = "btn利用者別設定"
-        Me.btn利用者別設定.Size = New System.Drawing.Size(150, 20)
+        Me.btn利用者別設定.Size = New System.Drawing.Size(120, 22)
         Me.btn利用者別設定.Text = "利用者別設定"
         '
         'btn食事_朝食
         '
-        Me.Controls.Add(Me.btn食事_朝食)
-        Me.btn食事_朝食.Location = New System.Drawing.Point(740, 150)
+        Me.pnl食事ボタン.Controls.Add(Me.btn食事_朝食)
+        Me.btn食事_朝食.Location = New System.Drawing.Point(0, 28)
         Me.btn食事_朝食.Name = "btn食事_朝食"
-        Me.btn食事_朝食.Size = New System.Drawing.Size(150, 20)
+        Me.btn食事_朝食.Size = New System.Drawing.Size(75, 22)
         Me.btn食事_朝食.Text = "食事_朝食"
         '
         'btn水分摂取の追加
         '
-        Me.Controls.Add(Me.btn水分摂取の追加)
+        Me.pnl食事ボタン.Controls.Add(Me.btn水分摂取の追加)
         Me.btn水分摂取の追加.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.btn水分摂取の追加.Location = New System.Drawing.Point(10, 178)
+        Me.btn水分摂取の追加.Location = New System.Drawing.Point(135, 0)
         Me.btn水分摂取の追加.Name = "btn水分摂取の追加"
         Me.btn水分摂取の追加.Size = New System.Drawing.Size(90, 22)
         Me.btn水分摂取の追加.Text = "水分摂取の追加"
         '
         'MyDate1
         '
-        Me.Controls.Add(Me.MyDate1)
-        Me.MyDate1.Location = New System.Drawing.Point(108, 178)
+        Me.pnl食事ボタン.Controls.Add(Me.MyDate1)
+        Me.MyDate1.Location = New System.Drawing.Point(0, 2)
         Me.MyDate1.Name = "MyDate1"
         Me.MyDate1.Size = New System.Drawing.Size(125, 19)
         '
         'MyTime2
         '
-        Me.Controls.Add(Me.MyTime2)
-        Me.MyTime2.Location = New System.Drawing.Point(241, 178)
+        Me.GroupBox5.Controls.Add(Me.MyTime2)
+        Me.MyTime2.Location = New System.Drawing.Point(8, 18)
         Me.MyTime2.Name = "MyTime2"
         Me.MyTime2.Size = New System.Drawing.Size(60, 19)
         '
         'MyComboButton1
         '
-        Me.Controls.Add(Me.MyComboButton1)
-        Me.MyComboButton1.Location = New System.Drawing.Point(309, 178)
+        Me.GroupBox1.Controls.Add(Me.MyComboButton1)
+        Me.MyComboButton1.Location = New System.Drawing.Point(8, 18)
         Me.MyComboButton1.Name = "MyComboButton1"
         Me.MyComboButton1.Size = New System.Drawing.Size(150, 20)
         '
         'histその他水分摂取_内容
         '
-        Me.Controls.Add(Me.histその他水分摂取_内容)
-        Me.histその他水分摂取_内容.Location = New System.Drawing.Point(467, 178)
+        Me.GroupBox5.Controls.Add(Me.histその他水分摂取_内容)
+        Me.histその他水分摂取_内容.Location = New System.Drawing.Point(234, 18)
         Me.histその他水分摂取_内容.Name = "histその他水分摂取_内容"
         Me.histその他水分摂取_内容.Size = New System.Drawing.Size(200, 20)
         Me.histその他水分摂取_内容.Tag = "その他水分摂取_内容,varchar"
         '
         'MyComboButton2
         '
-        Me.Controls.Add(Me.MyComboButton2)
-        Me.MyComboButton2.Location = New System.Drawing.Point(675, 178)
+        Me.GroupBox1.Controls.Add(Me.MyComboButton2)
+        Me.MyComboButton2.Location = New System.Drawing.Point(164, 18)
         Me.MyComboButton2.Name = "MyComboButton2"
         Me.MyComboButton2.Size = New System.Drawing.Size(150, 20)
         '
         'MyComboButton3
         '
-        Me.Controls.Add(Me.MyComboButton3)
-        Me.MyComboButton3.Location = New System.Drawing.Point(10, 206)
+        Me.GroupBox1.Controls.Add(Me.MyComboButton3)
+        Me.MyComboButton3.Location = New System.Drawing.Point(8, 46)
         Me.MyComboButton3.Name = "MyComboButton3"
         Me.MyComboButton3.Size = New System.Drawing.Size(150, 20)
         '
         'MyComboButton4
         '
-        Me.Controls.Add(Me.MyComboButton4)
-        Me.MyComboButton4.Location = New System.Drawing.Point(168, 206)
+        Me.GroupBox1.Controls.Add(Me.MyComboButton4)
+        Me.MyComboButton4.Location = New System.Drawing.Point(164, 46)
         Me.MyComboButton4.Name = "MyComboButton4"
         Me.MyComboButton4.Size = New System.Drawing.Size(150, 20)
         '
         'MyComboButton5
         '
-        Me.Controls.Add(Me.MyComboButton5)
-        Me.MyComboButton5.Location = New System.Drawing.Point(326, 206)
+        Me.GroupBox3.Controls.Add(Me.MyComboButton5)
+        Me.MyComboButton5.Location = New System.Drawing.Point(8, 18)
         Me.MyComboButton5.Name = "MyComboButton5"
         Me.MyComboButton5.Size = New System.Drawing.Size(150, 20)
         '
         'MyComboButton6
         '
-        Me.Controls.Add(Me.MyComboButton6)
-        Me.MyComboButton6.Location = New System.Drawing.Point(484, 206)
+        Me.GroupBox3.Controls.Add(Me.MyComboButton6)
+        Me.MyComboButton6.Location = New System.Drawing.Point(164, 18)
         Me.MyComboButton6.Name = "MyComboButton6"
         Me.MyComboButton6.Size = New System.Drawing.Size(150, 20)
         '
         'btn食事_amおやつ
         '
-        Me.Controls.Add(Me.btn食事_amおやつ)
-        Me.btn食事_amおやつ.Location = New System.Drawing.Point(642, 206)
+        Me.pnl食事ボタン.Controls.Add(Me.btn食事_amおやつ)
+        Me.btn食事_amおやつ.Location = New System.Drawing.Point(77, 28)
         Me.btn食事_amおやつ.Name = "btn食事_amおやつ"
-        Me.btn食事_amおやつ.Size = New System.Drawing.Size(150, 20)
+        Me.btn食事_amおやつ.Size = New System.Drawing.Size(75, 22)
         Me.btn食事_amおやつ.Text = "食事_amおやつ"
         '
         'btn食事_夕食
         '
-        Me.Controls.Add(Me.btn食事_夕食)
-        Me.btn食事_夕食.Location = New System.Drawing.Point(800, 206)
+        Me.pnl食事ボタン.Controls.Add(Me.btn食事_夕食)
+        Me.btn食事_夕食.Location = New System.Drawing.Point(308, 28)
         Me.btn食事_夕食.Name = "btn食事_夕食"
-        Me.btn食事_夕食.Size = New System.Drawing.Size(150, 20)
+        Me.btn食事_夕食.Size = New System.Drawing.Size(75, 22)
         Me.btn食事_夕食.Text = "食事_夕食"
         '
         'btn食事_pmおやつ
         '
-        Me.Controls.Add(Me.btn食事_pmおやつ)
-        Me.btn食事_pmおやつ.Location = New System.Drawing.Point(10, 232)
+        Me.pnl食事ボタン.Controls.Add(Me.btn食事_pmおやつ)
+        Me.btn食事_pmおやつ.Location = New System.Drawing.Point(231, 28)
         Me.btn食事_pmおやつ.Name = "btn食事_pmおやつ"
-        Me.btn食事_pmおやつ.Size = New System.Drawing.Size(150, 20)
+        Me.btn食事_pmおやつ.Size = New System.Drawing.Size(75, 22)
         Me.btn食事_pmおやつ.Text = "食事_pmおやつ"
         '
         'btn食事_昼食
         '
-        Me.Controls.Add(Me.btn食事_昼食)
-        Me.btn食事_昼食.Location = New System.Drawing.Point(168, 232)
+        Me.pnl食事ボタン.Controls.Add(Me.btn食事_昼食)
+        Me.btn食事_昼食.Location = New System.Drawing.Point(154, 28)
         Me.btn食事_昼食.Name = "btn食事_昼食"
-        Me.btn食事_昼食.Size = New System.Drawing.Size(150, 20)
+        Me.btn食事_昼食.Size = New System.Drawing.Size(75, 22)
         Me.btn食事_昼食.Text = "食事_昼食"
         '
         'btn食事_その他水分摂取
         '
-        Me.Controls.Add(Me.btn食事_その他水分摂取)
-        Me.btn食事_その他水分摂取.Location = New System.Drawing.Point(326, 232)
+        Me.pnl食事ボタン.Controls.Add(Me.btn食事_その他水分摂取)
+        Me.btn食事_その他水分摂取.Location = New System.Drawing.Point(385, 28)
         Me.btn食事_その他水分摂取.Name = "btn食事_その他水分摂取"
-        Me.btn食事_その他水分摂取.Size = New System.Drawing.Size(150, 20)
+        Me.btn食事_その他水分摂取.Size = New System.Drawing.Size(75, 22)
         Me.btn食事_その他水分摂取.Text = "食事_その他水分摂取"
         '
         'TextBox1
         '
-        Me.Controls.Add(Me.TextBox1)
+        Me.zBase備考.Controls.Add(Me.TextBox1)
         Me.TextBox1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.TextBox1.Location = New System.Drawing.Point(484, 232)
+        Me.TextBox1.Location = New System.Drawing.Point(0, 4)
         Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(300, 19)
+        Me.TextBox1.Size = New System.Drawing.Size(460, 19)
         '
         'MyComboButton7
         '
-        Me.Controls.Add(Me.MyComboButton7)
-        Me.MyComboButton7.Location = New System.Drawing.Point(792, 232)
+        Me.GroupBox5.Controls.Add(Me.MyComboButton7)
+        Me.MyComboButton7.Location = New System.Drawing.Point(76, 18)
         Me.MyComboButton7.Name = "MyComboButton7"
         Me.MyComboButton7.Size = New System.Drawing.Size(150, 20)
         '
         'Label30
         '
-        Me.Controls.Add(Me.Label30)
+        Me.zBase食事箋_連絡票情報.Controls.Add(Me.Label30)
         Me.Label30.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label30.AutoSize = True
-        Me.Label30.Location = New System.Drawing.Point(10, 258)
+        Me.Label30.Location = New System.Drawing.Point(4, 6)
         Me.Label30.Name = "Label30"
-        Me.Label30.Size = New System.Drawing.Size(120, 12)
+        Me.Label30.Size = New System.Drawing.Size(88, 12)
         Me.Label30.Text = "Label30"
         '
         'Label29
         '
-        Me.Controls.Add(Me.Label29)
+        Me.zBase食事箋_連絡票情報.Controls.Add(Me.Label29)
         Me.Label29.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label29.AutoSize = True
-        Me.Label29.Location = New System.Drawing.Point(138, 258)
+        Me.Label29.Location = New System.Drawing.Point(96, 6)
         Me.Label29.Name = "Label29"
-        Me.Label29.Size = New System.Drawing.Size(120, 12)
+        Me.Label29.Size = New System.Drawing.Size(88, 12)
         Me.Label29.Text = "Label29"
         '
         'Label26
         '
-        Me.Controls.Add(Me.Label26)
+        Me.zBase食事箋_連絡票情報.Controls.Add(Me.Label26)
         Me.Label26.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label26.AutoSize = True
-        Me.Label26.Location = New System.Drawing.Point(266, 258)
+        Me.Label26.Location = New System.Drawing.Point(188, 6)
         Me.Label26.Name = "Label26"
-        Me.Label26.Size = New System.Drawing.Size(120, 12)
+        Me.Label26.Size = New System.Drawing.Size(88, 12)
         Me.Label26.Text = "Label26"
         '
         'Label28
         '
-        Me.Controls.Add(Me.Label28)
+        Me.zBase食事箋_連絡票情報.Controls.Add(Me.Label28)
         Me.Label28.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label28.AutoSize = True
-        Me.Label28.Location = New System.Drawing.Point(394, 258)
+        Me.Label28.Location = New System.Drawing.Point(280, 6)
         Me.Label28.Name = "Label28"
-        Me.Label28.Size = New System.Drawing.Size(120, 12)
+        Me.Label28.Size = New System.Drawing.Size(88, 12)
         Me.Label28.Text = "Label28"
         '
         'Label27
         '
-        Me.Controls.Add(Me.Label27)
+        Me.zBase食事箋_連絡票情報.Controls.Add(Me.Label27)
         Me.Label27.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label27.AutoSize = True
-        Me.Label27.Location = New System.Drawing.Point(522, 258)
+        Me.Label27.Location = New System.Drawing.Point(372, 6)
         Me.Label27.Name = "Label27"
-        Me.Label27.Size = New System.Drawing.Size(120, 12)
+        Me.Label27.Size = New System.Drawing.Size(88, 12)
         Me.Label27.Text = "Label27"
         '
         'zBase食事箋_連絡票情報
         '
-        Me.Controls.Add(Me.zBase食事箋_連絡票情報)
+        Me.pnl食事箋.Controls.Add(Me.zBase食事箋_連絡票情報)
         Me.zBase食事箋_連絡票情報.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.zBase食事箋_連絡票情報.Location = New System.Drawing.Point(10, 280)
+        Me.zBase食事箋_連絡票情報.Location = New System.Drawing.Point(0, 24)
         Me.zBase食事箋_連絡票情報.Name = "zBase食事箋_連絡票情報"
         Me.zBase食事箋_連絡票情報.Size = New System.Drawing.Size(465, 24)
         '
         'zBase見出し
         '
-        Me.Controls.Add(Me.zBase見出し)
+        Me.pnl食事箋.Controls.Add(Me.zBase見出し)
         Me.zBase見出し.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.zBase見出し.Location = New System.Drawing.Point(485, 280)
+        Me.zBase見出し.Location = New System.Drawing.Point(0, 0)
         Me.zBase見出し.Name = "zBase見出し"
         Me.zBase見出し.Size = New System.Drawing.Size(465, 24)
         '
@@ -348,35 +351,35 @@ Partial Class fV4_日常生活_食事摂取_利用者
         '
         Me.Controls.Add(Me.zBase備考)
         Me.zBase備考.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.zBase備考.Location = New System.Drawing.Point(10, 312)
+        Me.zBase備考.Location = New System.Drawing.Point(485, 314)
         Me.zBase備考.Name = "zBase備考"
-        Me.zBase備考.Size = New System.Drawing.Size(465, 24)
+        Me.zBase備考.Size = New System.Drawing.Size(465, 28)
         '
         'GroupBox1
         '
         Me.Controls.Add(Me.GroupBox1)
         Me.GroupBox1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.GroupBox1.Location = New System.Drawing.Point(485, 312)
+        Me.GroupBox1.Location = New System.Drawing.Point(485, 232)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(465, 24)
+        Me.GroupBox1.Size = New System.Drawing.Size(465, 76)
         Me.GroupBox1.Text = "GroupBox1"
         '
         'GroupBox3
         '
         Me.Controls.Add(Me.GroupBox3)
         Me.GroupBox3.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.GroupBox3.Location = New System.Drawing.Point(10, 344)
+        Me.GroupBox3.Location = New System.Drawing.Point(485, 232)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(465, 24)
+        Me.GroupBox3.Size = New System.Drawing.Size(465, 76)
         Me.GroupBox3.Text = "GroupBox3"
         '
         'GroupBox5
         '
         Me.Controls.Add(Me.GroupBox5)
         Me.GroupBox5.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.GroupBox5.Location = New System.Drawing.Point(485, 344)
+        Me.GroupBox5.Location = New System.Drawing.Point(485, 232)
         Me.GroupBox5.Name = "GroupBox5"
-        Me.GroupBox5.Size = New System.Drawing.Size(465, 24)
+        Me.GroupBox5.Size = New System.Drawing.Size(465, 76)
         Me.GroupBox5.Text = "GroupBox5"
         '
         'GroupBox10
@@ -681,10 +684,31 @@ Partial Class fV4_日常生活_食事摂取_利用者
         Me.date食事摂取_時刻.Size = New System.Drawing.Size(125, 19)
         Me.date食事摂取_時刻.Tag = "食事摂取_時刻,datetime"
         Me.GroupBox10.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.GroupBox10.Location = New System.Drawing.Point(10, 376)
+        Me.GroupBox10.Location = New System.Drawing.Point(485, 348)
         Me.GroupBox10.Name = "GroupBox10"
         Me.GroupBox10.Size = New System.Drawing.Size(465, 441)
         Me.GroupBox10.Text = "GroupBox10"
+        '
+        'pnl食事一覧
+        '
+        Me.Controls.Add(Me.pnl食事一覧)
+        Me.pnl食事一覧.Location = New System.Drawing.Point(10, 136)
+        Me.pnl食事一覧.Name = "pnl食事一覧"
+        Me.pnl食事一覧.Size = New System.Drawing.Size(460, 500)
+        '
+        'pnl食事ボタン
+        '
+        Me.Controls.Add(Me.pnl食事ボタン)
+        Me.pnl食事ボタン.Location = New System.Drawing.Point(485, 110)
+        Me.pnl食事ボタン.Name = "pnl食事ボタン"
+        Me.pnl食事ボタン.Size = New System.Drawing.Size(465, 54)
+        '
+        'pnl食事箋
+        '
+        Me.Controls.Add(Me.pnl食事箋)
+        Me.pnl食事箋.Location = New System.Drawing.Point(485, 170)
+        Me.pnl食事箋.Name = "pnl食事箋"
+        Me.pnl食事箋.Size = New System.Drawing.Size(465, 50)
         Me.Controls.Add(Me.PictureBox1)
         Me.PictureBox1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PictureBox1.Name = "PictureBox1"
@@ -752,6 +776,9 @@ Partial Class fV4_日常生活_食事摂取_利用者
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
+    Friend WithEvents pnl食事一覧 As System.Windows.Forms.Panel
+    Friend WithEvents pnl食事ボタン As System.Windows.Forms.Panel
+    Friend WithEvents pnl食事箋 As System.Windows.Forms.Panel
     Friend WithEvents txtメモ As System.Windows.Forms.TextBox
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
