@@ -127,4 +127,20 @@ Public Class ControlsTests
         Assert.Equal("見出し", t(1, "").Single.Text1)
     End Sub
 
+    ' Blanked as a screen's designer does, the client panel's auto-width labels keep a width: at zero width
+    ' Mono restacked the panel's background picture over its labels.
+    <Fact>
+    Public Sub 利用者パネルの空にした自動幅ラベルは幅を残す()
+        Dim p As New My利用者パネル With {._My性別 = "", ._My生年月日 = New Date(0), ._My申請区分 = "", ._Myケアマネージャ = ""}
+        p._MyMajorNo = en.タブボタン_番号.TOP画面
+        Using f As New System.Windows.Forms.Form
+            f.Controls.Add(p)
+            f.Show()
+            For Each n In {"lbl性別", "lbl年齢", "lbl認定有効期間", "lbl申請区分", "lblケアマネージャ"}
+                Assert.Equal("", p.Controls(n).Text)
+                Assert.True(p.Controls(n).Width > 0, n)
+            Next
+        End Using
+    End Sub
+
 End Class

@@ -73,6 +73,7 @@ Partial Class My利用者パネル
         'lblケアマネージャ
         '
         Me.lblケアマネージャ.AutoSize = True
+        Me.lblケアマネージャ.MinimumSize = New System.Drawing.Size(1, 1)
         Me.lblケアマネージャ.BackColor = System.Drawing.Color.FromArgb(CType(CType(180, Byte), Integer), CType(CType(213, Byte), Integer), CType(CType(184, Byte), Integer))
         Me.lblケアマネージャ.Location = New System.Drawing.Point(479, 28)
         Me.lblケアマネージャ.Name = "lblケアマネージャ"
@@ -174,6 +175,7 @@ Partial Class My利用者パネル
         'lbl申請区分
         '
         Me.lbl申請区分.AutoSize = True
+        Me.lbl申請区分.MinimumSize = New System.Drawing.Size(1, 1)
         Me.lbl申請区分.BackColor = System.Drawing.Color.FromArgb(CType(CType(180, Byte), Integer), CType(CType(213, Byte), Integer), CType(CType(184, Byte), Integer))
         Me.lbl申請区分.Location = New System.Drawing.Point(331, 28)
         Me.lbl申請区分.Name = "lbl申請区分"
@@ -184,6 +186,7 @@ Partial Class My利用者パネル
         'lbl認定有効期間
         '
         Me.lbl認定有効期間.AutoSize = True
+        Me.lbl認定有効期間.MinimumSize = New System.Drawing.Size(1, 1)
         Me.lbl認定有効期間.BackColor = System.Drawing.Color.FromArgb(CType(CType(180, Byte), Integer), CType(CType(213, Byte), Integer), CType(CType(184, Byte), Integer))
         Me.lbl認定有効期間.Location = New System.Drawing.Point(413, 10)
         Me.lbl認定有効期間.Name = "lbl認定有効期間"
@@ -194,6 +197,7 @@ Partial Class My利用者パネル
         'lbl性別
         '
         Me.lbl性別.AutoSize = True
+        Me.lbl性別.MinimumSize = New System.Drawing.Size(1, 1)
         Me.lbl性別.BackColor = System.Drawing.Color.FromArgb(CType(CType(180, Byte), Integer), CType(CType(213, Byte), Integer), CType(CType(184, Byte), Integer))
         Me.lbl性別.Location = New System.Drawing.Point(248, 28)
         Me.lbl性別.Name = "lbl性別"
@@ -205,6 +209,7 @@ Partial Class My利用者パネル
         'lbl年齢
         '
         Me.lbl年齢.AutoSize = True
+        Me.lbl年齢.MinimumSize = New System.Drawing.Size(1, 1)
         Me.lbl年齢.BackColor = System.Drawing.Color.FromArgb(CType(CType(180, Byte), Integer), CType(CType(213, Byte), Integer), CType(CType(184, Byte), Integer))
         Me.lbl年齢.Location = New System.Drawing.Point(279, 28)
         Me.lbl年齢.Name = "lbl年齢"
