@@ -64,27 +64,27 @@ Partial Public Class f吹き出し_共通
         'btnOK
         '
         Me.btnOK.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnOK.Location = New System.Drawing.Point(334, 313)
+        Me.btnOK.Location = New System.Drawing.Point(334, 311)
         Me.btnOK.Name = "btnOK"
-        Me.btnOK.Size = New System.Drawing.Size(74, 19)
+        Me.btnOK.Size = New System.Drawing.Size(74, 21)
         Me.btnOK.Text = "ＯＫ"
         Me.btnOK.UseVisualStyleBackColor = True
         '
         'btnCancel
         '
         Me.btnCancel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnCancel.Location = New System.Drawing.Point(418, 313)
+        Me.btnCancel.Location = New System.Drawing.Point(418, 311)
         Me.btnCancel.Name = "btnCancel"
-        Me.btnCancel.Size = New System.Drawing.Size(74, 19)
+        Me.btnCancel.Size = New System.Drawing.Size(74, 21)
         Me.btnCancel.Text = "ｷｬﾝｾﾙ"
         Me.btnCancel.UseVisualStyleBackColor = True
         '
         'btn削除
         '
         Me.btn削除.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btn削除.Location = New System.Drawing.Point(254, 313)
+        Me.btn削除.Location = New System.Drawing.Point(254, 311)
         Me.btn削除.Name = "btn削除"
-        Me.btn削除.Size = New System.Drawing.Size(54, 19)
+        Me.btn削除.Size = New System.Drawing.Size(54, 21)
         Me.btn削除.Text = "削除"
         Me.btn削除.UseVisualStyleBackColor = True
         '
