@@ -348,4 +348,46 @@ Public Class TelmeVikClientScreenTests
         Assert.Equal("常勤専従", cm.職員区分43)
         Assert.True(cm.担当業務43_介護支援専門員)
     End Sub
+
+    ''' <summary>The client sheets' 新規 button lies clear of the client panel, the staff sheet opens borderless like the other sheets, and the master sheets' background picture lies under their controls.</summary>
+    <Fact>
+    Public Sub Sheets_NewButtonClearAndBackgroundBehind()
+        For Each s As c画面_基本 In {New c利用者_基本画面, New c利用者_被保画面}
+            Assert.False(C(Of Button)(s, "btn新規作成").Bounds.IntersectsWith(C(Of Control)(s, "My利用者パネル1").Bounds))
+        Next
+        Assert.Equal(FormBorderStyle.None, New c登録_職員画面().Getフォーム_クライアント().FormBorderStyle)
+        For Each s As c画面_基本 In {New c登録_保険外サービス画面, New cV4_登録_祝祭日画面}
+            Dim f = s.Getフォーム_クライアント()
+            Assert.Equal(f.Controls.Count - 1, f.Controls.GetChildIndex(f.Controls("PictureBox1")))
+        Next
+    End Sub
+
+    ''' <summary>With no staff group yet, the group sheet stays usable (新規 can be pressed); only the frame of its empty group list is off.</summary>
+    <Fact>
+    Public Sub StaffGroup_SheetUsableWhileNoGroupExists()
+        ' The staff list window (module Friend), which the main frame creates at start.
+        GetType(c画面_基本).Assembly.GetType("TelmeVik.m職員リスト").GetMethod("職員リスト_Init").Invoke(Nothing, {Nothing})
+        Dim s As New cV4_登録_職員グループ画面
+        s.クライアントForm_Myプログラム開始()
+        Assert.True(s.Getフォーム_クライアント().Enabled)
+        Assert.True(C(Of Button)(s, "btn新規作成").Enabled)
+        Assert.False(C(Of GroupBox)(s, "grp職員グループ情報一覧").Enabled)
+    End Sub
+
+    ''' <summary>Data clear, opened by a login user who has a password, reads that user's record (not a closed one) and asks for the password.</summary>
+    <Fact>
+    Public Sub DataClear_LoginUserWithPasswordIsAsked()
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [M_登録情報_職員] ([職員コード],[更新キー],[有効フラグ],[パスワード]) Values ('U90001','U90001','1','pw')")
+        End Using
+        Dim was = _請求viewer.PropRes.LoginUserId
+        _請求viewer.PropRes.LoginUserId = "U90001"
+        Try
+            Dim d As New c維持管理_データクリア
+            Dim f = DirectCast(GetType(c維持管理_データクリア).GetField("クライアントForm", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d), Form)
+            Assert.True(f.Controls.Find("PanelUser", True)(0).Enabled)
+        Finally
+            _請求viewer.PropRes.LoginUserId = was
+        End Try
+    End Sub
 End Class

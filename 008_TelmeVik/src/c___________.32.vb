@@ -18,12 +18,13 @@ Public Class c維持管理_データクリア
             lc = New cデータ_ログイン
 
             If PropRes.LoginUserId <> "admin" Then
-                With fc.AdoObj_Seq
+                Dim ado As cAdo = fc.AdoObj_Seq
+                With ado
                     .GetRs_SelectAll("M_登録情報_職員", _
                         String.Format("[職員コード] = '{0}' And [有効フラグ] Is Not Null", _
                         Replace(PropRes.LoginUserId, "'", "''")), "")
                     If .EOF = False Then
-                        lc.LoadData_Ado(fc.AdoObj_Seq)
+                        lc.LoadData_Ado(ado)
                     End If
                 End With
                 If lc.Password = "" Then
@@ -164,11 +165,12 @@ Public Class c維持管理_データクリア
                 lc.IsYuko = True
                 lc.Is権限_Admin = True
 
-                With fc.AdoObj_Seq
+                Dim ado As cAdo = fc.AdoObj_Seq
+                With ado
                     .GetRs_SelectAll("M_登録情報_職員", "[権限_Admin] Is Not Null And [有効フラグ] Is Not Null", "")
                     If .EOF = False Then
                         If password = vbTab Then
-                            lc.LoadData_Ado(fc.AdoObj_Seq)
+                            lc.LoadData_Ado(ado)
                             userId = lc.SyokuinCode
                         Else
                             Dim dlg As MsgBox_FC = New MsgBox_FC("認証できません。(登録済みのユーザーでログインしてください)", vbOKOnly, "", "", "", "OK", True)
@@ -187,12 +189,13 @@ Public Class c維持管理_データクリア
                 Return False
             End If
 
-            With fc.AdoObj_Seq
+            Dim ado As cAdo = fc.AdoObj_Seq
+            With ado
                 .GetRs_SelectAll("M_登録情報_職員", _
                                  String.Format("[職員コード] = '{0}' And [有効フラグ] Is Not Null", _
                                                Replace(userId, "'", "''")), "")
                 If .EOF = False Then
-                    lc.LoadData_Ado(fc.AdoObj_Seq)
+                    lc.LoadData_Ado(ado)
                 End If
             End With
         End If

@@ -153,7 +153,6 @@ Partial Class fV4_登録_祝祭日画面
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1014, 664)
-        Me.Controls.Add(Me.PictureBox1)
         Me.Controls.Add(Me.btn削除)
         Me.Controls.Add(Me.btn保存)
         Me.Controls.Add(Me.btn新規作成)
@@ -166,6 +165,7 @@ Partial Class fV4_登録_祝祭日画面
         Me.Controls.Add(Me.Label9)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.My登録情報_その他情報PageButton1)
+        Me.Controls.Add(Me.PictureBox1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "fV4_登録_祝祭日画面"
         Me.ShowInTaskbar = False

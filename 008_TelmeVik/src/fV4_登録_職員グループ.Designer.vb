@@ -33,6 +33,7 @@ Partial Class fV4_登録_職員グループ
         Me.btn保存 = New System.Windows.Forms.Button()
         Me.btn削除 = New System.Windows.Forms.Button()
         Me.pnl_lst職員グループ情報 = New System.Windows.Forms.Panel()
+        Me.grp職員グループ情報一覧 = New System.Windows.Forms.GroupBox()
         Me.lbl見出し_1 = New System.Windows.Forms.Label()
         Me.pnl_lst職員グループ情報.SuspendLayout()
         Me.SuspendLayout()
@@ -92,11 +93,19 @@ Partial Class fV4_登録_職員グループ
         'pnl_lst職員グループ情報
         '
         Me.pnl_lst職員グループ情報.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.pnl_lst職員グループ情報.Location = New System.Drawing.Point(18, 380)
+        Me.pnl_lst職員グループ情報.Location = New System.Drawing.Point(4, 16)
         Me.pnl_lst職員グループ情報.Name = "pnl_lst職員グループ情報"
-        Me.pnl_lst職員グループ情報.Size = New System.Drawing.Size(290, 125)
+        Me.pnl_lst職員グループ情報.Size = New System.Drawing.Size(290, 122)
         Me.pnl_lst職員グループ情報.TabIndex = 6
-        Me.Controls.Add(Me.pnl_lst職員グループ情報)
+        Me.grp職員グループ情報一覧.Controls.Add(Me.pnl_lst職員グループ情報)
+        '
+        'grp職員グループ情報一覧 (the list's frame, disabled while no group exists)
+        '
+        Me.grp職員グループ情報一覧.Location = New System.Drawing.Point(14, 372)
+        Me.grp職員グループ情報一覧.Name = "grp職員グループ情報一覧"
+        Me.grp職員グループ情報一覧.Size = New System.Drawing.Size(298, 142)
+        Me.grp職員グループ情報一覧.Text = "職員グループ情報一覧"
+        Me.Controls.Add(Me.grp職員グループ情報一覧)
         '
         'lst職員グループ情報
         '
@@ -235,5 +244,6 @@ Partial Class fV4_登録_職員グループ
     Friend WithEvents btn保存 As System.Windows.Forms.Button
     Friend WithEvents btn削除 As System.Windows.Forms.Button
     Friend WithEvents pnl_lst職員グループ情報 As System.Windows.Forms.Panel
+    Friend WithEvents grp職員グループ情報一覧 As System.Windows.Forms.GroupBox
     Friend WithEvents lbl見出し_1 As System.Windows.Forms.Label
 End Class

@@ -623,9 +623,9 @@ Partial Class f利用者_公費画面
         'pnl選択_1
         '
         Me.pnl選択_1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.pnl選択_1.Location = New System.Drawing.Point(323, 329)
+        Me.pnl選択_1.Location = New System.Drawing.Point(316, 329)
         Me.pnl選択_1.Name = "pnl選択_1"
-        Me.pnl選択_1.Size = New System.Drawing.Size(666, 100)
+        Me.pnl選択_1.Size = New System.Drawing.Size(676, 228)
         Me.pnl選択_1.TabIndex = 51
         Me.Controls.Add(Me.pnl選択_1)
         '
@@ -633,7 +633,7 @@ Partial Class f利用者_公費画面
         '
         Me.RadioButton1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.RadioButton1.AutoSize = True
-        Me.RadioButton1.Location = New System.Drawing.Point(8, 4)
+        Me.RadioButton1.Location = New System.Drawing.Point(4, 4)
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(120, 18)
         Me.RadioButton1.TabIndex = 52
@@ -645,7 +645,7 @@ Partial Class f利用者_公費画面
         '
         Me.radio結核予防_廃止.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.radio結核予防_廃止.AutoSize = True
-        Me.radio結核予防_廃止.Location = New System.Drawing.Point(138, 4)
+        Me.radio結核予防_廃止.Location = New System.Drawing.Point(4, 26)
         Me.radio結核予防_廃止.Name = "radio結核予防_廃止"
         Me.radio結核予防_廃止.Size = New System.Drawing.Size(120, 18)
         Me.radio結核予防_廃止.TabIndex = 53
@@ -657,7 +657,7 @@ Partial Class f利用者_公費画面
         '
         Me.RadioButton3.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.RadioButton3.AutoSize = True
-        Me.RadioButton3.Location = New System.Drawing.Point(268, 4)
+        Me.RadioButton3.Location = New System.Drawing.Point(4, 48)
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(120, 18)
         Me.RadioButton3.TabIndex = 54
@@ -669,7 +669,7 @@ Partial Class f利用者_公費画面
         '
         Me.RadioButton4.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.RadioButton4.AutoSize = True
-        Me.RadioButton4.Location = New System.Drawing.Point(398, 4)
+        Me.RadioButton4.Location = New System.Drawing.Point(4, 70)
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(120, 18)
         Me.RadioButton4.TabIndex = 55
@@ -681,7 +681,7 @@ Partial Class f利用者_公費画面
         '
         Me.RadioButton5.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.RadioButton5.AutoSize = True
-        Me.RadioButton5.Location = New System.Drawing.Point(528, 4)
+        Me.RadioButton5.Location = New System.Drawing.Point(4, 92)
         Me.RadioButton5.Name = "RadioButton5"
         Me.RadioButton5.Size = New System.Drawing.Size(120, 18)
         Me.RadioButton5.TabIndex = 56
@@ -693,7 +693,7 @@ Partial Class f利用者_公費画面
         '
         Me.RadioButton6.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.RadioButton6.AutoSize = True
-        Me.RadioButton6.Location = New System.Drawing.Point(8, 28)
+        Me.RadioButton6.Location = New System.Drawing.Point(4, 114)
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(120, 18)
         Me.RadioButton6.TabIndex = 57
@@ -705,7 +705,7 @@ Partial Class f利用者_公費画面
         '
         Me.RadioButton7.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.RadioButton7.AutoSize = True
-        Me.RadioButton7.Location = New System.Drawing.Point(138, 28)
+        Me.RadioButton7.Location = New System.Drawing.Point(4, 158)
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(120, 18)
         Me.RadioButton7.TabIndex = 58
@@ -717,7 +717,7 @@ Partial Class f利用者_公費画面
         '
         Me.RadioButton8.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.RadioButton8.AutoSize = True
-        Me.RadioButton8.Location = New System.Drawing.Point(268, 28)
+        Me.RadioButton8.Location = New System.Drawing.Point(4, 180)
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(120, 18)
         Me.RadioButton8.TabIndex = 59
@@ -729,7 +729,7 @@ Partial Class f利用者_公費画面
         '
         Me.RadioButton9.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.RadioButton9.AutoSize = True
-        Me.RadioButton9.Location = New System.Drawing.Point(398, 28)
+        Me.RadioButton9.Location = New System.Drawing.Point(340, 4)
         Me.RadioButton9.Name = "RadioButton9"
         Me.RadioButton9.Size = New System.Drawing.Size(120, 18)
         Me.RadioButton9.TabIndex = 60
@@ -741,7 +741,7 @@ Partial Class f利用者_公費画面
         '
         Me.RadioButton10.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.RadioButton10.AutoSize = True
-        Me.RadioButton10.Location = New System.Drawing.Point(528, 28)
+        Me.RadioButton10.Location = New System.Drawing.Point(340, 26)
         Me.RadioButton10.Name = "RadioButton10"
         Me.RadioButton10.Size = New System.Drawing.Size(120, 18)
         Me.RadioButton10.TabIndex = 61
@@ -753,7 +753,7 @@ Partial Class f利用者_公費画面
         '
         Me.RadioButton11.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.RadioButton11.AutoSize = True
-        Me.RadioButton11.Location = New System.Drawing.Point(8, 52)
+        Me.RadioButton11.Location = New System.Drawing.Point(340, 48)
         Me.RadioButton11.Name = "RadioButton11"
         Me.RadioButton11.Size = New System.Drawing.Size(120, 18)
         Me.RadioButton11.TabIndex = 62
@@ -765,7 +765,7 @@ Partial Class f利用者_公費画面
         '
         Me.RadioButton12.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.RadioButton12.AutoSize = True
-        Me.RadioButton12.Location = New System.Drawing.Point(138, 52)
+        Me.RadioButton12.Location = New System.Drawing.Point(340, 70)
         Me.RadioButton12.Name = "RadioButton12"
         Me.RadioButton12.Size = New System.Drawing.Size(120, 18)
         Me.RadioButton12.TabIndex = 63
@@ -777,7 +777,7 @@ Partial Class f利用者_公費画面
         '
         Me.RadioButton13.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.RadioButton13.AutoSize = True
-        Me.RadioButton13.Location = New System.Drawing.Point(268, 52)
+        Me.RadioButton13.Location = New System.Drawing.Point(340, 92)
         Me.RadioButton13.Name = "RadioButton13"
         Me.RadioButton13.Size = New System.Drawing.Size(120, 18)
         Me.RadioButton13.TabIndex = 64
@@ -789,7 +789,7 @@ Partial Class f利用者_公費画面
         '
         Me.RadioButton14.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.RadioButton14.AutoSize = True
-        Me.RadioButton14.Location = New System.Drawing.Point(398, 52)
+        Me.RadioButton14.Location = New System.Drawing.Point(340, 114)
         Me.RadioButton14.Name = "RadioButton14"
         Me.RadioButton14.Size = New System.Drawing.Size(120, 18)
         Me.RadioButton14.TabIndex = 65
@@ -801,7 +801,7 @@ Partial Class f利用者_公費画面
         '
         Me.RadioButton15.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.RadioButton15.AutoSize = True
-        Me.RadioButton15.Location = New System.Drawing.Point(528, 52)
+        Me.RadioButton15.Location = New System.Drawing.Point(340, 136)
         Me.RadioButton15.Name = "RadioButton15"
         Me.RadioButton15.Size = New System.Drawing.Size(120, 18)
         Me.RadioButton15.TabIndex = 66
@@ -813,7 +813,7 @@ Partial Class f利用者_公費画面
         '
         Me.RadioButton16.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.RadioButton16.AutoSize = True
-        Me.RadioButton16.Location = New System.Drawing.Point(8, 76)
+        Me.RadioButton16.Location = New System.Drawing.Point(340, 158)
         Me.RadioButton16.Name = "RadioButton16"
         Me.RadioButton16.Size = New System.Drawing.Size(120, 18)
         Me.RadioButton16.TabIndex = 67
@@ -825,7 +825,7 @@ Partial Class f利用者_公費画面
         '
         Me.RadioButton17.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.RadioButton17.AutoSize = True
-        Me.RadioButton17.Location = New System.Drawing.Point(138, 76)
+        Me.RadioButton17.Location = New System.Drawing.Point(340, 202)
         Me.RadioButton17.Name = "RadioButton17"
         Me.RadioButton17.Size = New System.Drawing.Size(120, 18)
         Me.RadioButton17.TabIndex = 68
@@ -837,7 +837,7 @@ Partial Class f利用者_公費画面
         '
         Me.RadioButton18.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.RadioButton18.AutoSize = True
-        Me.RadioButton18.Location = New System.Drawing.Point(268, 76)
+        Me.RadioButton18.Location = New System.Drawing.Point(4, 136)
         Me.RadioButton18.Name = "RadioButton18"
         Me.RadioButton18.Size = New System.Drawing.Size(120, 18)
         Me.RadioButton18.TabIndex = 69
@@ -849,7 +849,7 @@ Partial Class f利用者_公費画面
         '
         Me.RadioButton2.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.RadioButton2.AutoSize = True
-        Me.RadioButton2.Location = New System.Drawing.Point(398, 76)
+        Me.RadioButton2.Location = New System.Drawing.Point(340, 180)
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(120, 18)
         Me.RadioButton2.TabIndex = 70

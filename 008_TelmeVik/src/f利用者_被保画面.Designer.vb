@@ -93,7 +93,7 @@ Partial Class f利用者_被保画面
         '
         Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Name = "My利用者パネル1"
-        Me.My利用者パネル1.Size = New System.Drawing.Size(712, 56)
+        Me.My利用者パネル1.Size = New System.Drawing.Size(654, 56)
         Me.My利用者パネル1.TabIndex = 1
         Me.Controls.Add(Me.My利用者パネル1)
         '

@@ -835,7 +835,7 @@ Partial Class f利用者_負担額減額画面
         Me.pnl選択_1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.pnl選択_1.Location = New System.Drawing.Point(323, 582)
         Me.pnl選択_1.Name = "pnl選択_1"
-        Me.pnl選択_1.Size = New System.Drawing.Size(666, 28)
+        Me.pnl選択_1.Size = New System.Drawing.Size(666, 50)
         Me.pnl選択_1.TabIndex = 67
         Me.Controls.Add(Me.pnl選択_1)
         '
@@ -843,7 +843,7 @@ Partial Class f利用者_負担額減額画面
         '
         Me.RadioButton4.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.RadioButton4.AutoSize = True
-        Me.RadioButton4.Location = New System.Drawing.Point(8, 4)
+        Me.RadioButton4.Location = New System.Drawing.Point(224, 26)
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(120, 18)
         Me.RadioButton4.TabIndex = 68
@@ -855,7 +855,7 @@ Partial Class f利用者_負担額減額画面
         '
         Me.RadioButton1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.RadioButton1.AutoSize = True
-        Me.RadioButton1.Location = New System.Drawing.Point(138, 4)
+        Me.RadioButton1.Location = New System.Drawing.Point(4, 4)
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(120, 18)
         Me.RadioButton1.TabIndex = 69
@@ -867,7 +867,7 @@ Partial Class f利用者_負担額減額画面
         '
         Me.RadioButton2.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.RadioButton2.AutoSize = True
-        Me.RadioButton2.Location = New System.Drawing.Point(268, 4)
+        Me.RadioButton2.Location = New System.Drawing.Point(224, 4)
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(120, 18)
         Me.RadioButton2.TabIndex = 70
@@ -879,7 +879,7 @@ Partial Class f利用者_負担額減額画面
         '
         Me.RadioButton3.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.RadioButton3.AutoSize = True
-        Me.RadioButton3.Location = New System.Drawing.Point(398, 4)
+        Me.RadioButton3.Location = New System.Drawing.Point(4, 26)
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(120, 18)
         Me.RadioButton3.TabIndex = 71
@@ -891,7 +891,7 @@ Partial Class f利用者_負担額減額画面
         '
         Me.RadioButton9.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.RadioButton9.AutoSize = True
-        Me.RadioButton9.Location = New System.Drawing.Point(528, 4)
+        Me.RadioButton9.Location = New System.Drawing.Point(424, 26)
         Me.RadioButton9.Name = "RadioButton9"
         Me.RadioButton9.Size = New System.Drawing.Size(120, 18)
         Me.RadioButton9.TabIndex = 72
@@ -902,7 +902,7 @@ Partial Class f利用者_負担額減額画面
         'pnl選択_2
         '
         Me.pnl選択_2.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.pnl選択_2.Location = New System.Drawing.Point(323, 616)
+        Me.pnl選択_2.Location = New System.Drawing.Point(323, 636)
         Me.pnl選択_2.Name = "pnl選択_2"
         Me.pnl選択_2.Size = New System.Drawing.Size(406, 28)
         Me.pnl選択_2.TabIndex = 73
@@ -924,7 +924,7 @@ Partial Class f利用者_負担額減額画面
         '
         Me.RadioButton6.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.RadioButton6.AutoSize = True
-        Me.RadioButton6.Location = New System.Drawing.Point(138, 4)
+        Me.RadioButton6.Location = New System.Drawing.Point(190, 4)
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(120, 18)
         Me.RadioButton6.TabIndex = 75
@@ -936,7 +936,7 @@ Partial Class f利用者_負担額減額画面
         '
         Me.RadioButton7.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.RadioButton7.AutoSize = True
-        Me.RadioButton7.Location = New System.Drawing.Point(268, 4)
+        Me.RadioButton7.Location = New System.Drawing.Point(320, 4)
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(120, 18)
         Me.RadioButton7.TabIndex = 76

@@ -462,7 +462,6 @@ Partial Class f登録_保険外サービス画面
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1014, 664)
-        Me.Controls.Add(Me.PictureBox1)
         Me.Controls.Add(Me.btn削除)
         Me.Controls.Add(Me.btn保存)
         Me.Controls.Add(Me.btn新規)
@@ -491,6 +490,7 @@ Partial Class f登録_保険外サービス画面
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.My登録情報_保険外サービスPageButton1)
+        Me.Controls.Add(Me.PictureBox1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "f登録_保険外サービス画面"
         Me.ShowInTaskbar = False

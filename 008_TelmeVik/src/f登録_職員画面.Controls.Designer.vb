@@ -3027,6 +3027,7 @@ Partial Class f登録_職員画面
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(1014, 664)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Controls.Add(Me.btn新規作成)
         Me.Controls.Add(Me.CheckBox1)
         Me.Controls.Add(Me.Button3)

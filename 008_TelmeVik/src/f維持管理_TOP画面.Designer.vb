@@ -184,7 +184,7 @@ Partial Public Class f維持管理_TOP画面
         '
         Me.lblバージョンや製品タイプ.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblバージョンや製品タイプ.AutoSize = True
-        Me.lblバージョンや製品タイプ.Location = New System.Drawing.Point(308, 206)
+        Me.lblバージョンや製品タイプ.Location = New System.Drawing.Point(348, 206)
         Me.lblバージョンや製品タイプ.Name = "lblバージョンや製品タイプ"
         Me.lblバージョンや製品タイプ.Size = New System.Drawing.Size(110, 15)
         Me.lblバージョンや製品タイプ.TabIndex = 14
@@ -195,7 +195,7 @@ Partial Public Class f維持管理_TOP画面
         '
         Me.lblヘルプデスク有効期限.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblヘルプデスク有効期限.AutoSize = True
-        Me.lblヘルプデスク有効期限.Location = New System.Drawing.Point(428, 206)
+        Me.lblヘルプデスク有効期限.Location = New System.Drawing.Point(348, 224)
         Me.lblヘルプデスク有効期限.Name = "lblヘルプデスク有効期限"
         Me.lblヘルプデスク有効期限.Size = New System.Drawing.Size(110, 15)
         Me.lblヘルプデスク有効期限.TabIndex = 15
