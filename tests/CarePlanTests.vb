@@ -4,12 +4,12 @@ Imports TelmeVik
 ''' <summary>The assessment, care-plan, provider-plan and care-record screens as the program joins them: client class, its form (off-screen), data class, SQL stand-in.</summary>
 <Collection("008 database")>
 Public Class CarePlanTests
-    Private Shared Function C(Of T As Control)(s As c画面_基本, name As String) As T
+    Friend Shared Function C(Of T As Control)(s As c画面_基本, name As String) As T
         Return TelmeVikClientScreenTests.C(Of T)(s, name)
     End Function
 
     ''' <summary>Selects the client as a click in the client list does.</summary>
-    Private Shared Sub SelectClient(key As String)
+    Friend Shared Sub SelectClient(key As String)
         GetType(fc).Assembly.GetType("TelmeVik.mFirstCare_共通情報").GetProperty("Selected利用者Key").SetValue(Nothing, key)
     End Sub
 

@@ -91,6 +91,11 @@ Public MustInherit Class Abstract画面_居宅療養管理指導計画書_薬剤
 
     ''' <summary>No record for the month: only the month list and 新規 are usable.</summary>
     Public Overridable Sub Init新規と削除ボタン()
+        If mBtn新規 Is Nothing Then
+            ' Only the basic-info page has 新規 and 削除: on the other pages a month without a sheet takes its keys from the month's basic-info record, so the first save writes it.
+            If PropData.更新キー = "" Then Invoke新規ボタンクリック後の処理()
+            Return
+        End If
         If PropData.更新キー = "" Then
             初期状態_コントロール全有効化(False, m無視するコントロール)
             画面_My_DataSelectList.Enabled = True

@@ -665,7 +665,7 @@ Partial Public MustInherit Class c提供サービス計画_訪問看護Renew_画
             End If
         Loop
 
-        ReDim Preserve nList(CurrentIndex)
+        ReDim Preserve nList(Math.Min(CurrentIndex, 99))
 
         Return nList
     End Function

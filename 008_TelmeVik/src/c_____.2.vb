@@ -692,8 +692,11 @@ Public MustInherit Class c画面_基本
 
     Private Const EM_GETLINECOUNT As Integer = &HBA
     Private Const EM_REPLACESEL As Integer = 194
-    Private Declare Function SendMessage Lib "User32.Dll" _
-     (ByVal hWnd As IntPtr, ByVal Msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
+    ''' <summary>EM_GETLINECOUNT, the only message sent here, answered by the box itself (user32 is not there under Mono).</summary>
+    Private Shared Function SendMessage(ByVal hWnd As IntPtr, ByVal Msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
+        Dim t As TextBoxBase = DirectCast(Control.FromHandle(hWnd), TextBoxBase)
+        Return t.GetLineFromCharIndex(t.TextLength) + 1
+    End Function
 
 
     Private Shared mIs文字削除中 As Boolean

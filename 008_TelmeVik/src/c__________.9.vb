@@ -209,9 +209,9 @@ Partial Public Class cデータ_主治医意見書
         ' Numbers are assigned only for new records. An existing record keeps its FK_計画基準 and 作成番号
         ' however often it is saved.
         If isNew Then
-            ' FK_計画基準 is drawn from the PK_計画基準 column of this same table with an empty filter, so
+            ' FK_計画基準 is drawn from the FK_計画基準 column of this same table with an empty filter, so
             ' it runs across all clients.
-            Me.FK_計画基準 = mBrivariaModule.Get最大_計画基準番号_改(adoObj, "T_サービス計画_療養管理_病院_主治医意見書", "PK_計画基準", True, "")
+            Me.FK_計画基準 = mBrivariaModule.Get最大_計画基準番号_改(adoObj, "T_サービス計画_療養管理_病院_主治医意見書", "FK_計画基準", True, "")
             ' The filter uses the selected-client key, which is the same key SaveData_Ado writes
             ' into FK_利用者. 作成番号 is therefore counted among that client's forms only.
             Me.作成番号 = mBrivariaModule.Get最大_計画基準番号_改(adoObj, "T_サービス計画_療養管理_病院_主治医意見書", "作成番号", False, String.Format("[FK_利用者] = '{0}'", mFirstCare_共通情報.Selected利用者Key))

@@ -4,9 +4,11 @@
 ''' </summary>
 Public Class cデータ_居宅療養管理指導計画書_診療情報提供書
     Inherits cデータ_基本
+    Implements Iデータ_居宅療養管理指導計画書, Iデータ_計画書系_新規_複写_関連データ有
 
     Public PK_計画基準 As Integer
     Public FK_利用者 As String
+    Public 対象年月 As String
     Public 傷病名 As String
     Public 既往歴及び家族歴 As String
     Public 治療経過 As String
@@ -27,7 +29,37 @@ Public Class cデータ_居宅療養管理指導計画書_診療情報提供書
     End Sub
     Public Sub New(ByVal itemList As List(Of cItemData), ByVal tblName As String)
         MyBase.New(itemList, tblName)
+        ModifyList("PK_計画基準")
+        ModifyList("FK_利用者")
+        ModifyList("対象年月")
     End Sub
+
+    Public Function Createデータインスタンス() As cデータ_基本 Implements Iデータ_計画書系_新規_複写_関連データ有.Createデータインスタンス
+        Return New cデータ_居宅療養管理指導計画書_診療情報提供書
+    End Function
+    ''' <summary>A new sheet takes the month's plan key, client and month from the basic-info record, as its sibling pages do.</summary>
+    Public Sub SetParamaterTo関連データAt新規作成時(ParentData As cデータ_基本) Implements Iデータ_計画書系_新規_複写_関連データ有.SetParamaterTo関連データAt新規作成時
+        With CType(ParentData, cデータ_居宅療養管理指導計画書_基本)
+            PK_計画基準 = .PK_計画基準
+            FK_利用者 = .FK_利用者
+            対象年月 = .対象年月
+        End With
+    End Sub
+    Public ReadOnly Property GetPK_Key As Integer Implements Iデータ_居宅療養管理指導計画書.GetPK_Key
+        Get
+            Return PK_計画基準
+        End Get
+    End Property
+    Public ReadOnly Property Get作成年月日 As Date Implements Iデータ_居宅療養管理指導計画書.Get作成年月日
+        Get
+            Return 作成年月日
+        End Get
+    End Property
+    Public ReadOnly Property Get対象年月 As String Implements Iデータ_居宅療養管理指導計画書.Get対象年月
+        Get
+            Return 対象年月
+        End Get
+    End Property
 
     Public Overrides Function GetDataClassType() As System.Type
         Return Me.GetType

@@ -8,7 +8,7 @@ Public Class cデータ_提供サービス計画書_訪問看護報告書
     Inherits cデータ_基本
     Implements Iデータ_提供サービス計画_訪問看護指示書以降
 
-    Public Const TBL名 As String = "T_サービス計画_提供_訪問看護報告書"
+    Private Const TBL名 As String = "T_サービス計画_提供_訪問看護報告書"
 
     Public PK_報告書基準 As Integer
     Public 報告書番号 As Integer

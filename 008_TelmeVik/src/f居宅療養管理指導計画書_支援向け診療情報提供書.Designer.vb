@@ -113,27 +113,27 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.tel支援事業者 = New TelmeVik.MyTel()
         Me.fax支援事業者 = New TelmeVik.MyTel()
         Me.hist支援事業者_担当者 = New TelmeVik.MyHistoryCombo()
-        Me.chkADL_入浴 = New System.Windows.Forms.CheckBox()
-        Me.chkADL_排泄 = New System.Windows.Forms.CheckBox()
-        Me.chkADL_整容 = New System.Windows.Forms.CheckBox()
-        Me.chkADL_更衣 = New System.Windows.Forms.CheckBox()
-        Me.chkADL_移動 = New System.Windows.Forms.CheckBox()
-        Me.chkADL_食事 = New System.Windows.Forms.CheckBox()
-        Me.chkPK_計画基準 = New System.Windows.Forms.CheckBox()
-        Me.chk一言アドバイス = New System.Windows.Forms.CheckBox()
+        Me.chkADL_入浴 = New System.Windows.Forms.TextBox()
+        Me.chkADL_排泄 = New System.Windows.Forms.TextBox()
+        Me.chkADL_整容 = New System.Windows.Forms.TextBox()
+        Me.chkADL_更衣 = New System.Windows.Forms.TextBox()
+        Me.chkADL_移動 = New System.Windows.Forms.TextBox()
+        Me.chkADL_食事 = New System.Windows.Forms.TextBox()
+        Me.chkPK_計画基準 = New System.Windows.Forms.Label()
+        Me.chk一言アドバイス = New System.Windows.Forms.TextBox()
         Me.ttb介護サービス_その他 = New TelmeVik.TransTextbox()
         Me.date作成年月日 = New TelmeVik.MyDate()
-        Me.chk傷病名 = New System.Windows.Forms.CheckBox()
-        Me.chk医師名 = New System.Windows.Forms.CheckBox()
-        Me.chk問題点等 = New System.Windows.Forms.CheckBox()
-        Me.chk変化 = New System.Windows.Forms.CheckBox()
-        Me.chk寝たきり度 = New System.Windows.Forms.CheckBox()
-        Me.chk対象年月 = New System.Windows.Forms.CheckBox()
-        Me.chk患者年齢 = New System.Windows.Forms.CheckBox()
-        Me.chk患者性別 = New System.Windows.Forms.CheckBox()
-        Me.chk患者氏名 = New System.Windows.Forms.CheckBox()
+        Me.chk傷病名 = New System.Windows.Forms.TextBox()
+        Me.chk医師名 = New System.Windows.Forms.TextBox()
+        Me.chk問題点等 = New System.Windows.Forms.TextBox()
+        Me.chk変化 = New System.Windows.Forms.TextBox()
+        Me.chk寝たきり度 = New System.Windows.Forms.TextBox()
+        Me.chk対象年月 = New System.Windows.Forms.Label()
+        Me.chk患者年齢 = New System.Windows.Forms.TextBox()
+        Me.chk患者性別 = New System.Windows.Forms.TextBox()
+        Me.chk患者氏名 = New System.Windows.Forms.TextBox()
         Me.date患者生年月日 = New TelmeVik.MyDate()
-        Me.chk日常生活自立度 = New System.Windows.Forms.CheckBox()
+        Me.chk日常生活自立度 = New System.Windows.Forms.TextBox()
         Me.ttb留意事項_その他 = New TelmeVik.TransTextbox()
         Me.ttb留意事項_嚥下 = New TelmeVik.TransTextbox()
         Me.ttb留意事項_嚥下_有無 = New TelmeVik.TransTextbox()
@@ -143,25 +143,25 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.ttb留意事項_移動_有無 = New TelmeVik.TransTextbox()
         Me.ttb留意事項_血圧 = New TelmeVik.TransTextbox()
         Me.ttb留意事項_血圧_有無 = New TelmeVik.TransTextbox()
-        Me.chk病院FAX = New System.Windows.Forms.CheckBox()
-        Me.chk病院TEL = New System.Windows.Forms.CheckBox()
+        Me.chk病院FAX = New System.Windows.Forms.TextBox()
+        Me.chk病院TEL = New System.Windows.Forms.TextBox()
         Me.ttb病院住所_その他 = New TelmeVik.TransTextbox()
-        Me.chk病院住所_市区町村 = New System.Windows.Forms.CheckBox()
-        Me.chk病院住所_郵便番号 = New System.Windows.Forms.CheckBox()
-        Me.chk病院住所_都道府県 = New System.Windows.Forms.CheckBox()
-        Me.chk病院名 = New System.Windows.Forms.CheckBox()
-        Me.chk訪問看護_月回数 = New System.Windows.Forms.CheckBox()
-        Me.chk訪問看護_有無 = New System.Windows.Forms.CheckBox()
-        Me.chk訪問診療_月回数 = New System.Windows.Forms.CheckBox()
-        Me.chk訪問診療_有無 = New System.Windows.Forms.CheckBox()
-        Me.chk送付先 = New System.Windows.Forms.CheckBox()
-        Me.chk送付先FAX = New System.Windows.Forms.CheckBox()
-        Me.chk送付先TEL = New System.Windows.Forms.CheckBox()
+        Me.chk病院住所_市区町村 = New System.Windows.Forms.TextBox()
+        Me.chk病院住所_郵便番号 = New System.Windows.Forms.TextBox()
+        Me.chk病院住所_都道府県 = New System.Windows.Forms.TextBox()
+        Me.chk病院名 = New System.Windows.Forms.TextBox()
+        Me.chk訪問看護_月回数 = New System.Windows.Forms.TextBox()
+        Me.chk訪問看護_有無 = New System.Windows.Forms.TextBox()
+        Me.chk訪問診療_月回数 = New System.Windows.Forms.TextBox()
+        Me.chk訪問診療_有無 = New System.Windows.Forms.TextBox()
+        Me.chk送付先 = New System.Windows.Forms.TextBox()
+        Me.chk送付先FAX = New System.Windows.Forms.TextBox()
+        Me.chk送付先TEL = New System.Windows.Forms.TextBox()
         Me.ttb送付先住所_その他 = New TelmeVik.TransTextbox()
-        Me.chk送付先住所_市区町村 = New System.Windows.Forms.CheckBox()
-        Me.chk送付先住所_郵便番号 = New System.Windows.Forms.CheckBox()
-        Me.chk送付先住所_都道府県 = New System.Windows.Forms.CheckBox()
-        Me.chk送付先名称 = New System.Windows.Forms.CheckBox()
+        Me.chk送付先住所_市区町村 = New System.Windows.Forms.TextBox()
+        Me.chk送付先住所_郵便番号 = New System.Windows.Forms.TextBox()
+        Me.chk送付先住所_都道府県 = New System.Windows.Forms.TextBox()
+        Me.chk送付先名称 = New System.Windows.Forms.TextBox()
         Me.gb2.SuspendLayout()
         Me.gb3.SuspendLayout()
         Me.gb4.SuspendLayout()
@@ -920,6 +920,7 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.chkその他.Name = "chkその他"
         Me.chkその他.Size = New System.Drawing.Size(180, 16)
         Me.chkその他.Text = "その他"
+        Me.chkその他.Tag = "介護サービス_その他,varchar"
         '
         'txtその他_内容
         '
@@ -1163,7 +1164,7 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.ttb介護サービス_その他.Location = New System.Drawing.Point(8, 703)
         Me.ttb介護サービス_その他.Name = "ttb介護サービス_その他"
         Me.ttb介護サービス_その他.Size = New System.Drawing.Size(420, 60)
-        Me.ttb介護サービス_その他.Tag = "介護サービス_その他,varchar"
+        Me.ttb介護サービス_その他.Tag = "介護サービス_その他_内容,varchar"
         '
         'date作成年月日
         '
@@ -1711,27 +1712,27 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
     Friend WithEvents tel支援事業者 As TelmeVik.MyTel
     Friend WithEvents fax支援事業者 As TelmeVik.MyTel
     Friend WithEvents hist支援事業者_担当者 As TelmeVik.MyHistoryCombo
-    Friend WithEvents chkADL_入浴 As System.Windows.Forms.CheckBox
-    Friend WithEvents chkADL_排泄 As System.Windows.Forms.CheckBox
-    Friend WithEvents chkADL_整容 As System.Windows.Forms.CheckBox
-    Friend WithEvents chkADL_更衣 As System.Windows.Forms.CheckBox
-    Friend WithEvents chkADL_移動 As System.Windows.Forms.CheckBox
-    Friend WithEvents chkADL_食事 As System.Windows.Forms.CheckBox
-    Friend WithEvents chkPK_計画基準 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk一言アドバイス As System.Windows.Forms.CheckBox
+    Friend WithEvents chkADL_入浴 As System.Windows.Forms.TextBox
+    Friend WithEvents chkADL_排泄 As System.Windows.Forms.TextBox
+    Friend WithEvents chkADL_整容 As System.Windows.Forms.TextBox
+    Friend WithEvents chkADL_更衣 As System.Windows.Forms.TextBox
+    Friend WithEvents chkADL_移動 As System.Windows.Forms.TextBox
+    Friend WithEvents chkADL_食事 As System.Windows.Forms.TextBox
+    Friend WithEvents chkPK_計画基準 As System.Windows.Forms.Label
+    Friend WithEvents chk一言アドバイス As System.Windows.Forms.TextBox
     Friend WithEvents ttb介護サービス_その他 As TelmeVik.TransTextbox
     Friend WithEvents date作成年月日 As TelmeVik.MyDate
-    Friend WithEvents chk傷病名 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk医師名 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk問題点等 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk変化 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk寝たきり度 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk対象年月 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk患者年齢 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk患者性別 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk患者氏名 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk傷病名 As System.Windows.Forms.TextBox
+    Friend WithEvents chk医師名 As System.Windows.Forms.TextBox
+    Friend WithEvents chk問題点等 As System.Windows.Forms.TextBox
+    Friend WithEvents chk変化 As System.Windows.Forms.TextBox
+    Friend WithEvents chk寝たきり度 As System.Windows.Forms.TextBox
+    Friend WithEvents chk対象年月 As System.Windows.Forms.Label
+    Friend WithEvents chk患者年齢 As System.Windows.Forms.TextBox
+    Friend WithEvents chk患者性別 As System.Windows.Forms.TextBox
+    Friend WithEvents chk患者氏名 As System.Windows.Forms.TextBox
     Friend WithEvents date患者生年月日 As TelmeVik.MyDate
-    Friend WithEvents chk日常生活自立度 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk日常生活自立度 As System.Windows.Forms.TextBox
     Friend WithEvents ttb留意事項_その他 As TelmeVik.TransTextbox
     Friend WithEvents ttb留意事項_嚥下 As TelmeVik.TransTextbox
     Friend WithEvents ttb留意事項_嚥下_有無 As TelmeVik.TransTextbox
@@ -1741,23 +1742,23 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
     Friend WithEvents ttb留意事項_移動_有無 As TelmeVik.TransTextbox
     Friend WithEvents ttb留意事項_血圧 As TelmeVik.TransTextbox
     Friend WithEvents ttb留意事項_血圧_有無 As TelmeVik.TransTextbox
-    Friend WithEvents chk病院FAX As System.Windows.Forms.CheckBox
-    Friend WithEvents chk病院TEL As System.Windows.Forms.CheckBox
+    Friend WithEvents chk病院FAX As System.Windows.Forms.TextBox
+    Friend WithEvents chk病院TEL As System.Windows.Forms.TextBox
     Friend WithEvents ttb病院住所_その他 As TelmeVik.TransTextbox
-    Friend WithEvents chk病院住所_市区町村 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk病院住所_郵便番号 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk病院住所_都道府県 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk病院名 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk訪問看護_月回数 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk訪問看護_有無 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk訪問診療_月回数 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk訪問診療_有無 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk送付先 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk送付先FAX As System.Windows.Forms.CheckBox
-    Friend WithEvents chk送付先TEL As System.Windows.Forms.CheckBox
+    Friend WithEvents chk病院住所_市区町村 As System.Windows.Forms.TextBox
+    Friend WithEvents chk病院住所_郵便番号 As System.Windows.Forms.TextBox
+    Friend WithEvents chk病院住所_都道府県 As System.Windows.Forms.TextBox
+    Friend WithEvents chk病院名 As System.Windows.Forms.TextBox
+    Friend WithEvents chk訪問看護_月回数 As System.Windows.Forms.TextBox
+    Friend WithEvents chk訪問看護_有無 As System.Windows.Forms.TextBox
+    Friend WithEvents chk訪問診療_月回数 As System.Windows.Forms.TextBox
+    Friend WithEvents chk訪問診療_有無 As System.Windows.Forms.TextBox
+    Friend WithEvents chk送付先 As System.Windows.Forms.TextBox
+    Friend WithEvents chk送付先FAX As System.Windows.Forms.TextBox
+    Friend WithEvents chk送付先TEL As System.Windows.Forms.TextBox
     Friend WithEvents ttb送付先住所_その他 As TelmeVik.TransTextbox
-    Friend WithEvents chk送付先住所_市区町村 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk送付先住所_郵便番号 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk送付先住所_都道府県 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk送付先名称 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk送付先住所_市区町村 As System.Windows.Forms.TextBox
+    Friend WithEvents chk送付先住所_郵便番号 As System.Windows.Forms.TextBox
+    Friend WithEvents chk送付先住所_都道府県 As System.Windows.Forms.TextBox
+    Friend WithEvents chk送付先名称 As System.Windows.Forms.TextBox
 End Class

@@ -21,6 +21,7 @@ Partial Public Class f提供サービス計画書_基本
         Me.My利用者パネル1 = New TelmeVik.My利用者パネル()
         Me.My提供_計画書PageButton1 = New TelmeVik.My提供_計画書PageButton()
         Me.grp職業 = New System.Windows.Forms.GroupBox()
+        Me.grp基本 = New System.Windows.Forms.GroupBox()
         Me.btn複写 = New System.Windows.Forms.Button()
         Me.btn緊急連絡先1 = New System.Windows.Forms.Button()
         Me.btn緊急連絡先2 = New System.Windows.Forms.Button()
@@ -62,35 +63,75 @@ Partial Public Class f提供サービス計画書_基本
         Me.txt住所１_主治医 = New System.Windows.Forms.TextBox()
         Me.grp計画作成日 = New System.Windows.Forms.GroupBox()
         Me.lbl選択リスト = New System.Windows.Forms.Label()
-        Me.chkPK_計画基準 = New System.Windows.Forms.CheckBox()
-        Me.chkmサービス種別 = New System.Windows.Forms.CheckBox()
-        Me.chkサービス区分 = New System.Windows.Forms.CheckBox()
-        Me.chk主治医_医師名 = New System.Windows.Forms.CheckBox()
-        Me.chk主治医_病院名1 = New System.Windows.Forms.CheckBox()
-        Me.chk主治医_病院名2 = New System.Windows.Forms.CheckBox()
+        Me.chkPK_計画基準 = New System.Windows.Forms.Label()
+        Me.chkmサービス種別 = New System.Windows.Forms.Label()
+        Me.chkサービス区分 = New System.Windows.Forms.Label()
+        Me.chk主治医_医師名 = New System.Windows.Forms.Label()
+        Me.chk主治医_病院名1 = New System.Windows.Forms.Label()
+        Me.chk主治医_病院名2 = New System.Windows.Forms.Label()
         Me.ttb主治医住所_その他 = New TelmeVik.TransTextbox()
-        Me.chk保険者名 = New System.Windows.Forms.CheckBox()
-        Me.chk保険者番号 = New System.Windows.Forms.CheckBox()
-        Me.chk利用者_TEL = New System.Windows.Forms.CheckBox()
-        Me.chk利用者_住所1 = New System.Windows.Forms.CheckBox()
-        Me.chk利用者_住所2 = New System.Windows.Forms.CheckBox()
-        Me.chk利用者_氏名 = New System.Windows.Forms.CheckBox()
-        Me.chk利用者_郵便番号 = New System.Windows.Forms.CheckBox()
-        Me.chk家族図 = New System.Windows.Forms.CheckBox()
-        Me.chk支援事業所_ケアマネ = New System.Windows.Forms.CheckBox()
-        Me.chk支援事業所_名称 = New System.Windows.Forms.CheckBox()
-        Me.chk支援事業所_番号 = New System.Windows.Forms.CheckBox()
-        Me.chk緊急連絡先_住所1 = New System.Windows.Forms.CheckBox()
-        Me.chk緊急連絡先_住所2 = New System.Windows.Forms.CheckBox()
-        Me.chk緊急連絡先_住所3 = New System.Windows.Forms.CheckBox()
-        Me.chk要介護度 = New System.Windows.Forms.CheckBox()
+        Me.chk保険者名 = New System.Windows.Forms.Label()
+        Me.chk保険者番号 = New System.Windows.Forms.Label()
+        Me.chk利用者_TEL = New System.Windows.Forms.Label()
+        Me.chk利用者_住所1 = New System.Windows.Forms.Label()
+        Me.chk利用者_住所2 = New System.Windows.Forms.Label()
+        Me.chk利用者_氏名 = New System.Windows.Forms.Label()
+        Me.chk利用者_郵便番号 = New System.Windows.Forms.Label()
+        Me.chk家族図 = New System.Windows.Forms.Label()
+        Me.chk支援事業所_ケアマネ = New System.Windows.Forms.Label()
+        Me.chk支援事業所_名称 = New System.Windows.Forms.Label()
+        Me.chk支援事業所_番号 = New System.Windows.Forms.Label()
+        Me.chk緊急連絡先_住所1 = New System.Windows.Forms.Label()
+        Me.chk緊急連絡先_住所2 = New System.Windows.Forms.Label()
+        Me.chk緊急連絡先_住所3 = New System.Windows.Forms.Label()
+        Me.chk要介護度 = New System.Windows.Forms.Label()
         Me.date計画基準日 = New TelmeVik.MyDate()
-        Me.chk計画書番号 = New System.Windows.Forms.CheckBox()
+        Me.chk計画書番号 = New System.Windows.Forms.Label()
         Me.date認定有効期間終了 = New TelmeVik.MyDate()
         Me.date認定有効期間開始 = New TelmeVik.MyDate()
         Me.grp職業.SuspendLayout()
         Me.grp計画作成日.SuspendLayout()
         Me.SuspendLayout()
+        '
+        'btn新規
+        '
+        Me.btn新規 = New System.Windows.Forms.Button()
+        Me.btn新規.Location = New System.Drawing.Point(736, 45)
+        Me.btn新規.Name = "btn新規"
+        Me.btn新規.Size = New System.Drawing.Size(59, 22)
+        Me.btn新規.Tag = "新規"
+        Me.btn新規.Text = "新規"
+        Me.Controls.Add(Me.btn新規)
+        '
+        'btn保存
+        '
+        Me.btn保存 = New System.Windows.Forms.Button()
+        Me.btn保存.Location = New System.Drawing.Point(799, 45)
+        Me.btn保存.Name = "btn保存"
+        Me.btn保存.Size = New System.Drawing.Size(59, 22)
+        Me.btn保存.Tag = "保存"
+        Me.btn保存.Text = "保存"
+        Me.Controls.Add(Me.btn保存)
+        '
+        'btn印刷
+        '
+        Me.btn印刷 = New System.Windows.Forms.Button()
+        Me.btn印刷.Location = New System.Drawing.Point(860, 45)
+        Me.btn印刷.Name = "btn印刷"
+        Me.btn印刷.Size = New System.Drawing.Size(59, 22)
+        Me.btn印刷.Tag = "印刷"
+        Me.btn印刷.Text = "印刷"
+        Me.Controls.Add(Me.btn印刷)
+        '
+        'btn削除
+        '
+        Me.btn削除 = New System.Windows.Forms.Button()
+        Me.btn削除.Location = New System.Drawing.Point(925, 45)
+        Me.btn削除.Name = "btn削除"
+        Me.btn削除.Size = New System.Drawing.Size(49, 22)
+        Me.btn削除.Tag = "削除"
+        Me.btn削除.Text = "削除"
+        Me.Controls.Add(Me.btn削除)
         '
         'cmb計画作成日
         '
@@ -118,10 +159,11 @@ Partial Public Class f提供サービス計画書_基本
         'grp職業
         '
         Me.Controls.Add(Me.grp職業)
+        Me.Controls.Add(Me.grp基本)
         '
         'btn複写
         '
-        Me.grp職業.Controls.Add(Me.btn複写)
+        Me.grp基本.Controls.Add(Me.btn複写)
         Me.btn複写.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.btn複写.Location = New System.Drawing.Point(8, 18)
         Me.btn複写.Name = "btn複写"
@@ -130,7 +172,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         'btn緊急連絡先1
         '
-        Me.grp職業.Controls.Add(Me.btn緊急連絡先1)
+        Me.grp基本.Controls.Add(Me.btn緊急連絡先1)
         Me.btn緊急連絡先1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.btn緊急連絡先1.Location = New System.Drawing.Point(106, 18)
         Me.btn緊急連絡先1.Name = "btn緊急連絡先1"
@@ -139,7 +181,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         'btn緊急連絡先2
         '
-        Me.grp職業.Controls.Add(Me.btn緊急連絡先2)
+        Me.grp基本.Controls.Add(Me.btn緊急連絡先2)
         Me.btn緊急連絡先2.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.btn緊急連絡先2.Location = New System.Drawing.Point(204, 18)
         Me.btn緊急連絡先2.Name = "btn緊急連絡先2"
@@ -148,7 +190,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         'btn主治医
         '
-        Me.grp職業.Controls.Add(Me.btn主治医)
+        Me.grp基本.Controls.Add(Me.btn主治医)
         Me.btn主治医.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.btn主治医.Location = New System.Drawing.Point(302, 18)
         Me.btn主治医.Name = "btn主治医"
@@ -157,7 +199,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         'btn主治医２
         '
-        Me.grp職業.Controls.Add(Me.btn主治医２)
+        Me.grp基本.Controls.Add(Me.btn主治医２)
         Me.btn主治医２.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.btn主治医２.Location = New System.Drawing.Point(8, 46)
         Me.btn主治医２.Name = "btn主治医２"
@@ -166,7 +208,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         'btn主治医３
         '
-        Me.grp職業.Controls.Add(Me.btn主治医３)
+        Me.grp基本.Controls.Add(Me.btn主治医３)
         Me.btn主治医３.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.btn主治医３.Location = New System.Drawing.Point(106, 46)
         Me.btn主治医３.Name = "btn主治医３"
@@ -175,7 +217,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         'cmb支援事業所名
         '
-        Me.grp職業.Controls.Add(Me.cmb支援事業所名)
+        Me.grp基本.Controls.Add(Me.cmb支援事業所名)
         Me.cmb支援事業所名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb支援事業所名.Location = New System.Drawing.Point(204, 46)
         Me.cmb支援事業所名.Name = "cmb支援事業所名"
@@ -191,7 +233,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         'My家族図_画面用1
         '
-        Me.grp職業.Controls.Add(Me.My家族図_画面用1)
+        Me.grp基本.Controls.Add(Me.My家族図_画面用1)
         Me.My家族図_画面用1.Location = New System.Drawing.Point(216, 74)
         Me.My家族図_画面用1.Name = "My家族図_画面用1"
         Me.My家族図_画面用1.Size = New System.Drawing.Size(150, 20)
@@ -199,7 +241,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         'tel支援事業所
         '
-        Me.grp職業.Controls.Add(Me.tel支援事業所)
+        Me.grp基本.Controls.Add(Me.tel支援事業所)
         Me.tel支援事業所.Location = New System.Drawing.Point(8, 100)
         Me.tel支援事業所.Name = "tel支援事業所"
         Me.tel支援事業所.Size = New System.Drawing.Size(120, 19)
@@ -207,14 +249,14 @@ Partial Public Class f提供サービス計画書_基本
         '
         'DateS計画変更日
         '
-        Me.grp職業.Controls.Add(Me.DateS計画変更日)
+        Me.grp基本.Controls.Add(Me.DateS計画変更日)
         Me.DateS計画変更日.Location = New System.Drawing.Point(136, 100)
         Me.DateS計画変更日.Name = "DateS計画変更日"
         Me.DateS計画変更日.Size = New System.Drawing.Size(125, 19)
         '
         'txt被保険者番号
         '
-        Me.grp職業.Controls.Add(Me.txt被保険者番号)
+        Me.grp基本.Controls.Add(Me.txt被保険者番号)
         Me.txt被保険者番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txt被保険者番号.Location = New System.Drawing.Point(8, 125)
         Me.txt被保険者番号.Name = "txt被保険者番号"
@@ -223,14 +265,14 @@ Partial Public Class f提供サービス計画書_基本
         '
         'zip本人
         '
-        Me.grp職業.Controls.Add(Me.zip本人)
+        Me.grp基本.Controls.Add(Me.zip本人)
         Me.zip本人.Location = New System.Drawing.Point(316, 125)
         Me.zip本人.Name = "zip本人"
         Me.zip本人.Size = New System.Drawing.Size(80, 19)
         '
         'hist都道府県_本人連絡先
         '
-        Me.grp職業.Controls.Add(Me.hist都道府県_本人連絡先)
+        Me.grp基本.Controls.Add(Me.hist都道府県_本人連絡先)
         Me.hist都道府県_本人連絡先.Location = New System.Drawing.Point(8, 150)
         Me.hist都道府県_本人連絡先.Name = "hist都道府県_本人連絡先"
         Me.hist都道府県_本人連絡先.Size = New System.Drawing.Size(200, 20)
@@ -238,7 +280,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         'hist市区町村_本人連絡先
         '
-        Me.grp職業.Controls.Add(Me.hist市区町村_本人連絡先)
+        Me.grp基本.Controls.Add(Me.hist市区町村_本人連絡先)
         Me.hist市区町村_本人連絡先.Location = New System.Drawing.Point(216, 150)
         Me.hist市区町村_本人連絡先.Name = "hist市区町村_本人連絡先"
         Me.hist市区町村_本人連絡先.Size = New System.Drawing.Size(200, 20)
@@ -246,7 +288,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         'txt住所１_本人連絡先
         '
-        Me.grp職業.Controls.Add(Me.txt住所１_本人連絡先)
+        Me.grp基本.Controls.Add(Me.txt住所１_本人連絡先)
         Me.txt住所１_本人連絡先.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txt住所１_本人連絡先.Location = New System.Drawing.Point(8, 176)
         Me.txt住所１_本人連絡先.Name = "txt住所１_本人連絡先"
@@ -254,14 +296,14 @@ Partial Public Class f提供サービス計画書_基本
         '
         'MyTel1
         '
-        Me.grp職業.Controls.Add(Me.MyTel1)
+        Me.grp基本.Controls.Add(Me.MyTel1)
         Me.MyTel1.Location = New System.Drawing.Point(316, 176)
         Me.MyTel1.Name = "MyTel1"
         Me.MyTel1.Size = New System.Drawing.Size(120, 19)
         '
         'cmb緊急_氏名
         '
-        Me.grp職業.Controls.Add(Me.cmb緊急_氏名)
+        Me.grp基本.Controls.Add(Me.cmb緊急_氏名)
         Me.cmb緊急_氏名.Location = New System.Drawing.Point(8, 201)
         Me.cmb緊急_氏名.Name = "cmb緊急_氏名"
         Me.cmb緊急_氏名.Size = New System.Drawing.Size(200, 20)
@@ -269,7 +311,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         'cmb緊急_続柄
         '
-        Me.grp職業.Controls.Add(Me.cmb緊急_続柄)
+        Me.grp基本.Controls.Add(Me.cmb緊急_続柄)
         Me.cmb緊急_続柄.Location = New System.Drawing.Point(216, 201)
         Me.cmb緊急_続柄.Name = "cmb緊急_続柄"
         Me.cmb緊急_続柄.Size = New System.Drawing.Size(200, 20)
@@ -277,7 +319,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         'zip緊急
         '
-        Me.grp職業.Controls.Add(Me.zip緊急)
+        Me.grp基本.Controls.Add(Me.zip緊急)
         Me.zip緊急.Location = New System.Drawing.Point(8, 227)
         Me.zip緊急.Name = "zip緊急"
         Me.zip緊急.Size = New System.Drawing.Size(80, 19)
@@ -285,21 +327,21 @@ Partial Public Class f提供サービス計画書_基本
         '
         'hist都道府県_緊急
         '
-        Me.grp職業.Controls.Add(Me.hist都道府県_緊急)
+        Me.grp基本.Controls.Add(Me.hist都道府県_緊急)
         Me.hist都道府県_緊急.Location = New System.Drawing.Point(96, 227)
         Me.hist都道府県_緊急.Name = "hist都道府県_緊急"
         Me.hist都道府県_緊急.Size = New System.Drawing.Size(200, 20)
         '
         'hist市区町村_緊急
         '
-        Me.grp職業.Controls.Add(Me.hist市区町村_緊急)
+        Me.grp基本.Controls.Add(Me.hist市区町村_緊急)
         Me.hist市区町村_緊急.Location = New System.Drawing.Point(8, 253)
         Me.hist市区町村_緊急.Name = "hist市区町村_緊急"
         Me.hist市区町村_緊急.Size = New System.Drawing.Size(200, 20)
         '
         'txt緊急住所
         '
-        Me.grp職業.Controls.Add(Me.txt緊急住所)
+        Me.grp基本.Controls.Add(Me.txt緊急住所)
         Me.txt緊急住所.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txt緊急住所.Location = New System.Drawing.Point(8, 279)
         Me.txt緊急住所.Name = "txt緊急住所"
@@ -307,7 +349,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         'tel緊急
         '
-        Me.grp職業.Controls.Add(Me.tel緊急)
+        Me.grp基本.Controls.Add(Me.tel緊急)
         Me.tel緊急.Location = New System.Drawing.Point(316, 279)
         Me.tel緊急.Name = "tel緊急"
         Me.tel緊急.Size = New System.Drawing.Size(120, 19)
@@ -315,14 +357,14 @@ Partial Public Class f提供サービス計画書_基本
         '
         'cmb担当ケアマネ
         '
-        Me.grp職業.Controls.Add(Me.cmb担当ケアマネ)
+        Me.grp基本.Controls.Add(Me.cmb担当ケアマネ)
         Me.cmb担当ケアマネ.Location = New System.Drawing.Point(8, 304)
         Me.cmb担当ケアマネ.Name = "cmb担当ケアマネ"
         Me.cmb担当ケアマネ.Size = New System.Drawing.Size(200, 20)
         '
         'cmb事業所
         '
-        Me.grp職業.Controls.Add(Me.cmb事業所)
+        Me.grp基本.Controls.Add(Me.cmb事業所)
         Me.cmb事業所.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb事業所.Location = New System.Drawing.Point(216, 304)
         Me.cmb事業所.Name = "cmb事業所"
@@ -330,7 +372,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         'Cmb要介護度
         '
-        Me.grp職業.Controls.Add(Me.Cmb要介護度)
+        Me.grp基本.Controls.Add(Me.Cmb要介護度)
         Me.Cmb要介護度.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Cmb要介護度.Location = New System.Drawing.Point(8, 330)
         Me.Cmb要介護度.Name = "Cmb要介護度"
@@ -338,7 +380,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         'cmb保険者
         '
-        Me.grp職業.Controls.Add(Me.cmb保険者)
+        Me.grp基本.Controls.Add(Me.cmb保険者)
         Me.cmb保険者.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb保険者.Location = New System.Drawing.Point(166, 330)
         Me.cmb保険者.Name = "cmb保険者"
@@ -346,35 +388,35 @@ Partial Public Class f提供サービス計画書_基本
         '
         'Date有効FROM
         '
-        Me.grp職業.Controls.Add(Me.Date有効FROM)
+        Me.grp基本.Controls.Add(Me.Date有効FROM)
         Me.Date有効FROM.Location = New System.Drawing.Point(8, 356)
         Me.Date有効FROM.Name = "Date有効FROM"
         Me.Date有効FROM.Size = New System.Drawing.Size(125, 19)
         '
         'Date有効TO
         '
-        Me.grp職業.Controls.Add(Me.Date有効TO)
+        Me.grp基本.Controls.Add(Me.Date有効TO)
         Me.Date有効TO.Location = New System.Drawing.Point(141, 356)
         Me.Date有効TO.Name = "Date有効TO"
         Me.Date有効TO.Size = New System.Drawing.Size(125, 19)
         '
         'MyHistoryCombo1
         '
-        Me.grp職業.Controls.Add(Me.MyHistoryCombo1)
+        Me.grp基本.Controls.Add(Me.MyHistoryCombo1)
         Me.MyHistoryCombo1.Location = New System.Drawing.Point(8, 381)
         Me.MyHistoryCombo1.Name = "MyHistoryCombo1"
         Me.MyHistoryCombo1.Size = New System.Drawing.Size(200, 20)
         '
         'hist主治医師名
         '
-        Me.grp職業.Controls.Add(Me.hist主治医師名)
+        Me.grp基本.Controls.Add(Me.hist主治医師名)
         Me.hist主治医師名.Location = New System.Drawing.Point(216, 381)
         Me.hist主治医師名.Name = "hist主治医師名"
         Me.hist主治医師名.Size = New System.Drawing.Size(200, 20)
         '
         'TextBox11
         '
-        Me.grp職業.Controls.Add(Me.TextBox11)
+        Me.grp基本.Controls.Add(Me.TextBox11)
         Me.TextBox11.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.TextBox11.Location = New System.Drawing.Point(8, 407)
         Me.TextBox11.Name = "TextBox11"
@@ -382,7 +424,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         'tel主治医
         '
-        Me.grp職業.Controls.Add(Me.tel主治医)
+        Me.grp基本.Controls.Add(Me.tel主治医)
         Me.tel主治医.Location = New System.Drawing.Point(316, 407)
         Me.tel主治医.Name = "tel主治医"
         Me.tel主治医.Size = New System.Drawing.Size(120, 19)
@@ -390,7 +432,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         'fax主治医
         '
-        Me.grp職業.Controls.Add(Me.fax主治医)
+        Me.grp基本.Controls.Add(Me.fax主治医)
         Me.fax主治医.Location = New System.Drawing.Point(8, 432)
         Me.fax主治医.Name = "fax主治医"
         Me.fax主治医.Size = New System.Drawing.Size(120, 19)
@@ -398,7 +440,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         'zip主治医
         '
-        Me.grp職業.Controls.Add(Me.zip主治医)
+        Me.grp基本.Controls.Add(Me.zip主治医)
         Me.zip主治医.Location = New System.Drawing.Point(136, 432)
         Me.zip主治医.Name = "zip主治医"
         Me.zip主治医.Size = New System.Drawing.Size(80, 19)
@@ -406,7 +448,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         'hist都道府県_主治医
         '
-        Me.grp職業.Controls.Add(Me.hist都道府県_主治医)
+        Me.grp基本.Controls.Add(Me.hist都道府県_主治医)
         Me.hist都道府県_主治医.Location = New System.Drawing.Point(224, 432)
         Me.hist都道府県_主治医.Name = "hist都道府県_主治医"
         Me.hist都道府県_主治医.Size = New System.Drawing.Size(200, 20)
@@ -414,7 +456,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         'hist市区町村_主治医
         '
-        Me.grp職業.Controls.Add(Me.hist市区町村_主治医)
+        Me.grp基本.Controls.Add(Me.hist市区町村_主治医)
         Me.hist市区町村_主治医.Location = New System.Drawing.Point(8, 458)
         Me.hist市区町村_主治医.Name = "hist市区町村_主治医"
         Me.hist市区町村_主治医.Size = New System.Drawing.Size(200, 20)
@@ -422,16 +464,16 @@ Partial Public Class f提供サービス計画書_基本
         '
         'txt住所１_主治医
         '
-        Me.grp職業.Controls.Add(Me.txt住所１_主治医)
+        Me.grp基本.Controls.Add(Me.txt住所１_主治医)
         Me.txt住所１_主治医.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txt住所１_主治医.Location = New System.Drawing.Point(8, 484)
         Me.txt住所１_主治医.Name = "txt住所１_主治医"
         Me.txt住所１_主治医.Size = New System.Drawing.Size(300, 19)
-        Me.grp職業.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.grp職業.Location = New System.Drawing.Point(10, 180)
-        Me.grp職業.Name = "grp職業"
-        Me.grp職業.Size = New System.Drawing.Size(465, 511)
-        Me.grp職業.Text = "grp職業"
+        Me.grp基本.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.grp基本.Location = New System.Drawing.Point(10, 180)
+        Me.grp基本.Name = "grp基本"
+        Me.grp基本.Size = New System.Drawing.Size(465, 511)
+        Me.grp基本.Text = "基本情報"
         '
         'grp計画作成日
         '
@@ -746,6 +788,11 @@ Partial Public Class f提供サービス計画書_基本
     Friend WithEvents My利用者パネル1 As TelmeVik.My利用者パネル
     Friend WithEvents My提供_計画書PageButton1 As TelmeVik.My提供_計画書PageButton
     Friend WithEvents grp職業 As System.Windows.Forms.GroupBox
+    Friend WithEvents grp基本 As System.Windows.Forms.GroupBox
+    Friend WithEvents btn新規 As System.Windows.Forms.Button
+    Friend WithEvents btn保存 As System.Windows.Forms.Button
+    Friend WithEvents btn印刷 As System.Windows.Forms.Button
+    Friend WithEvents btn削除 As System.Windows.Forms.Button
     Friend WithEvents btn複写 As System.Windows.Forms.Button
     Friend WithEvents btn緊急連絡先1 As System.Windows.Forms.Button
     Friend WithEvents btn緊急連絡先2 As System.Windows.Forms.Button
@@ -787,30 +834,30 @@ Partial Public Class f提供サービス計画書_基本
     Friend WithEvents txt住所１_主治医 As System.Windows.Forms.TextBox
     Friend WithEvents grp計画作成日 As System.Windows.Forms.GroupBox
     Friend WithEvents lbl選択リスト As System.Windows.Forms.Label
-    Friend WithEvents chkPK_計画基準 As System.Windows.Forms.CheckBox
-    Friend WithEvents chkmサービス種別 As System.Windows.Forms.CheckBox
-    Friend WithEvents chkサービス区分 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk主治医_医師名 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk主治医_病院名1 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk主治医_病院名2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPK_計画基準 As System.Windows.Forms.Label
+    Friend WithEvents chkmサービス種別 As System.Windows.Forms.Label
+    Friend WithEvents chkサービス区分 As System.Windows.Forms.Label
+    Friend WithEvents chk主治医_医師名 As System.Windows.Forms.Label
+    Friend WithEvents chk主治医_病院名1 As System.Windows.Forms.Label
+    Friend WithEvents chk主治医_病院名2 As System.Windows.Forms.Label
     Friend WithEvents ttb主治医住所_その他 As TelmeVik.TransTextbox
-    Friend WithEvents chk保険者名 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk保険者番号 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk利用者_TEL As System.Windows.Forms.CheckBox
-    Friend WithEvents chk利用者_住所1 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk利用者_住所2 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk利用者_氏名 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk利用者_郵便番号 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk家族図 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk支援事業所_ケアマネ As System.Windows.Forms.CheckBox
-    Friend WithEvents chk支援事業所_名称 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk支援事業所_番号 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk緊急連絡先_住所1 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk緊急連絡先_住所2 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk緊急連絡先_住所3 As System.Windows.Forms.CheckBox
-    Friend WithEvents chk要介護度 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk保険者名 As System.Windows.Forms.Label
+    Friend WithEvents chk保険者番号 As System.Windows.Forms.Label
+    Friend WithEvents chk利用者_TEL As System.Windows.Forms.Label
+    Friend WithEvents chk利用者_住所1 As System.Windows.Forms.Label
+    Friend WithEvents chk利用者_住所2 As System.Windows.Forms.Label
+    Friend WithEvents chk利用者_氏名 As System.Windows.Forms.Label
+    Friend WithEvents chk利用者_郵便番号 As System.Windows.Forms.Label
+    Friend WithEvents chk家族図 As System.Windows.Forms.Label
+    Friend WithEvents chk支援事業所_ケアマネ As System.Windows.Forms.Label
+    Friend WithEvents chk支援事業所_名称 As System.Windows.Forms.Label
+    Friend WithEvents chk支援事業所_番号 As System.Windows.Forms.Label
+    Friend WithEvents chk緊急連絡先_住所1 As System.Windows.Forms.Label
+    Friend WithEvents chk緊急連絡先_住所2 As System.Windows.Forms.Label
+    Friend WithEvents chk緊急連絡先_住所3 As System.Windows.Forms.Label
+    Friend WithEvents chk要介護度 As System.Windows.Forms.Label
     Friend WithEvents date計画基準日 As TelmeVik.MyDate
-    Friend WithEvents chk計画書番号 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk計画書番号 As System.Windows.Forms.Label
     Friend WithEvents date認定有効期間終了 As TelmeVik.MyDate
     Friend WithEvents date認定有効期間開始 As TelmeVik.MyDate
 End Class

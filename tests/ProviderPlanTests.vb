@@ -1,0 +1,134 @@
+Imports Xunit
+Imports TelmeVik
+
+''' <summary>The service-provider plans and records (provider mode of the care-plan tab) as the program joins them: client class, its form (off-screen), data class, SQL stand-in.</summary>
+<Collection("008 database")>
+Public Class ProviderPlanTests
+    Private ReadOnly _fx As TelmeVikDbFixture
+
+    Public Sub New(fx As TelmeVikDbFixture)
+        _fx = fx
+    End Sub
+
+    ''' <summary>A new plan on a screen that numbers its plans: created on the date, its data read from the screen and saved.</summary>
+    Private Shared Sub NewPlan(s As Abstract画面_基本_計画書関連, d As Date, Optional edit As Action = Nothing)
+        s.クライアントForm_Myプログラム開始()
+        s.InvokeClearData()
+        s.Invoke新規作成時DataSet(d, Nothing, "", Nothing)
+        s.InvokeData2Screen()
+        If edit IsNot Nothing Then edit()
+        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True))
+    End Sub
+
+    ''' <summary>The home-help basic-info page: its form binds the record's fields to controls that show them (it ended on a Boolean conversion of a text field); a new plan is numbered, saved, listed and read back.</summary>
+    <Fact>
+    Public Sub HomeHelpBasicInfo_NewPlanSavedAndReopened()
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ]) Values ('KY提供_1','山田','花子','1')")
+        End Using
+        CarePlanTests.SelectClient("KY提供_1")
+        Dim s As New c提供サービス計画書_基本情報_訪問介護計画書
+        NewPlan(s, #6/1/2024#, Sub() CarePlanTests.C(Of TextBox)(s, "txt被保険者番号").Text = "0000123456")
+
+        Dim s2 As New c提供サービス計画書_基本情報_訪問介護計画書
+        s2.クライアントForm_Myプログラム開始()
+        Assert.Equal(1, CarePlanTests.C(Of ComboBox)(s2, "cmb計画作成日").Items.Count)
+        Assert.Equal("0000123456", CarePlanTests.C(Of TextBox)(s2, "txt被保険者番号").Text)
+        Assert.Equal(11, DirectCast(s2.Getデータ_基本(), Abstractデータ_提供サービス計画書_基本情報v5).サービス区分)
+        ' After a save the screen brings the client's plan and visiting-nursing counts up to date (the client table lacked the nursing columns).
+        s2.利用者リスト更新()
+        Using c = _fx.Open(SqlServerFixture.Db)
+            Dim r = SqlServerFixture.Rows(c, "Select [訪問介護計画書_最新作成番号],[訪問看護指示書_登録数] From [M_利用者_個人] Where [PK_利用者] = 'KY提供_1'").Rows(0)
+            Assert.Equal(1, CInt(r(0)))
+            Assert.Equal(0, CInt(r(1)))
+        End Using
+    End Sub
+
+    ''' <summary>The home-help plan is written for the client's home-help basic-info record and read back with it.</summary>
+    <Fact>
+    Public Sub HomeHelpPlan_SavedAndReopened()
+        CarePlanTests.SelectClient("KY提供_2")
+        NewPlan(New c提供サービス計画書_基本情報_訪問介護計画書, #6/1/2024#)
+        Dim s As New c提供サービス計画書_訪問介護計画書
+        s.クライアントForm_Myプログラム開始()
+        Assert.Equal(1, CarePlanTests.C(Of ComboBox)(s, "cmb計画作成日").Items.Count)
+        CarePlanTests.C(Of TextBox)(s, "txt長期目標").Text = "一人で買い物に行ける"
+        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(s.Getデータ_基本().更新キー = ""))
+
+        Dim s2 As New c提供サービス計画書_訪問介護計画書
+        s2.クライアントForm_Myプログラム開始()
+        Assert.Equal("一人で買い物に行ける", CarePlanTests.C(Of TextBox)(s2, "txt長期目標").Text)
+    End Sub
+
+    ''' <summary>The pharmacist's medical-information sheet opens on its month list (read from its table) and, having no 新規 button, takes the client and month of the selected month for a new sheet.</summary>
+    <Fact>
+    Public Sub PharmacistInfoSheet_OpensWithTheSelectedMonthsKeys()
+        CarePlanTests.SelectClient("KY療養_1")
+        Dim s As New c居宅療養管理指導計画書_診療情報提供書
+        s.クライアントForm_Myプログラム開始()
+        Dim month = DirectCast(DirectCast(s.Getフォーム_クライアント().Controls.Find("cmb計画作成日", True)(0), ComboBox).SelectedItem, cComboData)
+        Dim d = DirectCast(s.Getデータ_基本(), cデータ_居宅療養管理指導計画書_診療情報提供書)
+        Assert.Equal("KY療養_1", d.FK_利用者)
+        Assert.Equal(month.内部キー, d.対象年月)
+    End Sub
+
+    ''' <summary>The doctor's letter to the care manager reads its "other services" tick into its own field and its text boxes into text fields (they were ticks bound to text fields, the text box to the tick's field).</summary>
+    <Fact>
+    Public Sub DoctorLetter_TickAndTextReadIntoTheirFields()
+        CarePlanTests.SelectClient("KY療養_2")
+        Dim s As New c療養管理_支援向け診療情報提供書
+        s.クライアントForm_Myプログラム開始()
+        s.InvokeClearData()
+        CarePlanTests.C(Of CheckBox)(s, "chkその他").Checked = True
+        CarePlanTests.C(Of TextBox)(s, "chk傷病名").Text = "骨粗鬆症"
+        Assert.True(s.InvokeScreen2Data())
+        Dim d = DirectCast(s.Getデータ_基本(), cデータ_療養管理_支援向け診療情報提供書)
+        Assert.True(d.介護サービス_その他)
+        Assert.Equal("骨粗鬆症", d.傷病名)
+    End Sub
+
+    ''' <summary>Each new attending physician's opinion gets the next plan key over its table (the key was read from a column the table does not have).</summary>
+    <Fact>
+    Public Sub PhysicianOpinion_EachNewOneGetsTheNextKey()
+        CarePlanTests.SelectClient("KY意見_1")
+        Dim s As New c主治医意見書
+        NewPlan(s, #6/1/2024#)
+        Dim first = DirectCast(s.Getデータ_基本(), cデータ_主治医意見書).FK_計画基準
+        Dim s2 As New c主治医意見書
+        NewPlan(s2, #7/1/2024#)
+        Assert.Equal(first + 1, DirectCast(s2.Getデータ_基本(), cデータ_主治医意見書).FK_計画基準)
+        Dim s3 As New c主治医意見書
+        s3.クライアントForm_Myプログラム開始()
+        Assert.Equal(2, CarePlanTests.C(Of ComboBox)(s3, "cmb計画作成日").Items.Count)
+    End Sub
+
+    ''' <summary>The welfare-equipment plan loads its multi-line boxes (their line count came from user32) and is saved and read back.</summary>
+    <Fact>
+    Public Sub WelfareEquipmentPlan_SavedAndReopened()
+        CarePlanTests.SelectClient("KY用具_1")
+        Dim s As New cサービス計画_提供サービス計画書_福祉用具
+        NewPlan(s, #6/1/2024#, Sub() CarePlanTests.C(Of TextBox)(s, "txt福祉用具利用目標").Text = "歩行器で屋内を移動する")
+        Dim s2 As New cサービス計画_提供サービス計画書_福祉用具
+        s2.クライアントForm_Myプログラム開始()
+        Assert.Equal("歩行器で屋内を移動する", CarePlanTests.C(Of TextBox)(s2, "txt福祉用具利用目標").Text)
+    End Sub
+
+    ''' <summary>The visiting-nursing month list holds no empty entry once more than a hundred months lie between April 2012 and today.</summary>
+    <Fact>
+    Public Sub VisitingNursingMonthList_HasNoEmptyEntry()
+        CarePlanTests.SelectClient("KY看護_1")
+        Dim months = New c提供サービス計画書_訪問看護指示書().makeCmb対象年月()
+        Assert.Equal(100, months.Length)
+        Assert.DoesNotContain(Nothing, months)
+    End Sub
+
+    ''' <summary>The visiting-nursing report screen opens and clears (its data class held a public constant that clearing tried to set).</summary>
+    <Fact>
+    Public Sub VisitingNursingReport_Opens()
+        CarePlanTests.SelectClient("KY看護_2")
+        Dim s As New c提供サービス計画書_訪問看護報告書
+        s.クライアントForm_Myプログラム開始()
+        s.InvokeClearData()
+        Assert.Equal("", s.Getデータ_基本().更新キー)
+    End Sub
+End Class
