@@ -212,13 +212,15 @@ Public Class BillingTests
         Next
     End Sub
 
-    ''' <summary>The claim screen's month list is cut at a hundred months without an empty entry (which made the screen fail on start).</summary>
+    ''' <summary>The claim screens' month lists (国保連/包括, 利用者請求) are cut at a hundred months without an empty entry (which made the screens fail on start).</summary>
     <Xunit.Fact>
     Public Sub ClaimScreenMonthChoicesHaveNoEmptyOne()
-        Dim t = GetType(TelmeVik.c画面_国保連or包括)
-        Dim months = CType(t.GetMethod("makeCmb対象年月", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Runtime.Serialization.FormatterServices.GetUninitializedObject(t), Nothing), TelmeVik.cComboData())
-        Xunit.Assert.Equal(100, months.Length)
-        Xunit.Assert.DoesNotContain(Nothing, months)
+        For Each t In {GetType(TelmeVik.c画面_国保連or包括), GetType(TelmeVik.c画面_利用者請求)}
+            Dim m = t.GetMethod("makeCmb対象年月", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Static)
+            Dim months = CType(m.Invoke(If(m.IsStatic, Nothing, Runtime.Serialization.FormatterServices.GetUninitializedObject(t)), Nothing), TelmeVik.cComboData())
+            Xunit.Assert.Equal(100, months.Length)
+            Xunit.Assert.DoesNotContain(Nothing, months)
+        Next
     End Sub
 
     ''' <summary>A 社会福祉法人軽減 certificate (25%) for bathing: the statement gets its reduction record (12) after the totals, 25% of the user's 3801 yen.</summary>

@@ -930,7 +930,7 @@ Public Class c画面_利用者請求
         Next
         ' Trims the array to the entries actually filled; the last kept entry is the startDate
         ' month itself.
-        ReDim Preserve cmbList(idx)
+        ReDim Preserve cmbList(Math.Min(idx, 99))
         Return cmbList
     End Function
 
