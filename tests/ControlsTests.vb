@@ -143,4 +143,14 @@ Public Class ControlsTests
         End Using
     End Sub
 
+    ' A picture button whose _MyClicking shows a dialog (save the edits?) never gets the release, which the
+    ' dialog takes: the click completes on the press once the button is no longer held.
+    <Fact>
+    Public Sub 押下中に離されたピクチャボタンはクリックを終える()
+        Dim b As New MyPictureボタン, clicks = 0
+        AddHandler b._MyClick, Sub(s, e) clicks += 1
+        GetType(System.Windows.Forms.Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {New System.Windows.Forms.MouseEventArgs(System.Windows.Forms.MouseButtons.Left, 1, 2, 2, 0)})
+        Assert.Equal(1, clicks)
+    End Sub
+
 End Class

@@ -111,6 +111,8 @@ Public Class MyPictureボタン
             Dim isCancel As Boolean
             RaiseEvent _MyClicking(Me, isCancel)
             If Not isCancel Then _Myボタン現在状態 = en.ボタン_表示状態.クリック
+            ' A dialog shown by _MyClicking (save the edits?) took the release: the click completes here.
+            If Not isCancel AndAlso (Control.MouseButtons And MouseButtons.Left) = 0 Then OnMouseUp(e)
         End If
     End Sub
 
