@@ -99,7 +99,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'lbl基準年月
         '
-        Me.lbl基準年月.Location = New System.Drawing.Point(10, 12)
+        Me.lbl基準年月.Location = New System.Drawing.Point(10, 42)
         Me.lbl基準年月.Name = "lbl基準年月"
         Me.lbl基準年月.Size = New System.Drawing.Size(56, 12)
         Me.lbl基準年月.TabIndex = 0
@@ -108,7 +108,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'cmb基準年月
         '
-        Me.cmb基準年月.Location = New System.Drawing.Point(68, 8)
+        Me.cmb基準年月.Location = New System.Drawing.Point(68, 38)
         Me.cmb基準年月.Name = "cmb基準年月"
         Me.cmb基準年月.Size = New System.Drawing.Size(150, 20)
         Me.cmb基準年月.TabIndex = 1
@@ -117,7 +117,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'btn居宅
         '
-        Me.btn居宅.Location = New System.Drawing.Point(228, 6)
+        Me.btn居宅.Location = New System.Drawing.Point(228, 36)
         Me.btn居宅.Name = "btn居宅"
         Me.btn居宅.Size = New System.Drawing.Size(74, 24)
         Me.btn居宅.TabIndex = 2
@@ -126,7 +126,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'btn予防
         '
-        Me.btn予防.Location = New System.Drawing.Point(306, 6)
+        Me.btn予防.Location = New System.Drawing.Point(306, 36)
         Me.btn予防.Name = "btn予防"
         Me.btn予防.Size = New System.Drawing.Size(74, 24)
         Me.btn予防.TabIndex = 3
@@ -135,7 +135,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'lbl担当者
         '
-        Me.lbl担当者.Location = New System.Drawing.Point(392, 12)
+        Me.lbl担当者.Location = New System.Drawing.Point(392, 42)
         Me.lbl担当者.Name = "lbl担当者"
         Me.lbl担当者.Size = New System.Drawing.Size(44, 12)
         Me.lbl担当者.TabIndex = 4
@@ -144,7 +144,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'cmb担当者
         '
-        Me.cmb担当者.Location = New System.Drawing.Point(438, 8)
+        Me.cmb担当者.Location = New System.Drawing.Point(438, 38)
         Me.cmb担当者.Name = "cmb担当者"
         Me.cmb担当者.Size = New System.Drawing.Size(150, 20)
         Me.cmb担当者.TabIndex = 5
@@ -153,7 +153,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'lbl申請区分
         '
-        Me.lbl申請区分.Location = New System.Drawing.Point(598, 12)
+        Me.lbl申請区分.Location = New System.Drawing.Point(598, 42)
         Me.lbl申請区分.Name = "lbl申請区分"
         Me.lbl申請区分.Size = New System.Drawing.Size(56, 12)
         Me.lbl申請区分.TabIndex = 6
@@ -162,7 +162,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'cmb申請区分
         '
-        Me.cmb申請区分.Location = New System.Drawing.Point(656, 8)
+        Me.cmb申請区分.Location = New System.Drawing.Point(656, 38)
         Me.cmb申請区分.Name = "cmb申請区分"
         Me.cmb申請区分.Size = New System.Drawing.Size(130, 20)
         Me.cmb申請区分.TabIndex = 7
@@ -171,7 +171,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'lbl表示順
         '
-        Me.lbl表示順.Location = New System.Drawing.Point(796, 12)
+        Me.lbl表示順.Location = New System.Drawing.Point(796, 42)
         Me.lbl表示順.Name = "lbl表示順"
         Me.lbl表示順.Size = New System.Drawing.Size(44, 12)
         Me.lbl表示順.TabIndex = 8
@@ -180,7 +180,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(842, 8)
+        Me.ComboBox1.Location = New System.Drawing.Point(842, 38)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(130, 20)
         Me.ComboBox1.TabIndex = 9
@@ -189,7 +189,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'CheckBox1
         '
-        Me.CheckBox1.Location = New System.Drawing.Point(10, 38)
+        Me.CheckBox1.Location = New System.Drawing.Point(10, 68)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(130, 16)
         Me.CheckBox1.TabIndex = 10
@@ -199,7 +199,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'CheckBox2
         '
-        Me.CheckBox2.Location = New System.Drawing.Point(150, 38)
+        Me.CheckBox2.Location = New System.Drawing.Point(150, 68)
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(130, 16)
         Me.CheckBox2.TabIndex = 11
@@ -209,7 +209,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'lbl表示件数
         '
-        Me.lbl表示件数.Location = New System.Drawing.Point(290, 40)
+        Me.lbl表示件数.Location = New System.Drawing.Point(290, 70)
         Me.lbl表示件数.Name = "lbl表示件数"
         Me.lbl表示件数.Size = New System.Drawing.Size(120, 12)
         Me.lbl表示件数.TabIndex = 12
@@ -217,7 +217,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(640, 34)
+        Me.Button2.Location = New System.Drawing.Point(640, 64)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(170, 24)
         Me.Button2.TabIndex = 13
@@ -226,7 +226,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'btn印刷
         '
-        Me.btn印刷.Location = New System.Drawing.Point(816, 34)
+        Me.btn印刷.Location = New System.Drawing.Point(816, 64)
         Me.btn印刷.Name = "btn印刷"
         Me.btn印刷.Size = New System.Drawing.Size(86, 24)
         Me.btn印刷.TabIndex = 14
@@ -235,7 +235,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'btn保存
         '
-        Me.btn保存.Location = New System.Drawing.Point(906, 34)
+        Me.btn保存.Location = New System.Drawing.Point(906, 64)
         Me.btn保存.Name = "btn保存"
         Me.btn保存.Size = New System.Drawing.Size(86, 24)
         Me.btn保存.TabIndex = 15
@@ -244,7 +244,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'lbl居宅介護支援費
         '
-        Me.lbl居宅介護支援費.Location = New System.Drawing.Point(212, 66)
+        Me.lbl居宅介護支援費.Location = New System.Drawing.Point(212, 96)
         Me.lbl居宅介護支援費.Name = "lbl居宅介護支援費"
         Me.lbl居宅介護支援費.Size = New System.Drawing.Size(90, 22)
         Me.lbl居宅介護支援費.TabIndex = 16
@@ -255,7 +255,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'MyButton1
         '
-        Me.MyButton1.Location = New System.Drawing.Point(306, 66)
+        Me.MyButton1.Location = New System.Drawing.Point(306, 96)
         Me.MyButton1.Name = "MyButton1"
         Me.MyButton1.Size = New System.Drawing.Size(66, 22)
         Me.MyButton1.TabIndex = 17
@@ -264,7 +264,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(306, 540)
+        Me.Label1.Location = New System.Drawing.Point(306, 520)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(66, 14)
         Me.Label1.TabIndex = 18
@@ -273,7 +273,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'MyButton2
         '
-        Me.MyButton2.Location = New System.Drawing.Point(376, 66)
+        Me.MyButton2.Location = New System.Drawing.Point(376, 96)
         Me.MyButton2.Name = "MyButton2"
         Me.MyButton2.Size = New System.Drawing.Size(66, 22)
         Me.MyButton2.TabIndex = 19
@@ -282,7 +282,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(376, 540)
+        Me.Label3.Location = New System.Drawing.Point(376, 520)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(66, 14)
         Me.Label3.TabIndex = 20
@@ -291,7 +291,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'MyButton3
         '
-        Me.MyButton3.Location = New System.Drawing.Point(446, 66)
+        Me.MyButton3.Location = New System.Drawing.Point(446, 96)
         Me.MyButton3.Name = "MyButton3"
         Me.MyButton3.Size = New System.Drawing.Size(66, 22)
         Me.MyButton3.TabIndex = 21
@@ -300,7 +300,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(446, 540)
+        Me.Label6.Location = New System.Drawing.Point(446, 520)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(66, 14)
         Me.Label6.TabIndex = 22
@@ -309,7 +309,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'MyButton4
         '
-        Me.MyButton4.Location = New System.Drawing.Point(516, 66)
+        Me.MyButton4.Location = New System.Drawing.Point(516, 96)
         Me.MyButton4.Name = "MyButton4"
         Me.MyButton4.Size = New System.Drawing.Size(66, 22)
         Me.MyButton4.TabIndex = 23
@@ -318,7 +318,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(516, 540)
+        Me.Label10.Location = New System.Drawing.Point(516, 520)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(66, 14)
         Me.Label10.TabIndex = 24
@@ -327,7 +327,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'MyButton5
         '
-        Me.MyButton5.Location = New System.Drawing.Point(586, 66)
+        Me.MyButton5.Location = New System.Drawing.Point(586, 96)
         Me.MyButton5.Name = "MyButton5"
         Me.MyButton5.Size = New System.Drawing.Size(66, 22)
         Me.MyButton5.TabIndex = 25
@@ -336,7 +336,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(586, 540)
+        Me.Label11.Location = New System.Drawing.Point(586, 520)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(66, 14)
         Me.Label11.TabIndex = 26
@@ -345,7 +345,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'MyButton6
         '
-        Me.MyButton6.Location = New System.Drawing.Point(656, 66)
+        Me.MyButton6.Location = New System.Drawing.Point(656, 96)
         Me.MyButton6.Name = "MyButton6"
         Me.MyButton6.Size = New System.Drawing.Size(66, 22)
         Me.MyButton6.TabIndex = 27
@@ -354,7 +354,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(656, 540)
+        Me.Label14.Location = New System.Drawing.Point(656, 520)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(66, 14)
         Me.Label14.TabIndex = 28
@@ -363,7 +363,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'MyButton10
         '
-        Me.MyButton10.Location = New System.Drawing.Point(726, 66)
+        Me.MyButton10.Location = New System.Drawing.Point(726, 96)
         Me.MyButton10.Name = "MyButton10"
         Me.MyButton10.Size = New System.Drawing.Size(66, 22)
         Me.MyButton10.TabIndex = 29
@@ -372,7 +372,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(726, 540)
+        Me.Label18.Location = New System.Drawing.Point(726, 520)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(66, 14)
         Me.Label18.TabIndex = 30
@@ -381,7 +381,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'MyButton7
         '
-        Me.MyButton7.Location = New System.Drawing.Point(796, 66)
+        Me.MyButton7.Location = New System.Drawing.Point(796, 96)
         Me.MyButton7.Name = "MyButton7"
         Me.MyButton7.Size = New System.Drawing.Size(66, 22)
         Me.MyButton7.TabIndex = 31
@@ -390,7 +390,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(796, 540)
+        Me.Label13.Location = New System.Drawing.Point(796, 520)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(66, 14)
         Me.Label13.TabIndex = 32
@@ -399,7 +399,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'MyButton11
         '
-        Me.MyButton11.Location = New System.Drawing.Point(866, 66)
+        Me.MyButton11.Location = New System.Drawing.Point(866, 96)
         Me.MyButton11.Name = "MyButton11"
         Me.MyButton11.Size = New System.Drawing.Size(66, 22)
         Me.MyButton11.TabIndex = 33
@@ -408,7 +408,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(866, 540)
+        Me.Label19.Location = New System.Drawing.Point(866, 520)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(66, 14)
         Me.Label19.TabIndex = 34
@@ -417,7 +417,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'MyButton8
         '
-        Me.MyButton8.Location = New System.Drawing.Point(936, 66)
+        Me.MyButton8.Location = New System.Drawing.Point(936, 96)
         Me.MyButton8.Name = "MyButton8"
         Me.MyButton8.Size = New System.Drawing.Size(66, 22)
         Me.MyButton8.TabIndex = 35
@@ -426,7 +426,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'Label63
         '
-        Me.Label63.Location = New System.Drawing.Point(936, 540)
+        Me.Label63.Location = New System.Drawing.Point(936, 520)
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(66, 14)
         Me.Label63.TabIndex = 36
@@ -435,25 +435,25 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'MySelectYomi1
         '
-        Me.MySelectYomi1.Location = New System.Drawing.Point(4, 90)
+        Me.MySelectYomi1.Location = New System.Drawing.Point(4, 120)
         Me.MySelectYomi1.Name = "MySelectYomi1"
-        Me.MySelectYomi1.Size = New System.Drawing.Size(26, 444)
+        Me.MySelectYomi1.Size = New System.Drawing.Size(26, 396)
         Me.MySelectYomi1.TabIndex = 37
         Me.Controls.Add(Me.MySelectYomi1)
         '
         'My一覧SelectListコントロール付き1
         '
-        Me.My一覧SelectListコントロール付き1.Location = New System.Drawing.Point(32, 90)
+        Me.My一覧SelectListコントロール付き1.Location = New System.Drawing.Point(32, 120)
         Me.My一覧SelectListコントロール付き1.Name = "My一覧SelectListコントロール付き1"
-        Me.My一覧SelectListコントロール付き1.Size = New System.Drawing.Size(975, 444)
+        Me.My一覧SelectListコントロール付き1.Size = New System.Drawing.Size(975, 396)
         Me.My一覧SelectListコントロール付き1.TabIndex = 38
         Me.Controls.Add(Me.My一覧SelectListコントロール付き1)
         '
         'grp居宅介護支援費
         '
-        Me.grp居宅介護支援費.Location = New System.Drawing.Point(10, 560)
+        Me.grp居宅介護支援費.Location = New System.Drawing.Point(10, 538)
         Me.grp居宅介護支援費.Name = "grp居宅介護支援費"
-        Me.grp居宅介護支援費.Size = New System.Drawing.Size(400, 96)
+        Me.grp居宅介護支援費.Size = New System.Drawing.Size(400, 110)
         Me.grp居宅介護支援費.TabIndex = 39
         Me.grp居宅介護支援費.Text = "居宅介護支援費"
         Me.Controls.Add(Me.grp居宅介護支援費)
@@ -643,7 +643,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'grp特定事業所加算
         '
-        Me.grp特定事業所加算.Location = New System.Drawing.Point(420, 560)
+        Me.grp特定事業所加算.Location = New System.Drawing.Point(420, 538)
         Me.grp特定事業所加算.Name = "grp特定事業所加算"
         Me.grp特定事業所加算.Size = New System.Drawing.Size(180, 96)
         Me.grp特定事業所加算.TabIndex = 60
@@ -682,7 +682,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'grp中山間地域
         '
-        Me.grp中山間地域.Location = New System.Drawing.Point(610, 560)
+        Me.grp中山間地域.Location = New System.Drawing.Point(610, 538)
         Me.grp中山間地域.Name = "grp中山間地域"
         Me.grp中山間地域.Size = New System.Drawing.Size(200, 96)
         Me.grp中山間地域.TabIndex = 64
@@ -728,7 +728,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'grp特定事業所集中減算
         '
-        Me.grp特定事業所集中減算.Location = New System.Drawing.Point(820, 560)
+        Me.grp特定事業所集中減算.Location = New System.Drawing.Point(820, 538)
         Me.grp特定事業所集中減算.Name = "grp特定事業所集中減算"
         Me.grp特定事業所集中減算.Size = New System.Drawing.Size(180, 70)
         Me.grp特定事業所集中減算.TabIndex = 69
@@ -757,7 +757,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'btnサンプル
         '
-        Me.btnサンプル.Location = New System.Drawing.Point(820, 634)
+        Me.btnサンプル.Location = New System.Drawing.Point(820, 612)
         Me.btnサンプル.Name = "btnサンプル"
         Me.btnサンプル.Size = New System.Drawing.Size(180, 22)
         Me.btnサンプル.TabIndex = 72
