@@ -32,8 +32,7 @@ Public Class cデータ_ガイドライン00_基準
         If isNew Then
             FK_利用者 = mFirstCare_共通情報.Selected利用者Key
             氏名 = mCashManager.Get利用者情報(FK_利用者).simei
-            登録seq番号 = Get最大_計画基準番号_改(adoObj, TBL, "登録seq番号", True, "")
-            作成番号 = Get最大_計画基準番号_改(adoObj.パラメータ("@利用者", FK_利用者), TBL, "作成番号", False, "[FK_利用者] = @利用者")
+            Get新規_登録seq番号と作成番号(adoObj, TBL, FK_利用者, 登録seq番号, 作成番号)
         End If
         Return True
     End Function

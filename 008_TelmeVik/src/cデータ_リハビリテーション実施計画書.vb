@@ -574,8 +574,7 @@ Public Class cデータ_リハビリテーション実施計画書
     ''' <summary>A new plan takes the next 登録seq番号 of the table and the next 作成番号 among the selected client's.</summary>
     Public Overrides Function SaveData_Lock直後(ByVal adoObj As cAdo, ByVal isNew As Boolean) As Boolean
         If isNew Then
-            登録seq番号 = Get最大_計画基準番号_改(adoObj, SQL_TblName, "登録seq番号", True, "")
-            作成番号 = Get最大_計画基準番号_改(adoObj.パラメータ("@利用者", mFirstCare_共通情報.Selected利用者Key), SQL_TblName, "作成番号", False, "[FK_利用者] = @利用者")
+            Get新規_登録seq番号と作成番号(adoObj, SQL_TblName, mFirstCare_共通情報.Selected利用者Key, 登録seq番号, 作成番号)
         End If
         Return True
     End Function

@@ -156,6 +156,12 @@ Module mBrivariaModule
         End If
     End Function
 
+    ''' <summary>A new record's numbers: the next 登録seq番号 over the table (deleted rows included) and the next 作成番号 among the client's.</summary>
+    Public Sub Get新規_登録seq番号と作成番号(ByVal adoObj As cAdo, ByVal TblName As String, ByVal 利用者 As String, ByRef 登録seq番号 As Integer, ByRef 作成番号 As Integer)
+        登録seq番号 = Get最大_計画基準番号_改(adoObj, TblName, "登録seq番号", True, "")
+        作成番号 = Get最大_計画基準番号_改(adoObj.パラメータ("@利用者", 利用者), TblName, "作成番号", False, "[FK_利用者] = @利用者")
+    End Sub
+
     ''' <summary>
     ''' Unlike the _改 version, this returns the current highest key, not the next one. SearchString
     ''' is appended as it stands, so it must carry its own Where.
