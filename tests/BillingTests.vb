@@ -217,7 +217,7 @@ Public Class BillingTests
     Public Sub ClaimScreenMonthChoicesHaveNoEmptyOne()
         For Each t In {GetType(TelmeVik.c画面_国保連or包括), GetType(TelmeVik.c画面_利用者請求)}
             Dim m = t.GetMethod("makeCmb対象年月", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Static)
-            Dim months = CType(m.Invoke(If(m.IsStatic, Nothing, Runtime.Serialization.FormatterServices.GetUninitializedObject(t)), Nothing), TelmeVik.cComboData())
+            Dim months = CType(m.Invoke(If(m.IsStatic, Nothing, Runtime.Serialization.FormatterServices.GetUninitializedObject(t)), Nothing), _請求viewer.cComboData())
             Xunit.Assert.Equal(100, months.Length)
             Xunit.Assert.DoesNotContain(Nothing, months)
         Next

@@ -30,7 +30,7 @@ Public Class DailyWorkTests
                      Return True
                  End Function)
         Dim cmb = C(Of ComboBox)(s, "cmb受付担当")
-        cmb.SelectedItem = cmb.Items.Cast(Of cComboData)().First(Function(i) i.内部キー = "S11")
+        cmb.SelectedItem = cmb.Items.Cast(Of _請求viewer.cComboData)().First(Function(i) i.内部キー = "S11")
         C(Of CheckBox)(s, "chk要回答").Checked = True
         C(Of TextBox)(s, "chk問合せ_区分").Text = "サービス内容"
         C(Of TextBox)(s, "txt問合せ_内容").Text = "訪問が遅れた"
@@ -52,7 +52,7 @@ Public Class DailyWorkTests
         s2.InvokeLoadData("[更新キー] = '{0}'", lst.List(0).内部キー)
         s2.InvokeData2Screen()
         Assert.Equal("訪問が遅れた", C(Of TextBox)(s2, "txt問合せ_内容").Text)
-        Assert.Equal("S11", DirectCast(C(Of ComboBox)(s2, "cmb受付担当").SelectedItem, cComboData).内部キー)
+        Assert.Equal("S11", DirectCast(C(Of ComboBox)(s2, "cmb受付担当").SelectedItem, _請求viewer.cComboData).内部キー)
         Assert.True(C(Of RadioButton)(s2, "radio連絡区分_電話").Checked)
         Assert.Equal(Date.Today, C(Of MyDate)(s2, "MyDate2")._My日付)
     End Sub

@@ -66,7 +66,7 @@ Public Class ProviderPlanTests
         CarePlanTests.SelectClient("KY療養_1")
         Dim s As New c居宅療養管理指導計画書_診療情報提供書
         s.クライアントForm_Myプログラム開始()
-        Dim month = DirectCast(DirectCast(s.Getフォーム_クライアント().Controls.Find("cmb計画作成日", True)(0), ComboBox).SelectedItem, cComboData)
+        Dim month = DirectCast(DirectCast(s.Getフォーム_クライアント().Controls.Find("cmb計画作成日", True)(0), ComboBox).SelectedItem, _請求viewer.cComboData)
         Dim d = DirectCast(s.Getデータ_基本(), cデータ_居宅療養管理指導計画書_診療情報提供書)
         Assert.Equal("KY療養_1", d.FK_利用者)
         Assert.Equal(month.内部キー, d.対象年月)

@@ -120,7 +120,7 @@ Public Class ScheduleTests
         GetType(c予定管理_スケジュール画面).GetField("m事業所別_表示用単位数リスト", bf).SetValue(s, {New c表示用_事業所別単位数 With {.サービス種類 = 12, .事業所名 = "", .事業所番号 = "", .短縮_サービス種類名 = "", .実施チェック = True, .受取チェック = True, .サービス提供_実績確認 = True}})
         Dim box = DirectCast(GetType(c予定管理_スケジュール画面).GetField("m実施チェックボックス_List", bf).GetValue(s), CheckBox())(0)
         Dim lst = DirectCast(s.Getフォーム_クライアント().Controls.Find("lst事業所別_単位数", True)(0), MyGradSelectList)
-        lst.ListAdd(New cComboData("", "0"))
+        lst.ListAdd(New _請求viewer.cComboData("", "0"))
         Dim row = lst.Controls.Find("MyButton1", True)(0).Controls(0)
         Dim changes = 0
         AddHandler box.VisibleChanged, Sub() changes += 1

@@ -142,7 +142,7 @@ Public Class TelmeVikClientScreenTests
 
     ''' <summary>Selects the item of a list combo whose key is given.</summary>
     Private Shared Sub Pick(cmb As ComboBox, key As String)
-        cmb.SelectedItem = cmb.Items.Cast(Of cComboData)().First(Function(i) i.内部キー = key)
+        cmb.SelectedItem = cmb.Items.Cast(Of _請求viewer.cComboData)().First(Function(i) i.内部キー = key)
     End Sub
 
     ''' <summary>A client entered on the basic screen is saved under the next client key, read back by the screen from the database, and is a valid client in the cache the client list shows.</summary>
@@ -258,7 +258,7 @@ Public Class TelmeVikClientScreenTests
 
         Dim s2 As New c登録_自社情報画面
         s2.クライアントForm_Myプログラム開始()
-        Assert.Equal("J43", DirectCast(C(Of ComboBox)(s2, "cmb事業所43").SelectedItem, cComboData).内部キー)
+        Assert.Equal("J43", DirectCast(C(Of ComboBox)(s2, "cmb事業所43").SelectedItem, _請求viewer.cComboData).内部キー)
         PropDB.FC_体験版用インストール日時 = Nothing
     End Sub
 

@@ -160,7 +160,7 @@ Public Class TmsTests
     <Xunit.Fact>
     Public Sub BillingMonthChoicesStopAtAHundredWithoutAnEmptyOne()
         ' April 2012 lies more than a hundred months back, so the list is cut at a hundred
-        Dim months = CType(GetType(TelmeVik.dlgTMS_アップロード利用者一覧選択).GetMethod("makeCmb対象年月", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing), TelmeVik.cComboData())
+        Dim months = CType(GetType(TelmeVik.dlgTMS_アップロード利用者一覧選択).GetMethod("makeCmb対象年月", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing), _請求viewer.cComboData())
         Xunit.Assert.Equal(100, months.Length)
         Xunit.Assert.DoesNotContain(Nothing, months)
     End Sub

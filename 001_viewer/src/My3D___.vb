@@ -9,6 +9,8 @@ Public Class My3Dパネル
         凹み = 0
         浮上り = 1
     End Enum
+    Public Event _MyPainting(ByVal sender As My3Dパネル, ByVal g As Drawing.Graphics, ByRef IsNoDisp As Boolean, ByRef g3dList As Collection)
+    Public Event _MyPainted(ByVal sender As My3Dパネル, ByVal g As Drawing.Graphics, ByVal g3dList As Collection)
 
     '描画用データバッファ
     Private mText As String = ""
@@ -164,6 +166,10 @@ Public Class My3Dパネル
     Public Overrides Sub Refresh()
         Me.PictureBox1.Refresh()
     End Sub
+    Public Event _MyClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PictureBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
+        RaiseEvent _MyClick(sender, e)
+    End Sub
     Private Sub picturebox1_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.MouseEnter
         ' Passing the stored text back through the setter reapplies the delays and the tip. After
         ' MouseLeave has cleared it, this passes an empty string.
@@ -177,6 +183,15 @@ Public Class My3Dパネル
         myInvalidate(e.Graphics)
     End Sub
     Private Sub myInvalidate(ByVal g As Graphics)
+        ' The host may add its own rows to g3dList (they replace the default text row) or set
+        ' IsNoDisp to skip the drawing; _MyPainted follows either way.
+        Dim g3dList As New Collection
+        Dim IsNoDisp As Boolean = False
+        RaiseEvent _MyPainting(Me, g, IsNoDisp, g3dList)
+        If IsNoDisp Then
+            RaiseEvent _MyPainted(Me, g, g3dList)
+            Exit Sub
+        End If
         '色データの確認
         If Me.mFaceColor.Equals(Color.Empty) Then
             Me.mFaceColor = Color.White
@@ -222,10 +237,15 @@ Public Class My3Dパネル
         Data.明影色 = BrightLineColor
         Data.暗影色 = DarkLineColor
         ' 描画
-        fc.gグラフィック関係.drawフォント作成(Me.mTextFontName, Me.mTextFontSize, Me.mTextFontStyle)
+        If g3dList.Count = 0 Then
+            Data.文字フォント = fc.gグラフィック関係.drawフォント作成(Me.mTextFontName, Me.mTextFontSize, Me.mTextFontStyle)
+            g3dList.Add(Data)
+        End If
         ' Subtracting 1 keeps the right and bottom edges inside the box. A 150x64 box draws to
         ' (149, 63).
-        fc.gグラフィック関係.draw3Dボタン(g, 0, 0, Me.PictureBox1.Width - 1, Me.PictureBox1.Height - 1, Data)
+        fc.gグラフィック関係.draw3Dボタン(g, 0, 0, Me.PictureBox1.Width - 1, Me.PictureBox1.Height - 1, g3dList, True)
+        If Data.文字フォント IsNot Nothing Then Data.文字フォント.Dispose()
+        RaiseEvent _MyPainted(Me, g, g3dList)
     End Sub
 
     Sub New()

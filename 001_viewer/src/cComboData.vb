@@ -20,6 +20,9 @@ Public Class cComboData
         Public Is色指定 As Boolean
         Public 表示色 As Color
         Public 表示位置 As Integer
+        Public Is表示テキスト太字 As Boolean
+        Public Isプロポーショナルフォント As Boolean
+        Public フォントサイズ As Integer
     End Structure
 
 
@@ -61,6 +64,78 @@ Public Class cComboData
         _MyAddItem(p表示テキスト2, True, p表示色2, p表示位置2)
         内部キー = p内部キー
     End Sub
+    Public Sub New(ByVal p表示テキスト1 As String, ByVal p表示テキスト2 As String, ByVal p表示位置2 As Integer, ByVal p表示テキスト3 As String, ByVal p表示位置3 As Integer, ByVal p内部キー As String)
+        _MyAddItem(p表示テキスト1, False, Color.Black, 0)
+        _MyAddItem(p表示テキスト2, False, Color.Black, p表示位置2)
+        _MyAddItem(p表示テキスト3, False, Color.Black, p表示位置3)
+        Me.内部キー = p内部キー
+    End Sub
+    Public Sub New(ByVal p表示テキスト1 As String, ByVal p表示テキスト2 As String, ByVal p表示位置2 As Integer, ByVal p表示テキスト3 As String, ByVal p表示位置3 As Integer, ByVal p表示テキスト4 As String, ByVal p表示位置4 As Integer, ByVal p内部キー As String)
+        _MyAddItem(p表示テキスト1, False, Color.Black, 0)
+        _MyAddItem(p表示テキスト2, False, Color.Black, p表示位置2)
+        _MyAddItem(p表示テキスト3, False, Color.Black, p表示位置3)
+        _MyAddItem(p表示テキスト4, False, Color.Black, p表示位置4)
+        Me.内部キー = p内部キー
+    End Sub
+    Public Sub New(ByVal p表示テキスト1 As String, ByVal p表示テキスト2 As String, ByVal p表示色2 As Color, ByVal p表示位置2 As Integer, ByVal p表示テキスト3 As String, ByVal p表示位置3 As Integer, ByVal p表示テキスト4 As String, ByVal p表示位置4 As Integer, ByVal p内部キー As String)
+        _MyAddItem(p表示テキスト1, False, Color.Black, 0)
+        _MyAddItem(p表示テキスト2, False, p表示色2, p表示位置2)
+        _MyAddItem(p表示テキスト3, False, Color.Black, p表示位置3)
+        _MyAddItem(p表示テキスト4, False, Color.Black, p表示位置4)
+        Me.内部キー = p内部キー
+    End Sub
+    Public Sub New(ByVal p表示テキスト1 As String, ByVal p表示テキスト2 As String, ByVal p表示位置2 As Integer, ByVal p表示テキスト3 As String, ByVal p表示位置3 As Integer, ByVal p表示テキスト4 As String, ByVal p表示位置4 As Integer, ByVal p表示テキスト5 As String, ByVal p表示位置5 As Integer, ByVal p内部キー As String)
+        _MyAddItem(p表示テキスト1, False, Color.Black, 0)
+        _MyAddItem(p表示テキスト2, False, Color.Black, p表示位置2)
+        _MyAddItem(p表示テキスト3, False, Color.Black, p表示位置3)
+        _MyAddItem(p表示テキスト4, False, Color.Black, p表示位置4)
+        _MyAddItem(p表示テキスト5, False, Color.Black, p表示位置5)
+        Me.内部キー = p内部キー
+    End Sub
+    Public Sub New(ByVal p表示テキスト1 As String, ByVal p表示テキスト2 As String, ByVal p表示色2 As Color, ByVal p表示位置2 As Integer, ByVal p表示テキスト3 As String, ByVal p表示位置3 As Integer, ByVal p表示テキスト4 As String, ByVal p表示位置4 As Integer, ByVal p表示テキスト5 As String, ByVal p表示位置5 As Integer, ByVal p内部キー As String)
+        _MyAddItem(p表示テキスト1, False, Color.Black, 0)
+        _MyAddItem(p表示テキスト2, False, p表示色2, p表示位置2)
+        _MyAddItem(p表示テキスト3, False, Color.Black, p表示位置3)
+        _MyAddItem(p表示テキスト4, False, Color.Black, p表示位置4)
+        _MyAddItem(p表示テキスト5, False, Color.Black, p表示位置5)
+        Me.内部キー = p内部キー
+    End Sub
+    Public Sub New(ByVal p表示テキスト1 As String, ByVal p表示テキスト2 As String, ByVal p表示位置2 As Integer, ByVal p表示テキスト3 As String, ByVal p表示位置3 As Integer, ByVal p表示テキスト4 As String, ByVal p表示位置4 As Integer, ByVal p表示テキスト5 As String, ByVal p表示位置5 As Integer, ByVal p表示テキスト6 As String, ByVal p表示位置6 As Integer, ByVal p内部キー As String)
+        _MyAddItem(p表示テキスト1, False, Color.Black, 0)
+        _MyAddItem(p表示テキスト2, False, Color.Black, p表示位置2)
+        _MyAddItem(p表示テキスト3, False, Color.Black, p表示位置3)
+        _MyAddItem(p表示テキスト4, False, Color.Black, p表示位置4)
+        _MyAddItem(p表示テキスト5, False, Color.Black, p表示位置5)
+        _MyAddItem(p表示テキスト6, False, Color.Black, p表示位置6)
+        Me.内部キー = p内部キー
+    End Sub
+    Public Sub New(ByVal p表示テキスト1 As String, ByVal p表示テキスト2 As String, ByVal p表示位置2 As Integer, ByVal p表示テキスト3 As String, ByVal p表示位置3 As Integer, ByVal p表示テキスト4 As String, ByVal p表示位置4 As Integer, ByVal p表示テキスト5 As String, ByVal p表示位置5 As Integer, ByVal p表示テキスト6 As String, ByVal p表示位置6 As Integer, ByVal p表示テキスト7 As String, ByVal p表示位置7 As Integer, ByVal p内部キー As String)
+        _MyAddItem(p表示テキスト1, False, Color.Black, 0)
+        _MyAddItem(p表示テキスト2, False, Color.Black, p表示位置2)
+        _MyAddItem(p表示テキスト3, False, Color.Black, p表示位置3)
+        _MyAddItem(p表示テキスト4, False, Color.Black, p表示位置4)
+        _MyAddItem(p表示テキスト5, False, Color.Black, p表示位置5)
+        _MyAddItem(p表示テキスト6, False, Color.Black, p表示位置6)
+        _MyAddItem(p表示テキスト7, False, Color.Black, p表示位置7)
+        Me.内部キー = p内部キー
+    End Sub
+    Public Sub New(ByVal p表示テキスト1 As String, ByVal p表示色1 As Color, ByVal p表示位置1 As Integer, ByVal p表示テキスト2 As String, ByVal p表示色2 As Color, ByVal p表示位置2 As Integer, ByVal p表示テキスト3 As String, ByVal p表示色3 As Color, ByVal p表示位置3 As Integer, ByVal p内部キー As String)
+        _MyAddItem(p表示テキスト1, True, p表示色1, p表示位置1)
+        _MyAddItem(p表示テキスト2, True, p表示色2, p表示位置2)
+        _MyAddItem(p表示テキスト3, True, p表示色3, p表示位置3)
+        Me.内部キー = p内部キー
+    End Sub
+    ''' <summary>
+    ''' The selected entry's key; "" when nothing is selected.
+    ''' </summary>
+    Public Shared ReadOnly Property _pValue(ByVal combo As ComboBox) As String
+        Get
+            If combo.SelectedItem Is Nothing Then
+                Return ""
+            End If
+            Return DirectCast(combo.SelectedItem, cComboData).内部キー
+        End Get
+    End Property
     '-----------------------------
     Public Sub _MyAddItem(ByVal p表示テキスト As String, _
                             ByVal pIs色指定 As Boolean, _

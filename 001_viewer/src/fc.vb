@@ -185,7 +185,7 @@ Module fc
     End Function
 
 End Module
-Module xDefine
+Public Module xDefine
     Public Const FC_IS_データ移行 As Boolean = True
 
 End Module

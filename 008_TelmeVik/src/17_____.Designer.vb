@@ -38,8 +38,8 @@ Partial Class f吹き出し_17_福祉用具
         Me.Label2 = New System.Windows.Forms.Label
         Me.cmb貸与品の種類 = New System.Windows.Forms.ComboBox
         Me.lblサービス種類タイトル = New System.Windows.Forms.Label
-        Me.lbl終了日 = New TelmeVik.My3Dパネル
-        Me.lbl開始日 = New TelmeVik.My3Dパネル
+        Me.lbl終了日 = New _請求viewer.My3Dパネル
+        Me.lbl開始日 = New _請求viewer.My3Dパネル
         Me.Label11 = New System.Windows.Forms.Label
         Me.Label8 = New System.Windows.Forms.Label
         Me.Label10 = New System.Windows.Forms.Label
@@ -628,8 +628,8 @@ Partial Class f吹き出し_17_福祉用具
     Friend WithEvents hist貸与品の価格 As TelmeVik.MyHistoryCombo
     Friend WithEvents hist商品コード As TelmeVik.MyHistoryCombo
     Friend WithEvents hist運搬費 As TelmeVik.MyHistoryCombo
-    Friend WithEvents lbl終了日 As TelmeVik.My3Dパネル
-    Friend WithEvents lbl開始日 As TelmeVik.My3Dパネル
+    Friend WithEvents lbl終了日 As _請求viewer.My3Dパネル
+    Friend WithEvents lbl開始日 As _請求viewer.My3Dパネル
     Friend WithEvents lblサービス種類タイトル As System.Windows.Forms.Label
     Friend WithEvents Panel4 As System.Windows.Forms.Panel
     Friend WithEvents Label1 As System.Windows.Forms.Label

@@ -36,7 +36,7 @@ Partial Class Dlg家族図
         Me.GroupBox3 = New System.Windows.Forms.GroupBox
         Me.Label3 = New System.Windows.Forms.Label
         Me.Label2 = New System.Windows.Forms.Label
-        Me.My3Dパネル1 = New TelmeVik.My3Dパネル
+        Me.My3Dパネル1 = New _請求viewer.My3Dパネル
         Me.MySelectList1 = New TelmeVik.MySelectList
         Me.btn文例削除 = New System.Windows.Forms.Button
         Me.My家族図_画面用1 = New TelmeVik.My家族図_画面用
@@ -337,7 +337,7 @@ Partial Class Dlg家族図
     Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents MySelectList1 As TelmeVik.MySelectList
-    Friend WithEvents My3Dパネル1 As TelmeVik.My3Dパネル
+    Friend WithEvents My3Dパネル1 As _請求viewer.My3Dパネル
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
 

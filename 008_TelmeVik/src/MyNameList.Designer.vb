@@ -22,8 +22,8 @@ Partial Class MyNameList
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.MySelectYomi1 = New TelmeVik.MySelectYomi()
         Me.MySelectList1 = New TelmeVik.MySelectList()
-        Me.My3Dパネル2 = New TelmeVik.My3Dパネル()
-        Me.My3Dパネル1 = New TelmeVik.My3Dパネル()
+        Me.My3Dパネル2 = New _請求viewer.My3Dパネル()
+        Me.My3Dパネル1 = New _請求viewer.My3Dパネル()
         Me.Panel1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -118,8 +118,8 @@ Partial Class MyNameList
 
     End Sub
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents My3Dパネル1 As TelmeVik.My3Dパネル
-    Friend WithEvents My3Dパネル2 As TelmeVik.My3Dパネル
+    Friend WithEvents My3Dパネル1 As _請求viewer.My3Dパネル
+    Friend WithEvents My3Dパネル2 As _請求viewer.My3Dパネル
     Friend WithEvents MySelectList1 As TelmeVik.MySelectList
     Friend WithEvents MySelectYomi1 As TelmeVik.MySelectYomi
 

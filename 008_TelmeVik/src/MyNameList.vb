@@ -145,7 +145,7 @@ Public Class MyNameList
         Me.MySelectYomi1.SelectYomi(0)
     End Sub
 
-    Private Sub MySelectList1_MyBeforePaint(ByVal sender As MyButton, ByVal Index As Integer, ByVal g As System.Drawing.Graphics, ByVal Status As en.ボタン_表示状態, ByRef cd As TelmeVik.cComboData, ByRef IsNoDisp As Boolean, ByRef g3dList As Microsoft.VisualBasic.Collection) Handles MySelectList1._MyPainting
+    Private Sub MySelectList1_MyBeforePaint(ByVal sender As MyButton, ByVal Index As Integer, ByVal g As System.Drawing.Graphics, ByVal Status As en.ボタン_表示状態, ByRef cd As _請求viewer.cComboData, ByRef IsNoDisp As Boolean, ByRef g3dList As Microsoft.VisualBasic.Collection) Handles MySelectList1._MyPainting
         RaiseEvent _My行情報_Painting(sender, Index, g, Status, cd, IsNoDisp, g3dList)
     End Sub
 
@@ -168,10 +168,10 @@ Public Class MyNameList
     End Sub
 
     Public Event _MySelectYomi(ByVal Index As Integer)
-    Public Event _MyClicking(ByVal sender As MyButton, ByRef isCancel As Boolean, ByRef clickObj As TelmeVik.cComboData, ByRef クリック直前のObj As cComboData, ByRef クリックされようとしているObj As cComboData)
-    Public Event _MyClick(ByVal Index As Integer, ByRef obj As TelmeVik.cComboData)
+    Public Event _MyClicking(ByVal sender As MyButton, ByRef isCancel As Boolean, ByRef clickObj As _請求viewer.cComboData, ByRef クリック直前のObj As cComboData, ByRef クリックされようとしているObj As cComboData)
+    Public Event _MyClick(ByVal Index As Integer, ByRef obj As _請求viewer.cComboData)
     Public Event _MySelectYomiColor(ByRef o表面色 As System.Drawing.Color, ByRef o明影色 As System.Drawing.Color, ByRef o暗影色 As System.Drawing.Color)
-    Public Event _My行情報_Painting(ByVal sender As MyButton, ByVal Index As Integer, ByVal g As System.Drawing.Graphics, ByVal Status As en.ボタン_表示状態, ByRef cd As TelmeVik.cComboData, ByRef IsNoDisp As Boolean, ByRef g3dList As Microsoft.VisualBasic.Collection)
+    Public Event _My行情報_Painting(ByVal sender As MyButton, ByVal Index As Integer, ByVal g As System.Drawing.Graphics, ByVal Status As en.ボタン_表示状態, ByRef cd As _請求viewer.cComboData, ByRef IsNoDisp As Boolean, ByRef g3dList As Microsoft.VisualBasic.Collection)
     Public Event _Myヘッダ_Painting(ByVal sender As My3Dパネル, ByVal g As System.Drawing.Graphics, ByRef IsNoDisp As Boolean, ByRef g3dList As Microsoft.VisualBasic.Collection)
     Public Event _Myヘッダ_Painted(ByVal sender As My3Dパネル, ByVal g As System.Drawing.Graphics, ByVal g3dList As Microsoft.VisualBasic.Collection)
     Public Event _Myフッタ_Painting(ByVal sender As My3Dパネル, ByVal g As System.Drawing.Graphics, ByRef IsNoDisp As Boolean, ByRef g3dList As Microsoft.VisualBasic.Collection)

@@ -143,7 +143,7 @@ Public Class My一覧SelectListコントロール付き
                 If TypeOf iコントロールList(cIdx).ctl Is MyComboButton Then
                     mButton_List(y座標_クライアント, cIdx) = New MyComboButton
                     With CType(mButton_List(y座標_クライアント, cIdx), MyComboButton)
-                        Dim cd As TelmeVik.cComboData
+                        Dim cd As _請求viewer.cComboData
                         With .Items
                             .Clear()
                             For Each cd In iコントロールList(cIdx).comboList

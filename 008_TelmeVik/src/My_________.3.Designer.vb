@@ -36,21 +36,21 @@ Partial Class My日常業務_日誌_行
         Me.txt要介護1_女性 = New System.Windows.Forms.TextBox
         Me.txt要支援2_女性 = New System.Windows.Forms.TextBox
         Me.txt要支援1_女性 = New System.Windows.Forms.TextBox
-        Me.My3Dパネル9 = New TelmeVik.My3Dパネル
-        Me.My3Dパネル8 = New TelmeVik.My3Dパネル
+        Me.My3Dパネル9 = New _請求viewer.My3Dパネル
+        Me.My3Dパネル8 = New _請求viewer.My3Dパネル
         Me.txt要介護5_男性 = New System.Windows.Forms.TextBox
         Me.txt要介護4_男性 = New System.Windows.Forms.TextBox
         Me.txt要介護3_男性 = New System.Windows.Forms.TextBox
         Me.txt要介護2_男性 = New System.Windows.Forms.TextBox
         Me.txt要介護1_男性 = New System.Windows.Forms.TextBox
         Me.txt要支援2_男性 = New System.Windows.Forms.TextBox
-        Me.My3Dパネル6 = New TelmeVik.My3Dパネル
-        Me.My3Dパネル7 = New TelmeVik.My3Dパネル
-        Me.My3Dパネル5 = New TelmeVik.My3Dパネル
-        Me.My3Dパネル3 = New TelmeVik.My3Dパネル
-        Me.My3Dパネル4 = New TelmeVik.My3Dパネル
-        Me.My3Dパネル2 = New TelmeVik.My3Dパネル
-        Me.My3Dパネル1 = New TelmeVik.My3Dパネル
+        Me.My3Dパネル6 = New _請求viewer.My3Dパネル
+        Me.My3Dパネル7 = New _請求viewer.My3Dパネル
+        Me.My3Dパネル5 = New _請求viewer.My3Dパネル
+        Me.My3Dパネル3 = New _請求viewer.My3Dパネル
+        Me.My3Dパネル4 = New _請求viewer.My3Dパネル
+        Me.My3Dパネル2 = New _請求viewer.My3Dパネル
+        Me.My3Dパネル1 = New _請求viewer.My3Dパネル
         Me.txt要支援1_男性 = New System.Windows.Forms.TextBox
         Me.gb内容.SuspendLayout()
         Me.gb要介護度別集計.SuspendLayout()
@@ -433,21 +433,21 @@ Partial Class My日常業務_日誌_行
     Friend WithEvents txt要介護1_女性 As System.Windows.Forms.TextBox
     Friend WithEvents txt要支援2_女性 As System.Windows.Forms.TextBox
     Friend WithEvents txt要支援1_女性 As System.Windows.Forms.TextBox
-    Friend WithEvents My3Dパネル9 As TelmeVik.My3Dパネル
-    Friend WithEvents My3Dパネル8 As TelmeVik.My3Dパネル
+    Friend WithEvents My3Dパネル9 As _請求viewer.My3Dパネル
+    Friend WithEvents My3Dパネル8 As _請求viewer.My3Dパネル
     Friend WithEvents txt要介護5_男性 As System.Windows.Forms.TextBox
     Friend WithEvents txt要介護4_男性 As System.Windows.Forms.TextBox
     Friend WithEvents txt要介護3_男性 As System.Windows.Forms.TextBox
     Friend WithEvents txt要介護2_男性 As System.Windows.Forms.TextBox
     Friend WithEvents txt要介護1_男性 As System.Windows.Forms.TextBox
     Friend WithEvents txt要支援2_男性 As System.Windows.Forms.TextBox
-    Friend WithEvents My3Dパネル6 As TelmeVik.My3Dパネル
-    Friend WithEvents My3Dパネル7 As TelmeVik.My3Dパネル
-    Friend WithEvents My3Dパネル5 As TelmeVik.My3Dパネル
-    Friend WithEvents My3Dパネル3 As TelmeVik.My3Dパネル
-    Friend WithEvents My3Dパネル4 As TelmeVik.My3Dパネル
-    Friend WithEvents My3Dパネル2 As TelmeVik.My3Dパネル
-    Friend WithEvents My3Dパネル1 As TelmeVik.My3Dパネル
+    Friend WithEvents My3Dパネル6 As _請求viewer.My3Dパネル
+    Friend WithEvents My3Dパネル7 As _請求viewer.My3Dパネル
+    Friend WithEvents My3Dパネル5 As _請求viewer.My3Dパネル
+    Friend WithEvents My3Dパネル3 As _請求viewer.My3Dパネル
+    Friend WithEvents My3Dパネル4 As _請求viewer.My3Dパネル
+    Friend WithEvents My3Dパネル2 As _請求viewer.My3Dパネル
+    Friend WithEvents My3Dパネル1 As _請求viewer.My3Dパネル
     Friend WithEvents btn集計 As System.Windows.Forms.Button
 
 End Class

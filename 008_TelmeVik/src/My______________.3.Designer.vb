@@ -24,7 +24,7 @@ Partial Class My予防支援計画_アセスメント行
     Private Sub InitializeComponent()
         Me.rb問題有り = New System.Windows.Forms.RadioButton
         Me.rb問題無し = New System.Windows.Forms.RadioButton
-        Me.My3Dパネル1 = New TelmeVik.My3Dパネル
+        Me.My3Dパネル1 = New _請求viewer.My3Dパネル
         Me.txt課題 = New TelmeVik.TransTextbox
         Me.cmbアセスメント題名 = New TelmeVik.MyHistoryCombo
         Me.txt意欲意向 = New TelmeVik.TransTextbox
@@ -147,7 +147,7 @@ Partial Class My予防支援計画_アセスメント行
     Friend WithEvents txt意欲意向 As TelmeVik.TransTextbox
     Friend WithEvents txtアセスメント As TelmeVik.TransTextbox
     Friend WithEvents cmbアセスメント題名 As TelmeVik.MyHistoryCombo
-    Friend WithEvents My3Dパネル1 As TelmeVik.My3Dパネル
+    Friend WithEvents My3Dパネル1 As _請求viewer.My3Dパネル
     Friend WithEvents rb問題有り As System.Windows.Forms.RadioButton
     Friend WithEvents rb問題無し As System.Windows.Forms.RadioButton
 

@@ -43,8 +43,8 @@ Partial Class f吹き出し_New部屋予約
         Me.Label6 = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.dateカレンダー_終了日 = New TelmeVik.MyCalendar()
-        Me.lbl期間_終了日 = New TelmeVik.My3Dパネル()
-        Me.lbl期間_開始日 = New TelmeVik.My3Dパネル()
+        Me.lbl期間_終了日 = New _請求viewer.My3Dパネル()
+        Me.lbl期間_開始日 = New _請求viewer.My3Dパネル()
         Me.lblサービス種類タイトル = New System.Windows.Forms.Label()
         Me.btn削除 = New System.Windows.Forms.Button()
         Me.dateカレンダー_開始日 = New TelmeVik.MyCalendar()
@@ -534,8 +534,8 @@ Partial Class f吹き出し_New部屋予約
     Friend WithEvents Label35 As System.Windows.Forms.Label
     Friend WithEvents base背景 As System.Windows.Forms.PictureBox
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
-    Friend WithEvents lbl期間_開始日 As TelmeVik.My3Dパネル
-    Friend WithEvents lbl期間_終了日 As TelmeVik.My3Dパネル
+    Friend WithEvents lbl期間_開始日 As _請求viewer.My3Dパネル
+    Friend WithEvents lbl期間_終了日 As _請求viewer.My3Dパネル
     Friend WithEvents dateカレンダー_終了日 As TelmeVik.MyCalendar
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Panel1 As System.Windows.Forms.Panel

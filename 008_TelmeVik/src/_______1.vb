@@ -477,7 +477,7 @@ Public Class c計画書_計画書1
                         ByVal e As System.EventArgs)
         '↓支援事業所が変わったときも拾えるように追加
         If クライアントForm.cmb支援事業所名.SelectedItem IsNot Nothing Then
-            Dim cmbData As cComboData = DirectCast(クライアントForm.cmb支援事業所名.SelectedItem, Global.TelmeVik.cComboData)
+            Dim cmbData As cComboData = DirectCast(クライアントForm.cmb支援事業所名.SelectedItem, Global._請求viewer.cComboData)
             Dim cJ As cCashJigyosyo
             'cCashJigyosyを取得
             cJ = cShima共通メソッド.Get事業所情報From番号(43, cmbData.内部キー)

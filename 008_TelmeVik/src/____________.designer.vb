@@ -27,10 +27,10 @@ Partial Class My予防支援計画_目標パネル
         Me.Label9 = New System.Windows.Forms.Label
         Me.Label10 = New System.Windows.Forms.Label
         Me.Label11 = New System.Windows.Forms.Label
-        Me.My3Dパネル15 = New TelmeVik.My3Dパネル
-        Me.My3Dパネル14 = New TelmeVik.My3Dパネル
-        Me.My3Dパネル13 = New TelmeVik.My3Dパネル
-        Me.My3Dパネル12 = New TelmeVik.My3Dパネル
+        Me.My3Dパネル15 = New _請求viewer.My3Dパネル
+        Me.My3Dパネル14 = New _請求viewer.My3Dパネル
+        Me.My3Dパネル13 = New _請求viewer.My3Dパネル
+        Me.My3Dパネル12 = New _請求viewer.My3Dパネル
         Me.PanelBase = New System.Windows.Forms.Panel
         Me.SuspendLayout()
         '
@@ -188,10 +188,10 @@ Partial Class My予防支援計画_目標パネル
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents My3Dパネル15 As TelmeVik.My3Dパネル
-    Friend WithEvents My3Dパネル14 As TelmeVik.My3Dパネル
-    Friend WithEvents My3Dパネル13 As TelmeVik.My3Dパネル
-    Friend WithEvents My3Dパネル12 As TelmeVik.My3Dパネル
+    Friend WithEvents My3Dパネル15 As _請求viewer.My3Dパネル
+    Friend WithEvents My3Dパネル14 As _請求viewer.My3Dパネル
+    Friend WithEvents My3Dパネル13 As _請求viewer.My3Dパネル
+    Friend WithEvents My3Dパネル12 As _請求viewer.My3Dパネル
     Friend WithEvents Panel As System.Windows.Forms.Panel
     Friend WithEvents Label8 As Label
     Friend WithEvents Label9 As Label

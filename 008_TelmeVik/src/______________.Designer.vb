@@ -25,16 +25,16 @@ Partial Class My予防支援計画_ポイントパネル
         Me.Panel = New System.Windows.Forms.Panel
         Me.Label19 = New System.Windows.Forms.Label
         Me.Label18 = New System.Windows.Forms.Label
-        Me.My3Dパネル22 = New TelmeVik.My3Dパネル
-        Me.My3Dパネル20 = New TelmeVik.My3Dパネル
+        Me.My3Dパネル22 = New _請求viewer.My3Dパネル
+        Me.My3Dパネル20 = New _請求viewer.My3Dパネル
         Me.Label12 = New System.Windows.Forms.Label
-        Me.My3Dパネル19 = New TelmeVik.My3Dパネル
+        Me.My3Dパネル19 = New _請求viewer.My3Dパネル
         Me.Label15 = New System.Windows.Forms.Label
-        Me.My3Dパネル18 = New TelmeVik.My3Dパネル
+        Me.My3Dパネル18 = New _請求viewer.My3Dパネル
         Me.Label16 = New System.Windows.Forms.Label
-        Me.My3Dパネル17 = New TelmeVik.My3Dパネル
+        Me.My3Dパネル17 = New _請求viewer.My3Dパネル
         Me.Label17 = New System.Windows.Forms.Label
-        Me.My3Dパネル16 = New TelmeVik.My3Dパネル
+        Me.My3Dパネル16 = New _請求viewer.My3Dパネル
         Me.PanelBase = New System.Windows.Forms.Panel
         Me.SuspendLayout()
         '
@@ -259,15 +259,15 @@ Partial Class My予防支援計画_ポイントパネル
     Friend WithEvents Panel As System.Windows.Forms.Panel
     Friend WithEvents Label19 As System.Windows.Forms.Label
     Friend WithEvents Label18 As System.Windows.Forms.Label
-    Friend WithEvents My3Dパネル22 As TelmeVik.My3Dパネル
-    Friend WithEvents My3Dパネル20 As TelmeVik.My3Dパネル
+    Friend WithEvents My3Dパネル22 As _請求viewer.My3Dパネル
+    Friend WithEvents My3Dパネル20 As _請求viewer.My3Dパネル
     Friend WithEvents Label12 As System.Windows.Forms.Label
-    Friend WithEvents My3Dパネル19 As TelmeVik.My3Dパネル
+    Friend WithEvents My3Dパネル19 As _請求viewer.My3Dパネル
     Friend WithEvents Label15 As System.Windows.Forms.Label
-    Friend WithEvents My3Dパネル18 As TelmeVik.My3Dパネル
+    Friend WithEvents My3Dパネル18 As _請求viewer.My3Dパネル
     Friend WithEvents Label16 As System.Windows.Forms.Label
-    Friend WithEvents My3Dパネル17 As TelmeVik.My3Dパネル
+    Friend WithEvents My3Dパネル17 As _請求viewer.My3Dパネル
     Friend WithEvents Label17 As System.Windows.Forms.Label
-    Friend WithEvents My3Dパネル16 As TelmeVik.My3Dパネル
+    Friend WithEvents My3Dパネル16 As _請求viewer.My3Dパネル
     Friend WithEvents PanelBase As System.Windows.Forms.Panel
 End Class

@@ -216,12 +216,12 @@ Labe_sort:
         ''' <summary>
         ''' This popup has no start-day or end-day panels.
         ''' </summary>
-        Public Overrides ReadOnly Property 画面_lbl開始日() As TelmeVik.My3Dパネル
+        Public Overrides ReadOnly Property 画面_lbl開始日() As _請求viewer.My3Dパネル
             Get
                 Return Nothing
             End Get
         End Property
-        Public Overrides ReadOnly Property 画面_lbl終了日() As TelmeVik.My3Dパネル
+        Public Overrides ReadOnly Property 画面_lbl終了日() As _請求viewer.My3Dパネル
             Get
                 Return Nothing
             End Get

@@ -246,7 +246,7 @@ Public Class c予防計画書_基本情報1
         MyBase.InvokeMakeList()
     End Sub
 
-    Public Overrides Function InvokeMakeListData(d As cデータ_基本) As TelmeVik.cComboData
+    Public Overrides Function InvokeMakeListData(d As cデータ_基本) As _請求viewer.cComboData
         Dim data As cデータ_予防計画書_基本情報1 = CType(d, cデータ_予防計画書_基本情報1)
         ' Display text is the plan number padded to two digits, a full-width space, then the era
         ' date (3 gives "03", 123 stays "123"); the item's key is the update key.

@@ -25,7 +25,7 @@ Partial Class dFTPによる月額利用型アクティベーション
         Me.components = New System.ComponentModel.Container()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.lblVersion確認メッセージ = New System.Windows.Forms.Label()
-        Me.My3Dパネル1 = New TelmeVik.My3Dパネル()
+        Me.My3Dパネル1 = New _請求viewer.My3Dパネル()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.Panel1.SuspendLayout()
         Me.SuspendLayout()
@@ -91,6 +91,6 @@ Partial Class dFTPによる月額利用型アクティベーション
     End Sub
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents lblVersion確認メッセージ As System.Windows.Forms.Label
-    Friend WithEvents My3Dパネル1 As TelmeVik.My3Dパネル
+    Friend WithEvents My3Dパネル1 As _請求viewer.My3Dパネル
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
 End Class

@@ -35,7 +35,7 @@ Partial Class dlg_居宅介護支援_支援費自動計算
         Me.lbl試算_常勤換算値_計算結果 = New System.Windows.Forms.Label
         Me.lbl適用_適用結果 = New System.Windows.Forms.Label
         Me.lbl適用結果_支援費Ⅰ = New System.Windows.Forms.Label
-        Me.panel適用_勤務延べ時間数 = New TelmeVik.My3Dパネル
+        Me.panel適用_勤務延べ時間数 = New _請求viewer.My3Dパネル
         Me.Label16 = New System.Windows.Forms.Label
         Me.Label15 = New System.Windows.Forms.Label
         Me.lbl適用_給付管理延べ件数 = New System.Windows.Forms.Label
@@ -970,7 +970,7 @@ Partial Class dlg_居宅介護支援_支援費自動計算
     Friend WithEvents lbl適用_適用結果 As System.Windows.Forms.Label
     Friend WithEvents lbl適用_給付管理延べ件数 As System.Windows.Forms.Label
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents panel適用_勤務延べ時間数 As TelmeVik.My3Dパネル
+    Friend WithEvents panel適用_勤務延べ時間数 As _請求viewer.My3Dパネル
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents lbl適用結果_支援費Ⅰ As System.Windows.Forms.Label

@@ -193,7 +193,7 @@ Public Class dlg利用者管理表印刷
     Friend WithEvents OK_Button As System.Windows.Forms.Button
     Friend WithEvents Cancel_Button As System.Windows.Forms.Button
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents My3Dパネル1 As TelmeVik.My3Dパネル
+    Friend WithEvents My3Dパネル1 As _請求viewer.My3Dパネル
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents MyDateタイトル年月 As TelmeVik.MyDate
     Friend WithEvents Label3 As System.Windows.Forms.Label

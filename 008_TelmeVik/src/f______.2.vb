@@ -6,7 +6,7 @@ Public Class f保険者リスト
     End Structure
 
 
-    Private Sub MyNameList1_My行情報_Painting(ByVal sender As TelmeVik.MyButton, ByVal Index As Integer, ByVal g As System.Drawing.Graphics, ByVal Status As TelmeVik.en.ボタン_表示状態, ByRef cd As TelmeVik.cComboData, ByRef IsNoDisp As Boolean, ByRef g3dList As Microsoft.VisualBasic.Collection) Handles MyNameList1._My行情報_Painting
+    Private Sub MyNameList1_My行情報_Painting(ByVal sender As TelmeVik.MyButton, ByVal Index As Integer, ByVal g As System.Drawing.Graphics, ByVal Status As TelmeVik.en.ボタン_表示状態, ByRef cd As _請求viewer.cComboData, ByRef IsNoDisp As Boolean, ByRef g3dList As Microsoft.VisualBasic.Collection) Handles MyNameList1._My行情報_Painting
         Call m保険者リスト.Disp行情報(sender, Index, g, Status, cd, IsNoDisp)
         IsNoDisp = True
     End Sub
@@ -18,13 +18,13 @@ Public Class f保険者リスト
         o暗影色 = o表面色
     End Sub
 
-    Private Sub MyNameList1_Myフッタ_Painting(ByVal sender As TelmeVik.My3Dパネル, ByVal g As System.Drawing.Graphics, ByRef IsNoDisp As Boolean, ByRef g3dList As Microsoft.VisualBasic.Collection) Handles MyNameList1._Myフッタ_Painting
+    Private Sub MyNameList1_Myフッタ_Painting(ByVal sender As _請求viewer.My3Dパネル, ByVal g As System.Drawing.Graphics, ByRef IsNoDisp As Boolean, ByRef g3dList As Microsoft.VisualBasic.Collection) Handles MyNameList1._Myフッタ_Painting
         Dim mainBackColor = Me.Get表面色
         Call m保険者リスト.保険者リスト_フッタ描画(sender, g, mainBackColor)
         IsNoDisp = True
     End Sub
 
-    Private Sub MyNameList1_Myヘッダ_Painting(ByVal sender As TelmeVik.My3Dパネル, ByVal g As System.Drawing.Graphics, ByRef IsNoDisp As Boolean, ByRef g3dList As Microsoft.VisualBasic.Collection) Handles MyNameList1._Myヘッダ_Painting
+    Private Sub MyNameList1_Myヘッダ_Painting(ByVal sender As _請求viewer.My3Dパネル, ByVal g As System.Drawing.Graphics, ByRef IsNoDisp As Boolean, ByRef g3dList As Microsoft.VisualBasic.Collection) Handles MyNameList1._Myヘッダ_Painting
         Dim mainBackColor = Me.Get表面色
         Call m保険者リスト.保険者リスト_ヘッダ描画(sender, g, mainBackColor)
 

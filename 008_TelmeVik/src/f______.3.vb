@@ -7,7 +7,7 @@ Public Class f利用者リスト
     Private mIsIgnore As Boolean
     Private mMoveLoc As Point
 
-    Private Sub MyNameList1_My行情報_Painting(ByVal sender As TelmeVik.MyButton, ByVal Index As Integer, ByVal g As System.Drawing.Graphics, ByVal Status As TelmeVik.en.ボタン_表示状態, ByRef cd As TelmeVik.cComboData, ByRef IsNoDisp As Boolean, ByRef g3dList As Collection) Handles MyNameList1._My行情報_Painting
+    Private Sub MyNameList1_My行情報_Painting(ByVal sender As TelmeVik.MyButton, ByVal Index As Integer, ByVal g As System.Drawing.Graphics, ByVal Status As TelmeVik.en.ボタン_表示状態, ByRef cd As _請求viewer.cComboData, ByRef IsNoDisp As Boolean, ByRef g3dList As Collection) Handles MyNameList1._My行情報_Painting
         m利用者リスト.Disp行情報(sender, Index, g, Status, cd, IsNoDisp)
         ' Set after Disp行情報, so whatever that call left in IsNoDisp is always overridden with
         ' True.
@@ -20,7 +20,7 @@ Public Class f利用者リスト
         MyNameList1.BackColor = o表面色
     End Sub
 
-    Private Sub MyNameList1_Myフッタ_Painting(ByVal sender As TelmeVik.My3Dパネル, ByVal g As System.Drawing.Graphics, ByRef IsNoDisp As Boolean, ByRef g3dList As Collection) Handles MyNameList1._Myフッタ_Painting
+    Private Sub MyNameList1_Myフッタ_Painting(ByVal sender As _請求viewer.My3Dパネル, ByVal g As System.Drawing.Graphics, ByRef IsNoDisp As Boolean, ByRef g3dList As Collection) Handles MyNameList1._Myフッタ_Painting
         Dim xPic As Color = Me.Get表面色()
         m利用者リスト.利用者リスト_フッタ描画(sender, g, xPic)
         IsNoDisp = True

@@ -37,12 +37,12 @@ Partial Class fガイドライン08_一日の予定
         Me.Label7 = New System.Windows.Forms.Label
         Me.Label6 = New System.Windows.Forms.Label
         Me.Panel3 = New System.Windows.Forms.Panel
-        Me.My3Dパネル19 = New TelmeVik.My3Dパネル
-        Me.My3Dパネル20 = New TelmeVik.My3Dパネル
-        Me.My3Dパネル4 = New TelmeVik.My3Dパネル
-        Me.My3Dパネル1 = New TelmeVik.My3Dパネル
-        Me.My3Dパネル2 = New TelmeVik.My3Dパネル
-        Me.My3Dパネル3 = New TelmeVik.My3Dパネル
+        Me.My3Dパネル19 = New _請求viewer.My3Dパネル
+        Me.My3Dパネル20 = New _請求viewer.My3Dパネル
+        Me.My3Dパネル4 = New _請求viewer.My3Dパネル
+        Me.My3Dパネル1 = New _請求viewer.My3Dパネル
+        Me.My3Dパネル2 = New _請求viewer.My3Dパネル
+        Me.My3Dパネル3 = New _請求viewer.My3Dパネル
         Me.txt01_本人の生活リズム = New System.Windows.Forms.TextBox
         Me.txt02_本人が自分でしていること = New System.Windows.Forms.TextBox
         Me.txt04_サービス実施 = New System.Windows.Forms.TextBox
@@ -513,18 +513,18 @@ Partial Class fガイドライン08_一日の予定
     Friend WithEvents cmb認定調査実施日 As System.Windows.Forms.ComboBox
     Friend WithEvents Label23 As System.Windows.Forms.Label
     Friend WithEvents Label18 As System.Windows.Forms.Label
-    Friend WithEvents My3Dパネル20 As TelmeVik.My3Dパネル
+    Friend WithEvents My3Dパネル20 As _請求viewer.My3Dパネル
     Friend WithEvents Label12 As System.Windows.Forms.Label
-    Friend WithEvents My3Dパネル19 As TelmeVik.My3Dパネル
+    Friend WithEvents My3Dパネル19 As _請求viewer.My3Dパネル
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents My3Dパネル1 As TelmeVik.My3Dパネル
+    Friend WithEvents My3Dパネル1 As _請求viewer.My3Dパネル
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents My3Dパネル2 As TelmeVik.My3Dパネル
+    Friend WithEvents My3Dパネル2 As _請求viewer.My3Dパネル
     Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents My3Dパネル3 As TelmeVik.My3Dパネル
+    Friend WithEvents My3Dパネル3 As _請求viewer.My3Dパネル
     Friend WithEvents PanelScroll As System.Windows.Forms.Panel
     Friend WithEvents PanelMain As System.Windows.Forms.Panel
-    Friend WithEvents My3Dパネル4 As TelmeVik.My3Dパネル
+    Friend WithEvents My3Dパネル4 As _請求viewer.My3Dパネル
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label

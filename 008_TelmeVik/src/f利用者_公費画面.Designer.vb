@@ -49,9 +49,9 @@ Partial Class f利用者_公費画面
         Me.cmb受給者番号 = New System.Windows.Forms.ComboBox()
         Me.date有効期間_開始 = New TelmeVik.MyDate()
         Me.date有効期間_終了 = New TelmeVik.MyDate()
-        Me.lbl法別番号 = New TelmeVik.My3Dパネル()
-        Me.lbl資格証明等 = New TelmeVik.My3Dパネル()
-        Me.lbl公費の給付率 = New TelmeVik.My3Dパネル()
+        Me.lbl法別番号 = New _請求viewer.My3Dパネル()
+        Me.lbl資格証明等 = New _請求viewer.My3Dパネル()
+        Me.lbl公費の給付率 = New _請求viewer.My3Dパネル()
         Me.RadioButton1 = New System.Windows.Forms.RadioButton()
         Me.radio結核予防_廃止 = New System.Windows.Forms.RadioButton()
         Me.RadioButton3 = New System.Windows.Forms.RadioButton()
@@ -912,9 +912,9 @@ Partial Class f利用者_公費画面
     Friend WithEvents cmb受給者番号 As System.Windows.Forms.ComboBox
     Friend WithEvents date有効期間_開始 As TelmeVik.MyDate
     Friend WithEvents date有効期間_終了 As TelmeVik.MyDate
-    Friend WithEvents lbl法別番号 As TelmeVik.My3Dパネル
-    Friend WithEvents lbl資格証明等 As TelmeVik.My3Dパネル
-    Friend WithEvents lbl公費の給付率 As TelmeVik.My3Dパネル
+    Friend WithEvents lbl法別番号 As _請求viewer.My3Dパネル
+    Friend WithEvents lbl資格証明等 As _請求viewer.My3Dパネル
+    Friend WithEvents lbl公費の給付率 As _請求viewer.My3Dパネル
     Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
     Friend WithEvents radio結核予防_廃止 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton3 As System.Windows.Forms.RadioButton

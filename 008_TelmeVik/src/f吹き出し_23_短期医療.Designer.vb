@@ -33,8 +33,8 @@ Partial Public Class f吹き出し_23_短期医療
         Me.chk若年性認知症ケア加算 = New System.Windows.Forms.CheckBox
         Me.chk認知症行動心理症状緊急対応加算 = New System.Windows.Forms.CheckBox
         Me.cmb居住の種類 = New System.Windows.Forms.ComboBox
-        Me.lbl期間_終了日 = New TelmeVik.My3Dパネル
-        Me.lbl期間_開始日 = New TelmeVik.My3Dパネル
+        Me.lbl期間_終了日 = New _請求viewer.My3Dパネル
+        Me.lbl期間_開始日 = New _請求viewer.My3Dパネル
         Me.radio減算_なし = New System.Windows.Forms.RadioButton
         Me.radio減算_定員超過 = New System.Windows.Forms.RadioButton
         Me.radio減算_職員欠員 = New System.Windows.Forms.RadioButton
@@ -408,8 +408,8 @@ Partial Public Class f吹き出し_23_短期医療
     Friend WithEvents chk若年性認知症ケア加算 As System.Windows.Forms.CheckBox
     Friend WithEvents chk認知症行動心理症状緊急対応加算 As System.Windows.Forms.CheckBox
     Friend WithEvents cmb居住の種類 As System.Windows.Forms.ComboBox
-    Friend WithEvents lbl期間_終了日 As TelmeVik.My3Dパネル
-    Friend WithEvents lbl期間_開始日 As TelmeVik.My3Dパネル
+    Friend WithEvents lbl期間_終了日 As _請求viewer.My3Dパネル
+    Friend WithEvents lbl期間_開始日 As _請求viewer.My3Dパネル
     Friend WithEvents radio減算_なし As System.Windows.Forms.RadioButton
     Friend WithEvents radio減算_定員超過 As System.Windows.Forms.RadioButton
     Friend WithEvents radio減算_職員欠員 As System.Windows.Forms.RadioButton

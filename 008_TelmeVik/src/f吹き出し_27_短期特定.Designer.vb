@@ -11,8 +11,8 @@ Partial Public Class f吹き出し_27_短期特定
         Me.RadioButton8 = New System.Windows.Forms.RadioButton
         Me.RadioButton9 = New System.Windows.Forms.RadioButton
         Me.chk30日超過スケジュール = New System.Windows.Forms.CheckBox
-        Me.lbl期間_終了日 = New TelmeVik.My3Dパネル
-        Me.lbl期間_開始日 = New TelmeVik.My3Dパネル
+        Me.lbl期間_終了日 = New _請求viewer.My3Dパネル
+        Me.lbl期間_開始日 = New _請求viewer.My3Dパネル
         Me.radio減算_なし = New System.Windows.Forms.RadioButton
         Me.radio減算_職員欠員 = New System.Windows.Forms.RadioButton
         Me.SuspendLayout()
@@ -146,8 +146,8 @@ Partial Public Class f吹き出し_27_短期特定
     Friend WithEvents RadioButton8 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton9 As System.Windows.Forms.RadioButton
     Friend WithEvents chk30日超過スケジュール As System.Windows.Forms.CheckBox
-    Friend WithEvents lbl期間_終了日 As TelmeVik.My3Dパネル
-    Friend WithEvents lbl期間_開始日 As TelmeVik.My3Dパネル
+    Friend WithEvents lbl期間_終了日 As _請求viewer.My3Dパネル
+    Friend WithEvents lbl期間_開始日 As _請求viewer.My3Dパネル
     Friend WithEvents radio減算_なし As System.Windows.Forms.RadioButton
     Friend WithEvents radio減算_職員欠員 As System.Windows.Forms.RadioButton
 End Class

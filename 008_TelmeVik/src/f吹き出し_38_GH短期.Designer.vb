@@ -23,8 +23,8 @@ Partial Public Class f吹き出し_38_GH短期
         Me.chk夜間ケア加算 = New System.Windows.Forms.CheckBox
         Me.chk若年性認知症ケア加算 = New System.Windows.Forms.CheckBox
         Me.chk認知症緊急対応加算 = New System.Windows.Forms.CheckBox
-        Me.lbl期間_終了日 = New TelmeVik.My3Dパネル
-        Me.lbl期間_開始日 = New TelmeVik.My3Dパネル
+        Me.lbl期間_終了日 = New _請求viewer.My3Dパネル
+        Me.lbl期間_開始日 = New _請求viewer.My3Dパネル
         Me.radio減算_なし = New System.Windows.Forms.RadioButton
         Me.radio減算_定員超過 = New System.Windows.Forms.RadioButton
         Me.radio減算_職員欠員 = New System.Windows.Forms.RadioButton
@@ -258,8 +258,8 @@ Partial Public Class f吹き出し_38_GH短期
     Friend WithEvents chk夜間ケア加算 As System.Windows.Forms.CheckBox
     Friend WithEvents chk若年性認知症ケア加算 As System.Windows.Forms.CheckBox
     Friend WithEvents chk認知症緊急対応加算 As System.Windows.Forms.CheckBox
-    Friend WithEvents lbl期間_終了日 As TelmeVik.My3Dパネル
-    Friend WithEvents lbl期間_開始日 As TelmeVik.My3Dパネル
+    Friend WithEvents lbl期間_終了日 As _請求viewer.My3Dパネル
+    Friend WithEvents lbl期間_開始日 As _請求viewer.My3Dパネル
     Friend WithEvents radio減算_なし As System.Windows.Forms.RadioButton
     Friend WithEvents radio減算_定員超過 As System.Windows.Forms.RadioButton
     Friend WithEvents radio減算_職員欠員 As System.Windows.Forms.RadioButton

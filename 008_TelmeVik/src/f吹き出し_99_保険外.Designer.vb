@@ -7,10 +7,10 @@ Partial Public Class f吹き出し_99_保険外
         Me.chk時間重複 = New System.Windows.Forms.CheckBox
         Me.hist保険外事業所名 = New TelmeVik.MyHistoryCombo
         Me.lbl分類 = New System.Windows.Forms.Label
-        Me.lbl単価 = New TelmeVik.My3Dパネル
+        Me.lbl単価 = New _請求viewer.My3Dパネル
         Me.lbl単価単位 = New System.Windows.Forms.Label
         Me.lbl提供者 = New System.Windows.Forms.Label
-        Me.lbl料金 = New TelmeVik.My3Dパネル
+        Me.lbl料金 = New _請求viewer.My3Dパネル
         Me.lbl料金計算式 = New System.Windows.Forms.Label
         Me.lbl通所日付別コメント = New System.Windows.Forms.Label
         Me.num単価 = New TelmeVik.MyNumeric
@@ -185,10 +185,10 @@ Partial Public Class f吹き出し_99_保険外
     Friend WithEvents chk時間重複 As System.Windows.Forms.CheckBox
     Friend WithEvents hist保険外事業所名 As TelmeVik.MyHistoryCombo
     Friend WithEvents lbl分類 As System.Windows.Forms.Label
-    Friend WithEvents lbl単価 As TelmeVik.My3Dパネル
+    Friend WithEvents lbl単価 As _請求viewer.My3Dパネル
     Friend WithEvents lbl単価単位 As System.Windows.Forms.Label
     Friend WithEvents lbl提供者 As System.Windows.Forms.Label
-    Friend WithEvents lbl料金 As TelmeVik.My3Dパネル
+    Friend WithEvents lbl料金 As _請求viewer.My3Dパネル
     Friend WithEvents lbl料金計算式 As System.Windows.Forms.Label
     Friend WithEvents lbl通所日付別コメント As System.Windows.Forms.Label
     Friend WithEvents num単価 As TelmeVik.MyNumeric

@@ -17,8 +17,8 @@ Partial Public Class f吹き出し_部屋予約
         Me.histケアマネ氏名 = New TelmeVik.MyHistoryCombo
         Me.hist予約担当者 = New TelmeVik.MyHistoryCombo
         Me.hist居宅介護支援事業所名 = New TelmeVik.MyHistoryCombo
-        Me.lbl期間_終了日 = New TelmeVik.My3Dパネル
-        Me.lbl期間_開始日 = New TelmeVik.My3Dパネル
+        Me.lbl期間_終了日 = New _請求viewer.My3Dパネル
+        Me.lbl期間_開始日 = New _請求viewer.My3Dパネル
         Me.radioなし = New System.Windows.Forms.RadioButton
         Me.radioショート用 = New System.Windows.Forms.RadioButton
         Me.radio個室 = New System.Windows.Forms.RadioButton
@@ -386,8 +386,8 @@ Partial Public Class f吹き出し_部屋予約
     Friend WithEvents histケアマネ氏名 As TelmeVik.MyHistoryCombo
     Friend WithEvents hist予約担当者 As TelmeVik.MyHistoryCombo
     Friend WithEvents hist居宅介護支援事業所名 As TelmeVik.MyHistoryCombo
-    Friend WithEvents lbl期間_終了日 As TelmeVik.My3Dパネル
-    Friend WithEvents lbl期間_開始日 As TelmeVik.My3Dパネル
+    Friend WithEvents lbl期間_終了日 As _請求viewer.My3Dパネル
+    Friend WithEvents lbl期間_開始日 As _請求viewer.My3Dパネル
     Friend WithEvents radioなし As System.Windows.Forms.RadioButton
     Friend WithEvents radioショート用 As System.Windows.Forms.RadioButton
     Friend WithEvents radio個室 As System.Windows.Forms.RadioButton

@@ -69,7 +69,7 @@ Partial Class f請求_国保連or包括
         Me.chk複数メディア分割 = New System.Windows.Forms.CheckBox()
         Me.btn選択先へ出力 = New System.Windows.Forms.Button()
         Me.cmbドライブ_国保連 = New System.Windows.Forms.ComboBox()
-        Me.lbl出力ドライブ = New TelmeVik.My3Dパネル()
+        Me.lbl出力ドライブ = New _請求viewer.My3Dパネル()
         Me.btnドライブ再表示 = New System.Windows.Forms.Button()
         Me.btnMO_フロッピィ再表示 = New System.Windows.Forms.Button()
         Me.lstフォルダ内容 = New TelmeVik.MySelectList()
@@ -640,7 +640,7 @@ Partial Class f請求_国保連or包括
     Friend WithEvents chk複数メディア分割 As System.Windows.Forms.CheckBox
     Friend WithEvents btn選択先へ出力 As System.Windows.Forms.Button
     Friend WithEvents cmbドライブ_国保連 As System.Windows.Forms.ComboBox
-    Friend WithEvents lbl出力ドライブ As TelmeVik.My3Dパネル
+    Friend WithEvents lbl出力ドライブ As _請求viewer.My3Dパネル
     Friend WithEvents btnドライブ再表示 As System.Windows.Forms.Button
     Friend WithEvents btnMO_フロッピィ再表示 As System.Windows.Forms.Button
     Friend WithEvents lstフォルダ内容 As TelmeVik.MySelectList
