@@ -149,8 +149,97 @@ Public Class ControlsTests
     Public Sub 押下中に離されたピクチャボタンはクリックを終える()
         Dim b As New MyPictureボタン, clicks = 0
         AddHandler b._MyClick, Sub(s, e) clicks += 1
-        GetType(System.Windows.Forms.Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {New System.Windows.Forms.MouseEventArgs(System.Windows.Forms.MouseButtons.Left, 1, 2, 2, 0)})
+        Raise(b, "OnMouseDown", New System.Windows.Forms.MouseEventArgs(System.Windows.Forms.MouseButtons.Left, 1, 2, 2, 0))
         Assert.Equal(1, clicks)
     End Sub
 
+    ' Presses a MyButton as the mouse does (its picture takes the press).
+    Private Shared Sub Press(b As MyButton)
+        Raise(b.Controls.OfType(Of System.Windows.Forms.PictureBox).Single, "OnMouseDown", New System.Windows.Forms.MouseEventArgs(System.Windows.Forms.MouseButtons.Left, 1, 2, 2, 0))
+    End Sub
+
+    Private Shared Sub Raise(c As System.Windows.Forms.Control, name As String, e As EventArgs)
+        GetType(System.Windows.Forms.Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {e})
+    End Sub
+
+    ' The guideline sheet's page bar tells the screen the page of the button pressed (the summary is
+    ' page 14, the day's schedule 15); with edits pending (変更フラグ) it changes no page.
+    <Fact>
+    Public Sub ガイドラインボタンは押されたページを知らせる()
+        Dim bar As New Myガイドラインボタン With {.変更フラグ = True}
+        Dim pages As New List(Of Integer)
+        AddHandler bar._MyButtonsClick, Sub(s, e) pages.Add(CType(s, MyButton).TabIndex)
+        For Each t In {"全体のまとめ", "基本動作", "一日の予定"}
+            Press(bar.Controls.OfType(Of MyButton).Single(Function(b) b._My文字列 = t))
+        Next
+        Assert.Equal({14, 5, 15}, pages)
+    End Sub
+
+    ' A cancel from the screen's _MyButtonsClicking handler (unsaved edits kept) stops the click.
+    <Fact>
+    Public Sub 予防計画書のページボタンは取消しで止まる()
+        Dim bar As New My予防_計画書PageButton With {.変更フラグ = True}
+        Dim cancel = True, clicked = 0
+        AddHandler bar._MyButtonsClicking, Sub(b As MyButton, ByRef c As Boolean) c = cancel
+        AddHandler bar._MyButtonsClick, Sub(s, e) clicked += 1
+        Dim btn = CType(bar.Controls.Find("btn支援計画", True).Single, MyButton)
+        Press(btn)
+        Assert.Equal(0, clicked)
+        cancel = False
+        Press(btn)
+        Assert.Equal(1, clicked)
+    End Sub
+
+    ' The TOP buttons tell the TOP screen the mouse came on (_MyFocus) and left (_MyLeave).
+    <Fact>
+    Public Sub TOPボタンはマウスの出入りを知らせる()
+        Dim b As New MyImageボタン, seen = ""
+        AddHandler b._MyFocus, Sub(s) seen &= If(s Is b, "F", "?")
+        AddHandler b._MyLeave, Sub(s) seen &= If(s Is b, "L", "?")
+        Raise(b, "OnMouseEnter", EventArgs.Empty)
+        Raise(b, "OnMouseLeave", EventArgs.Empty)
+        Assert.Equal("FL", seen)
+    End Sub
+
+    ' A right press on a side button asks the main frame for its context menu at the press.
+    <Fact>
+    Public Sub サイドボタンの右押下はメニューを求める()
+        Dim b As New MyPictureサイドボタン, at = ""
+        AddHandler b._MyShowContextMenu, Sub(s, x, y) at = x & "," & y
+        Raise(b, "OnMouseDown", New System.Windows.Forms.MouseEventArgs(System.Windows.Forms.MouseButtons.Right, 1, 5, 7, 0))
+        Assert.Equal("5,7", at)
+    End Sub
+
+    ' A picture dropped on the photo box is taken and raises TextChanged, which the screens' photo-key handler follows.
+    <Fact>
+    Public Sub 写真のドロップはTextChangedを起こす()
+        Dim m As New MyImage, n = 0
+        AddHandler m.TextChanged, Sub(s, e) n += 1
+        Dim d As New System.Windows.Forms.DataObject(System.Windows.Forms.DataFormats.Bitmap, New Bitmap(4, 3))
+        Raise(m, "OnDragDrop", New System.Windows.Forms.DragEventArgs(d, 0, 0, 0, System.Windows.Forms.DragDropEffects.Copy, System.Windows.Forms.DragDropEffects.Copy))
+        Assert.Equal(1, n)
+        Assert.Equal(New Size(4, 3), m._MyOrgImage.Size)
+    End Sub
+
+End Class
+
+' 008: controls that read and keep their choices in the 008 database.
+<Collection("008 database")>
+Public Class ControlsDbTests
+    Public Sub New(fx As TelmeVikDbFixture)
+    End Sub
+
+    ' What is typed in a record's choice combo is kept once as input history under its item name and
+    ' is listed by the next row (newest first) only when history is asked for.
+    <Fact>
+    Public Sub 選択コンボは入力を履歴として残す()
+        Dim a As New MySentakuCombo With {._Myヒストリ項目名 = "経過記録_分類"}
+        a._Myデータ保存("電話")
+        a._Myデータ保存("訪問")
+        a._Myデータ保存("電話")
+        Dim b As New MySentakuCombo With {._Myヒストリ項目名 = "経過記録_分類"}
+        Assert.Equal({"訪問", "電話"}, b._Myデータ読込み("", True, False))
+        Assert.Empty(b._Myデータ読込み("", False, False))
+        Assert.Empty(b._Myデータ読込み("経過記録_場所", True, False))
+    End Sub
 End Class

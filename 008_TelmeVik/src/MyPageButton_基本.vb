@@ -1,6 +1,6 @@
 ''' <summary>
-''' Common part of the page-button bars written for the 療養管理 and 居住利用 sheets: one
-''' MyButton a page in a row, the page number being the button's index (and TabIndex). A click
+''' Common part of the page-button bars written for the 療養管理, 居住利用 and guideline
+''' sheets: one MyButton a page in a row, the page number being the button's TabIndex. A click
 ''' raises _MyButtonsClick, then, unless 変更フラグ is set, changes page through
 ''' Run.DispatchPage; the button of the page shown is disabled (drawn as selected).
 ''' </summary>
@@ -31,7 +31,7 @@ Public MustInherit Class MyPageButton_基本
 
     Private Sub ボタン_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         RaiseEvent _MyButtonsClick(sender, e)
-        If Not 変更フラグ Then Run.DispatchPage(Majorタブ(), Minorタブ(), mButtons.IndexOf(CType(sender, MyButton)), False)
+        If Not 変更フラグ Then Run.DispatchPage(Majorタブ(), Minorタブ(), CType(sender, MyButton).TabIndex, False)
     End Sub
 
     Private Sub ボタン_Clicking(ByVal sender As MyButton, ByRef isCancel As Boolean)
@@ -40,7 +40,7 @@ Public MustInherit Class MyPageButton_基本
 
     Private Sub Me_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         For i As Integer = 0 To mButtons.Count - 1
-            mButtons(i).Enabled = (i <> Run.PageNo)
+            mButtons(i).Enabled = (mButtons(i).TabIndex <> Run.PageNo)
         Next
     End Sub
 End Class

@@ -91,7 +91,7 @@ Partial Class fガイドライン07_全体のまとめ
         Me.Controls.Add(Me.Panel1)
         Me.Panel1.AutoScroll = True
         Me.Panel1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Panel1.Location = New System.Drawing.Point(16, 150)
+        Me.Panel1.Location = New System.Drawing.Point(16, 165)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(985, 490)
         '
