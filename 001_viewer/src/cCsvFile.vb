@@ -233,7 +233,8 @@ Public Class cCsvFile
 
     Shared Function WriteAll(ByRef writeBuf() As String, ByVal csvFileName As String) As Boolean
         Try
-            File.WriteAllLines(csvFileName, writeBuf, System.Text.Encoding.Default)
+            ' Each line ends in CRLF on every platform: the readers split the text on vbCrLf.
+            File.WriteAllText(csvFileName, String.Concat(Array.ConvertAll(writeBuf, Function(l) l & vbCrLf)), System.Text.Encoding.Default)
         Catch ex As Exception
             MsgBox("Csv File Open Error - " & ex.Message, MsgBoxStyle.Critical)
             Return False

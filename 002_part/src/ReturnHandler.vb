@@ -269,6 +269,7 @@ Public Class ReturnHandler
         ja.DateTimeFormat.Calendar = jpcalendar
         Wareki = ya1.ToString("yyMM", ja)
         Using writer As New StreamWriter(Fname & "\" & "K" & Wareki & "_" & "99.csv")
+            writer.NewLine = vbCrLf ' as on Windows on every platform: 008 splits the merged file on vbCrLf
 
             For Each kobun As ClaimRecord In 出力構造体
 

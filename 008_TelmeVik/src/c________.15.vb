@@ -22,6 +22,11 @@ Public Class cデータ_請求履歴
 
     Public コメント As String
 
+    ''' <summary>A row of the billing-history table, which its callers open the recordset on before they load or save it.</summary>
+    Public Sub New()
+        MyBase.New(Nothing, "T_請求管理_請求履歴一覧")
+    End Sub
+
     Public Overrides Function GetDataClassType() As System.Type
         Return Me.GetType
     End Function

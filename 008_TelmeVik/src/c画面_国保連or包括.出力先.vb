@@ -14,8 +14,14 @@ Partial Public Class c画面_国保連or包括
         End If
     End Sub
 
-    ''' <summary>Shows the destination chosen last time and that destination's contents.</summary>
+    ''' <summary>
+    ''' Unlocks what dispページ disabled outside the calculation group (the destination choice, its
+    ''' contents, the created-data list), then shows the destination chosen last time and its contents.
+    ''' </summary>
     Private Sub disp請求データ出力先の指定と出力()
+        For Each ctl As Control In Me.mDisabledList
+            If ctl.Parent IsNot Me.クライアントForm.grp請求計算対象の登録と計算 Then ctl.Enabled = True
+        Next
         With Me.クライアントForm
             ' The radios share one container, so at most one of them stays checked.
             If PropIni.請求オプション_伝送による請求 Then

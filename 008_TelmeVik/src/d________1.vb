@@ -18,7 +18,7 @@ Public Class d給付管理票の結合1
 
     Private 給付管理マージツールEXE名 As String = "給付管理票の返戻対応ツール.exe"
     Private 給付管理Temp As String = "給付管理Temp"
-    Private 請求Temp As String = "請求Temp"
+    Private 請求Temp As String = "請求temp"
 
     ''' <summary>
     ''' Both lists are Shared, so their contents outlive the dialog. They are replaced with new

@@ -26,7 +26,8 @@ Namespace xData
         End Function
         Public Function ファイル名の全取得(ByVal フォルダフルパス As String, Optional ByVal ワイルドカード As String = "*.*") As String()
             Try
-                Return 先頭に空(Directory.GetFiles(フォルダフルパス, ワイルドカード))
+                ' As on Windows, the wildcard matches a name whatever its case ("*.CSV" finds a.csv) and "*.*" every name.
+                Return 先頭に空(Array.FindAll(Directory.GetFiles(フォルダフルパス), Function(f) ワイルドカード = "*.*" OrElse LCase(Path.GetFileName(f)) Like LCase(ワイルドカード)))
             Catch ex As Exception
                 Return New String() {""}
             End Try

@@ -1,0 +1,95 @@
+' 008's billing screens behind the calculation: the history row of a run, the benefit-management file the merge
+' dialog reads back, and the receivables record the client invoice hands over (same fixture as BillingTests).
+<Xunit.Collection("viewer ini")>
+Public Class BillingScreenTests
+    Implements Xunit.IClassFixture(Of BillingFixture)
+
+    Private ReadOnly _fx As BillingFixture
+
+    Public Sub New(fx As BillingFixture)
+        _fx = fx
+    End Sub
+
+    ''' <summary>A history row written as the claim screen's make請求履歴 writes it is read back whole, as the history list reads it.</summary>
+    <Xunit.Fact>
+    Public Sub HistoryRowOfTheCalculationIsReadBack()
+        Dim a = TelmeVik.fc.AdoObj_Upd
+        a.GetRs_Update("T_請求管理_請求履歴一覧", "[更新キー] Is Null")
+        Dim h As New TelmeVik.cデータ_請求履歴 With {.該当者数 = 1, .請求対象年月 = #11/1/2026#, .請求先 = "国保連", .内容 = "給付管理票", .事業所番号 = "1370000043", .メモ = "山田 花子"}
+        Xunit.Assert.True(h.SaveData_Ado(a, True))
+
+        Dim r = TelmeVik.fc.AdoObj_Seq
+        r.GetRs_SelectAll("T_請求管理_請求履歴一覧", "[更新キー] = '" & h.更新キー & "'", "")
+        Dim back As New TelmeVik.cデータ_請求履歴
+        back.LoadData_Ado(r)
+        Xunit.Assert.Equal({"2026/11/01", "国保連", "給付管理票", "1370000043", "1", "山田 花子"},
+                           {back.請求対象年月.ToString("yyyy/MM/dd"), back.請求先, back.内容, back.事業所番号, CStr(back.該当者数), back.メモ})
+    End Sub
+
+    ''' <summary>
+    ''' The month's benefit-management file (K…csv) of the care-management office, as the claim run writes it, is
+    ''' found by the merge dialog's "*.CSV" and read by it line by line: office, and the month 令和6年5月.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub BenefitManagementFileIsReadByTheMergeDialog()
+        _fx.Sql("Delete From [T_実績管理_居宅_月間]", "Delete From [T_実績管理_月単位情報]", "Delete From [T_請求管理_請求手順_定義]", "Delete From [T_請求管理_請求手順_利用者別]",
+                "Insert Into [T_実績管理_月単位情報] ([FK_利用者],[PK_実績_メイン],[実績_対象年月],[実績_状態]) Values ('R1','M1','202405','確定')",
+                "Insert Into [T_請求管理_請求手順_定義] ([作成番号],[対象年月]) Values ('1','202405')",
+                "Insert Into [T_請求管理_請求手順_利用者別] ([作成番号],[FK_利用者],[氏名],[保険者番号],[被保険者番号],[請求区分_様式１１_タイプ],[請求区分_様式２_区分],[請求区分_様式７_区分]) Values ('1','R1','山田 花子','131011','0000012345','1.新規','1','1')",
+                "Insert Into [T_実績管理_居宅_月間] ([FK_利用者],[FK_実績_メイン],[PK_実績_居宅月間],[FK_サービス事業所],[対象_サービス種類],[対象_サービスコード],[対象_サービスコード名称],[サービス開始日時],[サービス終了日時]) Values ('R1','M1','V2','J12','12','1111','訪問入浴','2024/05/02 10:00','2024/05/02 11:00')")
+        Dim dir = IO.Path.Combine(_fx.OutDir, "merge")
+        If IO.Directory.Exists(dir) Then IO.Directory.Delete(dir, True)
+        IO.Directory.CreateDirectory(dir)
+        Call New TelmeVik.国保連請求CSVCreator().execute(False, dir, #6/10/2024#, False)
+
+        Dim files = TelmeVik.fc.fファイル関係.ファイル名の全取得(IO.Path.Combine(dir, "J13700000430"), "K*.CSV")
+        Xunit.Assert.Equal(2, files.Length)
+        Dim args() As Object = {files(1), TelmeVik.d給付管理票の結合1.en給付管理データ_作成年月指定.四月以降が対象, "", New List(Of String), ""}
+        Using d As New TelmeVik.d給付管理票の結合1
+            GetType(TelmeVik.d給付管理票の結合1).GetMethod("get給付管理情報", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d, args)
+        End Using
+        Xunit.Assert.Equal("", args(4))
+        Xunit.Assert.Equal("1370000043", args(2))
+        Xunit.Assert.Equal({"令和06年05月分"}, DirectCast(args(3), List(Of String)))
+    End Sub
+
+    ''' <summary>The receivable of a client's invoice (its insured share) is saved with the month's records and read back.</summary>
+    <Xunit.Fact>
+    Public Sub ReceivableOfTheInvoiceIsSavedAndReadBack()
+        _fx.Sql("Delete From [T_請求管理_売掛入金管理]")
+        Dim item As New TelmeVik.cV4_データ_売掛入金
+        item.Set初期設定(TelmeVik.mCashManager.Get利用者情報("R1"), "131011", "0000012345", 202611, #12/15/2026#, 0, 4223, 0)
+        item.Is新規作成 = True
+        Xunit.Assert.True(TelmeVik.cV4_データ_売掛入金.Saveリスト内の全売掛入金データ保存_さらに保存直前に再計算あり(New List(Of TelmeVik.cV4_データ_売掛入金) From {item}, ""))
+
+        Dim back = TelmeVik.cV4_データ_売掛入金.Load全データ読込みと再計算による更新あり().Single()
+        Xunit.Assert.Equal({"R1", "202611", "4223", "4223", "2026/12/15"},
+                           {back.FK_利用者, CStr(back.対象年月), CStr(back.当月請求金額_保険内), CStr(back.合計_当月請求金額), back.請求年月日.ToString("yyyy/MM/dd")})
+    End Sub
+End Class
+
+''' <summary>The 国保連 claim screen built off-screen on 008's database, as the 請求管理 tab opens it.</summary>
+<Xunit.Collection("008 database")>
+Public Class BillingClaimScreenTests
+    Public Sub New(fx As TelmeVikDbFixture)
+        ' The colour table the screen's client list reads, written beside the ini as the program's start does.
+        Dim ini = IO.Path.Combine(fx.DataDir, "Color.Ini")
+        IO.File.WriteAllText(ini, CStr(GetType(TelmeVik.fc).Assembly.GetType("TelmeVik.My.Resources.Resources").GetProperty("Color_Ini", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)))
+        TelmeVik.fc.IniColor = New _請求viewer.cIniFile(ini)
+    End Sub
+
+    ''' <summary>
+    ''' The claim screen's first display locks the output-destination choice; the step its calculation ends with
+    ''' (disp請求データ出力先の指定と出力) offers it again and leaves the calculation's own button locked.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub OutputDestinationIsOfferedAfterTheCalculation()
+        Dim s As New TelmeVik.c画面_国保連or包括
+        s.クライアントForm_Myプログラム開始()
+        Dim grp = TelmeVikClientScreenTests.C(Of Windows.Forms.GroupBox)(s, "grpデータ出力先の選択")
+        Xunit.Assert.False(grp.Enabled)
+        GetType(TelmeVik.c画面_国保連or包括).GetMethod("disp請求データ出力先の指定と出力", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, Nothing)
+        Xunit.Assert.True(grp.Enabled)
+        Xunit.Assert.False(TelmeVikClientScreenTests.C(Of Windows.Forms.Control)(s, "btn請求計算").Enabled)
+    End Sub
+End Class
