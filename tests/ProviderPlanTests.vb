@@ -131,4 +131,50 @@ Public Class ProviderPlanTests
         s.InvokeClearData()
         Assert.Equal("", s.Getデータ_基本().更新キー)
     End Sub
+
+    ''' <summary>The basic-info page keeps the emergency contact's address and the physician's hospital typed into it (those boxes were bound to no field).</summary>
+    <Fact>
+    Public Sub BasicInfo_EmergencyAddressAndHospitalSavedAndReopened()
+        CarePlanTests.SelectClient("KY提供_3")
+        Dim s As New c提供サービス計画書_基本情報_訪問看護
+        NewPlan(s, #6/1/2024#, Sub()
+                                   CarePlanTests.C(Of TextBox)(s, "txt緊急住所").Text = "港町1-2"
+                                   CarePlanTests.C(Of MyHistoryCombo)(s, "MyHistoryCombo1")._Myデータ取得または設定 = "港病院"
+                               End Sub)
+        Dim s2 As New c提供サービス計画書_基本情報_訪問看護
+        s2.クライアントForm_Myプログラム開始()
+        Assert.Equal("港町1-2", CarePlanTests.C(Of TextBox)(s2, "txt緊急住所").Text)
+        Assert.Equal("港病院", CarePlanTests.C(Of MyHistoryCombo)(s2, "MyHistoryCombo1")._Myデータ取得または設定)
+    End Sub
+
+    ''' <summary>The visiting-nursing plan's treatment rows are written under their plan and read back (their table lacked the columns the plan writes and reads: the plan stopped on an error box).</summary>
+    <Fact>
+    Public Sub VisitingNursingPlan_TreatmentRowsSavedAndReadBack()
+        CarePlanTests.SelectClient("KY看護_3")
+        Dim d As New cデータ_提供サービス計画書_訪問看護計画書()
+        d._pCls処置の内容リスト.Add(New cデータ_提供サービス計画書_訪問看護計画書_処置の内容(Guid.NewGuid().ToString(), "褥瘡の処置", "ガーゼ", "1日2枚", 0) With {._IsUpdate = True})
+        Assert.True(d.SaveData(True))
+        Dim d2 As New cデータ_提供サービス計画書_訪問看護計画書() With {.FK_利用者 = "KY看護_3", .PK_計画書基準 = d.PK_計画書基準}
+        d2.s_Load処置の内容()
+        Assert.Equal("ガーゼ", Assert.Single(d2._pCls処置の内容リスト).p衛生材料等)
+    End Sub
+
+    ''' <summary>A doctor's instruction keeps its condition text (bound to a column name its data class does not spell) and joins the instruction list the print reads once saved.</summary>
+    <Fact>
+    Public Sub VisitingNursingInstruction_ConditionSavedAndListedForPrint()
+        CarePlanTests.SelectClient("KY看護_4")
+        NewPlan(New c提供サービス計画書_基本情報_訪問看護, #6/1/2024#)
+        Dim s As New c提供サービス計画書_訪問看護指示書
+        s.クライアントForm_Myプログラム開始()
+        s.InvokeClearData()
+        s.NewDate = #6/1/2024#
+        s.pBase基本情報 = cデータ_基本.MakeList(Of cデータ_提供サービス計画書_基本)("T_サービス計画_提供_基本情報", "[FK_利用者] = 'KY看護_4'", "", "")(0)
+        s.InvokeData2Screen()
+        CarePlanTests.C(Of Control)(s, "Ttxt3病状治療状態").Text = "安定している"
+        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True))
+        Assert.Single(s.mShizisyoList)
+        Dim s2 As New c提供サービス計画書_訪問看護指示書
+        s2.クライアントForm_Myプログラム開始()
+        Assert.Equal("安定している", CarePlanTests.C(Of Control)(s2, "Ttxt3病状治療状態").Text)
+    End Sub
 End Class

@@ -492,6 +492,8 @@ Public Class c提供サービス計画書_訪問看護指示書
         ' The history entries for diagnoses and facility name are saved only after the base save
         ' succeeds.
         If False = MyBase.InvokeSaveData(isNew) Then Return False
+        ' The print lists the instructions from mShizisyoList, so the one just saved joins it.
+        m_LoadShizisyoList()
         With クライアントForm
             .My医療主たる傷病_指示書.SaveData()
             .hist精神_施設名._Myデータ保存("")

@@ -930,7 +930,7 @@ Partial Class f提供サービス計画書_訪問看護指示書
         Me.Ttxt精神3_病状治療状態.Name = "Ttxt精神3_病状治療状態"
         Me.Ttxt精神3_病状治療状態.Size = New System.Drawing.Size(427, 72)
         Me.Ttxt精神3_病状治療状態.TabIndex = 0
-        Me.Ttxt精神3_病状治療状態.Tag = "精神_病状・治療状態,varchar,1500"
+        Me.Ttxt精神3_病状治療状態.Tag = "精神_病状_治療状態,varchar,1500"
         Me.Ttxt精神3_病状治療状態.入力行数 = 2
         Me.Ttxt精神3_病状治療状態.行数 = 5
         '
@@ -2827,7 +2827,7 @@ Partial Class f提供サービス計画書_訪問看護指示書
         Me.Ttxt3病状治療状態.Name = "Ttxt3病状治療状態"
         Me.Ttxt3病状治療状態.Size = New System.Drawing.Size(427, 72)
         Me.Ttxt3病状治療状態.TabIndex = 0
-        Me.Ttxt3病状治療状態.Tag = "病状・治療状態,varchar,1500"
+        Me.Ttxt3病状治療状態.Tag = "病状_治療状態,varchar,1500"
         Me.Ttxt3病状治療状態.入力行数 = 2
         Me.Ttxt3病状治療状態.行数 = 5
         '

@@ -346,7 +346,7 @@ Partial Class fサービス計画_提供サービス計画書_福祉用具
         'Label34
         '
         Me.Label34.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label34.AutoSize = True
+        Me.Label34.AutoSize = False
         Me.Label34.Location = New System.Drawing.Point(420, 20)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(100, 20)

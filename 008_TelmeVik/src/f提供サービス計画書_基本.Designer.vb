@@ -66,29 +66,11 @@ Partial Public Class f提供サービス計画書_基本
         Me.chkPK_計画基準 = New System.Windows.Forms.Label()
         Me.chkmサービス種別 = New System.Windows.Forms.Label()
         Me.chkサービス区分 = New System.Windows.Forms.Label()
-        Me.chk主治医_医師名 = New System.Windows.Forms.Label()
-        Me.chk主治医_病院名1 = New System.Windows.Forms.Label()
-        Me.chk主治医_病院名2 = New System.Windows.Forms.Label()
-        Me.ttb主治医住所_その他 = New TelmeVik.TransTextbox()
         Me.chk保険者名 = New System.Windows.Forms.Label()
-        Me.chk保険者番号 = New System.Windows.Forms.Label()
-        Me.chk利用者_TEL = New System.Windows.Forms.Label()
-        Me.chk利用者_住所1 = New System.Windows.Forms.Label()
         Me.chk利用者_住所2 = New System.Windows.Forms.Label()
         Me.chk利用者_氏名 = New System.Windows.Forms.Label()
-        Me.chk利用者_郵便番号 = New System.Windows.Forms.Label()
-        Me.chk家族図 = New System.Windows.Forms.Label()
-        Me.chk支援事業所_ケアマネ = New System.Windows.Forms.Label()
         Me.chk支援事業所_名称 = New System.Windows.Forms.Label()
-        Me.chk支援事業所_番号 = New System.Windows.Forms.Label()
-        Me.chk緊急連絡先_住所1 = New System.Windows.Forms.Label()
-        Me.chk緊急連絡先_住所2 = New System.Windows.Forms.Label()
-        Me.chk緊急連絡先_住所3 = New System.Windows.Forms.Label()
-        Me.chk要介護度 = New System.Windows.Forms.Label()
-        Me.date計画基準日 = New TelmeVik.MyDate()
         Me.chk計画書番号 = New System.Windows.Forms.Label()
-        Me.date認定有効期間終了 = New TelmeVik.MyDate()
-        Me.date認定有効期間開始 = New TelmeVik.MyDate()
         Me.grp職業.SuspendLayout()
         Me.grp計画作成日.SuspendLayout()
         Me.SuspendLayout()
@@ -221,6 +203,8 @@ Partial Public Class f提供サービス計画書_基本
         Me.cmb支援事業所名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb支援事業所名.Location = New System.Drawing.Point(204, 46)
         Me.cmb支援事業所名.Name = "cmb支援事業所名"
+        Me.cmb支援事業所名.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmb支援事業所名.Tag = "支援事業所_番号,varchar"
         Me.cmb支援事業所名.Size = New System.Drawing.Size(150, 20)
         '
         'hist職業
@@ -236,6 +220,7 @@ Partial Public Class f提供サービス計画書_基本
         Me.grp基本.Controls.Add(Me.My家族図_画面用1)
         Me.My家族図_画面用1.Location = New System.Drawing.Point(216, 74)
         Me.My家族図_画面用1.Name = "My家族図_画面用1"
+        Me.My家族図_画面用1.Tag = "家族図,varchar"
         Me.My家族図_画面用1.Size = New System.Drawing.Size(150, 20)
         Me.My家族図_画面用1.Text = "My家族図_画面用1"
         '
@@ -252,6 +237,7 @@ Partial Public Class f提供サービス計画書_基本
         Me.grp基本.Controls.Add(Me.DateS計画変更日)
         Me.DateS計画変更日.Location = New System.Drawing.Point(136, 100)
         Me.DateS計画変更日.Name = "DateS計画変更日"
+        Me.DateS計画変更日.Tag = "計画基準日,datetime"
         Me.DateS計画変更日.Size = New System.Drawing.Size(125, 19)
         '
         'txt被保険者番号
@@ -268,6 +254,7 @@ Partial Public Class f提供サービス計画書_基本
         Me.grp基本.Controls.Add(Me.zip本人)
         Me.zip本人.Location = New System.Drawing.Point(316, 125)
         Me.zip本人.Name = "zip本人"
+        Me.zip本人.Tag = "利用者_郵便番号,varchar"
         Me.zip本人.Size = New System.Drawing.Size(80, 19)
         '
         'hist都道府県_本人連絡先
@@ -292,6 +279,7 @@ Partial Public Class f提供サービス計画書_基本
         Me.txt住所１_本人連絡先.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txt住所１_本人連絡先.Location = New System.Drawing.Point(8, 176)
         Me.txt住所１_本人連絡先.Name = "txt住所１_本人連絡先"
+        Me.txt住所１_本人連絡先.Tag = "利用者_住所1,varchar"
         Me.txt住所１_本人連絡先.Size = New System.Drawing.Size(300, 19)
         '
         'MyTel1
@@ -299,6 +287,7 @@ Partial Public Class f提供サービス計画書_基本
         Me.grp基本.Controls.Add(Me.MyTel1)
         Me.MyTel1.Location = New System.Drawing.Point(316, 176)
         Me.MyTel1.Name = "MyTel1"
+        Me.MyTel1.Tag = "利用者_TEL,varchar"
         Me.MyTel1.Size = New System.Drawing.Size(120, 19)
         '
         'cmb緊急_氏名
@@ -330,6 +319,7 @@ Partial Public Class f提供サービス計画書_基本
         Me.grp基本.Controls.Add(Me.hist都道府県_緊急)
         Me.hist都道府県_緊急.Location = New System.Drawing.Point(96, 227)
         Me.hist都道府県_緊急.Name = "hist都道府県_緊急"
+        Me.hist都道府県_緊急.Tag = "緊急連絡先_住所1,varchar"
         Me.hist都道府県_緊急.Size = New System.Drawing.Size(200, 20)
         '
         'hist市区町村_緊急
@@ -337,6 +327,7 @@ Partial Public Class f提供サービス計画書_基本
         Me.grp基本.Controls.Add(Me.hist市区町村_緊急)
         Me.hist市区町村_緊急.Location = New System.Drawing.Point(8, 253)
         Me.hist市区町村_緊急.Name = "hist市区町村_緊急"
+        Me.hist市区町村_緊急.Tag = "緊急連絡先_住所2,varchar"
         Me.hist市区町村_緊急.Size = New System.Drawing.Size(200, 20)
         '
         'txt緊急住所
@@ -345,6 +336,7 @@ Partial Public Class f提供サービス計画書_基本
         Me.txt緊急住所.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txt緊急住所.Location = New System.Drawing.Point(8, 279)
         Me.txt緊急住所.Name = "txt緊急住所"
+        Me.txt緊急住所.Tag = "緊急連絡先_住所3,varchar"
         Me.txt緊急住所.Size = New System.Drawing.Size(300, 19)
         '
         'tel緊急
@@ -360,6 +352,7 @@ Partial Public Class f提供サービス計画書_基本
         Me.grp基本.Controls.Add(Me.cmb担当ケアマネ)
         Me.cmb担当ケアマネ.Location = New System.Drawing.Point(8, 304)
         Me.cmb担当ケアマネ.Name = "cmb担当ケアマネ"
+        Me.cmb担当ケアマネ.Tag = "支援事業所_ケアマネ,varchar"
         Me.cmb担当ケアマネ.Size = New System.Drawing.Size(200, 20)
         '
         'cmb事業所
@@ -376,6 +369,8 @@ Partial Public Class f提供サービス計画書_基本
         Me.Cmb要介護度.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Cmb要介護度.Location = New System.Drawing.Point(8, 330)
         Me.Cmb要介護度.Name = "Cmb要介護度"
+        Me.Cmb要介護度.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.Cmb要介護度.Tag = "要介護度,varchar"
         Me.Cmb要介護度.Size = New System.Drawing.Size(150, 20)
         '
         'cmb保険者
@@ -384,6 +379,8 @@ Partial Public Class f提供サービス計画書_基本
         Me.cmb保険者.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb保険者.Location = New System.Drawing.Point(166, 330)
         Me.cmb保険者.Name = "cmb保険者"
+        Me.cmb保険者.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmb保険者.Tag = "保険者番号,varchar"
         Me.cmb保険者.Size = New System.Drawing.Size(150, 20)
         '
         'Date有効FROM
@@ -391,6 +388,7 @@ Partial Public Class f提供サービス計画書_基本
         Me.grp基本.Controls.Add(Me.Date有効FROM)
         Me.Date有効FROM.Location = New System.Drawing.Point(8, 356)
         Me.Date有効FROM.Name = "Date有効FROM"
+        Me.Date有効FROM.Tag = "認定有効期間開始,datetime"
         Me.Date有効FROM.Size = New System.Drawing.Size(125, 19)
         '
         'Date有効TO
@@ -398,6 +396,7 @@ Partial Public Class f提供サービス計画書_基本
         Me.grp基本.Controls.Add(Me.Date有効TO)
         Me.Date有効TO.Location = New System.Drawing.Point(141, 356)
         Me.Date有効TO.Name = "Date有効TO"
+        Me.Date有効TO.Tag = "認定有効期間終了,datetime"
         Me.Date有効TO.Size = New System.Drawing.Size(125, 19)
         '
         'MyHistoryCombo1
@@ -405,6 +404,7 @@ Partial Public Class f提供サービス計画書_基本
         Me.grp基本.Controls.Add(Me.MyHistoryCombo1)
         Me.MyHistoryCombo1.Location = New System.Drawing.Point(8, 381)
         Me.MyHistoryCombo1.Name = "MyHistoryCombo1"
+        Me.MyHistoryCombo1.Tag = "主治医_病院名1,varchar"
         Me.MyHistoryCombo1.Size = New System.Drawing.Size(200, 20)
         '
         'hist主治医師名
@@ -412,6 +412,7 @@ Partial Public Class f提供サービス計画書_基本
         Me.grp基本.Controls.Add(Me.hist主治医師名)
         Me.hist主治医師名.Location = New System.Drawing.Point(216, 381)
         Me.hist主治医師名.Name = "hist主治医師名"
+        Me.hist主治医師名.Tag = "主治医_医師名,varchar"
         Me.hist主治医師名.Size = New System.Drawing.Size(200, 20)
         '
         'TextBox11
@@ -420,6 +421,7 @@ Partial Public Class f提供サービス計画書_基本
         Me.TextBox11.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.TextBox11.Location = New System.Drawing.Point(8, 407)
         Me.TextBox11.Name = "TextBox11"
+        Me.TextBox11.Tag = "主治医_病院名2,varchar"
         Me.TextBox11.Size = New System.Drawing.Size(300, 19)
         '
         'tel主治医
@@ -468,6 +470,7 @@ Partial Public Class f提供サービス計画書_基本
         Me.txt住所１_主治医.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txt住所１_主治医.Location = New System.Drawing.Point(8, 484)
         Me.txt住所１_主治医.Name = "txt住所１_主治医"
+        Me.txt住所１_主治医.Tag = "主治医住所_その他,varchar"
         Me.txt住所１_主治医.Size = New System.Drawing.Size(300, 19)
         Me.grp基本.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.grp基本.Location = New System.Drawing.Point(10, 180)
@@ -522,47 +525,6 @@ Partial Public Class f提供サービス計画書_基本
         Me.chkサービス区分.Tag = "サービス区分,varchar"
         Me.chkサービス区分.Text = "サービス区分"
         '
-        'chk主治医_医師名
-        '
-        Me.grp計画作成日.Controls.Add(Me.chk主治医_医師名)
-        Me.chk主治医_医師名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk主治医_医師名.AutoSize = True
-        Me.chk主治医_医師名.Location = New System.Drawing.Point(8, 62)
-        Me.chk主治医_医師名.Name = "chk主治医_医師名"
-        Me.chk主治医_医師名.Size = New System.Drawing.Size(180, 16)
-        Me.chk主治医_医師名.Tag = "主治医_医師名,varchar"
-        Me.chk主治医_医師名.Text = "主治医_医師名"
-        '
-        'chk主治医_病院名1
-        '
-        Me.grp計画作成日.Controls.Add(Me.chk主治医_病院名1)
-        Me.chk主治医_病院名1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk主治医_病院名1.AutoSize = True
-        Me.chk主治医_病院名1.Location = New System.Drawing.Point(196, 62)
-        Me.chk主治医_病院名1.Name = "chk主治医_病院名1"
-        Me.chk主治医_病院名1.Size = New System.Drawing.Size(180, 16)
-        Me.chk主治医_病院名1.Tag = "主治医_病院名1,varchar"
-        Me.chk主治医_病院名1.Text = "主治医_病院名1"
-        '
-        'chk主治医_病院名2
-        '
-        Me.grp計画作成日.Controls.Add(Me.chk主治医_病院名2)
-        Me.chk主治医_病院名2.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk主治医_病院名2.AutoSize = True
-        Me.chk主治医_病院名2.Location = New System.Drawing.Point(8, 84)
-        Me.chk主治医_病院名2.Name = "chk主治医_病院名2"
-        Me.chk主治医_病院名2.Size = New System.Drawing.Size(180, 16)
-        Me.chk主治医_病院名2.Tag = "主治医_病院名2,varchar"
-        Me.chk主治医_病院名2.Text = "主治医_病院名2"
-        '
-        'ttb主治医住所_その他
-        '
-        Me.grp計画作成日.Controls.Add(Me.ttb主治医住所_その他)
-        Me.ttb主治医住所_その他.Location = New System.Drawing.Point(8, 106)
-        Me.ttb主治医住所_その他.Name = "ttb主治医住所_その他"
-        Me.ttb主治医住所_その他.Size = New System.Drawing.Size(420, 60)
-        Me.ttb主治医住所_その他.Tag = "主治医住所_その他,varchar"
-        '
         'chk保険者名
         '
         Me.grp計画作成日.Controls.Add(Me.chk保険者名)
@@ -573,39 +535,6 @@ Partial Public Class f提供サービス計画書_基本
         Me.chk保険者名.Size = New System.Drawing.Size(180, 16)
         Me.chk保険者名.Tag = "保険者名,varchar"
         Me.chk保険者名.Text = "保険者名"
-        '
-        'chk保険者番号
-        '
-        Me.grp計画作成日.Controls.Add(Me.chk保険者番号)
-        Me.chk保険者番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk保険者番号.AutoSize = True
-        Me.chk保険者番号.Location = New System.Drawing.Point(196, 172)
-        Me.chk保険者番号.Name = "chk保険者番号"
-        Me.chk保険者番号.Size = New System.Drawing.Size(180, 16)
-        Me.chk保険者番号.Tag = "保険者番号,varchar"
-        Me.chk保険者番号.Text = "保険者番号"
-        '
-        'chk利用者_TEL
-        '
-        Me.grp計画作成日.Controls.Add(Me.chk利用者_TEL)
-        Me.chk利用者_TEL.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk利用者_TEL.AutoSize = True
-        Me.chk利用者_TEL.Location = New System.Drawing.Point(8, 194)
-        Me.chk利用者_TEL.Name = "chk利用者_TEL"
-        Me.chk利用者_TEL.Size = New System.Drawing.Size(180, 16)
-        Me.chk利用者_TEL.Tag = "利用者_TEL,varchar"
-        Me.chk利用者_TEL.Text = "利用者_TEL"
-        '
-        'chk利用者_住所1
-        '
-        Me.grp計画作成日.Controls.Add(Me.chk利用者_住所1)
-        Me.chk利用者_住所1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk利用者_住所1.AutoSize = True
-        Me.chk利用者_住所1.Location = New System.Drawing.Point(196, 194)
-        Me.chk利用者_住所1.Name = "chk利用者_住所1"
-        Me.chk利用者_住所1.Size = New System.Drawing.Size(180, 16)
-        Me.chk利用者_住所1.Tag = "利用者_住所1,varchar"
-        Me.chk利用者_住所1.Text = "利用者_住所1"
         '
         'chk利用者_住所2
         '
@@ -629,39 +558,6 @@ Partial Public Class f提供サービス計画書_基本
         Me.chk利用者_氏名.Tag = "利用者_氏名,varchar"
         Me.chk利用者_氏名.Text = "利用者_氏名"
         '
-        'chk利用者_郵便番号
-        '
-        Me.grp計画作成日.Controls.Add(Me.chk利用者_郵便番号)
-        Me.chk利用者_郵便番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk利用者_郵便番号.AutoSize = True
-        Me.chk利用者_郵便番号.Location = New System.Drawing.Point(8, 238)
-        Me.chk利用者_郵便番号.Name = "chk利用者_郵便番号"
-        Me.chk利用者_郵便番号.Size = New System.Drawing.Size(180, 16)
-        Me.chk利用者_郵便番号.Tag = "利用者_郵便番号,varchar"
-        Me.chk利用者_郵便番号.Text = "利用者_郵便番号"
-        '
-        'chk家族図
-        '
-        Me.grp計画作成日.Controls.Add(Me.chk家族図)
-        Me.chk家族図.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk家族図.AutoSize = True
-        Me.chk家族図.Location = New System.Drawing.Point(196, 238)
-        Me.chk家族図.Name = "chk家族図"
-        Me.chk家族図.Size = New System.Drawing.Size(180, 16)
-        Me.chk家族図.Tag = "家族図,varchar"
-        Me.chk家族図.Text = "家族図"
-        '
-        'chk支援事業所_ケアマネ
-        '
-        Me.grp計画作成日.Controls.Add(Me.chk支援事業所_ケアマネ)
-        Me.chk支援事業所_ケアマネ.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk支援事業所_ケアマネ.AutoSize = True
-        Me.chk支援事業所_ケアマネ.Location = New System.Drawing.Point(8, 260)
-        Me.chk支援事業所_ケアマネ.Name = "chk支援事業所_ケアマネ"
-        Me.chk支援事業所_ケアマネ.Size = New System.Drawing.Size(180, 16)
-        Me.chk支援事業所_ケアマネ.Tag = "支援事業所_ケアマネ,varchar"
-        Me.chk支援事業所_ケアマネ.Text = "支援事業所_ケアマネ"
-        '
         'chk支援事業所_名称
         '
         Me.grp計画作成日.Controls.Add(Me.chk支援事業所_名称)
@@ -673,69 +569,6 @@ Partial Public Class f提供サービス計画書_基本
         Me.chk支援事業所_名称.Tag = "支援事業所_名称,varchar"
         Me.chk支援事業所_名称.Text = "支援事業所_名称"
         '
-        'chk支援事業所_番号
-        '
-        Me.grp計画作成日.Controls.Add(Me.chk支援事業所_番号)
-        Me.chk支援事業所_番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk支援事業所_番号.AutoSize = True
-        Me.chk支援事業所_番号.Location = New System.Drawing.Point(8, 282)
-        Me.chk支援事業所_番号.Name = "chk支援事業所_番号"
-        Me.chk支援事業所_番号.Size = New System.Drawing.Size(180, 16)
-        Me.chk支援事業所_番号.Tag = "支援事業所_番号,varchar"
-        Me.chk支援事業所_番号.Text = "支援事業所_番号"
-        '
-        'chk緊急連絡先_住所1
-        '
-        Me.grp計画作成日.Controls.Add(Me.chk緊急連絡先_住所1)
-        Me.chk緊急連絡先_住所1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk緊急連絡先_住所1.AutoSize = True
-        Me.chk緊急連絡先_住所1.Location = New System.Drawing.Point(196, 282)
-        Me.chk緊急連絡先_住所1.Name = "chk緊急連絡先_住所1"
-        Me.chk緊急連絡先_住所1.Size = New System.Drawing.Size(180, 16)
-        Me.chk緊急連絡先_住所1.Tag = "緊急連絡先_住所1,varchar"
-        Me.chk緊急連絡先_住所1.Text = "緊急連絡先_住所1"
-        '
-        'chk緊急連絡先_住所2
-        '
-        Me.grp計画作成日.Controls.Add(Me.chk緊急連絡先_住所2)
-        Me.chk緊急連絡先_住所2.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk緊急連絡先_住所2.AutoSize = True
-        Me.chk緊急連絡先_住所2.Location = New System.Drawing.Point(8, 304)
-        Me.chk緊急連絡先_住所2.Name = "chk緊急連絡先_住所2"
-        Me.chk緊急連絡先_住所2.Size = New System.Drawing.Size(180, 16)
-        Me.chk緊急連絡先_住所2.Tag = "緊急連絡先_住所2,varchar"
-        Me.chk緊急連絡先_住所2.Text = "緊急連絡先_住所2"
-        '
-        'chk緊急連絡先_住所3
-        '
-        Me.grp計画作成日.Controls.Add(Me.chk緊急連絡先_住所3)
-        Me.chk緊急連絡先_住所3.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk緊急連絡先_住所3.AutoSize = True
-        Me.chk緊急連絡先_住所3.Location = New System.Drawing.Point(196, 304)
-        Me.chk緊急連絡先_住所3.Name = "chk緊急連絡先_住所3"
-        Me.chk緊急連絡先_住所3.Size = New System.Drawing.Size(180, 16)
-        Me.chk緊急連絡先_住所3.Tag = "緊急連絡先_住所3,varchar"
-        Me.chk緊急連絡先_住所3.Text = "緊急連絡先_住所3"
-        '
-        'chk要介護度
-        '
-        Me.grp計画作成日.Controls.Add(Me.chk要介護度)
-        Me.chk要介護度.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk要介護度.AutoSize = True
-        Me.chk要介護度.Location = New System.Drawing.Point(8, 326)
-        Me.chk要介護度.Name = "chk要介護度"
-        Me.chk要介護度.Size = New System.Drawing.Size(180, 16)
-        Me.chk要介護度.Tag = "要介護度,varchar"
-        Me.chk要介護度.Text = "要介護度"
-        '
-        'date計画基準日
-        '
-        Me.grp計画作成日.Controls.Add(Me.date計画基準日)
-        Me.date計画基準日.Location = New System.Drawing.Point(196, 326)
-        Me.date計画基準日.Name = "date計画基準日"
-        Me.date計画基準日.Size = New System.Drawing.Size(125, 19)
-        Me.date計画基準日.Tag = "計画基準日,datetime"
-        '
         'chk計画書番号
         '
         Me.grp計画作成日.Controls.Add(Me.chk計画書番号)
@@ -746,22 +579,6 @@ Partial Public Class f提供サービス計画書_基本
         Me.chk計画書番号.Size = New System.Drawing.Size(180, 16)
         Me.chk計画書番号.Tag = "計画書番号,varchar"
         Me.chk計画書番号.Text = "計画書番号"
-        '
-        'date認定有効期間終了
-        '
-        Me.grp計画作成日.Controls.Add(Me.date認定有効期間終了)
-        Me.date認定有効期間終了.Location = New System.Drawing.Point(196, 351)
-        Me.date認定有効期間終了.Name = "date認定有効期間終了"
-        Me.date認定有効期間終了.Size = New System.Drawing.Size(125, 19)
-        Me.date認定有効期間終了.Tag = "認定有効期間終了,datetime"
-        '
-        'date認定有効期間開始
-        '
-        Me.grp計画作成日.Controls.Add(Me.date認定有効期間開始)
-        Me.date認定有効期間開始.Location = New System.Drawing.Point(8, 376)
-        Me.date認定有効期間開始.Name = "date認定有効期間開始"
-        Me.date認定有効期間開始.Size = New System.Drawing.Size(125, 19)
-        Me.date認定有効期間開始.Tag = "認定有効期間開始,datetime"
         Me.grp計画作成日.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.grp計画作成日.Location = New System.Drawing.Point(485, 180)
         Me.grp計画作成日.Name = "grp計画作成日"
@@ -837,27 +654,9 @@ Partial Public Class f提供サービス計画書_基本
     Friend WithEvents chkPK_計画基準 As System.Windows.Forms.Label
     Friend WithEvents chkmサービス種別 As System.Windows.Forms.Label
     Friend WithEvents chkサービス区分 As System.Windows.Forms.Label
-    Friend WithEvents chk主治医_医師名 As System.Windows.Forms.Label
-    Friend WithEvents chk主治医_病院名1 As System.Windows.Forms.Label
-    Friend WithEvents chk主治医_病院名2 As System.Windows.Forms.Label
-    Friend WithEvents ttb主治医住所_その他 As TelmeVik.TransTextbox
     Friend WithEvents chk保険者名 As System.Windows.Forms.Label
-    Friend WithEvents chk保険者番号 As System.Windows.Forms.Label
-    Friend WithEvents chk利用者_TEL As System.Windows.Forms.Label
-    Friend WithEvents chk利用者_住所1 As System.Windows.Forms.Label
     Friend WithEvents chk利用者_住所2 As System.Windows.Forms.Label
     Friend WithEvents chk利用者_氏名 As System.Windows.Forms.Label
-    Friend WithEvents chk利用者_郵便番号 As System.Windows.Forms.Label
-    Friend WithEvents chk家族図 As System.Windows.Forms.Label
-    Friend WithEvents chk支援事業所_ケアマネ As System.Windows.Forms.Label
     Friend WithEvents chk支援事業所_名称 As System.Windows.Forms.Label
-    Friend WithEvents chk支援事業所_番号 As System.Windows.Forms.Label
-    Friend WithEvents chk緊急連絡先_住所1 As System.Windows.Forms.Label
-    Friend WithEvents chk緊急連絡先_住所2 As System.Windows.Forms.Label
-    Friend WithEvents chk緊急連絡先_住所3 As System.Windows.Forms.Label
-    Friend WithEvents chk要介護度 As System.Windows.Forms.Label
-    Friend WithEvents date計画基準日 As TelmeVik.MyDate
     Friend WithEvents chk計画書番号 As System.Windows.Forms.Label
-    Friend WithEvents date認定有効期間終了 As TelmeVik.MyDate
-    Friend WithEvents date認定有効期間開始 As TelmeVik.MyDate
 End Class
