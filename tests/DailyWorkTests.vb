@@ -14,13 +14,13 @@ Public Class DailyWorkTests
         Return TelmeVikClientScreenTests.C(Of T)(s, name)
     End Function
 
-    ''' <summary>A complaint taken today by a staff member is saved, listed when the screen reopens and read back from the list.</summary>
+    ''' <summary>A complaint taken today at 09:30 by a staff member is saved, listed when the screen reopens and read back from the list.</summary>
     <Fact>
     Public Sub Complaint_SavedListedAndReadBack()
         Using c = _fx.Open(SqlServerFixture.Db)
             SqlServerFixture.Run(c, "Insert Into [M_登録情報_職員] ([職員コード],[Sei],[Mei],[有効フラグ],[レコード作成情報]) Values ('S11','受付','花子','1','2024/04/01 09:00:00');Update [M_登録情報_職員] Set [レコード更新情報] = GetDate() Where [職員コード] = 'S11';Update [K_管理情報] Set [職員情報_更新日] = GetDate()")
         End Using
-        mCashManager.ReloadCashData()
+        mCashManager.ReloadCashData(True)
         Dim s As cV4_日常業務_苦情処理 = Nothing
         TelmeVikClientScreenTests.Answered(Function()
                      s = New cV4_日常業務_苦情処理
@@ -34,10 +34,10 @@ Public Class DailyWorkTests
         C(Of CheckBox)(s, "chk要回答").Checked = True
         C(Of TextBox)(s, "chk問合せ_区分").Text = "サービス内容"
         C(Of TextBox)(s, "txt問合せ_内容").Text = "訪問が遅れた"
-        C(Of MyDate)(s, "date受付_時刻")._My日付 = Date.Today
+        C(Of MyTime)(s, "MyTime2").Text = "09:30"
         Assert.True(s.InvokeScreen2Data())
         Dim d = DirectCast(s.Getデータ_基本(), cデータ_苦情処理)
-        Assert.Equal("S11|電話|サービス内容|True|" & Date.Today, d.受付_担当者ID & "|" & d.連絡区分 & "|" & d.問合せ_区分 & "|" & d.要回答 & "|" & d.受付_日付)
+        Assert.Equal("S11|電話|サービス内容|True|" & Date.Today & "|" & Date.Today.AddHours(9.5), d.受付_担当者ID & "|" & d.連絡区分 & "|" & d.問合せ_区分 & "|" & d.要回答 & "|" & d.受付_日付 & "|" & d.受付_時刻)
         Assert.True(TelmeVikClientScreenTests.Answered(Function() s.IsDataOK(True)))
         Assert.True(TelmeVikClientScreenTests.Answered(Function() s.InvokeSaveData(True)))
 
@@ -55,6 +55,7 @@ Public Class DailyWorkTests
         Assert.Equal("S11", DirectCast(C(Of ComboBox)(s2, "cmb受付担当").SelectedItem, _請求viewer.cComboData).内部キー)
         Assert.True(C(Of RadioButton)(s2, "radio連絡区分_電話").Checked)
         Assert.Equal(Date.Today, C(Of MyDate)(s2, "MyDate2")._My日付)
+        Assert.Equal("09:30", C(Of MyTime)(s2, "MyTime2").Text)
     End Sub
 
     ''' <summary>The diary (its client class builds its own form and data) and the care-record screen (its row panel holds only rows) open and start without error.</summary>
@@ -168,5 +169,94 @@ Public Class DailyWorkTests
                      Return True
                  End Function)
         Assert.IsType(Of GroupBox)(C(Of Control)(s, "MyComboButton1").Parent)
+    End Sub
+    ''' <summary>A mail one staff member writes to another is stored, listed in the sender's sent box and in the recipient's inbox, and opening it there shows its text and marks it read.</summary>
+    <Fact>
+    Public Sub Mail_SentAndReceived()
+        Using c = _fx.Open(SqlServerFixture.Db)
+            For Each k In {"M1|送信|一郎", "M2|受信|二郎"}
+                Dim v = k.Split("|"c)
+                SqlServerFixture.Run(c, String.Format("Insert Into [M_登録情報_職員] ([更新キー],[職員コード],[職員名称_姓],[職員名称_名],[Sei],[Mei],[有効フラグ],[権限_居宅介護支援版],[レコード作成情報]) Values (NewId(),'{0}','{1}','{2}','{1}','{2}','1','1',GetDate())", v(0), v(1), v(2)))
+            Next
+            SqlServerFixture.Run(c, "Update [M_登録情報_職員] Set [レコード更新情報] = GetDate();Update [K_管理情報] Set [職員情報_更新日] = GetDate()")
+        End Using
+        mCashManager.ReloadCashData(True)
+        _請求viewer.PropRes.LoginUserId = "M1" : _請求viewer.PropRes.LoginUserName = "送信 一郎"
+        GetType(c画面_基本).Assembly.GetType("TelmeVik.m職員リスト").GetMethod("職員リスト_Init").Invoke(Nothing, {Nothing}) ' the staff list recipients are picked from
+        Dim w As cV4_日常業務吹き出し_メール_新規作成 = Nothing
+        TelmeVikClientScreenTests.Answered(Function()
+                     w = New cV4_日常業務吹き出し_メール_新規作成
+                     w.クライアントForm_Myプログラム開始()
+                     C(Of MyTreeList)(w, "lst送信先").Items = New List(Of MyTreeList.TreeView_Data) ' as its Load does on screen
+                     w.カテゴリ別共通リスト_Click("M2")
+                     Return True
+                 End Function)
+        C(Of MyHistoryCombo)(w, "histタイトル")._Myデータ取得または設定 = "会議"
+        C(Of TextBox)(w, "txt内容").Text = "明日10時から"
+        Assert.True(w.InvokeScreen2Data())
+        Assert.True(w.InvokeSaveData(True))
+
+        Dim sent As cV4_日常業務_TOP_送信メール画面 = Nothing
+        TelmeVikClientScreenTests.Answered(Function()
+                     sent = New cV4_日常業務_TOP_送信メール画面
+                     sent.クライアントForm_Myプログラム開始()
+                     Return True
+                 End Function)
+        Assert.Equal(1, C(Of MyGradSelectList)(sent, "lst送信ボックス").List.Count)
+
+        _請求viewer.PropRes.LoginUserId = "M2" : _請求viewer.PropRes.LoginUserName = "受信 二郎"
+        Dim inbox As cV4_日常業務_TOP_受信メール画面 = Nothing
+        TelmeVikClientScreenTests.Answered(Function()
+                     inbox = New cV4_日常業務_TOP_受信メール画面
+                     inbox.クライアントForm_Myプログラム開始()
+                     Return True
+                 End Function)
+        Dim lst = C(Of MyGradSelectList)(inbox, "lst受信ボックス")
+        Assert.Equal(1, lst.List.Count)
+        GetType(cV4_日常業務_TOP_受信メール画面).GetMethod("クライアントForm_lst受信ボックスClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(inbox, {0, lst.List(0)})
+        Assert.Equal("会議|明日10時から|送信 一郎", C(Of Label)(inbox, "lblタイトル").Text & "|" & C(Of TextBox)(inbox, "txt内容").Text & "|" & C(Of Label)(inbox, "lbl送信者名").Text)
+        Using c = _fx.Open(SqlServerFixture.Db)
+            Assert.Equal(1, SqlServerFixture.Rows(c, "Select [更新キー] From [T_日常業務_簡易メール情報] Where [受信者ID] = 'M2' And [既読日時] Is Not Null").Rows.Count)
+        End Using
+    End Sub
+
+    ''' <summary>On the residence inquiry screen the reception time typed (10:15) is held on the reception day, passes the screen's check, is saved and shows again.</summary>
+    <Fact>
+    Public Sub ResidenceInquiry_TimeSavedAndShownAgain()
+        _請求viewer.PropRes.LoginUserId = "admin"
+        Dim s As c施設利用管理_問合せ画面 = Nothing
+        TelmeVikClientScreenTests.Answered(Function()
+                     s = New c施設利用管理_問合せ画面
+                     s.クライアントForm_Myプログラム開始()
+                     s.InvokeClearData()
+                     s.InvokeData2Screen()
+                     Return True
+                 End Function)
+        Dim cmb = C(Of ComboBox)(s, "cmb受付担当")
+        cmb.SelectedIndex = cmb.Items.Count - 1
+        C(Of RadioButton)(s, "radio連絡区分_電話").Checked = True
+        C(Of MyHistoryCombo)(s, "MyHistoryCombo3")._Myデータ取得または設定 = "入居相談"
+        C(Of CheckBox)(s, "CheckBox6").Checked = True
+        C(Of TextBox)(s, "txt問合せ_内容").Text = "空室の問い合わせ"
+        C(Of MyTime)(s, "MyTime2").Text = "10:15"
+        Assert.True(TelmeVikClientScreenTests.Answered(Function() s.InvokeScreen2Data() AndAlso s.IsDataOK(True) AndAlso s.InvokeSaveData(True)))
+
+        Dim s2 As c施設利用管理_問合せ画面 = Nothing
+        TelmeVikClientScreenTests.Answered(Function()
+                     s2 = New c施設利用管理_問合せ画面
+                     s2.クライアントForm_Myプログラム開始()
+                     Return True
+                 End Function)
+        Dim lst = C(Of MyGradSelectList)(s2, "lst問合せ")
+        s2.InvokeLoadData("[更新キー] = '{0}'", lst.List(0).内部キー)
+        s2.InvokeData2Screen()
+        Assert.Equal("10:15|空室の問い合わせ", C(Of MyTime)(s2, "MyTime2").Text & "|" & C(Of TextBox)(s2, "txt問合せ_内容").Text)
+    End Sub
+    ''' <summary>A care record's row on the care-record screen has the height of its text (one line and a margin), so the row is shown.</summary>
+    <Fact>
+    Public Sub CareRecordRow_HasLineHeight()
+        Using row As New ケア記録行表示Ctl
+            Assert.True(row.FontHeight > 0)
+        End Using
     End Sub
 End Class

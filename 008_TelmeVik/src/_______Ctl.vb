@@ -57,6 +57,8 @@ Public Class ケア記録行表示Ctl
         rtxt内容.Text = "1" & vbCrLf & "2"
         FontHeight = rtxt内容.GetPositionFromCharIndex(rtxt内容.GetFirstCharIndexFromLine(1)).Y - rtxt内容.GetPositionFromCharIndex(rtxt内容.GetFirstCharIndexFromLine(0)).Y
         rtxt内容.Text = ""
+        ' Mono's RichTextBox gives every character the position 0,0: the line height is then the font's (a row of height 0 is never shown).
+        If FontHeight <= 0 Then FontHeight = rtxt内容.Font.Height
 
     End Sub
 

@@ -786,6 +786,19 @@ Public Class cV4_日常業務_苦情処理
         mData.LoadData("", String.Format(mFindStr, Replace(key1, "'", "''"), Replace(key2, "'", "''"), Replace(key3, "'", "''"), Replace(key4, "'", "''")), "")
     End Sub
 
+    ''' <summary>The time box gives the time alone (on 1900/01/01); the reception time is held on the reception day, as a new entry's is.</summary>
+    Public Overrides Function InvokeScreen2Data() As Boolean
+        Dim isOK As Boolean = MyBase.InvokeScreen2Data()
+        mData.受付_時刻 = 受付日の時刻(mData.受付_日付, クライアントForm.MyTime2, mData.受付_時刻)
+        Return isOK
+    End Function
+
+    ''' <summary>The time typed in the time box on the reception day; the bound value when either is empty.</summary>
+    Friend Shared Function 受付日の時刻(ByVal 受付日 As Date, ByVal 時刻 As MyTime, ByVal 既定 As Date) As Date
+        If "" = 時刻.Text OrElse mAdo.isNullDate(受付日) Then Return 既定
+        Return CDate(fc.d日付関係.西暦YMD(受付日) & " " & 時刻.Text)
+    End Function
+
     Public Overrides Sub InvokeData2Screen()
         MyBase.InvokeData2Screen()
 

@@ -49,11 +49,11 @@ Public MustInherit Class c日常業務吹き出し_共通
             mArcSize = 10
             Dim gp As Drawing2D.GraphicsPath = make吹き出し輪郭(0, 0, .Width, .Height)
             Dim r As New Region(gp)
+            ' The form keeps the region it is given (Mono clips each paint with it).
             .Region = r
 
 
             gp.Dispose()
-            r.Dispose()
         End With
     End Sub
 

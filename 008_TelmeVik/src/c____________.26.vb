@@ -684,6 +684,13 @@ Public Class c施設利用管理_問合せ画面
   ''' <summary>
   ''' 現在保持してるデータに画面を更新する
   ''' </summary>
+  ''' <summary>The time box gives the time alone (on 1900/01/01); the reception time is held on the reception day, as a new entry's is.</summary>
+  Public Overrides Function InvokeScreen2Data() As Boolean
+    Dim isOK As Boolean = MyBase.InvokeScreen2Data()
+    mData.受付_時刻 = cV4_日常業務_苦情処理.受付日の時刻(mData.受付_日付, クライアントForm.MyTime2, mData.受付_時刻)
+    Return isOK
+  End Function
+
   Public Overrides Sub InvokeData2Screen()
     MyBase.InvokeData2Screen()
 

@@ -66,7 +66,6 @@ Partial Class fV4_日常業務_苦情処理
         Me.chk受付_担当者カナ = New System.Windows.Forms.TextBox()
         Me.chk受付_担当者名 = New System.Windows.Forms.TextBox()
         Me.date受付_日付 = New TelmeVik.MyDate()
-        Me.date受付_時刻 = New TelmeVik.MyDate()
         Me.chk問合せ_区分 = New System.Windows.Forms.TextBox()
         Me.chk本人_TEL = New System.Windows.Forms.TextBox()
         Me.chk本人_フリガナ = New System.Windows.Forms.TextBox()
@@ -264,6 +263,7 @@ Partial Class fV4_日常業務_苦情処理
         Me.MyTime2.Location = New System.Drawing.Point(10, 77)
         Me.MyTime2.Name = "MyTime2"
         Me.MyTime2.Size = New System.Drawing.Size(60, 19)
+        Me.MyTime2.Tag = "受付_時刻,datetime"
         '
         'baseサービス種類
         '
@@ -513,14 +513,6 @@ Partial Class fV4_日常業務_苦情処理
         Me.date受付_日付.Location = New System.Drawing.Point(8, 367)
         Me.date受付_日付.Name = "date受付_日付"
         Me.date受付_日付.Size = New System.Drawing.Size(125, 19)
-        '
-        'date受付_時刻
-        '
-        Me.base居住用_サービス種類.Controls.Add(Me.date受付_時刻)
-        Me.date受付_時刻.Location = New System.Drawing.Point(141, 367)
-        Me.date受付_時刻.Name = "date受付_時刻"
-        Me.date受付_時刻.Tag = "受付_時刻,datetime"
-        Me.date受付_時刻.Size = New System.Drawing.Size(125, 19)
         '
         'chk問合せ_区分
         '
@@ -1003,7 +995,6 @@ Partial Class fV4_日常業務_苦情処理
     Friend WithEvents chk受付_担当者カナ As System.Windows.Forms.TextBox
     Friend WithEvents chk受付_担当者名 As System.Windows.Forms.TextBox
     Friend WithEvents date受付_日付 As TelmeVik.MyDate
-    Friend WithEvents date受付_時刻 As TelmeVik.MyDate
     Friend WithEvents chk問合せ_区分 As System.Windows.Forms.TextBox
     Friend WithEvents chk本人_TEL As System.Windows.Forms.TextBox
     Friend WithEvents chk本人_フリガナ As System.Windows.Forms.TextBox

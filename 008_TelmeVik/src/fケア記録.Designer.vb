@@ -65,7 +65,7 @@ Partial Class fケア記録
         '
         'pnl表示部_内
         '
-        Me.Controls.Add(Me.pnl表示部_内)
+        Me.pnl表示部_外.Controls.Add(Me.pnl表示部_内)
         '
         'lbl表示件数
         '
@@ -82,14 +82,14 @@ Partial Class fケア記録
         Me.Controls.Add(Me.LinkLbl記録日時)
         Me.LinkLbl記録日時.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.LinkLbl記録日時.AutoSize = True
-        Me.LinkLbl記録日時.Location = New System.Drawing.Point(146, 140)
+        Me.LinkLbl記録日時.Location = New System.Drawing.Point(260, 140)
         Me.LinkLbl記録日時.Name = "LinkLbl記録日時"
         Me.LinkLbl記録日時.Size = New System.Drawing.Size(150, 20)
-        Me.LinkLbl記録日時.Text = "LinkLbl記録日時"
+        Me.LinkLbl記録日時.Text = "記録日時"
         Me.pnl表示部_内.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.pnl表示部_内.Location = New System.Drawing.Point(10, 160)
+        Me.pnl表示部_内.Location = New System.Drawing.Point(0, 0)
         Me.pnl表示部_内.Name = "pnl表示部_内"
-        Me.pnl表示部_内.Size = New System.Drawing.Size(465, 46)
+        Me.pnl表示部_内.Size = New System.Drawing.Size(945, 1500)
         '
         'pnl表示部_外
         '
@@ -97,24 +97,25 @@ Partial Class fケア記録
         '
         'picソート
         '
-        Me.pnl表示部_外.Controls.Add(Me.picソート)
+        Me.Controls.Add(Me.picソート)
         Me.picソート.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.picソート.Location = New System.Drawing.Point(8, 18)
+        Me.picソート.Location = New System.Drawing.Point(330, 140)
         Me.picソート.Name = "picソート"
-        Me.picソート.Size = New System.Drawing.Size(40, 40)
+        Me.picソート.Size = New System.Drawing.Size(16, 16)
         '
         'btn外出外泊
         '
-        Me.pnl表示部_外.Controls.Add(Me.btn外出外泊)
+        Me.Controls.Add(Me.btn外出外泊)
         Me.btn外出外泊.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.btn外出外泊.Location = New System.Drawing.Point(56, 18)
+        Me.btn外出外泊.Location = New System.Drawing.Point(760, 47)
         Me.btn外出外泊.Name = "btn外出外泊"
         Me.btn外出外泊.Size = New System.Drawing.Size(90, 22)
         Me.btn外出外泊.Text = "外出外泊"
         Me.pnl表示部_外.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.pnl表示部_外.Location = New System.Drawing.Point(485, 160)
+        Me.pnl表示部_外.Location = New System.Drawing.Point(10, 160)
         Me.pnl表示部_外.Name = "pnl表示部_外"
-        Me.pnl表示部_外.Size = New System.Drawing.Size(465, 66)
+        Me.pnl表示部_外.AutoScroll = True
+        Me.pnl表示部_外.Size = New System.Drawing.Size(990, 380)
         '
         'Pnl登録ボタン
         '
@@ -124,7 +125,7 @@ Partial Class fケア記録
         '
         Me.Pnl登録ボタン.Controls.Add(Me.btnクリア)
         Me.btnクリア.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.btnクリア.Location = New System.Drawing.Point(8, 18)
+        Me.btnクリア.Location = New System.Drawing.Point(8, 4)
         Me.btnクリア.Name = "btnクリア"
         Me.btnクリア.Size = New System.Drawing.Size(90, 22)
         Me.btnクリア.Text = "クリア"
@@ -133,7 +134,7 @@ Partial Class fケア記録
         '
         Me.Pnl登録ボタン.Controls.Add(Me.btn検索条件設定)
         Me.btn検索条件設定.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.btn検索条件設定.Location = New System.Drawing.Point(106, 18)
+        Me.btn検索条件設定.Location = New System.Drawing.Point(106, 4)
         Me.btn検索条件設定.Name = "btn検索条件設定"
         Me.btn検索条件設定.Size = New System.Drawing.Size(90, 22)
         Me.btn検索条件設定.Text = "検索条件設定"
@@ -142,7 +143,7 @@ Partial Class fケア記録
         '
         Me.Pnl登録ボタン.Controls.Add(Me.btn経過記録)
         Me.btn経過記録.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.btn経過記録.Location = New System.Drawing.Point(204, 18)
+        Me.btn経過記録.Location = New System.Drawing.Point(204, 4)
         Me.btn経過記録.Name = "btn経過記録"
         Me.btn経過記録.Size = New System.Drawing.Size(90, 22)
         Me.btn経過記録.Text = "経過記録"
@@ -151,7 +152,7 @@ Partial Class fケア記録
         '
         Me.Pnl登録ボタン.Controls.Add(Me.btn食事水分)
         Me.btn食事水分.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.btn食事水分.Location = New System.Drawing.Point(302, 18)
+        Me.btn食事水分.Location = New System.Drawing.Point(302, 4)
         Me.btn食事水分.Name = "btn食事水分"
         Me.btn食事水分.Size = New System.Drawing.Size(90, 22)
         Me.btn食事水分.Text = "食事水分"
@@ -160,7 +161,7 @@ Partial Class fケア記録
         '
         Me.Pnl登録ボタン.Controls.Add(Me.btn排泄)
         Me.btn排泄.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.btn排泄.Location = New System.Drawing.Point(8, 46)
+        Me.btn排泄.Location = New System.Drawing.Point(400, 4)
         Me.btn排泄.Name = "btn排泄"
         Me.btn排泄.Size = New System.Drawing.Size(90, 22)
         Me.btn排泄.Text = "排泄"
@@ -169,7 +170,7 @@ Partial Class fケア記録
         '
         Me.Pnl登録ボタン.Controls.Add(Me.btnバイタル)
         Me.btnバイタル.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.btnバイタル.Location = New System.Drawing.Point(106, 46)
+        Me.btnバイタル.Location = New System.Drawing.Point(498, 4)
         Me.btnバイタル.Name = "btnバイタル"
         Me.btnバイタル.Size = New System.Drawing.Size(90, 22)
         Me.btnバイタル.Text = "バイタル"
@@ -178,7 +179,7 @@ Partial Class fケア記録
         '
         Me.Pnl登録ボタン.Controls.Add(Me.btn入浴)
         Me.btn入浴.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.btn入浴.Location = New System.Drawing.Point(204, 46)
+        Me.btn入浴.Location = New System.Drawing.Point(596, 4)
         Me.btn入浴.Name = "btn入浴"
         Me.btn入浴.Size = New System.Drawing.Size(90, 22)
         Me.btn入浴.Text = "入浴"
@@ -188,9 +189,9 @@ Partial Class fケア記録
         Me.Pnl登録ボタン.Controls.Add(Me.LinkLblページ遷移1)
         Me.LinkLblページ遷移1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.LinkLblページ遷移1.AutoSize = True
-        Me.LinkLblページ遷移1.Location = New System.Drawing.Point(8, 74)
+        Me.LinkLblページ遷移1.Location = New System.Drawing.Point(188, 40)
         Me.LinkLblページ遷移1.Name = "LinkLblページ遷移1"
-        Me.LinkLblページ遷移1.Size = New System.Drawing.Size(150, 20)
+        Me.LinkLblページ遷移1.Size = New System.Drawing.Size(84, 16)
         Me.LinkLblページ遷移1.Text = "LinkLblページ遷移1"
         '
         'LinkLblページ遷移2
@@ -198,9 +199,9 @@ Partial Class fケア記録
         Me.Pnl登録ボタン.Controls.Add(Me.LinkLblページ遷移2)
         Me.LinkLblページ遷移2.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.LinkLblページ遷移2.AutoSize = True
-        Me.LinkLblページ遷移2.Location = New System.Drawing.Point(166, 74)
+        Me.LinkLblページ遷移2.Location = New System.Drawing.Point(278, 40)
         Me.LinkLblページ遷移2.Name = "LinkLblページ遷移2"
-        Me.LinkLblページ遷移2.Size = New System.Drawing.Size(150, 20)
+        Me.LinkLblページ遷移2.Size = New System.Drawing.Size(84, 16)
         Me.LinkLblページ遷移2.Text = "LinkLblページ遷移2"
         '
         'LinkLblページ遷移3
@@ -208,9 +209,9 @@ Partial Class fケア記録
         Me.Pnl登録ボタン.Controls.Add(Me.LinkLblページ遷移3)
         Me.LinkLblページ遷移3.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.LinkLblページ遷移3.AutoSize = True
-        Me.LinkLblページ遷移3.Location = New System.Drawing.Point(8, 100)
+        Me.LinkLblページ遷移3.Location = New System.Drawing.Point(368, 40)
         Me.LinkLblページ遷移3.Name = "LinkLblページ遷移3"
-        Me.LinkLblページ遷移3.Size = New System.Drawing.Size(150, 20)
+        Me.LinkLblページ遷移3.Size = New System.Drawing.Size(84, 16)
         Me.LinkLblページ遷移3.Text = "LinkLblページ遷移3"
         '
         'LinkLblページ遷移4
@@ -218,9 +219,9 @@ Partial Class fケア記録
         Me.Pnl登録ボタン.Controls.Add(Me.LinkLblページ遷移4)
         Me.LinkLblページ遷移4.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.LinkLblページ遷移4.AutoSize = True
-        Me.LinkLblページ遷移4.Location = New System.Drawing.Point(166, 100)
+        Me.LinkLblページ遷移4.Location = New System.Drawing.Point(458, 40)
         Me.LinkLblページ遷移4.Name = "LinkLblページ遷移4"
-        Me.LinkLblページ遷移4.Size = New System.Drawing.Size(150, 20)
+        Me.LinkLblページ遷移4.Size = New System.Drawing.Size(84, 16)
         Me.LinkLblページ遷移4.Text = "LinkLblページ遷移4"
         '
         'LinkLblページ遷移5
@@ -228,9 +229,9 @@ Partial Class fケア記録
         Me.Pnl登録ボタン.Controls.Add(Me.LinkLblページ遷移5)
         Me.LinkLblページ遷移5.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.LinkLblページ遷移5.AutoSize = True
-        Me.LinkLblページ遷移5.Location = New System.Drawing.Point(8, 126)
+        Me.LinkLblページ遷移5.Location = New System.Drawing.Point(548, 40)
         Me.LinkLblページ遷移5.Name = "LinkLblページ遷移5"
-        Me.LinkLblページ遷移5.Size = New System.Drawing.Size(150, 20)
+        Me.LinkLblページ遷移5.Size = New System.Drawing.Size(84, 16)
         Me.LinkLblページ遷移5.Text = "LinkLblページ遷移5"
         '
         'LinkLbl前へ
@@ -238,44 +239,44 @@ Partial Class fケア記録
         Me.Pnl登録ボタン.Controls.Add(Me.LinkLbl前へ)
         Me.LinkLbl前へ.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.LinkLbl前へ.AutoSize = True
-        Me.LinkLbl前へ.Location = New System.Drawing.Point(166, 126)
+        Me.LinkLbl前へ.Location = New System.Drawing.Point(98, 40)
         Me.LinkLbl前へ.Name = "LinkLbl前へ"
-        Me.LinkLbl前へ.Size = New System.Drawing.Size(150, 20)
-        Me.LinkLbl前へ.Text = "LinkLbl前へ"
+        Me.LinkLbl前へ.Size = New System.Drawing.Size(84, 16)
+        Me.LinkLbl前へ.Text = "< 前へ"
         '
         'LinkLbl次へ
         '
         Me.Pnl登録ボタン.Controls.Add(Me.LinkLbl次へ)
         Me.LinkLbl次へ.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.LinkLbl次へ.AutoSize = True
-        Me.LinkLbl次へ.Location = New System.Drawing.Point(8, 152)
+        Me.LinkLbl次へ.Location = New System.Drawing.Point(638, 40)
         Me.LinkLbl次へ.Name = "LinkLbl次へ"
-        Me.LinkLbl次へ.Size = New System.Drawing.Size(150, 20)
-        Me.LinkLbl次へ.Text = "LinkLbl次へ"
+        Me.LinkLbl次へ.Size = New System.Drawing.Size(84, 16)
+        Me.LinkLbl次へ.Text = "次へ >"
         '
         'LinkLbl最初へ
         '
         Me.Pnl登録ボタン.Controls.Add(Me.LinkLbl最初へ)
         Me.LinkLbl最初へ.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.LinkLbl最初へ.AutoSize = True
-        Me.LinkLbl最初へ.Location = New System.Drawing.Point(166, 152)
+        Me.LinkLbl最初へ.Location = New System.Drawing.Point(8, 40)
         Me.LinkLbl最初へ.Name = "LinkLbl最初へ"
-        Me.LinkLbl最初へ.Size = New System.Drawing.Size(150, 20)
-        Me.LinkLbl最初へ.Text = "LinkLbl最初へ"
+        Me.LinkLbl最初へ.Size = New System.Drawing.Size(84, 16)
+        Me.LinkLbl最初へ.Text = "<< 最初へ"
         '
         'LinkLbl最後へ
         '
         Me.Pnl登録ボタン.Controls.Add(Me.LinkLbl最後へ)
         Me.LinkLbl最後へ.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.LinkLbl最後へ.AutoSize = True
-        Me.LinkLbl最後へ.Location = New System.Drawing.Point(8, 178)
+        Me.LinkLbl最後へ.Location = New System.Drawing.Point(728, 40)
         Me.LinkLbl最後へ.Name = "LinkLbl最後へ"
-        Me.LinkLbl最後へ.Size = New System.Drawing.Size(150, 20)
-        Me.LinkLbl最後へ.Text = "LinkLbl最後へ"
+        Me.LinkLbl最後へ.Size = New System.Drawing.Size(84, 16)
+        Me.LinkLbl最後へ.Text = "最後へ >>"
         Me.Pnl登録ボタン.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Pnl登録ボタン.Location = New System.Drawing.Point(10, 214)
+        Me.Pnl登録ボタン.Location = New System.Drawing.Point(10, 546)
         Me.Pnl登録ボタン.Name = "Pnl登録ボタン"
-        Me.Pnl登録ボタン.Size = New System.Drawing.Size(465, 206)
+        Me.Pnl登録ボタン.Size = New System.Drawing.Size(990, 110)
         Me.pnl表示部_内.ResumeLayout(False)
         Me.pnl表示部_内.PerformLayout()
         Me.pnl表示部_外.ResumeLayout(False)
