@@ -271,6 +271,90 @@ Public Class PrintJobTests
         Xunit.Assert.Equal(3, t.Count(Function(s) s.StartsWith("1111") AndAlso s.EndsWith("訪問入浴")))
     End Sub
 
+    ''' <summary>A new record of the screen for the client picked as the client list does it, with the client's name entered in the field named (if any), saved, then printed as the print button does (each dialog OK'd, the boxes named ticked): the preview's texts.</summary>
+    Private Function SavedAndPrinted(s As Object, service As String, nameField As String, ParamArray checks As String()) As List(Of String)
+        Month()
+        s.クライアントForm_Myプログラム開始()
+        CarePlanTests.SelectClient("KY印刷_1")
+        s.カテゴリ別共通リスト_Click("KY印刷_1")
+        s.InvokeClearData()
+        s.Invoke新規作成時DataSet(#4/5/2024#, Nothing, service, Nothing)
+        s.InvokeData2Screen()
+        If nameField <> "" Then CarePlanTests.C(Of TextBox)(s, nameField).Text = "山田 花子"
+        Xunit.Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True))
+        Return Preview(Sub() s.InvokePrintData(), checks)
+    End Function
+
+    ''' <summary>The certification survey: the saved survey prints with the client entered.</summary>
+    <Xunit.Fact>
+    Public Sub CertificationSurvey_PrintHoldsTheClient()
+        Xunit.Assert.Contains(SavedAndPrinted(New TelmeVik.c利用者情報_認定調査票, "", "txt対象者氏名"), Function(x) x.Contains("山田 花子"))
+    End Sub
+
+    ''' <summary>The independence programme's home-care review: the new record carries the client's name onto its sheet.</summary>
+    <Xunit.Fact>
+    Public Sub HomeCareReview_PrintHoldsTheClient()
+        Xunit.Assert.Contains("要介護者等の氏名：山田 花子", SavedAndPrinted(New TelmeVik.c包括的自立支援プログラム_在宅の検討, "", ""))
+    End Sub
+
+    ''' <summary>The care plan's basic survey: its print dialog (the plan dialogs' common base) and the sheet with the client entered.</summary>
+    <Xunit.Fact>
+    Public Sub BasicSurvey_PrintHoldsTheClient()
+        Xunit.Assert.Contains("利用者名：山田 花子 様", SavedAndPrinted(New TelmeVik.cサービス計画_基本調査票, "", "txt利用者氏名"))
+    End Sub
+
+    ''' <summary>The service-use application for a service kind: the client's name from the client's data.</summary>
+    <Xunit.Fact>
+    Public Sub ServiceApplication_PrintHoldsTheClient()
+        Xunit.Assert.Contains(SavedAndPrinted(New TelmeVik.cサービス計画_サービス利用申込み, "13", ""), Function(x) x.Contains("山田 花子"))
+    End Sub
+
+    ''' <summary>The assessment list's guideline print: the chosen assessment prints every one of its pages, face sheet first.</summary>
+    <Xunit.Fact>
+    Public Sub GuidelineList_PrintsEveryPageOfTheAssessment()
+        Month()
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [T_アセスメント_ガイドライン00_メイン] ([FK_利用者],[作成番号],[登録seq番号],[作成年月日],[氏名]) Values ('KY印刷_1','1','1','2024/04/05','山田 花子')")
+        End Using
+        Dim list = TelmeVik.cデータ_基本.MakeList(Of TelmeVik.cデータ_ガイドライン00_基準)("T_アセスメント_ガイドライン00_メイン", "[FK_利用者] = 'KY印刷_1'", "[作成番号] desc", "")
+        Dim t = Preview(Sub() Call New TelmeVik.c印刷_アセスメント_全社協ガイドライン(Nothing, "KY印刷_1", list, 0, Nothing, 0).DoPrint())
+        Xunit.Assert.Equal("フェースシート", t(1))
+        Xunit.Assert.Contains("家族状況とインフォーマルな支援の状況", t)
+        Xunit.Assert.Contains("住居等の状況", t)
+    End Sub
+
+    ''' <summary>The care-plan list's prevention plan print: the plan chosen with its first sheet ticked prints the client.</summary>
+    <Xunit.Fact>
+    Public Sub PreventionPlanList_PrintHoldsTheClient()
+        Month()
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [T_サービス計画_予防_基本情報1] ([FK_利用者],[PK_計画_基準],[計画書番号],[計画基準日],[利用者氏名]) Values ('KY印刷_1','1','1','2024/04/05','山田 花子')")
+        End Using
+        Dim plans = TelmeVik.cデータ_基本.MakeList(Of TelmeVik.cデータ_予防計画書_基本情報1)("T_サービス計画_予防_基本情報1", "[FK_利用者] = 'KY印刷_1'", "[計画書番号] desc", "")
+        Dim t = Preview(Sub() Call New TelmeVik.c印刷_サービス計画_予防サービス計画(Nothing, "KY印刷_1", plans, 0, Nothing, 0).DoPrint(), "chk基本情報1")
+        Xunit.Assert.Contains(t, Function(x) x.Contains("山田 花子"))
+    End Sub
+
+    ''' <summary>The cautions screen's print: the client and the notes as they stand on the screen.</summary>
+    <Xunit.Fact>
+    Public Sub Cautions_PrintHoldsTheClientAndTheNote()
+        Month()
+        Dim rows As New List(Of TelmeVik.c記録系_基本) From {New TelmeVik.c記録系_基本 With {.FK_利用者 = "KY印刷_1", .年月日 = #4/10/2024#, .分類 = "転倒", .内容 = "段差で転びやすい"}}
+        Dim t = Preview(Sub() Call New TelmeVik.c印刷_利用者情報_注意事項_画面(Nothing, "KY印刷_1", rows).DoPrint())
+        Xunit.Assert.Contains(t, Function(x) x.Contains("山田"))
+        Xunit.Assert.Contains(t, Function(x) x.Contains("段差で転びやすい"))
+    End Sub
+
+    ''' <summary>The client list's certificate list: a row per client with a valid certificate.</summary>
+    <Xunit.Fact>
+    Public Sub CertificateList_RowHoldsTheClient()
+        TelmeVik.m印刷処理.PrintDataListOfList = New List(Of List(Of TelmeVik.c印刷_Cell))
+        TelmeVik.c印刷_被保険者証一覧.指定年月日 = Today
+        Call New TelmeVik.c印刷_被保険者証一覧().Exec被保険者証一覧印刷()
+        Xunit.Assert.Contains(CellTexts(), Function(s) s.Contains("佐藤"))
+        Xunit.Assert.Contains("0000012345", CellTexts())
+    End Sub
+
     ''' <summary>Each preview renders all its pages, from the first: the page counter the last preview left past its end is not carried over.</summary>
     <Xunit.Fact>
     Public Sub Preview_SecondPreviewRendersAllItsPages()

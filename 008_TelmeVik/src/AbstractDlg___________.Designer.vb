@@ -122,6 +122,9 @@ Partial Class AbstractDlg印刷_計画書関連_基本
         Me.ClientSize = New System.Drawing.Size(423, 212)
         Me.Controls.Add(Me.gb個人情報保護用印刷)
         Me.Controls.Add(Me.Panel2)
+        Me.GroupBox6.Location = New System.Drawing.Point(15, 150)
+        Me.btnOK.Location = New System.Drawing.Point(230, 165)
+        Me.btnCancel.Location = New System.Drawing.Point(325, 165)
         Me.Name = "AbstractDlg印刷_計画書関連_基本"
         Me.Controls.SetChildIndex(Me.GroupBox6, 0)
         Me.Controls.SetChildIndex(Me.btnOK, 0)

@@ -11,5 +11,8 @@ Public Class AbstractDlg印刷_計画書関連_作成リストあり
     Public Sub New()
         gb対象帳票作成日.Controls.Add(cmb対象帳票作成日)
         Me.Controls.Add(gb対象帳票作成日)
+        ' the document list takes the privacy group's row: that group, the copies and the buttons move down
+        gb個人情報保護用印刷.Top = 132 : GroupBox6.Top = 186 : btnOK.Top = 201 : btnCancel.Top = 201
+        Me.ClientSize = New Size(Me.ClientSize.Width, 240)
     End Sub
 End Class

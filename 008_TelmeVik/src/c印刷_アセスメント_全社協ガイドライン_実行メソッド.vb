@@ -13,7 +13,7 @@ Public Class c印刷_アセスメント_全社協ガイドライン_実行メソ
     Public Sub New(ByVal argデータ As Abstractデータ_アセスメント_ガイドライン, ByVal arg登録seq番号 As Integer)
         MyBase.New()
         mデータ = argデータ
-        m登録seq番号 = arg登録seq番号
+        m登録seq番号 = If(TypeOf argデータ Is cデータ_ガイドライン00_基準, argデータ.登録seq番号, arg登録seq番号) ' the list prints a main row, the screen one of its pages
     End Sub
 
     Public Sub PrintAt設定ダイアログあり(ByVal arg印刷データ As List(Of List(Of c印刷_Cell)))
