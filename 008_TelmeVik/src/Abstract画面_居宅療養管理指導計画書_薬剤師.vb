@@ -128,11 +128,22 @@ Public MustInherit Class Abstract画面_居宅療養管理指導計画書_薬剤
         関連.SetParamaterTo関連データAt新規作成時(基本)
     End Sub
 
+    Protected Overrides Sub 印刷処理クラス_ダイアログLoad(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' The dialog opens with every sheet that prints ticked, as the doctor's pages open theirs.
+        With CType(sender, Dlg印刷_居宅療養管理指導計画書_薬剤師)
+            .chk指導計画書.Checked = True
+            .chk指導記録簿.Checked = True
+            .chk訪問記録簿.Checked = True
+            .chk指導報告書.Checked = True
+        End With
+    End Sub
+    Private m印刷処理クラス As c印刷_居宅療養管理指導計画書_薬剤師
     Protected Overrides Sub Create印刷処理クラスインスタンス()
+        m印刷処理クラス = New c印刷_居宅療養管理指導計画書_薬剤師(画面_クライアントForm, mFirstCare_共通情報.Selected利用者Key, mViewList.Cast(Of Iデータ_居宅療養管理指導計画書)().ToArray(), mSelIndex, PropData)
     End Sub
     Protected Overrides ReadOnly Property 印刷処理クラス() As I印刷_計画書系_基本
         Get
-            Return Nothing
+            Return m印刷処理クラス
         End Get
     End Property
 End Class

@@ -102,7 +102,9 @@ Public Class c印刷_Cell
     Dim objeNew As New FcReports.c印刷_Cell
     Dim fld As System.Reflection.FieldInfo
     For Each fld In Me.GetType.GetFields
-      objeNew.GetType.GetField(fld.Name).SetValue(objeNew, fld.GetValue(Me))
+      ' An enum field takes the value as FcReports' own enum of the same name (Mono's SetValue converts no enum into another).
+      Dim target = objeNew.GetType.GetField(fld.Name)
+      target.SetValue(objeNew, If(target.FieldType.IsEnum, [Enum].ToObject(target.FieldType, fld.GetValue(Me)), fld.GetValue(Me)))
     Next
     Return objeNew
   End Function
