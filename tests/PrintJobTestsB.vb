@@ -28,12 +28,6 @@ Public Class PrintJobTestsB
         TelmeVik.mCashManager.Set認証適用後の自社のFK_サービス提供事業所List(Nothing)
     End Sub
 
-    Private Shared Function Friendly(o As Object, name As String) As Object
-        Const f = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance
-        Dim p = o.GetType().GetProperty(name, f)
-        Return If(p IsNot Nothing, p.GetValue(o), o.GetType().GetField(name, f).GetValue(o))
-    End Function
-
     ''' <summary>Runs a print as the user does: ticks the named boxes and presses OK on each print dialog (after the click, as a button does), takes the text of the preview's pages, presses its FAX button where it has one, OK on the fax dialog, and closes the send history; a message box fails the test.</summary>
     Private Shared Function Preview(start As Action, ParamArray checks As String()) As List(Of String)
         Dim texts As New List(Of String), done As New HashSet(Of Form)
@@ -41,18 +35,18 @@ Public Class PrintJobTestsB
         AddHandler t.Tick, Sub()
                                For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Visible AndAlso Not done.Contains(x)).ToList()
                                    If f.GetType().Name = "MessageBoxForm" Then
-                                       texts.Add("MsgBox " & CStr(Friendly(f, "msgbox_text"))) : f.Close()
+                                       texts.Add("MsgBox " & CStr(PrintJobTests.Friendly(f, "msgbox_text"))) : f.Close()
                                        done.Where(Function(d) TypeOf d Is TelmeVik.AbstractDlg印刷_ダイアログ AndAlso d.Visible).ToList().ForEach(Sub(d) d.Close())
                                    ElseIf TypeOf f Is TelmeVik.AbstractDlg印刷_ダイアログ OrElse TypeOf f Is TelmeVik.dlg利用提供票_FAX送信対象 Then
                                        done.Add(f)
                                        For Each c In checks
-                                           CType(Friendly(f, c), CheckBox).Checked = True
+                                           CType(PrintJobTests.Friendly(f, c), CheckBox).Checked = True
                                        Next
-                                       Dim ok = CType(If(TypeOf f Is TelmeVik.dlg利用提供票_FAX送信対象, Friendly(f, "OK_Button"), Friendly(f, "btnOK")), Button)
+                                       Dim ok = CType(If(TypeOf f Is TelmeVik.dlg利用提供票_FAX送信対象, PrintJobTests.Friendly(f, "OK_Button"), PrintJobTests.Friendly(f, "btnOK")), Button)
                                        f.BeginInvoke(New Action(AddressOf ok.PerformClick))
                                    ElseIf TypeOf f Is BelriTix.d印刷プレビュー_base Then
                                        done.Add(f)
-                                       Dim p = CType(f, BelriTix.d印刷プレビュー_base), doc = CType(Friendly(f, "Viewer"), DataDynamics.ActiveReports.Viewer.Viewer).Document
+                                       Dim p = CType(f, BelriTix.d印刷プレビュー_base), doc = CType(PrintJobTests.Friendly(f, "Viewer"), DataDynamics.ActiveReports.Viewer.Viewer).Document
                                        texts.AddRange(doc.Pages.Cast(Of DataDynamics.ActiveReports.Document.Page).SelectMany(Function(pg) pg.Items).Where(Function(i) i.Text <> "").Select(Function(i) i.Text))
                                        If p.FAX送信Enabled Then
                                            f.BeginInvoke(Sub()

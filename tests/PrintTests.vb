@@ -79,8 +79,10 @@ Public Class PrintJobTests
     End Sub
 
     Private Shared _cells As List(Of TelmeVik.c印刷_Cell)
-    Private Shared Function Friendly(o As Object, name As String) As Object
-        Return o.GetType().GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(o)
+    Friend Shared Function Friendly(o As Object, name As String) As Object
+        Const f = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance
+        Dim p = o.GetType().GetProperty(name, f)
+        Return If(p IsNot Nothing, p.GetValue(o), o.GetType().GetField(name, f).GetValue(o))
     End Function
     ''' <summary>Runs a print as the user does: OK on each print dialog, then takes the text of the preview's pages (reports) and closes it; a message box fails the test.</summary>
     Private Shared Function Preview(start As Action, ParamArray checks As String()) As List(Of String)
