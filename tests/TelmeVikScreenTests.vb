@@ -374,6 +374,101 @@ Public Class TelmeVikClientScreenTests
         Assert.False(C(Of GroupBox)(s, "grp職員グループ情報一覧").Enabled)
     End Sub
 
+    ''' <summary>The provisional card the new-card dialog offers (placeholder insurer, number starting with 仮) has the ten characters every card number is checked for, so it saves while the certification is applied for.</summary>
+    <Fact>
+    Public Sub InsuranceCard_ProvisionalCardSavesWhileApplying()
+        Dim key = AddClient("中村", "五郎")
+        mCashManager.ReloadCashData()
+        Dim s As New c利用者_被保画面
+        s.クライアントForm_Myプログラム開始()
+        Pick(C(Of ComboBox)(s, "cmb保険者"), d被保険者証新規作成.Prefix仮保険者番号)
+        C(Of TextBox)(s, "txt被保番号").Text = New d被保険者証新規作成().仮の被保険者証データ.被保険者番号
+        Pick(C(Of ComboBox)(s, "cmb要介護度"), "要介護１")
+        Answered(Function()
+                     Pick(C(Of ComboBox)(s, "cmb申請区分"), "1.新規申請中")
+                     Return True
+                 End Function)
+        C(Of MyDate)(s, "date有効期間_開始")._My日付 = #4/1/2024#
+        C(Of MyDate)(s, "date有効期間_終了")._My日付 = #3/31/2025#
+        Pick(C(Of ComboBox)(s, "cmb支援事業者1"), "1370000043")
+        C(Of MyDate)(s, "date支援事業者_届出年月日1")._My日付 = #4/1/2024#
+        Assert.True(SaveWithMessages(s))
+        Using c = _fx.Open(SqlServerFixture.Db)
+            Assert.StartsWith("仮", CStr(SqlServerFixture.Rows(c, "Select [被保険者番号] From [M_利用者_個人] Where [PK_利用者] = '" & key & "'").Rows(0)(0)))
+        End Using
+    End Sub
+
+    ''' <summary>The login dialog's 再取得 beside the server name lists the servers whose SQL Browser answers for the instance the ini names: the stand-in, under this computer's name.</summary>
+    <Fact>
+    Public Sub LoginDialog_ServerRefetchListsTheAnsweringServer()
+        Dim was = TelmeVik.fc.IniFc
+        Dim ini = IO.Path.Combine(_fx.DataDir, "instance.ini")
+        IO.File.WriteAllText(ini, "[MSEE]" & vbCrLf & "instance=FirstCareV3" & vbCrLf)
+        TelmeVik.fc.IniFc = New _請求viewer.cIniFile(ini)
+        Try
+            Dim d As New dログイン
+            GetType(dログイン).GetMethod("btnサーバー名取得_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d, {Nothing, EventArgs.Empty})
+            Assert.Contains(Environment.MachineName, DirectCast(d.Controls.Find("cmbサーバー名", True)(0), ComboBox).Items.Cast(Of Object)().Select(Function(i) CStr(i)))
+        Finally
+            TelmeVik.fc.IniFc = was
+        End Try
+    End Sub
+
+    ''' <summary>An office saved on the office master (the save writes every per-kind name column) is in the office table.</summary>
+    <Fact>
+    Public Sub OfficeMaster_SavedAndReadBack()
+        Dim s As New c登録_事業所画面
+        s.InvokeClearData()
+        C(Of TextBox)(s, "txt事業所番号").Text = "1370000099" : C(Of TextBox)(s, "txt名称").Text = "第二ケアプラン室"
+        C(Of ComboBox)(s, "cmb地域区分").SelectedIndex = 1
+        C(Of RadioButton)(s, "RadioButton28").Checked = True
+        Assert.True(SaveWithMessages(s))
+
+        Using c = _fx.Open(SqlServerFixture.Db)
+            Assert.Equal("第二ケアプラン室", SqlServerFixture.Rows(c, "Select [名称] From [M_登録情報_サービス事業者] Where [事業所番号] = '1370000099'").Rows(0)(0))
+        End Using
+    End Sub
+
+    ''' <summary>A training item entered on the functional-training master is saved and listed when the screen reopens.</summary>
+    <Fact>
+    Public Sub TrainingMenu_SavedAndListedAgain()
+        Dim s As New c登録情報_機能訓練_訓練内容
+        s.クライアントForm_Myプログラム開始()
+        Dim before = Val(C(Of Label)(s, "lbl登録件数").Text)
+        s.Click_新規ボタン(C(Of Button)(s, "btn新規作成"), EventArgs.Empty)
+        C(Of MyHistoryCombo)(s, "MyHistoryCombo5")._Myデータ取得または設定 = "上肢"
+        C(Of MyHistoryCombo)(s, "MyHistoryCombo2")._Myデータ取得または設定 = "ダンベル運動"
+        Assert.True(SaveWithMessages(s))
+
+        Dim s2 As New c登録情報_機能訓練_訓練内容
+        s2.クライアントForm_Myプログラム開始()
+        Assert.Equal((before + 1) & "件", C(Of Label)(s2, "lbl登録件数").Text)
+    End Sub
+
+    ''' <summary>A residence fee entered on 料金情報 is saved and listed when the screen reopens, which shows the fee in its list combos.</summary>
+    <Fact>
+    Public Sub ResidenceFee_SavedAndListedAgain()
+        ' The fee form's controls are declared without names: reached by their field.
+        Dim F = Function(x As c画面_基本, n As String) x.Getフォーム_クライアント().GetType().GetProperty(n, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(x.Getフォーム_クライアント())
+        Dim s As New c登録_保険外サービス画面_居住
+        s.クライアントForm_Myプログラム開始()
+        Dim before = DirectCast(F(s, "lst有料サービス"), MyGradSelectList).List.Count
+        s.Click_新規ボタン(F(s, "btn新規"), EventArgs.Empty)
+        DirectCast(F(s, "txt課金コード"), TextBox).Text = "K01" : DirectCast(F(s, "txt課金名称"), TextBox).Text = "管理費"
+        Assert.True(SaveWithMessages(s))
+
+        Dim s2 As New c登録_保険外サービス画面_居住
+        s2.クライアントForm_Myプログラム開始()
+        Assert.Equal(before + 1, DirectCast(F(s2, "lst有料サービス"), MyGradSelectList).List.Count)
+    End Sub
+
+    ''' <summary>Data clear starts the program again by its name without ".exe", as Windows starts a program: a program so named is found and started.</summary>
+    <Fact>
+    Public Sub DataClear_RestartStartsTheProgramNamedWithoutExe()
+        Dim dir = IO.Path.GetDirectoryName(GetType(StandIns).Assembly.Location)
+        Assert.True(TelmeVik.fc.aシステム関係.プログラムの起動(dir & "\SqlServer", True))
+    End Sub
+
     ''' <summary>Data clear, opened by a login user who has a password, reads that user's record (not a closed one) and asks for the password.</summary>
     <Fact>
     Public Sub DataClear_LoginUserWithPasswordIsAsked()
@@ -389,5 +484,54 @@ Public Class TelmeVikClientScreenTests
         Finally
             _請求viewer.PropRes.LoginUserId = was
         End Try
+    End Sub
+End Class
+
+''' <summary>The TOP screens' statistics as the program counts and shows them.</summary>
+<Collection("008 database")>
+Public Class TelmeVikTopScreenTests
+    Private ReadOnly _fx As TelmeVikDbFixture
+    Public Sub New(fx As TelmeVikDbFixture)
+        _fx = fx
+    End Sub
+
+    ''' <summary>A care-level client with no plan, monitoring or record counts under データなし in all three; a card without 申請区分 (the card screen refuses one) counts as no card, in no row.</summary>
+    <Fact>
+    Public Sub ServicePlanTop_ClientWithoutPlansCountsAsNoData()
+        Dim n(19) As Integer, m(19) As Integer
+        Dim sum = Sub(a As Integer())
+                      c統計情報.Sum合計_サービス計画書(a(0), a(1), a(2), a(3), a(4), a(5), a(6), a(7), a(8), a(9), a(10), a(11), a(12), a(13), a(14), a(15), a(16), a(17), a(18), a(19))
+                  End Sub
+        sum(n)
+        Using c = _fx.Open(_fx.Db)
+            SqlServerFixture.Run(c, "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[性別],[生年月日],[有効フラグ]) Values ('RT1','統計','一','女性','1940/02/03','1');Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[性別],[生年月日],[有効フラグ]) Values ('RT2','統計','二','女性','1940/02/03','1');" &
+                "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[PK_被保険者証],[保険者番号],[被保険者番号],[要介護状態区分等],[認定申請_状態],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了]) Values ('RT1','HT1','131011','0000090001','要介護１','4.認定済（新規）','2000/01/01','2099/12/31','2000/01/01','2099/12/31');" &
+                "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[PK_被保険者証],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了]) Values ('RT2','HT2','131011','0000090002','要介護２','2000/01/01','2099/12/31','2000/01/01','2099/12/31');Update [K_管理情報] Set [利用者_基本_更新日] = GetDate()")
+        End Using
+        Try
+            mCashManager.ReloadCashData()
+            sum(m)
+            ' データなし of monitoring (3), progress records (7) and home-care plans (19) each gain one; no other row moves.
+            For i = 0 To 19
+                Assert.Equal(n(i) + If(i = 3 OrElse i = 7 OrElse i = 19, 1, 0), m(i))
+            Next
+        Finally
+            Using c = _fx.Open(_fx.Db)
+                SqlServerFixture.Run(c, "Delete From [M_利用者情報_被保険者証] Where [FK_利用者] In ('RT1','RT2');Delete From [M_利用者_個人] Where [PK_利用者] In ('RT1','RT2');Update [K_管理情報] Set [利用者_基本_更新日] = GetDate()")
+            End Using
+            mCashManager.ReloadCashData()
+        End Try
+    End Sub
+
+    ''' <summary>The client TOP's 利用者登録数 boxes are big enough for their widest figure in their own font (a label too small for its text shows nothing here).</summary>
+    <Fact>
+    Public Sub ClientTop_RegisteredCountBoxesFitTheirFigures()
+        Dim f = DirectCast(Activator.CreateInstance(GetType(c画面_基本).Assembly.GetType("TelmeVik.f利用者_TOP画面"), True), System.Windows.Forms.Form)
+        For Each name In {"lbl要支援合計", "lbl要介護合計", "lbl不明", "lbl総合計"}
+            Dim l = f.Controls.Find(name, True)(0)
+            Dim sz = System.Windows.Forms.TextRenderer.MeasureText(c統計情報.EditNum(9999, "##,##0", " 名"), l.Font)
+            Assert.True(sz.Width <= l.Width AndAlso sz.Height <= l.Height, name & " " & sz.ToString & " in " & l.Size.ToString)
+        Next
+        f.Dispose()
     End Sub
 End Class

@@ -330,7 +330,7 @@ Public Class dログイン
 
             Dim s As New cSqlString
             ' Enumeration waits for network replies, hence the wait cursor.
-            Dim dataSources As DataTable = SqlDataSourceEnumerator.Instance.GetDataSources()
+            Dim dataSources As DataTable = SqlBrowser.GetDataSources()
             Dim serverName As String
             Dim instanceName As String
             For Each row As DataRow In dataSources.Rows

@@ -46,7 +46,8 @@ Public Class d被保険者証新規作成
             If RadioButton複写.Checked Then Return 複写元
             Dim d As New cデータ_利用者_被保
             d.保険者番号 = Prefix仮保険者番号
-            d.被保険者番号 = Prefix仮被保険者番号
+            ' Ten characters, as the card screen checks every number: the prefix and the time it was made.
+            d.被保険者番号 = (Prefix仮被保険者番号 & Now.ToString("yyMMddHHmmss")).Substring(0, 10)
             d.認定申請_状態 = ""
             Return d
         End Get

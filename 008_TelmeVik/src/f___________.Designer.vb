@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class f利用者情報_認定調査票
     Inherits System.Windows.Forms.Form
 

@@ -40,7 +40,7 @@ Public Class f登録_保険外サービス画面_居住
         行("日割り単価", New TextBox With {.Tag = "日割り単価,int"})
         行("", New CheckBox With {.Tag = "初期値あり,varchar,1", .Text = "初期値あり（料金計算単位が指定のとき）"})
         行("初期値の金額", New TextBox With {.Tag = "デフォルト金額,int"})
-        Dim cmbサービス種類 As ComboBox = Combo("対象_サービス種類,int", "", "5")
+        Dim cmbサービス種類 As ComboBox = Combo("対象_サービス種類,varchar", "", "5")
         cmbサービス種類.DropDownStyle = ComboBoxStyle.DropDown
         行("サービス種類", cmbサービス種類)
         行("社会福祉法人軽減", Combo("社会福祉法人軽減の対象とする,varchar", "1.なし", "2.あり"))
@@ -54,7 +54,7 @@ Public Class f登録_保険外サービス画面_居住
 
     Private Shared Function Combo(ByVal tag As String, ByVal ParamArray items() As String) As ComboBox
         Dim c As New ComboBox With {.Tag = tag, .DropDownStyle = ComboBoxStyle.DropDownList}
-        c.Items.AddRange(items)
+        c.Items.AddRange(items.Select(Function(i) New cComboData(i, i)).ToArray())
         Return c
     End Function
 End Class

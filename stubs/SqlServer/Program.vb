@@ -34,7 +34,7 @@ Module Program
         Loop
     End Function
 
-    ''' <summary>SQL Server Resolution Protocol: CLNT_UCAST_INST (4, instance name) gets SVR_RESP (5, length, "...;tcp;PORT;;").</summary>
+    ''' <summary>SQL Server Resolution Protocol: CLNT_UCAST_INST (4, instance name) gets SVR_RESP (5, length, "...;tcp;PORT;;"); CLNT_BCAST_EX/CLNT_UCAST_EX (2, 3) get the instance registered above.</summary>
     Private Sub StartBrowser(udpPort As Integer)
         Dim udp As UdpClient
         Try
@@ -50,7 +50,7 @@ Module Program
                         Dim from As IPEndPoint = Nothing
                         Dim req = udp.Receive(from)
                         If req.Length = 0 OrElse req(0) < 2 OrElse req(0) > 4 Then Continue Do
-                        Dim instance = If(req(0) = 4, Encoding.ASCII.GetString(req, 1, req.Length - 1).TrimEnd(ChrW(0)), "MSSQLSERVER")
+                        Dim instance = If(req(0) = 4, Encoding.ASCII.GetString(req, 1, req.Length - 1).TrimEnd(ChrW(0)), "FirstCareV3")
                         Dim body = Encoding.ASCII.GetBytes(String.Format("ServerName;{0};InstanceName;{1};IsClustered;No;Version;11.0.2100.60;tcp;{2};;", Environment.MachineName, instance, TcpPort))
                         Dim resp(body.Length + 2) As Byte
                         resp(0) = 5

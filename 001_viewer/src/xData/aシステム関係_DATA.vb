@@ -89,6 +89,8 @@ Namespace xData
                 file = If(p < 0, コマンドライン, コマンドライン.Substring(0, p))
                 args = If(p < 0, "", コマンドライン.Substring(p).Trim)
             End If
+            ' A program named without its ".exe" starts as on Windows, which adds it.
+            If IO.Path.GetExtension(file.Replace("\"c, "/"c)) = "" AndAlso IO.File.Exists(file.Replace("\"c, IO.Path.DirectorySeparatorChar) & ".exe") Then file &= ".exe"
             ' Windows paths ("C:\dir\prog.exe", also in the arguments) name the same files with this system's separator.
             Dim psi As New ProcessStartInfo(file.Replace("\"c, IO.Path.DirectorySeparatorChar), args.Replace("\"c, IO.Path.DirectorySeparatorChar)) With {.UseShellExecute = False}
             If スタイル = AppWinStyle.Hide Then psi.WindowStyle = ProcessWindowStyle.Hidden : psi.CreateNoWindow = True
