@@ -2111,7 +2111,7 @@ Partial Class f利用者_TOP画面
         Me.lbl総合計.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl総合計.Location = New System.Drawing.Point(4, 3)
         Me.lbl総合計.Name = "lbl総合計"
-        Me.lbl総合計.Size = New System.Drawing.Size(53, 12)
+        Me.lbl総合計.Size = New System.Drawing.Size(64, 13)
         Me.lbl総合計.TabIndex = 432
         Me.lbl総合計.Text = "9,999 名"
         Me.lbl総合計.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -2132,7 +2132,7 @@ Partial Class f利用者_TOP画面
         Me.lbl不明.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl不明.Location = New System.Drawing.Point(4, 3)
         Me.lbl不明.Name = "lbl不明"
-        Me.lbl不明.Size = New System.Drawing.Size(53, 12)
+        Me.lbl不明.Size = New System.Drawing.Size(64, 13)
         Me.lbl不明.TabIndex = 432
         Me.lbl不明.Text = "9,999 名"
         Me.lbl不明.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -2163,7 +2163,7 @@ Partial Class f利用者_TOP画面
         Me.lbl要支援合計.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl要支援合計.Location = New System.Drawing.Point(4, 3)
         Me.lbl要支援合計.Name = "lbl要支援合計"
-        Me.lbl要支援合計.Size = New System.Drawing.Size(53, 12)
+        Me.lbl要支援合計.Size = New System.Drawing.Size(64, 13)
         Me.lbl要支援合計.TabIndex = 431
         Me.lbl要支援合計.Text = "9,999 名"
         Me.lbl要支援合計.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -2184,7 +2184,7 @@ Partial Class f利用者_TOP画面
         Me.lbl要介護合計.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl要介護合計.Location = New System.Drawing.Point(4, 3)
         Me.lbl要介護合計.Name = "lbl要介護合計"
-        Me.lbl要介護合計.Size = New System.Drawing.Size(53, 12)
+        Me.lbl要介護合計.Size = New System.Drawing.Size(64, 13)
         Me.lbl要介護合計.TabIndex = 432
         Me.lbl要介護合計.Text = "9,999 名"
         Me.lbl要介護合計.TextAlign = System.Drawing.ContentAlignment.MiddleRight

@@ -141,6 +141,28 @@ Partial Class fガイドラインN0605_医療健康
         Me.My利用者パネル1.Name = "My利用者パネル1"
         Me.My利用者パネル1.Size = New System.Drawing.Size(712, 56)
         '
+        'btn保存
+        '
+        Me.btn保存 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn保存)
+        Me.btn保存.Location = New System.Drawing.Point(799, 47)
+        Me.btn保存.Name = "btn保存"
+        Me.btn保存.Size = New System.Drawing.Size(59, 22)
+        Me.btn保存.Tag = "保存"
+        Me.btn保存.Text = "保存"
+        Me.btn保存.UseVisualStyleBackColor = True
+        '
+        'btn印刷
+        '
+        Me.btn印刷 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn印刷)
+        Me.btn印刷.Location = New System.Drawing.Point(860, 47)
+        Me.btn印刷.Name = "btn印刷"
+        Me.btn印刷.Size = New System.Drawing.Size(59, 22)
+        Me.btn印刷.Tag = "印刷"
+        Me.btn印刷.Text = "印刷"
+        Me.btn印刷.UseVisualStyleBackColor = True
+        '
         'Myガイドラインボタン1
         '
         Me.Controls.Add(Me.Myガイドラインボタン1)
@@ -1234,4 +1256,6 @@ Partial Class fガイドラインN0605_医療健康
     Friend WithEvents lbl8_11 As System.Windows.Forms.Label
     Friend WithEvents lbl8_12 As System.Windows.Forms.Label
     Friend WithEvents txt8 As TelmeVik.TransTextbox
+    Friend WithEvents btn保存 As System.Windows.Forms.Button
+    Friend WithEvents btn印刷 As System.Windows.Forms.Button
 End Class
