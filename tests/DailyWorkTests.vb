@@ -14,6 +14,17 @@ Public Class DailyWorkTests
         Return TelmeVikClientScreenTests.C(Of T)(s, name)
     End Function
 
+    ''' <summary>The screen started as its tab starts it, its questions answered.</summary>
+    Private Shared Function Started(Of T As {c画面_基本, New})() As T
+        Dim s As T = Nothing
+        TelmeVikClientScreenTests.Answered(Function()
+                     s = New T
+                     s.クライアントForm_Myプログラム開始()
+                     Return True
+                 End Function)
+        Return s
+    End Function
+
     ''' <summary>A complaint taken today at 09:30 by a staff member is saved, listed when the screen reopens and read back from the list.</summary>
     <Fact>
     Public Sub Complaint_SavedListedAndReadBack()
@@ -41,12 +52,7 @@ Public Class DailyWorkTests
         Assert.True(TelmeVikClientScreenTests.Answered(Function() s.IsDataOK(True)))
         Assert.True(TelmeVikClientScreenTests.Answered(Function() s.InvokeSaveData(True)))
 
-        Dim s2 As cV4_日常業務_苦情処理 = Nothing
-        TelmeVikClientScreenTests.Answered(Function()
-                     s2 = New cV4_日常業務_苦情処理
-                     s2.クライアントForm_Myプログラム開始()
-                     Return True
-                 End Function)
+        Dim s2 = Started(Of cV4_日常業務_苦情処理)()
         Dim lst = C(Of MyGradSelectList)(s2, "lst問合せ")
         Assert.Equal(1, lst.List.Count)
         s2.InvokeLoadData("[更新キー] = '{0}'", lst.List(0).内部キー)
@@ -87,12 +93,7 @@ Public Class DailyWorkTests
         row.画面_内容.Text = "家族から連絡あり"
         Assert.True(TelmeVikClientScreenTests.Answered(Function() s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True)))
 
-        Dim s2 As cV4_New報告_連絡画面 = Nothing
-        TelmeVikClientScreenTests.Answered(Function()
-                     s2 = New cV4_New報告_連絡画面
-                     s2.クライアントForm_Myプログラム開始()
-                     Return True
-                 End Function)
+        Dim s2 = Started(Of cV4_New報告_連絡画面)()
         Assert.Contains(C(Of Panel)(s2, "Panel追加行").Controls.Cast(Of My記録系_行_基本)(), Function(r) r.画面_内容.Text = "家族から連絡あり")
     End Sub
 
@@ -117,12 +118,7 @@ Public Class DailyWorkTests
     ''' <summary>The vital screen's graph check boxes only choose the lines drawn: ticking one leaves the screen without unsaved edits.</summary>
     <Fact>
     Public Sub VitalGraphChoice_IsNoEdit()
-        Dim s As cV4_日常業務_バイタル_利用者 = Nothing
-        TelmeVikClientScreenTests.Answered(Function()
-                     s = New cV4_日常業務_バイタル_利用者
-                     s.クライアントForm_Myプログラム開始()
-                     Return True
-                 End Function)
+        Dim s = Started(Of cV4_日常業務_バイタル_利用者)()
         s.Getフォーム_クライアント().Show()
         s.IsUpdate = False
         C(Of CheckBox)(s, "chk脈拍").Checked = True
@@ -151,12 +147,7 @@ Public Class DailyWorkTests
         DirectCast(C(Of Panel)(s, "Panel追加行").Controls.Find("行_1", False)(0), My記録系_行_基本).画面_内容.MyText = "資料を送ります"
         Assert.True(TelmeVikClientScreenTests.Answered(Function() s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True)))
 
-        Dim s2 As c日常業務_FAX連絡票 = Nothing
-        TelmeVikClientScreenTests.Answered(Function()
-                     s2 = New c日常業務_FAX連絡票
-                     s2.クライアントForm_Myプログラム開始()
-                     Return True
-                 End Function)
+        Dim s2 = Started(Of c日常業務_FAX連絡票)()
         Assert.Contains(C(Of Panel)(s2, "Panel追加行").Controls.Cast(Of My記録系_行_基本)(), Function(r) r.画面_内容.MyText = "資料を送ります")
     End Sub
 
@@ -196,21 +187,11 @@ Public Class DailyWorkTests
         Assert.True(w.InvokeScreen2Data())
         Assert.True(w.InvokeSaveData(True))
 
-        Dim sent As cV4_日常業務_TOP_送信メール画面 = Nothing
-        TelmeVikClientScreenTests.Answered(Function()
-                     sent = New cV4_日常業務_TOP_送信メール画面
-                     sent.クライアントForm_Myプログラム開始()
-                     Return True
-                 End Function)
+        Dim sent = Started(Of cV4_日常業務_TOP_送信メール画面)()
         Assert.Equal(1, C(Of MyGradSelectList)(sent, "lst送信ボックス").List.Count)
 
         _請求viewer.PropRes.LoginUserId = "M2" : _請求viewer.PropRes.LoginUserName = "受信 二郎"
-        Dim inbox As cV4_日常業務_TOP_受信メール画面 = Nothing
-        TelmeVikClientScreenTests.Answered(Function()
-                     inbox = New cV4_日常業務_TOP_受信メール画面
-                     inbox.クライアントForm_Myプログラム開始()
-                     Return True
-                 End Function)
+        Dim inbox = Started(Of cV4_日常業務_TOP_受信メール画面)()
         Dim lst = C(Of MyGradSelectList)(inbox, "lst受信ボックス")
         Assert.Equal(1, lst.List.Count)
         GetType(cV4_日常業務_TOP_受信メール画面).GetMethod("クライアントForm_lst受信ボックスClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(inbox, {0, lst.List(0)})
@@ -241,12 +222,7 @@ Public Class DailyWorkTests
         C(Of MyTime)(s, "MyTime2").Text = "10:15"
         Assert.True(TelmeVikClientScreenTests.Answered(Function() s.InvokeScreen2Data() AndAlso s.IsDataOK(True) AndAlso s.InvokeSaveData(True)))
 
-        Dim s2 As c施設利用管理_問合せ画面 = Nothing
-        TelmeVikClientScreenTests.Answered(Function()
-                     s2 = New c施設利用管理_問合せ画面
-                     s2.クライアントForm_Myプログラム開始()
-                     Return True
-                 End Function)
+        Dim s2 = Started(Of c施設利用管理_問合せ画面)()
         Dim lst = C(Of MyGradSelectList)(s2, "lst問合せ")
         s2.InvokeLoadData("[更新キー] = '{0}'", lst.List(0).内部キー)
         s2.InvokeData2Screen()
