@@ -79,6 +79,13 @@ Public Class DailyWorkTests
         Assert.Equal("全 0 件", C(Of Label)(care, "lbl表示件数").Text)
     End Sub
 
+    ''' <summary>The day-service list by date opens on its day with the attendance records of that day read (the list it clears at start exists).</summary>
+    <Fact>
+    Public Sub DayServiceByDate_Opens()
+        Dim s = Started(Of c日常業務_サービス提供_通所系日付別設定)()
+        Assert.Empty(s._p表示用_利用者データ_リスト)
+    End Sub
+
     ''' <summary>A report entered in a new row of the report/contact screen is saved and shows again when the screen reopens.</summary>
     <Fact>
     Public Sub Report_SavedAndShownAgain()

@@ -25,7 +25,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
             SQL検索期間_終了 = d日付関係.西暦YMDHMS(CDate(SQL検索日_排泄 & " 23:59:59"))
 
             '★---出欠席記録
-            SQL = mV4_Ado.SQL_検索_日時を年月日で絞込み("", i対象年月日)
+            SQL = mV4_Ado.SQL_検索_日時を年月日で絞込み("対象年月日", i対象年月日)
             cmdTmp = New SelectAll(cデータ_サービス開始終了記録._TBL名, SQL, "[記録日時] desc, [レコード作成情報] desc", cmd)
             For Each cmdRow As cAdo In cmdTmp
                 Dim イメージデータTmp As New cデータ_サービス開始終了記録

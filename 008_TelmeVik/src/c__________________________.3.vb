@@ -17,7 +17,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
     ''' 表示用の利用者情報
     ''' </summary>
     ''' <remarks></remarks>
-    Public Property _p表示用_利用者データ_リスト() As List(Of c通所系日付別設定DataSet)
+    Public Property _p表示用_利用者データ_リスト() As New List(Of c通所系日付別設定DataSet)
 
     ''' <summary>
     ''' Shared, so every instance sees the same list.

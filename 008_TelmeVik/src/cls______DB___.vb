@@ -19,7 +19,7 @@ Public Class c通所系記録からのスケジュール更新確認
 
         Dim SQL As String = ""
 
-        SQL = mV4_Ado.SQL_検索_日時を年月日で絞込み("", i対象年月日)
+        SQL = mV4_Ado.SQL_検索_日時を年月日で絞込み("対象年月日", i対象年月日)
 
         If "" <> iFK_利用者_未指定は全利用者 Then
             SQL = SQL & " And [FK_利用者] = '" & Replace(iFK_利用者_未指定は全利用者, "'", "''") & "'"

@@ -190,7 +190,7 @@ Public Class dlg個別_通所系設定
         Dim 表示行 As String
         For Each ado In New SelectAll(cデータ_サービス開始終了記録._TBL名, _
                                                     String.Format("{0} And [FK_利用者] = '{1}'", _
-                                                                  mV4_Ado.SQL_検索_日時を年月日で絞込み("", 対象年月日), _
+                                                                  mV4_Ado.SQL_検索_日時を年月日で絞込み("対象年月日", 対象年月日), _
                                                                   利用者データ.利用者キャッシュ.PK_Key), _
                                                     "[記録日時],[レコード作成情報]", _
                                                     Ado_Seq)

@@ -45,11 +45,10 @@ Namespace xData
         Public Function AppendYenChar(ByVal pInStr As String) As String
             Return AddTail(pInStr, "\")
         End Function
-        ''' <summary>Joins with the separator only when both sides hold text.</summary>
+        ''' <summary>Joins with the separator after text already there (an empty 追加 still gets it: " " and "" give " And " for a condition list).</summary>
         Public Function connect文字列(ByVal 元 As String, ByVal 追加 As String, ByVal 区切 As String) As String
             If Null2String(元) = "" Then Return Null2String(追加)
-            If Null2String(追加) = "" Then Return 元
-            Return 元 & 区切 & 追加
+            Return 元 & 区切 & Null2String(追加)
         End Function
         ''' <summary>Appends a line to 対象 in place; an empty line is kept as 空白時.</summary>
         Public Sub Append区切文字(ByRef 対象 As String, ByVal 追加 As String, ByVal 区切 As String, ByVal 空白時 As String)
