@@ -53,6 +53,39 @@ Public Class BillingScreenTests
         Xunit.Assert.Equal({"令和06年05月分"}, DirectCast(args(3), List(Of String)))
     End Sub
 
+    ''' <summary>
+    ''' The 包括 run (as 包括支援請求 calculates it): a 要支援 client of the own 介護予防支援 centre with two preventive
+    ''' bathing visits gets the centre's fee (様式第七の二: 462111, 1970 units) and the benefit management of kind 62
+    ''' (1708 units) in the centre's folder; the 要介護 client R1 stays out.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub CommunityCentreClaimOfAPreventiveClient()
+        _fx.Sql("Delete From [T_実績管理_居宅_月間]", "Delete From [T_実績管理_月単位情報]", "Delete From [T_請求管理_請求手順_定義]", "Delete From [T_請求管理_請求手順_利用者別]",
+                "Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[地域区分],[有効フラグ],[種類62_介護予防訪問入浴],[詳細_介護予防訪問入浴_特別地域]) Values ('1370000062_1','1370000062','予防入浴','1級地','1','1','1.なし')",
+                "Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[地域区分],[有効フラグ],[種類46_介護予防支援]) Values ('1370000046_1','1370000046','包括センター','1級地','1','1')",
+                "Update [M_登録情報_自社] Set [自己_PK_事業所_46] = '1370000046_1'",
+                "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[性別],[生年月日],[有効フラグ]) Values ('R2','川田','春子','女','1941/03/04','1')",
+                "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[PK_被保険者証],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了],[支援事業者_番号1],[支援事業者_名称1_届出年月日]) Values ('R2','HK2','131011','0000054321','要支援１','2024/04/01','2027/03/31','2024/04/01','2027/03/31','1370000046','2024/04/01')",
+                "Insert Into [T_実績管理_月単位情報] ([FK_利用者],[PK_実績_メイン],[実績_対象年月],[実績_状態]) Values ('R2','M2','202405','確定')",
+                "Insert Into [T_請求管理_請求手順_定義] ([作成番号],[対象年月]) Values ('1','202405')",
+                "Insert Into [T_請求管理_請求手順_利用者別] ([作成番号],[FK_利用者],[氏名],[保険者番号],[被保険者番号],[要介護度],[請求区分_様式１１_タイプ],[請求区分_様式７_区分]) Values ('1','R2','川田 春子','131011','0000054321','要支援１','新規','1')",
+                "Insert Into [T_請求管理_請求手順_利用者別] ([作成番号],[FK_利用者],[氏名],[保険者番号],[被保険者番号],[請求区分_様式１１_タイプ],[請求区分_様式７_区分]) Values ('1','R1','山田 花子','131011','0000012345','新規','1')")
+        For Each d In {"08", "22"}
+            _fx.Sql("Insert Into [T_実績管理_居宅_月間] ([FK_利用者],[FK_実績_メイン],[PK_実績_居宅月間],[FK_サービス事業所],[対象_サービス種類],[対象_サービスコード],[対象_サービスコード名称],[サービス開始日時],[サービス終了日時]) Values ('R2','M2','Y" & d & "','1370000062_1','62','1111','予防訪問入浴','2024/05/" & d & " 09:00','2024/05/" & d & " 10:00')")
+        Next
+        _fx.Reload()
+        Dim dir = IO.Path.Combine(_fx.OutDir, "houkatsu")
+        If IO.Directory.Exists(dir) Then IO.Directory.Delete(dir, True)
+        IO.Directory.CreateDirectory(dir)
+        Call New TelmeVik.国保連請求CSVCreator().execute(True, dir, #6/10/2024#, False)
+
+        Dim read = Function(f As String) IO.File.ReadAllLines(IO.Path.Combine(dir, "J13700000460", f), Text.Encoding.GetEncoding(932))
+        Dim h = read("H0605_00.csv"), k = read("K0605_00.csv")
+        Xunit.Assert.Contains(h, Function(l) l.Contains("""0000054321""") AndAlso l.Contains("""462111"",""1970"""))
+        Xunit.Assert.Contains(k, Function(l) l.Contains("""0000054321""") AndAlso l.Contains("""1370000062"","""",""62"",""001708"""))
+        Xunit.Assert.DoesNotContain(h.Concat(k), Function(l) l.Contains("0000012345"))
+    End Sub
+
     ''' <summary>The receivable of a client's invoice (its insured share) is saved with the month's records and read back.</summary>
     <Xunit.Fact>
     Public Sub ReceivableOfTheInvoiceIsSavedAndReadBack()

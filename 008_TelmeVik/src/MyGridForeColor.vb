@@ -40,6 +40,8 @@ Public Class MyForeColorCell
                 If hozen.Length >= a1.Length Then
                     kuhaku = hozen.Substring(0, hozen.Length - a1.Length)
                 End If
+                ' Mono measures no line after a closing line break: a space keeps the padding lines.
+                If kuhaku <> "" Then kuhaku &= " "
                 ' Red for a line whose character after its first "\" is "-", black otherwise;
                 ' cellStyle is changed before each pass.
                 If s1.Contains("\") AndAlso s1(1 + s1.IndexOf("\")) = "-" Then
@@ -49,10 +51,10 @@ Public Class MyForeColorCell
                 End If
                 Dim s2 As String
                 s2 = ""
-                ' Lines after the first drop their first character, the line feed left from
-                ' splitting on the first character of the line break.
+                ' Lines after the first drop the line feed left from splitting on the first
+                ' character of the line break (none where the line break is a line feed alone).
                 If Not is先頭行 Then
-                    s2 = a1 & s1.Substring(1, s1.Length - 1) & kuhaku
+                    s2 = a1 & s1.TrimStart(ControlChars.Lf) & kuhaku
                 Else
                     s2 = a1 & s1.Substring(0, s1.Length) & kuhaku
                 End If

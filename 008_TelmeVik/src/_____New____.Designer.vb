@@ -367,7 +367,7 @@ Partial Class f吹き出し_New部屋予約
         '
         Me.btn削除.Location = New System.Drawing.Point(183, 615)
         Me.btn削除.Name = "btn削除"
-        Me.btn削除.Size = New System.Drawing.Size(54, 19)
+        Me.btn削除.Size = New System.Drawing.Size(54, 21)
         Me.btn削除.TabIndex = 5
         Me.btn削除.Text = "削除"
         Me.btn削除.UseVisualStyleBackColor = True
@@ -452,7 +452,7 @@ Partial Class f吹き出し_New部屋予約
         Me.btnOK.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.btnOK.Location = New System.Drawing.Point(271, 615)
         Me.btnOK.Name = "btnOK"
-        Me.btnOK.Size = New System.Drawing.Size(74, 19)
+        Me.btnOK.Size = New System.Drawing.Size(74, 21)
         Me.btnOK.TabIndex = 3
         Me.btnOK.Text = "OK"
         Me.btnOK.UseVisualStyleBackColor = True
@@ -461,7 +461,7 @@ Partial Class f吹き出し_New部屋予約
         '
         Me.btnCancel.Location = New System.Drawing.Point(355, 615)
         Me.btnCancel.Name = "btnCancel"
-        Me.btnCancel.Size = New System.Drawing.Size(74, 19)
+        Me.btnCancel.Size = New System.Drawing.Size(74, 21)
         Me.btnCancel.TabIndex = 4
         Me.btnCancel.Text = "ｷｬﾝｾﾙ"
         Me.btnCancel.UseVisualStyleBackColor = True

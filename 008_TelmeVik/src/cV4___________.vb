@@ -51,9 +51,9 @@ Public MustInherit Class cV4_吹き出し_予約_共通
         mArcSize = 10
         Dim gpath As GraphicsPath = make吹き出し輪郭(0, 0, c.Width, c.Height)
         Dim rgn As New Region(gpath)
+        ' The form keeps the region it is given (Mono clips each paint with it).
         c.Region = rgn
         gpath.Dispose()
-        rgn.Dispose()
     End Sub
 
     Private Function make吹き出し輪郭(ByVal left As Integer, ByVal top As Integer, ByVal width As Integer, ByVal height As Integer) As GraphicsPath

@@ -518,9 +518,9 @@ Public MustInherit Class c吹き出し_画面_共通
         Dim wd As System.Drawing.Drawing2D.GraphicsPath = _
             Me.make吹き出し輪郭(0, 0, frm.Width, frm.Height)
         Dim rgn As New System.Drawing.Region(wd)
+        ' The form keeps the region it is given (Mono clips each paint with it).
         frm.Region = rgn
         wd.Dispose()
-        rgn.Dispose()
     End Sub
     ''' <summary>
     ''' Weekly mode hides the calendar, puts seven 21 px toggle buttons over it from Monday to

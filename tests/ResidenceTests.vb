@@ -1,0 +1,67 @@
+Imports Xunit
+Imports TelmeVik
+
+''' <summary>The residence screens (outings, room booking, residence-service lists) as the program joins them: client class, its form (off-screen), data class, SQL.</summary>
+<Collection("008 database")>
+Public Class ResidenceTests
+    Public Sub New(fx As TelmeVikDbFixture)
+    End Sub
+
+    Private Shared Function Field(Of T)(o As Object, name As String) As T
+        Return DirectCast(o.GetType().GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(o), T)
+    End Function
+
+    ''' <summary>An overnight stay entered on 外出外泊管理 is saved with the screen's 保存 and listed when the screen opens again.</summary>
+    <Fact>
+    Public Sub Outing_SavedAndListedAgain()
+        Dim open = Function() TelmeVikClientScreenTests.Answered(Function()
+                                                                     Dim x As New cV4_日常業務_外出外泊
+                                                                     x.クライアントForm_Myプログラム開始()
+                                                                     Return x
+                                                                 End Function)
+        Dim s = open()
+        Dim stay As New cデータ_外出外泊("R1") With {.外出外泊_種別 = "外泊", .開始日時 = Date.Today.AddDays(1).AddHours(10), .終了日時 = Date.Today.AddDays(3).AddHours(15),
+                                                 .外出外泊先 = "長女宅", .コメント = "帰省", .職員コード = "000001", .報告日時 = Date.Today, .Is更新あり = True}
+        Field(Of List(Of cデータ_外出外泊))(s, "m全外出外泊データリスト").Add(stay)
+        Assert.True(s.InvokeSaveData(False))
+
+        Assert.Contains(Field(Of List(Of cデータ_外出外泊))(open(), "m全外出外泊データリスト"), Function(o) o.外出外泊先 = "長女宅" AndAlso o.終了日時 = stay.終了日時)
+    End Sub
+
+    ''' <summary>The room-booking pop-up keeps the rounded region it gives its form: Mono clips each paint of the form with it (a disposed one ended the program).</summary>
+    <Fact>
+    Public Sub RoomBookingPopup_KeepsItsRegion()
+        Dim p = TelmeVikClientScreenTests.Answered(Function() New cV4_吹き出し_New予約_部屋("101", Date.Today, False))
+        p.InitContorols()
+        Using b As New Drawing.Bitmap(1, 1), g = Drawing.Graphics.FromImage(b)
+            Assert.False(p.Getフォーム_クライアント().Region.IsEmpty(g))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The footer cell of the residence-service lists draws each of its two lines padded to two lines, so both
+    ''' are centred alike: its first line stands higher than the same line alone (under Mono a closing line break
+    ''' counted no line, and both lines were drawn over each other).
+    ''' </summary>
+    <Fact>
+    Public Sub FooterCell_DrawsItsTwoLinesOneAboveTheOther()
+        Dim top = Function(text As String) As Integer
+                      Using grid As New DataGridView With {.Width = 300, .Height = 60}, b As New Drawing.Bitmap(200, 36), g = Drawing.Graphics.FromImage(b)
+                          grid.Columns.Add(New MyForeColorColumns)
+                          grid.Rows.Add(text)
+                          g.Clear(Drawing.Color.White)
+                          Dim cell = grid.Rows(0).Cells(0)
+                          Dim style As New DataGridViewCellStyle(grid.DefaultCellStyle) With {.WrapMode = DataGridViewTriState.True, .Alignment = DataGridViewContentAlignment.MiddleCenter, .BackColor = Drawing.Color.White}
+                          GetType(MyForeColorCell).GetMethod("Paint", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(cell,
+                              {g, New Drawing.Rectangle(0, 0, 200, 36), New Drawing.Rectangle(0, 0, 200, 36), 0, DataGridViewElementStates.None, text, text, "", style, New DataGridViewAdvancedBorderStyle, DataGridViewPaintParts.All})
+                          For y = 0 To 35
+                              For x = 0 To 199
+                                  If b.GetPixel(x, y).R < 128 Then Return y
+                              Next
+                          Next
+                          Return 36
+                      End Using
+                  End Function
+        Assert.True(top("対象月件数： 1件" & Environment.NewLine & "対象月合計： \1,000") < top("対象月件数： 1件") - 3)
+    End Sub
+End Class
