@@ -29,7 +29,7 @@ Public Class PrintJobTestsB
     End Sub
 
     ''' <summary>Runs a print as the user does: ticks the named boxes and presses OK on each print dialog (after the click, as a button does), takes the text of the preview's pages, presses its FAX button where it has one, OK on the fax dialog, and closes the send history; a message box fails the test.</summary>
-    Private Shared Function Preview(start As Action, ParamArray checks As String()) As List(Of String)
+    Friend Shared Function Preview(start As Action, ParamArray checks As String()) As List(Of String)
         Dim texts As New List(Of String), done As New HashSet(Of Form)
         Dim t As New Timer With {.Interval = 300}
         AddHandler t.Tick, Sub()

@@ -462,6 +462,101 @@ Public Class TelmeVikClientScreenTests
         Assert.Equal(before + 1, DirectCast(F(s2, "lst有料サービス"), MyGradSelectList).List.Count)
     End Sub
 
+    ''' <summary>A room entered on 部屋情報 (floor, name, two beds) is saved under a code that holds its type and floor, and is listed when the screen reopens.</summary>
+    <Fact>
+    Public Sub RoomMaster_SavedAndListedAgain()
+        Dim s As New c登録_NewType_部屋情報画面
+        s.クライアントForm_Myプログラム開始()
+        Dim before = C(Of MyGradSelectList)(s, "lst問合せ").List.Count
+        s.Click_新規ボタン(C(Of Button)(s, "btn新規作成"), EventArgs.Empty)
+        Pick(C(Of ComboBox)(s, "cmbフロア"), "2")
+        C(Of TextBox)(s, "txt部屋名称").Text = "201" : C(Of TextBox)(s, "txtベッド区分1").Text = "窓側" : C(Of TextBox)(s, "txtベッド区分2").Text = "廊下側"
+        Assert.True(SaveWithMessages(s))
+        Assert.StartsWith("J20", DirectCast(s.Getデータ_基本(), cデータ_NewType_登録_部屋情報).コード)
+
+        Dim s2 As New c登録_NewType_部屋情報画面
+        s2.クライアントForm_Myプログラム開始()
+        Assert.Equal(before + 1, C(Of MyGradSelectList)(s2, "lst問合せ").List.Count)
+    End Sub
+
+    ''' <summary>A medical-insurance card (社保, 本人, 7 割) entered for the selected client is saved with its symbol-number in half-width and listed when the screen reopens.</summary>
+    <Fact>
+    Public Sub MedicalInsuranceCard_SavedAndListed()
+        AddClient("小林", "六郎")
+        Dim s As New c利用者_医療保険_被保画面
+        s.クライアントForm_Myプログラム開始()
+        C(Of RadioButton)(s, "rdo社保").Checked = True : C(Of RadioButton)(s, "rdo本人").Checked = True : C(Of RadioButton)(s, "rdo減免なし").Checked = True
+        C(Of TextBox)(s, "txt保険者番号").Text = "01130012" : C(Of TextBox)(s, "txt保険者名").Text = "協会けんぽ"
+        C(Of TextBox)(s, "txt記号_番号").Text = "１２３・４５"
+        C(Of MyDate)(s, "date資格取得年月日")._My日付 = #4/1/2024#
+        C(Of TextBox)(s, "txt給付割合").Text = "7"
+        Assert.True(SaveWithMessages(s))
+
+        Dim s2 As New c利用者_医療保険_被保画面
+        s2.クライアントForm_Myプログラム開始()
+        Assert.Equal(1, C(Of MyGradSelectList)(s2, "lst被保険者証").List.Count)
+        Using c = _fx.Open(SqlServerFixture.Db)
+            Assert.Equal("123･45", SqlServerFixture.Rows(c, "Select [記号_番号] From [M_利用者情報_被保険者証_医療] Where [保険者番号] = '01130012'").Rows(0)(0))
+        End Using
+    End Sub
+
+    ''' <summary>A medical public expense (program 01, law number 13) entered for the selected client is saved and listed when the screen reopens.</summary>
+    <Fact>
+    Public Sub MedicalPublicExpense_SavedAndListed()
+        AddClient("加藤", "八郎")
+        Dim s As New c利用者_医療保険_公費画面
+        s.クライアントForm_Myプログラム開始()
+        C(Of RadioButton)(s, "RadioButton1").Checked = True
+        C(Of ComboBox)(s, "cmb負担者番号").Text = "13131010"
+        C(Of ComboBox)(s, "cmb受給者番号").Text = "1234567"
+        C(Of MyDate)(s, "date有効期間_開始")._My日付 = #4/1/2024#
+        C(Of MyDate)(s, "date有効期間_終了")._My日付 = #3/31/2025#
+        Assert.True(SaveWithMessages(s))
+
+        Dim s2 As New c利用者_医療保険_公費画面
+        s2.クライアントForm_Myプログラム開始()
+        Assert.Equal(1, C(Of MyGradSelectList)(s2, "lst公費").List.Count)
+    End Sub
+
+    ''' <summary>An option switched on and saved on 初期値情報 (部屋情報の家賃を使う) is shown again when the screen reopens and reaches the cache the room screen asks.</summary>
+    <Fact>
+    Public Sub Defaults_OptionSavedShownAgainAndCached()
+        Dim s As New c登録_初期値情報画面
+        s.クライアントForm_Myプログラム開始()
+        C(Of CheckBox)(s, "CheckBox15").Checked = True
+        ' The care-management weekly full-time hours, which every save asks for (32 to 40).
+        C(Of MyNumeric)(s, "txtNum週当たりの常勤勤務時間数").Controls.Find("TextBox1", False)(0).Text = "40"
+        Assert.True(Answered(Function() s.InvokeScreen2Data() AndAlso s.IsDataOK(False) AndAlso s.InvokeSaveData("" = s.Getデータ_基本().更新キー)))
+
+        Dim s2 As New c登録_初期値情報画面
+        s2.クライアントForm_Myプログラム開始()
+        Assert.True(C(Of CheckBox)(s2, "CheckBox15").Checked)
+        mCashManager.ReloadCashData()
+        Assert.True(mCashManager.m初期値情報.各種登録情報_部屋情報の家賃を使う)
+    End Sub
+
+    ''' <summary>A caution entered in a new row for the selected client (kind, text, importance 高) is saved and shows again when the screen reopens.</summary>
+    <Fact>
+    Public Sub Cautions_RowSavedAndShownAgain()
+        AddClient("伊藤", "七子")
+        Dim s As c利用者_注意事項 = Nothing
+        Answered(Function()
+                     s = New c利用者_注意事項
+                     s.クライアントForm_Myプログラム開始()
+                     s.btn行追加Click(Nothing, EventArgs.Empty)
+                     Return True
+                 End Function)
+        Dim row = DirectCast(C(Of Panel)(s, "Panel追加行").Controls.Find("行_1", False)(0), My利用者_注意事項_行)
+        row.画面_分類._Myデータ取得または設定 = "転倒" : row.画面_内容.Text = "歩行時にふらつき" : DirectCast(row.Controls.Find("rb重要度_高", True)(0), RadioButton).Checked = True
+        Assert.True(Answered(Function() s.InvokeScreen2Data() AndAlso s.IsDataOK(True) AndAlso s.InvokeSaveData(True)))
+
+        Dim s2 As New c利用者_注意事項
+        s2.クライアントForm_Myプログラム開始()
+        Dim row2 = DirectCast(C(Of Panel)(s2, "Panel追加行").Controls.Find("行_1", False)(0), My利用者_注意事項_行)
+        Assert.Equal("歩行時にふらつき", row2.画面_内容.Text)
+        Assert.True(DirectCast(row2.Controls.Find("rb重要度_高", True)(0), RadioButton).Checked)
+    End Sub
+
     ''' <summary>Data clear starts the program again by its name without ".exe", as Windows starts a program: a program so named is found and started.</summary>
     <Fact>
     Public Sub DataClear_RestartStartsTheProgramNamedWithoutExe()

@@ -112,6 +112,19 @@ Public MustInherit Class Abstract画面_居宅療養管理指導計画書_薬剤
         Init新規と削除ボタン()
     End Sub
 
+    ''' <summary>A save made while leaving the page or client (inside Clicking) does not start the page again.</summary>
+    Private mIs画面切替え直前 As Boolean
+    Public Overrides Sub カテゴリ別共通リスト_Clicking(ByRef isCancel As Boolean)
+        mIs画面切替え直前 = True
+        MyBase.カテゴリ別共通リスト_Clicking(isCancel)
+        mIs画面切替え直前 = False
+    End Sub
+    ''' <summary>After a save the page starts again, so its month list (which the print reads) holds the saved record.</summary>
+    Public Overrides Sub bc保存成功()
+        MyBase.bc保存成功()
+        If Not mIs画面切替え直前 Then クライアントForm_Myプログラム開始()
+    End Sub
+
     ''' <summary>A new record of a page other than the basic info takes the month's plan key from the basic-info record.</summary>
     Public Overrides Sub Invoke新規ボタンクリック後の処理()
         MyBase.Invoke新規ボタンクリック後の処理()

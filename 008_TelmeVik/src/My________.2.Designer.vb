@@ -614,7 +614,7 @@ Partial Class My訪問看護記録書Ⅱ
         Me.Ttxt実施内容_看護リハの内容.Name = "Ttxt実施内容_看護リハの内容"
         Me.Ttxt実施内容_看護リハの内容.Size = New System.Drawing.Size(439, 48)
         Me.Ttxt実施内容_看護リハの内容.TabIndex = 0
-        Me.Ttxt実施内容_看護リハの内容.Tag = "看護・リハの内容,varchar,2000"
+        Me.Ttxt実施内容_看護リハの内容.Tag = "看護_リハビリテーション内容,varchar,2000"
         Me.Ttxt実施内容_看護リハの内容.入力行数 = 2
         Me.Ttxt実施内容_看護リハの内容.行数 = 3
         '

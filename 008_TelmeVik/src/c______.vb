@@ -1130,15 +1130,15 @@ Public MustInherit Class cデータ_基本
     End Function
 
     ''' <summary>
-    ''' Converts between column names holding the symbols 〒 ① ② ③ ● ■ and field names using the
+    ''' Converts between column names holding the symbols 〒 ① ② ③ ● ■ ・ and field names using the
     ''' paired spellings below, e.g. "住所〒" ↔ "住所_郵番". The two arrays pair up by position, so they
     ''' must keep the same length and order. Only the first symbol found in the list is replaced; a
     ''' second, different symbol in the same name stays as it is. Names with no listed symbol come
     ''' back unchanged.
     ''' </summary>
     Public Shared Function Convertフィールド名(ByVal i変換モード As en.フィールド名_変換モード, ByVal iフィールド名 As String) As String
-        Dim sp文字一覧() As String = {"〒", "①", "②", "③", "●", "■"}
-        Dim vb文字一覧() As String = {"_郵番", "_丸1", "_丸2", "_丸3", "_黒丸", "黒四角_"}
+        Dim sp文字一覧() As String = {"〒", "①", "②", "③", "●", "■", "・"}
+        Dim vb文字一覧() As String = {"_郵番", "_丸1", "_丸2", "_丸3", "_黒丸", "黒四角_", "_中黒"}
 
         Dim ret As String = iフィールド名
         Dim i_文字 As Integer

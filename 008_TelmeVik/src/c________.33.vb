@@ -324,7 +324,7 @@ Public Class  cデータ_バイタル
     Dim cData As cデータ_バイタル
     Dim cAdo As cAdo
 
-    For Each cAdo In New SelectAll("T_日常業務_バイタル", mV4_Ado.SQL_検索_任意のキー("", iKey))
+    For Each cAdo In New SelectAll("T_日常業務_バイタル", mV4_Ado.SQL_検索_任意のキー("訪問看護記録書Ⅱキー", iKey))
 
       cData = New cデータ_バイタル
       cAdo.Load_1レコード(cData, MyPublicFieldList)
@@ -341,7 +341,7 @@ Public Class  cデータ_バイタル
     Dim cData As cデータ_バイタル
     Dim cAdo As cAdo
 
-    For Each cAdo In New SelectAll("T_日常業務_バイタル", mV4_Ado.SQL_検索_任意のキー("", iKey))
+    For Each cAdo In New SelectAll("T_日常業務_バイタル", mV4_Ado.SQL_検索_任意のキー("訪問看護記録書Ⅱキー", iKey))
 
       cData = New cデータ_バイタル
       cAdo.Load_1レコード(cData, MyPublicFieldList)

@@ -98,7 +98,7 @@ Public Class cデータ_提供サービス計画書_訪問看護記録書Ⅰ
     Public 意思疎通_難聴 As String
     Public 家族図 As String
     Public フィジカルアセスメント As String
-    Public ao As String
+    Public 身体_中黒精神_中黒社会的状況による特記事項 As String
     Public 主たる傷病名１ As String
     Public 主たる傷病名２ As String
     Public 主たる傷病名３ As String
@@ -169,7 +169,7 @@ Public Class cデータ_提供サービス計画書_訪問看護記録書Ⅰ
     Public 紹介先_ケアマネジャー As Boolean
     Public 紹介先_行政_区役所 As Boolean
     Public 紹介先_行政_保健所 As Boolean
-    Public ap As Boolean
+    Public 紹介先_行政_福祉_中黒介護系 As Boolean
     Public 紹介先_行政_保健センター As Boolean
     Public 紹介先_行政_支援センター As Boolean
     Public 紹介先_その他 As Boolean
@@ -525,7 +525,7 @@ Public Class cデータ_提供サービス計画書_訪問看護記録書Ⅰ
                         ' This removes the 4-character prefix "紹介先_" and turns every remaining
                         ' underscore into a bracket. Example: 紹介先_医療機関_大学系 becomes 医療機関(大学系), and
                         ' 紹介先_ケアマネジャー stays ケアマネジャー.
-                        key = Mid(item.Name, 5, Len(item.Name) - 4)
+                        key = Convertフィールド名(en.フィールド名_変換モード.VB文字から特殊文字へ変換, Mid(item.Name, 5, Len(item.Name) - 4))
                         key = key.Replace("_", "(")
                         If 0 < InStr(key, "(") Then
                             key = key & ")"
@@ -2309,7 +2309,7 @@ Public Class cデータ_提供サービス計画書_訪問看護記録書Ⅰ
         RigOne.見出し = MakeSentence("身体・精神・社会的状況による特記事項", 6 * 3, vbCrLf, False)
         ' The body wraps at 36 half-width characters. Its line count comes from the room left, as
         ' for 備考.
-        RigOne.本文 = 行指定MakeSentence(ao, 12 * 3, j)
+        RigOne.本文 = 行指定MakeSentence(身体_中黒精神_中黒社会的状況による特記事項, 12 * 3, j)
         ReDim Preserve RigOne.見出し(RigOne.行数)
         ReDim Preserve RigOne.本文(RigOne.行数)
         RigList.Add(RigOne)

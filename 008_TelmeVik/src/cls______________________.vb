@@ -86,6 +86,20 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護記録�
     Public 実施項目_介護指導 As Boolean
     Public bd As Boolean
     Public 実施項目_ターミナルケア As Boolean
+    ' The ticks the panel binds as 実施項目_…・… (・ spelled _中黒, as Convertフィールド名 reads it); the print lists them with the others.
+    Public 実施項目_服薬介助_中黒管理 As Boolean
+    Public 実施項目_創_中黒褥瘡処置 As Boolean
+    Public 実施項目_点滴_中黒注射 As Boolean
+    Public 実施項目_会話_中黒相談_中黒助言 As Boolean
+    Public 実施項目_足浴_中黒手浴 As Boolean
+    Public 実施項目_陰部_中黒臀部洗浄 As Boolean
+    Public 実施項目_爪切り_中黒髭剃り As Boolean
+    Public 実施項目_洗髪_中黒散髪 As Boolean
+    Public 実施項目_寝衣_中黒寝具交換 As Boolean
+    Public 実施項目_排尿_中黒排便介助 As Boolean
+    Public 実施項目_導尿_中黒膀胱洗浄 As Boolean
+    Public 実施項目_浣腸_中黒摘便 As Boolean
+    Public 実施項目_膀胱瘻_中黒腎臓瘻 As Boolean
     Public 実施項目_その他１ As Boolean
     Public 実施項目_その他２ As Boolean
     Public 実施項目_その他３ As Boolean
@@ -394,7 +408,7 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護記録�
             For Each item As FieldInfo In MyPublicFieldList
                 If InStr(item.Name, "実施項目", CompareMethod.Binary) > 0 Then
                     If item.FieldType.Name = "Boolean" Then
-                        mDic実施看護内容.Add(Mid(item.Name, 6, Len(item.Name) - 5), CBool(item.GetValue(Me)))
+                        mDic実施看護内容.Add(Convertフィールド名(en.フィールド名_変換モード.VB文字から特殊文字へ変換, Mid(item.Name, 6, Len(item.Name) - 5)), CBool(item.GetValue(Me)))
                     End If
                 End If
 

@@ -5,6 +5,7 @@
 ''' </summary>
 Public Class cデータ_居宅療養管理指導計画書_基本
     Inherits cデータ_基本
+    Implements Iデータ_居宅療養管理指導計画書
 
     Private Const TBL As String = "T_サービス計画_療養管理_薬剤師_計画書_基本情報"
 
@@ -64,7 +65,27 @@ Public Class cデータ_居宅療養管理指導計画書_基本
     End Sub
     Public Sub New(ByVal itemList As List(Of cItemData), ByVal tblName As String)
         MyBase.New(itemList, tblName)
+        ' The keys have no control on the page: listed here so they are saved and read with the record, as the other pages list theirs.
+        For Each f In {"FK_利用者", "PK_計画基準", "対象年月", "作成年月日", "利用者氏名"}
+            ModifyList(f)
+        Next
     End Sub
+
+    Public ReadOnly Property Get対象年月() As String Implements Iデータ_居宅療養管理指導計画書.Get対象年月
+        Get
+            Return 対象年月
+        End Get
+    End Property
+    Public ReadOnly Property Get作成年月日() As Date Implements Iデータ_居宅療養管理指導計画書.Get作成年月日
+        Get
+            Return 作成年月日
+        End Get
+    End Property
+    Public ReadOnly Property GetPK_Key() As Integer Implements Iデータ_居宅療養管理指導計画書.GetPK_Key
+        Get
+            Return PK_計画基準
+        End Get
+    End Property
 
     Public Overrides Function GetDataClassType() As System.Type
         Return Me.GetType

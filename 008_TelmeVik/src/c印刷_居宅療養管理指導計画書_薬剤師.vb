@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Print of the pharmacist's pages of the 療養管理 sheet: for the month chosen in the dialog, the month's
-''' basic info heads each ticked sheet the month has (指導計画書, 指導記録簿, 訪問記録簿, 指導報告書), each read
+''' basic info heads each ticked sheet the month has (指導計画書, 指導記録簿, 訪問記録簿, 指導報告書; LoadData finds no
+''' record without saying so: a sheet the month has is one with an update key), each read
 ''' by the PK_計画基準 that ties the month's records (found through the page's own record of that month).
 ''' The plan and the report print a second time as the provider's copy when chk控印刷 is ticked, as the
 ''' doctor's plan does.
@@ -36,7 +37,7 @@ Public Class c印刷_居宅療養管理指導計画書_薬剤師
         With m印刷ダイアログ
             If .chk指導計画書.Checked Then
                 Dim d As New cデータ_居宅療養管理指導計画書_薬学的管理指導計画書
-                If d.LoadData("", key, "") Then
+                If d.LoadData("", key, "") AndAlso d.更新キー <> "" Then
                     For Each c In 控え
                         d.PrintKeikakusyo(基本, 幅, c)
                     Next
@@ -44,7 +45,7 @@ Public Class c印刷_居宅療養管理指導計画書_薬剤師
             End If
             If .chk指導記録簿.Checked Then
                 Dim d As New cデータ_居宅療養管理指導計画書_指導記録簿
-                If d.LoadData("", key, "") Then d.PrintKeikakusyo(基本, 幅)
+                If d.LoadData("", key, "") AndAlso d.更新キー <> "" Then d.PrintKeikakusyo(基本, 幅)
             End If
             If .chk訪問記録簿.Checked Then
                 Dim d As New cデータ_居宅療養管理指導計画書_訪問記録簿
@@ -52,7 +53,7 @@ Public Class c印刷_居宅療養管理指導計画書_薬剤師
             End If
             If .chk指導報告書.Checked Then
                 Dim d As New cデータ_居宅療養管理指導計画書_薬学的管理指導報告書
-                If d.LoadData("", key, "") Then
+                If d.LoadData("", key, "") AndAlso d.更新キー <> "" Then
                     For Each c In 控え
                         d.PrintKeikakusyo(基本, 幅, c)
                     Next

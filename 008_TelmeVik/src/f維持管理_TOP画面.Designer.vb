@@ -42,7 +42,7 @@ Partial Public Class f維持管理_TOP画面
         '
         Me.chk自動バージョンアップ確認する.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.chk自動バージョンアップ確認する.AutoSize = True
-        Me.chk自動バージョンアップ確認する.Location = New System.Drawing.Point(18, 110)
+        Me.chk自動バージョンアップ確認する.Location = New System.Drawing.Point(18, 84)
         Me.chk自動バージョンアップ確認する.Name = "chk自動バージョンアップ確認する"
         Me.chk自動バージョンアップ確認する.Size = New System.Drawing.Size(200, 18)
         Me.chk自動バージョンアップ確認する.TabIndex = 1
