@@ -357,6 +357,48 @@ Public Class PrintJobTests
         Xunit.Assert.Contains("0000012345", CellTexts())
     End Sub
 
+    ''' <summary>The certificate screen's print (被保険者証 印刷, no privacy masking): the card's panels hold the client's name, number and care level, and the insurer number one digit a box.</summary>
+    <Xunit.Fact>
+    Public Sub CertificateCard_PreviewHoldsTheClientsCard()
+        Month()
+        Dim card As New TelmeVik.cデータ_利用者_被保
+        card.LoadData("", "[FK_利用者] = 'KY印刷_1'", "")
+        Dim t = PrintJobTestsB.Preview(Sub() card.Print被保険者証())
+        Xunit.Assert.Contains(t, Function(x) x.Contains("山田") AndAlso x.Contains("花子"))
+        Xunit.Assert.Contains(t, Function(x) x.Contains("0000067890"))
+        Xunit.Assert.Contains(t, Function(x) x.Contains("要介護１"))
+        Xunit.Assert.Contains("131011", String.Concat(t.Select(Function(x) If(x.Length = 1, x, "|"))))
+    End Sub
+
+    ''' <summary>The care plan's sheets 4–6 (meeting, inquiry, monitoring), each new (新規) on the client's plan (1), a text entered, saved and printed from its screen: the sheet holds the client and the text.</summary>
+    <Xunit.Theory>
+    <Xunit.InlineData(GetType(TelmeVik.c計画書_サービス担当者会議), "chk場所", "サービス担当者会議の要点")>
+    <Xunit.InlineData(GetType(TelmeVik.c計画書_照会内容), "txt照会内容_理由", "サービス担当者に対する照会（依頼）内容")>
+    <Xunit.InlineData(GetType(TelmeVik.c計画書_モニタリング評価), "txt評価総括", "モニタリング")>
+    Public Sub CarePlanSheet456_PrintHoldsTheClientAndTheText(screen As Type, box As String, title As String)
+        Month()
+        CarePlanTests.SelectClient("KY印刷_1")
+        Dim plan As TelmeVik.cデータ_計画書_計画書1 = Nothing
+        For Each s In {New TelmeVik.c計画書_計画書1, CType(Activator.CreateInstance(screen), TelmeVik.Abstract画面_基本_計画書関連)}
+            s.クライアントForm_Myプログラム開始()
+            s.カテゴリ別共通リスト_Click("KY印刷_1")
+            s.InvokeClearData()
+            s.Invoke新規作成時DataSet(#5/10/2024#, plan, "", Nothing)
+            s.InvokeData2Screen()
+            If plan IsNot Nothing Then CarePlanTests.C(Of TextBox)(s, box).Text = "週2回の入浴"
+            Xunit.Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True))
+            If plan Is Nothing Then plan = CType(s.Getデータ_基本(), TelmeVik.cデータ_計画書_計画書1)
+        Next
+        ' As the user sees it after the save: the screen opened again on the client lists the saved sheet.
+        Dim d = CType(Activator.CreateInstance(screen), TelmeVik.Abstract画面_基本_計画書関連)
+        d.クライアントForm_Myプログラム開始()
+        d.カテゴリ別共通リスト_Click("KY印刷_1")
+        Dim t = PrintJobTestsB.Preview(Sub() d.InvokePrintData())
+        Xunit.Assert.Contains(t, Function(x) x.Contains(title))
+        Xunit.Assert.Contains(t, Function(x) x.Contains("山田 花子"))
+        Xunit.Assert.Contains(t, Function(x) x.Contains("週2回の入浴"))
+    End Sub
+
     ''' <summary>Each preview renders all its pages, from the first: the page counter the last preview left past its end is not carried over.</summary>
     <Xunit.Fact>
     Public Sub Preview_SecondPreviewRendersAllItsPages()

@@ -120,6 +120,7 @@ Partial Class f計画書_モニタリング評価
         'lbl合計
         '
         Me.lbl合計.AutoSize = True
+        Me.lbl合計.MinimumSize = New System.Drawing.Size(1, 1)
         Me.lbl合計.BackColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer))
         Me.lbl合計.Location = New System.Drawing.Point(912, 577)
         Me.lbl合計.Name = "lbl合計"

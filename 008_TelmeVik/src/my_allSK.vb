@@ -39,7 +39,6 @@ Public Class Myモニタリング_サービス評価行
 
     End Sub
 
-    Private mData As cデータ_モニタリング_サービス評価行
 
 
     Public Overrides Sub SelectedChanged()
