@@ -177,4 +177,51 @@ Public Class ProviderPlanTests
         s2.クライアントForm_Myプログラム開始()
         Assert.Equal("安定している", CarePlanTests.C(Of Control)(s2, "Ttxt3病状治療状態").Text)
     End Sub
+
+    ''' <summary>A client entered in the database and loaded into the program's client cache.</summary>
+    Private Sub AddClient(key As String, ParamArray more As String())
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ]) Values ('" & key & "','森','一子','1')")
+            For Each m In more
+                SqlServerFixture.Run(c, m)
+            Next
+        End Using
+        mCashManager.ReloadCashData(True)
+        CarePlanTests.SelectClient(key)
+    End Sub
+
+    ''' <summary>A new basic-info page's copy step (複写) fills the insured number and care level from the client's latest card (it asked for the card in force on 2100/01/01, which none is).</summary>
+    <Fact>
+    Public Sub BasicInfo_CopyTakesTheClientsLatestCard()
+        AddClient("KY複写_1", "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[PK_被保険者証],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了]) Values ('KY複写_1','HKF1','131011','0000077777','要介護２','2024/04/01','2027/03/31','2024/04/01','2027/03/31')")
+        Dim s As New c提供サービス計画書_基本情報_訪問介護計画書
+        s.クライアントForm_Myプログラム開始()
+        TelmeVikClientScreenTests.Answered(Function()
+                                               s.新規作成時の処理()
+                                               Return True
+                                           End Function)
+        Assert.Equal("0000077777", CarePlanTests.C(Of TextBox)(s, "txt被保険者番号").Text)
+        Assert.Equal("要介護２", CarePlanTests.C(Of ComboBox)(s, "Cmb要介護度").Text)
+    End Sub
+
+    ''' <summary>A client with no medical-insurance card gets the card error, not a date overflow, when the visiting-nursing report reads the month's visit days (the day before the empty card start ended the program).</summary>
+    <Fact>
+    Public Sub NursingReportVisitDays_ClientWithoutMedicalCard()
+        AddClient("KY看護_5")
+        Dim r = c医療_請求_利用者情報.get対象保険証(mCashManager.Get利用者情報("KY看護_5"), #12/1/2026#, New cデータ_利用者_医療保険_被保)
+        Assert.StartsWith("被保険者証が存在しません", Assert.Single(r).ErrMsg)
+    End Sub
+
+    ''' <summary>A day-rehab basic info saved is listed with its number and date, read from the client row its save writes (they were read from the plan page's table, empty until that page is saved).</summary>
+    <Fact>
+    Public Sub DayRehabBasicInfo_ListedWithItsNumberAndDate()
+        AddClient("KY通リ_1")
+        Dim s As New c提供サービス計画書_基本情報_通所リハビリ
+        NewPlan(s, #6/1/2024#)
+        s.利用者リスト更新()
+        mCashManager.ReloadCashData(True)
+        Dim r = mCashManager.Get利用者情報("KY通リ_1")
+        Assert.Equal(1, r.K_通所リハビリ計画書_最新作成番号)
+        Assert.Equal(#6/1/2024#, r.K_通所リハビリ計画書_最新作成日)
+    End Sub
 End Class

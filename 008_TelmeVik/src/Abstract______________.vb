@@ -340,7 +340,7 @@ Public MustInherit Class Abstract画面_提供サービス計画書_基本情報
 
         '対象利用者の基本情報を取得する。
         Dim xu As cCashRiyosya = mCashManager.Get利用者情報(mFirstCare_共通情報.Selected利用者Key)
-        Dim xh As cCashHokensyo = xu.GetHokensyoInf(New Date(2100, 1, 1), False, "")
+        Dim xh As cCashHokensyo = xu.GetHokensyoInf(#12/31/2099#, False, "")
 
         With クライアントForm
             'データをセットする。

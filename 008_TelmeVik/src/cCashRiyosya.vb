@@ -39,7 +39,7 @@ Public Class cCashRiyosya
     Public K_会議要点_回数, K_照会内容_回数, K_モニタリング_回数, K_利用申し込み_回数, K_経過記録_回数, K_注意事項_回数, K_提供_経過記録_回数, K_居住_経過記録_回数 As Integer
     Public リハビリ計画_最終更新日, 主治医意見書_最新作成日 As Date
     Public リハビリ計画_最新作成番号, 主治医意見書_最新作成番号 As Integer
-    ' The latest document of each kind kept in its own table (read by LoadData_提供書類).
+    ' The latest document of each kind kept in its own table (read by LoadData_提供書類; the day-rehab plan's from the client row, as its basic info writes it).
     Public K_通所リハビリ計画書_最新作成日, K_福祉用具貸与計画書_最新作成日, K_訪問看護計画書Renew_最新作成日, K_訪問看護情報提供書_最新作成日 As Date
     Public K_訪問看護報告書_最新作成日, K_訪問看護記録書Ⅰ_最新作成日, K_訪問看護記録書Ⅱ_最新作成日, K_訪問看護指示書_最新作成日 As Date
     Public K_通所リハビリ計画書_最新作成番号, K_福祉用具貸与計画書_最新作成番号, K_訪問看護計画書Renew_登録数, K_訪問看護情報提供書_登録数 As Integer
@@ -77,6 +77,7 @@ Public Class cCashRiyosya
         K_訪問介護計画書_最新作成日 = a.GetDate("訪問介護計画書_最終更新日") : K_訪問介護計画書_最新作成番号 = a.GetInt("訪問介護計画書_最新作成番号")
         K_訪問看護計画書_最新作成日 = a.GetDate("訪問看護計画書_最終更新日") : K_訪問看護計画書_最新作成番号 = a.GetInt("訪問看護計画書_最新作成番号")
         K_通所介護計画書_最新作成日 = a.GetDate("通所介護計画書_最終更新日") : K_通所介護計画書_最新作成番号 = a.GetInt("通所介護計画書_最新作成番号")
+        K_通所リハビリ計画書_最新作成日 = a.GetDate("通所リハビリ計画書_最終更新日") : K_通所リハビリ計画書_最新作成番号 = a.GetInt("通所リハビリ計画書_最新作成番号")
         K_会議要点_最新作成日 = a.GetDate("会議要点_最新作成日") : K_会議要点_回数 = a.GetInt("会議要点_回数")
         K_照会内容_最新作成日 = a.GetDate("照会内容_最新作成日") : K_照会内容_回数 = a.GetInt("照会内容_回数")
         K_モニタリング_最新作成日 = a.GetDate("サービス計画書_モニタリング_最終更新日") : K_モニタリング_回数 = a.GetInt("サービス計画書_モニタリング_回数")
@@ -334,11 +335,7 @@ Public Class cCashRiyosya
     ''' <summary>The latest document of each kind kept in its own table, and how many the client has.</summary>
     Public Shared Function LoadData_提供書類(ByVal adoObj As cAdo, ByVal updateRiyosyaIndexList() As Integer, ByVal riyosyaList() As cCashRiyosya) As Integer
         Const 提供 As String = "T_サービス計画_提供_"
-        Dim n As Integer = 書類を読む(adoObj, 提供 & "通所リハビリ計画書", "作成年月日", "計画書番号", "", updateRiyosyaIndexList, riyosyaList,
-            Sub(r, 日, 番号, 数)
-                r.K_通所リハビリ計画書_最新作成日 = 日 : r.K_通所リハビリ計画書_最新作成番号 = 番号
-            End Sub)
-        n += 書類を読む(adoObj, 提供 & "福祉用具貸与個別援助計画書", "作成日", "計画書番号", "", updateRiyosyaIndexList, riyosyaList,
+        Dim n As Integer = 書類を読む(adoObj, 提供 & "福祉用具貸与個別援助計画書", "作成日", "計画書番号", "", updateRiyosyaIndexList, riyosyaList,
             Sub(r, 日, 番号, 数)
                 r.K_福祉用具貸与計画書_最新作成日 = 日 : r.K_福祉用具貸与計画書_最新作成番号 = 番号
             End Sub)

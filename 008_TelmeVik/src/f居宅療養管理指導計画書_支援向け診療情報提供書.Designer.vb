@@ -186,6 +186,10 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
         Me.My利用者パネル1.Name = "My利用者パネル1"
         Me.My利用者パネル1.Size = New System.Drawing.Size(712, 56)
+        Me.btn保存 = New System.Windows.Forms.Button() With {.Name = "btn保存", .Tag = "保存", .Text = "保存", .Location = New System.Drawing.Point(799, 45), .Size = New System.Drawing.Size(59, 22)}
+        Me.Controls.Add(Me.btn保存)
+        Me.btn印刷 = New System.Windows.Forms.Button() With {.Name = "btn印刷", .Tag = "印刷", .Text = "印刷", .Location = New System.Drawing.Point(860, 45), .Size = New System.Drawing.Size(59, 22)}
+        Me.Controls.Add(Me.btn印刷)
         '
         'cmb計画作成日
         '
@@ -198,9 +202,9 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         'My療養管理_医師向け_計画書PageButton1
         '
         Me.Controls.Add(Me.My療養管理_医師向け_計画書PageButton1)
-        Me.My療養管理_医師向け_計画書PageButton1.Location = New System.Drawing.Point(10, 150)
+        Me.My療養管理_医師向け_計画書PageButton1.Location = New System.Drawing.Point(18, 106)
         Me.My療養管理_医師向け_計画書PageButton1.Name = "My療養管理_医師向け_計画書PageButton1"
-        Me.My療養管理_医師向け_計画書PageButton1.Size = New System.Drawing.Size(150, 20)
+        Me.My療養管理_医師向け_計画書PageButton1.Size = New System.Drawing.Size(624, 42)
         Me.My療養管理_医師向け_計画書PageButton1.Text = "My療養管理_医師向け_計画書PageButton1"
         '
         'cmb支援事業者
@@ -1617,6 +1621,7 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
     End Sub
 
     Friend WithEvents My利用者パネル1 As TelmeVik.My利用者パネル
+    Friend WithEvents btn保存, btn印刷 As System.Windows.Forms.Button
     Friend WithEvents cmb計画作成日 As System.Windows.Forms.ComboBox
     Friend WithEvents My療養管理_医師向け_計画書PageButton1 As TelmeVik.My療養管理_医師向け_計画書PageButton
     Friend WithEvents cmb支援事業者 As System.Windows.Forms.ComboBox

@@ -237,8 +237,9 @@ Namespace xData
         Public Function 当日App() As Date
             Return DateTime.Today
         End Function
+        ''' <summary>As DateSerial counts it: the empty date less a day gives 2000/12/31 (DateSerial's year 1 is 2001), no error.</summary>
         Public Function 翌日または前日(ByVal d As Date, Optional ByVal 日数 As Integer = 1) As Date
-            Return d.Date.AddDays(日数)
+            Return DateSerial(d.Year, d.Month, d.Day + 日数)
         End Function
         ''' <summary>Same day n months on, clamped to the month end (Jan 31 + 1 = Feb 28/29).</summary>
         Public Function 翌月または前月(ByVal d As Date, Optional ByVal 月数 As Integer = 1) As Date
