@@ -242,4 +242,58 @@ Public Class DailyWorkTests
             Assert.True(row.FontHeight > 0)
         End Using
     End Sub
+    ''' <summary>The day schedule's 印刷 opens its print dialog; on OK the preview holds the shown day's board: the client's row with the day-service schedule on its time axis.</summary>
+    <Fact>
+    Public Sub DaySchedule_PrintShowsTheDaysBoard()
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[名_ﾌﾘｶﾞﾅ],[性別],[生年月日],[有効フラグ],[レコード作成情報],[レコード更新情報]) Values ('D1','日下','通子','ｸｻｶ','ﾐﾁｺ','2','1940/05/06','1',GetDate(),GetDate());Update [K_管理情報] Set [利用者_基本_更新日] = GetDate()")
+            SqlServerFixture.Run(c, "Insert Into [T_実績管理_月単位情報] ([FK_利用者],[PK_実績_メイン],[実績_対象年月],[実績_状態]) Values ('D1','DM1','202404','確定')")
+            SqlServerFixture.Run(c, "Insert Into [T_実績管理_居宅_月間] ([FK_利用者],[FK_実績_メイン],[PK_実績_居宅月間],[対象_サービス種類],[対象_サービスコード],[対象_サービスコード名称],[サービス開始日時],[サービス終了日時]) Values ('D1','DM1','DM1_1','15','1111','通所介護Ⅰ','2024/04/10 09:30:00','2024/04/10 16:30:00')")
+        End Using
+        mCashManager.ReloadCashData(True)
+        Dim s = Started(Of c日常業務_デイスケジュール)()
+        C(Of My対象年月日)(s, "My対象年月日1")._My日付 = #4/10/2024#
+        Dim texts As New List(Of String)
+        Using t As New Timer With {.Interval = 300}
+            AddHandler t.Tick, Sub()
+                                   For Each f In Application.OpenForms.Cast(Of Form).ToList()
+                                       If TypeOf f Is dディスケジュール印刷 Then CType(PrintJobTests.Friendly(f, "OK_Button"), Button).PerformClick()
+                                       If TypeOf f Is _請求viewer.d印刷プレビュー Then texts.AddRange(m印刷処理.PrintDataListOfList.SelectMany(Function(p) p).Select(Function(x) x.Text1)) : f.Close()
+                                   Next
+                               End Sub
+            t.Start()
+            GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(C(Of Button)(s, "Button1"), {EventArgs.Empty}) ' the form is off-screen: PerformClick needs it shown
+        End Using
+        Assert.Contains(texts, Function(x) x.Contains("日下"))
+        Assert.Contains(texts, Function(x) x.StartsWith("【通所介護】"))
+    End Sub
+    ''' <summary>The day-service list by date reads the weekday's rows of the month's weekly plans (the weekly table holds the weekday its query selects by).</summary>
+    <Fact>
+    Public Sub DayServiceByDate_ReadsTheWeekdaysWeeklyPlan()
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[有効フラグ],[種類15_通所介護]) Values ('WJ15','1370000015','デイ昭和','1','1');Insert Into [M_登録情報_自社] ([自己_PK_事業所_15]) Select 'WJ15' Where Not Exists (Select 1 From [M_登録情報_自社]);Update [M_登録情報_自社] Set [自己_PK_事業所_15] = 'WJ15';Update [K_管理情報] Set [自社情報_更新日] = GetDate(),[サービス事業所情報_更新日] = GetDate()")
+            SqlServerFixture.Run(c, "Insert Into [T_予定管理_月単位情報] ([FK_利用者],[PK_プラン_メイン],[ケアプラン_対象年月],[ケアプラン_状態]) Values ('W1','WP1','202404','確定')")
+            SqlServerFixture.Run(c, "Insert Into [T_予定管理_居宅週間] ([FK_利用者],[FK_プラン_メイン],[PK_プラン_居宅週間],[FK_サービス事業所],[対象_サービス種類],[対象_曜日],[サービス開始日時],[サービス終了日時]) Values ('W1','WP1','WP1_1','WJ15','15','火曜日','2099/01/06 09:30:00','2099/01/06 16:30:00')")
+        End Using
+        TelmeVik.fc.Is体験版モード = True : _請求viewer.PropRes.IsUserAdmin = True ' the trial licenses every kind, as for a new user
+        mCashManager.ReloadCashData(True)
+        mCashManager.Set認証適用後の自社のFK_サービス提供事業所List(Nothing) ' as the login does
+        Dim t = GetType(c日常業務_サービス提供_通所系日付別設定.c通所系日付別設定DataSet)
+        Assert.True(TelmeVikClientScreenTests.Answered(Function()
+                                                           t.GetMethod("s_Create記録データ_リスト").Invoke(Nothing, {#4/9/2024#})
+                                                           Return True
+                                                       End Function))
+        Dim weekly = DirectCast(t.GetProperty("_p対象曜日_週間スケジュール_リスト", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), List(Of c週間DB_データ))
+        Assert.Equal("WP1", weekly.Single().FK_プラン_メイン)
+    End Sub
+    ''' <summary>The office planner's monthly memo, saved, then changed and saved again (an update of the stored row), shows the change when the planner reopens.</summary>
+    <Fact>
+    Public Sub OfficePlannerMemo_UpdatedAndShownAgain()
+        Dim s = Started(Of c予定表_事業所と自己行動)()
+        C(Of TextBox)(s, "txtお知らせ1").Text = "会議"
+        Assert.True(TelmeVikClientScreenTests.Answered(Function() s.InvokeSaveData(False)))
+        C(Of TextBox)(s, "txtお知らせ1").Text = "会議は10時"
+        Assert.True(TelmeVikClientScreenTests.Answered(Function() s.InvokeSaveData(False)))
+        Assert.Equal("会議は10時", C(Of TextBox)(Started(Of c予定表_事業所と自己行動)(), "txtお知らせ1").Text)
+    End Sub
 End Class

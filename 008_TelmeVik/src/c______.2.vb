@@ -1260,7 +1260,7 @@ Public Class c利用者_公費画面
                 ' Modes -1 and 2 update existing unit rows matched by 更新キー. Modes 0 and 1 append
                 ' every entry of list単位数 as a new row and never touch rows already stored.
                 If -1 = i月展開モード_予定または両方 OrElse 2 = i月展開モード_予定または両方 Then
-                    For Each ado As cAdo In New SelectUpdate(sTbl, updKeys.Text("更新キー"), fc.AdoObj_Upd)
+                    For Each ado As cAdo In New SelectUpdate(sTbl, updKeys.Text("更新キー", False), fc.AdoObj_Upd)
                         For Each vData As c単位数管理DB_データ In list単位数
                             If ado.GetString("更新キー") = vData.更新キー Then
                                 vData.SaveData_Ado(ado)

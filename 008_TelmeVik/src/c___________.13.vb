@@ -1791,7 +1791,7 @@ Public Class c付帯サービス設定と表示
 				For Each 一覧利用者データ In m利用者日付別_画面表示用List
 					sqlWhere.Add(一覧利用者データ.更新キー, "'", ",", "")
 				Next
-				.GetRs_Update("T_実績管理_居宅_月間", sqlWhere.Text("更新キー"))
+				.GetRs_Update("T_実績管理_居宅_月間", sqlWhere.Text("更新キー", False))
 
 				Do While Not .EOF
 					Dim 変更があった As Boolean = False

@@ -252,7 +252,7 @@ Public Class c予定表_事業所と自己行動
            Next
 
            Dim updAdo As cAdo
-           For Each updAdo In New SelectUpdate(cデータ_予定表._TBL名, listUpdateキー.Text("更新キー"), adoObj)
+           For Each updAdo In New SelectUpdate(cデータ_予定表._TBL名, listUpdateキー.Text("更新キー", False), adoObj)
                For Each updData As cデータ_予定表 In listUpdate
                    If updData.更新キー = updAdo.GetString("更新キー") Then
                        Dim temp As String = updData.内容

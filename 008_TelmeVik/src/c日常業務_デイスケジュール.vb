@@ -46,6 +46,7 @@ Public Class c日常業務_デイスケジュール
             AddHandler .MyGradSelectList1._MyListDoubleClick, AddressOf クライアントForm_報告と連絡DoubleClick
             AddHandler .btn報告と連絡.Click, AddressOf クライアントForm_btn報告と連絡Click
             AddHandler .btn文字色説明設定.Click, AddressOf クライアントForm_btn文字色説明設定Click
+            AddHandler .Button1.Click, AddressOf クライアントForm_印刷Click
             AddHandler .Timer1.Tick, AddressOf クライアントForm_Timer1Tick
         End With
         mIsIgnoreEvent = False
@@ -291,6 +292,55 @@ Public Class c日常業務_デイスケジュール
             mFirstCare_共通情報.Selected利用者Key = fk
         End If
         Run.Show利用者一覧リスト付き_ダイアログ(New c日常業務吹き出し_報告と連絡, True, False, False)
+    End Sub
+
+    ''' <summary>
+    ''' 印刷: the board of each day from 開始日 to 終了日 that dディスケジュール印刷 asks, with the board's
+    ''' filters; a landscape page per 27 clients, the twelve hours from the chosen start hour (as the dialog says),
+    ''' each schedule a cell on that axis with its kind (as the board shows it) and its code name cut to the cell's width.
+    ''' </summary>
+    Private Sub クライアントForm_印刷Click(ByVal sender As Object, ByVal e As EventArgs)
+        Dim 表示日 As Date = クライアントForm.My対象年月日1._My日付
+        Dim dlg As New dディスケジュール印刷 With {.開始日 = 表示日, .終了日 = 表示日}
+        If dlg.ShowDialog(クライアントForm) <> DialogResult.OK Then Return
+        Dim 開始時 As Integer = fc.ToInt(PropIni.PrintOption日常業務_デイスケジュール_印刷開始時間, False)
+        Dim 時間幅 As Integer = (2770 - 400) \ 12
+        m印刷処理.PrintDataListOfList = New List(Of List(Of c印刷_Cell))
+        Dim 日 As Date = dlg.開始日.Date
+        Do While 日 <= dlg.終了日.Date
+            mIsIgnoreEvent = True
+            クライアントForm.My対象年月日1._My日付 = 日
+            Renewデイスケジュール()
+            Dim items = クライアントForm.Myビュー_日常業務デイ1.Items
+            Dim 軸開始 As Date = 日.AddHours(開始時)
+            For i As Integer = 0 To Math.Max(items.Count, 1) - 1
+                If 0 = i Mod 27 Then
+                    m印刷処理.PrintDataListOfList.Add(New List(Of c印刷_Cell))
+                    Dim pd = m印刷処理.PrintDataListOfList.Last
+                    Dim t As New c印刷_Cell(pd, 0, 0, 2770, 80, Color.White, PropIni.PrintOption日常業務_デイスケジュール_タイトル & "　" & fc.d日付関係.和暦YMD(日) & "(" & fc.d日付関係.曜日_String(日) & ")", "ＭＳ ゴシック", 14, en.印刷_枠指定.なし)
+                    For h As Integer = 0 To 11
+                        Dim c As New c印刷_Cell(pd, 400 + h * 時間幅, 100, 時間幅, 50, Color.FromArgb(230, 230, 230), CStr((開始時 + h) Mod 24))
+                    Next
+                End If
+                If items.Count = 0 Then Exit For
+                Dim p = m印刷処理.PrintDataListOfList.Last
+                Dim top As Integer = 150 + (i Mod 27) * 60
+                Dim n As New c印刷_Cell(p, 0, top, 400, 60, Color.White, items(i).氏名)
+                Dim r As New c印刷_Cell(p, 400, top, 時間幅 * 12, 60, Color.White, "")
+                For Each s As c月間DB_データ In items(i).スケジュール_リスト
+                    Dim 開始 As Double = Math.Max(0, (s.サービス開始日時 - 軸開始).TotalMinutes)
+                    Dim 終了 As Double = Math.Min(12 * 60, (s.サービス終了日時 - 軸開始).TotalMinutes)
+                    If 終了 <= 開始 Then Continue For
+                    Dim w As Integer = Math.Max(1, CInt((終了 - 開始) * 時間幅 / 60))
+                    Dim b As New c印刷_Cell(p, 400 + CInt(開始 * 時間幅 / 60), top + 5, w, 50, Color.FromArgb(220, 230, 250), s.getデイスケジュール表示_サービス名称() & s.getデイスケジュール印刷時_サービスコード名称(w \ 15))
+                Next
+            Next
+            日 = 日.AddDays(1)
+        Loop
+        クライアントForm.My対象年月日1._My日付 = 表示日
+        Renewデイスケジュール()
+        mIsIgnoreEvent = False
+        Call New c印刷プレビュー(en.印刷_方向.よこ, "デイスケジュール").Show(0, m印刷処理.PrintDataListOfList.Count - 1)
     End Sub
 
     Private Sub クライアントForm_btn文字色説明設定Click(ByVal sender As Object, ByVal e As EventArgs)
