@@ -126,4 +126,53 @@ Public Class CarePlanTests
         Assert.True(C(Of RadioButton)(s2, "RadioButton11").Checked)
         Assert.Equal(1, DirectCast(s2.Getデータ_基本(), cデータ_簡易アセスメント).作成番号)
     End Sub
+
+    ''' <summary>A new prevention plan (basic info 1) is saved with the client, its base key and plan number (the screen binds only its controls' columns), so the screen lists it again.</summary>
+    <Fact>
+    Public Sub PreventionPlan1_SavedWithClientAndNumberAndListed()
+        SelectClient("KY予防_1")
+        Dim s As New c予防計画書_基本情報1
+        s.クライアントForm_Myプログラム開始()
+        s.InvokeClearData()
+        s.Invoke新規作成時DataSet(#8/1/2024#, Nothing, "", Nothing)
+        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True))
+
+        Dim saved = cデータ_基本.MakeList(Of cデータ_予防計画書_基本情報1)("T_サービス計画_予防_基本情報1", "[FK_利用者] = 'KY予防_1'", "", "")
+        Assert.Equal(1, saved.Count)
+        Assert.Equal(1, saved(0).計画書番号)
+        Assert.NotEqual(0, saved(0).PK_計画_基準)
+        Dim s2 As New c予防計画書_基本情報1
+        s2.クライアントForm_Myプログラム開始()
+        Assert.Equal(1, C(Of ComboBox)(s2, "cmb計画作成日").Items.Count)
+    End Sub
+
+    ''' <summary>The progress-record print dialog: its groups and buttons lie inside the dialog, none over another.</summary>
+    <Fact>
+    Public Sub ProgressRecordPrintDialog_ControlsDoNotOverlap()
+        Using d As New Dlg印刷_経過記録_居宅介護支援
+            Dim cs = d.Controls.Cast(Of Control)().ToList()
+            For Each a In cs
+                Assert.True(d.ClientRectangle.Contains(a.Bounds), a.Name)
+                For Each b In cs
+                    If a IsNot b Then Assert.False(a.Bounds.IntersectsWith(b.Bounds), a.Name & " / " & b.Name)
+                Next
+            Next
+        End Using
+    End Sub
+
+    ''' <summary>The care-plan TOP's counts: every figure stands in front of the unit beside it, and the progress-record total is high enough for its font (Mono draws no text that doesn't fit).</summary>
+    <Fact>
+    Public Sub CarePlanTop_FiguresShowWhole()
+        Using f As New fサービス計画_TOP画面
+            Dim g = Function(n As String) f.Controls.Find(n, True)(0)
+            For Each p In {g("Panel25"), g("Panel14")}
+                For Each n In p.Controls.OfType(Of Label)().Where(Function(l) l.TextAlign = ContentAlignment.MiddleRight)
+                    For Each o In p.Controls.Cast(Of Control)().Where(Function(c) c IsNot n AndAlso c.Bounds.IntersectsWith(n.Bounds))
+                        Assert.True(p.Controls.GetChildIndex(n) < p.Controls.GetChildIndex(o), n.Name & " / " & o.Name)
+                    Next
+                Next
+            Next
+            Assert.True(g("lbl要介護合計3").Height >= g("lbl要介護合計3").Font.Height)
+        End Using
+    End Sub
 End Class

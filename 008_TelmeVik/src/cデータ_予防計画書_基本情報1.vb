@@ -104,8 +104,14 @@ Public Class cデータ_予防計画書_基本情報1
     Public Sub New()
         Me.New(Nothing, TBL)
     End Sub
+    ''' <summary>The screen binds only its controls' columns; the plan's keys, client, name and copy flag are columns too.</summary>
     Public Sub New(ByVal itemList As List(Of cItemData), ByVal tblName As String)
         MyBase.New(itemList, tblName)
+        ModifyList("PK_計画_基準")
+        ModifyList("FK_利用者")
+        ModifyList("計画書番号")
+        ModifyList("利用者氏名")
+        ModifyList("複写フラグ")
     End Sub
 
     Public Overrides Function GetDataClassType() As System.Type
