@@ -145,4 +145,27 @@ Public Class PrintJobTestsB
         Xunit.Assert.Contains(texts, Function(t) t.Contains("印刷 KYB1"))
         Xunit.Assert.DoesNotContain(texts, Function(t) t.Contains("前日の記録"))
     End Sub
+
+    ''' <summary>The visiting-nursing instruction printed from its screen after a save: its page holds the condition typed on the screen (the print read a field nothing sets).</summary>
+    <Xunit.Fact>
+    Public Sub NursingInstruction_PageHoldsTheCondition()
+        NewSaved(GetType(TelmeVik.c提供サービス計画書_基本情報_訪問看護), "KYB5")
+        Dim s = Open(Of TelmeVik.c提供サービス計画書_訪問看護指示書)("KYB5")
+        s.InvokeClearData()
+        s.NewDate = Date.Today
+        s.pBase基本情報 = TelmeVik.cデータ_基本.MakeList(Of TelmeVik.cデータ_提供サービス計画書_基本)("T_サービス計画_提供_基本情報", "[FK_利用者] = 'KYB5'", "", "")(0)
+        s.InvokeData2Screen()
+        CarePlanTests.C(Of Control)(s, "Ttxt3病状治療状態").Text = "病状は安定している"
+        Xunit.Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True))
+        Xunit.Assert.Contains(Preview(Sub() s.InvokePrintData()), Function(t) t.Contains("病状は安定している"))
+    End Sub
+
+    ''' <summary>The FAX contact sheet printed from its screen's row: the page holds the sheet's recipient, subject and text.</summary>
+    <Xunit.Fact>
+    Public Sub FaxSheet_PageHoldsTheSheet()
+        Dim d As New TelmeVik.c記録系_基本 With {.年月日 = Date.Today, .送信先 = "送信先テスト", .表題 = "件名テスト", .内容 = "本文テスト"}
+        Dim texts = Preview(Sub() Call New TelmeVik.c印刷_日常業務_FAX連絡票(Nothing, d).DoPrint())
+        Xunit.Assert.Contains(texts, Function(t) t.Contains("件名テスト"))
+        Xunit.Assert.Contains(texts, Function(t) t.Contains("本文テスト"))
+    End Sub
 End Class

@@ -91,9 +91,9 @@ Public Class MyImage
         cデータ_バイナリ管理._SharedDeleteバイナリ(New cAdo(True), key)
     End Sub
 
-    ''' <summary>img scaled into w × h; is縦横比保持 keeps its proportions (the result may be smaller in one way).</summary>
+    ''' <summary>img scaled into w × h; is縦横比保持 keeps its proportions (the result may be smaller in one way). No picture gives a blank w × h one (the FAX sheet sizes its logo cell from it).</summary>
     Public Function createThumbnail(ByVal img As Image, ByVal w As Integer, ByVal h As Integer, ByVal is縦横比保持 As Boolean) As Image
-        If img Is Nothing Then Return Nothing
+        If img Is Nothing Then Return New Bitmap(w, h)
         Dim sz As Size = If(is縦横比保持, 縮尺(img.Size, New Size(w, h)), New Size(w, h))
         Dim bm As New Bitmap(Math.Max(1, sz.Width), Math.Max(1, sz.Height))
         Using g As Graphics = Graphics.FromImage(bm)

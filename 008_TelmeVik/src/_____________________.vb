@@ -314,7 +314,7 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護指示�
         rUnit見出し_本文 = New m印刷処理.c複数行
 
         rUnit見出し_本文.見出し = m印刷処理.MakeSentence(" 病状・治療  状況", 20, vbCrLf, False)
-        rUnit見出し_本文.本文 = m印刷処理.MakeSentence(am, s一行当たりの文字数_ある薬剤名の内容, vbCrLf, False)
+        rUnit見出し_本文.本文 = m印刷処理.MakeSentence(精神_病状_治療状態, s一行当たりの文字数_ある薬剤名の内容, vbCrLf, False)
 
 
         ReDim Preserve rUnit見出し_本文.見出し(rUnit見出し_本文.行数)

@@ -546,7 +546,7 @@ Public Class cV4_日常業務_バイタル_一覧設定
         Next
 
         '-------------------------------------------------------------
-        For Each obj1 As cAdo In New SelectUpdate("T_日常業務_バイタル", sc.Text("[更新キー]"))
+        For Each obj1 As cAdo In New SelectUpdate("T_日常業務_バイタル", sc.Text("[更新キー]", False))
             For Each obj2 As cデータ_バイタル In Me.m全利用者分_バイタルデータリスト
                 If obj2.更新キー = obj1.GetString("[更新キー]") Then
                     ' The time is reassigned before saving so that a session moved to a new time

@@ -446,7 +446,7 @@ Public Class  cデータ_バイタル
     Next
 
     If "" <> tblName Then
-      For Each cAdo As cAdo In New SelectUpdate(tblName, sqlString.Text("更新キー", True), adoObj)
+      For Each cAdo As cAdo In New SelectUpdate(tblName, sqlString.Text("更新キー", False), adoObj)
 
         For Each cData In iリスト
           If cData.更新キー = cAdo.GetString("[更新キー]") Then

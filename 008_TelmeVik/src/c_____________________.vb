@@ -126,7 +126,7 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護指示�
         T1 = New List(Of m印刷処理.c複数行)
         t2 = New m印刷処理.c複数行()
         t2.見出し = MakeSentence(" 病状・治療  状態", 20, vbCrLf, False)
-        t2.本文 = MakeSentence(al, m_一行当たりの文字数_現在の状態_状態, vbCrLf, False)
+        t2.本文 = MakeSentence(病状_治療状態, m_一行当たりの文字数_現在の状態_状態, vbCrLf, False)
 
         ReDim Preserve t2.見出し(t2.行数)
         ReDim Preserve t2.本文(t2.行数)

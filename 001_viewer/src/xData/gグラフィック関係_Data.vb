@@ -3,7 +3,7 @@ Imports System.Drawing.Drawing2D
 Namespace xData
     ''' <summary>
     ''' Drawing helpers used through fc.gグラフィック関係 (screens) and fc.gグラフィック関係_印刷専用
-    ''' (printing). With Is単位_ミリ, coordinates are tenths of a millimetre and are turned into the
+    ''' (printing). With Is単位_ミリ, coordinates and pen widths are tenths of a millimetre and are turned into the
     ''' printer's hundredths of an inch; otherwise they are pixels. Rectangles go from (x1, y1) to
     ''' (x2, y2) inclusive.
     ''' </summary>
@@ -72,7 +72,7 @@ Namespace xData
             End Using
         End Sub
         Public Sub draw直線(ByVal g As Graphics, ByVal x1 As Single, ByVal y1 As Single, ByVal x2 As Single, ByVal y2 As Single, ByVal 色 As Color, ByVal 幅 As Single)
-            Using p As New Pen(色, 幅)
+            Using p As New Pen(色, U(幅))
                 g.DrawLine(p, U(x1), U(y1), U(x2), U(y2))
             End Using
         End Sub
@@ -83,7 +83,7 @@ Namespace xData
         End Sub
         Public Sub draw四角形(ByVal g As Graphics, ByVal x1 As Single, ByVal y1 As Single, ByVal x2 As Single, ByVal y2 As Single, ByVal 色 As Color, ByVal 幅 As Single)
             Dim r As RectangleF = 矩形(x1, y1, x2, y2)
-            Using p As New Pen(色, 幅)
+            Using p As New Pen(色, U(幅))
                 g.DrawRectangle(p, r.X, r.Y, r.Width, r.Height)
             End Using
         End Sub
@@ -104,7 +104,7 @@ Namespace xData
         End Sub
         ''' <summary>Circle of the given diameter whose bounding box starts at (x, y).</summary>
         Public Sub draw円(ByVal g As Graphics, ByVal x As Single, ByVal y As Single, ByVal 直径 As Single, ByVal 色 As Color, ByVal 幅 As Single)
-            Using p As New Pen(色, 幅)
+            Using p As New Pen(色, U(幅))
                 g.DrawEllipse(p, 矩形(x, y, x + 直径, y + 直径))
             End Using
         End Sub
@@ -114,7 +114,7 @@ Namespace xData
             End Using
         End Sub
         Public Sub draw多角形(ByVal g As Graphics, ByVal 点() As Point, ByVal 色 As Color, ByVal 幅 As Single)
-            Using p As New Pen(色, 幅)
+            Using p As New Pen(色, U(幅))
                 g.DrawPolygon(p, U(点))
             End Using
         End Sub
