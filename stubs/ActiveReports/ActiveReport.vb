@@ -210,9 +210,10 @@ Namespace DataDynamics.ActiveReports
 
         ''' <summary>Grows the section's text boxes to their text, starts a new page when a body section does
         ''' not fit, raises BeforePrint, draws the section at the cursor and raises AfterPrint. Heights
-        ''' changed after Format are put back for the next record.</summary>
+        ''' and tops changed after Format are put back for the next record.</summary>
         Private Sub Place(s As Section, isBody As Boolean)
             Dim saved = s.Controls.Where(Function(c) Not TypeOf c Is Line).ToDictionary(Function(c) c, Function(c) c.Height)
+            Dim tops = s.Controls.ToDictionary(Function(c) c, Function(c) c.Top)
             Dim subs As New Dictionary(Of ARControl, List(Of PageItem))
             Dim h = Grow(s, subs)
             If isBody AndAlso Not mEmbedded AndAlso mBodyOnPage AndAlso mY + h > Bottom() + 0.001F Then BreakPage()
@@ -224,6 +225,9 @@ Namespace DataDynamics.ActiveReports
             For Each kv In saved
                 kv.Key.Height = kv.Value
             Next
+            For Each kv In tops
+                kv.Key.Top = kv.Value
+            Next
             s.OnAfterPrint()
             For Each b In s.Bookmarks
                 mPage.Bookmarks.Add(New Bookmark(b))
@@ -231,6 +235,7 @@ Namespace DataDynamics.ActiveReports
             s.Bookmarks.Clear()
         End Sub
         Private Function Grow(s As Section, subs As Dictionary(Of ARControl, List(Of PageItem))) As Single
+            Dim was = s.Controls.ToDictionary(Function(c) c, Function(c) c.Top + c.Height)
             For Each c In s.Controls.Where(Function(x) x.Visible)
                 Dim sr = TryCast(c, SubReport)
                 If sr IsNot Nothing AndAlso sr.Report IsNot Nothing Then
@@ -243,6 +248,14 @@ Namespace DataDynamics.ActiveReports
                     Dim need = Measure.Text(c.Text, c.Font, c.Width - (p.Left + p.Right) / 72.0F).Height + (p.Top + p.Bottom) / 72.0F
                     If need > c.Height Then c.Height = need
                 End If
+            Next
+            ' As the library lays out: a control moves down by as much as the controls above it (its top at or
+            ' under their old bottom) grew or were moved; the section then grows to hold them.
+            Dim done As New List(Of ARControl)
+            For Each c In s.Controls.Where(Function(x) x.Visible).OrderBy(Function(x) x.Top).ToList()
+                Dim d = done.Where(Function(a) c.Top >= was(a) - 0.001F).Select(Function(a) a.Top + a.Height - was(a)).DefaultIfEmpty(0).Max()
+                If d > 0 Then c.Top += d
+                done.Add(c)
             Next
             Return SectionHeight(s)
         End Function
