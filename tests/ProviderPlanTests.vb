@@ -80,11 +80,27 @@ Public Class ProviderPlanTests
         s.クライアントForm_Myプログラム開始()
         s.InvokeClearData()
         CarePlanTests.C(Of CheckBox)(s, "chkその他").Checked = True
-        CarePlanTests.C(Of TextBox)(s, "chk傷病名").Text = "骨粗鬆症"
+        CarePlanTests.C(Of Control)(s, "tb2").Text = "骨粗鬆症"
         Assert.True(s.InvokeScreen2Data())
         Dim d = DirectCast(s.Getデータ_基本(), cデータ_療養管理_支援向け診療情報提供書)
         Assert.True(d.介護サービス_その他)
         Assert.Equal("骨粗鬆症", d.傷病名)
+    End Sub
+
+    ''' <summary>The doctor's letter saves what is typed into its visible section boxes (they had no field; hidden duplicates held the fields).</summary>
+    <Fact>
+    Public Sub DoctorLetter_SectionBoxesReadIntoTheirFields()
+        CarePlanTests.SelectClient("KY療養_3")
+        Dim s As New c療養管理_支援向け診療情報提供書
+        s.クライアントForm_Myプログラム開始()
+        s.InvokeClearData()
+        Dim boxes = {"tb6", "tb8", "tb9", "tb10_1", "tb10_5"}
+        For Each b In boxes
+            CarePlanTests.C(Of Control)(s, b).Text = b
+        Next
+        Assert.True(s.InvokeScreen2Data())
+        Dim d = DirectCast(s.Getデータ_基本(), cデータ_療養管理_支援向け診療情報提供書)
+        Assert.Equal(boxes, {d.変化, d.問題点等, d.一言アドバイス, d.留意事項_血圧, d.留意事項_その他})
     End Sub
 
     ''' <summary>Each new attending physician's opinion gets the next plan key over its table (the key was read from a column the table does not have).</summary>
@@ -223,5 +239,26 @@ Public Class ProviderPlanTests
         Dim r = mCashManager.Get利用者情報("KY通リ_1")
         Assert.Equal(1, r.K_通所リハビリ計画書_最新作成番号)
         Assert.Equal(#6/1/2024#, r.K_通所リハビリ計画書_最新作成日)
+    End Sub
+    ''' <summary>On the provider-plan list a click on a client's row (through the list control's row button) selects that client for the print.</summary>
+    <Fact>
+    Public Sub ProviderPlanList_RowClickSelectsTheClient()
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ]) Values ('KY提供_9','山田','花子','1');Update [K_管理情報] Set [利用者_基本_更新日] = GetDate()")
+        End Using
+        mCashManager.ReloadCashData(True)
+        CarePlanTests.SelectClient("")
+        fc.IniColor = New _請求viewer.cIniFile("Color.Ini")
+        GetType(fc).Assembly.GetType("TelmeVik.Run").GetField("MinorNo").SetValue(Nothing, en.タブシート_番号.提供サービス計画書_一覧)
+        Dim s As New c一覧表示_サービス計画_提供サービス計画
+        s.クライアントForm_Myプログラム開始()
+        Dim lb = DirectCast(s.Getフォーム_クライアント().Controls.Find("My一覧SelectList1", True)(0), My一覧SelectList)
+        Dim key = lb.List(0).内部キー
+        Assert.StartsWith("KY", key)
+        Dim grad = lb.Controls.Find("MyGradSelectList1", True)(0)
+        Dim row = grad.Controls.Find("MyButton1", True)(0)
+        GetType(MyGradSelectList).GetMethod("ComMyButton_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grad, {row, EventArgs.Empty})
+        Assert.Equal(key, CStr(GetType(fc).Assembly.GetType("TelmeVik.mFirstCare_共通情報").GetProperty("Selected利用者Key").GetValue(Nothing)))
+        GetType(fc).Assembly.GetType("TelmeVik.Run").GetField("MinorNo").SetValue(Nothing, en.タブシート_番号.TOP)
     End Sub
 End Class

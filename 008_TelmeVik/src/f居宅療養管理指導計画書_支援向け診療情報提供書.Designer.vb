@@ -120,13 +120,9 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.chkADL_移動 = New System.Windows.Forms.TextBox()
         Me.chkADL_食事 = New System.Windows.Forms.TextBox()
         Me.chkPK_計画基準 = New System.Windows.Forms.Label()
-        Me.chk一言アドバイス = New System.Windows.Forms.TextBox()
         Me.ttb介護サービス_その他 = New TelmeVik.TransTextbox()
         Me.date作成年月日 = New TelmeVik.MyDate()
-        Me.chk傷病名 = New System.Windows.Forms.TextBox()
         Me.chk医師名 = New System.Windows.Forms.TextBox()
-        Me.chk問題点等 = New System.Windows.Forms.TextBox()
-        Me.chk変化 = New System.Windows.Forms.TextBox()
         Me.chk寝たきり度 = New System.Windows.Forms.TextBox()
         Me.chk対象年月 = New System.Windows.Forms.Label()
         Me.chk患者年齢 = New System.Windows.Forms.TextBox()
@@ -134,14 +130,9 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.chk患者氏名 = New System.Windows.Forms.TextBox()
         Me.date患者生年月日 = New TelmeVik.MyDate()
         Me.chk日常生活自立度 = New System.Windows.Forms.TextBox()
-        Me.ttb留意事項_その他 = New TelmeVik.TransTextbox()
-        Me.ttb留意事項_嚥下 = New TelmeVik.TransTextbox()
         Me.ttb留意事項_嚥下_有無 = New TelmeVik.TransTextbox()
-        Me.ttb留意事項_摂食 = New TelmeVik.TransTextbox()
         Me.ttb留意事項_摂食_有無 = New TelmeVik.TransTextbox()
-        Me.ttb留意事項_移動 = New TelmeVik.TransTextbox()
         Me.ttb留意事項_移動_有無 = New TelmeVik.TransTextbox()
-        Me.ttb留意事項_血圧 = New TelmeVik.TransTextbox()
         Me.ttb留意事項_血圧_有無 = New TelmeVik.TransTextbox()
         Me.chk病院FAX = New System.Windows.Forms.TextBox()
         Me.chk病院TEL = New System.Windows.Forms.TextBox()
@@ -239,6 +230,7 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.tb2.Location = New System.Drawing.Point(522, 150)
         Me.tb2.Name = "tb2"
         Me.tb2.Size = New System.Drawing.Size(420, 60)
+        Me.tb2.Tag = "傷病名,varchar"
         '
         'tb6
         '
@@ -246,6 +238,7 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.tb6.Location = New System.Drawing.Point(10, 216)
         Me.tb6.Name = "tb6"
         Me.tb6.Size = New System.Drawing.Size(420, 60)
+        Me.tb6.Tag = "変化,varchar"
         '
         'tb10_1
         '
@@ -253,6 +246,7 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.tb10_1.Location = New System.Drawing.Point(438, 216)
         Me.tb10_1.Name = "tb10_1"
         Me.tb10_1.Size = New System.Drawing.Size(420, 60)
+        Me.tb10_1.Tag = "留意事項_血圧,varchar"
         '
         'tb10_2
         '
@@ -260,6 +254,7 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.tb10_2.Location = New System.Drawing.Point(10, 282)
         Me.tb10_2.Name = "tb10_2"
         Me.tb10_2.Size = New System.Drawing.Size(420, 60)
+        Me.tb10_2.Tag = "留意事項_嚥下,varchar"
         '
         'tb10_3
         '
@@ -267,6 +262,7 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.tb10_3.Location = New System.Drawing.Point(438, 282)
         Me.tb10_3.Name = "tb10_3"
         Me.tb10_3.Size = New System.Drawing.Size(420, 60)
+        Me.tb10_3.Tag = "留意事項_摂食,varchar"
         '
         'tb10_4
         '
@@ -274,6 +270,7 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.tb10_4.Location = New System.Drawing.Point(10, 348)
         Me.tb10_4.Name = "tb10_4"
         Me.tb10_4.Size = New System.Drawing.Size(420, 60)
+        Me.tb10_4.Tag = "留意事項_移動,varchar"
         '
         'tb10_5
         '
@@ -281,6 +278,7 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.tb10_5.Location = New System.Drawing.Point(438, 348)
         Me.tb10_5.Name = "tb10_5"
         Me.tb10_5.Size = New System.Drawing.Size(420, 60)
+        Me.tb10_5.Tag = "留意事項_その他,varchar"
         '
         'tb8
         '
@@ -288,6 +286,7 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.tb8.Location = New System.Drawing.Point(10, 414)
         Me.tb8.Name = "tb8"
         Me.tb8.Size = New System.Drawing.Size(420, 60)
+        Me.tb8.Tag = "問題点等,varchar"
         '
         'tb9
         '
@@ -295,6 +294,7 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.tb9.Location = New System.Drawing.Point(438, 414)
         Me.tb9.Name = "tb9"
         Me.tb9.Size = New System.Drawing.Size(420, 60)
+        Me.tb9.Tag = "一言アドバイス,varchar"
         '
         'gb2
         '
@@ -303,7 +303,7 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.gb2.Location = New System.Drawing.Point(10, 484)
         Me.gb2.Name = "gb2"
         Me.gb2.Size = New System.Drawing.Size(465, 24)
-        Me.gb2.Text = "2"
+        Me.gb2.Text = "傷病名"
         '
         'gb3
         '
@@ -312,7 +312,7 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.gb3.Location = New System.Drawing.Point(485, 484)
         Me.gb3.Name = "gb3"
         Me.gb3.Size = New System.Drawing.Size(465, 24)
-        Me.gb3.Text = "3"
+        Me.gb3.Text = "寝たきり度（該当するものに○）"
         '
         'gb4
         '
@@ -321,7 +321,7 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.gb4.Location = New System.Drawing.Point(10, 516)
         Me.gb4.Name = "gb4"
         Me.gb4.Size = New System.Drawing.Size(465, 24)
-        Me.gb4.Text = "4"
+        Me.gb4.Text = "認知症老人の日常生活自立度（該当するものに○）"
         '
         'gb5
         '
@@ -330,7 +330,7 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.gb5.Location = New System.Drawing.Point(485, 516)
         Me.gb5.Name = "gb5"
         Me.gb5.Size = New System.Drawing.Size(465, 24)
-        Me.gb5.Text = "5"
+        Me.gb5.Text = "日常生活活動（ＡＤＬ）の状況（該当するものに○）"
         '
         'gb6
         '
@@ -339,7 +339,7 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.gb6.Location = New System.Drawing.Point(10, 548)
         Me.gb6.Name = "gb6"
         Me.gb6.Size = New System.Drawing.Size(465, 24)
-        Me.gb6.Text = "6"
+        Me.gb6.Text = "最近の寝たきり度、ＡＤＬ状況、認知症度の変化"
         '
         'gb6_1
         '
@@ -348,7 +348,7 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.gb6_1.Location = New System.Drawing.Point(485, 548)
         Me.gb6_1.Name = "gb6_1"
         Me.gb6_1.Size = New System.Drawing.Size(465, 24)
-        Me.gb6_1.Text = "6_1"
+        Me.gb6_1.Text = "訪問診療"
         '
         'gb6_2
         '
@@ -357,7 +357,7 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.gb6_2.Location = New System.Drawing.Point(10, 580)
         Me.gb6_2.Name = "gb6_2"
         Me.gb6_2.Size = New System.Drawing.Size(465, 24)
-        Me.gb6_2.Text = "6_2"
+        Me.gb6_2.Text = "訪問看護"
         '
         'gb7
         '
@@ -366,7 +366,7 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.gb7.Location = New System.Drawing.Point(485, 580)
         Me.gb7.Name = "gb7"
         Me.gb7.Size = New System.Drawing.Size(465, 24)
-        Me.gb7.Text = "7"
+        Me.gb7.Text = "必要な福祉、保険、介護サービスについて"
         '
         'gb10
         '
@@ -375,7 +375,7 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.gb10.Location = New System.Drawing.Point(10, 612)
         Me.gb10.Name = "gb10"
         Me.gb10.Size = New System.Drawing.Size(465, 24)
-        Me.gb10.Text = "10"
+        Me.gb10.Text = "介護サービス（入浴サービス、訪問介護等）における医学的観点からの留意事項"
         '
         'gb10_1
         '
@@ -384,7 +384,7 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.gb10_1.Location = New System.Drawing.Point(485, 612)
         Me.gb10_1.Name = "gb10_1"
         Me.gb10_1.Size = New System.Drawing.Size(465, 24)
-        Me.gb10_1.Text = "10_1"
+        Me.gb10_1.Text = "血圧について"
         '
         'gb10_2
         '
@@ -393,7 +393,7 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.gb10_2.Location = New System.Drawing.Point(10, 644)
         Me.gb10_2.Name = "gb10_2"
         Me.gb10_2.Size = New System.Drawing.Size(465, 24)
-        Me.gb10_2.Text = "10_2"
+        Me.gb10_2.Text = "嚥下について"
         '
         'gb10_3
         '
@@ -402,7 +402,7 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.gb10_3.Location = New System.Drawing.Point(485, 644)
         Me.gb10_3.Name = "gb10_3"
         Me.gb10_3.Size = New System.Drawing.Size(465, 24)
-        Me.gb10_3.Text = "10_3"
+        Me.gb10_3.Text = "摂食について"
         '
         'gb10_4
         '
@@ -411,7 +411,7 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.gb10_4.Location = New System.Drawing.Point(10, 676)
         Me.gb10_4.Name = "gb10_4"
         Me.gb10_4.Size = New System.Drawing.Size(465, 24)
-        Me.gb10_4.Text = "10_4"
+        Me.gb10_4.Text = "移動について"
         '
         'gb10_5
         '
@@ -420,7 +420,7 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.gb10_5.Location = New System.Drawing.Point(485, 676)
         Me.gb10_5.Name = "gb10_5"
         Me.gb10_5.Size = New System.Drawing.Size(465, 24)
-        Me.gb10_5.Text = "10_5"
+        Me.gb10_5.Text = "その他"
         '
         'gb8
         '
@@ -429,7 +429,7 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.gb8.Location = New System.Drawing.Point(10, 708)
         Me.gb8.Name = "gb8"
         Me.gb8.Size = New System.Drawing.Size(465, 24)
-        Me.gb8.Text = "8"
+        Me.gb8.Text = "上記サービス利用上での問題点等"
         '
         'gb9
         '
@@ -1151,17 +1151,6 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.chkPK_計画基準.Tag = "PK_計画基準,varchar"
         Me.chkPK_計画基準.Text = "PK_計画基準"
         '
-        'chk一言アドバイス
-        '
-        Me.gb9.Controls.Add(Me.chk一言アドバイス)
-        Me.chk一言アドバイス.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk一言アドバイス.AutoSize = True
-        Me.chk一言アドバイス.Location = New System.Drawing.Point(196, 681)
-        Me.chk一言アドバイス.Name = "chk一言アドバイス"
-        Me.chk一言アドバイス.Size = New System.Drawing.Size(180, 16)
-        Me.chk一言アドバイス.Tag = "一言アドバイス,varchar"
-        Me.chk一言アドバイス.Text = "一言アドバイス"
-        '
         'ttb介護サービス_その他
         '
         Me.gb9.Controls.Add(Me.ttb介護サービス_その他)
@@ -1178,17 +1167,6 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.date作成年月日.Size = New System.Drawing.Size(125, 19)
         Me.date作成年月日.Tag = "作成年月日,datetime"
         '
-        'chk傷病名
-        '
-        Me.gb9.Controls.Add(Me.chk傷病名)
-        Me.chk傷病名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk傷病名.AutoSize = True
-        Me.chk傷病名.Location = New System.Drawing.Point(141, 769)
-        Me.chk傷病名.Name = "chk傷病名"
-        Me.chk傷病名.Size = New System.Drawing.Size(180, 16)
-        Me.chk傷病名.Tag = "傷病名,varchar"
-        Me.chk傷病名.Text = "傷病名"
-        '
         'chk医師名
         '
         Me.gb9.Controls.Add(Me.chk医師名)
@@ -1199,28 +1177,6 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.chk医師名.Size = New System.Drawing.Size(180, 16)
         Me.chk医師名.Tag = "医師名,varchar"
         Me.chk医師名.Text = "医師名"
-        '
-        'chk問題点等
-        '
-        Me.gb9.Controls.Add(Me.chk問題点等)
-        Me.chk問題点等.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk問題点等.AutoSize = True
-        Me.chk問題点等.Location = New System.Drawing.Point(196, 794)
-        Me.chk問題点等.Name = "chk問題点等"
-        Me.chk問題点等.Size = New System.Drawing.Size(180, 16)
-        Me.chk問題点等.Tag = "問題点等,varchar"
-        Me.chk問題点等.Text = "問題点等"
-        '
-        'chk変化
-        '
-        Me.gb9.Controls.Add(Me.chk変化)
-        Me.chk変化.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.chk変化.AutoSize = True
-        Me.chk変化.Location = New System.Drawing.Point(8, 816)
-        Me.chk変化.Name = "chk変化"
-        Me.chk変化.Size = New System.Drawing.Size(180, 16)
-        Me.chk変化.Tag = "変化,varchar"
-        Me.chk変化.Text = "変化"
         '
         'chk寝たきり度
         '
@@ -1296,22 +1252,6 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.chk日常生活自立度.Tag = "日常生活自立度,varchar"
         Me.chk日常生活自立度.Text = "日常生活自立度"
         '
-        'ttb留意事項_その他
-        '
-        Me.gb9.Controls.Add(Me.ttb留意事項_その他)
-        Me.ttb留意事項_その他.Location = New System.Drawing.Point(8, 907)
-        Me.ttb留意事項_その他.Name = "ttb留意事項_その他"
-        Me.ttb留意事項_その他.Size = New System.Drawing.Size(420, 60)
-        Me.ttb留意事項_その他.Tag = "留意事項_その他,varchar"
-        '
-        'ttb留意事項_嚥下
-        '
-        Me.gb9.Controls.Add(Me.ttb留意事項_嚥下)
-        Me.ttb留意事項_嚥下.Location = New System.Drawing.Point(8, 973)
-        Me.ttb留意事項_嚥下.Name = "ttb留意事項_嚥下"
-        Me.ttb留意事項_嚥下.Size = New System.Drawing.Size(420, 60)
-        Me.ttb留意事項_嚥下.Tag = "留意事項_嚥下,varchar"
-        '
         'ttb留意事項_嚥下_有無
         '
         Me.gb9.Controls.Add(Me.ttb留意事項_嚥下_有無)
@@ -1319,14 +1259,6 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.ttb留意事項_嚥下_有無.Name = "ttb留意事項_嚥下_有無"
         Me.ttb留意事項_嚥下_有無.Size = New System.Drawing.Size(420, 60)
         Me.ttb留意事項_嚥下_有無.Tag = "留意事項_嚥下_有無,varchar"
-        '
-        'ttb留意事項_摂食
-        '
-        Me.gb9.Controls.Add(Me.ttb留意事項_摂食)
-        Me.ttb留意事項_摂食.Location = New System.Drawing.Point(8, 1105)
-        Me.ttb留意事項_摂食.Name = "ttb留意事項_摂食"
-        Me.ttb留意事項_摂食.Size = New System.Drawing.Size(420, 60)
-        Me.ttb留意事項_摂食.Tag = "留意事項_摂食,varchar"
         '
         'ttb留意事項_摂食_有無
         '
@@ -1336,14 +1268,6 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.ttb留意事項_摂食_有無.Size = New System.Drawing.Size(420, 60)
         Me.ttb留意事項_摂食_有無.Tag = "留意事項_摂食_有無,varchar"
         '
-        'ttb留意事項_移動
-        '
-        Me.gb9.Controls.Add(Me.ttb留意事項_移動)
-        Me.ttb留意事項_移動.Location = New System.Drawing.Point(8, 1237)
-        Me.ttb留意事項_移動.Name = "ttb留意事項_移動"
-        Me.ttb留意事項_移動.Size = New System.Drawing.Size(420, 60)
-        Me.ttb留意事項_移動.Tag = "留意事項_移動,varchar"
-        '
         'ttb留意事項_移動_有無
         '
         Me.gb9.Controls.Add(Me.ttb留意事項_移動_有無)
@@ -1351,14 +1275,6 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.ttb留意事項_移動_有無.Name = "ttb留意事項_移動_有無"
         Me.ttb留意事項_移動_有無.Size = New System.Drawing.Size(420, 60)
         Me.ttb留意事項_移動_有無.Tag = "留意事項_移動_有無,varchar"
-        '
-        'ttb留意事項_血圧
-        '
-        Me.gb9.Controls.Add(Me.ttb留意事項_血圧)
-        Me.ttb留意事項_血圧.Location = New System.Drawing.Point(8, 1369)
-        Me.ttb留意事項_血圧.Name = "ttb留意事項_血圧"
-        Me.ttb留意事項_血圧.Size = New System.Drawing.Size(420, 60)
-        Me.ttb留意事項_血圧.Tag = "留意事項_血圧,varchar"
         '
         'ttb留意事項_血圧_有無
         '
@@ -1574,7 +1490,7 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
         Me.gb9.Location = New System.Drawing.Point(485, 708)
         Me.gb9.Name = "gb9"
         Me.gb9.Size = New System.Drawing.Size(465, 1833)
-        Me.gb9.Text = "9"
+        Me.gb9.Text = "担当ケアマネージャへの一言アドバイス"
         Me.gb2.ResumeLayout(False)
         Me.gb2.PerformLayout()
         Me.gb3.ResumeLayout(False)
@@ -1724,13 +1640,9 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
     Friend WithEvents chkADL_移動 As System.Windows.Forms.TextBox
     Friend WithEvents chkADL_食事 As System.Windows.Forms.TextBox
     Friend WithEvents chkPK_計画基準 As System.Windows.Forms.Label
-    Friend WithEvents chk一言アドバイス As System.Windows.Forms.TextBox
     Friend WithEvents ttb介護サービス_その他 As TelmeVik.TransTextbox
     Friend WithEvents date作成年月日 As TelmeVik.MyDate
-    Friend WithEvents chk傷病名 As System.Windows.Forms.TextBox
     Friend WithEvents chk医師名 As System.Windows.Forms.TextBox
-    Friend WithEvents chk問題点等 As System.Windows.Forms.TextBox
-    Friend WithEvents chk変化 As System.Windows.Forms.TextBox
     Friend WithEvents chk寝たきり度 As System.Windows.Forms.TextBox
     Friend WithEvents chk対象年月 As System.Windows.Forms.Label
     Friend WithEvents chk患者年齢 As System.Windows.Forms.TextBox
@@ -1738,14 +1650,9 @@ Partial Class f居宅療養管理指導計画書_支援向け診療情報提供�
     Friend WithEvents chk患者氏名 As System.Windows.Forms.TextBox
     Friend WithEvents date患者生年月日 As TelmeVik.MyDate
     Friend WithEvents chk日常生活自立度 As System.Windows.Forms.TextBox
-    Friend WithEvents ttb留意事項_その他 As TelmeVik.TransTextbox
-    Friend WithEvents ttb留意事項_嚥下 As TelmeVik.TransTextbox
     Friend WithEvents ttb留意事項_嚥下_有無 As TelmeVik.TransTextbox
-    Friend WithEvents ttb留意事項_摂食 As TelmeVik.TransTextbox
     Friend WithEvents ttb留意事項_摂食_有無 As TelmeVik.TransTextbox
-    Friend WithEvents ttb留意事項_移動 As TelmeVik.TransTextbox
     Friend WithEvents ttb留意事項_移動_有無 As TelmeVik.TransTextbox
-    Friend WithEvents ttb留意事項_血圧 As TelmeVik.TransTextbox
     Friend WithEvents ttb留意事項_血圧_有無 As TelmeVik.TransTextbox
     Friend WithEvents chk病院FAX As System.Windows.Forms.TextBox
     Friend WithEvents chk病院TEL As System.Windows.Forms.TextBox
