@@ -168,4 +168,22 @@ Public Class PrintJobTestsB
         Xunit.Assert.Contains(texts, Function(t) t.Contains("件名テスト"))
         Xunit.Assert.Contains(texts, Function(t) t.Contains("本文テスト"))
     End Sub
+
+    ''' <summary>The complaint sheet printed from its screen: the page holds the complainant's and the client's names typed on the screen (their boxes were not bound to the columns).</summary>
+    <Xunit.Fact>
+    Public Sub ComplaintSheet_PageHoldsTheNames()
+        Dim s As New TelmeVik.cV4_日常業務_苦情処理
+        TelmeVikClientScreenTests.Answered(Function()
+                                               s.クライアントForm_Myプログラム開始()
+                                               s.InvokeClearData()
+                                               s.InvokeData2Screen()
+                                               Return True
+                                           End Function)
+        CarePlanTests.C(Of TextBox)(s, "txt相談者氏名").Text = "申立花子"
+        CarePlanTests.C(Of TextBox)(s, "txt本人氏名").Text = "本人太郎"
+        Xunit.Assert.True(s.InvokeScreen2Data())
+        Dim texts = Preview(Sub() s.InvokePrintData())
+        Xunit.Assert.Contains(texts, Function(t) t.Contains("申立花子"))
+        Xunit.Assert.Contains(texts, Function(t) t.Contains("本人太郎"))
+    End Sub
 End Class

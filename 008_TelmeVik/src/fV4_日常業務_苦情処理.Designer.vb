@@ -539,7 +539,7 @@ Partial Class fV4_日常業務_苦情処理
         Me.chk本人_フリガナ.Location = New System.Drawing.Point(8, 414)
         Me.chk本人_フリガナ.Name = "chk本人_フリガナ"
         Me.chk本人_フリガナ.Size = New System.Drawing.Size(180, 16)
-        Me.chk本人_フリガナ.Tag = "本人_フリガナ,varchar"
+        Me.txt本人氏名フリガナ.Tag = "本人_フリガナ,varchar"
         '
         'chk本人_住所
         '
@@ -584,7 +584,7 @@ Partial Class fV4_日常業務_苦情処理
         Me.chk本人_氏名.Location = New System.Drawing.Point(196, 458)
         Me.chk本人_氏名.Name = "chk本人_氏名"
         Me.chk本人_氏名.Size = New System.Drawing.Size(180, 16)
-        Me.chk本人_氏名.Tag = "本人_氏名,varchar"
+        Me.txt本人氏名.Tag = "本人_氏名,varchar"
         '
         'chk本人_郵便番号
         '
@@ -622,7 +622,7 @@ Partial Class fV4_日常業務_苦情処理
         Me.chk相談者_TEL.Location = New System.Drawing.Point(196, 502)
         Me.chk相談者_TEL.Name = "chk相談者_TEL"
         Me.chk相談者_TEL.Size = New System.Drawing.Size(180, 16)
-        Me.chk相談者_TEL.Tag = "相談者_TEL,varchar"
+        Me.txt相談者TEL.Tag = "相談者_TEL,varchar"
         '
         'chk相談者_フリガナ
         '
@@ -631,7 +631,7 @@ Partial Class fV4_日常業務_苦情処理
         Me.chk相談者_フリガナ.Location = New System.Drawing.Point(8, 524)
         Me.chk相談者_フリガナ.Name = "chk相談者_フリガナ"
         Me.chk相談者_フリガナ.Size = New System.Drawing.Size(180, 16)
-        Me.chk相談者_フリガナ.Tag = "相談者_フリガナ,varchar"
+        Me.txt相談者フリガナ.Tag = "相談者_フリガナ,varchar"
         '
         'chk相談者_住所
         '
@@ -640,7 +640,7 @@ Partial Class fV4_日常業務_苦情処理
         Me.chk相談者_住所.Location = New System.Drawing.Point(196, 524)
         Me.chk相談者_住所.Name = "chk相談者_住所"
         Me.chk相談者_住所.Size = New System.Drawing.Size(180, 16)
-        Me.chk相談者_住所.Tag = "相談者_住所,varchar"
+        Me.txt住所１.Tag = "相談者_住所,varchar"
         '
         'chk相談者_市区町村
         '
@@ -686,7 +686,7 @@ Partial Class fV4_日常業務_苦情処理
         Me.chk相談者_氏名.Location = New System.Drawing.Point(8, 590)
         Me.chk相談者_氏名.Name = "chk相談者_氏名"
         Me.chk相談者_氏名.Size = New System.Drawing.Size(180, 16)
-        Me.chk相談者_氏名.Tag = "相談者_氏名,varchar"
+        Me.txt相談者氏名.Tag = "相談者_氏名,varchar"
         '
         'chk相談者_郵便番号
         '
