@@ -681,9 +681,6 @@ Public Class c施設利用管理_問合せ画面
     Me.mData.LoadData("", String.Format(Me.mFindStr, key1, key2, key3, key4), "")
   End Sub
 
-  ''' <summary>
-  ''' 現在保持してるデータに画面を更新する
-  ''' </summary>
   ''' <summary>The time box gives the time alone (on 1900/01/01); the reception time is held on the reception day, as a new entry's is.</summary>
   Public Overrides Function InvokeScreen2Data() As Boolean
     Dim isOK As Boolean = MyBase.InvokeScreen2Data()
@@ -691,6 +688,9 @@ Public Class c施設利用管理_問合せ画面
     Return isOK
   End Function
 
+  ''' <summary>
+  ''' 現在保持してるデータに画面を更新する
+  ''' </summary>
   Public Overrides Sub InvokeData2Screen()
     MyBase.InvokeData2Screen()
 
