@@ -15,7 +15,7 @@ Public Class DailyWorkTests
     End Function
 
     ''' <summary>The screen started as its tab starts it, its questions answered.</summary>
-    Private Shared Function Started(Of T As {c画面_基本, New})() As T
+    Friend Shared Function Started(Of T As {c画面_基本, New})() As T
         Dim s As T = Nothing
         TelmeVikClientScreenTests.Answered(Function()
                      s = New T

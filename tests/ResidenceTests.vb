@@ -7,25 +7,16 @@ Public Class ResidenceTests
     Public Sub New(fx As TelmeVikDbFixture)
     End Sub
 
-    Private Shared Function Field(Of T)(o As Object, name As String) As T
-        Return DirectCast(o.GetType().GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(o), T)
-    End Function
-
     ''' <summary>An overnight stay entered on 外出外泊管理 is saved with the screen's 保存 and listed when the screen opens again.</summary>
     <Fact>
     Public Sub Outing_SavedAndListedAgain()
-        Dim open = Function() TelmeVikClientScreenTests.Answered(Function()
-                                                                     Dim x As New cV4_日常業務_外出外泊
-                                                                     x.クライアントForm_Myプログラム開始()
-                                                                     Return x
-                                                                 End Function)
-        Dim s = open()
+        Dim s = DailyWorkTests.Started(Of cV4_日常業務_外出外泊)()
         Dim stay As New cデータ_外出外泊("R1") With {.外出外泊_種別 = "外泊", .開始日時 = Date.Today.AddDays(1).AddHours(10), .終了日時 = Date.Today.AddDays(3).AddHours(15),
                                                  .外出外泊先 = "長女宅", .コメント = "帰省", .職員コード = "000001", .報告日時 = Date.Today, .Is更新あり = True}
-        Field(Of List(Of cデータ_外出外泊))(s, "m全外出外泊データリスト").Add(stay)
+        CType(PrintJobTests.Friendly(s, "m全外出外泊データリスト"), List(Of cデータ_外出外泊)).Add(stay)
         Assert.True(s.InvokeSaveData(False))
 
-        Assert.Contains(Field(Of List(Of cデータ_外出外泊))(open(), "m全外出外泊データリスト"), Function(o) o.外出外泊先 = "長女宅" AndAlso o.終了日時 = stay.終了日時)
+        Assert.Contains(CType(PrintJobTests.Friendly(DailyWorkTests.Started(Of cV4_日常業務_外出外泊)(), "m全外出外泊データリスト"), List(Of cデータ_外出外泊)), Function(o) o.外出外泊先 = "長女宅" AndAlso o.終了日時 = stay.終了日時)
     End Sub
 
     ''' <summary>The room-booking pop-up keeps the rounded region it gives its form: Mono clips each paint of the form with it (a disposed one ended the program).</summary>
