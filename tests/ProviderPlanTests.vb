@@ -72,7 +72,7 @@ Public Class ProviderPlanTests
         Assert.Equal(month.内部キー, d.対象年月)
     End Sub
 
-    ''' <summary>The doctor's letter to the care manager reads its "other services" tick into its own field and its text boxes into text fields (they were ticks bound to text fields, the text box to the tick's field).</summary>
+    ''' <summary>The doctor's letter to the care manager reads its "other services" tick into its own field and its text boxes into text fields (they were ticks bound to text fields, the text box to the tick's field; a hidden box held the other-services text's field).</summary>
     <Fact>
     Public Sub DoctorLetter_TickAndTextReadIntoTheirFields()
         CarePlanTests.SelectClient("KY療養_2")
@@ -80,11 +80,43 @@ Public Class ProviderPlanTests
         s.クライアントForm_Myプログラム開始()
         s.InvokeClearData()
         CarePlanTests.C(Of CheckBox)(s, "chkその他").Checked = True
+        CarePlanTests.C(Of TextBox)(s, "txtその他_内容").Text = "配食"
         CarePlanTests.C(Of Control)(s, "tb2").Text = "骨粗鬆症"
         Assert.True(s.InvokeScreen2Data())
         Dim d = DirectCast(s.Getデータ_基本(), cデータ_療養管理_支援向け診療情報提供書)
         Assert.True(d.介護サービス_その他)
+        Assert.Equal("配食", d.介護サービス_その他_内容)
         Assert.Equal("骨粗鬆症", d.傷病名)
+    End Sub
+
+    ''' <summary>The letter's choices read into the values its print circles, each item on its own (every choice stood in one group, so a choice cleared all others), and the physician box into the physician (it held the recipient's contact).</summary>
+    <Fact>
+    Public Sub DoctorLetter_ChoicesReadIntoTheirFields()
+        CarePlanTests.SelectClient("KY療養_4")
+        Dim s As New c療養管理_支援向け診療情報提供書
+        s.クライアントForm_Myプログラム開始()
+        s.InvokeClearData()
+        For Each n In {"rb寝たきり度_B1", "rb自立度_Ⅱa", "rb移動_一部介助", "rb食事_自立", "rb訪問診療_有", "rb血圧_なし"}
+            CarePlanTests.C(Of RadioButton)(s, n).Checked = True
+        Next
+        CarePlanTests.C(Of ComboBox)(s, "cmb担当者").Text = "佐藤 一郎"
+        Assert.True(s.InvokeScreen2Data())
+        Dim d = DirectCast(s.Getデータ_基本(), cデータ_療養管理_支援向け診療情報提供書)
+        Assert.Equal({"B1", "Ⅱa", "一部介助", "自立", "有", "特になし", "佐藤 一郎", ""}, {d.寝たきり度, d.日常生活自立度, d.ADL_移動, d.ADL_食事, d.訪問診療_有無, d.留意事項_血圧_有無, d.医師名, d.送付先担当者})
+    End Sub
+
+    ''' <summary>A longer text grows its section box, the group the screen sizes around it, and moves the next groups down (the boxes stood on the form, outside their groups).</summary>
+    <Fact>
+    Public Sub DoctorLetter_GroupGrowsWithItsBox()
+        CarePlanTests.SelectClient("KY療養_5")
+        Dim s As New c療養管理_支援向け診療情報提供書
+        s.クライアントForm_Myプログラム開始()
+        Dim tb = CarePlanTests.C(Of Control)(s, "tb10_1").Parent, gb = CarePlanTests.C(Of GroupBox)(s, "gb10_1"), h = gb.Height
+        tb.Text = String.Join(vbCrLf, Enumerable.Repeat("血圧", 12))
+        Assert.Same(gb, tb.Parent)
+        Assert.True(gb.Height > h AndAlso tb.Bottom < gb.Height)
+        Assert.True(CarePlanTests.C(Of GroupBox)(s, "gb10_2").Top > gb.Bottom)
+        Assert.True(CarePlanTests.C(Of GroupBox)(s, "gb8").Top > CarePlanTests.C(Of GroupBox)(s, "gb10").Bottom)
     End Sub
 
     ''' <summary>The doctor's letter saves what is typed into its visible section boxes (they had no field; hidden duplicates held the fields).</summary>
@@ -260,5 +292,22 @@ Public Class ProviderPlanTests
         GetType(MyGradSelectList).GetMethod("ComMyButton_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grad, {row, EventArgs.Empty})
         Assert.Equal(key, CStr(GetType(fc).Assembly.GetType("TelmeVik.mFirstCare_共通情報").GetProperty("Selected利用者Key").GetValue(Nothing)))
         GetType(fc).Assembly.GetType("TelmeVik.Run").GetField("MinorNo").SetValue(Nothing, en.タブシート_番号.TOP)
+    End Sub
+    ''' <summary>A new welfare-equipment plan keeps the creation date chosen for it and the card's care level and period (those boxes carried no column, so the plan was saved undated, listed and printed as 2000/01/01).</summary>
+    <Fact>
+    Public Sub WelfareEquipmentPlan_KeepsItsCreationDate()
+        AddClient("KY用具_2", "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[PK_被保険者証],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了]) Values ('KY用具_2','HKY2','131011','0000088888','要介護１','2024/04/01','2027/03/31','2024/04/01','2027/03/31')")
+        Dim s As New cサービス計画_提供サービス計画書_福祉用具
+        s.クライアントForm_Myプログラム開始()
+        s.InvokeClearData()
+        s.NewDate = #12/15/2026#
+        s.新規作成時の処理()
+        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True))
+        Dim s2 As New cサービス計画_提供サービス計画書_福祉用具
+        s2.クライアントForm_Myプログラム開始()
+        Dim d = DirectCast(s2.Getデータ_基本(), cデータ_サービス計画_提供サービス計画書_福祉用具)
+        Assert.Equal(#12/15/2026#, d.作成日)
+        Assert.Equal("要介護１", d.介護度)
+        Assert.Equal(#3/31/2027#, d.認定期間_終了_年月日)
     End Sub
 End Class

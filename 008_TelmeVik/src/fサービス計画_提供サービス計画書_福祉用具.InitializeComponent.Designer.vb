@@ -357,6 +357,7 @@ Partial Class fサービス計画_提供サービス計画書_福祉用具
         Me.btn保存.Location = New System.Drawing.Point(799, 47)
         Me.btn保存.Name = "btn保存"
         Me.btn保存.Size = New System.Drawing.Size(59, 22)
+        Me.btn保存.Tag = "保存"
         Me.btn保存.Text = "保存"
         '
         'cmb計画作成日
@@ -402,6 +403,7 @@ Partial Class fサービス計画_提供サービス計画書_福祉用具
         Me.DateS計画変更日.Location = New System.Drawing.Point(10, 677)
         Me.DateS計画変更日.Name = "DateS計画変更日"
         Me.DateS計画変更日.Size = New System.Drawing.Size(125, 19)
+        Me.DateS計画変更日.Tag = "作成日,datetime"
         '
         'ComboBox1
         '
@@ -410,6 +412,7 @@ Partial Class fサービス計画_提供サービス計画書_福祉用具
         Me.ComboBox1.Location = New System.Drawing.Point(145, 677)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 20)
+        Me.ComboBox1.Tag = "作成者,varchar,25"
         '
         'Tab福祉用具利用目標
         '
@@ -1259,6 +1262,7 @@ Partial Class fサービス計画_提供サービス計画書_福祉用具
         Me.cmb要介護度.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb要介護度.Location = New System.Drawing.Point(10, 38)
         Me.cmb要介護度.Name = "cmb要介護度"
+        Me.cmb要介護度.Tag = "介護度,varchar,255"
         Me.cmb要介護度.Size = New System.Drawing.Size(150, 20)
         '
         'lbl介護度
@@ -1276,6 +1280,7 @@ Partial Class fサービス計画_提供サービス計画書_福祉用具
         Me.Tab利用者情報.Controls.Add(Me.Date有効TO)
         Me.Date有効TO.Location = New System.Drawing.Point(300, 38)
         Me.Date有効TO.Name = "Date有効TO"
+        Me.Date有効TO.Tag = "認定期間_終了_年月日,datetime"
         Me.Date有効TO.Size = New System.Drawing.Size(125, 19)
         '
         'Label51
@@ -1303,6 +1308,7 @@ Partial Class fサービス計画_提供サービス計画書_福祉用具
         Me.Tab利用者情報.Controls.Add(Me.Date有効FROM)
         Me.Date有効FROM.Location = New System.Drawing.Point(695, 38)
         Me.Date有効FROM.Name = "Date有効FROM"
+        Me.Date有効FROM.Tag = "認定期間_開始_年月日,datetime"
         Me.Date有効FROM.Size = New System.Drawing.Size(125, 19)
         '
         'GroupBox7
