@@ -13,24 +13,11 @@ Public Class ActualsTests
     ''' <summary>The list (一覧表示, 利用者別一覧) of 2026/12 in provider mode holds the client whose 訪問入浴 actuals the own office settled.</summary>
     <Fact>
     Public Sub ActualsList_ProviderMonthHoldsTheSettledClient()
-        Using c = _fx.Open(SqlServerFixture.Db)
-            If SqlServerFixture.Rows(c, "Select * From [M_登録情報_サービス事業者] Where [PK_サービス事業者] = 'J12'").Rows.Count = 0 Then
-                SqlServerFixture.Run(c, "Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[地域区分],[有効フラグ],[種類12_訪問入浴]) Values ('J12','1370000012','自社事業所12','1級地','1','1')")
-            End If
-            If SqlServerFixture.Rows(c, "Select * From [M_登録情報_自社]").Rows.Count = 0 Then SqlServerFixture.Run(c, "Insert Into [M_登録情報_自社] ([自己_PK_事業所_12]) Values ('J12')")
-            SqlServerFixture.Run(c, "Update [M_登録情報_自社] Set [自己_PK_事業所_12] = 'J12'")
-            SqlServerFixture.Run(c, "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[名_ﾌﾘｶﾞﾅ],[性別],[生年月日],[有効フラグ]) Values ('KYJ1','実績','一郎','ｼﾞｯｾｷ','ｲﾁﾛｳ','男','1938/07/08','1')")
-            SqlServerFixture.Run(c, "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[PK_被保険者証],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了]) Values ('KYJ1','HJ1','131011','0000077777','要介護１','2024/04/01','2027/03/31','2024/04/01','2027/03/31')")
-            SqlServerFixture.Run(c, "Insert Into [T_実績管理_月単位情報] ([FK_利用者],[PK_実績_メイン],[実績_対象年月],[実績_状態]) Values ('KYJ1','MJ1','202612','確定')")
-            SqlServerFixture.Run(c, "Insert Into [T_実績管理_単位数管理] ([FK_利用者],[FK_メイン],[PK_単位数管理],[年月],[サービス種類コード],[FK_サービス提供事業所番号],[訪通_当月単位数],[訪通_保険対象_当月単位数]) Values ('KYJ1','MJ1','MJ1_1','202612','12.訪問入浴','J12',3750,3750)")
-            SqlServerFixture.Run(c, "Update [K_管理情報] Set [サービス事業所情報_更新日] = GetDate(), [利用者_基本_更新日] = GetDate(), [自社情報_更新日] = GetDate()")
-        End Using
-        fc.Isサービス提供モード = True
-        fc.Is体験版モード = True
-        mCashManager.ReloadCashData(True)
-        mCashManager.Set認証適用後の自社のFK_サービス提供事業所List(Nothing)
+        ScheduleTests.ProviderMonth(_fx, "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[名_ﾌﾘｶﾞﾅ],[性別],[生年月日],[有効フラグ]) Values ('KYJ1','実績','一郎','ｼﾞｯｾｷ','ｲﾁﾛｳ','男','1938/07/08','1')",
+                                    "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[PK_被保険者証],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了]) Values ('KYJ1','HJ1','131011','0000077777','要介護１','2024/04/01','2027/03/31','2024/04/01','2027/03/31')",
+                                    "Insert Into [T_実績管理_月単位情報] ([FK_利用者],[PK_実績_メイン],[実績_対象年月],[実績_状態]) Values ('KYJ1','MJ1','202612','確定')",
+                                    "Insert Into [T_実績管理_単位数管理] ([FK_利用者],[FK_メイン],[PK_単位数管理],[年月],[サービス種類コード],[FK_サービス提供事業所番号],[訪通_当月単位数],[訪通_保険対象_当月単位数]) Values ('KYJ1','MJ1','MJ1_1','202612','12.訪問入浴','J12',3750,3750)")
         Dim asm = GetType(fc).Assembly
-        asm.GetType("TelmeVik.mFirstCare_共通情報").GetField("Selected基準年月").SetValue(Nothing, 202612)
         asm.GetType("TelmeVik.Run").GetField("PageNo").SetValue(Nothing, 0)
         Dim s As New c実績管理_一覧
         s.Renew表示用リストBy条件一致()

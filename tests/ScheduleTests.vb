@@ -132,4 +132,38 @@ Public Class ScheduleTests
         End Using
         Assert.Equal(0, changes)
     End Sub
+    ''' <summary>予定管理 → 一覧表示, 利用者・事業者別一覧 in provider mode: a client whose plan another office makes shows the own office's service kind and units of the month from the unit table (the month table's own columns must not hide them).</summary>
+    <Fact>
+    Public Sub ProviderScheduleListByOffice_ShowsTheUnitTablesKindAndUnits()
+        ProviderMonth(_fx, "Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[地域区分],[有効フラグ],[種類43_サービス計画]) Values ('JT44','1370000944','他社ケアプラン','1級地','1','1')",
+                      "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[名_ﾌﾘｶﾞﾅ],[性別],[生年月日],[有効フラグ]) Values ('KYT1','提供','花子','ﾃｲｷｮｳ','ﾊﾅｺ','女','1940/02/03','1')",
+                      "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[PK_被保険者証],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了],[支援事業者_番号1],[支援事業者_名称1_届出年月日]) Values ('KYT1','HT1','131011','0000088888','要介護１','2024/04/01','2027/03/31','2024/04/01','2027/03/31','1370000944','2024/04/01')",
+                      "Insert Into [T_予定管理_月単位情報] ([FK_利用者],[PK_プラン_メイン],[ケアプラン_対象年月],[ケアプラン_状態]) Values ('KYT1','KYT1_202612_0','202612','暫定')",
+                      "Insert Into [T_予定管理_単位数管理] ([FK_利用者],[FK_メイン],[年月],[サービス種類コード],[FK_サービス提供事業所番号],[訪通_当月単位数],[訪通_保険対象_当月単位数]) Values ('KYT1','KYT1_202612_0','202612','12.訪問入浴','J12',1250,1250)")
+        GetType(fc).Assembly.GetType("TelmeVik.Run").GetField("PageNo").SetValue(Nothing, 1)
+        Dim s As New c予定管理_提供モード_利用者_事業者別_一覧
+        Dim row = s.一覧データリスト.Single(Function(d) d.内部キー_FK_利用者 = "KYT1")
+        Assert.Equal("12", CStr(row.表示用_サービス種類))
+        Assert.Equal(1250, row.表示用_利用単位数)
+    End Sub
+
+    ''' <summary>Provider mode over 2026/12 with the own 訪問入浴 office J12 (as 自社情報 registers it), after the given rows; the caches reloaded.</summary>
+    Friend Shared Sub ProviderMonth(fx As TelmeVikDbFixture, ParamArray rows As String())
+        Using c = fx.Open(SqlServerFixture.Db)
+            If SqlServerFixture.Rows(c, "Select * From [M_登録情報_サービス事業者] Where [PK_サービス事業者] = 'J12'").Rows.Count = 0 Then
+                SqlServerFixture.Run(c, "Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[地域区分],[有効フラグ],[種類12_訪問入浴]) Values ('J12','1370000012','自社事業所12','1級地','1','1')")
+            End If
+            If SqlServerFixture.Rows(c, "Select * From [M_登録情報_自社]").Rows.Count = 0 Then SqlServerFixture.Run(c, "Insert Into [M_登録情報_自社] ([自己_PK_事業所_12]) Values ('J12')")
+            SqlServerFixture.Run(c, "Update [M_登録情報_自社] Set [自己_PK_事業所_12] = 'J12'")
+            For Each r In rows
+                SqlServerFixture.Run(c, r)
+            Next
+            SqlServerFixture.Run(c, "Update [K_管理情報] Set [サービス事業所情報_更新日] = GetDate(), [利用者_基本_更新日] = GetDate(), [自社情報_更新日] = GetDate()")
+        End Using
+        fc.Isサービス提供モード = True
+        fc.Is体験版モード = True
+        mCashManager.ReloadCashData(True)
+        mCashManager.Set認証適用後の自社のFK_サービス提供事業所List(Nothing)
+        GetType(fc).Assembly.GetType("TelmeVik.mFirstCare_共通情報").GetField("Selected基準年月").SetValue(Nothing, 202612)
+    End Sub
 End Class
