@@ -428,6 +428,7 @@ Partial Class fV4_日常業務_苦情処理
         Me.ComboBox1.Location = New System.Drawing.Point(294, 243)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 20)
+        Me.ComboBox1.Tag = "本人_性別,varchar"
         '
         'cmb要介護度
         '
@@ -566,7 +567,6 @@ Partial Class fV4_日常業務_苦情処理
         Me.chk本人_性別.Location = New System.Drawing.Point(196, 436)
         Me.chk本人_性別.Name = "chk本人_性別"
         Me.chk本人_性別.Size = New System.Drawing.Size(180, 16)
-        Me.chk本人_性別.Tag = "本人_性別,varchar"
         '
         'chk本人_携帯
         '
