@@ -64,6 +64,43 @@ Public Class DailyWorkTests
         Assert.Equal("09:30", C(Of MyTime)(s2, "MyTime2").Text)
     End Sub
 
+    ''' <summary>On a new complaint a click on a client fills the client's name and sex: the sex combo carries its column, so it has its items (it had none and the click ended the program).</summary>
+    <Fact>
+    Public Sub Complaint_NewEntryTakesTheClickedClient()
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[性別],[生年月日],[有効フラグ]) Values ('KYC1','苦情','太郎','男性','1939/01/02','1');Update [K_管理情報] Set [利用者_基本_更新日] = GetDate()")
+        End Using
+        mCashManager.ReloadCashData(True)
+        Dim s As cV4_日常業務_苦情処理 = Nothing
+        TelmeVikClientScreenTests.Answered(Function()
+                     s = New cV4_日常業務_苦情処理
+                     s.クライアントForm_Myプログラム開始()
+                     s.InvokeClearData()
+                     s.InvokeData2Screen()
+                     Return True
+                 End Function)
+        s.カテゴリ別共通リスト_Click("KYC1")
+        Assert.Contains("苦情", C(Of TextBox)(s, "txt本人氏名").Text)
+        ' The form's own sex combo (user controls on it hold inner combos of the same name).
+        Dim cb = s.Getフォーム_クライアント().Controls.Find("ComboBox1", True).First(Function(x) x.Parent.Name = "base居住用_サービス種類")
+        Assert.Equal("男性", DirectCast(DirectCast(cb, ComboBox).SelectedItem, _請求viewer.cComboData).内部キー)
+    End Sub
+
+    ''' <summary>The clients' name labels of the client panel and of the assigned-staff screen are as tall as their 12-pt font needs: Mono draws no text that does not fit, so the kanji name stood blank.</summary>
+    <Fact>
+    Public Sub ClientNameLabels_FitTheirFont()
+        For Each host As Control In New Control() {New My利用者パネル(), New f担当職員管理()}
+            For Each n In {"lbl姓", "lbl名"}
+                Dim l = host.Controls.Find(n, True)(0)
+                l.Text = "山田"
+                Using g = l.CreateGraphics()
+                    Dim need = g.MeasureString(l.Text, l.Font).Height
+                    Assert.True(l.ClientSize.Height >= need, host.Name & "." & n & " " & l.ClientSize.Height & " < " & need)
+                End Using
+            Next
+        Next
+    End Sub
+
     ''' <summary>The diary (its client class builds its own form and data) and the care-record screen (its row panel holds only rows) open and start without error.</summary>
     <Fact>
     Public Sub DiaryAndCareRecord_Open()
@@ -295,5 +332,17 @@ Public Class DailyWorkTests
         C(Of TextBox)(s, "txtお知らせ1").Text = "会議は10時"
         Assert.True(TelmeVikClientScreenTests.Answered(Function() s.InvokeSaveData(False)))
         Assert.Equal("会議は10時", C(Of TextBox)(Started(Of c予定表_事業所と自己行動)(), "txtお知らせ1").Text)
+    End Sub
+    ''' <summary>付帯サービス (daily work): the date box stands in front of the date panel, and the row's service buttons, made at the bulk-set combos' x, start right of the row's name, time, service and kind-count columns and end inside the list.</summary>
+    <Fact>
+    Public Sub AncillaryServices_RowButtonsStandRightOfTheRowColumns()
+        Dim s = Started(Of c付帯サービス設定と表示)()
+        Dim f = s.Getフォーム_クライアント()
+        Assert.True(f.Controls.GetChildIndex(C(Of Control)(s, "My日付表示パネル1")) > f.Controls.GetChildIndex(C(Of Control)(s, "date対象年月日")))
+        Dim list = C(Of Control)(s, "My一覧SelectList_日常業務_付帯1")
+        Dim btns = f.Controls.OfType(Of MyButton)().Where(Function(b) b._My文字列 = "---").ToList()
+        Assert.NotEmpty(btns)
+        Assert.True(btns.Min(Function(b) b.Left) - list.Left > 300) ' a row's kind count "(n)" is drawn at x 284
+        Assert.True(btns.Max(Function(b) b.Right) <= list.Right)
     End Sub
 End Class

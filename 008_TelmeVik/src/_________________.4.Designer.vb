@@ -840,7 +840,7 @@ Partial Class f利用管理_居住利用_日単位_個人別
         Me.lbl名.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl名.Location = New System.Drawing.Point(119, 18)
         Me.lbl名.Name = "lbl名"
-        Me.lbl名.Size = New System.Drawing.Size(84, 16)
+        Me.lbl名.Size = New System.Drawing.Size(84, 18)
         Me.lbl名.TabIndex = 579
         Me.lbl名.Tag = ""
         '
@@ -850,7 +850,7 @@ Partial Class f利用管理_居住利用_日単位_個人別
         Me.lbl姓.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl姓.Location = New System.Drawing.Point(36, 18)
         Me.lbl姓.Name = "lbl姓"
-        Me.lbl姓.Size = New System.Drawing.Size(82, 16)
+        Me.lbl姓.Size = New System.Drawing.Size(82, 18)
         Me.lbl姓.TabIndex = 578
         Me.lbl姓.Tag = ""
         '

@@ -133,7 +133,7 @@ Partial Class f担当職員管理
         Me.lbl名.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl名.Location = New System.Drawing.Point(137, 18)
         Me.lbl名.Name = "lbl名"
-        Me.lbl名.Size = New System.Drawing.Size(84, 16)
+        Me.lbl名.Size = New System.Drawing.Size(84, 18)
         Me.lbl名.TabIndex = 524
         Me.lbl名.Tag = ""
         '
@@ -143,7 +143,7 @@ Partial Class f担当職員管理
         Me.lbl姓.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl姓.Location = New System.Drawing.Point(54, 18)
         Me.lbl姓.Name = "lbl姓"
-        Me.lbl姓.Size = New System.Drawing.Size(82, 16)
+        Me.lbl姓.Size = New System.Drawing.Size(82, 18)
         Me.lbl姓.TabIndex = 523
         Me.lbl姓.Tag = ""
         '

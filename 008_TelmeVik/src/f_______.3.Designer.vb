@@ -449,7 +449,7 @@ Partial Class f登録_職員画面
         Me.lbl名.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl名.Location = New System.Drawing.Point(159, 71)
         Me.lbl名.Name = "lbl名"
-        Me.lbl名.Size = New System.Drawing.Size(84, 16)
+        Me.lbl名.Size = New System.Drawing.Size(84, 18)
         Me.lbl名.TabIndex = 143
         Me.lbl名.Tag = ""
         '
@@ -459,7 +459,7 @@ Partial Class f登録_職員画面
         Me.lbl姓.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl姓.Location = New System.Drawing.Point(76, 71)
         Me.lbl姓.Name = "lbl姓"
-        Me.lbl姓.Size = New System.Drawing.Size(82, 16)
+        Me.lbl姓.Size = New System.Drawing.Size(82, 18)
         Me.lbl姓.TabIndex = 142
         Me.lbl姓.Tag = ""
         '

@@ -82,23 +82,6 @@ Partial Class f付帯サービス設定と表示
         Me.Panel2.SuspendLayout()
         Me.SuspendLayout()
         '
-        'My日付表示パネル1
-        '
-        Me.Controls.Add(Me.My日付表示パネル1)
-        Me.My日付表示パネル1.Location = New System.Drawing.Point(18, 45)
-        Me.My日付表示パネル1.Name = "My日付表示パネル1"
-        Me.My日付表示パネル1.Size = New System.Drawing.Size(712, 56)
-        Me.My日付表示パネル1.TabIndex = 0
-        '
-        'My利用者パネル1
-        '
-        Me.Controls.Add(Me.My利用者パネル1)
-        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
-        Me.My利用者パネル1.Name = "My利用者パネル1"
-        Me.My利用者パネル1.Size = New System.Drawing.Size(712, 56)
-        Me.My利用者パネル1.TabIndex = 1
-        Me.My利用者パネル1.Visible = False
-        '
         'lbl対象日
         '
         Me.Controls.Add(Me.lbl対象日)
@@ -279,7 +262,7 @@ Partial Class f付帯サービス設定と表示
         'cmb介護保険サービス名称1
         '
         Me.zBase一括設定.Controls.Add(Me.cmb介護保険サービス名称1)
-        Me.cmb介護保険サービス名称1.Location = New System.Drawing.Point(96, 4)
+        Me.cmb介護保険サービス名称1.Location = New System.Drawing.Point(330, 4)
         Me.cmb介護保険サービス名称1.Name = "cmb介護保険サービス名称1"
         Me.cmb介護保険サービス名称1.Size = New System.Drawing.Size(96, 20)
         Me.cmb介護保険サービス名称1.TabIndex = 21
@@ -288,16 +271,16 @@ Partial Class f付帯サービス設定と表示
         'btn一括設定1
         '
         Me.zBase一括設定.Controls.Add(Me.btn一括設定1)
-        Me.btn一括設定1.Location = New System.Drawing.Point(194, 3)
+        Me.btn一括設定1.Location = New System.Drawing.Point(330, 26)
         Me.btn一括設定1.Name = "btn一括設定1"
-        Me.btn一括設定1.Size = New System.Drawing.Size(40, 22)
+        Me.btn一括設定1.Size = New System.Drawing.Size(48, 22)
         Me.btn一括設定1.TabIndex = 22
         Me.btn一括設定1.Text = "設定"
         '
         'cmb介護保険サービス名称2
         '
         Me.zBase一括設定.Controls.Add(Me.cmb介護保険サービス名称2)
-        Me.cmb介護保険サービス名称2.Location = New System.Drawing.Point(238, 4)
+        Me.cmb介護保険サービス名称2.Location = New System.Drawing.Point(429, 4)
         Me.cmb介護保険サービス名称2.Name = "cmb介護保険サービス名称2"
         Me.cmb介護保険サービス名称2.Size = New System.Drawing.Size(96, 20)
         Me.cmb介護保険サービス名称2.TabIndex = 23
@@ -306,16 +289,16 @@ Partial Class f付帯サービス設定と表示
         'btn一括設定2
         '
         Me.zBase一括設定.Controls.Add(Me.btn一括設定2)
-        Me.btn一括設定2.Location = New System.Drawing.Point(336, 3)
+        Me.btn一括設定2.Location = New System.Drawing.Point(429, 26)
         Me.btn一括設定2.Name = "btn一括設定2"
-        Me.btn一括設定2.Size = New System.Drawing.Size(40, 22)
+        Me.btn一括設定2.Size = New System.Drawing.Size(48, 22)
         Me.btn一括設定2.TabIndex = 24
         Me.btn一括設定2.Text = "設定"
         '
         'cmb介護保険サービス名称3
         '
         Me.zBase一括設定.Controls.Add(Me.cmb介護保険サービス名称3)
-        Me.cmb介護保険サービス名称3.Location = New System.Drawing.Point(380, 4)
+        Me.cmb介護保険サービス名称3.Location = New System.Drawing.Point(528, 4)
         Me.cmb介護保険サービス名称3.Name = "cmb介護保険サービス名称3"
         Me.cmb介護保険サービス名称3.Size = New System.Drawing.Size(96, 20)
         Me.cmb介護保険サービス名称3.TabIndex = 25
@@ -324,16 +307,16 @@ Partial Class f付帯サービス設定と表示
         'btn一括設定3
         '
         Me.zBase一括設定.Controls.Add(Me.btn一括設定3)
-        Me.btn一括設定3.Location = New System.Drawing.Point(478, 3)
+        Me.btn一括設定3.Location = New System.Drawing.Point(528, 26)
         Me.btn一括設定3.Name = "btn一括設定3"
-        Me.btn一括設定3.Size = New System.Drawing.Size(40, 22)
+        Me.btn一括設定3.Size = New System.Drawing.Size(48, 22)
         Me.btn一括設定3.TabIndex = 26
         Me.btn一括設定3.Text = "設定"
         '
         'cmb介護保険サービス名称4
         '
         Me.zBase一括設定.Controls.Add(Me.cmb介護保険サービス名称4)
-        Me.cmb介護保険サービス名称4.Location = New System.Drawing.Point(522, 4)
+        Me.cmb介護保険サービス名称4.Location = New System.Drawing.Point(627, 4)
         Me.cmb介護保険サービス名称4.Name = "cmb介護保険サービス名称4"
         Me.cmb介護保険サービス名称4.Size = New System.Drawing.Size(96, 20)
         Me.cmb介護保険サービス名称4.TabIndex = 27
@@ -342,16 +325,16 @@ Partial Class f付帯サービス設定と表示
         'btn一括設定4
         '
         Me.zBase一括設定.Controls.Add(Me.btn一括設定4)
-        Me.btn一括設定4.Location = New System.Drawing.Point(620, 3)
+        Me.btn一括設定4.Location = New System.Drawing.Point(627, 26)
         Me.btn一括設定4.Name = "btn一括設定4"
-        Me.btn一括設定4.Size = New System.Drawing.Size(40, 22)
+        Me.btn一括設定4.Size = New System.Drawing.Size(48, 22)
         Me.btn一括設定4.TabIndex = 28
         Me.btn一括設定4.Text = "設定"
         '
         'cmb介護保険サービス名称5
         '
         Me.zBase一括設定.Controls.Add(Me.cmb介護保険サービス名称5)
-        Me.cmb介護保険サービス名称5.Location = New System.Drawing.Point(664, 4)
+        Me.cmb介護保険サービス名称5.Location = New System.Drawing.Point(726, 4)
         Me.cmb介護保険サービス名称5.Name = "cmb介護保険サービス名称5"
         Me.cmb介護保険サービス名称5.Size = New System.Drawing.Size(96, 20)
         Me.cmb介護保険サービス名称5.TabIndex = 29
@@ -360,16 +343,16 @@ Partial Class f付帯サービス設定と表示
         'btn一括設定5
         '
         Me.zBase一括設定.Controls.Add(Me.btn一括設定5)
-        Me.btn一括設定5.Location = New System.Drawing.Point(762, 3)
+        Me.btn一括設定5.Location = New System.Drawing.Point(726, 26)
         Me.btn一括設定5.Name = "btn一括設定5"
-        Me.btn一括設定5.Size = New System.Drawing.Size(40, 22)
+        Me.btn一括設定5.Size = New System.Drawing.Size(48, 22)
         Me.btn一括設定5.TabIndex = 30
         Me.btn一括設定5.Text = "設定"
         '
         'cmb介護保険サービス名称6
         '
         Me.zBase一括設定.Controls.Add(Me.cmb介護保険サービス名称6)
-        Me.cmb介護保険サービス名称6.Location = New System.Drawing.Point(806, 4)
+        Me.cmb介護保険サービス名称6.Location = New System.Drawing.Point(825, 4)
         Me.cmb介護保険サービス名称6.Name = "cmb介護保険サービス名称6"
         Me.cmb介護保険サービス名称6.Size = New System.Drawing.Size(96, 20)
         Me.cmb介護保険サービス名称6.TabIndex = 31
@@ -378,9 +361,9 @@ Partial Class f付帯サービス設定と表示
         'btn一括設定6
         '
         Me.zBase一括設定.Controls.Add(Me.btn一括設定6)
-        Me.btn一括設定6.Location = New System.Drawing.Point(904, 3)
+        Me.btn一括設定6.Location = New System.Drawing.Point(825, 26)
         Me.btn一括設定6.Name = "btn一括設定6"
-        Me.btn一括設定6.Size = New System.Drawing.Size(40, 22)
+        Me.btn一括設定6.Size = New System.Drawing.Size(48, 22)
         Me.btn一括設定6.TabIndex = 32
         Me.btn一括設定6.Text = "設定"
         '
@@ -416,7 +399,7 @@ Partial Class f付帯サービス設定と表示
         'Label1
         '
         Me.zBase合計.Controls.Add(Me.Label1)
-        Me.Label1.Location = New System.Drawing.Point(96, 6)
+        Me.Label1.Location = New System.Drawing.Point(330, 6)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(96, 12)
         Me.Label1.TabIndex = 36
@@ -427,7 +410,7 @@ Partial Class f付帯サービス設定と表示
         'Label23
         '
         Me.zBase合計.Controls.Add(Me.Label23)
-        Me.Label23.Location = New System.Drawing.Point(96, 24)
+        Me.Label23.Location = New System.Drawing.Point(330, 24)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(96, 12)
         Me.Label23.TabIndex = 37
@@ -438,7 +421,7 @@ Partial Class f付帯サービス設定と表示
         'Label3
         '
         Me.zBase合計.Controls.Add(Me.Label3)
-        Me.Label3.Location = New System.Drawing.Point(238, 6)
+        Me.Label3.Location = New System.Drawing.Point(429, 6)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(96, 12)
         Me.Label3.TabIndex = 38
@@ -449,7 +432,7 @@ Partial Class f付帯サービス設定と表示
         'Label22
         '
         Me.zBase合計.Controls.Add(Me.Label22)
-        Me.Label22.Location = New System.Drawing.Point(238, 24)
+        Me.Label22.Location = New System.Drawing.Point(429, 24)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(96, 12)
         Me.Label22.TabIndex = 39
@@ -460,7 +443,7 @@ Partial Class f付帯サービス設定と表示
         'Label6
         '
         Me.zBase合計.Controls.Add(Me.Label6)
-        Me.Label6.Location = New System.Drawing.Point(380, 6)
+        Me.Label6.Location = New System.Drawing.Point(528, 6)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(96, 12)
         Me.Label6.TabIndex = 40
@@ -471,7 +454,7 @@ Partial Class f付帯サービス設定と表示
         'Label21
         '
         Me.zBase合計.Controls.Add(Me.Label21)
-        Me.Label21.Location = New System.Drawing.Point(380, 24)
+        Me.Label21.Location = New System.Drawing.Point(528, 24)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(96, 12)
         Me.Label21.TabIndex = 41
@@ -482,7 +465,7 @@ Partial Class f付帯サービス設定と表示
         'Label10
         '
         Me.zBase合計.Controls.Add(Me.Label10)
-        Me.Label10.Location = New System.Drawing.Point(522, 6)
+        Me.Label10.Location = New System.Drawing.Point(627, 6)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(96, 12)
         Me.Label10.TabIndex = 42
@@ -493,7 +476,7 @@ Partial Class f付帯サービス設定と表示
         'Label18
         '
         Me.zBase合計.Controls.Add(Me.Label18)
-        Me.Label18.Location = New System.Drawing.Point(522, 24)
+        Me.Label18.Location = New System.Drawing.Point(627, 24)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(96, 12)
         Me.Label18.TabIndex = 43
@@ -504,7 +487,7 @@ Partial Class f付帯サービス設定と表示
         'Label11
         '
         Me.zBase合計.Controls.Add(Me.Label11)
-        Me.Label11.Location = New System.Drawing.Point(664, 6)
+        Me.Label11.Location = New System.Drawing.Point(726, 6)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(96, 12)
         Me.Label11.TabIndex = 44
@@ -515,7 +498,7 @@ Partial Class f付帯サービス設定と表示
         'Label16
         '
         Me.zBase合計.Controls.Add(Me.Label16)
-        Me.Label16.Location = New System.Drawing.Point(664, 24)
+        Me.Label16.Location = New System.Drawing.Point(726, 24)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(96, 12)
         Me.Label16.TabIndex = 45
@@ -526,7 +509,7 @@ Partial Class f付帯サービス設定と表示
         'Label14
         '
         Me.zBase合計.Controls.Add(Me.Label14)
-        Me.Label14.Location = New System.Drawing.Point(806, 6)
+        Me.Label14.Location = New System.Drawing.Point(825, 6)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(96, 12)
         Me.Label14.TabIndex = 46
@@ -537,7 +520,7 @@ Partial Class f付帯サービス設定と表示
         'Label15
         '
         Me.zBase合計.Controls.Add(Me.Label15)
-        Me.Label15.Location = New System.Drawing.Point(806, 24)
+        Me.Label15.Location = New System.Drawing.Point(825, 24)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(96, 12)
         Me.Label15.TabIndex = 47
@@ -558,7 +541,7 @@ Partial Class f付帯サービス設定と表示
         '
         Me.Panel2.Controls.Add(Me.lbl表示件数)
         Me.lbl表示件数.AutoSize = True
-        Me.lbl表示件数.Location = New System.Drawing.Point(17, 5)
+        Me.lbl表示件数.Location = New System.Drawing.Point(840, 5)
         Me.lbl表示件数.Name = "lbl表示件数"
         Me.lbl表示件数.Size = New System.Drawing.Size(51, 12)
         Me.lbl表示件数.TabIndex = 49
@@ -568,7 +551,7 @@ Partial Class f付帯サービス設定と表示
         '
         Me.Panel2.Controls.Add(Me.lbl利用者名_月日)
         Me.lbl利用者名_月日.AutoSize = True
-        Me.lbl利用者名_月日.Location = New System.Drawing.Point(80, 5)
+        Me.lbl利用者名_月日.Location = New System.Drawing.Point(4, 5)
         Me.lbl利用者名_月日.Name = "lbl利用者名_月日"
         Me.lbl利用者名_月日.Size = New System.Drawing.Size(53, 12)
         Me.lbl利用者名_月日.TabIndex = 50
@@ -578,7 +561,7 @@ Partial Class f付帯サービス設定と表示
         '
         Me.Panel2.Controls.Add(Me.lbl開始時間)
         Me.lbl開始時間.AutoSize = True
-        Me.lbl開始時間.Location = New System.Drawing.Point(240, 5)
+        Me.lbl開始時間.Location = New System.Drawing.Point(80, 5)
         Me.lbl開始時間.Name = "lbl開始時間"
         Me.lbl開始時間.Size = New System.Drawing.Size(53, 12)
         Me.lbl開始時間.TabIndex = 51
@@ -588,7 +571,7 @@ Partial Class f付帯サービス設定と表示
         '
         Me.Panel2.Controls.Add(Me.lbl介護保険サービス名称)
         Me.lbl介護保険サービス名称.AutoSize = True
-        Me.lbl介護保険サービス名称.Location = New System.Drawing.Point(400, 5)
+        Me.lbl介護保険サービス名称.Location = New System.Drawing.Point(160, 5)
         Me.lbl介護保険サービス名称.Name = "lbl介護保険サービス名称"
         Me.lbl介護保険サービス名称.Size = New System.Drawing.Size(89, 12)
         Me.lbl介護保険サービス名称.TabIndex = 52
@@ -598,7 +581,7 @@ Partial Class f付帯サービス設定と表示
         '
         Me.Panel2.Controls.Add(Me.lblサービス種類数)
         Me.lblサービス種類数.AutoSize = True
-        Me.lblサービス種類数.Location = New System.Drawing.Point(760, 5)
+        Me.lblサービス種類数.Location = New System.Drawing.Point(284, 5)
         Me.lblサービス種類数.Name = "lblサービス種類数"
         Me.lblサービス種類数.Size = New System.Drawing.Size(65, 12)
         Me.lblサービス種類数.TabIndex = 53
@@ -611,6 +594,26 @@ Partial Class f付帯サービス設定と表示
         Me.My一覧SelectList_日常業務_付帯1.Name = "My一覧SelectList_日常業務_付帯1"
         Me.My一覧SelectList_日常業務_付帯1.Size = New System.Drawing.Size(948, 400)
         Me.My一覧SelectList_日常業務_付帯1.TabIndex = 54
+        '
+        'My日付表示パネル1
+        '
+        Me.Controls.Add(Me.My日付表示パネル1)
+        Me.My日付表示パネル1._MyMajorNo = TelmeVik.en.タブボタン_番号.日常業務
+        Me.My日付表示パネル1._My日付情報_表示 = True
+        Me.My日付表示パネル1._My表示パターン = TelmeVik.My日付表示パネル.en日付表示パネル_表示パターン.年月日_曜日
+        Me.My日付表示パネル1.Location = New System.Drawing.Point(18, 45)
+        Me.My日付表示パネル1.Name = "My日付表示パネル1"
+        Me.My日付表示パネル1.Size = New System.Drawing.Size(712, 56)
+        Me.My日付表示パネル1.TabIndex = 0
+        '
+        'My利用者パネル1
+        '
+        Me.Controls.Add(Me.My利用者パネル1)
+        Me.My利用者パネル1.Location = New System.Drawing.Point(18, 45)
+        Me.My利用者パネル1.Name = "My利用者パネル1"
+        Me.My利用者パネル1.Size = New System.Drawing.Size(712, 56)
+        Me.My利用者パネル1.TabIndex = 1
+        Me.My利用者パネル1.Visible = False
         '
         'PictureBox1
         '
