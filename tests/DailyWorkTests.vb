@@ -25,13 +25,8 @@ Public Class DailyWorkTests
         Return s
     End Function
 
-    ''' <summary>A complaint taken today at 09:30 by a staff member is saved, listed when the screen reopens and read back from the list.</summary>
-    <Fact>
-    Public Sub Complaint_SavedListedAndReadBack()
-        Using c = _fx.Open(SqlServerFixture.Db)
-            SqlServerFixture.Run(c, "Insert Into [M_登録情報_職員] ([職員コード],[Sei],[Mei],[有効フラグ],[レコード作成情報]) Values ('S11','受付','花子','1','2024/04/01 09:00:00');Update [M_登録情報_職員] Set [レコード更新情報] = GetDate() Where [職員コード] = 'S11';Update [K_管理情報] Set [職員情報_更新日] = GetDate()")
-        End Using
-        mCashManager.ReloadCashData(True)
+    ''' <summary>The complaint page started on a new, empty entry.</summary>
+    Private Shared Function NewComplaint() As cV4_日常業務_苦情処理
         Dim s As cV4_日常業務_苦情処理 = Nothing
         TelmeVikClientScreenTests.Answered(Function()
                      s = New cV4_日常業務_苦情処理
@@ -40,6 +35,17 @@ Public Class DailyWorkTests
                      s.InvokeData2Screen()
                      Return True
                  End Function)
+        Return s
+    End Function
+
+    ''' <summary>A complaint taken today at 09:30 by a staff member is saved, listed when the screen reopens and read back from the list.</summary>
+    <Fact>
+    Public Sub Complaint_SavedListedAndReadBack()
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [M_登録情報_職員] ([職員コード],[Sei],[Mei],[有効フラグ],[レコード作成情報]) Values ('S11','受付','花子','1','2024/04/01 09:00:00');Update [M_登録情報_職員] Set [レコード更新情報] = GetDate() Where [職員コード] = 'S11';Update [K_管理情報] Set [職員情報_更新日] = GetDate()")
+        End Using
+        mCashManager.ReloadCashData(True)
+        Dim s = NewComplaint()
         Dim cmb = C(Of ComboBox)(s, "cmb受付担当")
         cmb.SelectedItem = cmb.Items.Cast(Of _請求viewer.cComboData)().First(Function(i) i.内部キー = "S11")
         C(Of CheckBox)(s, "chk要回答").Checked = True
@@ -71,14 +77,7 @@ Public Class DailyWorkTests
             SqlServerFixture.Run(c, "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[性別],[生年月日],[有効フラグ]) Values ('KYC1','苦情','太郎','男性','1939/01/02','1');Update [K_管理情報] Set [利用者_基本_更新日] = GetDate()")
         End Using
         mCashManager.ReloadCashData(True)
-        Dim s As cV4_日常業務_苦情処理 = Nothing
-        TelmeVikClientScreenTests.Answered(Function()
-                     s = New cV4_日常業務_苦情処理
-                     s.クライアントForm_Myプログラム開始()
-                     s.InvokeClearData()
-                     s.InvokeData2Screen()
-                     Return True
-                 End Function)
+        Dim s = NewComplaint()
         s.カテゴリ別共通リスト_Click("KYC1")
         Assert.Contains("苦情", C(Of TextBox)(s, "txt本人氏名").Text)
         ' The form's own sex combo (user controls on it hold inner combos of the same name).
