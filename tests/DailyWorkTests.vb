@@ -344,4 +344,21 @@ Public Class DailyWorkTests
         Assert.True(btns.Min(Function(b) b.Left) - list.Left > 300) ' a row's kind count "(n)" is drawn at x 284
         Assert.True(btns.Max(Function(b) b.Right) <= list.Right)
     End Sub
+
+    ''' <summary>The diary's creation-date box carries the entry's 年月日: the date entered there is what the entry is saved under, and a loaded entry's date shows in it.</summary>
+    <Fact>
+    Public Sub DiaryCreationDate_IsTheEntryDate()
+        Dim s = Started(Of c日常業務_業務日誌)()
+        Dim d = C(Of MyDate)(s, "Date作成日")
+        d._My日付 = New Date(2026, 12, 3)
+        Assert.True(TelmeVikClientScreenTests.Answered(Function() s.InvokeScreen2Data()))
+        Dim data = DirectCast(s.PropData, cデータ_日常業務_日誌_基本)
+        Assert.Equal(New Date(2026, 12, 3), data.年月日)
+        data.年月日 = New Date(2026, 12, 5)
+        TelmeVikClientScreenTests.Answered(Function()
+                                               s.InvokeData2Screen()
+                                               Return True
+                                           End Function)
+        Assert.Equal(New Date(2026, 12, 5), d._My日付)
+    End Sub
 End Class

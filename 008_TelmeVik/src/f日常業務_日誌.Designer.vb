@@ -54,7 +54,6 @@ Partial Class f日常業務_日誌
         Me.chk作成番号 = New System.Windows.Forms.TextBox()
         Me.chk登録Seq番号 = New System.Windows.Forms.TextBox()
         Me.chk職員コード = New System.Windows.Forms.TextBox()
-        Me.date年月日 = New TelmeVik.MyDate()
         Me.chk項目 = New System.Windows.Forms.TextBox()
         Me.My日常業務_日誌_パネル1 = New TelmeVik.My日常業務_日誌_パネル()
         Me.gb作成ボックス.SuspendLayout()
@@ -273,7 +272,7 @@ Partial Class f日常業務_日誌
         Me.Date作成日.Location = New System.Drawing.Point(0, 2)
         Me.Date作成日.Name = "Date作成日"
         Me.Date作成日.Size = New System.Drawing.Size(125, 19)
-        Me.Date作成日.Tag = "最新作成日,datetime"
+        Me.Date作成日.Tag = "年月日,datetime"
         '
         'Pnl行編集
         '
@@ -393,14 +392,6 @@ Partial Class f日常業務_日誌
         Me.chk職員コード.Size = New System.Drawing.Size(80, 19)
         Me.chk職員コード.Tag = "職員コード,varchar"
         '
-        'date年月日
-        '
-        Me.gb認証欄名.Controls.Add(Me.date年月日)
-        Me.date年月日.Location = New System.Drawing.Point(352, 70)
-        Me.date年月日.Name = "date年月日"
-        Me.date年月日.Size = New System.Drawing.Size(125, 19)
-        Me.date年月日.Tag = "年月日,datetime"
-        '
         'chk項目
         '
         Me.gb認証欄名.Controls.Add(Me.chk項目)
@@ -480,7 +471,6 @@ Partial Class f日常業務_日誌
     Friend WithEvents chk作成番号 As System.Windows.Forms.TextBox
     Friend WithEvents chk登録Seq番号 As System.Windows.Forms.TextBox
     Friend WithEvents chk職員コード As System.Windows.Forms.TextBox
-    Friend WithEvents date年月日 As TelmeVik.MyDate
     Friend WithEvents chk項目 As System.Windows.Forms.TextBox
     Friend WithEvents My日常業務_日誌_パネル1 As TelmeVik.My日常業務_日誌_パネル
 End Class
