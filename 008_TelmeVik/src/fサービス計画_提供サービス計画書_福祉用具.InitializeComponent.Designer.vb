@@ -393,9 +393,9 @@ Partial Class fサービス計画_提供サービス計画書_福祉用具
         'Tab福祉用具計画書
         '
         Me.Tab福祉用具計画書.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Tab福祉用具計画書.Location = New System.Drawing.Point(16, 150)
+        Me.Tab福祉用具計画書.Location = New System.Drawing.Point(16, 162)
         Me.Tab福祉用具計画書.Name = "Tab福祉用具計画書"
-        Me.Tab福祉用具計画書.Size = New System.Drawing.Size(985, 490)
+        Me.Tab福祉用具計画書.Size = New System.Drawing.Size(985, 478)
         '
         'DateS計画変更日
         '
@@ -433,7 +433,7 @@ Partial Class fサービス計画_提供サービス計画書_福祉用具
         Me.Tab相談内容.Location = New System.Drawing.Point(10, 470)
         Me.Tab相談内容.Name = "Tab相談内容"
         Me.Tab相談内容.Size = New System.Drawing.Size(150, 20)
-        Me.Tab相談内容.Text = "Tab相談内容"
+        Me.Tab相談内容.Text = "相談内容"
         '
         'Tab身体状況ADL
         '
@@ -442,7 +442,7 @@ Partial Class fサービス計画_提供サービス計画書_福祉用具
         Me.Tab身体状況ADL.Location = New System.Drawing.Point(170, 470)
         Me.Tab身体状況ADL.Name = "Tab身体状況ADL"
         Me.Tab身体状況ADL.Size = New System.Drawing.Size(150, 20)
-        Me.Tab身体状況ADL.Text = "Tab身体状況ADL"
+        Me.Tab身体状況ADL.Text = "身体状況・ADL"
         '
         'Tab介護環境
         '
@@ -451,7 +451,7 @@ Partial Class fサービス計画_提供サービス計画書_福祉用具
         Me.Tab介護環境.Location = New System.Drawing.Point(330, 470)
         Me.Tab介護環境.Name = "Tab介護環境"
         Me.Tab介護環境.Size = New System.Drawing.Size(150, 20)
-        Me.Tab介護環境.Text = "Tab介護環境"
+        Me.Tab介護環境.Text = "介護環境"
         '
         'Label8
         '
@@ -1127,7 +1127,7 @@ Partial Class fサービス計画_提供サービス計画書_福祉用具
         Me.Tab居宅サービス計画.Location = New System.Drawing.Point(490, 470)
         Me.Tab居宅サービス計画.Name = "Tab居宅サービス計画"
         Me.Tab居宅サービス計画.Size = New System.Drawing.Size(150, 20)
-        Me.Tab居宅サービス計画.Text = "Tab居宅サービス計画"
+        Me.Tab居宅サービス計画.Text = "居宅サービス計画"
         '
         'GroupBox6
         '
@@ -1209,7 +1209,7 @@ Partial Class fサービス計画_提供サービス計画書_福祉用具
         Me.Tab利用者情報.Location = New System.Drawing.Point(650, 470)
         Me.Tab利用者情報.Name = "Tab利用者情報"
         Me.Tab利用者情報.Size = New System.Drawing.Size(150, 20)
-        Me.Tab利用者情報.Text = "Tab利用者情報"
+        Me.Tab利用者情報.Text = "利用者情報"
         '
         'txt利用者_住所_番地以下
         '
@@ -1600,7 +1600,7 @@ Partial Class fサービス計画_提供サービス計画書_福祉用具
         Me.Tab意欲意向.Location = New System.Drawing.Point(810, 470)
         Me.Tab意欲意向.Name = "Tab意欲意向"
         Me.Tab意欲意向.Size = New System.Drawing.Size(150, 20)
-        Me.Tab意欲意向.Text = "Tab意欲意向"
+        Me.Tab意欲意向.Text = "意欲・意向"
         '
         'gb_利用者の意欲意向
         '
@@ -1652,7 +1652,7 @@ Partial Class fサービス計画_提供サービス計画書_福祉用具
         Me.Tab課題目標.Location = New System.Drawing.Point(10, 496)
         Me.Tab課題目標.Name = "Tab課題目標"
         Me.Tab課題目標.Size = New System.Drawing.Size(150, 20)
-        Me.Tab課題目標.Text = "Tab課題目標"
+        Me.Tab課題目標.Text = "課題・目標"
         '
         'pnl課題目標_ヘッダ
         '

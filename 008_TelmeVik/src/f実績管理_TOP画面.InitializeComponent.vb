@@ -658,133 +658,133 @@ Partial Class f実績管理_TOP画面
         Me.zBase設定現況.Controls.Add(Me.grp事業所状況)
         Me.grp事業所状況.Name = "grp事業所状況"
         Me.grp事業所状況.Location = New System.Drawing.Point(20, 370)
-        Me.grp事業所状況.Size = New System.Drawing.Size(470, 200)
+        Me.grp事業所状況.Size = New System.Drawing.Size(470, 230)
         Me.grp事業所状況.Text = "事業所状況"
         Me.grp事業所状況.Controls.Add(Me.lbl提供事業所実績報告確認状況)
         Me.lbl提供事業所実績報告確認状況.Name = "lbl提供事業所実績報告確認状況"
-        Me.lbl提供事業所実績報告確認状況.Location = New System.Drawing.Point(10, 40)
+        Me.lbl提供事業所実績報告確認状況.Location = New System.Drawing.Point(10, 62)
         Me.lbl提供事業所実績報告確認状況.AutoSize = True
         Me.lbl提供事業所実績報告確認状況.Text = "<提供事業所実績報告確認状況>"
         Me.grp事業所状況.Controls.Add(Me.Label195)
         Me.Label195.Name = "Label195"
-        Me.Label195.Location = New System.Drawing.Point(10, 18)
+        Me.Label195.Location = New System.Drawing.Point(10, 20)
         Me.Label195.AutoSize = True
         Me.Label195.Text = "全事業所数"
         Me.grp事業所状況.Controls.Add(Me.lbl全事業所数)
         Me.lbl全事業所数.Name = "lbl全事業所数"
-        Me.lbl全事業所数.Location = New System.Drawing.Point(80, 18)
+        Me.lbl全事業所数.Location = New System.Drawing.Point(80, 20)
         Me.lbl全事業所数.Size = New System.Drawing.Size(50, 14)
         Me.lbl全事業所数.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.grp事業所状況.Controls.Add(Me.Label196)
         Me.Label196.Name = "Label196"
-        Me.Label196.Location = New System.Drawing.Point(132, 18)
+        Me.Label196.Location = New System.Drawing.Point(132, 20)
         Me.Label196.AutoSize = True
         Me.Label196.Text = "件"
         Me.grp事業所状況.Controls.Add(Me.Label25)
         Me.Label25.Name = "Label25"
-        Me.Label25.Location = New System.Drawing.Point(150, 18)
+        Me.Label25.Location = New System.Drawing.Point(160, 20)
         Me.Label25.AutoSize = True
         Me.Label25.Text = "（基準年月の提供事業所数）"
         Me.grp事業所状況.Controls.Add(Me.zBase事業所状況_割合)
         Me.zBase事業所状況_割合.Name = "zBase事業所状況_割合"
-        Me.zBase事業所状況_割合.Location = New System.Drawing.Point(342, 70)
-        Me.zBase事業所状況_割合.Size = New System.Drawing.Size(90, 70)
-        Me.grp事業所状況.Controls.Add(Me.panel色_報告完了)
+        Me.zBase事業所状況_割合.Location = New System.Drawing.Point(160, 95)
+        Me.zBase事業所状況_割合.Size = New System.Drawing.Size(260, 70)
+        Me.zBase事業所状況_割合.Controls.Add(Me.panel色_報告完了)
         Me.panel色_報告完了.Name = "panel色_報告完了"
-        Me.panel色_報告完了.Location = New System.Drawing.Point(160, 71)
+        Me.panel色_報告完了.Location = New System.Drawing.Point(0, 1)
         Me.panel色_報告完了.Size = New System.Drawing.Size(12, 12)
         Me.panel色_報告完了.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.panel色_報告完了.BackColor = System.Drawing.Color.FromArgb(0, 112, 192)
-        Me.grp事業所状況.Controls.Add(Me.Label200)
+        Me.zBase事業所状況_割合.Controls.Add(Me.Label200)
         Me.Label200.Name = "Label200"
-        Me.Label200.Location = New System.Drawing.Point(178, 70)
+        Me.Label200.Location = New System.Drawing.Point(18, 0)
         Me.Label200.AutoSize = True
         Me.Label200.Text = "報告完了"
-        Me.grp事業所状況.Controls.Add(Me.lbl件数_報告完了)
+        Me.zBase事業所状況_割合.Controls.Add(Me.lbl件数_報告完了)
         Me.lbl件数_報告完了.Name = "lbl件数_報告完了"
-        Me.lbl件数_報告完了.Location = New System.Drawing.Point(270, 70)
+        Me.lbl件数_報告完了.Location = New System.Drawing.Point(110, 0)
         Me.lbl件数_報告完了.Size = New System.Drawing.Size(50, 14)
         Me.lbl件数_報告完了.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.grp事業所状況.Controls.Add(Me.Label201)
+        Me.zBase事業所状況_割合.Controls.Add(Me.Label201)
         Me.Label201.Name = "Label201"
-        Me.Label201.Location = New System.Drawing.Point(322, 70)
+        Me.Label201.Location = New System.Drawing.Point(162, 0)
         Me.Label201.AutoSize = True
         Me.Label201.Text = "件"
         Me.zBase事業所状況_割合.Controls.Add(Me.lbl割合_報告完了)
         Me.lbl割合_報告完了.Name = "lbl割合_報告完了"
-        Me.lbl割合_報告完了.Location = New System.Drawing.Point(0, 0)
+        Me.lbl割合_報告完了.Location = New System.Drawing.Point(182, 0)
         Me.lbl割合_報告完了.Size = New System.Drawing.Size(45, 14)
         Me.lbl割合_報告完了.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.zBase事業所状況_割合.Controls.Add(Me.Label202)
         Me.Label202.Name = "Label202"
-        Me.Label202.Location = New System.Drawing.Point(47, 0)
+        Me.Label202.Location = New System.Drawing.Point(229, 0)
         Me.Label202.AutoSize = True
         Me.Label202.Text = "%"
-        Me.grp事業所状況.Controls.Add(Me.panel色_一部報告)
+        Me.zBase事業所状況_割合.Controls.Add(Me.panel色_一部報告)
         Me.panel色_一部報告.Name = "panel色_一部報告"
-        Me.panel色_一部報告.Location = New System.Drawing.Point(160, 93)
+        Me.panel色_一部報告.Location = New System.Drawing.Point(0, 23)
         Me.panel色_一部報告.Size = New System.Drawing.Size(12, 12)
         Me.panel色_一部報告.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.panel色_一部報告.BackColor = System.Drawing.Color.FromArgb(237, 125, 49)
-        Me.grp事業所状況.Controls.Add(Me.Label24)
+        Me.zBase事業所状況_割合.Controls.Add(Me.Label24)
         Me.Label24.Name = "Label24"
-        Me.Label24.Location = New System.Drawing.Point(178, 92)
+        Me.Label24.Location = New System.Drawing.Point(18, 22)
         Me.Label24.AutoSize = True
         Me.Label24.Text = "一部報告"
-        Me.grp事業所状況.Controls.Add(Me.lbl件数_一部報告)
+        Me.zBase事業所状況_割合.Controls.Add(Me.lbl件数_一部報告)
         Me.lbl件数_一部報告.Name = "lbl件数_一部報告"
-        Me.lbl件数_一部報告.Location = New System.Drawing.Point(270, 92)
+        Me.lbl件数_一部報告.Location = New System.Drawing.Point(110, 22)
         Me.lbl件数_一部報告.Size = New System.Drawing.Size(50, 14)
         Me.lbl件数_一部報告.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.grp事業所状況.Controls.Add(Me.Label75)
+        Me.zBase事業所状況_割合.Controls.Add(Me.Label75)
         Me.Label75.Name = "Label75"
-        Me.Label75.Location = New System.Drawing.Point(322, 92)
+        Me.Label75.Location = New System.Drawing.Point(162, 22)
         Me.Label75.AutoSize = True
         Me.Label75.Text = "件"
         Me.zBase事業所状況_割合.Controls.Add(Me.lbl割合_一部報告)
         Me.lbl割合_一部報告.Name = "lbl割合_一部報告"
-        Me.lbl割合_一部報告.Location = New System.Drawing.Point(0, 22)
+        Me.lbl割合_一部報告.Location = New System.Drawing.Point(182, 22)
         Me.lbl割合_一部報告.Size = New System.Drawing.Size(45, 14)
         Me.lbl割合_一部報告.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.zBase事業所状況_割合.Controls.Add(Me.Label175)
         Me.Label175.Name = "Label175"
-        Me.Label175.Location = New System.Drawing.Point(47, 22)
+        Me.Label175.Location = New System.Drawing.Point(229, 22)
         Me.Label175.AutoSize = True
         Me.Label175.Text = "%"
-        Me.grp事業所状況.Controls.Add(Me.panel色_未報告)
+        Me.zBase事業所状況_割合.Controls.Add(Me.panel色_未報告)
         Me.panel色_未報告.Name = "panel色_未報告"
-        Me.panel色_未報告.Location = New System.Drawing.Point(160, 115)
+        Me.panel色_未報告.Location = New System.Drawing.Point(0, 45)
         Me.panel色_未報告.Size = New System.Drawing.Size(12, 12)
         Me.panel色_未報告.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.panel色_未報告.BackColor = System.Drawing.Color.FromArgb(112, 173, 71)
-        Me.grp事業所状況.Controls.Add(Me.Label177)
+        Me.zBase事業所状況_割合.Controls.Add(Me.Label177)
         Me.Label177.Name = "Label177"
-        Me.Label177.Location = New System.Drawing.Point(178, 114)
+        Me.Label177.Location = New System.Drawing.Point(18, 44)
         Me.Label177.AutoSize = True
         Me.Label177.Text = "未報告"
-        Me.grp事業所状況.Controls.Add(Me.lbl件数_未報告)
+        Me.zBase事業所状況_割合.Controls.Add(Me.lbl件数_未報告)
         Me.lbl件数_未報告.Name = "lbl件数_未報告"
-        Me.lbl件数_未報告.Location = New System.Drawing.Point(270, 114)
+        Me.lbl件数_未報告.Location = New System.Drawing.Point(110, 44)
         Me.lbl件数_未報告.Size = New System.Drawing.Size(50, 14)
         Me.lbl件数_未報告.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.grp事業所状況.Controls.Add(Me.Label179)
+        Me.zBase事業所状況_割合.Controls.Add(Me.Label179)
         Me.Label179.Name = "Label179"
-        Me.Label179.Location = New System.Drawing.Point(322, 114)
+        Me.Label179.Location = New System.Drawing.Point(162, 44)
         Me.Label179.AutoSize = True
         Me.Label179.Text = "件"
         Me.zBase事業所状況_割合.Controls.Add(Me.lbl割合_未報告)
         Me.lbl割合_未報告.Name = "lbl割合_未報告"
-        Me.lbl割合_未報告.Location = New System.Drawing.Point(0, 44)
+        Me.lbl割合_未報告.Location = New System.Drawing.Point(182, 44)
         Me.lbl割合_未報告.Size = New System.Drawing.Size(45, 14)
         Me.lbl割合_未報告.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.zBase事業所状況_割合.Controls.Add(Me.Label181)
         Me.Label181.Name = "Label181"
-        Me.Label181.Location = New System.Drawing.Point(47, 44)
+        Me.Label181.Location = New System.Drawing.Point(229, 44)
         Me.Label181.AutoSize = True
         Me.Label181.Text = "%"
         Me.grp事業所状況.Controls.Add(Me.My円グラフ_提供事業所実績報告確認状況)
         Me.My円グラフ_提供事業所実績報告確認状況.Name = "My円グラフ_提供事業所実績報告確認状況"
-        Me.My円グラフ_提供事業所実績報告確認状況.Location = New System.Drawing.Point(10, 56)
+        Me.My円グラフ_提供事業所実績報告確認状況.Location = New System.Drawing.Point(10, 80)
         Me.My円グラフ_提供事業所実績報告確認状況.Size = New System.Drawing.Size(140, 140)
         Me.zBase設定現況.Controls.Add(Me.grp介護支援専門員１人当たりの平均給付管理件数)
         Me.grp介護支援専門員１人当たりの平均給付管理件数.Name = "grp介護支援専門員１人当たりの平均給付管理件数"

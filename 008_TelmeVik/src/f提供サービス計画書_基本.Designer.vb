@@ -484,10 +484,10 @@ Partial Public Class f提供サービス計画書_基本
         '
         'lbl選択リスト
         '
-        Me.grp計画作成日.Controls.Add(Me.lbl選択リスト)
+        Me.Controls.Add(Me.lbl選択リスト)
         Me.lbl選択リスト.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl選択リスト.AutoSize = True
-        Me.lbl選択リスト.Location = New System.Drawing.Point(8, 18)
+        Me.lbl選択リスト.Location = New System.Drawing.Point(764, 86)
         Me.lbl選択リスト.Name = "lbl選択リスト"
         Me.lbl選択リスト.Size = New System.Drawing.Size(120, 12)
         Me.lbl選択リスト.Text = "選択リスト"
@@ -497,6 +497,7 @@ Partial Public Class f提供サービス計画書_基本
         Me.grp計画作成日.Controls.Add(Me.chkPK_計画基準)
         Me.chkPK_計画基準.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.chkPK_計画基準.AutoSize = True
+        Me.chkPK_計画基準.Visible = False
         Me.chkPK_計画基準.Location = New System.Drawing.Point(136, 18)
         Me.chkPK_計画基準.Name = "chkPK_計画基準"
         Me.chkPK_計画基準.Size = New System.Drawing.Size(180, 16)
@@ -508,6 +509,7 @@ Partial Public Class f提供サービス計画書_基本
         Me.grp計画作成日.Controls.Add(Me.chkmサービス種別)
         Me.chkmサービス種別.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.chkmサービス種別.AutoSize = True
+        Me.chkmサービス種別.Visible = False
         Me.chkmサービス種別.Location = New System.Drawing.Point(8, 40)
         Me.chkmサービス種別.Name = "chkmサービス種別"
         Me.chkmサービス種別.Size = New System.Drawing.Size(180, 16)
@@ -519,6 +521,7 @@ Partial Public Class f提供サービス計画書_基本
         Me.grp計画作成日.Controls.Add(Me.chkサービス区分)
         Me.chkサービス区分.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.chkサービス区分.AutoSize = True
+        Me.chkサービス区分.Visible = False
         Me.chkサービス区分.Location = New System.Drawing.Point(196, 40)
         Me.chkサービス区分.Name = "chkサービス区分"
         Me.chkサービス区分.Size = New System.Drawing.Size(180, 16)
@@ -530,6 +533,7 @@ Partial Public Class f提供サービス計画書_基本
         Me.grp計画作成日.Controls.Add(Me.chk保険者名)
         Me.chk保険者名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.chk保険者名.AutoSize = True
+        Me.chk保険者名.Visible = False
         Me.chk保険者名.Location = New System.Drawing.Point(8, 172)
         Me.chk保険者名.Name = "chk保険者名"
         Me.chk保険者名.Size = New System.Drawing.Size(180, 16)
@@ -541,6 +545,7 @@ Partial Public Class f提供サービス計画書_基本
         Me.grp計画作成日.Controls.Add(Me.chk利用者_住所2)
         Me.chk利用者_住所2.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.chk利用者_住所2.AutoSize = True
+        Me.chk利用者_住所2.Visible = False
         Me.chk利用者_住所2.Location = New System.Drawing.Point(8, 216)
         Me.chk利用者_住所2.Name = "chk利用者_住所2"
         Me.chk利用者_住所2.Size = New System.Drawing.Size(180, 16)
@@ -552,6 +557,7 @@ Partial Public Class f提供サービス計画書_基本
         Me.grp計画作成日.Controls.Add(Me.chk利用者_氏名)
         Me.chk利用者_氏名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.chk利用者_氏名.AutoSize = True
+        Me.chk利用者_氏名.Visible = False
         Me.chk利用者_氏名.Location = New System.Drawing.Point(196, 216)
         Me.chk利用者_氏名.Name = "chk利用者_氏名"
         Me.chk利用者_氏名.Size = New System.Drawing.Size(180, 16)
@@ -563,6 +569,7 @@ Partial Public Class f提供サービス計画書_基本
         Me.grp計画作成日.Controls.Add(Me.chk支援事業所_名称)
         Me.chk支援事業所_名称.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.chk支援事業所_名称.AutoSize = True
+        Me.chk支援事業所_名称.Visible = False
         Me.chk支援事業所_名称.Location = New System.Drawing.Point(196, 260)
         Me.chk支援事業所_名称.Name = "chk支援事業所_名称"
         Me.chk支援事業所_名称.Size = New System.Drawing.Size(180, 16)
@@ -574,6 +581,7 @@ Partial Public Class f提供サービス計画書_基本
         Me.grp計画作成日.Controls.Add(Me.chk計画書番号)
         Me.chk計画書番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.chk計画書番号.AutoSize = True
+        Me.chk計画書番号.Visible = False
         Me.chk計画書番号.Location = New System.Drawing.Point(8, 351)
         Me.chk計画書番号.Name = "chk計画書番号"
         Me.chk計画書番号.Size = New System.Drawing.Size(180, 16)
@@ -583,7 +591,7 @@ Partial Public Class f提供サービス計画書_基本
         Me.grp計画作成日.Location = New System.Drawing.Point(485, 180)
         Me.grp計画作成日.Name = "grp計画作成日"
         Me.grp計画作成日.Size = New System.Drawing.Size(465, 403)
-        Me.grp計画作成日.Text = "grp計画作成日"
+        Me.grp計画作成日.Text = "計画作成日"
         Me.grp職業.ResumeLayout(False)
         Me.grp職業.PerformLayout()
         Me.grp計画作成日.ResumeLayout(False)
