@@ -361,4 +361,24 @@ Public Class DailyWorkTests
                                            End Function)
         Assert.Equal(New Date(2026, 12, 5), d._My日付)
     End Sub
+    ''' <summary>担当職員管理 (provider mode): a staff member set by the bulk button on the client's visits of the month is saved as the visits' first staff.</summary>
+    <Fact>
+    Public Sub StaffAssignment_SavedOnTheVisits()
+        ScheduleTests.ProviderMonth(_fx, "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[名_ﾌﾘｶﾞﾅ],[性別],[生年月日],[有効フラグ]) Values ('KYS1','担当','三郎','ﾀﾝﾄｳ','ｻﾌﾞﾛｳ','男','1938/07/08','1')",
+                                    "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[有効フラグ],[種類12_訪問入浴]) Values ('S12','入浴','太郎','1','1')",
+                                    "Insert Into [T_実績管理_居宅_月間] ([FK_利用者],[FK_実績_メイン],[PK_実績_居宅月間],[FK_サービス事業所],[対象_サービス種類],[対象_サービスコード],[サービス開始日時],[サービス終了日時]) Values ('KYS1','MS1','MS1_3','J12','12','1111','2017/04/03 10:00:00','2017/04/03 11:00:00')",
+                                    "Update [K_管理情報] Set [職員情報_更新日] = GetDate()")
+        GetType(fc).Assembly.GetType("TelmeVik.mFirstCare_共通情報").GetProperty("Selected利用者Key").SetValue(Nothing, "KYS1")
+        Dim s = Started(Of c担当職員管理)()
+        Assert.True(TelmeVikClientScreenTests.Answered(Function()
+                                                           C(Of ComboBox)(s, "cmb基準年月").SelectedIndex = 0 ' 平成29年04月, the list's last month
+                                                           Dim staff = C(Of ComboBox)(s, "cmb介護保険サービス名称1")
+                                                           staff.SelectedItem = staff.Items.Cast(Of _請求viewer.cComboData)().Single(Function(d) d.内部キー = "S12")
+                                                           GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(C(Of Button)(s, "btn一括設定1"), {EventArgs.Empty})
+                                                           Return s.InvokeSaveData(False)
+                                                       End Function))
+        Using c = _fx.Open(SqlServerFixture.Db)
+            Assert.Equal("S12", SqlServerFixture.Rows(c, "Select [担当者_ID1] From [T_実績管理_居宅_月間] Where [PK_実績_居宅月間] = 'MS1_3'").Rows(0)(0))
+        End Using
+    End Sub
 End Class
