@@ -122,6 +122,21 @@ Public Class DailyWorkTests
         Assert.Empty(s._p表示用_利用者データ_リスト)
     End Sub
 
+    ''' <summary>Each cell painter of the list by date (出欠席, 開始終了時間 and the rest) draws the cell's text itself and takes the content part out of what the grid paints after it, so no text is drawn twice.</summary>
+    <Fact>
+    Public Sub DayServiceByDate_PaintersLeaveNoTextToTheGrid()
+        Started(Of c日常業務_サービス提供_通所系日付別設定)()
+        Dim painters = cView列ヘッダ._pView列ヘッダ_リスト.Where(Function(h) h.f_showセル表示 IsNot Nothing).ToList()
+        Assert.Contains(painters, Function(h) h.Name = "出欠席")
+        Using bmp As New Bitmap(100, 51), g = Graphics.FromImage(bmp)
+            For Each h In painters
+                Dim cell As New DataGridViewTextBoxCell With {.Value = "提供中"}
+                Dim parts = h.f_showセル表示.Invoke(g, h, cell, False, New Rectangle(0, 0, 100, 51), DataGridViewPaintParts.All)
+                Assert.True(0 = (parts And DataGridViewPaintParts.ContentForeground), h.Name)
+            Next
+        End Using
+    End Sub
+
     ''' <summary>A report entered in a new row of the report/contact screen is saved and shows again when the screen reopens.</summary>
     <Fact>
     Public Sub Report_SavedAndShownAgain()

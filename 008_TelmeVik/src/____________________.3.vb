@@ -90,9 +90,8 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
                 End If
             End Using
         End Using
-        ' Clears only the ErrorIcon flag and passes every other paint flag through unchanged.
-        ' Each cell painter in this class returns its parts this way.
-        paintParts = (paintParts And Not DataGridViewPaintParts.ErrorIcon)
+        ' Clears the content part, drawn here, so the grid does not draw the cell's text again.
+        paintParts = (paintParts And Not DataGridViewPaintParts.ContentForeground)
         Return paintParts
     End Function
 
@@ -130,7 +129,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
                 End Using
             End Using
         End Using
-        paintParts = (paintParts And Not DataGridViewPaintParts.ErrorIcon)
+        paintParts = (paintParts And Not DataGridViewPaintParts.ContentForeground)
         Return paintParts
     End Function
 
@@ -169,7 +168,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
                 g.DrawString(vals(1), fnt, brs, x, y)
             End Using
         End Using
-        paintParts = (paintParts And Not DataGridViewPaintParts.ErrorIcon)
+        paintParts = (paintParts And Not DataGridViewPaintParts.ContentForeground)
         Return paintParts
     End Function
 
@@ -214,7 +213,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
                 g.DrawString(vals(1), fnt入浴, brs, x, y)
             End Using
         End Using
-        paintParts = (paintParts And Not DataGridViewPaintParts.ErrorIcon)
+        paintParts = (paintParts And Not DataGridViewPaintParts.ContentForeground)
         Return paintParts
     End Function
 
@@ -309,7 +308,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
                 End Using
             End Using
         End If
-        paintParts = (paintParts And Not DataGridViewPaintParts.ErrorIcon)
+        paintParts = (paintParts And Not DataGridViewPaintParts.ContentForeground)
         Return paintParts
     End Function
 
@@ -351,7 +350,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
                 g.DrawString(vals(3), fnt, brs, x, y)
             End Using
         End Using
-        paintParts = (paintParts And Not DataGridViewPaintParts.ErrorIcon)
+        paintParts = (paintParts And Not DataGridViewPaintParts.ContentForeground)
         Return paintParts
     End Function
 
@@ -389,7 +388,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
                 g.DrawString(vals(1), fnt, brs, x, y)
             End Using
         End Using
-        paintParts = (paintParts And Not DataGridViewPaintParts.ErrorIcon)
+        paintParts = (paintParts And Not DataGridViewPaintParts.ContentForeground)
         Return paintParts
     End Function
 
@@ -428,7 +427,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
                 g.DrawString(vals(1), fnt, brs, x, y)
             End Using
         End Using
-        paintParts = (paintParts And Not DataGridViewPaintParts.ErrorIcon)
+        paintParts = (paintParts And Not DataGridViewPaintParts.ContentForeground)
         Return paintParts
     End Function
 
