@@ -137,6 +137,20 @@ Public Class DailyWorkTests
         End Using
     End Sub
 
+    ''' <summary>通所日付別: the bath column of a client whose attendance is 開始 stays open for records; a client marked 欠席 has it greyed, its clicks ignored.</summary>
+    <Fact>
+    Public Sub DayServiceByDate_GreysTheRecordCellsOfAnAbsentClientOnly()
+        Dim s = Started(Of c日常業務_サービス提供_通所系日付別設定)()
+        Dim t = GetType(c日常業務_サービス提供_通所系日付別設定.c通所系日付別設定DataSet)
+        Dim rec As New cデータ_サービス開始終了記録 With {.FK_利用者 = "KYG1", ._p記録区分 = en.サービス開始終了記録.開始}
+        DirectCast(t.GetProperty("_p対象年月日_出欠席記録_リスト", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), List(Of cデータ_サービス開始終了記録)).Add(rec)
+        s._p表示用_利用者データ_リスト.Add(New c日常業務_サービス提供_通所系日付別設定.c通所系日付別設定DataSet With {.利用者キャッシュ = New cCashRiyosya With {.PK_Key = "KYG1"}})
+        Dim greyed = Function() CBool(GetType(c日常業務_サービス提供_通所系日付別設定).GetMethod("is欠席による非表示セル", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, {0, C(Of DataGridView)(s, "view日付別利用者一覧").Columns("入浴記録").Index}))
+        Assert.False(greyed())
+        rec._p記録区分 = en.サービス開始終了記録.欠席
+        Assert.True(greyed())
+    End Sub
+
     ''' <summary>A report entered in a new row of the report/contact screen is saved and shows again when the screen reopens.</summary>
     <Fact>
     Public Sub Report_SavedAndShownAgain()

@@ -239,7 +239,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
 	Private Function is欠席による非表示セル(ByVal i行_Index As Integer, ByVal i列_Index As Integer) As Boolean
 		Dim imageColumnName As String = クライアントForm.view日付別利用者一覧.Columns.Item(i列_Index).Name
 
-		' Planned-only records are never greyed, whatever the column.
+		' Rows of a client not absent are never greyed, whatever the column.
 		If en_kubunKirokuNissji.通所予定 = Me._p表示用_利用者データ_リスト(i行_Index).f_Get記録区分(Nothing, Nothing, Nothing) _
 			OrElse en_kubunKirokuNissji.通所予定_ショートステイ複数回ケアプラン = Me._p表示用_利用者データ_リスト(i行_Index).f_Get記録区分(Nothing, Nothing, Nothing) Then
 			Return False
