@@ -310,4 +310,14 @@ Public Class ProviderPlanTests
         Assert.Equal("要介護１", d.介護度)
         Assert.Equal(#3/31/2027#, d.認定期間_終了_年月日)
     End Sub
+
+    ''' <summary>The functional-training print's right-aligned captions (作成者氏名：, 作成年月日：) end in full-width spaces that leave room for the author and date printed beside them: the print's measure counts those spaces (it dropped them, and the caption stood over the name).</summary>
+    <Fact>
+    Public Sub FunctionalTrainingHeader_CaptionLeavesRoomForTheAuthor()
+        Using bmp As New System.Drawing.Bitmap(10, 10), g = System.Drawing.Graphics.FromImage(bmp), f As New System.Drawing.Font("ＭＳ ゴシック", 9)
+            Dim bare As Single = fc.gグラフィック関係_印刷専用.calc文字列_高さと幅(g, "作成者氏名：", f).Width
+            Dim padded As Single = fc.gグラフィック関係_印刷専用.calc文字列_高さと幅(g, "作成者氏名：　　　　　　　　　　", f).Width
+            Assert.InRange(padded, bare * 2, bare * 3)
+        End Using
+    End Sub
 End Class

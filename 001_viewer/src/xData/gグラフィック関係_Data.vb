@@ -48,9 +48,14 @@ Namespace xData
             If mFont Is Nothing Then Init()
             Return mFont
         End Function
-        ''' <summary>Size of the text in the current units.</summary>
+        ''' <summary>Size of the text in the current units, trailing spaces included (a right-aligned caption padded
+        ''' with spaces keeps room for the value printed beside it).</summary>
         Public Function calc文字列_高さと幅(ByVal g As Graphics, ByVal 文字列 As String, ByVal f As Font) As SizeF
-            Dim sz As SizeF = g.MeasureString(文字列, f)
+            Dim sz As SizeF
+            Using sf As New StringFormat(StringFormat.GenericDefault)
+                sf.FormatFlags = sf.FormatFlags Or StringFormatFlags.MeasureTrailingSpaces
+                sz = g.MeasureString(文字列, f, New PointF(0, 0), sf)
+            End Using
             Return If(Is単位_ミリ, New SizeF(sz.Width * 2.54F, sz.Height * 2.54F), sz)
         End Function
 
