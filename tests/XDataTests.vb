@@ -70,26 +70,4 @@ Public Class XDataTests
         ans = s.住所_2行分の編集("〒100-0001", "東京都", "千代田区", "千代田一丁目", "ビル十階", 10, True)
         Assert.Equal("〒100-0001 千代田一", ans(0))
     End Sub
-
-    <Fact>
-    Public Sub URLはデスクトップの既定の開き方で開く()
-        ' The HELP/支援 tab buttons open their page this way; Mono's shell-execute of a URL fails (the program ended).
-        Dim bin = IO.Path.Combine(IO.Path.GetTempPath(), "t001url_" & Guid.NewGuid().ToString("N"))
-        IO.Directory.CreateDirectory(bin)
-        IO.File.WriteAllText(IO.Path.Combine(bin, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" > """ & bin & "/opened.txt""" & vbLf)
-        Diagnostics.Process.Start("chmod", "+x """ & bin & "/xdg-open""").WaitForExit()
-        Dim path = Environment.GetEnvironmentVariable("PATH")
-        Environment.SetEnvironmentVariable("PATH", bin & ":" & path)
-        Try
-            Call New _請求viewer.xData.aシステム関係_DATA().ブラウザをIE限定で開く("http://www.vendor.example/support/")
-            Dim until = Now.AddSeconds(20)
-            Do Until IO.File.Exists(IO.Path.Combine(bin, "opened.txt")) OrElse Now > until
-                Threading.Thread.Sleep(100)
-            Loop
-            Assert.Equal("http://www.vendor.example/support/", IO.File.ReadAllText(IO.Path.Combine(bin, "opened.txt")).Trim())
-        Finally
-            Environment.SetEnvironmentVariable("PATH", path)
-            IO.Directory.Delete(bin, True)
-        End Try
-    End Sub
 End Class

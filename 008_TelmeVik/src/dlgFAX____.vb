@@ -754,7 +754,7 @@ Public Class dlgFAX送信履歴
         IO.File.WriteAllBytes(path, faxImage__byteData)
 
         ' The file opens in the viewer registered for .tif and is left in the temp folder.
-        System.Diagnostics.Process.Start("xdg-open", """" & path & """") ' the desktop's viewer by name: Mono's shell-execute of a document fails even where xdg-open is
+        fc.aシステム関係.URLまたはMailで開く(path)
 
     End Sub
 

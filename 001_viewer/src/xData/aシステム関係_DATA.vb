@@ -107,7 +107,7 @@ Namespace xData
             End Try
         End Function
         Public Sub URLまたはMailで開く(ByVal url As String)
-            Process.Start("xdg-open", """" & url & """") ' the desktop's opener by name: Mono's shell-execute of a URL fails even where xdg-open is
+            Process.Start("xdg-open", """" & url & """") ' the desktop's opener by name (a URL or a document): Mono's shell-execute fails even where xdg-open is
         End Sub
         Public Sub ブラウザをIE限定で開く(ByVal url As String)
             URLまたはMailで開く(url)
