@@ -24,7 +24,7 @@ Public Class FCWebAccessFixture
         Using c = Open(Db)
             SqlServerFixture.Run(c, "Delete From [K_管理情報]; Insert Into [K_管理情報] ([更新キー], [事業所番号], [クラウドID]) Values ('" & Key & "', '1234567890', 'C0001'); Insert Into [M_初期値情報] ([更新キー]) Values (NewID())")
         End Using
-        _web = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" ""{1}"" 443 111 admin secret", Path.Combine(bin, "FcWeb.exe"), WebDir)) With {.UseShellExecute = False})
+        _web = StandIns.Track(Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" ""{1}"" 443 111 admin secret", Path.Combine(bin, "FcWeb.exe"), WebDir)) With {.UseShellExecute = False}))
         StandIns.WaitFor(443)
     End Sub
 

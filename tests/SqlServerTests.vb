@@ -169,6 +169,14 @@ Public Module StandIns
         Dim path = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(StandIns).Assembly.Location), exe)
         Dim p = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" {1} {2}", path, port, String.Join(" ", args.Select(Function(a) """" & a & """")))) With {.UseShellExecute = False})
         WaitFor(port)
+        Return Track(p)
+    End Function
+
+    ''' <summary>Ends a started stand-in when the test run ends, also where the fixture that started it failed and is never disposed.</summary>
+    Public Function Track(p As Process) As Process
+        Dim kill As EventHandler = Sub(s, e) If Not p.HasExited Then p.Kill()
+        AddHandler AppDomain.CurrentDomain.DomainUnload, kill
+        AddHandler AppDomain.CurrentDomain.ProcessExit, kill
         Return p
     End Function
 
