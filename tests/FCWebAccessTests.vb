@@ -194,6 +194,7 @@ Public Class FCWebAccessTests
         Try
             Assert.Equal("94000099", _fx.Run("pnn"))
             Assert.Equal("15000099", _fx.Run("gma"))
+            Assert.Equal("96000099", _fx.Run("del", "admin", "secret"))
         Finally
             _fx.Point("102070.000.000.010")
         End Try

@@ -1787,6 +1787,7 @@ Module MainAction
 
                 If Not ret Like "0000" Then
                     innerret = INNERRET_RESET_WRONGURL
+                    If ret.Length <> 4 Then ret = "0000"
                     ReturnWriteLine(String.Concat(innerret, ret))
                     WriteTraceLog("ERROR_" & String.Concat(innerret, ret) & "：施設情報の削除に失敗しました。", Nothing, "", False)
                     Exit Sub
