@@ -15,11 +15,11 @@ Public Class FCtoolTests
     Private ReadOnly messages As New List(Of String)
 
     ' Puts FCWebAccess.exe on PATH: it logs its arguments and prints the answer given for the command.
-    Private Sub Helper(fcc As String, gsv As String, Optional nextBackup As String = "2000/01/01 12:30:00")
+    Private Sub Helper(fcc As String, gsv As String, Optional nextBackup As String = "2000/01/01 12:30:00", Optional ufi As String = "00000000 KEY1")
         Directory.CreateDirectory(work)
         Dim exe As String = Path.Combine(work, "FCWebAccess.exe")
         File.WriteAllText(exe, "#!/bin/sh" & vbLf & "echo ""$*"" >> """ & work & "/calls.log""" & vbLf &
-            "case $1 in fcc) echo " & fcc & ";; gsv) echo " & gsv & ";; ufi) echo '00000000 KEY1';; gma) echo '2,';;" &
+            "case $1 in fcc) echo " & fcc & ";; gsv) echo " & gsv & ";; ufi) echo '" & ufi & "';; gma) echo '2,';;" &
             " mbk) touch " & work & "/bk.zip; echo '00000000 " & work & "/bk.zip';; *) echo 00000000;; esac" & vbLf)
         Process.Start("chmod", "+x """ & exe & """").WaitForExit()
         Environment.SetEnvironmentVariable("PATH", work & ":" & Environment.GetEnvironmentVariable("PATH"))
@@ -115,6 +115,29 @@ Public Class FCtoolTests
         Helper("00000000", "000,KEY1")
         Dim calls As String() = Run(1, 2)
         Assert.Equal({"gsv", "ufi", "gum 0.0.0.0"}, calls)
+    End Sub
+
+    ''' <summary>When the web server reports that the office key differs from the database's, the tool starts with its reset dialog open, whose リセット asks for the office administrator.</summary>
+    <Fact>
+    Public Sub KeyMismatchOpensTheResetDialog()
+        Helper("00000000", "111,KEY1", "2100/01/01 12:30:00", "00000001 KEY2")
+        Dim f As New Form1 With {.ShowInTaskbar = False}
+        f.Show()
+        Pump(Function() Calls().Contains("gum 0.0.0.0"))
+        Dim dlg = TryCast(M(f, "m_FcリセットDlg"), Form)
+        Assert.True(dlg IsNot Nothing AndAlso dlg.Visible)
+        Dim admin As Form = Nothing
+        Using t As New Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub()
+                                   admin = Application.OpenForms.OfType(Of Fc施設管理者確認Dlg)().FirstOrDefault()
+                                   If admin IsNot Nothing Then admin.Close()
+                               End Sub
+            t.Start()
+            CType(M(dlg, "Btnリセット"), Button).PerformClick()
+        End Using
+        Assert.NotNull(admin)
+        dlg.Close()
+        Close(f)
     End Sub
 
     <Fact>
