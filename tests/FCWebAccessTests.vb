@@ -158,6 +158,14 @@ Public Class FCWebAccessTests
         Assert.True(IO.File.Exists(file.Replace("\"c, "/"c)))
     End Sub
 
+    ''' <summary>mbk with a path in this system's own form, as a file dialog gives it, writes the backup there.</summary>
+    <Fact>
+    Public Sub BackupGoesToAPathInTheSystemsForm()
+        Dim file = Path.Combine(_fx.ExeDir, "work", "plain.TB_")
+        Assert.Equal("00000000 " & file, _fx.Run("mbk", """" & file & """", "0"))
+        Assert.True(IO.File.Exists(file))
+    End Sub
+
     <Fact>
     Public Sub ResetNeedsTheAdministrator()
         _fx.Fresh()

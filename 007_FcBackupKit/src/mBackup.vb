@@ -43,7 +43,7 @@ Public Module mBackup
     cleanupFiles(今のバックアップフォルダ)
     Dim file名_後半 As String
     Dim file名_前半 As String
-    file名_後半 = Mid(backupFullPath, InStrRev(backupFullPath, "\") + 1)
+    file名_後半 = Mid(backupFullPath, InStrRev(Replace(backupFullPath, "/", "\"), "\") + 1)
     file名_前半 = Mid(file名_後半, 1, InStrRev(file名_後半, ".") - 1)
     fullPath = ""
     If backup_tail = TAIL_SHORT Then
@@ -70,7 +70,7 @@ Public Module mBackup
       End If
     End If
     Dim backupFolderPath As String
-    backupFolderPath = Mid(backupFullPath, 1, InStrRev(backupFullPath, "\") - 1)
+    backupFolderPath = Mid(backupFullPath, 1, InStrRev(Replace(backupFullPath, "/", "\"), "\") - 1)
     If is復旧前の強制バックアップ処理 Then
       backupFolderPath = aシステム関係.実行時のEXEパス() & "復旧前のバックアップ"
     End If

@@ -517,7 +517,7 @@ Public Class c維持管理_TOP画面
 
                                ' Only a successful restore selection updates the remembered
                                ' folder. Backups never change it.
-                               PropIni.バックアップファイル_フォルダ名 = Mid$(mBackupRestoreFullPath, 1, InStrRev(mBackupRestoreFullPath, "\") - 1)
+                               PropIni.バックアップファイル_フォルダ名 = Mid$(mBackupRestoreFullPath, 1, InStrRev(Replace(mBackupRestoreFullPath, "/", "\"), "\") - 1)
 
                                isPathOk = True
                            End If

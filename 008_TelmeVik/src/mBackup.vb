@@ -27,7 +27,7 @@ Module mBackup
 
 
         Dim targetFileTitle As String
-        targetFileTitle = Mid(backupFullPath, InStrRev(backupFullPath, "\") + 1)
+        targetFileTitle = Mid(backupFullPath, InStrRev(Replace(backupFullPath, "/", "\"), "\") + 1)
         targetFilename = Mid(targetFileTitle, 1, InStrRev(targetFileTitle, ".") - 1)
 
         fullBackDirName = ""
@@ -57,7 +57,7 @@ Module mBackup
         '▽DB 再作成 ファイル退避 フォルダ削除
 
         '▽退避用フォルダの作成
-        fullBackDirName = Mid(backupFullPath, 1, InStrRev(backupFullPath, "\") - 1)
+        fullBackDirName = Mid(backupFullPath, 1, InStrRev(Replace(backupFullPath, "/", "\"), "\") - 1)
         If is復旧前の強制バックアップ処理 Then
             fullBackDirName = fc.s文字関係.AppendYenChar(fc.aシステム関係.実行時のEXEパス) & "復旧前のバックアップ"
         End If
@@ -246,12 +246,12 @@ Module mBackup
 
         Const mTBE As String = ".TB_"
 
-        orgBackupDirName = Mid(backupFullPath, 1, InStrRev(backupFullPath, "\") - 1)
+        orgBackupDirName = Mid(backupFullPath, 1, InStrRev(Replace(backupFullPath, "/", "\"), "\") - 1)
 
         '▽ターゲットファイルのタイトル部部分の取得
         Dim targetFileTitle As String
 
-        targetFileTitle = Mid(backupFullPath, InStrRev(backupFullPath, "\") + 1)
+        targetFileTitle = Mid(backupFullPath, InStrRev(Replace(backupFullPath, "/", "\"), "\") + 1)
         targetFilename = Mid(targetFileTitle, 1, InStrRev(targetFileTitle, ".") - 1)
         '△ターゲットファイルのタイトル部部分の取得
 
