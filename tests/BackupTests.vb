@@ -66,6 +66,22 @@ Public Class BackupTests
         Xunit.Assert.Equal("before", Rows())
     End Sub
 
+    ''' <summary>008's own backup to a path in this system's form (as its file dialog gives it), then its restore of that file as its restart with R runs it: the data is back.</summary>
+    <Xunit.Fact>
+    Public Sub TelmeVikBackupToASystemPathIsRestored()
+        Dim target = IO.Path.Combine(_fx.DataDir, "own", "bk.SB_")
+        Dim m = GetType(fc).Assembly.GetType("TelmeVik.mBackup")
+        Xunit.Assert.True(TelmeVikClientScreenTests.Answered(Function() CBool(m.GetMethod("DoExtBackup").Invoke(Nothing, New Object() {target, Nothing, Nothing, False}))))
+        Change()
+        m.GetField("復旧用_ServerName").SetValue(Nothing, _請求viewer.PropRes.SQL_ServerName)
+        m.GetField("復旧用_InstanceName").SetValue(Nothing, _請求viewer.PropRes.SQL_Instance)
+        m.GetField("復旧用_DatabaseName").SetValue(Nothing, _請求viewer.PropRes.SQL_DbName)
+        m.GetField("復旧用_MSEEインストールフォルダ").SetValue(Nothing, "")
+        m.GetField("復旧用_BackupPassword").SetValue(Nothing, "BACKUP_PASSWORD")
+        Xunit.Assert.True(CBool(m.GetMethod("DoExtRestore").Invoke(Nothing, New Object() {target, Nothing, Nothing, False})))
+        Xunit.Assert.Equal("before", Rows())
+    End Sub
+
     ''' <summary>A backup set opened with another password is refused and the database stays as it is.</summary>
     <Xunit.Fact>
     Public Sub RestoreWithAnotherPasswordFails()

@@ -237,7 +237,7 @@ Public Class c維持管理_TOP画面
 
                    ' Only .SB_ files reach this branch. The restore runs in a freshly launched
                    ' copy of this EXE, and the current process ends at once. The argument order
-                   ' is R, quoted backup path, fixed token, server, instance, database, quoted
+                   ' is R, quoted backup path, the backup's password, server, instance, database, quoted
                    ' data folder, then the user.
                    Dim fullPath As String = fc.aシステム関係.実行時のEXEパスを追加した完全パスを作成(fc.aシステム関係.実行時のEXE名())
                    ' An EXE path containing spaces is quoted so the launched process sees it as
@@ -249,7 +249,7 @@ Public Class c維持管理_TOP画面
                    fullPath &= " R"
 
                    fullPath &= " """ & mBackupRestoreFullPath & """"
-                   fullPath &= " fc4649"
+                   fullPath &= " BACKUP_PASSWORD"
                    fullPath &= " " & PropRes.SQL_ServerName
                    fullPath &= " " & PropRes.SQL_Instance
                    fullPath &= " " & PropRes.SQL_DbName

@@ -39,7 +39,7 @@ Module mBackup
 
             fullBackDirName = String.Format("{0}\{1}", fc.aシステム関係.実行時のEXEパス, targetFilename)
 
-            If Not mNewBackup.NewBackup(PropRes.SQL_ServerName, PropRes.SQL_Instance, PropRes.SQL_DbName, backupFolderName & "\" & targetFilename & ".SB4", "BACKUP_PASSWORD_PLACEHOLDER", lblMsg, pbar進行状況) Then
+            If Not mNewBackup.NewBackup(PropRes.SQL_ServerName, PropRes.SQL_Instance, PropRes.SQL_DbName, backupFolderName & "\" & targetFilename & ".SB4", "BACKUP_PASSWORD", lblMsg, pbar進行状況) Then
                 Return False
             End If
 
