@@ -158,6 +158,14 @@ Public Class FCWebAccessTests
         Assert.True(IO.File.Exists(file.Replace("\"c, "/"c)))
     End Sub
 
+    ''' <summary>mbk with a path in this system's own form, as a file dialog gives it, writes the backup there.</summary>
+    <Fact>
+    Public Sub BackupGoesToAPathInTheSystemsForm()
+        Dim file = Path.Combine(_fx.ExeDir, "work", "plain.TB_")
+        Assert.Equal("00000000 " & file, _fx.Run("mbk", """" & file & """", "0"))
+        Assert.True(IO.File.Exists(file))
+    End Sub
+
     <Fact>
     Public Sub ResetNeedsTheAdministrator()
         _fx.Fresh()
@@ -194,6 +202,7 @@ Public Class FCWebAccessTests
         Try
             Assert.Equal("94000099", _fx.Run("pnn"))
             Assert.Equal("15000099", _fx.Run("gma"))
+            Assert.Equal("96000099", _fx.Run("del", "admin", "secret"))
         Finally
             _fx.Point("102070.000.000.010")
         End Try
