@@ -48,17 +48,24 @@ Public Class ControlsTests
         Assert.Equal("", My日付表示パネル.表示文字列(Date.MinValue, p, d))
     End Sub
 
-    ' Each insertion's kana is the reading, katakana as hiragana; kanji give none.
+    ' Each typed insertion's kana is the reading, katakana as hiragana; kanji give none; text the program sets gives none.
     <Fact>
     Public Sub ふりがなは入力されたかなから取る()
         Dim tb As New System.Windows.Forms.TextBox
         Dim f As New IMEComp.Furigana(tb)
         Dim yomi As String = ""
         AddHandler f.Converted, Sub(s, e) yomi &= e.FuriganaString
-        tb.Text = "やま"
-        tb.Text = "やまダ"
-        tb.Text = "山田"
-        tb.Text = "山田ｲﾁﾛｰ"
+        Const nf = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim typed = Sub(text As String)
+                        GetType(System.Windows.Forms.Control).GetMethod("OnKeyDown", nf).Invoke(tb, {New System.Windows.Forms.KeyEventArgs(System.Windows.Forms.Keys.ProcessKey)})
+                        tb.Text = text
+                        GetType(System.Windows.Forms.Control).GetMethod("OnKeyUp", nf).Invoke(tb, {New System.Windows.Forms.KeyEventArgs(System.Windows.Forms.Keys.ProcessKey)})
+                    End Sub
+        typed("やま")
+        typed("やまダ")
+        typed("山田")
+        typed("山田ｲﾁﾛｰ")
+        tb.Text = "さくら福祉用具"
         Assert.Equal("やまだいちろー", yomi)
     End Sub
     ' Ticking a row's check marks that row chosen and tells its index; an unset price reads as NULL_INT.

@@ -419,7 +419,7 @@ Public Class TelmeVikClientScreenTests
     Public Sub OfficeMaster_SavedAndReadBack()
         Dim s As New c登録_事業所画面
         s.InvokeClearData()
-        C(Of TextBox)(s, "txt事業所番号").Text = "1370000099" : C(Of TextBox)(s, "txt名称").Text = "第二ケアプラン室"
+        C(Of TextBox)(s, "txt事業所番号").Text = "1370000099" : C(Of TextBox)(s, "txt名称").Text = "第二ケアプラン室" : C(Of TextBox)(s, "txt名称ふりがな").Text = "だいにけあぷらんしつ"
         C(Of ComboBox)(s, "cmb地域区分").SelectedIndex = 1
         C(Of RadioButton)(s, "RadioButton28").Checked = True
         Assert.True(SaveWithMessages(s))
@@ -427,6 +427,22 @@ Public Class TelmeVikClientScreenTests
         Using c = _fx.Open(SqlServerFixture.Db)
             Assert.Equal("第二ケアプラン室", SqlServerFixture.Rows(c, "Select [名称] From [M_登録情報_サービス事業者] Where [事業所番号] = '1370000099'").Rows(0)(0))
         End Using
+    End Sub
+
+    ''' <summary>An office saved with its reading shows that reading when it is shown again (the reading follows typing, not the name the screen loads), so saving again keeps it.</summary>
+    <Fact>
+    Public Sub OfficeMaster_ReadingKeptWhenShownAgain()
+        Dim s As New c登録_事業所画面
+        s.InvokeClearData()
+        C(Of TextBox)(s, "txt事業所番号").Text = "1370000017" : C(Of TextBox)(s, "txt名称").Text = "さくら福祉用具" : C(Of TextBox)(s, "txt名称ふりがな").Text = "さくらふくしようぐ"
+        C(Of ComboBox)(s, "cmb地域区分").SelectedIndex = 1
+        C(Of RadioButton)(s, "RadioButton28").Checked = True
+        Assert.True(SaveWithMessages(s))
+
+        Dim s2 As New c登録_事業所画面
+        s2.カテゴリ別共通リスト_Click(DirectCast(s.Getデータ_基本(), cデータ_登録_事業所).PK_サービス事業者)
+        Assert.Equal("さくら福祉用具", C(Of TextBox)(s2, "txt名称").Text)
+        Assert.Equal("さくらふくしようぐ", C(Of TextBox)(s2, "txt名称ふりがな").Text)
     End Sub
 
     ''' <summary>A training item entered on the functional-training master is saved and listed when the screen reopens.</summary>

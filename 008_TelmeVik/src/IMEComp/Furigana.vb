@@ -2,13 +2,16 @@ Namespace IMEComp
 ''' <summary>
 ''' Watches one text box and raises Converted with the reading of what was entered. There is no IME
 ''' to ask here, so the reading is taken from the text the box shows: the kana of each insertion,
-''' katakana turned to hiragana. Insertions with no kana (kanji, digits) give no reading.
+''' katakana turned to hiragana. Insertions with no kana (kanji, digits) give no reading. Only what
+''' is entered while a key is down in the box (typed or pasted) counts, as an IME gives readings for
+''' typing only; text the program sets, as when a record is shown, gives none.
 ''' </summary>
 Public Class Furigana
     Public Event Converted(ByVal sender As Object, ByVal e As ConvertedEventArgs)
 
     Private WithEvents mTarget As System.Windows.Forms.Control
     Private mOldText As String
+    Private mIsKeyDown As Boolean
 
     Public Sub New(ByVal target As System.Windows.Forms.Control)
         mTarget = target
@@ -18,7 +21,15 @@ Public Class Furigana
     Private Sub mTarget_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles mTarget.TextChanged
         Dim yomi As String = Reading(Inserted(mOldText, mTarget.Text))
         mOldText = mTarget.Text
-        If yomi <> "" Then RaiseEvent Converted(Me, New ConvertedEventArgs(yomi, yomi.Length = 1, yomi.Length))
+        If mIsKeyDown AndAlso yomi <> "" Then RaiseEvent Converted(Me, New ConvertedEventArgs(yomi, yomi.Length = 1, yomi.Length))
+    End Sub
+
+    Private Sub mTarget_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles mTarget.KeyDown
+        mIsKeyDown = True
+    End Sub
+
+    Private Sub mTarget_KeyUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles mTarget.KeyUp, mTarget.LostFocus
+        mIsKeyDown = False
     End Sub
 
     ''' <summary>
