@@ -445,6 +445,18 @@ Public Class TelmeVikClientScreenTests
         Assert.Equal("さくらふくしようぐ", C(Of TextBox)(s2, "txt名称ふりがな").Text)
     End Sub
 
+    ''' <summary>Under 全サービス (kind 0) the office list beside the office screen names each office, not only its number.</summary>
+    <Fact>
+    Public Sub OfficeList_AllServicesNamesEachOffice()
+        Dim asm = GetType(c画面_基本).Assembly, m = asm.GetType("TelmeVik.m事業所リスト")
+        m.GetMethod("事業所リスト_Init").Invoke(Nothing, {New ComboBox})
+        m.GetField("JigyosyoListOptionSyurui").SetValue(Nothing, 0)
+        m.GetMethod("Renew事業所リスト").Invoke(Nothing, {True})
+        Dim lst = DirectCast(PrintJobTests.Friendly(asm.GetType("TelmeVik.Run").GetField("事業所リストForm").GetValue(Nothing), "MyNameList1"), MyNameList)
+        Dim row = Enumerable.Range(0, lst.ListCount).Select(Function(i) lst.ListGet(i)).First(Function(d) d.内部キー = "J43")
+        Assert.Equal(" ケアプラン室", row.表示テキスト情報(0).表示テキスト)
+    End Sub
+
     ''' <summary>A training item entered on the functional-training master is saved and listed when the screen reopens.</summary>
     <Fact>
     Public Sub TrainingMenu_SavedAndListedAgain()

@@ -641,7 +641,7 @@ Module m事業所リスト
             Dim j As cCashJigyosyo
             For Each j In JigyosyoList
                 If j Is Nothing = False Then
-                    Dim kobetu As String = j.GetKobetuMeisyo(JigyosyoListOptionSyurui)
+                    Dim kobetu As String = j.GetKobetuMeisyoWrapper(JigyosyoListOptionSyurui)
                     Dim fcolor As System.Drawing.Color
                     Dim bcolor As System.Drawing.Color
 

@@ -60,7 +60,7 @@ Public Class cCashJigyosyo
         Return "" <> FK_事業所 AndAlso FK_事業所 = mCashManager.認証適用後のサービス種類別自社FK_事業所List(iSyurui)
     End Function
 
-    ''' <summary>The name for a print: the kind's own name for a kind number, else the name by service.</summary>
+    ''' <summary>The name for a print and the office list: the kind's own name for a kind number, else (全サービス, 0) the name by service.</summary>
     Public Function GetKobetuMeisyoWrapper(ByVal iSyurui As Integer) As String
         If iSyurui = 1 OrElse iSyurui > 10 Then Return GetKobetuMeisyo(iSyurui)
         Return GetMeisyoByService()
