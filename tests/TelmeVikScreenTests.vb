@@ -262,6 +262,28 @@ Public Class TelmeVikClientScreenTests
         PropDB.FC_体験版用インストール日時 = Nothing
     End Sub
 
+    ''' <summary>新規 (新規に作成する) on the own-office screen writes the one own-company row again: after a restart the program reads that choice, its kind is open and the office carries its name.</summary>
+    <Fact>
+    Public Sub OwnOffice_NewEntryIsReadAfterRestart()
+        TelmeVik.fc.Is体験版モード = True
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[有効フラグ],[種類15_通所介護]) Values ('J15','1370000015','デイ一番','1','1');Update [K_管理情報] Set [サービス事業所情報_更新日] = GetDate()")
+        End Using
+        mCashManager.ReloadCashData(True)
+        Dim s As New c登録_自社情報画面
+        s.クライアントForm_Myプログラム開始()
+        Assert.True(Answered(Function() s.InvokeScreen2Data() AndAlso s.InvokeSaveData("" = s.Getデータ_基本().更新キー)))
+        s.InvokeClearData()
+        s.InvokeData2Screen()
+        Pick(C(Of ComboBox)(s, "cmb事業所15"), "J15")
+        Assert.True(Answered(Function() s.InvokeScreen2Data() AndAlso s.IsDataOK(True) AndAlso s.InvokeSaveData("" = s.Getデータ_基本().更新キー)))
+
+        mCashManager.ReloadCashData(True)
+        Assert.Equal("J15", mCashManager.認証適用後のサービス種類別自社FK_事業所List(15))
+        Assert.Equal("デイ一番", mCashManager.Get自社情報().自己_事業所名称リスト(15))
+        PropDB.FC_体験版用インストール日時 = Nothing
+    End Sub
+
     ''' <summary>A holiday added on the holiday master (which starts with the national ones) is listed when the screen reopens and reaches the calendar the schedules ask.</summary>
     <Fact>
     Public Sub HolidayMaster_SavedListedAndInCalendar()

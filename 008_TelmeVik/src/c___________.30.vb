@@ -994,6 +994,16 @@ Public Class cデータ_登録_自社情報
         '認証時の事業所キーのみを保存する
         Me.set事業所番号()
 
+        ' The program keeps one own-company row and reads the first: a new entry (新規) writes that
+        ' row again, and only a table without a row gets one appended.
+        If isNew Then
+            adoObj.GetRs_Update(Me.SQL_TblName, "")
+            If Not adoObj.EOF Then
+                Me.更新キー = adoObj.GetString("更新キー")
+                isNew = False
+            End If
+        End If
+
         Dim ret As Boolean
         ret = MyBase.SaveData_Ado(adoObj, isNew) '基本情報などを保存する。
 
