@@ -257,7 +257,7 @@ Module m事業所リスト
 
         sender._Myツールチップ = edit事業所情報ツールチップ(事業所情報キャッシュ_データ, 0)
 
-        H201_文字列 = 事業所情報キャッシュ_データ.事業所番号 & " " & 事業所情報キャッシュ_データ.GetKobetuMeisyo(号帳フラグ)
+        H201_文字列 = 事業所情報キャッシュ_データ.事業所番号 & " " & 事業所情報キャッシュ_データ.GetKobetuMeisyoWrapper(号帳フラグ)
         ' Number and name together are cut to 36 characters.
         H201_文字列 = Mid(H201_文字列, 1, 36)
 
@@ -297,7 +297,7 @@ Module m事業所リスト
         ' Only the first line of the decoded note is kept, and at most 8 characters of it are
         ' shown.
         H備考 = fc.s文字関係.Mid_指定文字直前まで(fc.s文字関係.DecodeChar(H備考, True), vbCrLf)
-        strTemp &= i事業所情報キャッシュ_データ.GetKobetuMeisyo(iサービス種類) & IIf("" <> H備考, " (" & Mid(H備考, 1, 8) & ")", "　")
+        strTemp &= i事業所情報キャッシュ_データ.GetKobetuMeisyoWrapper(iサービス種類) & IIf("" <> H備考, " (" & Mid(H備考, 1, 8) & ")", "　")
 
         ' The first two characters of 地域区分 are dropped; an empty value shows <未設定>.
         strTemp &= vbCrLf & " 地域区分(単価)：" & IIf("" = i事業所情報キャッシュ_データ.地域区分, "<未設定>", Mid(i事業所情報キャッシュ_データ.地域区分, 3)) & " "
