@@ -262,6 +262,28 @@ Public Class TelmeVikClientScreenTests
         PropDB.FC_体験版用インストール日時 = Nothing
     End Sub
 
+    ''' <summary>新規 (新規に作成する) on the own-office screen writes the one own-company row again: after a restart the program reads that choice, its kind is open and the office carries its name.</summary>
+    <Fact>
+    Public Sub OwnOffice_NewEntryIsReadAfterRestart()
+        TelmeVik.fc.Is体験版モード = True
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[有効フラグ],[種類15_通所介護]) Values ('J15','1370000015','デイ一番','1','1');Update [K_管理情報] Set [サービス事業所情報_更新日] = GetDate()")
+        End Using
+        mCashManager.ReloadCashData(True)
+        Dim s As New c登録_自社情報画面
+        s.クライアントForm_Myプログラム開始()
+        Assert.True(Answered(Function() s.InvokeScreen2Data() AndAlso s.InvokeSaveData("" = s.Getデータ_基本().更新キー)))
+        s.InvokeClearData()
+        s.InvokeData2Screen()
+        Pick(C(Of ComboBox)(s, "cmb事業所15"), "J15")
+        Assert.True(Answered(Function() s.InvokeScreen2Data() AndAlso s.IsDataOK(True) AndAlso s.InvokeSaveData("" = s.Getデータ_基本().更新キー)))
+
+        mCashManager.ReloadCashData(True)
+        Assert.Equal("J15", mCashManager.認証適用後のサービス種類別自社FK_事業所List(15))
+        Assert.Equal("デイ一番", mCashManager.Get自社情報().自己_事業所名称リスト(15))
+        PropDB.FC_体験版用インストール日時 = Nothing
+    End Sub
+
     ''' <summary>A holiday added on the holiday master (which starts with the national ones) is listed when the screen reopens and reaches the calendar the schedules ask.</summary>
     <Fact>
     Public Sub HolidayMaster_SavedListedAndInCalendar()
@@ -419,7 +441,7 @@ Public Class TelmeVikClientScreenTests
     Public Sub OfficeMaster_SavedAndReadBack()
         Dim s As New c登録_事業所画面
         s.InvokeClearData()
-        C(Of TextBox)(s, "txt事業所番号").Text = "1370000099" : C(Of TextBox)(s, "txt名称").Text = "第二ケアプラン室"
+        C(Of TextBox)(s, "txt事業所番号").Text = "1370000099" : C(Of TextBox)(s, "txt名称").Text = "第二ケアプラン室" : C(Of TextBox)(s, "txt名称ふりがな").Text = "だいにけあぷらんしつ"
         C(Of ComboBox)(s, "cmb地域区分").SelectedIndex = 1
         C(Of RadioButton)(s, "RadioButton28").Checked = True
         Assert.True(SaveWithMessages(s))
@@ -427,6 +449,34 @@ Public Class TelmeVikClientScreenTests
         Using c = _fx.Open(SqlServerFixture.Db)
             Assert.Equal("第二ケアプラン室", SqlServerFixture.Rows(c, "Select [名称] From [M_登録情報_サービス事業者] Where [事業所番号] = '1370000099'").Rows(0)(0))
         End Using
+    End Sub
+
+    ''' <summary>An office saved with its reading shows that reading when it is shown again (the reading follows typing, not the name the screen loads), so saving again keeps it.</summary>
+    <Fact>
+    Public Sub OfficeMaster_ReadingKeptWhenShownAgain()
+        Dim s As New c登録_事業所画面
+        s.InvokeClearData()
+        C(Of TextBox)(s, "txt事業所番号").Text = "1370000017" : C(Of TextBox)(s, "txt名称").Text = "さくら福祉用具" : C(Of TextBox)(s, "txt名称ふりがな").Text = "さくらふくしようぐ"
+        C(Of ComboBox)(s, "cmb地域区分").SelectedIndex = 1
+        C(Of RadioButton)(s, "RadioButton28").Checked = True
+        Assert.True(SaveWithMessages(s))
+
+        Dim s2 As New c登録_事業所画面
+        s2.カテゴリ別共通リスト_Click(DirectCast(s.Getデータ_基本(), cデータ_登録_事業所).PK_サービス事業者)
+        Assert.Equal("さくら福祉用具", C(Of TextBox)(s2, "txt名称").Text)
+        Assert.Equal("さくらふくしようぐ", C(Of TextBox)(s2, "txt名称ふりがな").Text)
+    End Sub
+
+    ''' <summary>Under 全サービス (kind 0) the office list beside the office screen names each office, not only its number.</summary>
+    <Fact>
+    Public Sub OfficeList_AllServicesNamesEachOffice()
+        Dim asm = GetType(c画面_基本).Assembly, m = asm.GetType("TelmeVik.m事業所リスト")
+        m.GetMethod("事業所リスト_Init").Invoke(Nothing, {New ComboBox})
+        m.GetField("JigyosyoListOptionSyurui").SetValue(Nothing, 0)
+        m.GetMethod("Renew事業所リスト").Invoke(Nothing, {True})
+        Dim lst = DirectCast(PrintJobTests.Friendly(asm.GetType("TelmeVik.Run").GetField("事業所リストForm").GetValue(Nothing), "MyNameList1"), MyNameList)
+        Dim row = Enumerable.Range(0, lst.ListCount).Select(Function(i) lst.ListGet(i)).First(Function(d) d.内部キー = "J43")
+        Assert.Equal(" ケアプラン室", row.表示テキスト情報(0).表示テキスト)
     End Sub
 
     ''' <summary>A training item entered on the functional-training master is saved and listed when the screen reopens.</summary>
