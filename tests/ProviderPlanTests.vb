@@ -60,6 +60,22 @@ Public Class ProviderPlanTests
         Assert.Equal("一人で買い物に行ける", CarePlanTests.C(Of TextBox)(s2, "txt長期目標").Text)
     End Sub
 
+    ''' <summary>The home-help plan prints from its page: the pages hold the plan under its title, with its goals and service content (nothing printed but the status record, the plan's table being taken for empty).</summary>
+    <Fact>
+    Public Sub HomeHelpPlan_PrintsItsGoalsAndServiceContent()
+        AddClient("KY提供_3", "Insert Into [M_初期値情報] ([レコード作成情報]) Select GetDate() Where Not Exists (Select 1 From [M_初期値情報])")
+        NewPlan(New c提供サービス計画書_基本情報_訪問介護計画書, #6/1/2024#)
+        Dim s As New c提供サービス計画書_訪問介護計画書
+        s.クライアントForm_Myプログラム開始()
+        CarePlanTests.C(Of TextBox)(s, "txt長期目標").Text = "一人で買い物に行ける"
+        CarePlanTests.C(Of TextBox)(s, "txtサービス内容").Text = "買い物同行　６０分"
+        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(s.Getデータ_基本().更新キー = ""))
+        Dim texts = PrintJobTestsB.Preview(Sub() s.InvokePrintData())
+        Assert.Contains("訪問介護計画書", texts)
+        Assert.Contains("一人で買い物に行ける", texts)
+        Assert.Contains("買い物同行　６０分", texts)
+    End Sub
+
     ''' <summary>The pharmacist's medical-information sheet opens on its month list (read from its table) and, having no 新規 button, takes the client and month of the selected month for a new sheet.</summary>
     <Fact>
     Public Sub PharmacistInfoSheet_OpensWithTheSelectedMonthsKeys()

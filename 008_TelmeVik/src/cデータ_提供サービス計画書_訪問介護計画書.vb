@@ -47,4 +47,20 @@ Public Class cデータ_提供サービス計画書_訪問介護計画書
     Public Overrides Function GetDataClassType() As System.Type
         Return Me.GetType
     End Function
+
+    ''' <summary>The plan's pages: the basic-info header under the title, then the plan's items, each under the caption its screen gives it, and the client's consent (the print dialog's sentence, a line to date and sign).</summary>
+    Public Sub PrintKeikakusyo(ByVal kd As Abstractデータ_提供サービス計画書_基本情報v5, ByVal printWidth As Integer, ByVal 頁リスト As List(Of List(Of c印刷_Cell)), ByVal Is介護予防 As Boolean)
+        Dim pd As New List(Of c印刷_Cell)
+        Dim top As Integer
+        kd.PrintKeikakusyoHeader(printWidth, pd, top, "訪問介護計画書", Is介護予防)
+        top += 20
+        m項目一覧印刷.Print見出し行(頁リスト, pd, top, "作成日", If(mAdo.isNullDate(作成日), "", fc.d日付関係.和暦YMD(作成日, False)), printWidth)
+        m項目一覧印刷.Print見出し行(頁リスト, pd, top, "作成者", 作成者, printWidth)
+        m項目一覧印刷.Print見出し行(頁リスト, pd, top, "長期目標", 長期目標, printWidth)
+        m項目一覧印刷.Print見出し行(頁リスト, pd, top, "短期目標", 短期目標, printWidth)
+        m項目一覧印刷.Print見出し行(頁リスト, pd, top, "サービス内容（援助の内容・所要時間）", サービス内容, printWidth)
+        m項目一覧印刷.Print見出し行(頁リスト, pd, top, "留意事項", 留意事項, printWidth)
+        m項目一覧印刷.Print見出し行(頁リスト, pd, top, "利用者同意欄", mCashManager.m初期値情報.訪問介護計画書_利用者同意欄文章 & vbCrLf & "　　　　年　　月　　日　　氏名", printWidth)
+        頁リスト.Add(pd)
+    End Sub
 End Class

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Print of the home-help (訪問介護) provider plan: the dialog lists the plan's basic-info records by
 ''' number and date; the shared provider-plan print adds the client-condition record when it is
-''' ticked. The home-help plan table holds no content of its own, so nothing else is printed.
+''' ticked, then the plan itself (its goals and service content) follows.
 ''' </summary>
 Public Class c提供サービス計画書_印刷_訪問介護
     Inherits Abstract印刷_サービス計画_提供サービス計画書
@@ -47,6 +47,19 @@ Public Class c提供サービス計画書_印刷_訪問介護
             Return "訪問介護計画書_利用者同意欄文章"
         End Get
     End Property
+
+    ''' <summary>The plan of the chosen basic-info record, found by FK_計画基準 unless the screen's own plan is printed.</summary>
+    Protected Overrides Sub doPrint各計画書毎の印刷(ByVal arg印刷データ As List(Of List(Of c印刷_Cell)))
+        MyBase.doPrint各計画書毎の印刷(arg印刷データ)
+        Dim data計画書 As cデータ_提供サービス計画書_訪問介護計画書
+        If TypeOf PrintTargetData Is cデータ_提供サービス計画書_訪問介護計画書 Then
+            data計画書 = DirectCast(PrintTargetData, cデータ_提供サービス計画書_訪問介護計画書)
+        Else
+            data計画書 = New cデータ_提供サービス計画書_訪問介護計画書
+            data計画書.LoadData("", String.Format("[FK_計画基準] = {0}", mKeyOf関連データ), "")
+        End If
+        data計画書.PrintKeikakusyo(データ_基本情報, m印刷処理.PrintableSize.Width, arg印刷データ, Is題名に介護予防をつける)
+    End Sub
 
     Protected Overrides ReadOnly Property 利用者同意欄文章_未設定時文字列() As String
         Get

@@ -38,6 +38,49 @@ Public Module m項目一覧印刷
         End If
     End Sub
 
+    ''' <summary>
+    ''' One row of a plan print, as the plans' rows are drawn: the caption in a grey frame at the left,
+    ''' the text wrapped in the frame beside it, a line every 35. A row that runs past the page's foot
+    ''' goes on at the top of a new page; the page left is added to 頁リスト, page and top follow on.
+    ''' </summary>
+    Public Sub Print見出し行(ByVal 頁リスト As List(Of List(Of c印刷_Cell)), ByRef page As List(Of c印刷_Cell), ByRef top As Integer,
+                             ByVal 見出し As String, ByVal 本文 As String, ByVal printWidth As Integer, Optional ByVal 見出し幅 As Integer = 420)
+        Const 行高 As Integer = 35
+        Dim 頁高 As Integer = m印刷処理.PrintableSize.Height
+        If 頁高 <= 0 Then 頁高 = 2800
+        Dim 見出し行() As String = m印刷処理.MakeSentence(見出し, (見出し幅 - 20) \ 42)
+        Dim 本文行() As String = m印刷処理.MakeSentence(If(本文, ""), (printWidth - 見出し幅 - 20) \ 42)
+        Dim n As Integer = Math.Max(見出し行.Length, 本文行.Length) - 1
+        Dim i As Integer = 1
+        Do
+            Dim k As Integer = Math.Min(n - i + 1, (頁高 - top - 10) \ 行高)
+            If k <= 0 Then
+                頁リスト.Add(page)
+                page = New List(Of c印刷_Cell)
+                top = 100
+                Continue Do
+            End If
+            Dim 枠 As New c印刷_Cell(page)
+            With 枠
+                .left = 0
+                .top = top
+                .width = 見出し幅
+                .height = k * 行高 + 10
+                .BackColor = mPrintBackColor_Gray
+            End With
+            With 枠.CellCopy(枠, page, en.印刷セル_コピー方向.右, 1)
+                .width = printWidth - 見出し幅
+                .BackColor = System.Drawing.Color.White
+            End With
+            For j As Integer = i To i + k - 1
+                If j < 見出し行.Length Then add文字(page, 見出し行(j), 1, top + 5 + (j - i) * 行高, 見出し幅 - 2, 行高, 9, en.印刷セル_テキスト印刷位置.左寄せ, True)
+                If j < 本文行.Length Then add文字(page, 本文行(j), 見出し幅 + 1, top + 5 + (j - i) * 行高, printWidth - 見出し幅 - 2, 行高, 9, en.印刷セル_テキスト印刷位置.左寄せ, True)
+            Next
+            top += 枠.height
+            i += k
+        Loop While i <= n
+    End Sub
+
     ''' <summary>The item list of a record: every public field of its own class, in declaration order, formatted for print.</summary>
     Public Function Get項目(ByVal data As Object, ByVal 宣言型 As Type) As List(Of KeyValuePair(Of String, String))
         Dim ret As New List(Of KeyValuePair(Of String, String))
