@@ -184,7 +184,7 @@ Public Class PrintJobTests
         Xunit.Assert.Equal(1, DirectCast(s2.Getデータ_基本(), TelmeVik.cデータ_リハビリテーション実施計画書).作成番号)
         Dim texts = Preview(Sub() s2.InvokePrintData())
         Xunit.Assert.Contains(texts, Function(t) t.StartsWith("リハビリテーション実施計画書"))
-        Xunit.Assert.Equal("KY印刷_1", texts(texts.IndexOf("FK_利用者") + 1))
+        Xunit.Assert.Contains(texts, Function(t) t.Contains("山田"))
     End Sub
 
     ''' <summary>The schedule list's client management table: a row per client of the care manager.</summary>

@@ -76,6 +76,27 @@ Public Class ProviderPlanTests
         Assert.Contains("買い物同行　６０分", texts)
     End Sub
 
+    ''' <summary>The rehabilitation plan prints its entered items under the captions of its screen, grouped under the screen's tabs (a long caption wraps as a long text does), and not its keys (it printed a list of field names, keys first).</summary>
+    <Fact>
+    Public Sub RehabPlan_PrintsItemsUnderTheScreensCaptions()
+        AddClient("KYリハ_1")
+        Dim s As New cリハビリテーション実施計画書
+        s.クライアントForm_Myプログラム開始()
+        s.カテゴリ別共通リスト_Click("KYリハ_1")
+        s.InvokeClearData()
+        s.Invoke新規作成時DataSet(#6/1/2024#, Nothing, "", Nothing)
+        s.InvokeData2Screen()
+        Dim box = Function(f As String) s.PropData.ItemList.First(Function(i) i.DB_項目名 = f).画面_コントロール
+        box("健康状態").Text = "脳梗塞後遺症"
+        DirectCast(box("寝返り_自立_C"), CheckBox).Checked = True
+        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True))
+        Dim texts = PrintJobTestsB.Preview(Sub() s.InvokePrintData())
+        Assert.Contains("健康状態・心身機能", texts)
+        Assert.Equal("脳梗塞後遺症", texts(texts.IndexOf("健康状態（原因疾患") + 1))
+        Assert.Equal("○", texts(texts.IndexOf("寝返り　自立　Ｃ") + 1))
+        Assert.DoesNotContain(texts, Function(t) t.Contains("FK_利用者") OrElse t.Contains("登録seq番号") OrElse t = "KYリハ_1")
+    End Sub
+
     ''' <summary>The pharmacist's medical-information sheet opens on its month list (read from its table) and, having no 新規 button, takes the client and month of the selected month for a new sheet.</summary>
     <Fact>
     Public Sub PharmacistInfoSheet_OpensWithTheSelectedMonthsKeys()

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' One rehabilitation plan of a user (T_サービス計画_提供_リハビリ実施計画書): numbered per user (作成番号),
-''' dated, and holding every item of the plan screen. Part 1 prints the first half of the entered items,
-''' part 2 the rest, each as a list on the pages of m印刷処理.
+''' dated, and holding every item of the plan screen. Part 1 prints the items above the tabs and the first
+''' four tabs, part 2 the other tabs, as the plans print, under the screen's captions.
 ''' </summary>
 Public Class cデータ_リハビリテーション実施計画書
     Inherits cデータ_基本
@@ -584,12 +584,92 @@ Public Class cデータ_リハビリテーション実施計画書
     End Function
 
     Public Sub Printリハビリテーション実施計画書1(ByVal printWidth As Integer)
-        Dim 項目 As List(Of KeyValuePair(Of String, String)) = m項目一覧印刷.Get項目(Me, GetType(cデータ_リハビリテーション実施計画書))
-        m項目一覧印刷.Print項目一覧("リハビリテーション実施計画書 (1)", FK_利用者, 作成年月日, 項目.GetRange(0, 項目.Count \ 2), printWidth, m印刷処理.PrintDataListOfList)
+        Print計画書("リハビリテーション実施計画書 (1)", 0, 4, printWidth)
     End Sub
 
     Public Sub Printリハビリテーション実施計画書2(ByVal printWidth As Integer)
-        Dim 項目 As List(Of KeyValuePair(Of String, String)) = m項目一覧印刷.Get項目(Me, GetType(cデータ_リハビリテーション実施計画書))
-        m項目一覧印刷.Print項目一覧("リハビリテーション実施計画書 (2)", FK_利用者, 作成年月日, 項目.GetRange(項目.Count \ 2, 項目.Count - 項目.Count \ 2), printWidth, m印刷処理.PrintDataListOfList)
+        Print計画書("リハビリテーション実施計画書 (2)", 5, 99, printWidth)
     End Sub
+
+    ''' <summary>
+    ''' The pages of one part, as the plans print: the title, the client, then each tab of the screen from
+    ''' 最初のタブ to 最後のタブ (0 being the items above the tabs) under its name, its entered items in the
+    ''' screen's order under the captions the screen gives them; ticked boxes print ○, empty items are left out.
+    ''' Only the screen's items print (the record must come from the screen), so the keys do not.
+    ''' </summary>
+    Private Sub Print計画書(ByVal タイトル As String, ByVal 最初のタブ As Integer, ByVal 最後のタブ As Integer, ByVal printWidth As Integer)
+        Dim 値 As New Dictionary(Of String, String)
+        For Each kv As KeyValuePair(Of String, String) In m項目一覧印刷.Get項目(Me, GetType(cデータ_リハビリテーション実施計画書))
+            値(kv.Key) = kv.Value
+        Next
+        ' tab, place on the tab, tab name, caption, value
+        Dim 行 As New List(Of Tuple(Of Integer, Integer, String, String, String))
+        Dim 済 As New HashSet(Of String)
+        For Each it As cItemData In ItemList
+            If it.画面_コントロール Is Nothing OrElse Not 値.ContainsKey(it.DB_項目名) OrElse "" = 値(it.DB_項目名) OrElse Not 済.Add(it.DB_項目名) Then Continue For
+            Dim p As Control = it.画面_コントロール, 位置 As Integer = 0, タブ As Integer = 0, タブ名 As String = ""
+            While p IsNot Nothing AndAlso Not TypeOf p Is Form
+                If TypeOf p Is TabPage Then
+                    タブ = DirectCast(p.Parent, TabControl).TabPages.IndexOf(DirectCast(p, TabPage)) + 1
+                    タブ名 = p.Text
+                    Exit While
+                End If
+                位置 += p.Top * 10000 + p.Left
+                p = p.Parent
+            End While
+            If タブ >= 最初のタブ AndAlso タブ <= 最後のタブ Then 行.Add(Tuple.Create(タブ, 位置, タブ名, 見出し(it), 値(it.DB_項目名)))
+        Next
+        行.Sort(Function(a, b) If(a.Item1 <> b.Item1, a.Item1.CompareTo(b.Item1), a.Item2.CompareTo(b.Item2)))
+
+        Dim pd As New List(Of c印刷_Cell)
+        With New c印刷_Cell(pd)
+            .FontSet(15, "ＭＳ ゴシック", True)
+            .Text1 = タイトル
+            .TextAlignH = en.印刷セル_テキスト印刷位置.センター
+            .NoFrame = True
+            .top = 50
+            .height = 60
+            .width = printWidth
+        End With
+        Dim top As Integer = 150
+        Dim 利用者名 As String = If("" = FK_利用者, "", mCashManager.Get利用者情報(FK_利用者).simei)
+        m項目一覧印刷.Print見出し行(m印刷処理.PrintDataListOfList, pd, top, "利用者氏名", ConvertSecretString(PropIni.PrintOption個人情報印刷抑止_計画書_アセスメント等, 利用者名, 0), printWidth)
+        Dim 前のタブ As Integer = -1
+        For Each r In 行
+            If r.Item1 <> 前のタブ AndAlso "" <> r.Item3 Then
+                top += 20
+                m項目一覧印刷.Print見出し行(m印刷処理.PrintDataListOfList, pd, top, r.Item3, "", printWidth, printWidth)
+            End If
+            前のタブ = r.Item1
+            m項目一覧印刷.Print見出し行(m印刷処理.PrintDataListOfList, pd, top, r.Item4, r.Item5, printWidth)
+        Next
+        m印刷処理.PrintDataListOfList.Add(pd)
+    End Sub
+
+    ''' <summary>
+    ''' The caption the screen gives a box: a tick box's own text, else the label nearest above or to the
+    ''' left of it in its frame (after the frame's title where the label only adds a note in brackets),
+    ''' else the frame's title; boxes of a table without captions of their own (the A/B/C ticks, the rows'
+    ''' cells) take the row and column their name holds, as the table heads them.
+    ''' </summary>
+    Private Shared Function 見出し(ByVal it As cItemData) As String
+        Dim c As Control = it.画面_コントロール
+        If TypeOf c Is CheckBox AndAlso c.Text.Length > 1 Then Return c.Text.Trim("□"c, "："c)
+        Dim ラベル As Control = Nothing, 距離 As Integer = Integer.MaxValue
+        For Each l As Control In c.Parent.Controls
+            If Not TypeOf l Is Label OrElse "" = l.Text OrElse l.Top > c.Top + 5 OrElse l.Left > c.Left + 5 Then Continue For
+            Dim d As Integer = (c.Top - l.Top) * 4 + (c.Left - l.Left)
+            If d < 距離 Then ラベル = l : 距離 = d
+        Next
+        Dim 枠 As Control = c.Parent
+        While 枠 IsNot Nothing AndAlso Not TypeOf 枠 Is GroupBox AndAlso Not TypeOf 枠 Is TabPage
+            枠 = 枠.Parent
+        End While
+        Dim 枠名 As String = If(TypeOf 枠 Is GroupBox, 枠.Text.Trim(), "")
+        If ラベル IsNot Nothing Then Return If(ラベル.Text.StartsWith("（"), 枠名, "") & ラベル.Text.Trim("□"c, "："c, ":"c)
+        If "" <> 枠名 Then Return 枠名
+        Dim 名 As String = Replace(it.DB_項目名, "_", "　")
+        If TypeOf c Is CheckBox Then 名 = 名.Substring(0, 名.LastIndexOf("　"c) + 1) & c.Text
+        Return 名
+    End Function
 End Class
