@@ -60,6 +60,43 @@ Public Class ProviderPlanTests
         Assert.Equal("一人で買い物に行ける", CarePlanTests.C(Of TextBox)(s2, "txt長期目標").Text)
     End Sub
 
+    ''' <summary>The home-help plan prints from its page: the pages hold the plan under its title, with its goals and service content (nothing printed but the status record, the plan's table being taken for empty).</summary>
+    <Fact>
+    Public Sub HomeHelpPlan_PrintsItsGoalsAndServiceContent()
+        AddClient("KY提供_3", "Insert Into [M_初期値情報] ([レコード作成情報]) Select GetDate() Where Not Exists (Select 1 From [M_初期値情報])")
+        NewPlan(New c提供サービス計画書_基本情報_訪問介護計画書, #6/1/2024#)
+        Dim s As New c提供サービス計画書_訪問介護計画書
+        s.クライアントForm_Myプログラム開始()
+        CarePlanTests.C(Of TextBox)(s, "txt長期目標").Text = "一人で買い物に行ける"
+        CarePlanTests.C(Of TextBox)(s, "txtサービス内容").Text = "買い物同行　６０分"
+        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(s.Getデータ_基本().更新キー = ""))
+        Dim texts = PrintJobTestsB.Preview(Sub() s.InvokePrintData())
+        Assert.Contains("訪問介護計画書", texts)
+        Assert.Contains("一人で買い物に行ける", texts)
+        Assert.Contains("買い物同行　６０分", texts)
+    End Sub
+
+    ''' <summary>The rehabilitation plan prints its entered items under the captions of its screen, grouped under the screen's tabs (a long caption wraps as a long text does), and not its keys (it printed a list of field names, keys first).</summary>
+    <Fact>
+    Public Sub RehabPlan_PrintsItemsUnderTheScreensCaptions()
+        AddClient("KYリハ_1")
+        Dim s As New cリハビリテーション実施計画書
+        s.クライアントForm_Myプログラム開始()
+        s.カテゴリ別共通リスト_Click("KYリハ_1")
+        s.InvokeClearData()
+        s.Invoke新規作成時DataSet(#6/1/2024#, Nothing, "", Nothing)
+        s.InvokeData2Screen()
+        Dim box = Function(f As String) s.PropData.ItemList.First(Function(i) i.DB_項目名 = f).画面_コントロール
+        box("健康状態").Text = "脳梗塞後遺症"
+        DirectCast(box("寝返り_自立_C"), CheckBox).Checked = True
+        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True))
+        Dim texts = PrintJobTestsB.Preview(Sub() s.InvokePrintData())
+        Assert.Contains("健康状態・心身機能", texts)
+        Assert.Equal("脳梗塞後遺症", texts(texts.IndexOf("健康状態（原因疾患") + 1))
+        Assert.Equal("○", texts(texts.IndexOf("寝返り　自立　Ｃ") + 1))
+        Assert.DoesNotContain(texts, Function(t) t.Contains("FK_利用者") OrElse t.Contains("登録seq番号") OrElse t = "KYリハ_1")
+    End Sub
+
     ''' <summary>The pharmacist's medical-information sheet opens on its month list (read from its table) and, having no 新規 button, takes the client and month of the selected month for a new sheet.</summary>
     <Fact>
     Public Sub PharmacistInfoSheet_OpensWithTheSelectedMonthsKeys()
