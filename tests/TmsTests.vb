@@ -88,14 +88,14 @@ Public Class TmsTests
         Sql("Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[被保険者番号],[有効フラグ],[レコード作成情報],[レコード更新情報]) Values ('A1','山田','花子','0000012345','1','2024/04/01 09:00:00','2024/04/02 10:00:00')",
             "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[被保険者番号],[有効フラグ],[レコード作成情報],[レコード更新情報]) Values ('A2','佐藤','一郎','0000067890','1','2024/04/01 09:00:00','2024/04/02 10:00:00')",
             "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[レコード作成情報],[レコード削除情報]) Values ('A3','鈴木','消子','2024/04/01 09:00:00','2024/04/03 11:00:00')",
-            "Insert Into [M_登録情報_職員] ([職員コード],[Sei],[Mei],[有効フラグ],[レコード作成情報]) Values ('S01','田中','ケア子','1','2024/04/01 09:00:00')")
+            "Insert Into [M_登録情報_職員] ([職員コード],[職員名称_姓],[職員名称_名],[職員名称_姓F],[職員名称_名F],[有効フラグ],[レコード作成情報]) Values ('S01','田中','ケア子','たなか','けあこ','1','2024/04/01 09:00:00')")
         Xunit.Assert.Equal(FcTmgProvider.TmgUploaderResult.成功, _uploader.Upload利用者職員情報(True))
         Dim residents = Stored("residents_*_all.csv").Last().Split({vbCrLf}, StringSplitOptions.None)
         Xunit.Assert.Equal(3, residents.Length)
         Xunit.Assert.StartsWith("PK_利用者,対象年月,姓,名,", residents(0))
         Xunit.Assert.StartsWith("A1,,山田,花子,", residents(1))
         Xunit.Assert.Contains(",0000067890,", residents(2))
-        Xunit.Assert.StartsWith("S01,田中,ケア子,", Stored("staff_*_all.csv").Last().Split({vbCrLf}, StringSplitOptions.None)(1))
+        Xunit.Assert.StartsWith("S01,田中,ケア子,たなか,けあこ,", Stored("staff_*_all.csv").Last().Split({vbCrLf}, StringSplitOptions.None)(1))
 
         ' A2 changes after the upload: only its row goes the next time, with the new name.
         Sql("Update [M_利用者_個人] Set [名] = '次郎', [レコード更新情報] = '" & Now.AddSeconds(1).ToString("yyyy/MM/dd HH:mm:ss") & "' Where [PK_利用者] = 'A2'")

@@ -22,7 +22,7 @@ Public Class TmgUploader
     ''' <summary>Rows and columns sent by Upload利用者職員情報, per kind: residents, then staff.</summary>
     Private Shared ReadOnly 利用者職員_定義 As String()() = {
         New String() {"residents", "M_利用者_個人", "PK_利用者", "対象年月", "姓", "名", "姓_ﾌﾘｶﾞﾅ", "名_ﾌﾘｶﾞﾅ", "性別", "生年月日", "保険者番号", "被保険者番号", "要介護状態区分等", "サービス開始日", "サービス終了日", "有効フラグ", "レコード更新情報", "レコード削除情報"},
-        New String() {"staff", "M_登録情報_職員", "職員コード", "Sei", "Mei", "SeiFurigana", "MeiFurigana", "性別", "生年月日", "採用年月日", "有効フラグ", "レコード更新情報", "レコード削除情報"}}
+        New String() {"staff", "M_登録情報_職員", "職員コード", "職員名称_姓", "職員名称_名", "職員名称_姓F", "職員名称_名F", "性別", "生年月日", "採用年月日", "有効フラグ", "レコード更新情報", "レコード削除情報"}}
 
     ''' <summary>Asks whether the service has this office's cloud ID registered.</summary>
     Public Function CheckCloudId() As TmgUploaderResult
