@@ -120,6 +120,15 @@ Public Class BillingTests
             "3,7"}, Claim())
     End Sub
 
+    ''' <summary>The claim file is written in Shift-JIS without a BOM (Encoding.Default, code page 932 as on the Japanese Windows the program was made for), the transfer format 001 and 002 read.</summary>
+    <Xunit.Fact>
+    Public Sub ClaimFileIsShiftJisWithoutBom()
+        Month({"2", "1111", "訪問入浴"})
+        Dim lines = Claim()
+        Xunit.Assert.Equal(Text.Encoding.GetEncoding(932).GetBytes(String.Join(vbCrLf, lines.Skip(1)) & vbCrLf),
+                           IO.File.ReadAllBytes(IO.Path.Combine(_fx.OutDir, lines(0))))
+    End Sub
+
     ''' <summary>
     ''' 14 visits (17500 units) pass 要介護１'s limit of 16692: the claim and the user's 10% rest on 16692 units, and the
     ''' 808 units over it are the user's own in full (the cost of all units less that of the insured ones).
