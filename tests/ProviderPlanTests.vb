@@ -311,6 +311,47 @@ Public Class ProviderPlanTests
         Assert.Equal(#3/31/2027#, d.認定期間_終了_年月日)
     End Sub
 
+    ''' <summary>行追加 → 白紙の行を追加する closes the chooser and adds a blank row (the row's line-limited boxes were counted one line too many under Mono, so their trimming never ended and the program froze); the plan with two rows is saved and read back.</summary>
+    <Fact>
+    Public Sub WelfareEquipmentPlan_BlankRowsAddedSavedAndReopened()
+        AddClient("KY用具_3")
+        Dim asm = GetType(c画面_基本).Assembly
+        If asm.GetType("TelmeVik.Run").GetField("用具貸与リストForm").GetValue(Nothing) Is Nothing Then asm.GetType("TelmeVik.m用具貸与リスト").GetMethod("用具貸与リスト_Init").Invoke(Nothing, {New ComboBox})
+        ' The screen runs on a thread of its own, so that a chooser whose OK never returns fails the test.
+        Dim failure As Exception = Nothing
+        Dim screen As New Threading.Thread(
+            Sub()
+                Try
+                    Dim s As New cサービス計画_提供サービス計画書_福祉用具
+                    asm.GetType("TelmeVik.Run").GetField("クライアントClass").SetValue(Nothing, s) ' the screen shown, as the sheet button makes it
+                    s.クライアントForm_Myプログラム開始()
+                    s.InvokeClearData()
+                    s.NewDate = #12/15/2026#
+                    s.新規作成時の処理()
+                    For Each reason In {"歩行器", "車いす"}
+                        GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(CarePlanTests.C(Of Button)(s, "btn行追加"), {EventArgs.Empty}) ' the form is off-screen: PerformClick needs it shown
+                        CType(PrintJobTests.Friendly(Application.OpenForms.OfType(Of Dlgサービス計画_提供サービス計画書_福祉用具_選定福祉用具選択)().Single(), "OK_Button"), Button).PerformClick()
+                        Assert.Empty(Application.OpenForms.OfType(Of Dlgサービス計画_提供サービス計画書_福祉用具_選定福祉用具選択)())
+                        Dim rows = CarePlanTests.C(Of TableLayoutPanel)(s, "Tbl選定福祉用具一覧").Controls
+                        rows(rows.Count - 1).Controls.Find("Txt選定理由", True)(0).Text = reason
+                    Next
+                    ' As 保存 does: the rows read back into the plan, then the plan saved.
+                    GetType(cサービス計画_提供サービス計画書_福祉用具).GetMethod("選定福祉用具_行InvokeScreen2Data", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, Nothing)
+                    Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True))
+
+                    Dim s2 As New cサービス計画_提供サービス計画書_福祉用具
+                    s2.クライアントForm_Myプログラム開始()
+                    Assert.Equal({"歩行器", "車いす"}, CarePlanTests.C(Of TableLayoutPanel)(s2, "Tbl選定福祉用具一覧").Controls.Cast(Of Control)().Select(Function(r) r.Controls.Find("Txt選定理由", True)(0).Text))
+                Catch ex As Exception
+                    failure = ex
+                End Try
+            End Sub) With {.IsBackground = True}
+        screen.SetApartmentState(Threading.ApartmentState.STA)
+        screen.Start()
+        Assert.True(screen.Join(60000), "白紙の行を追加する did not return")
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
     ''' <summary>The functional-training print's right-aligned captions (作成者氏名：, 作成年月日：) end in full-width spaces that leave room for the author and date printed beside them: the print's measure counts those spaces (it dropped them, and the caption stood over the name).</summary>
     <Fact>
     Public Sub FunctionalTrainingHeader_CaptionLeavesRoomForTheAuthor()

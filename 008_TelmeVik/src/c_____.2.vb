@@ -692,10 +692,10 @@ Public MustInherit Class c画面_基本
 
     Private Const EM_GETLINECOUNT As Integer = &HBA
     Private Const EM_REPLACESEL As Integer = 194
-    ''' <summary>EM_GETLINECOUNT, the only message sent here, answered by the box itself (user32 is not there under Mono).</summary>
+    ''' <summary>EM_GETLINECOUNT, the only message sent here, answered by the box itself (user32 is not there under Mono; Mono numbers the lines from 1, so the count is taken from the first line's number).</summary>
     Private Shared Function SendMessage(ByVal hWnd As IntPtr, ByVal Msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
         Dim t As TextBoxBase = DirectCast(Control.FromHandle(hWnd), TextBoxBase)
-        Return t.GetLineFromCharIndex(t.TextLength) + 1
+        Return t.GetLineFromCharIndex(t.TextLength) - t.GetLineFromCharIndex(0) + 1
     End Function
 
 
