@@ -55,6 +55,28 @@ Public Class PharmacistTests
         Assert.Equal("ペニシリンで発疹", CarePlanTests.C(Of TextBox)(s2, "tb1").Text)
     End Sub
 
+    ''' <summary>A visit entered in the first of the visit record's (訪問記録簿) empty columns and saved shows again in the first column when the client is chosen again (the empty columns were saved as undated visits, which the load puts before it).</summary>
+    <Fact>
+    Public Sub VisitRecord_SavedVisitShowsAgain()
+        NewBasicInfo("KY薬_2")
+        Dim s As New c居宅療養管理指導計画書_訪問記録簿
+        s.クライアントForm_Myプログラム開始()
+        Dim col = CarePlanTests.C(Of Panel)(s, "Pnl行").Controls(0)
+        CType(col.Controls.Find("MyDate1", True)(0), MyDate)._My日付 = #12/5/2016#
+        CType(col.Controls.Find("rb健康状態1", True)(0), RadioButton).Checked = True
+        col.Controls.Find("txt特記事項", True)(0).Text = "ふらつきあり"
+        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(s.Getデータ_基本().更新キー = ""))
+
+        CarePlanTests.SelectClient("KY薬_1")
+        CarePlanTests.SelectClient("KY薬_2")
+        Dim s2 As New c居宅療養管理指導計画書_訪問記録簿
+        s2.クライアントForm_Myプログラム開始()
+        col = CarePlanTests.C(Of Panel)(s2, "Pnl行").Controls(0)
+        Assert.Equal(#12/5/2016#, CType(col.Controls.Find("MyDate1", True)(0), MyDate)._My日付)
+        Assert.True(CType(col.Controls.Find("rb健康状態1", True)(0), RadioButton).Checked)
+        Assert.Equal("ふらつきあり", col.Controls.Find("txt特記事項", True)(0).Text)
+    End Sub
+
     ''' <summary>Nursing record I keeps the two entries its form binds by names with ・ (the social-situation note, the 行政（福祉・介護系） referral tick), which no field held: saved, read back, and in the print's referral list by name.</summary>
     <Fact>
     Public Sub NursingRecordI_DotNamedEntriesSavedAndReadBack()

@@ -121,6 +121,10 @@ Public Class c居宅療養管理指導計画書_訪問記録簿
         For Each l_クライアント行Ctl As My居宅療養管理指導_訪問記録簿 In Me.クライアントForm.Pnl行.Controls
             Dim l_クライアント行 As New cデータ_居宅療養管理指導計画書_訪問記録簿_行
             Call Set行データ(l_クライアント行Ctl, l_クライアント行)
+            ' A column left empty is no visit and is not kept (the empty columns a new record shows were saved as undated visits, which the load sorts before the visit).
+            With l_クライアント行
+                If isNullDate(.訪問日) AndAlso "" = .健康状態 & .動作 & .食欲 & .排泄状態 & .皮膚状態 & .睡眠 & .特記事項 & .服薬状況 & .服薬指導 & .保管状況 & .指導事項 Then Continue For
+            End With
             cデータ_居宅療養管理指導計画書_訪問記録簿.行データ_リスト.Add(l_クライアント行)
         Next
 
