@@ -44,6 +44,18 @@ Public Class ProviderPlanTests
         End Using
     End Sub
 
+    ''' <summary>A saved basic-info page shows the creation date it saves in its 計画作成日 group (the group stood empty and the date box stood uncaptioned among the others).</summary>
+    <Fact>
+    Public Sub HomeHelpBasicInfo_CreationDateShownUnderItsCaption()
+        AddClient("KY提供_3")
+        NewPlan(New c提供サービス計画書_基本情報_訪問介護計画書, #6/3/2024#)
+        Dim s As New c提供サービス計画書_基本情報_訪問介護計画書
+        s.クライアントForm_Myプログラム開始()
+        Dim d = CarePlanTests.C(Of MyDate)(s, "DateS計画変更日")
+        Assert.Same(CarePlanTests.C(Of GroupBox)(s, "grp計画作成日"), d.Parent)
+        Assert.Equal(#6/3/2024#, d._My日付)
+    End Sub
+
     ''' <summary>The home-help plan is written for the client's home-help basic-info record and read back with it.</summary>
     <Fact>
     Public Sub HomeHelpPlan_SavedAndReopened()

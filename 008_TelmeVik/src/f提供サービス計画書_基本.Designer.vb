@@ -141,6 +141,11 @@ Partial Public Class f提供サービス計画書_基本
         'grp職業
         '
         Me.Controls.Add(Me.grp職業)
+        Me.grp職業.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.grp職業.Location = New System.Drawing.Point(485, 590)
+        Me.grp職業.Name = "grp職業"
+        Me.grp職業.Size = New System.Drawing.Size(465, 48)
+        Me.grp職業.Text = "職業"
         Me.Controls.Add(Me.grp基本)
         '
         'btn複写
@@ -201,7 +206,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         Me.grp基本.Controls.Add(Me.cmb支援事業所名)
         Me.cmb支援事業所名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.cmb支援事業所名.Location = New System.Drawing.Point(204, 46)
+        Me.cmb支援事業所名.Location = New System.Drawing.Point(134, 646)
         Me.cmb支援事業所名.Name = "cmb支援事業所名"
         Me.cmb支援事業所名.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb支援事業所名.Tag = "支援事業所_番号,varchar"
@@ -210,7 +215,7 @@ Partial Public Class f提供サービス計画書_基本
         'hist職業
         '
         Me.grp職業.Controls.Add(Me.hist職業)
-        Me.hist職業.Location = New System.Drawing.Point(8, 74)
+        Me.hist職業.Location = New System.Drawing.Point(8, 18)
         Me.hist職業.Name = "hist職業"
         Me.hist職業.Size = New System.Drawing.Size(200, 20)
         Me.hist職業.Tag = "職業,varchar"
@@ -218,7 +223,7 @@ Partial Public Class f提供サービス計画書_基本
         'My家族図_画面用1
         '
         Me.grp基本.Controls.Add(Me.My家族図_画面用1)
-        Me.My家族図_画面用1.Location = New System.Drawing.Point(216, 74)
+        Me.My家族図_画面用1.Location = New System.Drawing.Point(134, 750)
         Me.My家族図_画面用1.Name = "My家族図_画面用1"
         Me.My家族図_画面用1.Tag = "家族図,varchar"
         Me.My家族図_画面用1.Size = New System.Drawing.Size(150, 20)
@@ -227,15 +232,15 @@ Partial Public Class f提供サービス計画書_基本
         'tel支援事業所
         '
         Me.grp基本.Controls.Add(Me.tel支援事業所)
-        Me.tel支援事業所.Location = New System.Drawing.Point(8, 100)
+        Me.tel支援事業所.Location = New System.Drawing.Point(134, 724)
         Me.tel支援事業所.Name = "tel支援事業所"
         Me.tel支援事業所.Size = New System.Drawing.Size(120, 19)
         Me.tel支援事業所.Tag = "支援事業所_TEL,varchar"
         '
         'DateS計画変更日
         '
-        Me.grp基本.Controls.Add(Me.DateS計画変更日)
-        Me.DateS計画変更日.Location = New System.Drawing.Point(136, 100)
+        Me.grp計画作成日.Controls.Add(Me.DateS計画変更日)
+        Me.DateS計画変更日.Location = New System.Drawing.Point(8, 18)
         Me.DateS計画変更日.Name = "DateS計画変更日"
         Me.DateS計画変更日.Tag = "計画基準日,datetime"
         Me.DateS計画変更日.Size = New System.Drawing.Size(125, 19)
@@ -244,7 +249,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         Me.grp基本.Controls.Add(Me.txt被保険者番号)
         Me.txt被保険者番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt被保険者番号.Location = New System.Drawing.Point(8, 125)
+        Me.txt被保険者番号.Location = New System.Drawing.Point(134, 74)
         Me.txt被保険者番号.Name = "txt被保険者番号"
         Me.txt被保険者番号.Size = New System.Drawing.Size(300, 19)
         Me.txt被保険者番号.Tag = "被保険者番号,varchar"
@@ -252,7 +257,7 @@ Partial Public Class f提供サービス計画書_基本
         'zip本人
         '
         Me.grp基本.Controls.Add(Me.zip本人)
-        Me.zip本人.Location = New System.Drawing.Point(316, 125)
+        Me.zip本人.Location = New System.Drawing.Point(134, 178)
         Me.zip本人.Name = "zip本人"
         Me.zip本人.Tag = "利用者_郵便番号,varchar"
         Me.zip本人.Size = New System.Drawing.Size(80, 19)
@@ -260,7 +265,7 @@ Partial Public Class f提供サービス計画書_基本
         'hist都道府県_本人連絡先
         '
         Me.grp基本.Controls.Add(Me.hist都道府県_本人連絡先)
-        Me.hist都道府県_本人連絡先.Location = New System.Drawing.Point(8, 150)
+        Me.hist都道府県_本人連絡先.Location = New System.Drawing.Point(222, 178)
         Me.hist都道府県_本人連絡先.Name = "hist都道府県_本人連絡先"
         Me.hist都道府県_本人連絡先.Size = New System.Drawing.Size(200, 20)
         Me.hist都道府県_本人連絡先.Tag = "本人連絡先_都道府県,varchar"
@@ -268,7 +273,7 @@ Partial Public Class f提供サービス計画書_基本
         'hist市区町村_本人連絡先
         '
         Me.grp基本.Controls.Add(Me.hist市区町村_本人連絡先)
-        Me.hist市区町村_本人連絡先.Location = New System.Drawing.Point(216, 150)
+        Me.hist市区町村_本人連絡先.Location = New System.Drawing.Point(134, 204)
         Me.hist市区町村_本人連絡先.Name = "hist市区町村_本人連絡先"
         Me.hist市区町村_本人連絡先.Size = New System.Drawing.Size(200, 20)
         Me.hist市区町村_本人連絡先.Tag = "本人連絡先_市区町村,varchar"
@@ -277,7 +282,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         Me.grp基本.Controls.Add(Me.txt住所１_本人連絡先)
         Me.txt住所１_本人連絡先.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt住所１_本人連絡先.Location = New System.Drawing.Point(8, 176)
+        Me.txt住所１_本人連絡先.Location = New System.Drawing.Point(134, 230)
         Me.txt住所１_本人連絡先.Name = "txt住所１_本人連絡先"
         Me.txt住所１_本人連絡先.Tag = "利用者_住所1,varchar"
         Me.txt住所１_本人連絡先.Size = New System.Drawing.Size(300, 19)
@@ -285,7 +290,7 @@ Partial Public Class f提供サービス計画書_基本
         'MyTel1
         '
         Me.grp基本.Controls.Add(Me.MyTel1)
-        Me.MyTel1.Location = New System.Drawing.Point(316, 176)
+        Me.MyTel1.Location = New System.Drawing.Point(134, 256)
         Me.MyTel1.Name = "MyTel1"
         Me.MyTel1.Tag = "利用者_TEL,varchar"
         Me.MyTel1.Size = New System.Drawing.Size(120, 19)
@@ -293,7 +298,7 @@ Partial Public Class f提供サービス計画書_基本
         'cmb緊急_氏名
         '
         Me.grp基本.Controls.Add(Me.cmb緊急_氏名)
-        Me.cmb緊急_氏名.Location = New System.Drawing.Point(8, 201)
+        Me.cmb緊急_氏名.Location = New System.Drawing.Point(134, 282)
         Me.cmb緊急_氏名.Name = "cmb緊急_氏名"
         Me.cmb緊急_氏名.Size = New System.Drawing.Size(200, 20)
         Me.cmb緊急_氏名.Tag = "緊急連絡先_氏名,varchar"
@@ -301,7 +306,7 @@ Partial Public Class f提供サービス計画書_基本
         'cmb緊急_続柄
         '
         Me.grp基本.Controls.Add(Me.cmb緊急_続柄)
-        Me.cmb緊急_続柄.Location = New System.Drawing.Point(216, 201)
+        Me.cmb緊急_続柄.Location = New System.Drawing.Point(134, 308)
         Me.cmb緊急_続柄.Name = "cmb緊急_続柄"
         Me.cmb緊急_続柄.Size = New System.Drawing.Size(200, 20)
         Me.cmb緊急_続柄.Tag = "緊急連絡先_続柄,varchar"
@@ -309,7 +314,7 @@ Partial Public Class f提供サービス計画書_基本
         'zip緊急
         '
         Me.grp基本.Controls.Add(Me.zip緊急)
-        Me.zip緊急.Location = New System.Drawing.Point(8, 227)
+        Me.zip緊急.Location = New System.Drawing.Point(134, 334)
         Me.zip緊急.Name = "zip緊急"
         Me.zip緊急.Size = New System.Drawing.Size(80, 19)
         Me.zip緊急.Tag = "緊急連絡先_郵便番号,varchar"
@@ -317,7 +322,7 @@ Partial Public Class f提供サービス計画書_基本
         'hist都道府県_緊急
         '
         Me.grp基本.Controls.Add(Me.hist都道府県_緊急)
-        Me.hist都道府県_緊急.Location = New System.Drawing.Point(96, 227)
+        Me.hist都道府県_緊急.Location = New System.Drawing.Point(222, 334)
         Me.hist都道府県_緊急.Name = "hist都道府県_緊急"
         Me.hist都道府県_緊急.Tag = "緊急連絡先_住所1,varchar"
         Me.hist都道府県_緊急.Size = New System.Drawing.Size(200, 20)
@@ -325,7 +330,7 @@ Partial Public Class f提供サービス計画書_基本
         'hist市区町村_緊急
         '
         Me.grp基本.Controls.Add(Me.hist市区町村_緊急)
-        Me.hist市区町村_緊急.Location = New System.Drawing.Point(8, 253)
+        Me.hist市区町村_緊急.Location = New System.Drawing.Point(134, 360)
         Me.hist市区町村_緊急.Name = "hist市区町村_緊急"
         Me.hist市区町村_緊急.Tag = "緊急連絡先_住所2,varchar"
         Me.hist市区町村_緊急.Size = New System.Drawing.Size(200, 20)
@@ -334,7 +339,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         Me.grp基本.Controls.Add(Me.txt緊急住所)
         Me.txt緊急住所.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt緊急住所.Location = New System.Drawing.Point(8, 279)
+        Me.txt緊急住所.Location = New System.Drawing.Point(134, 386)
         Me.txt緊急住所.Name = "txt緊急住所"
         Me.txt緊急住所.Tag = "緊急連絡先_住所3,varchar"
         Me.txt緊急住所.Size = New System.Drawing.Size(300, 19)
@@ -342,7 +347,7 @@ Partial Public Class f提供サービス計画書_基本
         'tel緊急
         '
         Me.grp基本.Controls.Add(Me.tel緊急)
-        Me.tel緊急.Location = New System.Drawing.Point(316, 279)
+        Me.tel緊急.Location = New System.Drawing.Point(134, 412)
         Me.tel緊急.Name = "tel緊急"
         Me.tel緊急.Size = New System.Drawing.Size(120, 19)
         Me.tel緊急.Tag = "緊急連絡先_TEL,varchar"
@@ -350,7 +355,7 @@ Partial Public Class f提供サービス計画書_基本
         'cmb担当ケアマネ
         '
         Me.grp基本.Controls.Add(Me.cmb担当ケアマネ)
-        Me.cmb担当ケアマネ.Location = New System.Drawing.Point(8, 304)
+        Me.cmb担当ケアマネ.Location = New System.Drawing.Point(134, 698)
         Me.cmb担当ケアマネ.Name = "cmb担当ケアマネ"
         Me.cmb担当ケアマネ.Tag = "支援事業所_ケアマネ,varchar"
         Me.cmb担当ケアマネ.Size = New System.Drawing.Size(200, 20)
@@ -359,7 +364,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         Me.grp基本.Controls.Add(Me.cmb事業所)
         Me.cmb事業所.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.cmb事業所.Location = New System.Drawing.Point(216, 304)
+        Me.cmb事業所.Location = New System.Drawing.Point(134, 672)
         Me.cmb事業所.Name = "cmb事業所"
         Me.cmb事業所.Size = New System.Drawing.Size(150, 20)
         '
@@ -367,7 +372,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         Me.grp基本.Controls.Add(Me.Cmb要介護度)
         Me.Cmb要介護度.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Cmb要介護度.Location = New System.Drawing.Point(8, 330)
+        Me.Cmb要介護度.Location = New System.Drawing.Point(134, 126)
         Me.Cmb要介護度.Name = "Cmb要介護度"
         Me.Cmb要介護度.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb要介護度.Tag = "要介護度,varchar"
@@ -377,7 +382,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         Me.grp基本.Controls.Add(Me.cmb保険者)
         Me.cmb保険者.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.cmb保険者.Location = New System.Drawing.Point(166, 330)
+        Me.cmb保険者.Location = New System.Drawing.Point(134, 100)
         Me.cmb保険者.Name = "cmb保険者"
         Me.cmb保険者.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb保険者.Tag = "保険者番号,varchar"
@@ -386,7 +391,7 @@ Partial Public Class f提供サービス計画書_基本
         'Date有効FROM
         '
         Me.grp基本.Controls.Add(Me.Date有効FROM)
-        Me.Date有効FROM.Location = New System.Drawing.Point(8, 356)
+        Me.Date有効FROM.Location = New System.Drawing.Point(134, 152)
         Me.Date有効FROM.Name = "Date有効FROM"
         Me.Date有効FROM.Tag = "認定有効期間開始,datetime"
         Me.Date有効FROM.Size = New System.Drawing.Size(125, 19)
@@ -394,7 +399,7 @@ Partial Public Class f提供サービス計画書_基本
         'Date有効TO
         '
         Me.grp基本.Controls.Add(Me.Date有効TO)
-        Me.Date有効TO.Location = New System.Drawing.Point(141, 356)
+        Me.Date有効TO.Location = New System.Drawing.Point(274, 152)
         Me.Date有効TO.Name = "Date有効TO"
         Me.Date有効TO.Tag = "認定有効期間終了,datetime"
         Me.Date有効TO.Size = New System.Drawing.Size(125, 19)
@@ -402,7 +407,7 @@ Partial Public Class f提供サービス計画書_基本
         'MyHistoryCombo1
         '
         Me.grp基本.Controls.Add(Me.MyHistoryCombo1)
-        Me.MyHistoryCombo1.Location = New System.Drawing.Point(8, 381)
+        Me.MyHistoryCombo1.Location = New System.Drawing.Point(134, 438)
         Me.MyHistoryCombo1.Name = "MyHistoryCombo1"
         Me.MyHistoryCombo1.Tag = "主治医_病院名1,varchar"
         Me.MyHistoryCombo1.Size = New System.Drawing.Size(200, 20)
@@ -410,7 +415,7 @@ Partial Public Class f提供サービス計画書_基本
         'hist主治医師名
         '
         Me.grp基本.Controls.Add(Me.hist主治医師名)
-        Me.hist主治医師名.Location = New System.Drawing.Point(216, 381)
+        Me.hist主治医師名.Location = New System.Drawing.Point(134, 490)
         Me.hist主治医師名.Name = "hist主治医師名"
         Me.hist主治医師名.Tag = "主治医_医師名,varchar"
         Me.hist主治医師名.Size = New System.Drawing.Size(200, 20)
@@ -419,7 +424,7 @@ Partial Public Class f提供サービス計画書_基本
         '
         Me.grp基本.Controls.Add(Me.TextBox11)
         Me.TextBox11.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.TextBox11.Location = New System.Drawing.Point(8, 407)
+        Me.TextBox11.Location = New System.Drawing.Point(134, 464)
         Me.TextBox11.Name = "TextBox11"
         Me.TextBox11.Tag = "主治医_病院名2,varchar"
         Me.TextBox11.Size = New System.Drawing.Size(300, 19)
@@ -427,7 +432,7 @@ Partial Public Class f提供サービス計画書_基本
         'tel主治医
         '
         Me.grp基本.Controls.Add(Me.tel主治医)
-        Me.tel主治医.Location = New System.Drawing.Point(316, 407)
+        Me.tel主治医.Location = New System.Drawing.Point(134, 516)
         Me.tel主治医.Name = "tel主治医"
         Me.tel主治医.Size = New System.Drawing.Size(120, 19)
         Me.tel主治医.Tag = "主治医_TEL,varchar"
@@ -435,7 +440,7 @@ Partial Public Class f提供サービス計画書_基本
         'fax主治医
         '
         Me.grp基本.Controls.Add(Me.fax主治医)
-        Me.fax主治医.Location = New System.Drawing.Point(8, 432)
+        Me.fax主治医.Location = New System.Drawing.Point(134, 542)
         Me.fax主治医.Name = "fax主治医"
         Me.fax主治医.Size = New System.Drawing.Size(120, 19)
         Me.fax主治医.Tag = "主治医_FAX,varchar"
@@ -443,7 +448,7 @@ Partial Public Class f提供サービス計画書_基本
         'zip主治医
         '
         Me.grp基本.Controls.Add(Me.zip主治医)
-        Me.zip主治医.Location = New System.Drawing.Point(136, 432)
+        Me.zip主治医.Location = New System.Drawing.Point(134, 568)
         Me.zip主治医.Name = "zip主治医"
         Me.zip主治医.Size = New System.Drawing.Size(80, 19)
         Me.zip主治医.Tag = "主治医住所_郵便番号,varchar"
@@ -451,7 +456,7 @@ Partial Public Class f提供サービス計画書_基本
         'hist都道府県_主治医
         '
         Me.grp基本.Controls.Add(Me.hist都道府県_主治医)
-        Me.hist都道府県_主治医.Location = New System.Drawing.Point(224, 432)
+        Me.hist都道府県_主治医.Location = New System.Drawing.Point(222, 568)
         Me.hist都道府県_主治医.Name = "hist都道府県_主治医"
         Me.hist都道府県_主治医.Size = New System.Drawing.Size(200, 20)
         Me.hist都道府県_主治医.Tag = "主治医住所_都道府県,varchar"
@@ -459,7 +464,7 @@ Partial Public Class f提供サービス計画書_基本
         'hist市区町村_主治医
         '
         Me.grp基本.Controls.Add(Me.hist市区町村_主治医)
-        Me.hist市区町村_主治医.Location = New System.Drawing.Point(8, 458)
+        Me.hist市区町村_主治医.Location = New System.Drawing.Point(134, 594)
         Me.hist市区町村_主治医.Name = "hist市区町村_主治医"
         Me.hist市区町村_主治医.Size = New System.Drawing.Size(200, 20)
         Me.hist市区町村_主治医.Tag = "主治医住所_市区町村,varchar"
@@ -468,14 +473,257 @@ Partial Public Class f提供サービス計画書_基本
         '
         Me.grp基本.Controls.Add(Me.txt住所１_主治医)
         Me.txt住所１_主治医.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt住所１_主治医.Location = New System.Drawing.Point(8, 484)
+        Me.txt住所１_主治医.Location = New System.Drawing.Point(134, 620)
         Me.txt住所１_主治医.Name = "txt住所１_主治医"
         Me.txt住所１_主治医.Tag = "主治医住所_その他,varchar"
         Me.txt住所１_主治医.Size = New System.Drawing.Size(300, 19)
+        '
+        'lbltxt被保険者番号
+        '
+        Me.lbltxt被保険者番号 = New System.Windows.Forms.Label()
+        Me.grp基本.Controls.Add(Me.lbltxt被保険者番号)
+        Me.lbltxt被保険者番号.AutoSize = True
+        Me.lbltxt被保険者番号.Location = New System.Drawing.Point(8, 77)
+        Me.lbltxt被保険者番号.Name = "lbltxt被保険者番号"
+        Me.lbltxt被保険者番号.Text = "被保険者番号"
+        '
+        'lblcmb保険者
+        '
+        Me.lblcmb保険者 = New System.Windows.Forms.Label()
+        Me.grp基本.Controls.Add(Me.lblcmb保険者)
+        Me.lblcmb保険者.AutoSize = True
+        Me.lblcmb保険者.Location = New System.Drawing.Point(8, 103)
+        Me.lblcmb保険者.Name = "lblcmb保険者"
+        Me.lblcmb保険者.Text = "保険者番号"
+        '
+        'lblCmb要介護度
+        '
+        Me.lblCmb要介護度 = New System.Windows.Forms.Label()
+        Me.grp基本.Controls.Add(Me.lblCmb要介護度)
+        Me.lblCmb要介護度.AutoSize = True
+        Me.lblCmb要介護度.Location = New System.Drawing.Point(8, 129)
+        Me.lblCmb要介護度.Name = "lblCmb要介護度"
+        Me.lblCmb要介護度.Text = "要介護度"
+        '
+        'lblDate有効FROM
+        '
+        Me.lblDate有効FROM = New System.Windows.Forms.Label()
+        Me.grp基本.Controls.Add(Me.lblDate有効FROM)
+        Me.lblDate有効FROM.AutoSize = True
+        Me.lblDate有効FROM.Location = New System.Drawing.Point(8, 155)
+        Me.lblDate有効FROM.Name = "lblDate有効FROM"
+        Me.lblDate有効FROM.Text = "認定の有効期間"
+        '
+        'lblzip本人
+        '
+        Me.lblzip本人 = New System.Windows.Forms.Label()
+        Me.grp基本.Controls.Add(Me.lblzip本人)
+        Me.lblzip本人.AutoSize = True
+        Me.lblzip本人.Location = New System.Drawing.Point(8, 181)
+        Me.lblzip本人.Name = "lblzip本人"
+        Me.lblzip本人.Text = "住所 〒・都道府県"
+        '
+        'lblhist市区町村_本人連絡先
+        '
+        Me.lblhist市区町村_本人連絡先 = New System.Windows.Forms.Label()
+        Me.grp基本.Controls.Add(Me.lblhist市区町村_本人連絡先)
+        Me.lblhist市区町村_本人連絡先.AutoSize = True
+        Me.lblhist市区町村_本人連絡先.Location = New System.Drawing.Point(8, 207)
+        Me.lblhist市区町村_本人連絡先.Name = "lblhist市区町村_本人連絡先"
+        Me.lblhist市区町村_本人連絡先.Text = "住所 市区町村"
+        '
+        'lbltxt住所１_本人連絡先
+        '
+        Me.lbltxt住所１_本人連絡先 = New System.Windows.Forms.Label()
+        Me.grp基本.Controls.Add(Me.lbltxt住所１_本人連絡先)
+        Me.lbltxt住所１_本人連絡先.AutoSize = True
+        Me.lbltxt住所１_本人連絡先.Location = New System.Drawing.Point(8, 233)
+        Me.lbltxt住所１_本人連絡先.Name = "lbltxt住所１_本人連絡先"
+        Me.lbltxt住所１_本人連絡先.Text = "住所"
+        '
+        'lblMyTel1
+        '
+        Me.lblMyTel1 = New System.Windows.Forms.Label()
+        Me.grp基本.Controls.Add(Me.lblMyTel1)
+        Me.lblMyTel1.AutoSize = True
+        Me.lblMyTel1.Location = New System.Drawing.Point(8, 259)
+        Me.lblMyTel1.Name = "lblMyTel1"
+        Me.lblMyTel1.Text = "電話番号"
+        '
+        'lblcmb緊急_氏名
+        '
+        Me.lblcmb緊急_氏名 = New System.Windows.Forms.Label()
+        Me.grp基本.Controls.Add(Me.lblcmb緊急_氏名)
+        Me.lblcmb緊急_氏名.AutoSize = True
+        Me.lblcmb緊急_氏名.Location = New System.Drawing.Point(8, 285)
+        Me.lblcmb緊急_氏名.Name = "lblcmb緊急_氏名"
+        Me.lblcmb緊急_氏名.Text = "連絡先 氏名"
+        '
+        'lblcmb緊急_続柄
+        '
+        Me.lblcmb緊急_続柄 = New System.Windows.Forms.Label()
+        Me.grp基本.Controls.Add(Me.lblcmb緊急_続柄)
+        Me.lblcmb緊急_続柄.AutoSize = True
+        Me.lblcmb緊急_続柄.Location = New System.Drawing.Point(8, 311)
+        Me.lblcmb緊急_続柄.Name = "lblcmb緊急_続柄"
+        Me.lblcmb緊急_続柄.Text = "連絡先 続柄"
+        '
+        'lblzip緊急
+        '
+        Me.lblzip緊急 = New System.Windows.Forms.Label()
+        Me.grp基本.Controls.Add(Me.lblzip緊急)
+        Me.lblzip緊急.AutoSize = True
+        Me.lblzip緊急.Location = New System.Drawing.Point(8, 337)
+        Me.lblzip緊急.Name = "lblzip緊急"
+        Me.lblzip緊急.Text = "連絡先 〒・住所1"
+        '
+        'lblhist市区町村_緊急
+        '
+        Me.lblhist市区町村_緊急 = New System.Windows.Forms.Label()
+        Me.grp基本.Controls.Add(Me.lblhist市区町村_緊急)
+        Me.lblhist市区町村_緊急.AutoSize = True
+        Me.lblhist市区町村_緊急.Location = New System.Drawing.Point(8, 363)
+        Me.lblhist市区町村_緊急.Name = "lblhist市区町村_緊急"
+        Me.lblhist市区町村_緊急.Text = "連絡先 住所2"
+        '
+        'lbltxt緊急住所
+        '
+        Me.lbltxt緊急住所 = New System.Windows.Forms.Label()
+        Me.grp基本.Controls.Add(Me.lbltxt緊急住所)
+        Me.lbltxt緊急住所.AutoSize = True
+        Me.lbltxt緊急住所.Location = New System.Drawing.Point(8, 389)
+        Me.lbltxt緊急住所.Name = "lbltxt緊急住所"
+        Me.lbltxt緊急住所.Text = "連絡先 住所3"
+        '
+        'lbltel緊急
+        '
+        Me.lbltel緊急 = New System.Windows.Forms.Label()
+        Me.grp基本.Controls.Add(Me.lbltel緊急)
+        Me.lbltel緊急.AutoSize = True
+        Me.lbltel緊急.Location = New System.Drawing.Point(8, 415)
+        Me.lbltel緊急.Name = "lbltel緊急"
+        Me.lbltel緊急.Text = "連絡先 電話番号"
+        '
+        'lblMyHistoryCombo1
+        '
+        Me.lblMyHistoryCombo1 = New System.Windows.Forms.Label()
+        Me.grp基本.Controls.Add(Me.lblMyHistoryCombo1)
+        Me.lblMyHistoryCombo1.AutoSize = True
+        Me.lblMyHistoryCombo1.Location = New System.Drawing.Point(8, 441)
+        Me.lblMyHistoryCombo1.Name = "lblMyHistoryCombo1"
+        Me.lblMyHistoryCombo1.Text = "医療機関名"
+        '
+        'lblTextBox11
+        '
+        Me.lblTextBox11 = New System.Windows.Forms.Label()
+        Me.grp基本.Controls.Add(Me.lblTextBox11)
+        Me.lblTextBox11.AutoSize = True
+        Me.lblTextBox11.Location = New System.Drawing.Point(8, 467)
+        Me.lblTextBox11.Name = "lblTextBox11"
+        Me.lblTextBox11.Text = "医療機関名2"
+        '
+        'lblhist主治医師名
+        '
+        Me.lblhist主治医師名 = New System.Windows.Forms.Label()
+        Me.grp基本.Controls.Add(Me.lblhist主治医師名)
+        Me.lblhist主治医師名.AutoSize = True
+        Me.lblhist主治医師名.Location = New System.Drawing.Point(8, 493)
+        Me.lblhist主治医師名.Name = "lblhist主治医師名"
+        Me.lblhist主治医師名.Text = "主治医名"
+        '
+        'lbltel主治医
+        '
+        Me.lbltel主治医 = New System.Windows.Forms.Label()
+        Me.grp基本.Controls.Add(Me.lbltel主治医)
+        Me.lbltel主治医.AutoSize = True
+        Me.lbltel主治医.Location = New System.Drawing.Point(8, 519)
+        Me.lbltel主治医.Name = "lbltel主治医"
+        Me.lbltel主治医.Text = "主治医 電話番号"
+        '
+        'lblfax主治医
+        '
+        Me.lblfax主治医 = New System.Windows.Forms.Label()
+        Me.grp基本.Controls.Add(Me.lblfax主治医)
+        Me.lblfax主治医.AutoSize = True
+        Me.lblfax主治医.Location = New System.Drawing.Point(8, 545)
+        Me.lblfax主治医.Name = "lblfax主治医"
+        Me.lblfax主治医.Text = "主治医 FAX"
+        '
+        'lblzip主治医
+        '
+        Me.lblzip主治医 = New System.Windows.Forms.Label()
+        Me.grp基本.Controls.Add(Me.lblzip主治医)
+        Me.lblzip主治医.AutoSize = True
+        Me.lblzip主治医.Location = New System.Drawing.Point(8, 571)
+        Me.lblzip主治医.Name = "lblzip主治医"
+        Me.lblzip主治医.Text = "主治医 〒・都道府県"
+        '
+        'lblhist市区町村_主治医
+        '
+        Me.lblhist市区町村_主治医 = New System.Windows.Forms.Label()
+        Me.grp基本.Controls.Add(Me.lblhist市区町村_主治医)
+        Me.lblhist市区町村_主治医.AutoSize = True
+        Me.lblhist市区町村_主治医.Location = New System.Drawing.Point(8, 597)
+        Me.lblhist市区町村_主治医.Name = "lblhist市区町村_主治医"
+        Me.lblhist市区町村_主治医.Text = "主治医 市区町村"
+        '
+        'lbltxt住所１_主治医
+        '
+        Me.lbltxt住所１_主治医 = New System.Windows.Forms.Label()
+        Me.grp基本.Controls.Add(Me.lbltxt住所１_主治医)
+        Me.lbltxt住所１_主治医.AutoSize = True
+        Me.lbltxt住所１_主治医.Location = New System.Drawing.Point(8, 623)
+        Me.lbltxt住所１_主治医.Name = "lbltxt住所１_主治医"
+        Me.lbltxt住所１_主治医.Text = "主治医 住所"
+        '
+        'lblcmb支援事業所名
+        '
+        Me.lblcmb支援事業所名 = New System.Windows.Forms.Label()
+        Me.grp基本.Controls.Add(Me.lblcmb支援事業所名)
+        Me.lblcmb支援事業所名.AutoSize = True
+        Me.lblcmb支援事業所名.Location = New System.Drawing.Point(8, 649)
+        Me.lblcmb支援事業所名.Name = "lblcmb支援事業所名"
+        Me.lblcmb支援事業所名.Text = "居宅介護支援事業所名"
+        '
+        'lblcmb事業所
+        '
+        Me.lblcmb事業所 = New System.Windows.Forms.Label()
+        Me.grp基本.Controls.Add(Me.lblcmb事業所)
+        Me.lblcmb事業所.AutoSize = True
+        Me.lblcmb事業所.Location = New System.Drawing.Point(8, 675)
+        Me.lblcmb事業所.Name = "lblcmb事業所"
+        Me.lblcmb事業所.Text = "事業所"
+        '
+        'lblcmb担当ケアマネ
+        '
+        Me.lblcmb担当ケアマネ = New System.Windows.Forms.Label()
+        Me.grp基本.Controls.Add(Me.lblcmb担当ケアマネ)
+        Me.lblcmb担当ケアマネ.AutoSize = True
+        Me.lblcmb担当ケアマネ.Location = New System.Drawing.Point(8, 701)
+        Me.lblcmb担当ケアマネ.Name = "lblcmb担当ケアマネ"
+        Me.lblcmb担当ケアマネ.Text = "担当ケアマネジャー"
+        '
+        'lbltel支援事業所
+        '
+        Me.lbltel支援事業所 = New System.Windows.Forms.Label()
+        Me.grp基本.Controls.Add(Me.lbltel支援事業所)
+        Me.lbltel支援事業所.AutoSize = True
+        Me.lbltel支援事業所.Location = New System.Drawing.Point(8, 727)
+        Me.lbltel支援事業所.Name = "lbltel支援事業所"
+        Me.lbltel支援事業所.Text = "事業所 TEL"
+        '
+        'lblMy家族図_画面用1
+        '
+        Me.lblMy家族図_画面用1 = New System.Windows.Forms.Label()
+        Me.grp基本.Controls.Add(Me.lblMy家族図_画面用1)
+        Me.lblMy家族図_画面用1.AutoSize = True
+        Me.lblMy家族図_画面用1.Location = New System.Drawing.Point(8, 753)
+        Me.lblMy家族図_画面用1.Name = "lblMy家族図_画面用1"
+        Me.lblMy家族図_画面用1.Text = "家族構成図"
         Me.grp基本.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.grp基本.Location = New System.Drawing.Point(10, 180)
         Me.grp基本.Name = "grp基本"
-        Me.grp基本.Size = New System.Drawing.Size(465, 511)
+        Me.grp基本.Size = New System.Drawing.Size(465, 784)
         Me.grp基本.Text = "基本情報"
         '
         'grp計画作成日
@@ -667,4 +915,31 @@ Partial Public Class f提供サービス計画書_基本
     Friend WithEvents chk利用者_氏名 As System.Windows.Forms.Label
     Friend WithEvents chk支援事業所_名称 As System.Windows.Forms.Label
     Friend WithEvents chk計画書番号 As System.Windows.Forms.Label
+    Friend WithEvents lbltxt被保険者番号 As System.Windows.Forms.Label
+    Friend WithEvents lblcmb保険者 As System.Windows.Forms.Label
+    Friend WithEvents lblCmb要介護度 As System.Windows.Forms.Label
+    Friend WithEvents lblDate有効FROM As System.Windows.Forms.Label
+    Friend WithEvents lblzip本人 As System.Windows.Forms.Label
+    Friend WithEvents lblhist市区町村_本人連絡先 As System.Windows.Forms.Label
+    Friend WithEvents lbltxt住所１_本人連絡先 As System.Windows.Forms.Label
+    Friend WithEvents lblMyTel1 As System.Windows.Forms.Label
+    Friend WithEvents lblcmb緊急_氏名 As System.Windows.Forms.Label
+    Friend WithEvents lblcmb緊急_続柄 As System.Windows.Forms.Label
+    Friend WithEvents lblzip緊急 As System.Windows.Forms.Label
+    Friend WithEvents lblhist市区町村_緊急 As System.Windows.Forms.Label
+    Friend WithEvents lbltxt緊急住所 As System.Windows.Forms.Label
+    Friend WithEvents lbltel緊急 As System.Windows.Forms.Label
+    Friend WithEvents lblMyHistoryCombo1 As System.Windows.Forms.Label
+    Friend WithEvents lblTextBox11 As System.Windows.Forms.Label
+    Friend WithEvents lblhist主治医師名 As System.Windows.Forms.Label
+    Friend WithEvents lbltel主治医 As System.Windows.Forms.Label
+    Friend WithEvents lblfax主治医 As System.Windows.Forms.Label
+    Friend WithEvents lblzip主治医 As System.Windows.Forms.Label
+    Friend WithEvents lblhist市区町村_主治医 As System.Windows.Forms.Label
+    Friend WithEvents lbltxt住所１_主治医 As System.Windows.Forms.Label
+    Friend WithEvents lblcmb支援事業所名 As System.Windows.Forms.Label
+    Friend WithEvents lblcmb事業所 As System.Windows.Forms.Label
+    Friend WithEvents lblcmb担当ケアマネ As System.Windows.Forms.Label
+    Friend WithEvents lbltel支援事業所 As System.Windows.Forms.Label
+    Friend WithEvents lblMy家族図_画面用1 As System.Windows.Forms.Label
 End Class
