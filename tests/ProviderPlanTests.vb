@@ -293,6 +293,27 @@ Public Class ProviderPlanTests
         Assert.Equal(key, CStr(GetType(fc).Assembly.GetType("TelmeVik.mFirstCare_共通情報").GetProperty("Selected利用者Key").GetValue(Nothing)))
         GetType(fc).Assembly.GetType("TelmeVik.Run").GetField("MinorNo").SetValue(Nothing, en.タブシート_番号.TOP)
     End Sub
+    ''' <summary>On the assessment and care-plan lists (一覧表示) the second client's row is clicked: the list is as tall as its rows, so the row is shown whole and the client is selected for the screens and the print buttons (the 150×20 box held one row).</summary>
+    <Fact>
+    Public Sub AssessmentAndCarePlanLists_SecondRowSelectsItsClient()
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ]) Values ('KY一覧_1','青木','一郎','1'),('KY一覧_2','井上','二郎','1');Update [K_管理情報] Set [利用者_基本_更新日] = GetDate()")
+        End Using
+        mCashManager.ReloadCashData(True)
+        fc.IniColor = New _請求viewer.cIniFile("Color.Ini")
+        For Each s As c一覧表示_基本クラス In {CType(New cアセスメント_一覧表示, c一覧表示_基本クラス), New c一覧表示_サービス計画_居宅サービス計画}
+            CarePlanTests.SelectClient("")
+            s.クライアントForm_Myプログラム開始()
+            Dim lb = s.画面_SelectList
+            Dim grad = lb.Controls.Find("MyGradSelectList1", True)(0)
+            Dim rows = grad.Controls.Find("Panel1", True)(0)
+            Dim row = rows.Controls.OfType(Of MyButton)().Single(Function(b) b.Bounds.Contains(20, 25) AndAlso b.Bottom <= rows.Height)
+            GetType(MyGradSelectList).GetMethod("ComMyButton_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grad, {row, EventArgs.Empty})
+            Dim key = lb.List(1).内部キー
+            Assert.StartsWith("KY", key)
+            Assert.Equal(key, CStr(GetType(fc).Assembly.GetType("TelmeVik.mFirstCare_共通情報").GetProperty("Selected利用者Key").GetValue(Nothing)))
+        Next
+    End Sub
     ''' <summary>A new welfare-equipment plan keeps the creation date chosen for it and the card's care level and period (those boxes carried no column, so the plan was saved undated, listed and printed as 2000/01/01).</summary>
     <Fact>
     Public Sub WelfareEquipmentPlan_KeepsItsCreationDate()

@@ -36,9 +36,9 @@ Partial Class f2アセスメント_一覧表示
         'My一覧SelectList1
         '
         Me.Controls.Add(Me.My一覧SelectList1)
-        Me.My一覧SelectList1.Location = New System.Drawing.Point(10, 150)
+        Me.My一覧SelectList1.Location = New System.Drawing.Point(10, 222)
         Me.My一覧SelectList1.Name = "My一覧SelectList1"
-        Me.My一覧SelectList1.Size = New System.Drawing.Size(150, 20)
+        Me.My一覧SelectList1.Size = New System.Drawing.Size(949, 357)
         Me.My一覧SelectList1.Text = "My一覧SelectList1"
         '
         'cmb担当者
@@ -131,9 +131,9 @@ Partial Class f2アセスメント_一覧表示
         '簡易版アセスメント
         '
         Me.Controls.Add(Me.簡易版アセスメント)
-        Me.簡易版アセスメント.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.簡易版アセスメント.Font = New System.Drawing.Font("ＭＳ ゴシック", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.簡易版アセスメント.AutoSize = True
-        Me.簡易版アセスメント.Location = New System.Drawing.Point(748, 176)
+        Me.簡易版アセスメント.Location = New System.Drawing.Point(490, 204)
         Me.簡易版アセスメント.Name = "簡易版アセスメント"
         Me.簡易版アセスメント.Size = New System.Drawing.Size(120, 12)
         Me.簡易版アセスメント.Text = "簡易版アセスメント"
@@ -141,9 +141,9 @@ Partial Class f2アセスメント_一覧表示
         'ガイドライン
         '
         Me.Controls.Add(Me.ガイドライン)
-        Me.ガイドライン.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.ガイドライン.Font = New System.Drawing.Font("ＭＳ ゴシック", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.ガイドライン.AutoSize = True
-        Me.ガイドライン.Location = New System.Drawing.Point(10, 204)
+        Me.ガイドライン.Location = New System.Drawing.Point(602, 204)
         Me.ガイドライン.Name = "ガイドライン"
         Me.ガイドライン.Size = New System.Drawing.Size(120, 12)
         Me.ガイドライン.Text = "ガイドライン"
@@ -151,9 +151,9 @@ Partial Class f2アセスメント_一覧表示
         '包括的自立支援
         '
         Me.Controls.Add(Me.包括的自立支援)
-        Me.包括的自立支援.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.包括的自立支援.Font = New System.Drawing.Font("ＭＳ ゴシック", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.包括的自立支援.AutoSize = True
-        Me.包括的自立支援.Location = New System.Drawing.Point(138, 204)
+        Me.包括的自立支援.Location = New System.Drawing.Point(770, 204)
         Me.包括的自立支援.Name = "包括的自立支援"
         Me.包括的自立支援.Size = New System.Drawing.Size(120, 12)
         Me.包括的自立支援.Text = "包括的自立支援"

@@ -47,9 +47,9 @@ Partial Class fサービス計画_居宅サービス計画_一覧表示
         'My一覧SelectList1
         '
         Me.Controls.Add(Me.My一覧SelectList1)
-        Me.My一覧SelectList1.Location = New System.Drawing.Point(10, 150)
+        Me.My一覧SelectList1.Location = New System.Drawing.Point(10, 222)
         Me.My一覧SelectList1.Name = "My一覧SelectList1"
-        Me.My一覧SelectList1.Size = New System.Drawing.Size(150, 20)
+        Me.My一覧SelectList1.Size = New System.Drawing.Size(949, 357)
         Me.My一覧SelectList1.Text = "My一覧SelectList1"
         '
         'cmb担当者
@@ -124,9 +124,9 @@ Partial Class fサービス計画_居宅サービス計画_一覧表示
         '担当者会議
         '
         Me.Controls.Add(Me.担当者会議)
-        Me.担当者会議.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.担当者会議.Font = New System.Drawing.Font("ＭＳ ゴシック", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.担当者会議.AutoSize = True
-        Me.担当者会議.Location = New System.Drawing.Point(552, 176)
+        Me.担当者会議.Location = New System.Drawing.Point(570, 204)
         Me.担当者会議.Name = "担当者会議"
         Me.担当者会議.Size = New System.Drawing.Size(120, 12)
         Me.担当者会議.Text = "担当者会議"
@@ -134,9 +134,9 @@ Partial Class fサービス計画_居宅サービス計画_一覧表示
         '居宅サービス計画
         '
         Me.Controls.Add(Me.居宅サービス計画)
-        Me.居宅サービス計画.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.居宅サービス計画.Font = New System.Drawing.Font("ＭＳ ゴシック", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.居宅サービス計画.AutoSize = True
-        Me.居宅サービス計画.Location = New System.Drawing.Point(680, 176)
+        Me.居宅サービス計画.Location = New System.Drawing.Point(470, 204)
         Me.居宅サービス計画.Name = "居宅サービス計画"
         Me.居宅サービス計画.Size = New System.Drawing.Size(120, 12)
         Me.居宅サービス計画.Text = "居宅サービス計画"
@@ -144,9 +144,9 @@ Partial Class fサービス計画_居宅サービス計画_一覧表示
         '予防サービス計画
         '
         Me.Controls.Add(Me.予防サービス計画)
-        Me.予防サービス計画.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.予防サービス計画.Font = New System.Drawing.Font("ＭＳ ゴシック", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.予防サービス計画.AutoSize = True
-        Me.予防サービス計画.Location = New System.Drawing.Point(808, 176)
+        Me.予防サービス計画.Location = New System.Drawing.Point(661, 204)
         Me.予防サービス計画.Name = "予防サービス計画"
         Me.予防サービス計画.Size = New System.Drawing.Size(120, 12)
         Me.予防サービス計画.Text = "予防サービス計画"
@@ -154,9 +154,9 @@ Partial Class fサービス計画_居宅サービス計画_一覧表示
         'モニタリング
         '
         Me.Controls.Add(Me.モニタリング)
-        Me.モニタリング.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.モニタリング.Font = New System.Drawing.Font("ＭＳ ゴシック", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.モニタリング.AutoSize = True
-        Me.モニタリング.Location = New System.Drawing.Point(10, 204)
+        Me.モニタリング.Location = New System.Drawing.Point(766, 204)
         Me.モニタリング.Name = "モニタリング"
         Me.モニタリング.Size = New System.Drawing.Size(120, 12)
         Me.モニタリング.Text = "モニタリング"
@@ -164,9 +164,9 @@ Partial Class fサービス計画_居宅サービス計画_一覧表示
         '経過記録
         '
         Me.Controls.Add(Me.経過記録)
-        Me.経過記録.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.経過記録.Font = New System.Drawing.Font("ＭＳ ゴシック", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.経過記録.AutoSize = True
-        Me.経過記録.Location = New System.Drawing.Point(138, 204)
+        Me.経過記録.Location = New System.Drawing.Point(851, 204)
         Me.経過記録.Name = "経過記録"
         Me.経過記録.Size = New System.Drawing.Size(120, 12)
         Me.経過記録.Text = "経過記録"
@@ -175,7 +175,7 @@ Partial Class fサービス計画_居宅サービス計画_一覧表示
         '
         Me.Controls.Add(Me.btn一覧印刷)
         Me.btn一覧印刷.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.btn一覧印刷.Location = New System.Drawing.Point(266, 204)
+        Me.btn一覧印刷.Location = New System.Drawing.Point(552, 176)
         Me.btn一覧印刷.Name = "btn一覧印刷"
         Me.btn一覧印刷.Size = New System.Drawing.Size(90, 22)
         Me.btn一覧印刷.Text = "一覧印刷"
