@@ -146,6 +146,28 @@ Public Class CarePlanTests
         Assert.Equal(1, C(Of ComboBox)(s2, "cmb計画作成日").Items.Count)
     End Sub
 
+    ''' <summary>The basic checklist (予防計画書): the answer beside question 14's text, clicked to its counted answer, is saved in 質問事項14 alone, counted for 口腔内 and shown again when the page reopens (the answers were unlabelled free-text boxes out of order, so input landed in another question).</summary>
+    <Fact>
+    Public Sub BasicChecklist_AnswerSavedInItsOwnQuestion()
+        SelectClient("KY予防_2")
+        Dim p As New c予防計画書_基本情報1
+        p.クライアントForm_Myプログラム開始()
+        p.InvokeClearData()
+        p.Invoke新規作成時DataSet(#8/1/2024#, Nothing, "", Nothing)
+        Assert.True(p.InvokeScreen2Data() AndAlso p.InvokeSaveData(True))
+        Dim s As New c予防_基本チェックリスト
+        s.クライアントForm_Myプログラム開始()
+        Dim f = s.Getフォーム_クライアント()
+        Dim q = f.Controls.OfType(Of Label)().Single(Function(l) l.Text.EndsWith("お茶や汁物等でむせることがありますか"))
+        Dim answer = f.Controls.OfType(Of MyToggleList)().Single(Function(t) t.Left > q.Left AndAlso t.Top <= q.Top AndAlso q.Top < t.Bottom)
+        GetType(MyToggleList).GetMethod("MyButton1_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(answer, {Nothing, EventArgs.Empty})
+        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(False))
+        Dim s2 As New c予防_基本チェックリスト
+        s2.クライアントForm_Myプログラム開始()
+        Dim d = DirectCast(s2.Getデータ_基本(), cデータ_予防_基本チェックリスト)
+        Assert.Equal("１.はい||1|0", d.質問事項14 & "|" & d.質問事項1 & d.質問事項13 & d.質問事項15 & "|" & d.口腔内_数 & "|" & d.生活管理_数)
+    End Sub
+
     ''' <summary>The progress-record print dialog: its groups and buttons lie inside the dialog, none over another.</summary>
     <Fact>
     Public Sub ProgressRecordPrintDialog_ControlsDoNotOverlap()
