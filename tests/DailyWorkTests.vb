@@ -70,6 +70,40 @@ Public Class DailyWorkTests
         Assert.Equal("09:30", C(Of MyTime)(s2, "MyTime2").Text)
     End Sub
 
+    ''' <summary>The complaint page's list is as tall as its rows: the second row, clicked, shows its own entry (the list was a 150×20 box that held one row). The entries are hidden ones, listed with 全表示, so the other complaint tests don't see them.</summary>
+    <Fact>
+    Public Sub Complaint_SecondRowOfTheListShowsItsEntry()
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [M_登録情報_職員] ([職員コード],[Sei],[Mei],[有効フラグ],[レコード作成情報]) Values ('S12','受付','次郎','1','2024/04/01 09:00:00');Update [M_登録情報_職員] Set [レコード更新情報] = GetDate() Where [職員コード] = 'S12';Update [K_管理情報] Set [職員情報_更新日] = GetDate()")
+        End Using
+        mCashManager.ReloadCashData(True)
+        For Each t In {"一件目", "二件目"}
+            Dim s = NewComplaint()
+            Dim cmb = C(Of ComboBox)(s, "cmb受付担当")
+            cmb.SelectedItem = cmb.Items.Cast(Of _請求viewer.cComboData)().First(Function(i) i.内部キー = "S12")
+            C(Of TextBox)(s, "txt問合せ_内容").Text = t
+            C(Of CheckBox)(s, "chk非表示").Checked = True
+            C(Of MyTime)(s, "MyTime2").Text = "10:00"
+            C(Of CheckBox)(s, "chk要回答").Checked = True
+            C(Of TextBox)(s, "chk問合せ_区分").Text = "サービス内容"
+            Assert.True(s.InvokeScreen2Data())
+            Assert.True(TelmeVikClientScreenTests.Answered(Function() s.IsDataOK(True)))
+            Assert.True(TelmeVikClientScreenTests.Answered(Function() s.InvokeSaveData(True)))
+        Next
+        Dim s2 = Started(Of cV4_日常業務_苦情処理)()
+        C(Of CheckBox)(s2, "chk全表示").Checked = True
+        Dim lst = C(Of MyGradSelectList)(s2, "lst問合せ")
+        Dim rows = lst.Controls.Find("Panel1", True)(0)
+        Dim shown = Function(y As Integer)
+                        Dim row = rows.Controls.OfType(Of MyButton)().Single(Function(b) b.Bounds.Contains(20, y) AndAlso b.Bottom <= rows.Height)
+                        GetType(MyGradSelectList).GetMethod("ComMyButton_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lst, {row, EventArgs.Empty})
+                        Return C(Of TextBox)(s2, "txt問合せ_内容").Text
+                    End Function
+        Dim first = shown(8), second = shown(25)
+        Assert.Contains(second, {"一件目", "二件目"})
+        Assert.NotEqual(first, second)
+    End Sub
+
     ''' <summary>On a new complaint a click on a client fills the client's name and sex: the sex combo carries its column, so it has its items (it had none and the click ended the program).</summary>
     <Fact>
     Public Sub Complaint_NewEntryTakesTheClickedClient()
@@ -81,7 +115,7 @@ Public Class DailyWorkTests
         s.カテゴリ別共通リスト_Click("KYC1")
         Assert.Contains("苦情", C(Of TextBox)(s, "txt本人氏名").Text)
         ' The form's own sex combo (user controls on it hold inner combos of the same name).
-        Dim cb = s.Getフォーム_クライアント().Controls.Find("ComboBox1", True).First(Function(x) x.Parent.Name = "base居住用_サービス種類")
+        Dim cb = s.Getフォーム_クライアント().Controls.Find("ComboBox1", True).First(Function(x) x.Parent.Name = "Panel1")
         Assert.Equal("男性", DirectCast(DirectCast(cb, ComboBox).SelectedItem, _請求viewer.cComboData).内部キー)
     End Sub
 
