@@ -893,36 +893,36 @@ Partial Class f簡易アセスメント
         '
         Me.Panelフェイスシート1.Controls.Add(Me.GroupBox1)
         Me.GroupBox1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.GroupBox1.Location = New System.Drawing.Point(10, 10)
+        Me.GroupBox1.Location = New System.Drawing.Point(5, 244)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(440, 120)
-        Me.GroupBox1.Text = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(914, 392)
+        Me.GroupBox1.Text = "生活状況"
         '
         'My家族図_画面用1
         '
-        Me.GroupBox1.Controls.Add(Me.My家族図_画面用1)
+        Me.GroupBox13.Controls.Add(Me.My家族図_画面用1)
         '
         'Date作成年月日
         '
-        Me.GroupBox1.Controls.Add(Me.Date作成年月日)
+        Me.GroupBox3.Controls.Add(Me.Date作成年月日)
         '
         'Label81
         '
-        Me.Panelフェイスシート1.Controls.Add(Me.Label81)
+        Me.GroupBox3.Controls.Add(Me.Label81)
         Me.Label81.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label81.AutoSize = True
-        Me.Label81.Location = New System.Drawing.Point(460, 10)
+        Me.Label81.Location = New System.Drawing.Point(426, 49)
         Me.Label81.Name = "Label81"
         Me.Label81.Size = New System.Drawing.Size(120, 12)
-        Me.Label81.Text = "Label81"
+        Me.Label81.Text = "作成年月日"
         '
         'GroupBox6
         '
-        Me.Panelフェイスシート1.Controls.Add(Me.GroupBox6)
+        Me.GroupBox1.Controls.Add(Me.GroupBox6)
         '
         'GroupBox7
         '
-        Me.Panelフェイスシート1.Controls.Add(Me.GroupBox7)
+        Me.GroupBox1.Controls.Add(Me.GroupBox7)
         '
         'GroupBox3
         '
@@ -987,10 +987,10 @@ Partial Class f簡易アセスメント
         '
         Me.Panelフェイスシート1.Controls.Add(Me.GroupBox13)
         Me.GroupBox13.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.GroupBox13.Location = New System.Drawing.Point(10, 202)
+        Me.GroupBox13.Location = New System.Drawing.Point(5, 642)
         Me.GroupBox13.Name = "GroupBox13"
-        Me.GroupBox13.Size = New System.Drawing.Size(440, 120)
-        Me.GroupBox13.Text = "GroupBox13"
+        Me.GroupBox13.Size = New System.Drawing.Size(914, 248)
+        Me.GroupBox13.Text = "家族構成"
         '
         'Panel15
         '
@@ -1136,12 +1136,12 @@ Partial Class f簡易アセスメント
         '
         'GroupBox12
         '
-        Me.Panelフェイスシート1.Controls.Add(Me.GroupBox12)
+        Me.GroupBox1.Controls.Add(Me.GroupBox12)
         Me.GroupBox12.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.GroupBox12.Location = New System.Drawing.Point(10, 488)
+        Me.GroupBox12.Location = New System.Drawing.Point(460, 172)
         Me.GroupBox12.Name = "GroupBox12"
-        Me.GroupBox12.Size = New System.Drawing.Size(440, 120)
-        Me.GroupBox12.Text = "GroupBox12"
+        Me.GroupBox12.Size = New System.Drawing.Size(447, 66)
+        Me.GroupBox12.Text = ""
         '
         'TextBox1
         '
@@ -1153,10 +1153,10 @@ Partial Class f簡易アセスメント
         '
         'Label23
         '
-        Me.Panelフェイスシート1.Controls.Add(Me.Label23)
+        Me.GroupBox12.Controls.Add(Me.Label23)
         Me.Label23.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label23.AutoSize = True
-        Me.Label23.Location = New System.Drawing.Point(770, 488)
+        Me.Label23.Location = New System.Drawing.Point(30, 23)
         '
         'RadioButton8
         '
@@ -1176,19 +1176,19 @@ Partial Class f簡易アセスメント
         '
         'GroupBox9
         '
-        Me.Panelフェイスシート1.Controls.Add(Me.GroupBox9)
+        Me.GroupBox1.Controls.Add(Me.GroupBox9)
         '
         'GroupBox8
         '
-        Me.Panelフェイスシート1.Controls.Add(Me.GroupBox8)
+        Me.GroupBox1.Controls.Add(Me.GroupBox8)
         '
         'GroupBox10
         '
-        Me.Panelフェイスシート1.Controls.Add(Me.GroupBox10)
+        Me.GroupBox1.Controls.Add(Me.GroupBox10)
         '
         'GroupBox11
         '
-        Me.Panelフェイスシート1.Controls.Add(Me.GroupBox11)
+        Me.GroupBox1.Controls.Add(Me.GroupBox11)
         Me.InitializeComponentPart2()
         Me.InitializeComponentPart3()
         Me.InitializeComponentPart4()
@@ -1196,6 +1196,27 @@ Partial Class f簡易アセスメント
         Me.InitializeComponentPart6()
         Me.InitializeComponentPart7()
         Me.InitializeComponentPart8()
+        Me.Date作成年月日.Location = New System.Drawing.Point(494, 45)
+        Me.cmb作成者.Visible = False
+        Me.Label4.Visible = False
+        Me.Panel2.Visible = False
+        Me.GroupBox5.Visible = False
+        Me.Panel15.Visible = False
+        Me.TextBox2.Visible = False
+        Me.Label19.Visible = False
+        Me.RadioButton2.Visible = False
+        Me.RadioButton1.Visible = False
+        Me.Label1.Visible = False
+        Me.Panel14.Visible = False
+        Me.RadioButton6.Visible = False
+        Me.RadioButton5.Visible = False
+        Me.RadioButton4.Visible = False
+        Me.RadioButton3.Visible = False
+        Me.TextBox4.Visible = False
+        Me.Label9.Visible = False
+        Me.Label16.Visible = False
+        Me.Label2.Visible = False
+        Me.TextBox1.Visible = False
 
     End Sub
 
