@@ -108,9 +108,9 @@ Public Class CarePlanTests
         Assert.True(C(Of CheckBox)(s2, "ttb利用意思_施設_その他").Checked)
     End Sub
 
-    ''' <summary>The comprehensive programme's care check sheet 1 (食事・水分): point ① (本人の訴えや希望) ticked 有 and 立案 is saved and read back (its two boxes were text boxes that carried no column).</summary>
+    ''' <summary>The comprehensive programme's care check sheets 1 (食事・水分) and 4 (整容・更衣): point ① (本人の訴えや希望) ticked 有 and 立案 is saved and read back (its two boxes were text boxes that carried no column).</summary>
     <Fact>
-    Public Sub CareCheckSheet1_FirstPointSavedAndReopened()
+    Public Sub CareCheckSheets_FirstPointSavedAndReopened()
         SelectClient("KY包括_2")
         Dim h As New c包括的自立支援プログラム_在宅の検討
         h.クライアントForm_Myプログラム開始()
@@ -118,15 +118,17 @@ Public Class CarePlanTests
         h.Invoke新規作成時DataSet(#6/1/2024#, Nothing, "", Nothing)
         h.InvokeData2Screen()
         Assert.True(h.InvokeScreen2Data() AndAlso h.InvokeSaveData(True))
-        Dim s As New c包括的自立支援プログラム_ケアチェック表1
-        s.クライアントForm_Myプログラム開始()
-        C(Of CheckBox)(s, "ttb問題課題_有_1").Checked = True
-        C(Of CheckBox)(s, "ttb問題課題_立案_1").Checked = True
-        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(False))
+        For Each sheet In {GetType(c包括的自立支援プログラム_ケアチェック表1), GetType(c包括的自立支援プログラム_ケアチェック表4)}
+            Dim s = DirectCast(Activator.CreateInstance(sheet), c画面_基本)
+            s.クライアントForm_Myプログラム開始()
+            C(Of CheckBox)(s, "ttb問題課題_有_1").Checked = True
+            C(Of CheckBox)(s, "ttb問題課題_立案_1").Checked = True
+            Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(False))
 
-        Dim s2 As New c包括的自立支援プログラム_ケアチェック表1
-        s2.クライアントForm_Myプログラム開始()
-        Assert.True(C(Of CheckBox)(s2, "ttb問題課題_有_1").Checked AndAlso C(Of CheckBox)(s2, "ttb問題課題_立案_1").Checked)
+            Dim s2 = DirectCast(Activator.CreateInstance(sheet), c画面_基本)
+            s2.クライアントForm_Myプログラム開始()
+            Assert.True(C(Of CheckBox)(s2, "ttb問題課題_有_1").Checked AndAlso C(Of CheckBox)(s2, "ttb問題課題_立案_1").Checked, sheet.Name)
+        Next
     End Sub
 
     ''' <summary>A new simple assessment is numbered for the client, saved, listed when the screen reopens and read back.</summary>
