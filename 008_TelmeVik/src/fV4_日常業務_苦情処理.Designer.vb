@@ -505,7 +505,7 @@ Partial Class fV4_日常業務_苦情処理
         Me.Panel1.Controls.Add(Me.lblサービス種類)
         Me.lblサービス種類.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblサービス種類.AutoSize = True
-        Me.lblサービス種類.Location = New System.Drawing.Point(0, 447)
+        Me.lblサービス種類.Location = New System.Drawing.Point(0, 443)
         Me.lblサービス種類.Name = "lblサービス種類"
         Me.lblサービス種類.Size = New System.Drawing.Size(76, 16)
         Me.lblサービス種類.Text = "サービス種類"
