@@ -108,6 +108,29 @@ Public Class CarePlanTests
         Assert.True(C(Of CheckBox)(s2, "ttb利用意思_施設_その他").Checked)
     End Sub
 
+    ''' <summary>The comprehensive programme's care check sheets 1 (食事・水分) and 4 (整容・更衣): point ① (本人の訴えや希望) ticked 有 and 立案 is saved and read back (its two boxes were text boxes that carried no column).</summary>
+    <Fact>
+    Public Sub CareCheckSheets_FirstPointSavedAndReopened()
+        SelectClient("KY包括_2")
+        Dim h As New c包括的自立支援プログラム_在宅の検討
+        h.クライアントForm_Myプログラム開始()
+        h.InvokeClearData()
+        h.Invoke新規作成時DataSet(#6/1/2024#, Nothing, "", Nothing)
+        h.InvokeData2Screen()
+        Assert.True(h.InvokeScreen2Data() AndAlso h.InvokeSaveData(True))
+        For Each sheet In {GetType(c包括的自立支援プログラム_ケアチェック表1), GetType(c包括的自立支援プログラム_ケアチェック表4)}
+            Dim s = DirectCast(Activator.CreateInstance(sheet), c画面_基本)
+            s.クライアントForm_Myプログラム開始()
+            C(Of CheckBox)(s, "ttb問題課題_有_1").Checked = True
+            C(Of CheckBox)(s, "ttb問題課題_立案_1").Checked = True
+            Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(False))
+
+            Dim s2 = DirectCast(Activator.CreateInstance(sheet), c画面_基本)
+            s2.クライアントForm_Myプログラム開始()
+            Assert.True(C(Of CheckBox)(s2, "ttb問題課題_有_1").Checked AndAlso C(Of CheckBox)(s2, "ttb問題課題_立案_1").Checked, sheet.Name)
+        Next
+    End Sub
+
     ''' <summary>A new simple assessment is numbered for the client, saved, listed when the screen reopens and read back.</summary>
     <Fact>
     Public Sub SimpleAssessment_SavedAndReopened()
@@ -144,6 +167,28 @@ Public Class CarePlanTests
         Dim s2 As New c予防計画書_基本情報1
         s2.クライアントForm_Myプログラム開始()
         Assert.Equal(1, C(Of ComboBox)(s2, "cmb計画作成日").Items.Count)
+    End Sub
+
+    ''' <summary>The basic checklist (予防計画書): the answer beside question 14's text, clicked to its counted answer, is saved in 質問事項14 alone, counted for 口腔内 and shown again when the page reopens (the answers were unlabelled free-text boxes out of order, so input landed in another question).</summary>
+    <Fact>
+    Public Sub BasicChecklist_AnswerSavedInItsOwnQuestion()
+        SelectClient("KY予防_2")
+        Dim p As New c予防計画書_基本情報1
+        p.クライアントForm_Myプログラム開始()
+        p.InvokeClearData()
+        p.Invoke新規作成時DataSet(#8/1/2024#, Nothing, "", Nothing)
+        Assert.True(p.InvokeScreen2Data() AndAlso p.InvokeSaveData(True))
+        Dim s As New c予防_基本チェックリスト
+        s.クライアントForm_Myプログラム開始()
+        Dim f = s.Getフォーム_クライアント()
+        Dim q = f.Controls.OfType(Of Label)().Single(Function(l) l.Text.EndsWith("お茶や汁物等でむせることがありますか"))
+        Dim answer = f.Controls.OfType(Of MyToggleList)().Single(Function(t) t.Left > q.Left AndAlso t.Top <= q.Top AndAlso q.Top < t.Bottom)
+        GetType(MyToggleList).GetMethod("MyButton1_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(answer, {Nothing, EventArgs.Empty})
+        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(False))
+        Dim s2 As New c予防_基本チェックリスト
+        s2.クライアントForm_Myプログラム開始()
+        Dim d = DirectCast(s2.Getデータ_基本(), cデータ_予防_基本チェックリスト)
+        Assert.Equal("１.はい||1|0", d.質問事項14 & "|" & d.質問事項1 & d.質問事項13 & d.質問事項15 & "|" & d.口腔内_数 & "|" & d.生活管理_数)
     End Sub
 
     ''' <summary>The progress-record print dialog: its groups and buttons lie inside the dialog, none over another.</summary>
