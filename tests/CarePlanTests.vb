@@ -127,6 +127,28 @@ Public Class CarePlanTests
         Assert.Equal(1, DirectCast(s2.Getデータ_基本(), cデータ_簡易アセスメント).作成番号)
     End Sub
 
+    ''' <summary>A guideline assessment started on the face sheet gets every page's row, so page 2 (family) opens on it, saves into it (no second assessment) and shows its text again.</summary>
+    <Fact>
+    Public Sub GuidelineAssessment_SecondPageSavedIntoSameAssessment()
+        SelectClient("KYガイド_1")
+        Dim s As New cガイドライン01_フェースシート
+        s.クライアントForm_Myプログラム開始()
+        s.InvokeClearData()
+        C(Of TextBox)(s, "txt相談者_氏名").Text = "山田花子"
+        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True))
+
+        Dim p2 As New cガイドライン02_家族状況
+        p2.クライアントForm_Myプログラム開始()
+        Assert.NotEqual("", p2.Getデータ_基本().更新キー)
+        C(Of TextBox)(p2, "TextBox16").Text = "長女が週末に来る"
+        Assert.True(p2.InvokeScreen2Data() AndAlso p2.InvokeSaveData(p2.Getデータ_基本().更新キー = ""))
+
+        Assert.Equal(1, cデータ_基本.MakeList(Of cデータ_ガイドライン00_基準)("T_アセスメント_ガイドライン00_メイン", "[FK_利用者] = 'KYガイド_1'", "", "").Count)
+        Dim again As New cガイドライン02_家族状況
+        again.クライアントForm_Myプログラム開始()
+        Assert.Equal("長女が週末に来る", C(Of TextBox)(again, "TextBox16").Text)
+    End Sub
+
     ''' <summary>A new prevention plan (basic info 1) is saved with the client, its base key and plan number (the screen binds only its controls' columns), so the screen lists it again.</summary>
     <Fact>
     Public Sub PreventionPlan1_SavedWithClientAndNumberAndListed()

@@ -500,6 +500,9 @@ Public MustInherit Class Abstractアセスメント_ガイドライン
 
         If isNew Then
             mDataKijun.SaveData(True, "T_アセスメント_ガイドライン00_メイン")
+            ' The other pages' rows of the new assessment (copies of the source's when copying),
+            ' so each page finds its row under the new 登録seq番号.
+            NewAllTables(mDataKijun, m複写元キー, Not isNeedClear)
 
             PropData.FK_利用者 = mDataKijun.FK_利用者
             PropData.氏名 = mDataKijun.氏名
