@@ -108,6 +108,28 @@ Public Class CarePlanTests
         Assert.True(C(Of CheckBox)(s2, "ttb利用意思_施設_その他").Checked)
     End Sub
 
+    ''' <summary>Care check sheet 2 of a home-care review saves a ticked service and a ticked problem (the problem columns are yes/no, in check boxes as on the other sheets) and shows both again.</summary>
+    <Fact>
+    Public Sub CareCheckSheet2_SavedAndReopened()
+        SelectClient("KY包括_2")
+        Dim r As New c包括的自立支援プログラム_在宅の検討
+        r.クライアントForm_Myプログラム開始()
+        r.InvokeClearData()
+        r.Invoke新規作成時DataSet(#6/1/2024#, Nothing, "", Nothing)
+        Assert.True(r.InvokeScreen2Data() AndAlso r.InvokeSaveData(True))
+
+        Dim s As New c包括的自立支援プログラム_ケアチェック表2
+        s.クライアントForm_Myプログラム開始()
+        C(Of CheckBox)(s, "CheckBox101").Checked = True
+        C(Of CheckBox)(s, "chk問題課題_有_1").Checked = True
+        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(s.Getデータ_基本().更新キー = ""))
+
+        Dim s2 As New c包括的自立支援プログラム_ケアチェック表2
+        s2.クライアントForm_Myプログラム開始()
+        Assert.True(C(Of CheckBox)(s2, "CheckBox101").Checked)
+        Assert.True(C(Of CheckBox)(s2, "chk問題課題_有_1").Checked)
+    End Sub
+
     ''' <summary>A new simple assessment is numbered for the client, saved, listed when the screen reopens and read back.</summary>
     <Fact>
     Public Sub SimpleAssessment_SavedAndReopened()

@@ -427,7 +427,7 @@ Partial Class f包括的自立支援プログラム_ケアチェック表2
         Me.TextBox3.Location = New System.Drawing.Point(326, 91)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox3.Tag = "問題課題_有_1,varchar"
+        Me.TextBox3.Tag = "排泄場所_その他_内容,varchar"
         '
         'CheckBox108
         '
@@ -448,7 +448,7 @@ Partial Class f包括的自立支援プログラム_ケアチェック表2
         Me.TextBox4.Location = New System.Drawing.Point(10, 116)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox4.Tag = "問題課題_有_10,varchar"
+        Me.TextBox4.Tag = "排泄用具_予備7_内容,varchar"
         '
         'CheckBox111
         '
@@ -469,7 +469,7 @@ Partial Class f包括的自立支援プログラム_ケアチェック表2
         Me.TextBox6.Location = New System.Drawing.Point(506, 116)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox6.Tag = "問題課題_有_11,varchar"
+        Me.TextBox6.Tag = "排泄用具_予備8_内容,varchar"
         '
         'CheckBox110
         '
@@ -490,7 +490,7 @@ Partial Class f包括的自立支援プログラム_ケアチェック表2
         Me.TextBox5.Location = New System.Drawing.Point(198, 141)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox5.Tag = "問題課題_有_2,varchar"
+        Me.TextBox5.Tag = "排泄用具_自助具_内容,varchar"
         '
         'CheckBox109
         '
@@ -511,7 +511,7 @@ Partial Class f包括的自立支援プログラム_ケアチェック表2
         Me.TextBox9.Location = New System.Drawing.Point(10, 166)
         Me.TextBox9.Name = "TextBox9"
         Me.TextBox9.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox9.Tag = "問題課題_有_3,varchar"
+        Me.TextBox9.Tag = "排泄用具_その他_内容,varchar"
         '
         'CheckBox113
         '
@@ -532,7 +532,7 @@ Partial Class f包括的自立支援プログラム_ケアチェック表2
         Me.TextBox8.Location = New System.Drawing.Point(506, 166)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox8.Tag = "問題課題_有_4,varchar"
+        Me.TextBox8.Tag = "排泄用具_予備1_内容,varchar"
         '
         'CheckBox112
         '
@@ -553,7 +553,7 @@ Partial Class f包括的自立支援プログラム_ケアチェック表2
         Me.TextBox7.Location = New System.Drawing.Point(198, 191)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox7.Tag = "問題課題_有_5,varchar"
+        Me.TextBox7.Tag = "排泄用具_予備2_内容,varchar"
         '
         'CheckBox119
         '
@@ -585,7 +585,7 @@ Partial Class f包括的自立支援プログラム_ケアチェック表2
         Me.TextBox14.Location = New System.Drawing.Point(10, 216)
         Me.TextBox14.Name = "TextBox14"
         Me.TextBox14.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox14.Tag = "問題課題_有_6,varchar"
+        Me.TextBox14.Tag = "排泄用具_予備3_内容,varchar"
         '
         'TextBox13
         '
@@ -595,7 +595,7 @@ Partial Class f包括的自立支援プログラム_ケアチェック表2
         Me.TextBox13.Location = New System.Drawing.Point(318, 216)
         Me.TextBox13.Name = "TextBox13"
         Me.TextBox13.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox13.Tag = "問題課題_有_7,varchar"
+        Me.TextBox13.Tag = "排泄用具_予備4_内容,varchar"
         '
         'CheckBox117
         '
@@ -616,7 +616,7 @@ Partial Class f包括的自立支援プログラム_ケアチェック表2
         Me.TextBox12.Location = New System.Drawing.Point(10, 241)
         Me.TextBox12.Name = "TextBox12"
         Me.TextBox12.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox12.Tag = "問題課題_有_8,varchar"
+        Me.TextBox12.Tag = "排泄用具_予備5_内容,varchar"
         '
         'CheckBox116
         '
@@ -637,7 +637,7 @@ Partial Class f包括的自立支援プログラム_ケアチェック表2
         Me.TextBox11.Location = New System.Drawing.Point(506, 241)
         Me.TextBox11.Name = "TextBox11"
         Me.TextBox11.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox11.Tag = "問題課題_有_9,varchar"
+        Me.TextBox11.Tag = "排泄用具_予備6_内容,varchar"
         '
         'CheckBox115
         '
@@ -658,7 +658,7 @@ Partial Class f包括的自立支援プログラム_ケアチェック表2
         Me.TextBox10.Location = New System.Drawing.Point(198, 266)
         Me.TextBox10.Name = "TextBox10"
         Me.TextBox10.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox10.Tag = "問題課題_立案_1,varchar"
+        Me.TextBox10.Tag = "排泄用具_予備9_内容,varchar"
         '
         'CheckBox114
         '
@@ -690,7 +690,7 @@ Partial Class f包括的自立支援プログラム_ケアチェック表2
         Me.TextBox16.Location = New System.Drawing.Point(10, 291)
         Me.TextBox16.Name = "TextBox16"
         Me.TextBox16.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox16.Tag = "問題課題_立案_10,varchar"
+        Me.TextBox16.Tag = "排泄用具_予備11_内容,varchar"
         '
         'CheckBox120
         '
@@ -711,7 +711,7 @@ Partial Class f包括的自立支援プログラム_ケアチェック表2
         Me.TextBox15.Location = New System.Drawing.Point(506, 291)
         Me.TextBox15.Name = "TextBox15"
         Me.TextBox15.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox15.Tag = "問題課題_立案_11,varchar"
+        Me.TextBox15.Tag = "排泄用具_予備12_内容,varchar"
         '
         'GroupBox10
         '
@@ -1115,7 +1115,7 @@ Partial Class f包括的自立支援プログラム_ケアチェック表2
         Me.TextBox17.Location = New System.Drawing.Point(8, 18)
         Me.TextBox17.Name = "TextBox17"
         Me.TextBox17.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox17.Tag = "問題課題_立案_2,varchar"
+        Me.TextBox17.Tag = "排泄用具_予備10_内容,varchar"
         '
         'Label67
         '
@@ -1199,6 +1199,169 @@ Partial Class f包括的自立支援プログラム_ケアチェック表2
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(465, 38)
         Me.GroupBox7.Text = "GroupBox7"
+        '
+        'gb問題課題
+        '
+        Me.gb問題課題 = New System.Windows.Forms.GroupBox()
+        Me.Panel1.Controls.Add(Me.gb問題課題)
+        Me.gb問題課題.Location = New System.Drawing.Point(10, 700)
+        Me.gb問題課題.Name = "gb問題課題"
+        Me.gb問題課題.Size = New System.Drawing.Size(465, 272)
+        Me.gb問題課題.Text = "問題点や解決すべき課題等（有・立案）"
+        Me.chk問題課題_有_1 = New System.Windows.Forms.CheckBox()
+        Me.gb問題課題.Controls.Add(Me.chk問題課題_有_1)
+        Me.chk問題課題_有_1.Location = New System.Drawing.Point(8, 18)
+        Me.chk問題課題_有_1.Name = "chk問題課題_有_1"
+        Me.chk問題課題_有_1.Size = New System.Drawing.Size(300, 18)
+        Me.chk問題課題_有_1.Tag = "問題課題_有_1"
+        Me.chk問題課題_有_1.Text = "①本人の訴えや希望"
+        Me.chk問題課題_立案_1 = New System.Windows.Forms.CheckBox()
+        Me.gb問題課題.Controls.Add(Me.chk問題課題_立案_1)
+        Me.chk問題課題_立案_1.Location = New System.Drawing.Point(330, 18)
+        Me.chk問題課題_立案_1.Name = "chk問題課題_立案_1"
+        Me.chk問題課題_立案_1.Size = New System.Drawing.Size(120, 18)
+        Me.chk問題課題_立案_1.Tag = "問題課題_立案_1"
+        Me.chk問題課題_立案_1.Text = "立案"
+        Me.chk問題課題_有_2 = New System.Windows.Forms.CheckBox()
+        Me.gb問題課題.Controls.Add(Me.chk問題課題_有_2)
+        Me.chk問題課題_有_2.Location = New System.Drawing.Point(8, 40)
+        Me.chk問題課題_有_2.Name = "chk問題課題_有_2"
+        Me.chk問題課題_有_2.Size = New System.Drawing.Size(300, 18)
+        Me.chk問題課題_有_2.Tag = "問題課題_有_2"
+        Me.chk問題課題_有_2.Text = "②家族の訴えや希望"
+        Me.chk問題課題_立案_2 = New System.Windows.Forms.CheckBox()
+        Me.gb問題課題.Controls.Add(Me.chk問題課題_立案_2)
+        Me.chk問題課題_立案_2.Location = New System.Drawing.Point(330, 40)
+        Me.chk問題課題_立案_2.Name = "chk問題課題_立案_2"
+        Me.chk問題課題_立案_2.Size = New System.Drawing.Size(120, 18)
+        Me.chk問題課題_立案_2.Tag = "問題課題_立案_2"
+        Me.chk問題課題_立案_2.Text = "立案"
+        Me.chk問題課題_有_3 = New System.Windows.Forms.CheckBox()
+        Me.gb問題課題.Controls.Add(Me.chk問題課題_有_3)
+        Me.chk問題課題_有_3.Location = New System.Drawing.Point(8, 62)
+        Me.chk問題課題_有_3.Name = "chk問題課題_有_3"
+        Me.chk問題課題_有_3.Size = New System.Drawing.Size(300, 18)
+        Me.chk問題課題_有_3.Tag = "問題課題_有_3"
+        Me.chk問題課題_有_3.Text = "③医療面での指示・管理等"
+        Me.chk問題課題_立案_3 = New System.Windows.Forms.CheckBox()
+        Me.gb問題課題.Controls.Add(Me.chk問題課題_立案_3)
+        Me.chk問題課題_立案_3.Location = New System.Drawing.Point(330, 62)
+        Me.chk問題課題_立案_3.Name = "chk問題課題_立案_3"
+        Me.chk問題課題_立案_3.Size = New System.Drawing.Size(120, 18)
+        Me.chk問題課題_立案_3.Tag = "問題課題_立案_3"
+        Me.chk問題課題_立案_3.Text = "立案"
+        Me.chk問題課題_有_4 = New System.Windows.Forms.CheckBox()
+        Me.gb問題課題.Controls.Add(Me.chk問題課題_有_4)
+        Me.chk問題課題_有_4.Location = New System.Drawing.Point(8, 84)
+        Me.chk問題課題_有_4.Name = "chk問題課題_有_4"
+        Me.chk問題課題_有_4.Size = New System.Drawing.Size(300, 18)
+        Me.chk問題課題_有_4.Tag = "問題課題_有_4"
+        Me.chk問題課題_有_4.Text = "④代替ケアの可能性"
+        Me.chk問題課題_立案_4 = New System.Windows.Forms.CheckBox()
+        Me.gb問題課題.Controls.Add(Me.chk問題課題_立案_4)
+        Me.chk問題課題_立案_4.Location = New System.Drawing.Point(330, 84)
+        Me.chk問題課題_立案_4.Name = "chk問題課題_立案_4"
+        Me.chk問題課題_立案_4.Size = New System.Drawing.Size(120, 18)
+        Me.chk問題課題_立案_4.Tag = "問題課題_立案_4"
+        Me.chk問題課題_立案_4.Text = "立案"
+        Me.chk問題課題_有_5 = New System.Windows.Forms.CheckBox()
+        Me.gb問題課題.Controls.Add(Me.chk問題課題_有_5)
+        Me.chk問題課題_有_5.Location = New System.Drawing.Point(8, 106)
+        Me.chk問題課題_有_5.Name = "chk問題課題_有_5"
+        Me.chk問題課題_有_5.Size = New System.Drawing.Size(300, 18)
+        Me.chk問題課題_有_5.Tag = "問題課題_有_5"
+        Me.chk問題課題_有_5.Text = "⑤移乗・移動面での問題等"
+        Me.chk問題課題_立案_5 = New System.Windows.Forms.CheckBox()
+        Me.gb問題課題.Controls.Add(Me.chk問題課題_立案_5)
+        Me.chk問題課題_立案_5.Location = New System.Drawing.Point(330, 106)
+        Me.chk問題課題_立案_5.Name = "chk問題課題_立案_5"
+        Me.chk問題課題_立案_5.Size = New System.Drawing.Size(120, 18)
+        Me.chk問題課題_立案_5.Tag = "問題課題_立案_5"
+        Me.chk問題課題_立案_5.Text = "立案"
+        Me.chk問題課題_有_6 = New System.Windows.Forms.CheckBox()
+        Me.gb問題課題.Controls.Add(Me.chk問題課題_有_6)
+        Me.chk問題課題_有_6.Location = New System.Drawing.Point(8, 128)
+        Me.chk問題課題_有_6.Name = "chk問題課題_有_6"
+        Me.chk問題課題_有_6.Size = New System.Drawing.Size(300, 18)
+        Me.chk問題課題_有_6.Tag = "問題課題_有_6"
+        Me.chk問題課題_有_6.Text = "⑥排泄動作面での問題等"
+        Me.chk問題課題_立案_6 = New System.Windows.Forms.CheckBox()
+        Me.gb問題課題.Controls.Add(Me.chk問題課題_立案_6)
+        Me.chk問題課題_立案_6.Location = New System.Drawing.Point(330, 128)
+        Me.chk問題課題_立案_6.Name = "chk問題課題_立案_6"
+        Me.chk問題課題_立案_6.Size = New System.Drawing.Size(120, 18)
+        Me.chk問題課題_立案_6.Tag = "問題課題_立案_6"
+        Me.chk問題課題_立案_6.Text = "立案"
+        Me.chk問題課題_有_7 = New System.Windows.Forms.CheckBox()
+        Me.gb問題課題.Controls.Add(Me.chk問題課題_有_7)
+        Me.chk問題課題_有_7.Location = New System.Drawing.Point(8, 150)
+        Me.chk問題課題_有_7.Name = "chk問題課題_有_7"
+        Me.chk問題課題_有_7.Size = New System.Drawing.Size(300, 18)
+        Me.chk問題課題_有_7.Tag = "問題課題_有_7"
+        Me.chk問題課題_有_7.Text = "⑦尿意・便意面での問題等"
+        Me.chk問題課題_立案_7 = New System.Windows.Forms.CheckBox()
+        Me.gb問題課題.Controls.Add(Me.chk問題課題_立案_7)
+        Me.chk問題課題_立案_7.Location = New System.Drawing.Point(330, 150)
+        Me.chk問題課題_立案_7.Name = "chk問題課題_立案_7"
+        Me.chk問題課題_立案_7.Size = New System.Drawing.Size(120, 18)
+        Me.chk問題課題_立案_7.Tag = "問題課題_立案_7"
+        Me.chk問題課題_立案_7.Text = "立案"
+        Me.chk問題課題_有_8 = New System.Windows.Forms.CheckBox()
+        Me.gb問題課題.Controls.Add(Me.chk問題課題_有_8)
+        Me.chk問題課題_有_8.Location = New System.Drawing.Point(8, 172)
+        Me.chk問題課題_有_8.Name = "chk問題課題_有_8"
+        Me.chk問題課題_有_8.Size = New System.Drawing.Size(300, 18)
+        Me.chk問題課題_有_8.Tag = "問題課題_有_8"
+        Me.chk問題課題_有_8.Text = "⑧失禁面での問題等"
+        Me.chk問題課題_立案_8 = New System.Windows.Forms.CheckBox()
+        Me.gb問題課題.Controls.Add(Me.chk問題課題_立案_8)
+        Me.chk問題課題_立案_8.Location = New System.Drawing.Point(330, 172)
+        Me.chk問題課題_立案_8.Name = "chk問題課題_立案_8"
+        Me.chk問題課題_立案_8.Size = New System.Drawing.Size(120, 18)
+        Me.chk問題課題_立案_8.Tag = "問題課題_立案_8"
+        Me.chk問題課題_立案_8.Text = "立案"
+        Me.chk問題課題_有_9 = New System.Windows.Forms.CheckBox()
+        Me.gb問題課題.Controls.Add(Me.chk問題課題_有_9)
+        Me.chk問題課題_有_9.Location = New System.Drawing.Point(8, 194)
+        Me.chk問題課題_有_9.Name = "chk問題課題_有_9"
+        Me.chk問題課題_有_9.Size = New System.Drawing.Size(300, 18)
+        Me.chk問題課題_有_9.Tag = "問題課題_有_9"
+        Me.chk問題課題_有_9.Text = "⑨排尿量や回数面での問題等"
+        Me.chk問題課題_立案_9 = New System.Windows.Forms.CheckBox()
+        Me.gb問題課題.Controls.Add(Me.chk問題課題_立案_9)
+        Me.chk問題課題_立案_9.Location = New System.Drawing.Point(330, 194)
+        Me.chk問題課題_立案_9.Name = "chk問題課題_立案_9"
+        Me.chk問題課題_立案_9.Size = New System.Drawing.Size(120, 18)
+        Me.chk問題課題_立案_9.Tag = "問題課題_立案_9"
+        Me.chk問題課題_立案_9.Text = "立案"
+        Me.chk問題課題_有_10 = New System.Windows.Forms.CheckBox()
+        Me.gb問題課題.Controls.Add(Me.chk問題課題_有_10)
+        Me.chk問題課題_有_10.Location = New System.Drawing.Point(8, 216)
+        Me.chk問題課題_有_10.Name = "chk問題課題_有_10"
+        Me.chk問題課題_有_10.Size = New System.Drawing.Size(300, 18)
+        Me.chk問題課題_有_10.Tag = "問題課題_有_10"
+        Me.chk問題課題_有_10.Text = "⑩排便量や回数面での問題等"
+        Me.chk問題課題_立案_10 = New System.Windows.Forms.CheckBox()
+        Me.gb問題課題.Controls.Add(Me.chk問題課題_立案_10)
+        Me.chk問題課題_立案_10.Location = New System.Drawing.Point(330, 216)
+        Me.chk問題課題_立案_10.Name = "chk問題課題_立案_10"
+        Me.chk問題課題_立案_10.Size = New System.Drawing.Size(120, 18)
+        Me.chk問題課題_立案_10.Tag = "問題課題_立案_10"
+        Me.chk問題課題_立案_10.Text = "立案"
+        Me.chk問題課題_有_11 = New System.Windows.Forms.CheckBox()
+        Me.gb問題課題.Controls.Add(Me.chk問題課題_有_11)
+        Me.chk問題課題_有_11.Location = New System.Drawing.Point(8, 238)
+        Me.chk問題課題_有_11.Name = "chk問題課題_有_11"
+        Me.chk問題課題_有_11.Size = New System.Drawing.Size(300, 18)
+        Me.chk問題課題_有_11.Tag = "問題課題_有_11"
+        Me.chk問題課題_有_11.Text = "⑪その他の問題等"
+        Me.chk問題課題_立案_11 = New System.Windows.Forms.CheckBox()
+        Me.gb問題課題.Controls.Add(Me.chk問題課題_立案_11)
+        Me.chk問題課題_立案_11.Location = New System.Drawing.Point(330, 238)
+        Me.chk問題課題_立案_11.Name = "chk問題課題_立案_11"
+        Me.chk問題課題_立案_11.Size = New System.Drawing.Size(120, 18)
+        Me.chk問題課題_立案_11.Tag = "問題課題_立案_11"
+        Me.chk問題課題_立案_11.Text = "立案"
         Me.GroupBox10.ResumeLayout(False)
         Me.GroupBox10.PerformLayout()
         Me.GroupBox11.ResumeLayout(False)
@@ -1238,4 +1401,27 @@ Partial Class f包括的自立支援プログラム_ケアチェック表2
     Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
     Friend WithEvents Label13 As System.Windows.Forms.Label
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents gb問題課題 As System.Windows.Forms.GroupBox
+    Friend WithEvents chk問題課題_有_1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk問題課題_立案_1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk問題課題_有_2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk問題課題_立案_2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk問題課題_有_3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk問題課題_立案_3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk問題課題_有_4 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk問題課題_立案_4 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk問題課題_有_5 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk問題課題_立案_5 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk問題課題_有_6 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk問題課題_立案_6 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk問題課題_有_7 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk問題課題_立案_7 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk問題課題_有_8 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk問題課題_立案_8 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk問題課題_有_9 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk問題課題_立案_9 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk問題課題_有_10 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk問題課題_立案_10 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk問題課題_有_11 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk問題課題_立案_11 As System.Windows.Forms.CheckBox
 End Class
