@@ -89,6 +89,31 @@ Public Class CarePlanTests
         Assert.Equal("自宅", C(Of TextBox)(s2, "chk場所").Text)
     End Sub
 
+    ''' <summary>A service-use application (home help) is saved through the screen's 保存 button with its client and service kind, listed when the screen reopens and read back.</summary>
+    <Fact>
+    Public Sub ServiceApplication_SavedByButtonAndListed()
+        SelectClient("KY申込_1")
+        Dim s As New cサービス計画_サービス利用申込み
+        s.クライアントForm_Myプログラム開始()
+        s.InvokeClearData()
+        s.Invoke新規作成時DataSet(#5/20/2016#, Nothing, "11.訪問介護", Nothing)
+        s.InvokeData2Screen()
+        C(Of MyDate)(s, "Date申込日")._My日付 = #5/20/2016#
+        C(Of CheckBox)(s, "chk種類11_身体_入浴").Checked = True
+        s.IsUpdate = True ' as an edit on the shown screen sets it
+        Using tm As New Timer With {.Interval = 200} ' answers 登録しますか？ with Yes
+            AddHandler tm.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(m) m.GetType().Name.Contains("MessageBox")).ToList().ForEach(Sub(m) m.DialogResult = DialogResult.Yes)
+            tm.Start()
+            GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(C(Of Button)(s, "btn保存"), {EventArgs.Empty}) ' the form is off-screen: PerformClick needs it shown
+        End Using
+
+        Dim s2 As New cサービス計画_サービス利用申込み
+        s2.クライアントForm_Myプログラム開始()
+        Assert.Equal(1, C(Of ComboBox)(s2, "cmb申込作成日").Items.Count)
+        Assert.True(C(Of CheckBox)(s2, "chk種類11_身体_入浴").Checked)
+        Assert.Equal("11.訪問介護", DirectCast(s2.Getデータ_基本(), cデータ_サービス計画_サービス利用申込み).サービス種類)
+    End Sub
+
     ''' <summary>The comprehensive programme's home-care review opens, is saved with its main carer and a ticked "other facility" wish, and both are read back (text columns in text boxes, yes/no columns in check boxes).</summary>
     <Fact>
     Public Sub HomeCareReview_SavedAndReopened()

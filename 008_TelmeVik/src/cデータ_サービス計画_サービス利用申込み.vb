@@ -59,6 +59,12 @@ Partial Public Class cデータ_サービス計画_サービス利用申込み
     End Sub
     Public Sub New(ByVal itemList As List(Of cItemData), ByVal tblName As String)
         MyBase.New(itemList, tblName)
+        ' The keys, date and service kind have no control on the screen but are saved and read with it.
+        If itemList Is Nothing Then Return
+        Me.ModifyList("FK_利用者")
+        Me.ModifyList("登録seq番号")
+        Me.ModifyList("作成年月日")
+        Me.ModifyList("サービス種類")
     End Sub
 
     Public Overrides Function GetDataClassType() As System.Type

@@ -16,6 +16,39 @@ Partial Class fサービス計画_サービス利用申込み
     'メモ: 以下のプロシージャは Windows フォーム デザイナーで必要です。
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.lbl申込_事業所 = New System.Windows.Forms.Label()
+        Me.lbl申込_担当者 = New System.Windows.Forms.Label()
+        Me.txt担当者名 = New System.Windows.Forms.TextBox()
+        Me.lbl申込_申込日 = New System.Windows.Forms.Label()
+        Me.lbl申込_氏名 = New System.Windows.Forms.Label()
+        Me.lbl申込_続柄 = New System.Windows.Forms.Label()
+        Me.lbl申込_郵便番号 = New System.Windows.Forms.Label()
+        Me.lbl申込_住所 = New System.Windows.Forms.Label()
+        Me.lbl申込_TEL = New System.Windows.Forms.Label()
+        Me.lbl申込_FAX = New System.Windows.Forms.Label()
+        Me.Date利用開始日 = New TelmeVik.MyDate()
+        Me.txt希望回数 = New System.Windows.Forms.TextBox()
+        Me.txt備考 = New System.Windows.Forms.TextBox()
+        Me.chk種類11_身体_食事 = New System.Windows.Forms.CheckBox()
+        Me.chk種類11_身体_排泄 = New System.Windows.Forms.CheckBox()
+        Me.chk種類11_身体_衣類 = New System.Windows.Forms.CheckBox()
+        Me.chk種類11_身体_入浴 = New System.Windows.Forms.CheckBox()
+        Me.chk種類11_身体_清拭 = New System.Windows.Forms.CheckBox()
+        Me.chk種類11_身体_洗髪 = New System.Windows.Forms.CheckBox()
+        Me.chk種類11_身体_外出 = New System.Windows.Forms.CheckBox()
+        Me.chk種類11_身体_その他 = New System.Windows.Forms.CheckBox()
+        Me.txt種類11_身体_その他 = New System.Windows.Forms.TextBox()
+        Me.chk種類11_生活_調理 = New System.Windows.Forms.CheckBox()
+        Me.chk種類11_生活_洗濯 = New System.Windows.Forms.CheckBox()
+        Me.chk種類11_生活_掃除 = New System.Windows.Forms.CheckBox()
+        Me.chk種類11_生活_買物 = New System.Windows.Forms.CheckBox()
+        Me.chk種類11_生活_その他 = New System.Windows.Forms.CheckBox()
+        Me.txt種類11_生活_その他 = New System.Windows.Forms.TextBox()
+        Me.time種類12_第１希望時間 = New TelmeVik.MyTime()
+        Me.cmb種類12_第２希望曜日 = New System.Windows.Forms.ComboBox()
+        Me.time種類12_第２希望時間 = New TelmeVik.MyTime()
+        Me.cmb種類12_第３希望曜日 = New System.Windows.Forms.ComboBox()
+        Me.time種類12_第３希望時間 = New TelmeVik.MyTime()
         Me.GroupBox4 = New System.Windows.Forms.GroupBox()
         Me.CheckBox20 = New System.Windows.Forms.CheckBox()
         Me.CheckBox21 = New System.Windows.Forms.CheckBox()
@@ -383,6 +416,7 @@ Partial Class fサービス計画_サービス利用申込み
         Me.btn削除.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.btn削除.Location = New System.Drawing.Point(921, 47)
         Me.btn削除.Name = "btn削除"
+        Me.btn削除.Tag = "削除"
         Me.btn削除.Size = New System.Drawing.Size(59, 22)
         Me.btn削除.Text = "削除"
         '
@@ -407,6 +441,7 @@ Partial Class fサービス計画_サービス利用申込み
         Me.btn保存.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.btn保存.Location = New System.Drawing.Point(799, 47)
         Me.btn保存.Name = "btn保存"
+        Me.btn保存.Tag = "保存"
         Me.btn保存.Size = New System.Drawing.Size(59, 22)
         Me.btn保存.Text = "保存"
         '
@@ -415,6 +450,7 @@ Partial Class fサービス計画_サービス利用申込み
         Me.btn新規.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.btn新規.Location = New System.Drawing.Point(738, 47)
         Me.btn新規.Name = "btn新規"
+        Me.btn新規.Tag = "新規"
         Me.btn新規.Size = New System.Drawing.Size(59, 22)
         Me.btn新規.Text = "新規"
         '
@@ -444,141 +480,537 @@ Partial Class fサービス計画_サービス利用申込み
         Me.GroupBox10.Size = New System.Drawing.Size(440, 120)
         Me.GroupBox10.Text = "GroupBox10"
         '
-        'GroupBox8
+        'gb事業者
         '
-        Me.panelメイン.Controls.Add(Me.GroupBox8)
-        Me.GroupBox8.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.GroupBox8.Location = New System.Drawing.Point(10, 1584)
-        Me.GroupBox8.Name = "GroupBox8"
-        Me.GroupBox8.Size = New System.Drawing.Size(440, 120)
-        Me.GroupBox8.Text = "GroupBox8"
+        Me.panelメイン.Controls.Add(Me.gb事業者)
+        Me.gb事業者.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.gb事業者.Location = New System.Drawing.Point(3, 3)
+        Me.gb事業者.Name = "gb事業者"
+        Me.gb事業者.Size = New System.Drawing.Size(460, 45)
+        Me.gb事業者.Text = "事業者"
         '
-        'GroupBox7
+        'lbl申込_事業所
         '
-        Me.panelメイン.Controls.Add(Me.GroupBox7)
-        Me.GroupBox7.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.GroupBox7.Location = New System.Drawing.Point(460, 1584)
-        Me.GroupBox7.Name = "GroupBox7"
-        Me.GroupBox7.Size = New System.Drawing.Size(440, 120)
-        Me.GroupBox7.Text = "GroupBox7"
-        '
-        'ComboBox8
-        '
-        Me.panelメイン.Controls.Add(Me.ComboBox8)
-        Me.ComboBox8.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.ComboBox8.Location = New System.Drawing.Point(10, 1710)
-        '
-        'Label10
-        '
-        Me.panelメイン.Controls.Add(Me.Label10)
-        '
-        'Label22
-        '
-        Me.panelメイン.Controls.Add(Me.Label22)
-        '
-        'Label23
-        '
-        Me.panelメイン.Controls.Add(Me.Label23)
-        '
-        'btn本人
-        '
-        Me.panelメイン.Controls.Add(Me.btn本人)
-        Me.btn本人.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.btn本人.Location = New System.Drawing.Point(170, 1710)
-        Me.btn本人.Name = "btn本人"
-        Me.btn本人.Size = New System.Drawing.Size(90, 22)
-        Me.btn本人.Text = "btn本人"
-        '
-        'btn連絡先1
-        '
-        Me.panelメイン.Controls.Add(Me.btn連絡先1)
-        Me.btn連絡先1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.btn連絡先1.Location = New System.Drawing.Point(270, 1710)
-        Me.btn連絡先1.Name = "btn連絡先1"
-        Me.btn連絡先1.Size = New System.Drawing.Size(90, 22)
-        Me.btn連絡先1.Text = "btn連絡先1"
+        Me.gb事業者.Controls.Add(Me.lbl申込_事業所)
+        Me.lbl申込_事業所.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl申込_事業所.AutoSize = True
+        Me.lbl申込_事業所.Location = New System.Drawing.Point(8, 19)
+        Me.lbl申込_事業所.Name = "lbl申込_事業所"
+        Me.lbl申込_事業所.Size = New System.Drawing.Size(40, 12)
+        Me.lbl申込_事業所.Text = "事業所"
         '
         'cmbサービス事業所
         '
-        Me.panelメイン.Controls.Add(Me.cmbサービス事業所)
+        Me.gb事業者.Controls.Add(Me.cmbサービス事業所)
         Me.cmbサービス事業所.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.cmbサービス事業所.Location = New System.Drawing.Point(370, 1710)
+        Me.cmbサービス事業所.Location = New System.Drawing.Point(60, 16)
         Me.cmbサービス事業所.Name = "cmbサービス事業所"
-        Me.cmbサービス事業所.Size = New System.Drawing.Size(150, 20)
+        Me.cmbサービス事業所.Size = New System.Drawing.Size(240, 20)
+        Me.cmbサービス事業所.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbサービス事業所.Tag = "FK_サービス事業所番号,varchar"
+        '
+        'lbl申込_担当者
+        '
+        Me.gb事業者.Controls.Add(Me.lbl申込_担当者)
+        Me.lbl申込_担当者.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl申込_担当者.AutoSize = True
+        Me.lbl申込_担当者.Location = New System.Drawing.Point(310, 19)
+        Me.lbl申込_担当者.Name = "lbl申込_担当者"
+        Me.lbl申込_担当者.Size = New System.Drawing.Size(40, 12)
+        Me.lbl申込_担当者.Text = "担当者"
+        '
+        'txt担当者名
+        '
+        Me.gb事業者.Controls.Add(Me.txt担当者名)
+        Me.txt担当者名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.txt担当者名.Location = New System.Drawing.Point(360, 16)
+        Me.txt担当者名.Name = "txt担当者名"
+        Me.txt担当者名.Size = New System.Drawing.Size(90, 19)
+        Me.txt担当者名.Tag = "担当者名,varchar"
+        '
+        'gbお客様情報
+        '
+        Me.panelメイン.Controls.Add(Me.gbお客様情報)
+        Me.gbお客様情報.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.gbお客様情報.Location = New System.Drawing.Point(3, 50)
+        Me.gbお客様情報.Name = "gbお客様情報"
+        Me.gbお客様情報.Size = New System.Drawing.Size(460, 150)
+        Me.gbお客様情報.Text = "申込者"
+        '
+        'lbl申込_申込日
+        '
+        Me.gbお客様情報.Controls.Add(Me.lbl申込_申込日)
+        Me.lbl申込_申込日.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl申込_申込日.AutoSize = True
+        Me.lbl申込_申込日.Location = New System.Drawing.Point(8, 21)
+        Me.lbl申込_申込日.Name = "lbl申込_申込日"
+        Me.lbl申込_申込日.Size = New System.Drawing.Size(40, 12)
+        Me.lbl申込_申込日.Text = "申込日"
         '
         'Date申込日
         '
-        Me.panelメイン.Controls.Add(Me.Date申込日)
-        Me.Date申込日.Location = New System.Drawing.Point(530, 1710)
+        Me.gbお客様情報.Controls.Add(Me.Date申込日)
+        Me.Date申込日.Location = New System.Drawing.Point(60, 18)
         Me.Date申込日.Name = "Date申込日"
         Me.Date申込日.Size = New System.Drawing.Size(125, 19)
         Me.Date申込日.Tag = "申込日,datetime"
         '
+        'btn本人
+        '
+        Me.gbお客様情報.Controls.Add(Me.btn本人)
+        Me.btn本人.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.btn本人.Location = New System.Drawing.Point(250, 16)
+        Me.btn本人.Name = "btn本人"
+        Me.btn本人.Size = New System.Drawing.Size(90, 22)
+        Me.btn本人.Text = "本人"
+        '
+        'btn連絡先1
+        '
+        Me.gbお客様情報.Controls.Add(Me.btn連絡先1)
+        Me.btn連絡先1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.btn連絡先1.Location = New System.Drawing.Point(345, 16)
+        Me.btn連絡先1.Name = "btn連絡先1"
+        Me.btn連絡先1.Size = New System.Drawing.Size(90, 22)
+        Me.btn連絡先1.Text = "連絡先1"
+        '
+        'lbl申込_氏名
+        '
+        Me.gbお客様情報.Controls.Add(Me.lbl申込_氏名)
+        Me.lbl申込_氏名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl申込_氏名.AutoSize = True
+        Me.lbl申込_氏名.Location = New System.Drawing.Point(8, 47)
+        Me.lbl申込_氏名.Name = "lbl申込_氏名"
+        Me.lbl申込_氏名.Size = New System.Drawing.Size(28, 12)
+        Me.lbl申込_氏名.Text = "氏名"
+        '
         'cmb申込者_氏名
         '
-        Me.panelメイン.Controls.Add(Me.cmb申込者_氏名)
+        Me.gbお客様情報.Controls.Add(Me.cmb申込者_氏名)
         Me.cmb申込者_氏名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.cmb申込者_氏名.Location = New System.Drawing.Point(665, 1710)
+        Me.cmb申込者_氏名.Location = New System.Drawing.Point(60, 44)
         Me.cmb申込者_氏名.Name = "cmb申込者_氏名"
-        Me.cmb申込者_氏名.Size = New System.Drawing.Size(150, 20)
+        Me.cmb申込者_氏名.Size = New System.Drawing.Size(180, 20)
         Me.cmb申込者_氏名.Tag = "申込者_氏名,varchar"
+        '
+        'lbl申込_続柄
+        '
+        Me.gbお客様情報.Controls.Add(Me.lbl申込_続柄)
+        Me.lbl申込_続柄.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl申込_続柄.AutoSize = True
+        Me.lbl申込_続柄.Location = New System.Drawing.Point(250, 47)
+        Me.lbl申込_続柄.Name = "lbl申込_続柄"
+        Me.lbl申込_続柄.Size = New System.Drawing.Size(28, 12)
+        Me.lbl申込_続柄.Text = "続柄"
         '
         'cmb申込者_続柄
         '
-        Me.panelメイン.Controls.Add(Me.cmb申込者_続柄)
+        Me.gbお客様情報.Controls.Add(Me.cmb申込者_続柄)
         Me.cmb申込者_続柄.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.cmb申込者_続柄.Location = New System.Drawing.Point(10, 1738)
+        Me.cmb申込者_続柄.Location = New System.Drawing.Point(290, 44)
         Me.cmb申込者_続柄.Name = "cmb申込者_続柄"
-        Me.cmb申込者_続柄.Size = New System.Drawing.Size(150, 20)
+        Me.cmb申込者_続柄.Size = New System.Drawing.Size(120, 20)
         Me.cmb申込者_続柄.Tag = "申込者_続柄,varchar"
+        '
+        'lbl申込_郵便番号
+        '
+        Me.gbお客様情報.Controls.Add(Me.lbl申込_郵便番号)
+        Me.lbl申込_郵便番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl申込_郵便番号.AutoSize = True
+        Me.lbl申込_郵便番号.Location = New System.Drawing.Point(8, 73)
+        Me.lbl申込_郵便番号.Name = "lbl申込_郵便番号"
+        Me.lbl申込_郵便番号.Size = New System.Drawing.Size(16, 12)
+        Me.lbl申込_郵便番号.Text = "〒"
         '
         'zip本人
         '
-        Me.panelメイン.Controls.Add(Me.zip本人)
-        Me.zip本人.Location = New System.Drawing.Point(170, 1738)
+        Me.gbお客様情報.Controls.Add(Me.zip本人)
+        Me.zip本人.Location = New System.Drawing.Point(60, 70)
         Me.zip本人.Name = "zip本人"
         Me.zip本人.Size = New System.Drawing.Size(80, 19)
         Me.zip本人.Tag = "申込者_住所_郵便番号,varchar"
         '
         'hist都道府県_申込者
         '
-        Me.panelメイン.Controls.Add(Me.hist都道府県_申込者)
-        Me.hist都道府県_申込者.Location = New System.Drawing.Point(260, 1738)
+        Me.gbお客様情報.Controls.Add(Me.hist都道府県_申込者)
+        Me.hist都道府県_申込者.Location = New System.Drawing.Point(150, 70)
         Me.hist都道府県_申込者.Name = "hist都道府県_申込者"
-        Me.hist都道府県_申込者.Size = New System.Drawing.Size(200, 20)
+        Me.hist都道府県_申込者.Size = New System.Drawing.Size(120, 20)
         Me.hist都道府県_申込者.Tag = "申込者_住所_都道府県,varchar"
         '
         'hist市区町村_申込者
         '
-        Me.panelメイン.Controls.Add(Me.hist市区町村_申込者)
-        Me.hist市区町村_申込者.Location = New System.Drawing.Point(470, 1738)
+        Me.gbお客様情報.Controls.Add(Me.hist市区町村_申込者)
+        Me.hist市区町村_申込者.Location = New System.Drawing.Point(280, 70)
         Me.hist市区町村_申込者.Name = "hist市区町村_申込者"
-        Me.hist市区町村_申込者.Size = New System.Drawing.Size(200, 20)
+        Me.hist市区町村_申込者.Size = New System.Drawing.Size(170, 20)
         Me.hist市区町村_申込者.Tag = "申込者_住所_市区町村,varchar"
+        '
+        'lbl申込_住所
+        '
+        Me.gbお客様情報.Controls.Add(Me.lbl申込_住所)
+        Me.lbl申込_住所.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl申込_住所.AutoSize = True
+        Me.lbl申込_住所.Location = New System.Drawing.Point(8, 99)
+        Me.lbl申込_住所.Name = "lbl申込_住所"
+        Me.lbl申込_住所.Size = New System.Drawing.Size(28, 12)
+        Me.lbl申込_住所.Text = "住所"
         '
         'txt住所_申込者
         '
-        Me.panelメイン.Controls.Add(Me.txt住所_申込者)
+        Me.gbお客様情報.Controls.Add(Me.txt住所_申込者)
         Me.txt住所_申込者.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt住所_申込者.Location = New System.Drawing.Point(10, 1766)
+        Me.txt住所_申込者.Location = New System.Drawing.Point(60, 96)
         Me.txt住所_申込者.Name = "txt住所_申込者"
-        Me.txt住所_申込者.Size = New System.Drawing.Size(300, 19)
+        Me.txt住所_申込者.Size = New System.Drawing.Size(390, 19)
         Me.txt住所_申込者.Tag = "申込者_住所_その他,varchar"
+        '
+        'lbl申込_TEL
+        '
+        Me.gbお客様情報.Controls.Add(Me.lbl申込_TEL)
+        Me.lbl申込_TEL.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl申込_TEL.AutoSize = True
+        Me.lbl申込_TEL.Location = New System.Drawing.Point(8, 125)
+        Me.lbl申込_TEL.Name = "lbl申込_TEL"
+        Me.lbl申込_TEL.Size = New System.Drawing.Size(40, 12)
+        Me.lbl申込_TEL.Text = "TEL"
         '
         'tel申込者
         '
-        Me.panelメイン.Controls.Add(Me.tel申込者)
-        Me.tel申込者.Location = New System.Drawing.Point(320, 1766)
+        Me.gbお客様情報.Controls.Add(Me.tel申込者)
+        Me.tel申込者.Location = New System.Drawing.Point(60, 122)
         Me.tel申込者.Name = "tel申込者"
         Me.tel申込者.Size = New System.Drawing.Size(120, 19)
         Me.tel申込者.Tag = "申込者_TEL,varchar"
         '
+        'lbl申込_FAX
+        '
+        Me.gbお客様情報.Controls.Add(Me.lbl申込_FAX)
+        Me.lbl申込_FAX.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl申込_FAX.AutoSize = True
+        Me.lbl申込_FAX.Location = New System.Drawing.Point(200, 125)
+        Me.lbl申込_FAX.Name = "lbl申込_FAX"
+        Me.lbl申込_FAX.Size = New System.Drawing.Size(40, 12)
+        Me.lbl申込_FAX.Text = "FAX"
+        '
         'fax申込者
         '
-        Me.panelメイン.Controls.Add(Me.fax申込者)
-        Me.fax申込者.Location = New System.Drawing.Point(450, 1766)
+        Me.gbお客様情報.Controls.Add(Me.fax申込者)
+        Me.fax申込者.Location = New System.Drawing.Point(240, 122)
         Me.fax申込者.Name = "fax申込者"
         Me.fax申込者.Size = New System.Drawing.Size(120, 19)
+        '
+        'gb利用開始日
+        '
+        Me.panelメイン.Controls.Add(Me.gb利用開始日)
+        Me.gb利用開始日.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.gb利用開始日.Location = New System.Drawing.Point(3, 205)
+        Me.gb利用開始日.Name = "gb利用開始日"
+        Me.gb利用開始日.Size = New System.Drawing.Size(460, 45)
+        Me.gb利用開始日.Text = "希望利用開始日"
+        '
+        'Date利用開始日
+        '
+        Me.gb利用開始日.Controls.Add(Me.Date利用開始日)
+        Me.Date利用開始日.Location = New System.Drawing.Point(60, 16)
+        Me.Date利用開始日.Name = "Date利用開始日"
+        Me.Date利用開始日.Size = New System.Drawing.Size(125, 19)
+        Me.Date利用開始日.Tag = "利用開始日,datetime"
+        '
+        'gb訪問介護_希望回数
+        '
+        Me.panelメイン.Controls.Add(Me.gb訪問介護_希望回数)
+        Me.gb訪問介護_希望回数.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.gb訪問介護_希望回数.Location = New System.Drawing.Point(3, 260)
+        Me.gb訪問介護_希望回数.Name = "gb訪問介護_希望回数"
+        Me.gb訪問介護_希望回数.Size = New System.Drawing.Size(460, 60)
+        Me.gb訪問介護_希望回数.Text = "希望回数・時間"
+        '
+        'txt希望回数
+        '
+        Me.gb訪問介護_希望回数.Controls.Add(Me.txt希望回数)
+        Me.txt希望回数.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.txt希望回数.Multiline = True
+        Me.txt希望回数.Location = New System.Drawing.Point(8, 16)
+        Me.txt希望回数.Name = "txt希望回数"
+        Me.txt希望回数.Size = New System.Drawing.Size(440, 36)
+        Me.txt希望回数.Tag = "ak,varchar"
+        '
+        'gb備考
+        '
+        Me.panelメイン.Controls.Add(Me.gb備考)
+        Me.gb備考.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.gb備考.Location = New System.Drawing.Point(3, 330)
+        Me.gb備考.Name = "gb備考"
+        Me.gb備考.Size = New System.Drawing.Size(460, 90)
+        Me.gb備考.Text = "備考"
+        '
+        'txt備考
+        '
+        Me.gb備考.Controls.Add(Me.txt備考)
+        Me.txt備考.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.txt備考.Multiline = True
+        Me.txt備考.Location = New System.Drawing.Point(8, 16)
+        Me.txt備考.Name = "txt備考"
+        Me.txt備考.Size = New System.Drawing.Size(440, 66)
+        Me.txt備考.Tag = "備考,varchar"
+        '
+        'gb訪問介護_サービス内容
+        '
+        Me.panelメイン.Controls.Add(Me.gb訪問介護_サービス内容)
+        Me.gb訪問介護_サービス内容.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.gb訪問介護_サービス内容.Location = New System.Drawing.Point(478, 50)
+        Me.gb訪問介護_サービス内容.Name = "gb訪問介護_サービス内容"
+        Me.gb訪問介護_サービス内容.Size = New System.Drawing.Size(431, 178)
+        Me.gb訪問介護_サービス内容.Text = "サービス内容"
+        '
+        'GroupBox8
+        '
+        Me.gb訪問介護_サービス内容.Controls.Add(Me.GroupBox8)
+        Me.GroupBox8.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.GroupBox8.Location = New System.Drawing.Point(8, 16)
+        Me.GroupBox8.Name = "GroupBox8"
+        Me.GroupBox8.Size = New System.Drawing.Size(415, 86)
+        Me.GroupBox8.Text = "身体介護"
+        '
+        'chk種類11_身体_食事
+        '
+        Me.GroupBox8.Controls.Add(Me.chk種類11_身体_食事)
+        Me.chk種類11_身体_食事.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.chk種類11_身体_食事.Location = New System.Drawing.Point(8, 16)
+        Me.chk種類11_身体_食事.Name = "chk種類11_身体_食事"
+        Me.chk種類11_身体_食事.Size = New System.Drawing.Size(95, 18)
+        Me.chk種類11_身体_食事.Tag = "種類11_身体_食事_有無"
+        Me.chk種類11_身体_食事.Text = "食事"
+        '
+        'chk種類11_身体_排泄
+        '
+        Me.GroupBox8.Controls.Add(Me.chk種類11_身体_排泄)
+        Me.chk種類11_身体_排泄.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.chk種類11_身体_排泄.Location = New System.Drawing.Point(108, 16)
+        Me.chk種類11_身体_排泄.Name = "chk種類11_身体_排泄"
+        Me.chk種類11_身体_排泄.Size = New System.Drawing.Size(95, 18)
+        Me.chk種類11_身体_排泄.Tag = "種類11_身体_排泄_有無"
+        Me.chk種類11_身体_排泄.Text = "排泄"
+        '
+        'chk種類11_身体_衣類
+        '
+        Me.GroupBox8.Controls.Add(Me.chk種類11_身体_衣類)
+        Me.chk種類11_身体_衣類.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.chk種類11_身体_衣類.Location = New System.Drawing.Point(208, 16)
+        Me.chk種類11_身体_衣類.Name = "chk種類11_身体_衣類"
+        Me.chk種類11_身体_衣類.Size = New System.Drawing.Size(95, 18)
+        Me.chk種類11_身体_衣類.Tag = "種類11_身体_衣類_有無"
+        Me.chk種類11_身体_衣類.Text = "衣類着脱"
+        '
+        'chk種類11_身体_入浴
+        '
+        Me.GroupBox8.Controls.Add(Me.chk種類11_身体_入浴)
+        Me.chk種類11_身体_入浴.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.chk種類11_身体_入浴.Location = New System.Drawing.Point(308, 16)
+        Me.chk種類11_身体_入浴.Name = "chk種類11_身体_入浴"
+        Me.chk種類11_身体_入浴.Size = New System.Drawing.Size(95, 18)
+        Me.chk種類11_身体_入浴.Tag = "種類11_身体_入浴_有無"
+        Me.chk種類11_身体_入浴.Text = "入浴"
+        '
+        'chk種類11_身体_清拭
+        '
+        Me.GroupBox8.Controls.Add(Me.chk種類11_身体_清拭)
+        Me.chk種類11_身体_清拭.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.chk種類11_身体_清拭.Location = New System.Drawing.Point(8, 38)
+        Me.chk種類11_身体_清拭.Name = "chk種類11_身体_清拭"
+        Me.chk種類11_身体_清拭.Size = New System.Drawing.Size(95, 18)
+        Me.chk種類11_身体_清拭.Tag = "種類11_身体_清拭_有無"
+        Me.chk種類11_身体_清拭.Text = "清拭"
+        '
+        'chk種類11_身体_洗髪
+        '
+        Me.GroupBox8.Controls.Add(Me.chk種類11_身体_洗髪)
+        Me.chk種類11_身体_洗髪.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.chk種類11_身体_洗髪.Location = New System.Drawing.Point(108, 38)
+        Me.chk種類11_身体_洗髪.Name = "chk種類11_身体_洗髪"
+        Me.chk種類11_身体_洗髪.Size = New System.Drawing.Size(95, 18)
+        Me.chk種類11_身体_洗髪.Tag = "種類11_身体_洗髪_有無"
+        Me.chk種類11_身体_洗髪.Text = "洗髪"
+        '
+        'chk種類11_身体_外出
+        '
+        Me.GroupBox8.Controls.Add(Me.chk種類11_身体_外出)
+        Me.chk種類11_身体_外出.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.chk種類11_身体_外出.Location = New System.Drawing.Point(208, 38)
+        Me.chk種類11_身体_外出.Name = "chk種類11_身体_外出"
+        Me.chk種類11_身体_外出.Size = New System.Drawing.Size(95, 18)
+        Me.chk種類11_身体_外出.Tag = "種類11_身体_外出_有無"
+        Me.chk種類11_身体_外出.Text = "外出"
+        '
+        'chk種類11_身体_その他
+        '
+        Me.GroupBox8.Controls.Add(Me.chk種類11_身体_その他)
+        Me.chk種類11_身体_その他.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.chk種類11_身体_その他.Location = New System.Drawing.Point(308, 38)
+        Me.chk種類11_身体_その他.Name = "chk種類11_身体_その他"
+        Me.chk種類11_身体_その他.Size = New System.Drawing.Size(95, 18)
+        Me.chk種類11_身体_その他.Tag = "種類11_身体_その他_有無"
+        Me.chk種類11_身体_その他.Text = "その他"
+        '
+        'txt種類11_身体_その他
+        '
+        Me.GroupBox8.Controls.Add(Me.txt種類11_身体_その他)
+        Me.txt種類11_身体_その他.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.txt種類11_身体_その他.Location = New System.Drawing.Point(8, 60)
+        Me.txt種類11_身体_その他.Name = "txt種類11_身体_その他"
+        Me.txt種類11_身体_その他.Size = New System.Drawing.Size(399, 19)
+        Me.txt種類11_身体_その他.Tag = "種類11_身体_その他,varchar"
+        '
+        'GroupBox7
+        '
+        Me.gb訪問介護_サービス内容.Controls.Add(Me.GroupBox7)
+        Me.GroupBox7.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.GroupBox7.Location = New System.Drawing.Point(8, 106)
+        Me.GroupBox7.Name = "GroupBox7"
+        Me.GroupBox7.Size = New System.Drawing.Size(415, 64)
+        Me.GroupBox7.Text = "生活援助"
+        '
+        'chk種類11_生活_調理
+        '
+        Me.GroupBox7.Controls.Add(Me.chk種類11_生活_調理)
+        Me.chk種類11_生活_調理.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.chk種類11_生活_調理.Location = New System.Drawing.Point(8, 16)
+        Me.chk種類11_生活_調理.Name = "chk種類11_生活_調理"
+        Me.chk種類11_生活_調理.Size = New System.Drawing.Size(75, 18)
+        Me.chk種類11_生活_調理.Tag = "種類11_生活_調理_有無"
+        Me.chk種類11_生活_調理.Text = "調理"
+        '
+        'chk種類11_生活_洗濯
+        '
+        Me.GroupBox7.Controls.Add(Me.chk種類11_生活_洗濯)
+        Me.chk種類11_生活_洗濯.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.chk種類11_生活_洗濯.Location = New System.Drawing.Point(88, 16)
+        Me.chk種類11_生活_洗濯.Name = "chk種類11_生活_洗濯"
+        Me.chk種類11_生活_洗濯.Size = New System.Drawing.Size(75, 18)
+        Me.chk種類11_生活_洗濯.Tag = "種類11_生活_洗濯_有無"
+        Me.chk種類11_生活_洗濯.Text = "洗濯"
+        '
+        'chk種類11_生活_掃除
+        '
+        Me.GroupBox7.Controls.Add(Me.chk種類11_生活_掃除)
+        Me.chk種類11_生活_掃除.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.chk種類11_生活_掃除.Location = New System.Drawing.Point(168, 16)
+        Me.chk種類11_生活_掃除.Name = "chk種類11_生活_掃除"
+        Me.chk種類11_生活_掃除.Size = New System.Drawing.Size(75, 18)
+        Me.chk種類11_生活_掃除.Tag = "種類11_生活_掃除_有無"
+        Me.chk種類11_生活_掃除.Text = "掃除"
+        '
+        'chk種類11_生活_買物
+        '
+        Me.GroupBox7.Controls.Add(Me.chk種類11_生活_買物)
+        Me.chk種類11_生活_買物.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.chk種類11_生活_買物.Location = New System.Drawing.Point(248, 16)
+        Me.chk種類11_生活_買物.Name = "chk種類11_生活_買物"
+        Me.chk種類11_生活_買物.Size = New System.Drawing.Size(75, 18)
+        Me.chk種類11_生活_買物.Tag = "種類11_生活_買物_有無"
+        Me.chk種類11_生活_買物.Text = "買物"
+        '
+        'chk種類11_生活_その他
+        '
+        Me.GroupBox7.Controls.Add(Me.chk種類11_生活_その他)
+        Me.chk種類11_生活_その他.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.chk種類11_生活_その他.Location = New System.Drawing.Point(328, 16)
+        Me.chk種類11_生活_その他.Name = "chk種類11_生活_その他"
+        Me.chk種類11_生活_その他.Size = New System.Drawing.Size(75, 18)
+        Me.chk種類11_生活_その他.Tag = "種類11_生活_その他_有無"
+        Me.chk種類11_生活_その他.Text = "その他"
+        '
+        'txt種類11_生活_その他
+        '
+        Me.GroupBox7.Controls.Add(Me.txt種類11_生活_その他)
+        Me.txt種類11_生活_その他.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.txt種類11_生活_その他.Location = New System.Drawing.Point(8, 38)
+        Me.txt種類11_生活_その他.Name = "txt種類11_生活_その他"
+        Me.txt種類11_生活_その他.Size = New System.Drawing.Size(399, 19)
+        Me.txt種類11_生活_その他.Tag = "種類11_生活_その他,varchar"
+        '
+        'gb訪問入浴_希望曜日時間
+        '
+        Me.panelメイン.Controls.Add(Me.gb訪問入浴_希望曜日時間)
+        Me.gb訪問入浴_希望曜日時間.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.gb訪問入浴_希望曜日時間.Location = New System.Drawing.Point(3, 260)
+        Me.gb訪問入浴_希望曜日時間.Name = "gb訪問入浴_希望曜日時間"
+        Me.gb訪問入浴_希望曜日時間.Size = New System.Drawing.Size(460, 97)
+        Me.gb訪問入浴_希望曜日時間.Text = "希望曜日・時間"
+        '
+        'Label23
+        '
+        Me.gb訪問入浴_希望曜日時間.Controls.Add(Me.Label23)
+        Me.Label23.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label23.Location = New System.Drawing.Point(31, 21)
+        Me.Label23.Name = "Label23"
+        Me.Label23.Size = New System.Drawing.Size(53, 12)
+        '
+        'Label22
+        '
+        Me.gb訪問入浴_希望曜日時間.Controls.Add(Me.Label22)
+        Me.Label22.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label22.Location = New System.Drawing.Point(31, 48)
+        Me.Label22.Name = "Label22"
+        Me.Label22.Size = New System.Drawing.Size(53, 12)
+        '
+        'Label10
+        '
+        Me.gb訪問入浴_希望曜日時間.Controls.Add(Me.Label10)
+        Me.Label10.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label10.Location = New System.Drawing.Point(31, 73)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Size = New System.Drawing.Size(53, 12)
+        '
+        'ComboBox8
+        '
+        Me.gb訪問入浴_希望曜日時間.Controls.Add(Me.ComboBox8)
+        Me.ComboBox8.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.ComboBox8.Location = New System.Drawing.Point(90, 17)
+        Me.ComboBox8.Name = "ComboBox8"
+        Me.ComboBox8.Size = New System.Drawing.Size(69, 20)
+        '
+        'time種類12_第１希望時間
+        '
+        Me.gb訪問入浴_希望曜日時間.Controls.Add(Me.time種類12_第１希望時間)
+        Me.time種類12_第１希望時間.Location = New System.Drawing.Point(170, 17)
+        Me.time種類12_第１希望時間.Name = "time種類12_第１希望時間"
+        Me.time種類12_第１希望時間.Size = New System.Drawing.Size(38, 19)
+        Me.time種類12_第１希望時間.Tag = "種類12_第１希望時間,datetime"
+        '
+        'cmb種類12_第２希望曜日
+        '
+        Me.gb訪問入浴_希望曜日時間.Controls.Add(Me.cmb種類12_第２希望曜日)
+        Me.cmb種類12_第２希望曜日.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.cmb種類12_第２希望曜日.Location = New System.Drawing.Point(90, 44)
+        Me.cmb種類12_第２希望曜日.Name = "cmb種類12_第２希望曜日"
+        Me.cmb種類12_第２希望曜日.Size = New System.Drawing.Size(69, 20)
+        Me.cmb種類12_第２希望曜日.Tag = "種類12_第２希望曜日,varchar,10"
+        '
+        'time種類12_第２希望時間
+        '
+        Me.gb訪問入浴_希望曜日時間.Controls.Add(Me.time種類12_第２希望時間)
+        Me.time種類12_第２希望時間.Location = New System.Drawing.Point(170, 44)
+        Me.time種類12_第２希望時間.Name = "time種類12_第２希望時間"
+        Me.time種類12_第２希望時間.Size = New System.Drawing.Size(38, 19)
+        Me.time種類12_第２希望時間.Tag = "種類12_第２希望時間,datetime"
+        '
+        'cmb種類12_第３希望曜日
+        '
+        Me.gb訪問入浴_希望曜日時間.Controls.Add(Me.cmb種類12_第３希望曜日)
+        Me.cmb種類12_第３希望曜日.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.cmb種類12_第３希望曜日.Location = New System.Drawing.Point(90, 69)
+        Me.cmb種類12_第３希望曜日.Name = "cmb種類12_第３希望曜日"
+        Me.cmb種類12_第３希望曜日.Size = New System.Drawing.Size(69, 20)
+        Me.cmb種類12_第３希望曜日.Tag = "種類12_第３希望曜日,varchar,10"
+        '
+        'time種類12_第３希望時間
+        '
+        Me.gb訪問入浴_希望曜日時間.Controls.Add(Me.time種類12_第３希望時間)
+        Me.time種類12_第３希望時間.Location = New System.Drawing.Point(170, 69)
+        Me.time種類12_第３希望時間.Name = "time種類12_第３希望時間"
+        Me.time種類12_第３希望時間.Size = New System.Drawing.Size(38, 19)
+        Me.time種類12_第３希望時間.Tag = "種類12_第３希望時間,datetime"
         Me.InitializeComponentPart2()
         Me.InitializeComponentPart3()
         Me.InitializeComponentPart4()
@@ -809,4 +1241,37 @@ Partial Class fサービス計画_サービス利用申込み
     Friend WithEvents txt住所_申込者 As System.Windows.Forms.TextBox
     Friend WithEvents tel申込者 As TelmeVik.MyTel
     Friend WithEvents fax申込者 As TelmeVik.MyTel
+    Friend WithEvents lbl申込_事業所 As System.Windows.Forms.Label
+    Friend WithEvents lbl申込_担当者 As System.Windows.Forms.Label
+    Friend WithEvents txt担当者名 As System.Windows.Forms.TextBox
+    Friend WithEvents lbl申込_申込日 As System.Windows.Forms.Label
+    Friend WithEvents lbl申込_氏名 As System.Windows.Forms.Label
+    Friend WithEvents lbl申込_続柄 As System.Windows.Forms.Label
+    Friend WithEvents lbl申込_郵便番号 As System.Windows.Forms.Label
+    Friend WithEvents lbl申込_住所 As System.Windows.Forms.Label
+    Friend WithEvents lbl申込_TEL As System.Windows.Forms.Label
+    Friend WithEvents lbl申込_FAX As System.Windows.Forms.Label
+    Friend WithEvents Date利用開始日 As TelmeVik.MyDate
+    Friend WithEvents txt希望回数 As System.Windows.Forms.TextBox
+    Friend WithEvents txt備考 As System.Windows.Forms.TextBox
+    Friend WithEvents chk種類11_身体_食事 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk種類11_身体_排泄 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk種類11_身体_衣類 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk種類11_身体_入浴 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk種類11_身体_清拭 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk種類11_身体_洗髪 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk種類11_身体_外出 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk種類11_身体_その他 As System.Windows.Forms.CheckBox
+    Friend WithEvents txt種類11_身体_その他 As System.Windows.Forms.TextBox
+    Friend WithEvents chk種類11_生活_調理 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk種類11_生活_洗濯 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk種類11_生活_掃除 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk種類11_生活_買物 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk種類11_生活_その他 As System.Windows.Forms.CheckBox
+    Friend WithEvents txt種類11_生活_その他 As System.Windows.Forms.TextBox
+    Friend WithEvents time種類12_第１希望時間 As TelmeVik.MyTime
+    Friend WithEvents cmb種類12_第２希望曜日 As System.Windows.Forms.ComboBox
+    Friend WithEvents time種類12_第２希望時間 As TelmeVik.MyTime
+    Friend WithEvents cmb種類12_第３希望曜日 As System.Windows.Forms.ComboBox
+    Friend WithEvents time種類12_第３希望時間 As TelmeVik.MyTime
 End Class
