@@ -34,6 +34,29 @@ Public Class CarePlanTests
         Assert.Equal(#4/1/2024#, C(Of MyDate)(s2, "DateS計画変更日")._My日付)
     End Sub
 
+    ''' <summary>The author chosen on sheet 1 is saved as the staff member's code, so the sheet 1 and sheet 2 prints name the author.</summary>
+    <Fact>
+    Public Sub CarePlan1_AuthorPrintedOnSheets1And2()
+        fc.AdoObj_Seq.ExecCmd("Insert Into [M_登録情報_職員] ([更新キー],[職員コード],[職員名称_姓],[職員名称_名],[Sei],[Mei],[有効フラグ],[レコード作成情報]) Values (NewId(),'S35','作成','一郎','作成','一郎','1',GetDate());Update [M_登録情報_職員] Set [レコード更新情報] = GetDate();Update [K_管理情報] Set [職員情報_更新日] = GetDate()")
+        mCashManager.ReloadCashData()
+        SelectClient("KY計画_6")
+        Dim s As New c計画書_計画書1
+        s.クライアントForm_Myプログラム開始()
+        s.InvokeClearData()
+        s.Invoke新規作成時DataSet(#4/1/2016#, Nothing, "", Nothing)
+        s.InvokeData2Screen()
+        Dim cmb = C(Of ComboBox)(s, "cmb計画作成者")
+        cmb.SelectedItem = cmb.Items.Cast(Of _請求viewer.cComboData)().First(Function(i) i.内部キー = "S35")
+        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True))
+
+        Dim plan = cデータ_基本.MakeList(Of cデータ_計画書_計画書1)("T_サービス計画_居宅_計画書1", "[FK_利用者] = 'KY計画_6'", "", "")(0)
+        plan.Load計画書2_詳細行データ()
+        For Each rpt As DataDynamics.ActiveReports.ActiveReport In {New rpt居宅サービス計画書1(plan), New rpt居宅サービス計画書2(plan)}
+            rpt.Run()
+            Assert.Contains(rpt.Document.Pages(0).Items, Function(i) i.Text = "作成 一郎")
+        Next
+    End Sub
+
     ''' <summary>A saved plan (sheet 1) of the client.</summary>
     Private Shared Function AddPlan1(key As String) As cデータ_計画書_計画書1
         SelectClient(key)

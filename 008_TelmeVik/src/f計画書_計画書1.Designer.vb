@@ -197,6 +197,7 @@ Partial Class f計画書_計画書1
         Me.cmb計画作成者.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb計画作成者.Location = New System.Drawing.Point(146, 490)
         Me.cmb計画作成者.Name = "cmb計画作成者"
+        Me.cmb計画作成者.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb計画作成者.Tag = "計画作成者コード,varchar"
         Me.cmb計画作成者.Size = New System.Drawing.Size(150, 20)
         '
