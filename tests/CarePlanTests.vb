@@ -197,7 +197,7 @@ Public Class CarePlanTests
         Assert.Equal(1, DirectCast(s2.Getデータ_基本(), cデータ_簡易アセスメント).作成番号)
     End Sub
 
-    ''' <summary>A guideline assessment started on the face sheet gets every page's row, so page 2 (family) opens on it, saves into it (no second assessment) and shows its text again.</summary>
+    ''' <summary>A guideline assessment started on the face sheet gets every page's row, so page 2 (family) opens on it, saves into it (no second assessment) and both pages show their text again.</summary>
     <Fact>
     Public Sub GuidelineAssessment_SecondPageSavedIntoSameAssessment()
         SelectClient("KYガイド_1")
@@ -217,6 +217,9 @@ Public Class CarePlanTests
         Dim again As New cガイドライン02_家族状況
         again.クライアントForm_Myプログラム開始()
         Assert.Equal("長女が週末に来る", C(Of TextBox)(again, "TextBox16").Text)
+        Dim face As New cガイドライン01_フェースシート
+        face.クライアントForm_Myプログラム開始()
+        Assert.Equal("山田花子", C(Of TextBox)(face, "txt相談者_氏名").Text)
     End Sub
 
     ''' <summary>A new prevention plan (basic info 1) is saved with the client, its base key and plan number (the screen binds only its controls' columns), so the screen lists it again.</summary>

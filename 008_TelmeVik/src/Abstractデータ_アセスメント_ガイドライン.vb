@@ -11,6 +11,11 @@ Public MustInherit Class Abstractデータ_アセスメント_ガイドライン
 
     Public Sub New(ByVal itemList As List(Of cItemData), ByVal tblName As String)
         MyBase.New(itemList, tblName)
+        ' A page bound to its screen saves only its controls' columns; the client and assessment keys are columns too.
+        If itemList Is Nothing Then Return
+        ModifyList("FK_利用者")
+        ModifyList("氏名")
+        ModifyList("登録seq番号")
     End Sub
 
     Public MustOverride Sub Printガイドライン(ByRef pdList As List(Of c印刷_Cell), ByVal printWidth As Short, ByVal grayColor As System.Drawing.Color, ByVal arg基準データ As cデータ_ガイドライン00_基準, ByVal argデータ_認定調査 As cデータ_利用者情報_認定調査票)
