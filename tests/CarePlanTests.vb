@@ -34,6 +34,29 @@ Public Class CarePlanTests
         Assert.Equal(#4/1/2024#, C(Of MyDate)(s2, "DateS計画変更日")._My日付)
     End Sub
 
+    ''' <summary>The author chosen on sheet 1 is saved as the staff member's code, so the sheet 1 and sheet 2 prints name the author.</summary>
+    <Fact>
+    Public Sub CarePlan1_AuthorPrintedOnSheets1And2()
+        fc.AdoObj_Seq.ExecCmd("Insert Into [M_登録情報_職員] ([更新キー],[職員コード],[職員名称_姓],[職員名称_名],[Sei],[Mei],[有効フラグ],[レコード作成情報]) Values (NewId(),'S35','作成','一郎','作成','一郎','1',GetDate());Update [M_登録情報_職員] Set [レコード更新情報] = GetDate();Update [K_管理情報] Set [職員情報_更新日] = GetDate()")
+        mCashManager.ReloadCashData()
+        SelectClient("KY計画_6")
+        Dim s As New c計画書_計画書1
+        s.クライアントForm_Myプログラム開始()
+        s.InvokeClearData()
+        s.Invoke新規作成時DataSet(#4/1/2016#, Nothing, "", Nothing)
+        s.InvokeData2Screen()
+        Dim cmb = C(Of ComboBox)(s, "cmb計画作成者")
+        cmb.SelectedItem = cmb.Items.Cast(Of _請求viewer.cComboData)().First(Function(i) i.内部キー = "S35")
+        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True))
+
+        Dim plan = cデータ_基本.MakeList(Of cデータ_計画書_計画書1)("T_サービス計画_居宅_計画書1", "[FK_利用者] = 'KY計画_6'", "", "")(0)
+        plan.Load計画書2_詳細行データ()
+        For Each rpt As DataDynamics.ActiveReports.ActiveReport In {New rpt居宅サービス計画書1(plan), New rpt居宅サービス計画書2(plan)}
+            rpt.Run()
+            Assert.Contains(rpt.Document.Pages(0).Items, Function(i) i.Text = "作成 一郎")
+        Next
+    End Sub
+
     ''' <summary>A saved plan (sheet 1) of the client.</summary>
     Private Shared Function AddPlan1(key As String) As cデータ_計画書_計画書1
         SelectClient(key)
@@ -89,6 +112,31 @@ Public Class CarePlanTests
         Assert.Equal("自宅", C(Of TextBox)(s2, "chk場所").Text)
     End Sub
 
+    ''' <summary>A service-use application (home help) is saved through the screen's 保存 button with its client and service kind, listed when the screen reopens and read back.</summary>
+    <Fact>
+    Public Sub ServiceApplication_SavedByButtonAndListed()
+        SelectClient("KY申込_1")
+        Dim s As New cサービス計画_サービス利用申込み
+        s.クライアントForm_Myプログラム開始()
+        s.InvokeClearData()
+        s.Invoke新規作成時DataSet(#5/20/2016#, Nothing, "11.訪問介護", Nothing)
+        s.InvokeData2Screen()
+        C(Of MyDate)(s, "Date申込日")._My日付 = #5/20/2016#
+        C(Of CheckBox)(s, "chk種類11_身体_入浴").Checked = True
+        s.IsUpdate = True ' as an edit on the shown screen sets it
+        Using tm As New Timer With {.Interval = 200} ' answers 登録しますか？ with Yes
+            AddHandler tm.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(m) m.GetType().Name.Contains("MessageBox")).ToList().ForEach(Sub(m) m.DialogResult = DialogResult.Yes)
+            tm.Start()
+            GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(C(Of Button)(s, "btn保存"), {EventArgs.Empty}) ' the form is off-screen: PerformClick needs it shown
+        End Using
+
+        Dim s2 As New cサービス計画_サービス利用申込み
+        s2.クライアントForm_Myプログラム開始()
+        Assert.Equal(1, C(Of ComboBox)(s2, "cmb申込作成日").Items.Count)
+        Assert.True(C(Of CheckBox)(s2, "chk種類11_身体_入浴").Checked)
+        Assert.Equal("11.訪問介護", DirectCast(s2.Getデータ_基本(), cデータ_サービス計画_サービス利用申込み).サービス種類)
+    End Sub
+
     ''' <summary>The comprehensive programme's home-care review opens, is saved with its main carer and a ticked "other facility" wish, and both are read back (text columns in text boxes, yes/no columns in check boxes).</summary>
     <Fact>
     Public Sub HomeCareReview_SavedAndReopened()
@@ -108,7 +156,7 @@ Public Class CarePlanTests
         Assert.True(C(Of CheckBox)(s2, "ttb利用意思_施設_その他").Checked)
     End Sub
 
-    ''' <summary>The comprehensive programme's care check sheets 1 (食事・水分) and 4 (整容・更衣): point ① (本人の訴えや希望) ticked 有 and 立案 is saved and read back (its two boxes were text boxes that carried no column).</summary>
+    ''' <summary>The comprehensive programme's care check sheets 1 (食事・水分), 2 (排泄) and 4 (整容・更衣): point ① (本人の訴えや希望) ticked 有 and 立案 is saved and read back (on 1 and 4 its boxes were text boxes that carried no column; on 2 text boxes bound to the yes/no columns ended the save), with sheet 2's ticked service (おむつ交換1 提供).</summary>
     <Fact>
     Public Sub CareCheckSheets_FirstPointSavedAndReopened()
         SelectClient("KY包括_2")
@@ -118,16 +166,18 @@ Public Class CarePlanTests
         h.Invoke新規作成時DataSet(#6/1/2024#, Nothing, "", Nothing)
         h.InvokeData2Screen()
         Assert.True(h.InvokeScreen2Data() AndAlso h.InvokeSaveData(True))
-        For Each sheet In {GetType(c包括的自立支援プログラム_ケアチェック表1), GetType(c包括的自立支援プログラム_ケアチェック表4)}
-            Dim s = DirectCast(Activator.CreateInstance(sheet), c画面_基本)
+        For Each sheet In {(GetType(c包括的自立支援プログラム_ケアチェック表1), "ttb"), (GetType(c包括的自立支援プログラム_ケアチェック表2), "chk"), (GetType(c包括的自立支援プログラム_ケアチェック表4), "ttb")}
+            Dim s = DirectCast(Activator.CreateInstance(sheet.Item1), c画面_基本)
             s.クライアントForm_Myプログラム開始()
-            C(Of CheckBox)(s, "ttb問題課題_有_1").Checked = True
-            C(Of CheckBox)(s, "ttb問題課題_立案_1").Checked = True
-            Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(False))
+            C(Of CheckBox)(s, sheet.Item2 & "問題課題_有_1").Checked = True
+            C(Of CheckBox)(s, sheet.Item2 & "問題課題_立案_1").Checked = True
+            If sheet.Item2 = "chk" Then C(Of CheckBox)(s, "CheckBox101").Checked = True
+            Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(s.Getデータ_基本().更新キー = ""))
 
-            Dim s2 = DirectCast(Activator.CreateInstance(sheet), c画面_基本)
+            Dim s2 = DirectCast(Activator.CreateInstance(sheet.Item1), c画面_基本)
             s2.クライアントForm_Myプログラム開始()
-            Assert.True(C(Of CheckBox)(s2, "ttb問題課題_有_1").Checked AndAlso C(Of CheckBox)(s2, "ttb問題課題_立案_1").Checked, sheet.Name)
+            Assert.True(C(Of CheckBox)(s2, sheet.Item2 & "問題課題_有_1").Checked AndAlso C(Of CheckBox)(s2, sheet.Item2 & "問題課題_立案_1").Checked, sheet.Item1.Name)
+            If sheet.Item2 = "chk" Then Assert.True(C(Of CheckBox)(s2, "CheckBox101").Checked)
         Next
     End Sub
 
@@ -148,6 +198,31 @@ Public Class CarePlanTests
         Assert.Equal(1, C(Of ComboBox)(s2, "cmbアセスメント作成日").Items.Count)
         Assert.True(C(Of RadioButton)(s2, "RadioButton11").Checked)
         Assert.Equal(1, DirectCast(s2.Getデータ_基本(), cデータ_簡易アセスメント).作成番号)
+    End Sub
+
+    ''' <summary>A guideline assessment started on the face sheet gets every page's row, so page 2 (family) opens on it, saves into it (no second assessment) and both pages show their text again.</summary>
+    <Fact>
+    Public Sub GuidelineAssessment_SecondPageSavedIntoSameAssessment()
+        SelectClient("KYガイド_1")
+        Dim s As New cガイドライン01_フェースシート
+        s.クライアントForm_Myプログラム開始()
+        s.InvokeClearData()
+        C(Of TextBox)(s, "txt相談者_氏名").Text = "山田花子"
+        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True))
+
+        Dim p2 As New cガイドライン02_家族状況
+        p2.クライアントForm_Myプログラム開始()
+        Assert.NotEqual("", p2.Getデータ_基本().更新キー)
+        C(Of TextBox)(p2, "TextBox16").Text = "長女が週末に来る"
+        Assert.True(p2.InvokeScreen2Data() AndAlso p2.InvokeSaveData(p2.Getデータ_基本().更新キー = ""))
+
+        Assert.Equal(1, cデータ_基本.MakeList(Of cデータ_ガイドライン00_基準)("T_アセスメント_ガイドライン00_メイン", "[FK_利用者] = 'KYガイド_1'", "", "").Count)
+        Dim again As New cガイドライン02_家族状況
+        again.クライアントForm_Myプログラム開始()
+        Assert.Equal("長女が週末に来る", C(Of TextBox)(again, "TextBox16").Text)
+        Dim face As New cガイドライン01_フェースシート
+        face.クライアントForm_Myプログラム開始()
+        Assert.Equal("山田花子", C(Of TextBox)(face, "txt相談者_氏名").Text)
     End Sub
 
     ''' <summary>A new prevention plan (basic info 1) is saved with the client, its base key and plan number (the screen binds only its controls' columns), so the screen lists it again.</summary>
