@@ -150,6 +150,41 @@ Public Class CarePlanTests
         Assert.Equal(1, DirectCast(s2.Getデータ_基本(), cデータ_簡易アセスメント).作成番号)
     End Sub
 
+    ''' <summary>The control of the screen whose Tag binds the column (and value) given.</summary>
+    Private Shared Function Bound(Of T As Control)(s As c画面_基本, tag As String) As T
+        Dim queue As New Queue(Of Control)({s.Getフォーム_クライアント()})
+        While queue.Count > 0
+            Dim c = queue.Dequeue()
+            If Convert.ToString(c.Tag).StartsWith(tag & ",") OrElse Convert.ToString(c.Tag) = tag Then Return DirectCast(c, T)
+            For Each child As Control In c.Controls : queue.Enqueue(child) : Next
+        End While
+        Throw New Xunit.Sdk.XunitException("no control bound to " & tag)
+    End Function
+
+    ''' <summary>The guideline's 医療・健康 page (p9): its notes, a procedure's plan, the infection answer and the blood-pressure precaution entered in their bound boxes of the client's assessment are saved and shown again (the page had no box for most of its columns).</summary>
+    <Fact>
+    Public Sub GuidelineMedicalPage_SavedAndReopened()
+        SelectClient("KYガイド_9")
+        Dim main As New cデータ_ガイドライン00_基準 With {.作成年月日 = #7/1/2024#}
+        Assert.True(main.SaveData(True))
+        Assert.True(New cデータ_ガイドラインN0605_医療健康 With {.FK_利用者 = main.FK_利用者, .氏名 = main.氏名, .登録seq番号 = main.登録seq番号}.SaveData(True))
+        Dim s As New cガイドラインN0605_医療健康
+        s.クライアントForm_Myプログラム開始()
+        Bound(Of TextBox)(s, "特記_医療健康").Text = "服薬の飲み忘れあり"
+        Bound(Of CheckBox)(s, "G21_褥瘡管理_計画").Checked = True
+        Bound(Of RadioButton)(s, "感染症有無,varchar,10,有").Checked = True
+        Bound(Of TextBox)(s, "介護サービス_血圧_内容").Text = "150以上で入浴中止"
+        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(False))
+
+        Dim s2 As New cガイドラインN0605_医療健康
+        s2.クライアントForm_Myプログラム開始()
+        Assert.Equal(1, C(Of ComboBox)(s2, "cmbアセスメント作成日").Items.Count)
+        Assert.Equal("服薬の飲み忘れあり", Bound(Of TextBox)(s2, "特記_医療健康").Text)
+        Assert.True(Bound(Of CheckBox)(s2, "G21_褥瘡管理_計画").Checked)
+        Assert.True(Bound(Of RadioButton)(s2, "感染症有無,varchar,10,有").Checked)
+        Assert.Equal("150以上で入浴中止", Bound(Of TextBox)(s2, "介護サービス_血圧_内容").Text)
+    End Sub
+
     ''' <summary>A new prevention plan (basic info 1) is saved with the client, its base key and plan number (the screen binds only its controls' columns), so the screen lists it again.</summary>
     <Fact>
     Public Sub PreventionPlan1_SavedWithClientAndNumberAndListed()

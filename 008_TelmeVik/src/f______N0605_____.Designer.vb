@@ -1,44 +1,85 @@
 Partial Class fガイドラインN0605_医療健康
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents RadioButton36 As System.Windows.Forms.RadioButton
-    Friend WithEvents CheckBox87 As System.Windows.Forms.CheckBox
-    Friend WithEvents Panel18 As System.Windows.Forms.Panel
-    Friend WithEvents RadioButton6 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioButton8 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioButton7 As System.Windows.Forms.RadioButton
-    Friend WithEvents CheckBox86 As System.Windows.Forms.CheckBox
-    Friend WithEvents CheckBox85 As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents Label74 As System.Windows.Forms.Label
     Friend WithEvents Label73 As System.Windows.Forms.Label
-    Friend WithEvents Label72 As System.Windows.Forms.Label
     Friend WithEvents GroupBox21 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label82 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox20 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox101 As System.Windows.Forms.TextBox
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents MyToggleList1 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList2 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList3 As TelmeVik.MyToggleList
+    Friend WithEvents TextBox15 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList4 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList5 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList6 As TelmeVik.MyToggleList
+    Friend WithEvents TextBox8 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList7 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList8 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList9 As TelmeVik.MyToggleList
+    Friend WithEvents TextBox9 As TelmeVik.MyToggleList
+    Friend WithEvents Label101 As System.Windows.Forms.Label
+    Friend WithEvents MyToggleList10 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList11 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList12 As TelmeVik.MyToggleList
+    Friend WithEvents TextBox10 As TelmeVik.MyToggleList
+    Friend WithEvents Label102 As System.Windows.Forms.Label
+    Friend WithEvents MyToggleList13 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList14 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList15 As TelmeVik.MyToggleList
+    Friend WithEvents TextBox17 As TelmeVik.MyToggleList
+    Friend WithEvents Label103 As System.Windows.Forms.Label
+    Friend WithEvents MyToggleList16 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList17 As TelmeVik.MyToggleList
+    Friend WithEvents MyToggleList18 As TelmeVik.MyToggleList
+    Friend WithEvents TextBox16 As TelmeVik.MyToggleList
+    Friend WithEvents GroupBox22 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label104 As System.Windows.Forms.Label
+    Friend WithEvents Label105 As System.Windows.Forms.Label
+    Friend WithEvents Label106 As System.Windows.Forms.Label
+    Friend WithEvents Label107 As System.Windows.Forms.Label
+    Friend WithEvents Label108 As System.Windows.Forms.Label
+    Friend WithEvents Label109 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox87 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox86 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox85 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox45 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox59 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox61 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox62 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox63 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox64 As System.Windows.Forms.CheckBox
-    Friend WithEvents TextBox15 As System.Windows.Forms.TextBox
-    Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents CheckBox65 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox66 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox78 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox79 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox80 As System.Windows.Forms.CheckBox
-    Friend WithEvents GroupBox20 As System.Windows.Forms.GroupBox
-    Friend WithEvents Label82 As System.Windows.Forms.Label
-    Friend WithEvents TextBox8 As System.Windows.Forms.TextBox
     Friend WithEvents CheckBox92 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox91 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox90 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox89 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox88 As System.Windows.Forms.CheckBox
-    Friend WithEvents TextBox9 As System.Windows.Forms.TextBox
     Friend WithEvents CheckBox67 As System.Windows.Forms.CheckBox
-    Friend WithEvents Label14 As System.Windows.Forms.Label
-    Friend WithEvents Label15 As System.Windows.Forms.Label
-    Friend WithEvents Label16 As System.Windows.Forms.Label
     Friend WithEvents CheckBox77 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox74 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox73 As System.Windows.Forms.CheckBox
@@ -47,41 +88,113 @@ Partial Class fガイドラインN0605_医療健康
     Friend WithEvents CheckBox69 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox70 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox71 As System.Windows.Forms.CheckBox
-    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
-    Friend WithEvents GroupBox22 As System.Windows.Forms.GroupBox
-    Friend WithEvents TextBox10 As System.Windows.Forms.TextBox
-    Friend WithEvents Label19 As System.Windows.Forms.Label
-    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox101 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox102 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox103 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox104 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox105 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox106 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox107 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox108 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox109 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox110 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox111 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox112 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox113 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox114 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label110 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox23 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label111 As System.Windows.Forms.Label
+    Friend WithEvents Panel18 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButton36 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton6 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton8 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label112 As System.Windows.Forms.Label
     Friend WithEvents Panel22 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButton7 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton84 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton85 As System.Windows.Forms.RadioButton
-    Friend WithEvents TextBox17 As System.Windows.Forms.TextBox
-    Friend WithEvents Label64 As System.Windows.Forms.Label
-    Friend WithEvents Label25 As System.Windows.Forms.Label
-    Friend WithEvents TextBox16 As System.Windows.Forms.TextBox
-    Friend WithEvents Label27 As System.Windows.Forms.Label
-    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label113 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox115 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox116 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox117 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox101 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label114 As System.Windows.Forms.Label
     Friend WithEvents Panel14 As System.Windows.Forms.Panel
     Friend WithEvents RadioButton67 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton68 As System.Windows.Forms.RadioButton
-    Friend WithEvents TextBox14 As System.Windows.Forms.TextBox
-    Friend WithEvents Label36 As System.Windows.Forms.Label
-    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label115 As System.Windows.Forms.Label
     Friend WithEvents Panel13 As System.Windows.Forms.Panel
     Friend WithEvents RadioButton65 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton66 As System.Windows.Forms.RadioButton
-    Friend WithEvents TextBox13 As System.Windows.Forms.TextBox
-    Friend WithEvents Label66 As System.Windows.Forms.Label
-    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents Label116 As System.Windows.Forms.Label
+    Friend WithEvents TextBox102 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox102 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox118 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox119 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox120 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox121 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox122 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox123 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox124 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox125 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox126 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox127 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox128 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox129 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox130 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox131 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox103 As System.Windows.Forms.TextBox
+    Friend WithEvents Label117 As System.Windows.Forms.Label
+    Friend WithEvents TextBox104 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox103 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel12 As System.Windows.Forms.Panel
     Friend WithEvents RadioButton61 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton64 As System.Windows.Forms.RadioButton
-    Friend WithEvents TextBox12 As System.Windows.Forms.TextBox
-    Friend WithEvents Label68 As System.Windows.Forms.Label
-    Friend WithEvents Label69 As System.Windows.Forms.Label
-    Friend WithEvents Panel11 As System.Windows.Forms.Panel
     Friend WithEvents RadioButton62 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox104 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox132 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox133 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox134 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox135 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox136 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox137 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox138 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox139 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox140 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox141 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox142 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox105 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox105 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label118 As System.Windows.Forms.Label
+    Friend WithEvents Panel11 As System.Windows.Forms.Panel
     Friend WithEvents RadioButton63 As System.Windows.Forms.RadioButton
-    Friend WithEvents GroupBox23 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox106 As System.Windows.Forms.TextBox
+    Friend WithEvents Label119 As System.Windows.Forms.Label
+    Friend WithEvents Panel101 As System.Windows.Forms.Panel
+    Friend WithEvents TextBox12 As System.Windows.Forms.TextBox
+    Friend WithEvents Label120 As System.Windows.Forms.Label
+    Friend WithEvents Panel102 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButton101 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton102 As System.Windows.Forms.RadioButton
+    Friend WithEvents TextBox13 As System.Windows.Forms.TextBox
+    Friend WithEvents Label121 As System.Windows.Forms.Label
+    Friend WithEvents Panel103 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButton103 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton104 As System.Windows.Forms.RadioButton
     Friend WithEvents TextBox18 As System.Windows.Forms.TextBox
+    Friend WithEvents Label122 As System.Windows.Forms.Label
+    Friend WithEvents Panel104 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButton105 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton106 As System.Windows.Forms.RadioButton
+    Friend WithEvents TextBox107 As System.Windows.Forms.TextBox
+    Friend WithEvents Label123 As System.Windows.Forms.Label
+    Friend WithEvents TextBox14 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox106 As System.Windows.Forms.GroupBox
+    Friend WithEvents Panel105 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButton107 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton108 As System.Windows.Forms.RadioButton
+    Friend WithEvents TextBox108 As System.Windows.Forms.TextBox
+    Friend WithEvents RadioButton109 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label124 As System.Windows.Forms.Label
 End Class
