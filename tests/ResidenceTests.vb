@@ -19,6 +19,26 @@ Public Class ResidenceTests
         Assert.Contains(CType(PrintJobTests.Friendly(DailyWorkTests.Started(Of cV4_日常業務_外出外泊)(), "m全外出外泊データリスト"), List(Of cデータ_外出外泊)), Function(o) o.外出外泊先 = "長女宅" AndAlso o.終了日時 = stay.終了日時)
     End Sub
 
+    ''' <summary>日別入居状況 lists a room entered on 部屋情報 with its beds (a new room had no bed list when the bed had no marked day, so the day's move-in flags ended the program).</summary>
+    <Fact>
+    Public Sub DailyRoomStatus_ListsARegisteredRoomWithItsBeds()
+        Dim room As New c登録_NewType_部屋情報画面
+        room.クライアントForm_Myプログラム開始()
+        room.Click_新規ボタン(TelmeVikClientScreenTests.C(Of Button)(room, "btn新規作成"), EventArgs.Empty)
+        Dim floor = TelmeVikClientScreenTests.C(Of ComboBox)(room, "cmbフロア")
+        floor.SelectedItem = floor.Items.Cast(Of _請求viewer.cComboData)().First(Function(i) i.内部キー = "3")
+        TelmeVikClientScreenTests.C(Of TextBox)(room, "txt部屋名称").Text = "301" : TelmeVikClientScreenTests.C(Of TextBox)(room, "txtベッド区分1").Text = "窓側" : TelmeVikClientScreenTests.C(Of TextBox)(room, "txtベッド区分2").Text = "廊下側"
+        Assert.True(TelmeVikClientScreenTests.Answered(Function() room.InvokeScreen2Data() AndAlso room.IsDataOK(True) AndAlso room.InvokeSaveData(True)))
+        mCashManager.ReloadCashData(False)
+
+        Dim s = DailyWorkTests.Started(Of c施設利用管理_床部屋状況表示)()
+        Dim view = TelmeVikClientScreenTests.C(Of Myビュー_施設利用管理_対象日の部屋別)(s, "Myビュー_予約管理_ベッド単位1")
+        Dim r = view.Items.Single(Function(d) d.部屋 = "301")
+        Dim beds = r.ベッド情報リスト.Select(Function(b) b.ベッド名称).ToList()
+        Assert.Equal(2, beds.Count)
+        Assert.Contains("窓側", beds) : Assert.Contains("廊下側", beds)
+    End Sub
+
     ''' <summary>The room-booking pop-up keeps the rounded region it gives its form: Mono clips each paint of the form with it (a disposed one ended the program).</summary>
     <Fact>
     Public Sub RoomBookingPopup_KeepsItsRegion()

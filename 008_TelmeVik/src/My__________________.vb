@@ -1480,13 +1480,11 @@ ToolTip非表示:
                 Myビュー_予約管理_日付別_Data.setベッド情報(iコード, iベッド名称, i対象日, oベッド情報, iFK_利用者, i利用開始日, i利用終了日, is予約確定, iベッドの種類, i利用形態, i予約のみ利用者名, i予約のみ利用者_性別)
                 ' 未利用日で入所中を判断するため
                 If 0 < oベッド情報.ベッド_予約日List.Length Then
-                    ' A new room gets a bed list only when the bed has a non-empty day list.
-                    ' Otherwise it is added with ベッド情報リスト Nothing.
                     oベッド情報.ベッド_予約日List(i何日目) = True
-
-                    .ベッド情報リスト = New List(Of Myビュー_予約管理_日付別_Data.ベッド情報リスト_Data)
-                    .ベッド情報リスト.Add(oベッド情報)
                 End If
+                ' A new room always gets its bed list with this bed, as an existing room gets a new bed.
+                .ベッド情報リスト = New List(Of Myビュー_予約管理_日付別_Data.ベッド情報リスト_Data)
+                .ベッド情報リスト.Add(oベッド情報)
             End With
 
             ioリスト.Add(o)
