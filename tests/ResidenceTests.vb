@@ -4,7 +4,10 @@ Imports TelmeVik
 ''' <summary>The residence screens (outings, room booking, residence-service lists) as the program joins them: client class, its form (off-screen), data class, SQL.</summary>
 <Collection("008 database")>
 Public Class ResidenceTests
+    Private ReadOnly _fx As TelmeVikDbFixture
+
     Public Sub New(fx As TelmeVikDbFixture)
+        _fx = fx
     End Sub
 
     ''' <summary>An overnight stay entered on 外出外泊管理 is saved with the screen's 保存 and listed when the screen opens again.</summary>
@@ -22,14 +25,7 @@ Public Class ResidenceTests
     ''' <summary>日別入居状況 lists a room entered on 部屋情報 with its beds (a new room had no bed list when the bed had no marked day, so the day's move-in flags ended the program).</summary>
     <Fact>
     Public Sub DailyRoomStatus_ListsARegisteredRoomWithItsBeds()
-        Dim room As New c登録_NewType_部屋情報画面
-        room.クライアントForm_Myプログラム開始()
-        room.Click_新規ボタン(TelmeVikClientScreenTests.C(Of Button)(room, "btn新規作成"), EventArgs.Empty)
-        Dim floor = TelmeVikClientScreenTests.C(Of ComboBox)(room, "cmbフロア")
-        floor.SelectedItem = floor.Items.Cast(Of _請求viewer.cComboData)().First(Function(i) i.内部キー = "3")
-        TelmeVikClientScreenTests.C(Of TextBox)(room, "txt部屋名称").Text = "301" : TelmeVikClientScreenTests.C(Of TextBox)(room, "txtベッド区分1").Text = "窓側" : TelmeVikClientScreenTests.C(Of TextBox)(room, "txtベッド区分2").Text = "廊下側"
-        Assert.True(TelmeVikClientScreenTests.Answered(Function() room.InvokeScreen2Data() AndAlso room.IsDataOK(True) AndAlso room.InvokeSaveData(True)))
-        mCashManager.ReloadCashData(False)
+        SavedRoom("301")
 
         Dim s = DailyWorkTests.Started(Of c施設利用管理_床部屋状況表示)()
         Dim view = TelmeVikClientScreenTests.C(Of Myビュー_施設利用管理_対象日の部屋別)(s, "Myビュー_予約管理_ベッド単位1")
@@ -37,6 +33,40 @@ Public Class ResidenceTests
         Dim beds = r.ベッド情報リスト.Select(Function(b) b.ベッド名称).ToList()
         Assert.Equal(2, beds.Count)
         Assert.Contains("窓側", beds) : Assert.Contains("廊下側", beds)
+    End Sub
+
+    ''' <summary>A room entered on 部屋情報 (3rd floor, two beds) as the user saves it, the cache reloaded; returns its code.</summary>
+    Private Shared Function SavedRoom(name As String) As String
+        Dim room As New c登録_NewType_部屋情報画面
+        room.クライアントForm_Myプログラム開始()
+        room.Click_新規ボタン(TelmeVikClientScreenTests.C(Of Button)(room, "btn新規作成"), EventArgs.Empty)
+        Dim floor = TelmeVikClientScreenTests.C(Of ComboBox)(room, "cmbフロア")
+        floor.SelectedItem = floor.Items.Cast(Of _請求viewer.cComboData)().First(Function(i) i.内部キー = "3")
+        TelmeVikClientScreenTests.C(Of TextBox)(room, "txt部屋名称").Text = name : TelmeVikClientScreenTests.C(Of TextBox)(room, "txtベッド区分1").Text = "窓側" : TelmeVikClientScreenTests.C(Of TextBox)(room, "txtベッド区分2").Text = "廊下側"
+        Assert.True(TelmeVikClientScreenTests.Answered(Function() room.InvokeScreen2Data() AndAlso room.IsDataOK(True) AndAlso room.InvokeSaveData(True)))
+        mCashManager.ReloadCashData(False)
+        Return DirectCast(room.Getデータ_基本(), cデータ_NewType_登録_部屋情報).コード
+    End Function
+
+    ''' <summary>居住利用 個人別 lists the days of a resident booked into a room whose month holds its rent, after a click on the resident in the list (the page looked the rent up under a blank code, found none and listed no day).</summary>
+    <Fact>
+    Public Sub ResidencePerResident_ListsTheBookedResidentsDays()
+        Dim code = SavedRoom("302")
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[氏名],[姓_ﾌﾘｶﾞﾅ],[名_ﾌﾘｶﾞﾅ],[性別],[生年月日],[有効フラグ],[高齢者住宅版_入居の利用者]) Values ('KYR6','居住','六郎','居住 六郎','ｷｮｼﾞｭｳ','ﾛｸﾛｳ','男','1940/01/01','1','1')")
+            SqlServerFixture.Run(c, "Insert Into [T_入居管理_入居期間管理_部屋予約情報] ([FK_利用者],[FK_部屋コード],[開始日],[終了日],[予約確定フラグ]) Values ('KYR6','" & code & ".1','2016/10/01','2099/12/31','1')")
+            ' The month's rent, as 月単位設定's 一括展開 writes it.
+            SqlServerFixture.Run(c, "Insert Into [T_実績管理_居住サービス割当] ([FK_利用者],[対象年月],[課金コード],[個数],[単価]) Values ('KYR6',201610,'000000',1,50000)")
+            SqlServerFixture.Run(c, "Update [K_管理情報] Set [利用者_基本_更新日] = GetDate()")
+        End Using
+        mCashManager.ReloadCashData(False)
+        GetType(fc).Assembly.GetType("TelmeVik.mFirstCare_共通情報").GetField("Selected付帯サービス_基準年月日").SetValue(Nothing, #10/1/2016#)
+
+        Dim s = DailyWorkTests.Started(Of c利用管理_居住利用_個人別)()
+        s.カテゴリ別共通リスト_Click("KYR6")
+        Dim days = CType(PrintJobTests.Friendly(s, "m全利用者_居住利用リスト"), List(Of c一覧表示_データクラス))
+        Assert.Equal(31, days.Count)
+        Assert.All(days, Sub(d) Assert.Equal("KYR6", d.内部キー_FK_利用者))
     End Sub
 
     ''' <summary>The room-booking pop-up keeps the rounded region it gives its form: Mono clips each paint of the form with it (a disposed one ended the program).</summary>

@@ -257,6 +257,9 @@ Public Class c利用管理_居住利用_個人別
     Public Overrides Sub クライアントForm_Myプログラム開始()
         With クライアントForm
             初期処理前_コントロール全表示(New Control() {.btn印刷, .cmb基準年月, .Myサービス種類ボタン1})
+            ' The month box lies over the date panel, which the form adds first.
+            .lbl基準年月.BringToFront()
+            .cmb基準年月.BringToFront()
 
             クライアントForm_cmb基準年月Click(.cmb基準年月, EventArgs.Empty)
 
@@ -400,9 +403,9 @@ Public Class c利用管理_居住利用_個人別
 
                     If mIs全エディション_ただし高齢者住宅版を除く Then
                     Else
-                        ' This is the rent lookup, a key with a blank charge code. When no rent
-                        ' record is found, the day gets no row at all.
-                        Dim cashData = cデータ_居住利用.CashList_居住利用一覧用リスト.Find(利用者情報.PK_Key & "_" & FC.d日付関係.西暦YMD(d対象年月日) & "_ ")
+                        ' This is the month's rent lookup (the rent code on the month's first day). When no
+                        ' rent record is found, the day gets no row at all.
+                        Dim cashData = cデータ_居住利用.CashList_居住利用一覧用リスト.Find(cデータ_登録_有料サービス.Make家賃キー(利用者情報.PK_Key, d対象年月日))
                         If cashData Is Nothing Then
                             Continue For
                         End If
@@ -1488,6 +1491,7 @@ Public Class c利用管理_居住利用_個人別
 
         mFirstCare_共通情報.Selected利用者Key = PK_Riyosya
         Me.IsUpdate = False
+        Dim is表示済み As Boolean = False
         If Not mAdo.isNullDate(m利用者リスト.RiyosyaListOptionNengetu) Then
             For Each item As cComboData In クライアントForm.cmb基準年月.Items
                 If CDate(item.内部キー) = m利用者リスト.RiyosyaListOptionNengetu Then
@@ -1498,10 +1502,13 @@ Public Class c利用管理_居住利用_個人別
                     Else
                         クライアントForm.cmb基準年月.SelectedItem = item
                     End If
+                    is表示済み = True
                     Exit For
                 End If
             Next
         End If
+        ' A list month the page does not offer (its months end with 平成29年04月) shows the clicked resident in the page's month.
+        If Not is表示済み Then クライアントForm_cmb基準年月Click(クライアントForm.cmb基準年月, EventArgs.Empty)
     End Sub
 
     Public Overrides Function 選択タブとカテゴリ別_共通リスト表示() As en.XXリスト表示
