@@ -96,6 +96,24 @@ Public Class ScheduleTests
         Next
     End Sub
 
+    ''' <summary>The residence pages that lay their month or date box over the date panel the form adds first (月単位設定, 全利用者, 個人別) bring it before the panel, so a month or day can be chosen.</summary>
+    <Fact>
+    Public Sub ResidencePages_MonthAndDateBoxesStandBeforeTheDatePanel()
+        Dim before = Sub(s As c画面_基本, names As String())
+                         Dim f = s.Getフォーム_クライアント()
+                         Dim panel = f.Controls.Find("My日付表示パネル1", True)(0)
+                         For Each n In names
+                             Assert.True(f.Controls.GetChildIndex(f.Controls.Find(n, True)(0)) < f.Controls.GetChildIndex(panel), n)
+                         Next
+                     End Sub
+        Dim pageNo = GetType(fc).Assembly.GetType("TelmeVik.Run").GetField("PageNo")
+        pageNo.SetValue(Nothing, 0)
+        before(DailyWorkTests.Started(Of c利用管理_居住利用_共通_全利用者)(), {"lbl基準年月", "cmb基準年月", "btn前月からの一括展開"})
+        pageNo.SetValue(Nothing, 1)
+        before(DailyWorkTests.Started(Of c利用管理_居住利用_共通_全利用者)(), {"lbl基準年月", "date対象年月日"})
+        before(DailyWorkTests.Started(Of c利用管理_居住利用_個人別)(), {"lbl基準年月", "cmb基準年月"})
+    End Sub
+
     ''' <summary>The monthly residence list per resident binds its grids with the hidden columns already gone, so the grids draw (Mono's grid kept the places of columns dropped from a bound table and failed to paint).</summary>
     <Fact>
     Public Sub ResidenceMonthlyPerResident_GridsDraw()

@@ -384,6 +384,14 @@ Public Class c利用管理_居住利用_共通_全利用者
 		, クライアントForm.Myサービス種類ボタン1 _
 		}
 		初期処理前_コントロール全表示(A初期化対象ListAllowNull)
+		' The title, the month and date boxes and the expand button lie over the date panel, which the form adds first.
+		With クライアントForm
+			.lblタイトル全利用者.BringToFront()
+			.lbl基準年月.BringToFront()
+			.cmb基準年月.BringToFront()
+			.date対象年月日.BringToFront()
+			.btn前月からの一括展開.BringToFront()
+		End With
 
 		Me.クライアントForm_cmb基準年月Click(クライアントForm.cmb基準年月, EventArgs.Empty)	'対象年月変更で実態の作成、画面表示更新
 
