@@ -114,6 +114,19 @@ Public Class ScheduleTests
         before(DailyWorkTests.Started(Of c利用管理_居住利用_個人別)(), {"lbl基準年月", "cmb基準年月"})
     End Sub
 
+    ''' <summary>The two day-unit residence forms handle their list's Load and their picture's Click in their own code, as the other residence and extras forms do.</summary>
+    <Fact>
+    Public Sub ResidenceDayUnitForms_HandleListLoadAndPictureClick()
+        Const nf = Reflection.BindingFlags.NonPublic
+        Dim handlers = Function(c As Control, owner As Type, key As String) DirectCast(GetType(System.ComponentModel.Component).GetProperty("Events", nf Or Reflection.BindingFlags.Instance).GetValue(c), System.ComponentModel.EventHandlerList)(owner.GetField(key, nf Or Reflection.BindingFlags.Static).GetValue(Nothing))
+        For Each name In {"f利用管理_居住利用_日単位_個人別", "f利用管理_居住利用_日単位_全利用者"}
+            Using f = NewForm(name)
+                Assert.NotNull(handlers(CType(PrintJobTests.Friendly(f, "My一覧SelectList_日常業務_付帯1"), Control), GetType(UserControl), "LoadEvent"))
+                Assert.NotNull(handlers(CType(PrintJobTests.Friendly(f, "PictureBox1"), Control), GetType(Control), "ClickEvent"))
+            End Using
+        Next
+    End Sub
+
     ''' <summary>The monthly residence list per resident binds its grids with the hidden columns already gone, so the grids draw (Mono's grid kept the places of columns dropped from a bound table and failed to paint).</summary>
     <Fact>
     Public Sub ResidenceMonthlyPerResident_GridsDraw()
