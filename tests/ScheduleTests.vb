@@ -86,6 +86,17 @@ Public Class ScheduleTests
         Assert.True(n >= 30, n.ToString())
     End Sub
 
+    ''' <summary>The 訪問看護 pop-up draws its common parts: none of its own controls is zero-sized (Mono unmaps a zero-sized child window and stacked the controls after it over the background picture, which then hid the title, office, calendar, times and buttons), and its qualification list offers the codes its class maps to positions 1–3.</summary>
+    <Fact>
+    Public Sub VisitingNursingPopup_HasNoZeroSizedControlAndOffersTheQualifications()
+        Using f = NewForm("f吹き出し_13_訪問看護")
+            For Each c As Control In f.Controls
+                Assert.True(c.Width > 0 AndAlso c.Height > 0, c.Name)
+            Next
+            Assert.Equal({"", "00.正看護師", "01.准看護師", "02.理学/作業療法士"}, DirectCast(f.Controls.Find("cmb資格者区分", False)(0), ComboBox).Items.Cast(Of String)())
+        End Using
+    End Sub
+
     ''' <summary>The residence-use sheet changes page through its page bar: the pages on forms of their own (all residents, per resident) carry it too, so every page can be reached.</summary>
     <Fact>
     Public Sub ResidencePages_CarryThePageBar()
