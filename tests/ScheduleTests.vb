@@ -86,12 +86,54 @@ Public Class ScheduleTests
         Assert.True(n >= 30, n.ToString())
     End Sub
 
+    ''' <summary>The 訪問看護 pop-up draws its common parts: none of its own controls is zero-sized (Mono unmaps a zero-sized child window and stacked the controls after it over the background picture, which then hid the title, office, calendar, times and buttons), and its qualification list offers the codes its class maps to positions 1–3.</summary>
+    <Fact>
+    Public Sub VisitingNursingPopup_HasNoZeroSizedControlAndOffersTheQualifications()
+        Using f = NewForm("f吹き出し_13_訪問看護")
+            For Each c As Control In f.Controls
+                Assert.True(c.Width > 0 AndAlso c.Height > 0, c.Name)
+            Next
+            Assert.Equal({"", "00.正看護師", "01.准看護師", "02.理学/作業療法士"}, DirectCast(f.Controls.Find("cmb資格者区分", False)(0), ComboBox).Items.Cast(Of String)())
+        End Using
+    End Sub
+
     ''' <summary>The residence-use sheet changes page through its page bar: the pages on forms of their own (all residents, per resident) carry it too, so every page can be reached.</summary>
     <Fact>
     Public Sub ResidencePages_CarryThePageBar()
         For Each name In {"f利用管理_居住利用_共通_全利用者", "f利用管理_居住利用_個人別", "f利用管理_居住利用_月毎_一覧"}
             Using f = NewForm(name)
                 Assert.IsType(Of My利用管理_居住利用PageButton)(f.Controls.Find("My利用管理_居住利用PageButton1", True)(0))
+            End Using
+        Next
+    End Sub
+
+    ''' <summary>The residence pages that lay their month or date box over the date panel the form adds first (月単位設定, 全利用者, 個人別) bring it before the panel, so a month or day can be chosen.</summary>
+    <Fact>
+    Public Sub ResidencePages_MonthAndDateBoxesStandBeforeTheDatePanel()
+        Dim before = Sub(s As c画面_基本, names As String())
+                         Dim f = s.Getフォーム_クライアント()
+                         Dim panel = f.Controls.Find("My日付表示パネル1", True)(0)
+                         For Each n In names
+                             Assert.True(f.Controls.GetChildIndex(f.Controls.Find(n, True)(0)) < f.Controls.GetChildIndex(panel), n)
+                         Next
+                     End Sub
+        Dim pageNo = GetType(fc).Assembly.GetType("TelmeVik.Run").GetField("PageNo")
+        pageNo.SetValue(Nothing, 0)
+        before(DailyWorkTests.Started(Of c利用管理_居住利用_共通_全利用者)(), {"lbl基準年月", "cmb基準年月", "btn前月からの一括展開"})
+        pageNo.SetValue(Nothing, 1)
+        before(DailyWorkTests.Started(Of c利用管理_居住利用_共通_全利用者)(), {"lbl基準年月", "date対象年月日"})
+        before(DailyWorkTests.Started(Of c利用管理_居住利用_個人別)(), {"lbl基準年月", "cmb基準年月"})
+    End Sub
+
+    ''' <summary>The two day-unit residence forms handle their list's Load and their picture's Click in their own code, as the other residence and extras forms do.</summary>
+    <Fact>
+    Public Sub ResidenceDayUnitForms_HandleListLoadAndPictureClick()
+        Const nf = Reflection.BindingFlags.NonPublic
+        Dim handlers = Function(c As Control, owner As Type, key As String) DirectCast(GetType(System.ComponentModel.Component).GetProperty("Events", nf Or Reflection.BindingFlags.Instance).GetValue(c), System.ComponentModel.EventHandlerList)(owner.GetField(key, nf Or Reflection.BindingFlags.Static).GetValue(Nothing))
+        For Each name In {"f利用管理_居住利用_日単位_個人別", "f利用管理_居住利用_日単位_全利用者"}
+            Using f = NewForm(name)
+                Assert.NotNull(handlers(CType(PrintJobTests.Friendly(f, "My一覧SelectList_日常業務_付帯1"), Control), GetType(UserControl), "LoadEvent"))
+                Assert.NotNull(handlers(CType(PrintJobTests.Friendly(f, "PictureBox1"), Control), GetType(Control), "ClickEvent"))
             End Using
         Next
     End Sub
