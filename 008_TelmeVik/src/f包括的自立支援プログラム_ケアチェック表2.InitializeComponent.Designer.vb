@@ -157,1056 +157,887 @@ Partial Class f包括的自立支援プログラム_ケアチェック表2
         Me.Panel1.Location = New System.Drawing.Point(16, 150)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(985, 490)
+        ' As the print and sheets 1 and 4: the care items under their headings with 提供/家族/予定, the place and
+        ' utensil text the print shows, then the points with 有/立案 and the concrete content.
         '
         'Label41
         '
         Me.Panel1.Controls.Add(Me.Label41)
-        Me.Label41.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label41.AutoSize = True
-        Me.Label41.Location = New System.Drawing.Point(10, 0)
+        Me.Label41.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label41.Location = New System.Drawing.Point(10, 4)
         Me.Label41.Name = "Label41"
-        Me.Label41.Size = New System.Drawing.Size(120, 12)
-        Me.Label41.Text = "Label41"
-        '
-        'CheckBox98
-        '
-        Me.Panel1.Controls.Add(Me.CheckBox98)
-        Me.CheckBox98.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox98.AutoSize = True
-        Me.CheckBox98.Location = New System.Drawing.Point(138, 0)
-        Me.CheckBox98.Name = "CheckBox98"
-        Me.CheckBox98.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox98.Tag = "おむつ交換1_予定,varchar"
-        Me.CheckBox98.Text = "おむつ交換1_予定"
+        Me.Label41.Size = New System.Drawing.Size(120, 16)
+        Me.Label41.Text = "ケアの内容"
         '
         'Label43
         '
         Me.Panel1.Controls.Add(Me.Label43)
-        Me.Label43.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label43.AutoSize = True
-        Me.Label43.Location = New System.Drawing.Point(326, 0)
+        Me.Label43.Location = New System.Drawing.Point(376, 4)
         Me.Label43.Name = "Label43"
-        Me.Label43.Size = New System.Drawing.Size(120, 12)
-        Me.Label43.Text = "Label43"
-        '
-        'CheckBox97
-        '
-        Me.Panel1.Controls.Add(Me.CheckBox97)
-        Me.CheckBox97.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox97.AutoSize = True
-        Me.CheckBox97.Location = New System.Drawing.Point(454, 0)
-        Me.CheckBox97.Name = "CheckBox97"
-        Me.CheckBox97.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox97.Tag = "おむつ交換1_家族,varchar"
-        Me.CheckBox97.Text = "おむつ交換1_家族"
+        Me.Label43.Size = New System.Drawing.Size(30, 16)
+        Me.Label43.Text = "提供"
         '
         'Label42
         '
         Me.Panel1.Controls.Add(Me.Label42)
-        Me.Label42.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label42.AutoSize = True
-        Me.Label42.Location = New System.Drawing.Point(642, 0)
+        Me.Label42.Location = New System.Drawing.Point(426, 4)
         Me.Label42.Name = "Label42"
-        Me.Label42.Size = New System.Drawing.Size(120, 12)
-        Me.Label42.Text = "Label42"
+        Me.Label42.Size = New System.Drawing.Size(30, 16)
+        Me.Label42.Text = "家族"
         '
         'Label47
         '
         Me.Panel1.Controls.Add(Me.Label47)
-        Me.Label47.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label47.AutoSize = True
-        Me.Label47.Location = New System.Drawing.Point(770, 0)
+        Me.Label47.Location = New System.Drawing.Point(476, 4)
         Me.Label47.Name = "Label47"
-        Me.Label47.Size = New System.Drawing.Size(120, 12)
-        Me.Label47.Text = "Label47"
-        '
-        'CheckBox101
-        '
-        Me.Panel1.Controls.Add(Me.CheckBox101)
-        Me.CheckBox101.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox101.AutoSize = True
-        Me.CheckBox101.Location = New System.Drawing.Point(10, 22)
-        Me.CheckBox101.Name = "CheckBox101"
-        Me.CheckBox101.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox101.Tag = "おむつ交換1_提供,varchar"
-        Me.CheckBox101.Text = "おむつ交換1_提供"
-        '
-        'Label46
-        '
-        Me.Panel1.Controls.Add(Me.Label46)
-        Me.Label46.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label46.AutoSize = True
-        Me.Label46.Location = New System.Drawing.Point(198, 22)
-        Me.Label46.Name = "Label46"
-        Me.Label46.Size = New System.Drawing.Size(120, 12)
-        Me.Label46.Text = "Label46"
-        '
-        'CheckBox100
-        '
-        Me.Panel1.Controls.Add(Me.CheckBox100)
-        Me.CheckBox100.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox100.AutoSize = True
-        Me.CheckBox100.Location = New System.Drawing.Point(326, 22)
-        Me.CheckBox100.Name = "CheckBox100"
-        Me.CheckBox100.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox100.Tag = "おむつ交換2_予定,varchar"
-        Me.CheckBox100.Text = "おむつ交換2_予定"
-        '
-        'Label45
-        '
-        Me.Panel1.Controls.Add(Me.Label45)
-        Me.Label45.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label45.AutoSize = True
-        Me.Label45.Location = New System.Drawing.Point(514, 22)
-        Me.Label45.Name = "Label45"
-        Me.Label45.Size = New System.Drawing.Size(120, 12)
-        Me.Label45.Text = "Label45"
-        '
-        'CheckBox99
-        '
-        Me.Panel1.Controls.Add(Me.CheckBox99)
-        Me.CheckBox99.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox99.AutoSize = True
-        Me.CheckBox99.Location = New System.Drawing.Point(642, 22)
-        Me.CheckBox99.Name = "CheckBox99"
-        Me.CheckBox99.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox99.Tag = "おむつ交換2_家族,varchar"
-        Me.CheckBox99.Text = "おむつ交換2_家族"
-        '
-        'Label44
-        '
-        Me.Panel1.Controls.Add(Me.Label44)
-        Me.Label44.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label44.AutoSize = True
-        Me.Label44.Location = New System.Drawing.Point(830, 22)
-        Me.Label44.Name = "Label44"
-        Me.Label44.Size = New System.Drawing.Size(120, 12)
-        Me.Label44.Text = "Label44"
-        '
-        'Label52
-        '
-        Me.Panel1.Controls.Add(Me.Label52)
-        Me.Label52.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label52.AutoSize = True
-        Me.Label52.Location = New System.Drawing.Point(10, 44)
-        Me.Label52.Name = "Label52"
-        Me.Label52.Size = New System.Drawing.Size(120, 12)
-        Me.Label52.Text = "Label52"
-        '
-        'CheckBox106
-        '
-        Me.Panel1.Controls.Add(Me.CheckBox106)
-        Me.CheckBox106.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox106.AutoSize = True
-        Me.CheckBox106.Location = New System.Drawing.Point(138, 44)
-        Me.CheckBox106.Name = "CheckBox106"
-        Me.CheckBox106.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox106.Tag = "おむつ交換2_提供,varchar"
-        Me.CheckBox106.Text = "おむつ交換2_提供"
-        '
-        'Label51
-        '
-        Me.Panel1.Controls.Add(Me.Label51)
-        Me.Label51.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label51.AutoSize = True
-        Me.Label51.Location = New System.Drawing.Point(326, 44)
-        Me.Label51.Name = "Label51"
-        Me.Label51.Size = New System.Drawing.Size(120, 12)
-        Me.Label51.Text = "Label51"
-        '
-        'CheckBox105
-        '
-        Me.Panel1.Controls.Add(Me.CheckBox105)
-        Me.CheckBox105.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox105.AutoSize = True
-        Me.CheckBox105.Location = New System.Drawing.Point(454, 44)
-        Me.CheckBox105.Name = "CheckBox105"
-        Me.CheckBox105.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox105.Tag = "おむつ交換3_予定,varchar"
-        Me.CheckBox105.Text = "おむつ交換3_予定"
-        '
-        'Label50
-        '
-        Me.Panel1.Controls.Add(Me.Label50)
-        Me.Label50.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label50.AutoSize = True
-        Me.Label50.Location = New System.Drawing.Point(642, 44)
-        Me.Label50.Name = "Label50"
-        Me.Label50.Size = New System.Drawing.Size(120, 12)
-        Me.Label50.Text = "Label50"
-        '
-        'CheckBox104
-        '
-        Me.Panel1.Controls.Add(Me.CheckBox104)
-        Me.CheckBox104.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox104.AutoSize = True
-        Me.CheckBox104.Location = New System.Drawing.Point(770, 44)
-        Me.CheckBox104.Name = "CheckBox104"
-        Me.CheckBox104.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox104.Tag = "おむつ交換3_家族,varchar"
-        Me.CheckBox104.Text = "おむつ交換3_家族"
-        '
-        'Label49
-        '
-        Me.Panel1.Controls.Add(Me.Label49)
-        Me.Label49.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label49.AutoSize = True
-        Me.Label49.Location = New System.Drawing.Point(10, 66)
-        Me.Label49.Name = "Label49"
-        Me.Label49.Size = New System.Drawing.Size(120, 12)
-        Me.Label49.Text = "Label49"
-        '
-        'CheckBox103
-        '
-        Me.Panel1.Controls.Add(Me.CheckBox103)
-        Me.CheckBox103.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox103.AutoSize = True
-        Me.CheckBox103.Location = New System.Drawing.Point(138, 66)
-        Me.CheckBox103.Name = "CheckBox103"
-        Me.CheckBox103.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox103.Tag = "おむつ交換3_提供,varchar"
-        Me.CheckBox103.Text = "おむつ交換3_提供"
-        '
-        'Label48
-        '
-        Me.Panel1.Controls.Add(Me.Label48)
-        Me.Label48.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label48.AutoSize = True
-        Me.Label48.Location = New System.Drawing.Point(326, 66)
-        Me.Label48.Name = "Label48"
-        Me.Label48.Size = New System.Drawing.Size(120, 12)
-        Me.Label48.Text = "Label48"
-        '
-        'CheckBox102
-        '
-        Me.Panel1.Controls.Add(Me.CheckBox102)
-        Me.CheckBox102.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox102.AutoSize = True
-        Me.CheckBox102.Location = New System.Drawing.Point(454, 66)
-        Me.CheckBox102.Name = "CheckBox102"
-        Me.CheckBox102.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox102.Tag = "おむつ交換4_予定,varchar"
-        Me.CheckBox102.Text = "おむつ交換4_予定"
-        '
-        'TextBox2
-        '
-        Me.Panel1.Controls.Add(Me.TextBox2)
-        Me.TextBox2.Multiline = True
-        Me.TextBox2.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.TextBox2.Location = New System.Drawing.Point(642, 66)
-        Me.TextBox2.Name = "TextBox2"
-        Me.TextBox2.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox2.Tag = "具体的内容,varchar"
-        '
-        'Label53
-        '
-        Me.Panel1.Controls.Add(Me.Label53)
-        Me.Label53.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label53.AutoSize = True
-        Me.Label53.Location = New System.Drawing.Point(10, 91)
-        Me.Label53.Name = "Label53"
-        Me.Label53.Size = New System.Drawing.Size(120, 12)
-        Me.Label53.Text = "Label53"
-        '
-        'CheckBox107
-        '
-        Me.Panel1.Controls.Add(Me.CheckBox107)
-        Me.CheckBox107.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox107.AutoSize = True
-        Me.CheckBox107.Location = New System.Drawing.Point(138, 91)
-        Me.CheckBox107.Name = "CheckBox107"
-        Me.CheckBox107.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox107.Tag = "おむつ交換4_家族,varchar"
-        Me.CheckBox107.Text = "おむつ交換4_家族"
-        '
-        'TextBox3
-        '
-        Me.Panel1.Controls.Add(Me.TextBox3)
-        Me.TextBox3.Multiline = True
-        Me.TextBox3.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.TextBox3.Location = New System.Drawing.Point(326, 91)
-        Me.TextBox3.Name = "TextBox3"
-        Me.TextBox3.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox3.Tag = "排泄場所_その他_内容,varchar"
-        '
-        'CheckBox108
-        '
-        Me.Panel1.Controls.Add(Me.CheckBox108)
-        Me.CheckBox108.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox108.AutoSize = True
-        Me.CheckBox108.Location = New System.Drawing.Point(634, 91)
-        Me.CheckBox108.Name = "CheckBox108"
-        Me.CheckBox108.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox108.Tag = "おむつ交換4_提供,varchar"
-        Me.CheckBox108.Text = "おむつ交換4_提供"
-        '
-        'TextBox4
-        '
-        Me.Panel1.Controls.Add(Me.TextBox4)
-        Me.TextBox4.Multiline = True
-        Me.TextBox4.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.TextBox4.Location = New System.Drawing.Point(10, 116)
-        Me.TextBox4.Name = "TextBox4"
-        Me.TextBox4.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox4.Tag = "排泄用具_予備7_内容,varchar"
-        '
-        'CheckBox111
-        '
-        Me.Panel1.Controls.Add(Me.CheckBox111)
-        Me.CheckBox111.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox111.AutoSize = True
-        Me.CheckBox111.Location = New System.Drawing.Point(318, 116)
-        Me.CheckBox111.Name = "CheckBox111"
-        Me.CheckBox111.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox111.Tag = "排便1_予定,varchar"
-        Me.CheckBox111.Text = "排便1_予定"
-        '
-        'TextBox6
-        '
-        Me.Panel1.Controls.Add(Me.TextBox6)
-        Me.TextBox6.Multiline = True
-        Me.TextBox6.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.TextBox6.Location = New System.Drawing.Point(506, 116)
-        Me.TextBox6.Name = "TextBox6"
-        Me.TextBox6.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox6.Tag = "排泄用具_予備8_内容,varchar"
-        '
-        'CheckBox110
-        '
-        Me.Panel1.Controls.Add(Me.CheckBox110)
-        Me.CheckBox110.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox110.AutoSize = True
-        Me.CheckBox110.Location = New System.Drawing.Point(10, 141)
-        Me.CheckBox110.Name = "CheckBox110"
-        Me.CheckBox110.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox110.Tag = "排便1_家族,varchar"
-        Me.CheckBox110.Text = "排便1_家族"
-        '
-        'TextBox5
-        '
-        Me.Panel1.Controls.Add(Me.TextBox5)
-        Me.TextBox5.Multiline = True
-        Me.TextBox5.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.TextBox5.Location = New System.Drawing.Point(198, 141)
-        Me.TextBox5.Name = "TextBox5"
-        Me.TextBox5.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox5.Tag = "排泄用具_自助具_内容,varchar"
-        '
-        'CheckBox109
-        '
-        Me.Panel1.Controls.Add(Me.CheckBox109)
-        Me.CheckBox109.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox109.AutoSize = True
-        Me.CheckBox109.Location = New System.Drawing.Point(506, 141)
-        Me.CheckBox109.Name = "CheckBox109"
-        Me.CheckBox109.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox109.Tag = "排便1_提供,varchar"
-        Me.CheckBox109.Text = "排便1_提供"
-        '
-        'TextBox9
-        '
-        Me.Panel1.Controls.Add(Me.TextBox9)
-        Me.TextBox9.Multiline = True
-        Me.TextBox9.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.TextBox9.Location = New System.Drawing.Point(10, 166)
-        Me.TextBox9.Name = "TextBox9"
-        Me.TextBox9.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox9.Tag = "排泄用具_その他_内容,varchar"
-        '
-        'CheckBox113
-        '
-        Me.Panel1.Controls.Add(Me.CheckBox113)
-        Me.CheckBox113.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox113.AutoSize = True
-        Me.CheckBox113.Location = New System.Drawing.Point(318, 166)
-        Me.CheckBox113.Name = "CheckBox113"
-        Me.CheckBox113.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox113.Tag = "排便2_予定,varchar"
-        Me.CheckBox113.Text = "排便2_予定"
-        '
-        'TextBox8
-        '
-        Me.Panel1.Controls.Add(Me.TextBox8)
-        Me.TextBox8.Multiline = True
-        Me.TextBox8.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.TextBox8.Location = New System.Drawing.Point(506, 166)
-        Me.TextBox8.Name = "TextBox8"
-        Me.TextBox8.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox8.Tag = "排泄用具_予備1_内容,varchar"
-        '
-        'CheckBox112
-        '
-        Me.Panel1.Controls.Add(Me.CheckBox112)
-        Me.CheckBox112.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox112.AutoSize = True
-        Me.CheckBox112.Location = New System.Drawing.Point(10, 191)
-        Me.CheckBox112.Name = "CheckBox112"
-        Me.CheckBox112.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox112.Tag = "排便2_家族,varchar"
-        Me.CheckBox112.Text = "排便2_家族"
-        '
-        'TextBox7
-        '
-        Me.Panel1.Controls.Add(Me.TextBox7)
-        Me.TextBox7.Multiline = True
-        Me.TextBox7.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.TextBox7.Location = New System.Drawing.Point(198, 191)
-        Me.TextBox7.Name = "TextBox7"
-        Me.TextBox7.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox7.Tag = "排泄用具_予備2_内容,varchar"
-        '
-        'CheckBox119
-        '
-        Me.Panel1.Controls.Add(Me.CheckBox119)
-        Me.CheckBox119.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox119.AutoSize = True
-        Me.CheckBox119.Location = New System.Drawing.Point(506, 191)
-        Me.CheckBox119.Name = "CheckBox119"
-        Me.CheckBox119.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox119.Tag = "排便2_提供,varchar"
-        Me.CheckBox119.Text = "排便2_提供"
-        '
-        'CheckBox118
-        '
-        Me.Panel1.Controls.Add(Me.CheckBox118)
-        Me.CheckBox118.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox118.AutoSize = True
-        Me.CheckBox118.Location = New System.Drawing.Point(694, 191)
-        Me.CheckBox118.Name = "CheckBox118"
-        Me.CheckBox118.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox118.Tag = "排便3_予定,varchar"
-        Me.CheckBox118.Text = "排便3_予定"
-        '
-        'TextBox14
-        '
-        Me.Panel1.Controls.Add(Me.TextBox14)
-        Me.TextBox14.Multiline = True
-        Me.TextBox14.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.TextBox14.Location = New System.Drawing.Point(10, 216)
-        Me.TextBox14.Name = "TextBox14"
-        Me.TextBox14.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox14.Tag = "排泄用具_予備3_内容,varchar"
-        '
-        'TextBox13
-        '
-        Me.Panel1.Controls.Add(Me.TextBox13)
-        Me.TextBox13.Multiline = True
-        Me.TextBox13.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.TextBox13.Location = New System.Drawing.Point(318, 216)
-        Me.TextBox13.Name = "TextBox13"
-        Me.TextBox13.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox13.Tag = "排泄用具_予備4_内容,varchar"
-        '
-        'CheckBox117
-        '
-        Me.Panel1.Controls.Add(Me.CheckBox117)
-        Me.CheckBox117.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox117.AutoSize = True
-        Me.CheckBox117.Location = New System.Drawing.Point(626, 216)
-        Me.CheckBox117.Name = "CheckBox117"
-        Me.CheckBox117.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox117.Tag = "排便3_家族,varchar"
-        Me.CheckBox117.Text = "排便3_家族"
-        '
-        'TextBox12
-        '
-        Me.Panel1.Controls.Add(Me.TextBox12)
-        Me.TextBox12.Multiline = True
-        Me.TextBox12.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.TextBox12.Location = New System.Drawing.Point(10, 241)
-        Me.TextBox12.Name = "TextBox12"
-        Me.TextBox12.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox12.Tag = "排泄用具_予備5_内容,varchar"
-        '
-        'CheckBox116
-        '
-        Me.Panel1.Controls.Add(Me.CheckBox116)
-        Me.CheckBox116.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox116.AutoSize = True
-        Me.CheckBox116.Location = New System.Drawing.Point(318, 241)
-        Me.CheckBox116.Name = "CheckBox116"
-        Me.CheckBox116.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox116.Tag = "排便3_提供,varchar"
-        Me.CheckBox116.Text = "排便3_提供"
-        '
-        'TextBox11
-        '
-        Me.Panel1.Controls.Add(Me.TextBox11)
-        Me.TextBox11.Multiline = True
-        Me.TextBox11.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.TextBox11.Location = New System.Drawing.Point(506, 241)
-        Me.TextBox11.Name = "TextBox11"
-        Me.TextBox11.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox11.Tag = "排泄用具_予備6_内容,varchar"
-        '
-        'CheckBox115
-        '
-        Me.Panel1.Controls.Add(Me.CheckBox115)
-        Me.CheckBox115.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox115.AutoSize = True
-        Me.CheckBox115.Location = New System.Drawing.Point(10, 266)
-        Me.CheckBox115.Name = "CheckBox115"
-        Me.CheckBox115.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox115.Tag = "排便4_予定,varchar"
-        Me.CheckBox115.Text = "排便4_予定"
-        '
-        'TextBox10
-        '
-        Me.Panel1.Controls.Add(Me.TextBox10)
-        Me.TextBox10.Multiline = True
-        Me.TextBox10.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.TextBox10.Location = New System.Drawing.Point(198, 266)
-        Me.TextBox10.Name = "TextBox10"
-        Me.TextBox10.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox10.Tag = "排泄用具_予備9_内容,varchar"
-        '
-        'CheckBox114
-        '
-        Me.Panel1.Controls.Add(Me.CheckBox114)
-        Me.CheckBox114.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox114.AutoSize = True
-        Me.CheckBox114.Location = New System.Drawing.Point(506, 266)
-        Me.CheckBox114.Name = "CheckBox114"
-        Me.CheckBox114.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox114.Tag = "排便4_家族,varchar"
-        Me.CheckBox114.Text = "排便4_家族"
-        '
-        'CheckBox121
-        '
-        Me.Panel1.Controls.Add(Me.CheckBox121)
-        Me.CheckBox121.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox121.AutoSize = True
-        Me.CheckBox121.Location = New System.Drawing.Point(694, 266)
-        Me.CheckBox121.Name = "CheckBox121"
-        Me.CheckBox121.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox121.Tag = "排便4_提供,varchar"
-        Me.CheckBox121.Text = "排便4_提供"
-        '
-        'TextBox16
-        '
-        Me.Panel1.Controls.Add(Me.TextBox16)
-        Me.TextBox16.Multiline = True
-        Me.TextBox16.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.TextBox16.Location = New System.Drawing.Point(10, 291)
-        Me.TextBox16.Name = "TextBox16"
-        Me.TextBox16.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox16.Tag = "排泄用具_予備11_内容,varchar"
-        '
-        'CheckBox120
-        '
-        Me.Panel1.Controls.Add(Me.CheckBox120)
-        Me.CheckBox120.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox120.AutoSize = True
-        Me.CheckBox120.Location = New System.Drawing.Point(318, 291)
-        Me.CheckBox120.Name = "CheckBox120"
-        Me.CheckBox120.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox120.Tag = "排便5_予定,varchar"
-        Me.CheckBox120.Text = "排便5_予定"
-        '
-        'TextBox15
-        '
-        Me.Panel1.Controls.Add(Me.TextBox15)
-        Me.TextBox15.Multiline = True
-        Me.TextBox15.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.TextBox15.Location = New System.Drawing.Point(506, 291)
-        Me.TextBox15.Name = "TextBox15"
-        Me.TextBox15.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox15.Tag = "排泄用具_予備12_内容,varchar"
+        Me.Label47.Size = New System.Drawing.Size(30, 16)
+        Me.Label47.Text = "予定"
         '
         'GroupBox10
         '
         Me.Panel1.Controls.Add(Me.GroupBox10)
-        Me.GroupBox10.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.GroupBox10.Location = New System.Drawing.Point(10, 320)
+        Me.GroupBox10.Location = New System.Drawing.Point(10, 22)
         Me.GroupBox10.Name = "GroupBox10"
-        Me.GroupBox10.Size = New System.Drawing.Size(465, 24)
-        Me.GroupBox10.Text = "GroupBox10"
+        Me.GroupBox10.Size = New System.Drawing.Size(500, 162)
+        Me.GroupBox10.Text = "排尿"
+        '
+        'Label45
+        '
+        Me.GroupBox10.Controls.Add(Me.Label45)
+        Me.Label45.Location = New System.Drawing.Point(8, 18)
+        Me.Label45.Name = "Label45"
+        Me.Label45.Size = New System.Drawing.Size(350, 16)
+        Me.Label45.Text = "排尿時の見守り"
+        '
+        'CheckBox128
+        '
+        Me.GroupBox10.Controls.Add(Me.CheckBox128)
+        Me.CheckBox128.Location = New System.Drawing.Point(372, 19)
+        Me.CheckBox128.Name = "CheckBox128"
+        Me.CheckBox128.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox128.Tag = "排尿1_提供,varchar"
+        Me.CheckBox128.Text = ""
+        '
+        'CheckBox129
+        '
+        Me.GroupBox10.Controls.Add(Me.CheckBox129)
+        Me.CheckBox129.Location = New System.Drawing.Point(422, 19)
+        Me.CheckBox129.Name = "CheckBox129"
+        Me.CheckBox129.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox129.Tag = "排尿1_家族,varchar"
+        Me.CheckBox129.Text = ""
+        '
+        'CheckBox126
+        '
+        Me.GroupBox10.Controls.Add(Me.CheckBox126)
+        Me.CheckBox126.Location = New System.Drawing.Point(472, 19)
+        Me.CheckBox126.Name = "CheckBox126"
+        Me.CheckBox126.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox126.Tag = "排尿1_予定,varchar"
+        Me.CheckBox126.Text = ""
+        '
+        'Label44
+        '
+        Me.GroupBox10.Controls.Add(Me.Label44)
+        Me.Label44.Location = New System.Drawing.Point(8, 38)
+        Me.Label44.Name = "Label44"
+        Me.Label44.Size = New System.Drawing.Size(350, 16)
+        Me.Label44.Text = "排尿動作援助（衣服の着脱は除く）"
+        '
+        'CheckBox135
+        '
+        Me.GroupBox10.Controls.Add(Me.CheckBox135)
+        Me.CheckBox135.Location = New System.Drawing.Point(372, 39)
+        Me.CheckBox135.Name = "CheckBox135"
+        Me.CheckBox135.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox135.Tag = "排尿2_提供,varchar"
+        Me.CheckBox135.Text = ""
+        '
+        'CheckBox136
+        '
+        Me.GroupBox10.Controls.Add(Me.CheckBox136)
+        Me.CheckBox136.Location = New System.Drawing.Point(422, 39)
+        Me.CheckBox136.Name = "CheckBox136"
+        Me.CheckBox136.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox136.Tag = "排尿2_家族,varchar"
+        Me.CheckBox136.Text = ""
+        '
+        'CheckBox137
+        '
+        Me.GroupBox10.Controls.Add(Me.CheckBox137)
+        Me.CheckBox137.Location = New System.Drawing.Point(472, 39)
+        Me.CheckBox137.Name = "CheckBox137"
+        Me.CheckBox137.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox137.Tag = "排尿2_予定,varchar"
+        Me.CheckBox137.Text = ""
+        '
+        'Label52
+        '
+        Me.GroupBox10.Controls.Add(Me.Label52)
+        Me.Label52.Location = New System.Drawing.Point(8, 58)
+        Me.Label52.Name = "Label52"
+        Me.Label52.Size = New System.Drawing.Size(350, 16)
+        Me.Label52.Text = "排尿後の後始末"
+        '
+        'CheckBox132
+        '
+        Me.GroupBox10.Controls.Add(Me.CheckBox132)
+        Me.CheckBox132.Location = New System.Drawing.Point(372, 59)
+        Me.CheckBox132.Name = "CheckBox132"
+        Me.CheckBox132.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox132.Tag = "排尿3_提供,varchar"
+        Me.CheckBox132.Text = ""
+        '
+        'CheckBox133
+        '
+        Me.GroupBox10.Controls.Add(Me.CheckBox133)
+        Me.CheckBox133.Location = New System.Drawing.Point(422, 59)
+        Me.CheckBox133.Name = "CheckBox133"
+        Me.CheckBox133.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox133.Tag = "排尿3_家族,varchar"
+        Me.CheckBox133.Text = ""
+        '
+        'CheckBox134
+        '
+        Me.GroupBox10.Controls.Add(Me.CheckBox134)
+        Me.CheckBox134.Location = New System.Drawing.Point(472, 59)
+        Me.CheckBox134.Name = "CheckBox134"
+        Me.CheckBox134.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox134.Tag = "排尿3_予定,varchar"
+        Me.CheckBox134.Text = ""
+        '
+        'Label51
+        '
+        Me.GroupBox10.Controls.Add(Me.Label51)
+        Me.Label51.Location = New System.Drawing.Point(8, 78)
+        Me.Label51.Name = "Label51"
+        Me.Label51.Size = New System.Drawing.Size(350, 16)
+        Me.Label51.Text = "膀胱手圧排尿、叩打法"
+        '
+        'CheckBox142
+        '
+        Me.GroupBox10.Controls.Add(Me.CheckBox142)
+        Me.CheckBox142.Location = New System.Drawing.Point(372, 79)
+        Me.CheckBox142.Name = "CheckBox142"
+        Me.CheckBox142.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox142.Tag = "排尿4_提供,varchar"
+        Me.CheckBox142.Text = ""
+        '
+        'CheckBox130
+        '
+        Me.GroupBox10.Controls.Add(Me.CheckBox130)
+        Me.CheckBox130.Location = New System.Drawing.Point(422, 79)
+        Me.CheckBox130.Name = "CheckBox130"
+        Me.CheckBox130.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox130.Tag = "排尿4_家族,varchar"
+        Me.CheckBox130.Text = ""
+        '
+        'CheckBox131
+        '
+        Me.GroupBox10.Controls.Add(Me.CheckBox131)
+        Me.CheckBox131.Location = New System.Drawing.Point(472, 79)
+        Me.CheckBox131.Name = "CheckBox131"
+        Me.CheckBox131.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox131.Tag = "排尿4_予定,varchar"
+        Me.CheckBox131.Text = ""
+        '
+        'Label50
+        '
+        Me.GroupBox10.Controls.Add(Me.Label50)
+        Me.Label50.Location = New System.Drawing.Point(8, 98)
+        Me.Label50.Name = "Label50"
+        Me.Label50.Size = New System.Drawing.Size(350, 16)
+        Me.Label50.Text = "導尿、留置カテーテル交換"
+        '
+        'CheckBox140
+        '
+        Me.GroupBox10.Controls.Add(Me.CheckBox140)
+        Me.CheckBox140.Location = New System.Drawing.Point(372, 99)
+        Me.CheckBox140.Name = "CheckBox140"
+        Me.CheckBox140.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox140.Tag = "排尿5_提供,varchar"
+        Me.CheckBox140.Text = ""
+        '
+        'CheckBox141
+        '
+        Me.GroupBox10.Controls.Add(Me.CheckBox141)
+        Me.CheckBox141.Location = New System.Drawing.Point(422, 99)
+        Me.CheckBox141.Name = "CheckBox141"
+        Me.CheckBox141.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox141.Tag = "排尿5_家族,varchar"
+        Me.CheckBox141.Text = ""
+        '
+        'CheckBox143
+        '
+        Me.GroupBox10.Controls.Add(Me.CheckBox143)
+        Me.CheckBox143.Location = New System.Drawing.Point(472, 99)
+        Me.CheckBox143.Name = "CheckBox143"
+        Me.CheckBox143.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox143.Tag = "排尿5_予定,varchar"
+        Me.CheckBox143.Text = ""
+        '
+        'Label49
+        '
+        Me.GroupBox10.Controls.Add(Me.Label49)
+        Me.Label49.Location = New System.Drawing.Point(8, 118)
+        Me.Label49.Name = "Label49"
+        Me.Label49.Size = New System.Drawing.Size(350, 16)
+        Me.Label49.Text = "膀胱洗浄"
+        '
+        'CheckBox28
+        '
+        Me.GroupBox10.Controls.Add(Me.CheckBox28)
+        Me.CheckBox28.Location = New System.Drawing.Point(372, 119)
+        Me.CheckBox28.Name = "CheckBox28"
+        Me.CheckBox28.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox28.Tag = "排尿6_提供,varchar"
+        Me.CheckBox28.Text = ""
+        '
+        'CheckBox138
+        '
+        Me.GroupBox10.Controls.Add(Me.CheckBox138)
+        Me.CheckBox138.Location = New System.Drawing.Point(422, 119)
+        Me.CheckBox138.Name = "CheckBox138"
+        Me.CheckBox138.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox138.Tag = "排尿6_家族,varchar"
+        Me.CheckBox138.Text = ""
+        '
+        'CheckBox139
+        '
+        Me.GroupBox10.Controls.Add(Me.CheckBox139)
+        Me.CheckBox139.Location = New System.Drawing.Point(472, 119)
+        Me.CheckBox139.Name = "CheckBox139"
+        Me.CheckBox139.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox139.Tag = "排尿6_予定,varchar"
+        Me.CheckBox139.Text = ""
+        '
+        'Label48
+        '
+        Me.GroupBox10.Controls.Add(Me.Label48)
+        Me.Label48.Location = New System.Drawing.Point(8, 138)
+        Me.Label48.Name = "Label48"
+        Me.Label48.Size = New System.Drawing.Size(350, 16)
+        Me.Label48.Text = "留置カテーテル・尿量等のチェック"
+        '
+        'CheckBox61
+        '
+        Me.GroupBox10.Controls.Add(Me.CheckBox61)
+        Me.CheckBox61.Location = New System.Drawing.Point(472, 139)
+        Me.CheckBox61.Name = "CheckBox61"
+        Me.CheckBox61.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox61.Tag = "排尿7_予定,varchar"
+        Me.CheckBox61.Text = ""
         '
         'GroupBox11
         '
         Me.Panel1.Controls.Add(Me.GroupBox11)
+        Me.GroupBox11.Location = New System.Drawing.Point(10, 188)
+        Me.GroupBox11.Name = "GroupBox11"
+        Me.GroupBox11.Size = New System.Drawing.Size(500, 142)
+        Me.GroupBox11.Text = "排便"
         '
         'Label55
         '
         Me.GroupBox11.Controls.Add(Me.Label55)
-        Me.Label55.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label55.AutoSize = True
         Me.Label55.Location = New System.Drawing.Point(8, 18)
         Me.Label55.Name = "Label55"
-        Me.Label55.Size = New System.Drawing.Size(120, 12)
-        Me.Label55.Text = "Label55"
+        Me.Label55.Size = New System.Drawing.Size(350, 16)
+        Me.Label55.Text = "排便時の見守り"
+        '
+        'CheckBox109
+        '
+        Me.GroupBox11.Controls.Add(Me.CheckBox109)
+        Me.CheckBox109.Location = New System.Drawing.Point(372, 19)
+        Me.CheckBox109.Name = "CheckBox109"
+        Me.CheckBox109.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox109.Tag = "排便1_提供,varchar"
+        Me.CheckBox109.Text = ""
+        '
+        'CheckBox110
+        '
+        Me.GroupBox11.Controls.Add(Me.CheckBox110)
+        Me.CheckBox110.Location = New System.Drawing.Point(422, 19)
+        Me.CheckBox110.Name = "CheckBox110"
+        Me.CheckBox110.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox110.Tag = "排便1_家族,varchar"
+        Me.CheckBox110.Text = ""
+        '
+        'CheckBox111
+        '
+        Me.GroupBox11.Controls.Add(Me.CheckBox111)
+        Me.CheckBox111.Location = New System.Drawing.Point(472, 19)
+        Me.CheckBox111.Name = "CheckBox111"
+        Me.CheckBox111.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox111.Tag = "排便1_予定,varchar"
+        Me.CheckBox111.Text = ""
         '
         'Label54
         '
         Me.GroupBox11.Controls.Add(Me.Label54)
-        Me.Label54.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label54.AutoSize = True
-        Me.Label54.Location = New System.Drawing.Point(136, 18)
+        Me.Label54.Location = New System.Drawing.Point(8, 38)
         Me.Label54.Name = "Label54"
-        Me.Label54.Size = New System.Drawing.Size(120, 12)
-        Me.Label54.Text = "Label54"
+        Me.Label54.Size = New System.Drawing.Size(350, 16)
+        Me.Label54.Text = "排便動作援助（衣服の着脱は除く）"
         '
-        'CheckBox124
+        'CheckBox119
         '
-        Me.GroupBox11.Controls.Add(Me.CheckBox124)
-        Me.CheckBox124.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox124.AutoSize = True
-        Me.CheckBox124.Location = New System.Drawing.Point(264, 18)
-        Me.CheckBox124.Name = "CheckBox124"
-        Me.CheckBox124.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox124.Tag = "排便5_家族,varchar"
-        Me.CheckBox124.Text = "排便5_家族"
+        Me.GroupBox11.Controls.Add(Me.CheckBox119)
+        Me.CheckBox119.Location = New System.Drawing.Point(372, 39)
+        Me.CheckBox119.Name = "CheckBox119"
+        Me.CheckBox119.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox119.Tag = "排便2_提供,varchar"
+        Me.CheckBox119.Text = ""
+        '
+        'CheckBox112
+        '
+        Me.GroupBox11.Controls.Add(Me.CheckBox112)
+        Me.CheckBox112.Location = New System.Drawing.Point(422, 39)
+        Me.CheckBox112.Name = "CheckBox112"
+        Me.CheckBox112.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox112.Tag = "排便2_家族,varchar"
+        Me.CheckBox112.Text = ""
+        '
+        'CheckBox113
+        '
+        Me.GroupBox11.Controls.Add(Me.CheckBox113)
+        Me.CheckBox113.Location = New System.Drawing.Point(472, 39)
+        Me.CheckBox113.Name = "CheckBox113"
+        Me.CheckBox113.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox113.Tag = "排便2_予定,varchar"
+        Me.CheckBox113.Text = ""
         '
         'Label57
         '
         Me.GroupBox11.Controls.Add(Me.Label57)
-        Me.Label57.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label57.AutoSize = True
-        Me.Label57.Location = New System.Drawing.Point(8, 40)
+        Me.Label57.Location = New System.Drawing.Point(8, 58)
         Me.Label57.Name = "Label57"
-        Me.Label57.Size = New System.Drawing.Size(120, 12)
-        Me.Label57.Text = "Label57"
+        Me.Label57.Size = New System.Drawing.Size(350, 16)
+        Me.Label57.Text = "排便の後始末"
         '
-        'CheckBox123
+        'CheckBox116
         '
-        Me.GroupBox11.Controls.Add(Me.CheckBox123)
-        Me.CheckBox123.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox123.AutoSize = True
-        Me.CheckBox123.Location = New System.Drawing.Point(136, 40)
-        Me.CheckBox123.Name = "CheckBox123"
-        Me.CheckBox123.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox123.Tag = "排便5_提供,varchar"
-        Me.CheckBox123.Text = "排便5_提供"
+        Me.GroupBox11.Controls.Add(Me.CheckBox116)
+        Me.CheckBox116.Location = New System.Drawing.Point(372, 59)
+        Me.CheckBox116.Name = "CheckBox116"
+        Me.CheckBox116.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox116.Tag = "排便3_提供,varchar"
+        Me.CheckBox116.Text = ""
         '
-        'CheckBox122
+        'CheckBox117
         '
-        Me.GroupBox11.Controls.Add(Me.CheckBox122)
-        Me.CheckBox122.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox122.AutoSize = True
-        Me.CheckBox122.Location = New System.Drawing.Point(8, 62)
-        Me.CheckBox122.Name = "CheckBox122"
-        Me.CheckBox122.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox122.Tag = "排便6_予定,varchar"
-        Me.CheckBox122.Text = "排便6_予定"
+        Me.GroupBox11.Controls.Add(Me.CheckBox117)
+        Me.CheckBox117.Location = New System.Drawing.Point(422, 59)
+        Me.CheckBox117.Name = "CheckBox117"
+        Me.CheckBox117.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox117.Tag = "排便3_家族,varchar"
+        Me.CheckBox117.Text = ""
+        '
+        'CheckBox118
+        '
+        Me.GroupBox11.Controls.Add(Me.CheckBox118)
+        Me.CheckBox118.Location = New System.Drawing.Point(472, 59)
+        Me.CheckBox118.Name = "CheckBox118"
+        Me.CheckBox118.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox118.Tag = "排便3_予定,varchar"
+        Me.CheckBox118.Text = ""
         '
         'Label56
         '
         Me.GroupBox11.Controls.Add(Me.Label56)
-        Me.Label56.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label56.AutoSize = True
-        Me.Label56.Location = New System.Drawing.Point(196, 62)
+        Me.Label56.Location = New System.Drawing.Point(8, 78)
         Me.Label56.Name = "Label56"
-        Me.Label56.Size = New System.Drawing.Size(120, 12)
-        Me.Label56.Text = "Label56"
+        Me.Label56.Size = New System.Drawing.Size(350, 16)
+        Me.Label56.Text = "摘便"
         '
-        'CheckBox125
+        'CheckBox121
         '
-        Me.GroupBox11.Controls.Add(Me.CheckBox125)
-        Me.CheckBox125.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox125.AutoSize = True
-        Me.CheckBox125.Location = New System.Drawing.Point(8, 84)
-        Me.CheckBox125.Name = "CheckBox125"
-        Me.CheckBox125.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox125.Tag = "排便6_家族,varchar"
-        Me.CheckBox125.Text = "排便6_家族"
+        Me.GroupBox11.Controls.Add(Me.CheckBox121)
+        Me.CheckBox121.Location = New System.Drawing.Point(372, 79)
+        Me.CheckBox121.Name = "CheckBox121"
+        Me.CheckBox121.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox121.Tag = "排便4_提供,varchar"
+        Me.CheckBox121.Text = ""
         '
-        'CheckBox127
+        'CheckBox114
         '
-        Me.GroupBox11.Controls.Add(Me.CheckBox127)
-        Me.CheckBox127.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox127.AutoSize = True
-        Me.CheckBox127.Location = New System.Drawing.Point(196, 84)
-        Me.CheckBox127.Name = "CheckBox127"
-        Me.CheckBox127.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox127.Tag = "排便6_提供,varchar"
-        Me.CheckBox127.Text = "排便6_提供"
+        Me.GroupBox11.Controls.Add(Me.CheckBox114)
+        Me.CheckBox114.Location = New System.Drawing.Point(422, 79)
+        Me.CheckBox114.Name = "CheckBox114"
+        Me.CheckBox114.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox114.Tag = "排便4_家族,varchar"
+        Me.CheckBox114.Text = ""
         '
-        'CheckBox126
+        'CheckBox115
         '
-        Me.GroupBox11.Controls.Add(Me.CheckBox126)
-        Me.CheckBox126.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox126.AutoSize = True
-        Me.CheckBox126.Location = New System.Drawing.Point(8, 106)
-        Me.CheckBox126.Name = "CheckBox126"
-        Me.CheckBox126.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox126.Tag = "排尿1_予定,varchar"
-        Me.CheckBox126.Text = "排尿1_予定"
+        Me.GroupBox11.Controls.Add(Me.CheckBox115)
+        Me.CheckBox115.Location = New System.Drawing.Point(472, 79)
+        Me.CheckBox115.Name = "CheckBox115"
+        Me.CheckBox115.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox115.Tag = "排便4_予定,varchar"
+        Me.CheckBox115.Text = ""
         '
         'Label58
         '
         Me.GroupBox11.Controls.Add(Me.Label58)
-        Me.Label58.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label58.AutoSize = True
-        Me.Label58.Location = New System.Drawing.Point(196, 106)
+        Me.Label58.Location = New System.Drawing.Point(8, 98)
         Me.Label58.Name = "Label58"
-        Me.Label58.Size = New System.Drawing.Size(120, 12)
-        Me.Label58.Text = "Label58"
+        Me.Label58.Size = New System.Drawing.Size(350, 16)
+        Me.Label58.Text = "浣腸"
+        '
+        'CheckBox123
+        '
+        Me.GroupBox11.Controls.Add(Me.CheckBox123)
+        Me.CheckBox123.Location = New System.Drawing.Point(372, 99)
+        Me.CheckBox123.Name = "CheckBox123"
+        Me.CheckBox123.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox123.Tag = "排便5_提供,varchar"
+        Me.CheckBox123.Text = ""
+        '
+        'CheckBox124
+        '
+        Me.GroupBox11.Controls.Add(Me.CheckBox124)
+        Me.CheckBox124.Location = New System.Drawing.Point(422, 99)
+        Me.CheckBox124.Name = "CheckBox124"
+        Me.CheckBox124.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox124.Tag = "排便5_家族,varchar"
+        Me.CheckBox124.Text = ""
+        '
+        'CheckBox120
+        '
+        Me.GroupBox11.Controls.Add(Me.CheckBox120)
+        Me.CheckBox120.Location = New System.Drawing.Point(472, 99)
+        Me.CheckBox120.Name = "CheckBox120"
+        Me.CheckBox120.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox120.Tag = "排便5_予定,varchar"
+        Me.CheckBox120.Text = ""
         '
         'Label60
         '
         Me.GroupBox11.Controls.Add(Me.Label60)
-        Me.Label60.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label60.AutoSize = True
-        Me.Label60.Location = New System.Drawing.Point(324, 106)
+        Me.Label60.Location = New System.Drawing.Point(8, 118)
         Me.Label60.Name = "Label60"
-        Me.Label60.Size = New System.Drawing.Size(120, 12)
-        Me.Label60.Text = "Label60"
+        Me.Label60.Size = New System.Drawing.Size(350, 16)
+        Me.Label60.Text = "人工肛門のケア"
         '
-        'CheckBox129
+        'CheckBox127
         '
-        Me.GroupBox11.Controls.Add(Me.CheckBox129)
-        Me.CheckBox129.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox129.AutoSize = True
-        Me.CheckBox129.Location = New System.Drawing.Point(8, 128)
-        Me.CheckBox129.Name = "CheckBox129"
-        Me.CheckBox129.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox129.Tag = "排尿1_家族,varchar"
-        Me.CheckBox129.Text = "排尿1_家族"
+        Me.GroupBox11.Controls.Add(Me.CheckBox127)
+        Me.CheckBox127.Location = New System.Drawing.Point(372, 119)
+        Me.CheckBox127.Name = "CheckBox127"
+        Me.CheckBox127.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox127.Tag = "排便6_提供,varchar"
+        Me.CheckBox127.Text = ""
         '
-        'CheckBox128
+        'CheckBox125
         '
-        Me.GroupBox11.Controls.Add(Me.CheckBox128)
-        Me.CheckBox128.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox128.AutoSize = True
-        Me.CheckBox128.Location = New System.Drawing.Point(196, 128)
-        Me.CheckBox128.Name = "CheckBox128"
-        Me.CheckBox128.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox128.Tag = "排尿1_提供,varchar"
-        Me.CheckBox128.Text = "排尿1_提供"
+        Me.GroupBox11.Controls.Add(Me.CheckBox125)
+        Me.CheckBox125.Location = New System.Drawing.Point(422, 119)
+        Me.CheckBox125.Name = "CheckBox125"
+        Me.CheckBox125.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox125.Tag = "排便6_家族,varchar"
+        Me.CheckBox125.Text = ""
         '
-        'Label59
+        'CheckBox122
         '
-        Me.GroupBox11.Controls.Add(Me.Label59)
-        Me.Label59.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label59.AutoSize = True
-        Me.Label59.Location = New System.Drawing.Point(8, 150)
-        Me.Label59.Name = "Label59"
-        Me.Label59.Size = New System.Drawing.Size(120, 12)
-        Me.Label59.Text = "Label59"
-        '
-        'CheckBox137
-        '
-        Me.GroupBox11.Controls.Add(Me.CheckBox137)
-        Me.CheckBox137.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox137.AutoSize = True
-        Me.CheckBox137.Location = New System.Drawing.Point(136, 150)
-        Me.CheckBox137.Name = "CheckBox137"
-        Me.CheckBox137.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox137.Tag = "排尿2_予定,varchar"
-        Me.CheckBox137.Text = "排尿2_予定"
-        '
-        'CheckBox136
-        '
-        Me.GroupBox11.Controls.Add(Me.CheckBox136)
-        Me.CheckBox136.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox136.AutoSize = True
-        Me.CheckBox136.Location = New System.Drawing.Point(8, 172)
-        Me.CheckBox136.Name = "CheckBox136"
-        Me.CheckBox136.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox136.Tag = "排尿2_家族,varchar"
-        Me.CheckBox136.Text = "排尿2_家族"
-        '
-        'Label63
-        '
-        Me.GroupBox11.Controls.Add(Me.Label63)
-        Me.Label63.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label63.AutoSize = True
-        Me.Label63.Location = New System.Drawing.Point(196, 172)
-        Me.Label63.Name = "Label63"
-        Me.Label63.Size = New System.Drawing.Size(120, 12)
-        Me.Label63.Text = "Label63"
-        '
-        'CheckBox135
-        '
-        Me.GroupBox11.Controls.Add(Me.CheckBox135)
-        Me.CheckBox135.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox135.AutoSize = True
-        Me.CheckBox135.Location = New System.Drawing.Point(8, 194)
-        Me.CheckBox135.Name = "CheckBox135"
-        Me.CheckBox135.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox135.Tag = "排尿2_提供,varchar"
-        Me.CheckBox135.Text = "排尿2_提供"
-        '
-        'CheckBox134
-        '
-        Me.GroupBox11.Controls.Add(Me.CheckBox134)
-        Me.CheckBox134.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox134.AutoSize = True
-        Me.CheckBox134.Location = New System.Drawing.Point(196, 194)
-        Me.CheckBox134.Name = "CheckBox134"
-        Me.CheckBox134.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox134.Tag = "排尿3_予定,varchar"
-        Me.CheckBox134.Text = "排尿3_予定"
-        '
-        'CheckBox133
-        '
-        Me.GroupBox11.Controls.Add(Me.CheckBox133)
-        Me.CheckBox133.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox133.AutoSize = True
-        Me.CheckBox133.Location = New System.Drawing.Point(8, 216)
-        Me.CheckBox133.Name = "CheckBox133"
-        Me.CheckBox133.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox133.Tag = "排尿3_家族,varchar"
-        Me.CheckBox133.Text = "排尿3_家族"
-        '
-        'CheckBox132
-        '
-        Me.GroupBox11.Controls.Add(Me.CheckBox132)
-        Me.CheckBox132.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox132.AutoSize = True
-        Me.CheckBox132.Location = New System.Drawing.Point(196, 216)
-        Me.CheckBox132.Name = "CheckBox132"
-        Me.CheckBox132.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox132.Tag = "排尿3_提供,varchar"
-        Me.CheckBox132.Text = "排尿3_提供"
-        '
-        'Label62
-        '
-        Me.GroupBox11.Controls.Add(Me.Label62)
-        Me.Label62.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label62.AutoSize = True
-        Me.Label62.Location = New System.Drawing.Point(8, 238)
-        Me.Label62.Name = "Label62"
-        Me.Label62.Size = New System.Drawing.Size(120, 12)
-        Me.Label62.Text = "Label62"
-        '
-        'Label61
-        '
-        Me.GroupBox11.Controls.Add(Me.Label61)
-        Me.Label61.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label61.AutoSize = True
-        Me.Label61.Location = New System.Drawing.Point(136, 238)
-        Me.Label61.Name = "Label61"
-        Me.Label61.Size = New System.Drawing.Size(120, 12)
-        Me.Label61.Text = "Label61"
-        '
-        'CheckBox131
-        '
-        Me.GroupBox11.Controls.Add(Me.CheckBox131)
-        Me.CheckBox131.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox131.AutoSize = True
-        Me.CheckBox131.Location = New System.Drawing.Point(264, 238)
-        Me.CheckBox131.Name = "CheckBox131"
-        Me.CheckBox131.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox131.Tag = "排尿4_予定,varchar"
-        Me.CheckBox131.Text = "排尿4_予定"
-        '
-        'CheckBox130
-        '
-        Me.GroupBox11.Controls.Add(Me.CheckBox130)
-        Me.CheckBox130.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox130.AutoSize = True
-        Me.CheckBox130.Location = New System.Drawing.Point(8, 260)
-        Me.CheckBox130.Name = "CheckBox130"
-        Me.CheckBox130.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox130.Tag = "排尿4_家族,varchar"
-        Me.CheckBox130.Text = "排尿4_家族"
-        '
-        'CheckBox142
-        '
-        Me.GroupBox11.Controls.Add(Me.CheckBox142)
-        Me.CheckBox142.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox142.AutoSize = True
-        Me.CheckBox142.Location = New System.Drawing.Point(196, 260)
-        Me.CheckBox142.Name = "CheckBox142"
-        Me.CheckBox142.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox142.Tag = "排尿4_提供,varchar"
-        Me.CheckBox142.Text = "排尿4_提供"
-        '
-        'CheckBox143
-        '
-        Me.GroupBox11.Controls.Add(Me.CheckBox143)
-        Me.CheckBox143.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox143.AutoSize = True
-        Me.CheckBox143.Location = New System.Drawing.Point(8, 282)
-        Me.CheckBox143.Name = "CheckBox143"
-        Me.CheckBox143.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox143.Tag = "排尿5_予定,varchar"
-        Me.CheckBox143.Text = "排尿5_予定"
-        '
-        'Label66
-        '
-        Me.GroupBox11.Controls.Add(Me.Label66)
-        Me.Label66.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label66.AutoSize = True
-        Me.Label66.Location = New System.Drawing.Point(196, 282)
-        Me.Label66.Name = "Label66"
-        Me.Label66.Size = New System.Drawing.Size(120, 12)
-        Me.Label66.Text = "Label66"
-        '
-        'CheckBox141
-        '
-        Me.GroupBox11.Controls.Add(Me.CheckBox141)
-        Me.CheckBox141.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox141.AutoSize = True
-        Me.CheckBox141.Location = New System.Drawing.Point(8, 304)
-        Me.CheckBox141.Name = "CheckBox141"
-        Me.CheckBox141.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox141.Tag = "排尿5_家族,varchar"
-        Me.CheckBox141.Text = "排尿5_家族"
-        '
-        'CheckBox140
-        '
-        Me.GroupBox11.Controls.Add(Me.CheckBox140)
-        Me.CheckBox140.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox140.AutoSize = True
-        Me.CheckBox140.Location = New System.Drawing.Point(196, 304)
-        Me.CheckBox140.Name = "CheckBox140"
-        Me.CheckBox140.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox140.Tag = "排尿5_提供,varchar"
-        Me.CheckBox140.Text = "排尿5_提供"
-        '
-        'Label65
-        '
-        Me.GroupBox11.Controls.Add(Me.Label65)
-        Me.Label65.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label65.AutoSize = True
-        Me.Label65.Location = New System.Drawing.Point(8, 326)
-        Me.Label65.Name = "Label65"
-        Me.Label65.Size = New System.Drawing.Size(120, 12)
-        Me.Label65.Text = "Label65"
-        '
-        'CheckBox139
-        '
-        Me.GroupBox11.Controls.Add(Me.CheckBox139)
-        Me.CheckBox139.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox139.AutoSize = True
-        Me.CheckBox139.Location = New System.Drawing.Point(136, 326)
-        Me.CheckBox139.Name = "CheckBox139"
-        Me.CheckBox139.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox139.Tag = "排尿6_予定,varchar"
-        Me.CheckBox139.Text = "排尿6_予定"
-        '
-        'CheckBox138
-        '
-        Me.GroupBox11.Controls.Add(Me.CheckBox138)
-        Me.CheckBox138.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox138.AutoSize = True
-        Me.CheckBox138.Location = New System.Drawing.Point(8, 348)
-        Me.CheckBox138.Name = "CheckBox138"
-        Me.CheckBox138.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox138.Tag = "排尿6_家族,varchar"
-        Me.CheckBox138.Text = "排尿6_家族"
-        '
-        'Label64
-        '
-        Me.GroupBox11.Controls.Add(Me.Label64)
-        Me.Label64.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label64.AutoSize = True
-        Me.Label64.Location = New System.Drawing.Point(196, 348)
-        Me.Label64.Name = "Label64"
-        Me.Label64.Size = New System.Drawing.Size(120, 12)
-        Me.Label64.Text = "Label64"
-        Me.GroupBox11.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.GroupBox11.Location = New System.Drawing.Point(485, 320)
-        Me.GroupBox11.Name = "GroupBox11"
-        Me.GroupBox11.Size = New System.Drawing.Size(465, 372)
-        Me.GroupBox11.Text = "GroupBox11"
+        Me.GroupBox11.Controls.Add(Me.CheckBox122)
+        Me.CheckBox122.Location = New System.Drawing.Point(472, 119)
+        Me.CheckBox122.Name = "CheckBox122"
+        Me.CheckBox122.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox122.Tag = "排便6_予定,varchar"
+        Me.CheckBox122.Text = ""
         '
         'GroupBox16
         '
         Me.Panel1.Controls.Add(Me.GroupBox16)
-        '
-        'TextBox17
-        '
-        Me.GroupBox16.Controls.Add(Me.TextBox17)
-        Me.TextBox17.Multiline = True
-        Me.TextBox17.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.TextBox17.Location = New System.Drawing.Point(8, 18)
-        Me.TextBox17.Name = "TextBox17"
-        Me.TextBox17.Size = New System.Drawing.Size(300, 19)
-        Me.TextBox17.Tag = "排泄用具_予備10_内容,varchar"
-        '
-        'Label67
-        '
-        Me.GroupBox16.Controls.Add(Me.Label67)
-        Me.Label67.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label67.AutoSize = True
-        Me.Label67.Location = New System.Drawing.Point(316, 18)
-        Me.Label67.Name = "Label67"
-        Me.Label67.Size = New System.Drawing.Size(120, 12)
-        Me.Label67.Text = "Label67"
-        '
-        'CheckBox28
-        '
-        Me.GroupBox16.Controls.Add(Me.CheckBox28)
-        Me.CheckBox28.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox28.AutoSize = True
-        Me.CheckBox28.Location = New System.Drawing.Point(8, 43)
-        Me.CheckBox28.Name = "CheckBox28"
-        Me.CheckBox28.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox28.Tag = "排尿6_提供,varchar"
-        Me.CheckBox28.Text = "排尿6_提供"
-        '
-        'CheckBox61
-        '
-        Me.GroupBox16.Controls.Add(Me.CheckBox61)
-        Me.CheckBox61.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.CheckBox61.AutoSize = True
-        Me.CheckBox61.Location = New System.Drawing.Point(196, 43)
-        Me.CheckBox61.Name = "CheckBox61"
-        Me.CheckBox61.Size = New System.Drawing.Size(180, 16)
-        Me.CheckBox61.Tag = "排尿7_予定,varchar"
-        Me.CheckBox61.Text = "排尿7_予定"
-        Me.GroupBox16.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.GroupBox16.Location = New System.Drawing.Point(10, 352)
+        Me.GroupBox16.Location = New System.Drawing.Point(10, 334)
         Me.GroupBox16.Name = "GroupBox16"
-        Me.GroupBox16.Size = New System.Drawing.Size(465, 67)
-        Me.GroupBox16.Text = "GroupBox16"
+        Me.GroupBox16.Size = New System.Drawing.Size(500, 102)
+        Me.GroupBox16.Text = "おむつ交換"
+        '
+        'Label63
+        '
+        Me.GroupBox16.Controls.Add(Me.Label63)
+        Me.Label63.Location = New System.Drawing.Point(8, 18)
+        Me.Label63.Name = "Label63"
+        Me.Label63.Size = New System.Drawing.Size(350, 16)
+        Me.Label63.Text = "おむつ交換の必要物品準備"
+        '
+        'CheckBox101
+        '
+        Me.GroupBox16.Controls.Add(Me.CheckBox101)
+        Me.CheckBox101.Location = New System.Drawing.Point(372, 19)
+        Me.CheckBox101.Name = "CheckBox101"
+        Me.CheckBox101.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox101.Tag = "おむつ交換1_提供,varchar"
+        Me.CheckBox101.Text = ""
+        '
+        'CheckBox97
+        '
+        Me.GroupBox16.Controls.Add(Me.CheckBox97)
+        Me.CheckBox97.Location = New System.Drawing.Point(422, 19)
+        Me.CheckBox97.Name = "CheckBox97"
+        Me.CheckBox97.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox97.Tag = "おむつ交換1_家族,varchar"
+        Me.CheckBox97.Text = ""
+        '
+        'CheckBox98
+        '
+        Me.GroupBox16.Controls.Add(Me.CheckBox98)
+        Me.CheckBox98.Location = New System.Drawing.Point(472, 19)
+        Me.CheckBox98.Name = "CheckBox98"
+        Me.CheckBox98.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox98.Tag = "おむつ交換1_予定,varchar"
+        Me.CheckBox98.Text = ""
+        '
+        'Label62
+        '
+        Me.GroupBox16.Controls.Add(Me.Label62)
+        Me.Label62.Location = New System.Drawing.Point(8, 38)
+        Me.Label62.Name = "Label62"
+        Me.Label62.Size = New System.Drawing.Size(350, 16)
+        Me.Label62.Text = "おむつ交換の使用物品後始末"
+        '
+        'CheckBox106
+        '
+        Me.GroupBox16.Controls.Add(Me.CheckBox106)
+        Me.CheckBox106.Location = New System.Drawing.Point(372, 39)
+        Me.CheckBox106.Name = "CheckBox106"
+        Me.CheckBox106.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox106.Tag = "おむつ交換2_提供,varchar"
+        Me.CheckBox106.Text = ""
+        '
+        'CheckBox99
+        '
+        Me.GroupBox16.Controls.Add(Me.CheckBox99)
+        Me.CheckBox99.Location = New System.Drawing.Point(422, 39)
+        Me.CheckBox99.Name = "CheckBox99"
+        Me.CheckBox99.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox99.Tag = "おむつ交換2_家族,varchar"
+        Me.CheckBox99.Text = ""
+        '
+        'CheckBox100
+        '
+        Me.GroupBox16.Controls.Add(Me.CheckBox100)
+        Me.CheckBox100.Location = New System.Drawing.Point(472, 39)
+        Me.CheckBox100.Name = "CheckBox100"
+        Me.CheckBox100.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox100.Tag = "おむつ交換2_予定,varchar"
+        Me.CheckBox100.Text = ""
+        '
+        'Label61
+        '
+        Me.GroupBox16.Controls.Add(Me.Label61)
+        Me.Label61.Location = New System.Drawing.Point(8, 58)
+        Me.Label61.Name = "Label61"
+        Me.Label61.Size = New System.Drawing.Size(350, 16)
+        Me.Label61.Text = "おむつの点検・確認"
+        '
+        'CheckBox103
+        '
+        Me.GroupBox16.Controls.Add(Me.CheckBox103)
+        Me.CheckBox103.Location = New System.Drawing.Point(372, 59)
+        Me.CheckBox103.Name = "CheckBox103"
+        Me.CheckBox103.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox103.Tag = "おむつ交換3_提供,varchar"
+        Me.CheckBox103.Text = ""
+        '
+        'CheckBox104
+        '
+        Me.GroupBox16.Controls.Add(Me.CheckBox104)
+        Me.CheckBox104.Location = New System.Drawing.Point(422, 59)
+        Me.CheckBox104.Name = "CheckBox104"
+        Me.CheckBox104.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox104.Tag = "おむつ交換3_家族,varchar"
+        Me.CheckBox104.Text = ""
+        '
+        'CheckBox105
+        '
+        Me.GroupBox16.Controls.Add(Me.CheckBox105)
+        Me.CheckBox105.Location = New System.Drawing.Point(472, 59)
+        Me.CheckBox105.Name = "CheckBox105"
+        Me.CheckBox105.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox105.Tag = "おむつ交換3_予定,varchar"
+        Me.CheckBox105.Text = ""
+        '
+        'Label66
+        '
+        Me.GroupBox16.Controls.Add(Me.Label66)
+        Me.Label66.Location = New System.Drawing.Point(8, 78)
+        Me.Label66.Name = "Label66"
+        Me.Label66.Size = New System.Drawing.Size(350, 16)
+        Me.Label66.Text = "おむつの除去・装着"
+        '
+        'CheckBox108
+        '
+        Me.GroupBox16.Controls.Add(Me.CheckBox108)
+        Me.CheckBox108.Location = New System.Drawing.Point(372, 79)
+        Me.CheckBox108.Name = "CheckBox108"
+        Me.CheckBox108.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox108.Tag = "おむつ交換4_提供,varchar"
+        Me.CheckBox108.Text = ""
+        '
+        'CheckBox107
+        '
+        Me.GroupBox16.Controls.Add(Me.CheckBox107)
+        Me.CheckBox107.Location = New System.Drawing.Point(422, 79)
+        Me.CheckBox107.Name = "CheckBox107"
+        Me.CheckBox107.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox107.Tag = "おむつ交換4_家族,varchar"
+        Me.CheckBox107.Text = ""
+        '
+        'CheckBox102
+        '
+        Me.GroupBox16.Controls.Add(Me.CheckBox102)
+        Me.CheckBox102.Location = New System.Drawing.Point(472, 79)
+        Me.CheckBox102.Name = "CheckBox102"
+        Me.CheckBox102.Size = New System.Drawing.Size(15, 14)
+        Me.CheckBox102.Tag = "おむつ交換4_予定,varchar"
+        Me.CheckBox102.Text = ""
+        '
+        'Label46
+        '
+        Me.Panel1.Controls.Add(Me.Label46)
+        Me.Label46.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label46.Location = New System.Drawing.Point(540, 4)
+        Me.Label46.Name = "Label46"
+        Me.Label46.Size = New System.Drawing.Size(200, 16)
+        Me.Label46.Text = "ケア提供の場所／使用器具等"
         '
         'GroupBox4
         '
         Me.Panel1.Controls.Add(Me.GroupBox4)
-        Me.GroupBox4.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.GroupBox4.Location = New System.Drawing.Point(10, 427)
+        Me.GroupBox4.Location = New System.Drawing.Point(540, 22)
         Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Size = New System.Drawing.Size(465, 24)
-        Me.GroupBox4.Text = "GroupBox4"
+        Me.GroupBox4.Size = New System.Drawing.Size(420, 44)
+        Me.GroupBox4.Text = "排泄場所"
+        '
+        'Label53
+        '
+        Me.GroupBox4.Controls.Add(Me.Label53)
+        Me.Label53.Location = New System.Drawing.Point(8, 20)
+        Me.Label53.Name = "Label53"
+        Me.Label53.Size = New System.Drawing.Size(66, 16)
+        Me.Label53.Text = "その他："
+        '
+        'TextBox3
+        '
+        Me.GroupBox4.Controls.Add(Me.TextBox3)
+        Me.TextBox3.Multiline = True
+        Me.TextBox3.Location = New System.Drawing.Point(80, 17)
+        Me.TextBox3.Name = "TextBox3"
+        Me.TextBox3.Size = New System.Drawing.Size(330, 19)
+        Me.TextBox3.Tag = "排泄場所_その他_内容,varchar"
         '
         'GroupBox5
         '
         Me.Panel1.Controls.Add(Me.GroupBox5)
-        Me.GroupBox5.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.GroupBox5.Location = New System.Drawing.Point(10, 459)
+        Me.GroupBox5.Location = New System.Drawing.Point(540, 70)
         Me.GroupBox5.Name = "GroupBox5"
-        Me.GroupBox5.Size = New System.Drawing.Size(465, 24)
-        Me.GroupBox5.Text = "GroupBox5"
+        Me.GroupBox5.Size = New System.Drawing.Size(420, 329)
+        Me.GroupBox5.Text = "排泄用具"
+        '
+        'Label59
+        '
+        Me.GroupBox5.Controls.Add(Me.Label59)
+        Me.Label59.Location = New System.Drawing.Point(8, 20)
+        Me.Label59.Name = "Label59"
+        Me.Label59.Size = New System.Drawing.Size(66, 16)
+        Me.Label59.Text = "自助具："
+        '
+        'TextBox5
+        '
+        Me.GroupBox5.Controls.Add(Me.TextBox5)
+        Me.TextBox5.Multiline = True
+        Me.TextBox5.Location = New System.Drawing.Point(80, 17)
+        Me.TextBox5.Name = "TextBox5"
+        Me.TextBox5.Size = New System.Drawing.Size(330, 19)
+        Me.TextBox5.Tag = "排泄用具_自助具_内容,varchar"
+        '
+        'Label64
+        '
+        Me.GroupBox5.Controls.Add(Me.Label64)
+        Me.Label64.Location = New System.Drawing.Point(8, 42)
+        Me.Label64.Name = "Label64"
+        Me.Label64.Size = New System.Drawing.Size(66, 16)
+        Me.Label64.Text = "その他："
+        '
+        'TextBox9
+        '
+        Me.GroupBox5.Controls.Add(Me.TextBox9)
+        Me.TextBox9.Multiline = True
+        Me.TextBox9.Location = New System.Drawing.Point(80, 39)
+        Me.TextBox9.Name = "TextBox9"
+        Me.TextBox9.Size = New System.Drawing.Size(330, 19)
+        Me.TextBox9.Tag = "排泄用具_その他_内容,varchar"
+        ' The spare rows hold aids the print lists by the name typed in.
+        '
+        'Label67
+        '
+        Me.GroupBox5.Controls.Add(Me.Label67)
+        Me.Label67.Location = New System.Drawing.Point(8, 64)
+        Me.Label67.Name = "Label67"
+        Me.Label67.Size = New System.Drawing.Size(66, 16)
+        Me.Label67.Text = "予備："
+        '
+        'TextBox8
+        '
+        Me.GroupBox5.Controls.Add(Me.TextBox8)
+        Me.TextBox8.Multiline = True
+        Me.TextBox8.Location = New System.Drawing.Point(80, 61)
+        Me.TextBox8.Name = "TextBox8"
+        Me.TextBox8.Size = New System.Drawing.Size(330, 19)
+        Me.TextBox8.Tag = "排泄用具_予備1_内容,varchar"
+        '
+        'TextBox7
+        '
+        Me.GroupBox5.Controls.Add(Me.TextBox7)
+        Me.TextBox7.Multiline = True
+        Me.TextBox7.Location = New System.Drawing.Point(80, 83)
+        Me.TextBox7.Name = "TextBox7"
+        Me.TextBox7.Size = New System.Drawing.Size(330, 19)
+        Me.TextBox7.Tag = "排泄用具_予備2_内容,varchar"
+        '
+        'TextBox14
+        '
+        Me.GroupBox5.Controls.Add(Me.TextBox14)
+        Me.TextBox14.Multiline = True
+        Me.TextBox14.Location = New System.Drawing.Point(80, 105)
+        Me.TextBox14.Name = "TextBox14"
+        Me.TextBox14.Size = New System.Drawing.Size(330, 19)
+        Me.TextBox14.Tag = "排泄用具_予備3_内容,varchar"
+        '
+        'TextBox13
+        '
+        Me.GroupBox5.Controls.Add(Me.TextBox13)
+        Me.TextBox13.Multiline = True
+        Me.TextBox13.Location = New System.Drawing.Point(80, 127)
+        Me.TextBox13.Name = "TextBox13"
+        Me.TextBox13.Size = New System.Drawing.Size(330, 19)
+        Me.TextBox13.Tag = "排泄用具_予備4_内容,varchar"
+        '
+        'TextBox12
+        '
+        Me.GroupBox5.Controls.Add(Me.TextBox12)
+        Me.TextBox12.Multiline = True
+        Me.TextBox12.Location = New System.Drawing.Point(80, 149)
+        Me.TextBox12.Name = "TextBox12"
+        Me.TextBox12.Size = New System.Drawing.Size(330, 19)
+        Me.TextBox12.Tag = "排泄用具_予備5_内容,varchar"
+        '
+        'TextBox11
+        '
+        Me.GroupBox5.Controls.Add(Me.TextBox11)
+        Me.TextBox11.Multiline = True
+        Me.TextBox11.Location = New System.Drawing.Point(80, 171)
+        Me.TextBox11.Name = "TextBox11"
+        Me.TextBox11.Size = New System.Drawing.Size(330, 19)
+        Me.TextBox11.Tag = "排泄用具_予備6_内容,varchar"
+        '
+        'TextBox4
+        '
+        Me.GroupBox5.Controls.Add(Me.TextBox4)
+        Me.TextBox4.Multiline = True
+        Me.TextBox4.Location = New System.Drawing.Point(80, 193)
+        Me.TextBox4.Name = "TextBox4"
+        Me.TextBox4.Size = New System.Drawing.Size(330, 19)
+        Me.TextBox4.Tag = "排泄用具_予備7_内容,varchar"
+        '
+        'TextBox6
+        '
+        Me.GroupBox5.Controls.Add(Me.TextBox6)
+        Me.TextBox6.Multiline = True
+        Me.TextBox6.Location = New System.Drawing.Point(80, 215)
+        Me.TextBox6.Name = "TextBox6"
+        Me.TextBox6.Size = New System.Drawing.Size(330, 19)
+        Me.TextBox6.Tag = "排泄用具_予備8_内容,varchar"
+        '
+        'TextBox10
+        '
+        Me.GroupBox5.Controls.Add(Me.TextBox10)
+        Me.TextBox10.Multiline = True
+        Me.TextBox10.Location = New System.Drawing.Point(80, 237)
+        Me.TextBox10.Name = "TextBox10"
+        Me.TextBox10.Size = New System.Drawing.Size(330, 19)
+        Me.TextBox10.Tag = "排泄用具_予備9_内容,varchar"
+        '
+        'TextBox17
+        '
+        Me.GroupBox5.Controls.Add(Me.TextBox17)
+        Me.TextBox17.Multiline = True
+        Me.TextBox17.Location = New System.Drawing.Point(80, 259)
+        Me.TextBox17.Name = "TextBox17"
+        Me.TextBox17.Size = New System.Drawing.Size(330, 19)
+        Me.TextBox17.Tag = "排泄用具_予備10_内容,varchar"
+        '
+        'TextBox16
+        '
+        Me.GroupBox5.Controls.Add(Me.TextBox16)
+        Me.TextBox16.Multiline = True
+        Me.TextBox16.Location = New System.Drawing.Point(80, 281)
+        Me.TextBox16.Name = "TextBox16"
+        Me.TextBox16.Size = New System.Drawing.Size(330, 19)
+        Me.TextBox16.Tag = "排泄用具_予備11_内容,varchar"
+        '
+        'TextBox15
+        '
+        Me.GroupBox5.Controls.Add(Me.TextBox15)
+        Me.TextBox15.Multiline = True
+        Me.TextBox15.Location = New System.Drawing.Point(80, 303)
+        Me.TextBox15.Name = "TextBox15"
+        Me.TextBox15.Size = New System.Drawing.Size(330, 19)
+        Me.TextBox15.Tag = "排泄用具_予備12_内容,varchar"
+        '
+        'Label65
+        '
+        Me.Panel1.Controls.Add(Me.Label65)
+        Me.Label65.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label65.Location = New System.Drawing.Point(10, 446)
+        Me.Label65.Name = "Label65"
+        Me.Label65.Size = New System.Drawing.Size(500, 16)
+        Me.Label65.Text = "要介護者等の健康上や生活上の問題点および解決すべき課題等"
         '
         'GroupBox6
         '
         Me.Panel1.Controls.Add(Me.GroupBox6)
-        Me.GroupBox6.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.GroupBox6.Location = New System.Drawing.Point(10, 491)
+        Me.GroupBox6.Location = New System.Drawing.Point(540, 466)
         Me.GroupBox6.Name = "GroupBox6"
-        Me.GroupBox6.Size = New System.Drawing.Size(465, 24)
-        Me.GroupBox6.Text = "GroupBox6"
+        Me.GroupBox6.Size = New System.Drawing.Size(420, 272)
+        Me.GroupBox6.Text = "具体的内容／対応するケア項目"
+        '
+        'TextBox2
+        '
+        Me.GroupBox6.Controls.Add(Me.TextBox2)
+        Me.TextBox2.Multiline = True
+        Me.TextBox2.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.TextBox2.Location = New System.Drawing.Point(8, 18)
+        Me.TextBox2.Name = "TextBox2"
+        Me.TextBox2.Size = New System.Drawing.Size(404, 246)
+        Me.TextBox2.Tag = "具体的内容,varchar"
+        '
+        'Label13
+        '
+        Me.Panel1.Controls.Add(Me.Label13)
+        Me.Label13.Location = New System.Drawing.Point(10, 746)
+        Me.Label13.Name = "Label13"
+        Me.Label13.Size = New System.Drawing.Size(700, 16)
+        Me.Label13.Text = "※代替ケアとは、自立支援あるいはＱＯＬ向上のために、他のケアの導入を検討。"
         '
         'GroupBox7
         '
         Me.Panel1.Controls.Add(Me.GroupBox7)
-        '
-        'Label13
-        '
-        Me.GroupBox7.Controls.Add(Me.Label13)
-        Me.Label13.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label13.AutoSize = True
-        Me.Label13.Location = New System.Drawing.Point(8, 18)
-        Me.Label13.Name = "Label13"
-        Me.Label13.Size = New System.Drawing.Size(120, 12)
-        Me.Label13.Text = "Label13"
-        Me.GroupBox7.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.GroupBox7.Location = New System.Drawing.Point(10, 523)
+        Me.GroupBox7.Location = New System.Drawing.Point(10, 766)
         Me.GroupBox7.Name = "GroupBox7"
-        Me.GroupBox7.Size = New System.Drawing.Size(465, 38)
-        Me.GroupBox7.Text = "GroupBox7"
+        Me.GroupBox7.Size = New System.Drawing.Size(10, 10)
+        Me.GroupBox7.Text = ""
+        Me.GroupBox7.Visible = False
         '
         'gb問題課題
         '
         Me.gb問題課題 = New System.Windows.Forms.GroupBox()
         Me.Panel1.Controls.Add(Me.gb問題課題)
-        Me.gb問題課題.Location = New System.Drawing.Point(10, 700)
+        Me.gb問題課題.Location = New System.Drawing.Point(10, 466)
         Me.gb問題課題.Name = "gb問題課題"
-        Me.gb問題課題.Size = New System.Drawing.Size(465, 272)
+        Me.gb問題課題.Size = New System.Drawing.Size(500, 272)
         Me.gb問題課題.Text = "問題点や解決すべき課題等（有・立案）"
         Me.chk問題課題_有_1 = New System.Windows.Forms.CheckBox()
         Me.gb問題課題.Controls.Add(Me.chk問題課題_有_1)
