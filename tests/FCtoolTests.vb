@@ -78,7 +78,9 @@ Public Class FCtoolTests
     End Function
 
     Private Function Close(f As Form1) As String()
-        ' Balloons are taken down before the form goes.
+        ' The timer's pass ends and balloons are taken down before the form goes.
+        f.Timer_Enabled = False
+        Pump(Function() Not f.nowExec)
         CType(M(f, "NotifyIcon1"), NotifyIcon).Visible = False
         f.Dispose()
         Dim lines As String() = Calls()

@@ -752,7 +752,8 @@ Public Class Form1
 
         NotifyIcon1.BalloonTipText = msg
         NotifyIcon1.Visible = True
-        Invoke(Sub() NotifyIcon1.ShowBalloonTip(500)) ' on the UI thread: Mono paints a balloon on the thread that shows it
+        ' on the UI thread: Mono paints a balloon on the thread that shows it; a tick's message after the form is gone shows none
+        If IsHandleCreated Then Invoke(Sub() NotifyIcon1.ShowBalloonTip(500))
 
         If 強制表示 Then
             If リセット表示 Then
