@@ -90,6 +90,14 @@ Public Class FCWebAccessTests
         End Using
     End Sub
 
+    ''' <summary>pnn on an office with nothing to send uploads nothing, and the account refresh its full export asks for then succeeds.</summary>
+    <Fact>
+    Public Sub SyncWithNothingToSendSucceeds()
+        _fx.Fresh()
+        _fx.Sql("Delete From [M_利用者_個人]; Delete From [M_登録情報_職員]; Delete From [T_サービス計画_介護支援経過]")
+        Assert.Equal("00000000", _fx.Run("pnn"))
+    End Sub
+
     ''' <summary>Rows the server holds for the office (.kif, named by their key) reach the database, and the server is told to drop them.</summary>
     <Fact>
     Public Sub SyncWritesServerRowsIntoTheDatabase()
@@ -166,10 +174,12 @@ Public Class FCWebAccessTests
         Assert.True(IO.File.Exists(file))
     End Sub
 
+    ''' <summary>A wrong administrator ID or password gets the codes 005 names to the user as such (####9901, ####9902).</summary>
     <Fact>
     Public Sub ResetNeedsTheAdministrator()
         _fx.Fresh()
-        Assert.Equal("96000002", _fx.Run("del", "admin", "wrong"))
+        Assert.Equal("96009901", _fx.Run("del", "nobody", "secret"))
+        Assert.Equal("96009902", _fx.Run("del", "admin", "wrong"))
         Assert.Equal("00000000", _fx.Run("del", "admin", "secret"))
         Assert.False(Directory.Exists(_fx.Account()))
     End Sub
@@ -185,6 +195,14 @@ Public Class FCWebAccessTests
         Assert.Equal("00000000", _fx.Run("gum", "1.0.0.5"))
         Assert.Equal("00100000 1.0.0.5", _fx.Run("gum", "1.0.0.1"))
         Assert.Equal("v5", File.ReadAllText(Path.Combine(_fx.ExeDir, "Web_Download", "FCtool.txt")))
+    End Sub
+
+    ''' <summary>After a reset the facility info 005 sends first on its restart registers the office anew, with no mismatch.</summary>
+    <Fact>
+    Public Sub FacilityInfoRegistersTheOfficeAgainAfterAReset()
+        _fx.Fresh()
+        Assert.Equal("00000000", _fx.Run("del", "admin", "secret"))
+        Assert.Equal("00000000 " & _fx.Key, _fx.Run("ufi"))
     End Sub
 
     <Fact>

@@ -121,7 +121,8 @@ Module Program
 
     ''' <summary>The one-line answer of a page, or Nothing for a page this server does not have.</summary>
     Private Function Answer_(page As String, req As Request) As String
-        Dim acct As Account = Account.Open(req.Field("jn"), req.Field("ci"), page = "getlatestdate.php")
+        ' The first request and the facility registration (005 sends it first, also after a reset) open a new account.
+        Dim acct As Account = Account.Open(req.Field("jn"), req.Field("ci"), page = "getlatestdate.php" OrElse page = "faclinfoset.php")
         Select Case page
             Case "getlatestdate.php"
                 If acct Is Nothing Then Return "0001"
@@ -150,7 +151,8 @@ Module Program
             Case "refreshaccount.php"
                 ' The full upload that asked for this refresh replaces what the account held before.
                 Dim zips = Directory.GetFiles(acct.Dir("uploads"), "*.zip").OrderBy(Function(p) Path.GetFileName(p)).ToList()
-                If zips.Count = 0 Then Return "0003"
+                ' A full export with nothing to send (an office without rows) uploaded nothing: nothing to replace.
+                If zips.Count = 0 Then Return "0000"
                 Dim last As String = Path.GetFileNameWithoutExtension(zips.Last())
                 For Each z In zips
                     If Not Path.GetFileNameWithoutExtension(z).EndsWith(last.Substring(last.LastIndexOf("_"c))) Then File.Delete(z)
@@ -179,7 +181,9 @@ Module Program
                 acct.Store()
                 Return If(changed, "0001", "0000")
             Case "resetfacl.php"
-                If AdminId = "" OrElse req.Field("ad") <> AdminId OrElse req.Field("pw") <> AdminPw Then Return "0002"
+                ' 9901 an unknown administrator ID, 9902 a wrong password: 005 tells the user either as such.
+                If AdminId = "" OrElse req.Field("ad") <> AdminId Then Return "9901"
+                If req.Field("pw") <> AdminPw Then Return "9902"
                 Directory.Delete(acct.Dir(""), True)
                 Return "0000"
             Case "deleteCSV.php"
