@@ -109,6 +109,25 @@ Public Class ProviderPlanTests
         Assert.DoesNotContain(texts, Function(t) t.Contains("FK_利用者") OrElse t.Contains("登録seq番号") OrElse t = "KYリハ_1")
     End Sub
 
+    ''' <summary>The rehabilitation plan's 合併疾患・コントロール状態 is saved, shown again and printed (its table and data class lacked the column, so the box was bound to nothing).</summary>
+    <Fact>
+    Public Sub RehabPlan_ComplicationsSavedReopenedAndPrinted()
+        AddClient("KYリハ_2")
+        Dim s As New cリハビリテーション実施計画書
+        s.クライアントForm_Myプログラム開始()
+        s.カテゴリ別共通リスト_Click("KYリハ_2")
+        s.InvokeClearData()
+        s.Invoke新規作成時DataSet(#6/1/2024#, Nothing, "", Nothing)
+        s.InvokeData2Screen()
+        s.PropData.ItemList.First(Function(i) i.DB_項目名 = "合併疾患・コントロール状態").画面_コントロール.Text = "糖尿病（内服で安定）"
+        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True))
+        Dim s2 As New cリハビリテーション実施計画書
+        s2.クライアントForm_Myプログラム開始()
+        s2.カテゴリ別共通リスト_Click("KYリハ_2")
+        Assert.Equal("糖尿病（内服で安定）", s2.PropData.ItemList.First(Function(i) i.DB_項目名 = "合併疾患・コントロール状態").画面_コントロール.Text)
+        Assert.Contains("糖尿病（内服で安定）", PrintJobTestsB.Preview(Sub() s2.InvokePrintData()))
+    End Sub
+
     ''' <summary>The pharmacist's medical-information sheet opens on its month list (read from its table) and, having no 新規 button, takes the client and month of the selected month for a new sheet.</summary>
     <Fact>
     Public Sub PharmacistInfoSheet_OpensWithTheSelectedMonthsKeys()

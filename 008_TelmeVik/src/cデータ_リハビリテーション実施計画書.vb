@@ -268,6 +268,7 @@ Public Class cデータ_リハビリテーション実施計画書
     Public 心身機能_運動機能障害 As String
     Public 生活不活発病 As String
     Public 健康状態 As String
+    Public 合併疾患_中黒コントロール状態 As String
     Public 移動その他_重点項目 As String
     Public 移動その他_自立_C As Boolean
     Public 移動その他_自立_B As Boolean
@@ -600,7 +601,7 @@ Public Class cデータ_リハビリテーション実施計画書
     Private Sub Print計画書(ByVal タイトル As String, ByVal 最初のタブ As Integer, ByVal 最後のタブ As Integer, ByVal printWidth As Integer)
         Dim 値 As New Dictionary(Of String, String)
         For Each kv As KeyValuePair(Of String, String) In m項目一覧印刷.Get項目(Me, GetType(cデータ_リハビリテーション実施計画書))
-            値(kv.Key) = kv.Value
+            値(Convertフィールド名(en.フィールド名_変換モード.VB文字から特殊文字へ変換, kv.Key)) = kv.Value
         Next
         ' tab, place on the tab, tab name, caption, value
         Dim 行 As New List(Of Tuple(Of Integer, Integer, String, String, String))
