@@ -57,6 +57,28 @@ Public Class CarePlanTests
         Next
     End Sub
 
+    ''' <summary>A new plan (sheet 1) takes the care-plan office the client's card names, saved as its number, so the sheet 1 and sheet 2 prints name the office (the typed-in list stored the office's name, which the prints could not look up).</summary>
+    <Fact>
+    Public Sub CarePlan1_CardsOfficePrintedOnSheets1And2()
+        fc.AdoObj_Seq.ExecCmd("Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[有効フラグ]) Values ('KY計画_7','森','一子','1');Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[PK_被保険者証],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了],[支援事業者_番号1],[支援事業者_名称1_届出年月日]) Values ('KY計画_7','HK7','131011','0000012345','要介護１','2016/04/01','2027/03/31','2016/04/01','2027/03/31','1370000043','2016/04/01');Update [K_管理情報] Set [利用者_基本_更新日] = GetDate()")
+        mCashManager.ReloadCashData(True)
+        SelectClient("KY計画_7")
+        Dim s As New c計画書_計画書1
+        s.クライアントForm_Myプログラム開始()
+        s.InvokeClearData()
+        s.Invoke新規作成時DataSet(#10/1/2016#, Nothing, "", Nothing)
+        s.InvokeData2Screen()
+        s.新規作成時の処理()
+        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True))
+
+        Dim plan = cデータ_基本.MakeList(Of cデータ_計画書_計画書1)("T_サービス計画_居宅_計画書1", "[FK_利用者] = 'KY計画_7'", "", "")(0)
+        plan.Load計画書2_詳細行データ()
+        For Each rpt As DataDynamics.ActiveReports.ActiveReport In {New rpt居宅サービス計画書1(plan), New rpt居宅サービス計画書2(plan)}
+            rpt.Run()
+            Assert.Contains(rpt.Document.Pages(0).Items, Function(i) i.Text IsNot Nothing AndAlso i.Text.Contains("ケアプラン室"))
+        Next
+    End Sub
+
     ''' <summary>A saved plan (sheet 1) of the client.</summary>
     Private Shared Function AddPlan1(key As String) As cデータ_計画書_計画書1
         SelectClient(key)

@@ -159,6 +159,7 @@ Partial Class f計画書_計画書1
         Me.cmb支援事業所名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmb支援事業所名.Location = New System.Drawing.Point(196, 18)
         Me.cmb支援事業所名.Name = "cmb支援事業所名"
+        Me.cmb支援事業所名.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb支援事業所名.Tag = "支援事業所_番号,varchar"
         Me.cmb支援事業所名.Size = New System.Drawing.Size(150, 20)
         '
