@@ -119,6 +119,31 @@ Public Class DailyWorkTests
         Assert.Equal("男性", DirectCast(DirectCast(cb, ComboBox).SelectedItem, _請求viewer.cComboData).内部キー)
     End Sub
 
+    ''' <summary>The service kind chosen for a complaint (an own home-help office's kind) is saved, named in the list's サービス種類 column and on the printed reception sheet (the page had tick boxes of other columns where the code reads one kind, so nothing showed).</summary>
+    <Fact>
+    Public Sub Complaint_ChosenServiceKindListedAndPrinted()
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[有効フラグ],[種類11_訪問介護]) Values ('WJ11','1370000011','ヘルパー昭和','1','1');Insert Into [M_登録情報_自社] ([自己_PK_事業所_11]) Select 'WJ11' Where Not Exists (Select 1 From [M_登録情報_自社]);Update [M_登録情報_自社] Set [自己_PK_事業所_11] = 'WJ11';Update [K_管理情報] Set [自社情報_更新日] = GetDate(),[サービス事業所情報_更新日] = GetDate()")
+        End Using
+        TelmeVik.fc.Is体験版モード = True : _請求viewer.PropRes.IsUserAdmin = True ' the trial licenses every kind, as for a new user
+        mCashManager.ReloadCashData(True)
+        mCashManager.Set認証適用後の自社のFK_サービス提供事業所List(Nothing) ' as the login does
+        Dim s = NewComplaint()
+        Dim cmb = C(Of ComboBox)(s, "cmb苦情対象サービス種類")
+        cmb.SelectedItem = cmb.Items.Cast(Of _請求viewer.cComboData)().First(Function(i) i.内部キー = "11")
+        C(Of TextBox)(s, "txt問合せ_内容").Text = "訪問介護の苦情"
+        C(Of CheckBox)(s, "chk非表示").Checked = True ' listed with 全表示, so the other complaint tests don't see it
+        C(Of MyTime)(s, "MyTime2").Text = "11:00"
+        Assert.True(s.InvokeScreen2Data())
+        Assert.True(TelmeVikClientScreenTests.Answered(Function() s.InvokeSaveData(True)))
+        Dim s2 = Started(Of cV4_日常業務_苦情処理)()
+        C(Of CheckBox)(s2, "chk全表示").Checked = True
+        Dim row = C(Of MyGradSelectList)(s2, "lst問合せ").List.Cast(Of _請求viewer.cComboData)().Single(Function(r) r.表示テキスト情報.Any(Function(x) x.表示テキスト = "訪問介護"))
+        s2.InvokeLoadData("[更新キー] = '{0}'", row.内部キー)
+        s2.InvokeData2Screen()
+        Assert.Contains("訪問介護", PrintJobTestsB.Preview(Sub() s2.InvokePrintData()))
+    End Sub
+
     ''' <summary>The clients' name labels of the client panel and of the assigned-staff screen are as tall as their 12-pt font needs: Mono draws no text that does not fit, so the kanji name stood blank.</summary>
     <Fact>
     Public Sub ClientNameLabels_FitTheirFont()

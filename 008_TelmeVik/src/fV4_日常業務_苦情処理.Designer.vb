@@ -87,6 +87,7 @@ Partial Class fV4_日常業務_苦情処理
         Me.chk相談者_氏名 = New System.Windows.Forms.TextBox()
         Me.chk相談者_郵便番号 = New System.Windows.Forms.TextBox()
         Me.chk相談者_都道府県 = New System.Windows.Forms.TextBox()
+        Me.cmb苦情対象サービス種類 = New System.Windows.Forms.ComboBox()
         Me.chk種類_11 = New System.Windows.Forms.CheckBox()
         Me.chk種類_12 = New System.Windows.Forms.CheckBox()
         Me.chk種類_13 = New System.Windows.Forms.CheckBox()
@@ -526,9 +527,19 @@ Partial Class fV4_日常業務_苦情処理
         Me.base居住用_サービス種類.Name = "base居住用_サービス種類"
         Me.base居住用_サービス種類.Size = New System.Drawing.Size(470, 84)
         '
+        'cmb苦情対象サービス種類
+        '
+        Me.base居住用_サービス種類.Controls.Add(Me.cmb苦情対象サービス種類)
+        Me.cmb苦情対象サービス種類.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmb苦情対象サービス種類.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.cmb苦情対象サービス種類.Location = New System.Drawing.Point(4, 2)
+        Me.cmb苦情対象サービス種類.Name = "cmb苦情対象サービス種類"
+        Me.cmb苦情対象サービス種類.Size = New System.Drawing.Size(200, 20)
+        Me.cmb苦情対象サービス種類.Tag = "苦情対象サービス種類,varchar,16"
+        '
         'chk種類_11
         '
-        Me.base居住用_サービス種類.Controls.Add(Me.chk種類_11)
+        Me.baseサービス種類.Controls.Add(Me.chk種類_11)
         Me.chk種類_11.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.chk種類_11.AutoSize = True
         Me.chk種類_11.Location = New System.Drawing.Point(4, 2)
@@ -539,7 +550,7 @@ Partial Class fV4_日常業務_苦情処理
         '
         'chk種類_12
         '
-        Me.base居住用_サービス種類.Controls.Add(Me.chk種類_12)
+        Me.baseサービス種類.Controls.Add(Me.chk種類_12)
         Me.chk種類_12.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.chk種類_12.AutoSize = True
         Me.chk種類_12.Location = New System.Drawing.Point(97, 2)
@@ -550,7 +561,7 @@ Partial Class fV4_日常業務_苦情処理
         '
         'chk種類_13
         '
-        Me.base居住用_サービス種類.Controls.Add(Me.chk種類_13)
+        Me.baseサービス種類.Controls.Add(Me.chk種類_13)
         Me.chk種類_13.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.chk種類_13.AutoSize = True
         Me.chk種類_13.Location = New System.Drawing.Point(190, 2)
@@ -561,7 +572,7 @@ Partial Class fV4_日常業務_苦情処理
         '
         'chk種類_14
         '
-        Me.base居住用_サービス種類.Controls.Add(Me.chk種類_14)
+        Me.baseサービス種類.Controls.Add(Me.chk種類_14)
         Me.chk種類_14.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.chk種類_14.AutoSize = True
         Me.chk種類_14.Location = New System.Drawing.Point(283, 2)
@@ -572,7 +583,7 @@ Partial Class fV4_日常業務_苦情処理
         '
         'chk種類_15
         '
-        Me.base居住用_サービス種類.Controls.Add(Me.chk種類_15)
+        Me.baseサービス種類.Controls.Add(Me.chk種類_15)
         Me.chk種類_15.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.chk種類_15.AutoSize = True
         Me.chk種類_15.Location = New System.Drawing.Point(376, 2)
@@ -583,7 +594,7 @@ Partial Class fV4_日常業務_苦情処理
         '
         'chk種類_16
         '
-        Me.base居住用_サービス種類.Controls.Add(Me.chk種類_16)
+        Me.baseサービス種類.Controls.Add(Me.chk種類_16)
         Me.chk種類_16.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.chk種類_16.AutoSize = True
         Me.chk種類_16.Location = New System.Drawing.Point(4, 22)
@@ -594,7 +605,7 @@ Partial Class fV4_日常業務_苦情処理
         '
         'chk種類_17
         '
-        Me.base居住用_サービス種類.Controls.Add(Me.chk種類_17)
+        Me.baseサービス種類.Controls.Add(Me.chk種類_17)
         Me.chk種類_17.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.chk種類_17.AutoSize = True
         Me.chk種類_17.Location = New System.Drawing.Point(97, 22)
@@ -605,7 +616,7 @@ Partial Class fV4_日常業務_苦情処理
         '
         'chk種類_21
         '
-        Me.base居住用_サービス種類.Controls.Add(Me.chk種類_21)
+        Me.baseサービス種類.Controls.Add(Me.chk種類_21)
         Me.chk種類_21.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.chk種類_21.AutoSize = True
         Me.chk種類_21.Location = New System.Drawing.Point(190, 22)
@@ -616,7 +627,7 @@ Partial Class fV4_日常業務_苦情処理
         '
         'chk種類_22
         '
-        Me.base居住用_サービス種類.Controls.Add(Me.chk種類_22)
+        Me.baseサービス種類.Controls.Add(Me.chk種類_22)
         Me.chk種類_22.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.chk種類_22.AutoSize = True
         Me.chk種類_22.Location = New System.Drawing.Point(283, 22)
@@ -627,7 +638,7 @@ Partial Class fV4_日常業務_苦情処理
         '
         'chk種類_31
         '
-        Me.base居住用_サービス種類.Controls.Add(Me.chk種類_31)
+        Me.baseサービス種類.Controls.Add(Me.chk種類_31)
         Me.chk種類_31.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.chk種類_31.AutoSize = True
         Me.chk種類_31.Location = New System.Drawing.Point(376, 22)
@@ -638,7 +649,7 @@ Partial Class fV4_日常業務_苦情処理
         '
         'chk種類_32
         '
-        Me.base居住用_サービス種類.Controls.Add(Me.chk種類_32)
+        Me.baseサービス種類.Controls.Add(Me.chk種類_32)
         Me.chk種類_32.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.chk種類_32.AutoSize = True
         Me.chk種類_32.Location = New System.Drawing.Point(4, 42)
@@ -649,7 +660,7 @@ Partial Class fV4_日常業務_苦情処理
         '
         'chk種類_33
         '
-        Me.base居住用_サービス種類.Controls.Add(Me.chk種類_33)
+        Me.baseサービス種類.Controls.Add(Me.chk種類_33)
         Me.chk種類_33.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.chk種類_33.AutoSize = True
         Me.chk種類_33.Location = New System.Drawing.Point(97, 42)
@@ -660,7 +671,7 @@ Partial Class fV4_日常業務_苦情処理
         '
         'chk種類_51
         '
-        Me.base居住用_サービス種類.Controls.Add(Me.chk種類_51)
+        Me.baseサービス種類.Controls.Add(Me.chk種類_51)
         Me.chk種類_51.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.chk種類_51.AutoSize = True
         Me.chk種類_51.Location = New System.Drawing.Point(190, 42)
@@ -671,7 +682,7 @@ Partial Class fV4_日常業務_苦情処理
         '
         'chk種類_52
         '
-        Me.base居住用_サービス種類.Controls.Add(Me.chk種類_52)
+        Me.baseサービス種類.Controls.Add(Me.chk種類_52)
         Me.chk種類_52.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.chk種類_52.AutoSize = True
         Me.chk種類_52.Location = New System.Drawing.Point(283, 42)
@@ -682,7 +693,7 @@ Partial Class fV4_日常業務_苦情処理
         '
         'chk種類_71
         '
-        Me.base居住用_サービス種類.Controls.Add(Me.chk種類_71)
+        Me.baseサービス種類.Controls.Add(Me.chk種類_71)
         Me.chk種類_71.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.chk種類_71.AutoSize = True
         Me.chk種類_71.Location = New System.Drawing.Point(376, 42)
@@ -693,7 +704,7 @@ Partial Class fV4_日常業務_苦情処理
         '
         'chk種類_72
         '
-        Me.base居住用_サービス種類.Controls.Add(Me.chk種類_72)
+        Me.baseサービス種類.Controls.Add(Me.chk種類_72)
         Me.chk種類_72.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.chk種類_72.AutoSize = True
         Me.chk種類_72.Location = New System.Drawing.Point(4, 62)
@@ -704,7 +715,7 @@ Partial Class fV4_日常業務_苦情処理
         '
         'chk種類_73
         '
-        Me.base居住用_サービス種類.Controls.Add(Me.chk種類_73)
+        Me.baseサービス種類.Controls.Add(Me.chk種類_73)
         Me.chk種類_73.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.chk種類_73.AutoSize = True
         Me.chk種類_73.Location = New System.Drawing.Point(97, 62)
@@ -1425,6 +1436,7 @@ Partial Class fV4_日常業務_苦情処理
     Friend WithEvents chk相談者_氏名 As System.Windows.Forms.TextBox
     Friend WithEvents chk相談者_郵便番号 As System.Windows.Forms.TextBox
     Friend WithEvents chk相談者_都道府県 As System.Windows.Forms.TextBox
+    Friend WithEvents cmb苦情対象サービス種類 As System.Windows.Forms.ComboBox
     Friend WithEvents chk種類_11 As System.Windows.Forms.CheckBox
     Friend WithEvents chk種類_12 As System.Windows.Forms.CheckBox
     Friend WithEvents chk種類_13 As System.Windows.Forms.CheckBox
