@@ -134,6 +134,25 @@ Public Class CarePlanTests
         Assert.Equal("自宅", C(Of TextBox)(s2, "chk場所").Text)
     End Sub
 
+    ''' <summary>A service staff meeting's 開催時間 are entered in time boxes, saved and listed as from～to (date boxes stood on the time columns, so the list showed 00:00～00:00).</summary>
+    <Fact>
+    Public Sub ServiceMeeting_TimesSavedAndListed()
+        Dim plan = AddPlan1("KY会議_2")
+        Dim s As New c計画書_サービス担当者会議
+        s.クライアントForm_Myプログラム開始()
+        s.InvokeClearData()
+        s.Invoke新規作成時DataSet(#5/10/2024#, plan, "", Nothing)
+        C(Of MyDate)(s, "date開催日")._My日付 = #5/10/2024#
+        C(Of MyTime)(s, "date開始時間").Text = "10:00"
+        C(Of MyTime)(s, "date終了時間").Text = "11:30"
+        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True))
+
+        Dim s2 As New c計画書_サービス担当者会議
+        s2.クライアントForm_Myプログラム開始()
+        Assert.EndsWith(" 10:00～11:30", C(Of ComboBox)(s2, "cmb会議作成日").Text)
+        Assert.Equal("11:30", C(Of MyTime)(s2, "date終了時間").Text)
+    End Sub
+
     ''' <summary>A service-use application (home help) is saved through the screen's 保存 button with its client and service kind, listed when the screen reopens and read back.</summary>
     <Fact>
     Public Sub ServiceApplication_SavedByButtonAndListed()

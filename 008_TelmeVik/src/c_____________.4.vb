@@ -335,7 +335,11 @@ Public Class c計画書_サービス担当者会議
             ' base runs.
             .txt出席者.Text = sb.ToString
         End With
-        Return MyBase.InvokeScreen2Data()
+        Dim isOK As Boolean = MyBase.InvokeScreen2Data()
+        ' The time boxes give the time alone (on 1900/01/01): the times are held on the meeting day.
+        mData.開始時間 = cV4_日常業務_苦情処理.受付日の時刻(mData.開催日, クライアントForm.date開始時間, mData.開始時間)
+        mData.終了時間 = cV4_日常業務_苦情処理.受付日の時刻(mData.開催日, クライアントForm.date終了時間, mData.終了時間)
+        Return isOK
     End Function
 
     Public Overrides Function InvokeSaveData(isNew As Boolean) As Boolean

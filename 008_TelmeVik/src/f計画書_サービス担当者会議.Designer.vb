@@ -38,10 +38,10 @@ Partial Class f計画書_サービス担当者会議
         Me.chk検討した項目 = New System.Windows.Forms.TextBox()
         Me.ttb検討内容 = New TelmeVik.TransTextbox()
         Me.ttb残された課題 = New TelmeVik.TransTextbox()
-        Me.date終了時間 = New TelmeVik.MyDate()
+        Me.date終了時間 = New TelmeVik.MyTime()
         Me.chk結論 = New System.Windows.Forms.TextBox()
         Me.date開催日 = New TelmeVik.MyDate()
-        Me.date開始時間 = New TelmeVik.MyDate()
+        Me.date開始時間 = New TelmeVik.MyTime()
         Me.lblCap開催日 = New System.Windows.Forms.Label()
         Me.lblCap回数 = New System.Windows.Forms.Label()
         Me.lblCap計画書1作成日 = New System.Windows.Forms.Label()
@@ -183,14 +183,14 @@ Partial Class f計画書_サービス担当者会議
         Me.Controls.Add(Me.date開始時間)
         Me.date開始時間.Location = New System.Drawing.Point(576, 177)
         Me.date開始時間.Name = "date開始時間"
-        Me.date開始時間.Size = New System.Drawing.Size(125, 19)
+        Me.date開始時間.Size = New System.Drawing.Size(40, 19)
         Me.date開始時間.Tag = "開始時間,datetime"
         '
         'lblCap終了時間
         '
         Me.Controls.Add(Me.lblCap終了時間)
         Me.lblCap終了時間.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lblCap終了時間.Location = New System.Drawing.Point(704, 180)
+        Me.lblCap終了時間.Location = New System.Drawing.Point(620, 180)
         Me.lblCap終了時間.Name = "lblCap終了時間"
         Me.lblCap終了時間.Size = New System.Drawing.Size(16, 16)
         Me.lblCap終了時間.Text = "～"
@@ -198,9 +198,9 @@ Partial Class f計画書_サービス担当者会議
         'date終了時間
         '
         Me.Controls.Add(Me.date終了時間)
-        Me.date終了時間.Location = New System.Drawing.Point(722, 177)
+        Me.date終了時間.Location = New System.Drawing.Point(638, 177)
         Me.date終了時間.Name = "date終了時間"
-        Me.date終了時間.Size = New System.Drawing.Size(125, 19)
+        Me.date終了時間.Size = New System.Drawing.Size(40, 19)
         Me.date終了時間.Tag = "終了時間,datetime"
         '
         'lblCap所属
@@ -419,10 +419,10 @@ Partial Class f計画書_サービス担当者会議
     Friend WithEvents chk検討した項目 As System.Windows.Forms.TextBox
     Friend WithEvents ttb検討内容 As TelmeVik.TransTextbox
     Friend WithEvents ttb残された課題 As TelmeVik.TransTextbox
-    Friend WithEvents date終了時間 As TelmeVik.MyDate
+    Friend WithEvents date終了時間 As TelmeVik.MyTime
     Friend WithEvents chk結論 As System.Windows.Forms.TextBox
     Friend WithEvents date開催日 As TelmeVik.MyDate
-    Friend WithEvents date開始時間 As TelmeVik.MyDate
+    Friend WithEvents date開始時間 As TelmeVik.MyTime
     Friend WithEvents lblCap開催日 As System.Windows.Forms.Label
     Friend WithEvents lblCap回数 As System.Windows.Forms.Label
     Friend WithEvents lblCap計画書1作成日 As System.Windows.Forms.Label
