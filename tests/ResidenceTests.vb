@@ -105,4 +105,26 @@ Public Class ResidenceTests
                   End Function
         Assert.True(top("対象月件数： 1件" & Environment.NewLine & "対象月合計： \1,000") < top("対象月件数： 1件") - 3)
     End Sub
+
+    ''' <summary>
+    ''' 居住利用 月単位設定 draws the captions of its fee columns and the month's counts and sums where the page lays them:
+    ''' each label is high enough for its 9-pt text (12 px high, Mono drew none) and the first caption, which the page
+    ''' sends to the back, stays before the form's background picture.
+    ''' </summary>
+    <Fact>
+    Public Sub ResidenceMonthlyPage_DrawsItsCaptionsAndTotals()
+        GetType(fc).Assembly.GetType("TelmeVik.Run").GetField("PageNo").SetValue(Nothing, 0)
+        Dim s = DailyWorkTests.Started(Of c利用管理_居住利用_共通_全利用者)()
+        Dim picture = s.画面_背景Picture
+        For Each list In {"mLabelカラム名称List", "mLabelカラム件数List", "mLabelカラム金額List"}
+            For Each l As Label In CType(PrintJobTests.Friendly(s, list), Label())
+                l.Text = If(list.EndsWith("名称List"), "［　　食費　　］", "計 1 件")
+                Using b As New Drawing.Bitmap(l.Width, l.Height)
+                    l.DrawToBitmap(b, New Drawing.Rectangle(0, 0, b.Width, b.Height))
+                    Assert.True(Enumerable.Range(0, b.Height).Any(Function(y) Enumerable.Range(0, b.Width).Any(Function(x) b.GetPixel(x, y).R < 128)), l.Name)
+                End Using
+                Assert.False(l.Parent Is picture.Parent AndAlso l.Parent.Controls.GetChildIndex(l) > l.Parent.Controls.GetChildIndex(picture), l.Name)
+            Next
+        Next
+    End Sub
 End Class

@@ -134,7 +134,7 @@ Partial Class f利用管理_居住利用_個人別
         Me.lbl姓_かな.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl姓_かな.Location = New System.Drawing.Point(20, 108)
         Me.lbl姓_かな.Name = "lbl姓_かな"
-        Me.lbl姓_かな.Size = New System.Drawing.Size(60, 12)
+        Me.lbl姓_かな.Size = New System.Drawing.Size(60, 14)
         Me.lbl姓_かな.TabIndex = 6
         Me.lbl姓_かな.Text = ""
         '
@@ -143,7 +143,7 @@ Partial Class f利用管理_居住利用_個人別
         Me.lbl名_かな.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl名_かな.Location = New System.Drawing.Point(84, 108)
         Me.lbl名_かな.Name = "lbl名_かな"
-        Me.lbl名_かな.Size = New System.Drawing.Size(60, 12)
+        Me.lbl名_かな.Size = New System.Drawing.Size(60, 14)
         Me.lbl名_かな.TabIndex = 7
         Me.lbl名_かな.Text = ""
         '
@@ -180,7 +180,7 @@ Partial Class f利用管理_居住利用_個人別
         Me.lblタイトル部屋情報.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblタイトル部屋情報.Location = New System.Drawing.Point(160, 124)
         Me.lblタイトル部屋情報.Name = "lblタイトル部屋情報"
-        Me.lblタイトル部屋情報.Size = New System.Drawing.Size(150, 12)
+        Me.lblタイトル部屋情報.Size = New System.Drawing.Size(150, 14)
         Me.lblタイトル部屋情報.TabIndex = 11
         Me.lblタイトル部屋情報.Text = ""
         '
@@ -235,6 +235,7 @@ Partial Class f利用管理_居住利用_個人別
         'Label28
         '
         Me.Label28.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label28.AutoSize = True
         Me.Label28.Location = New System.Drawing.Point(270, 146)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(90, 12)
@@ -244,6 +245,7 @@ Partial Class f利用管理_居住利用_個人別
         'Label29
         '
         Me.Label29.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label29.AutoSize = True
         Me.Label29.Location = New System.Drawing.Point(361, 146)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(90, 12)
@@ -253,6 +255,7 @@ Partial Class f利用管理_居住利用_個人別
         'Label32
         '
         Me.Label32.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label32.AutoSize = True
         Me.Label32.Location = New System.Drawing.Point(452, 146)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(90, 12)
@@ -262,6 +265,7 @@ Partial Class f利用管理_居住利用_個人別
         'Label34
         '
         Me.Label34.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label34.AutoSize = True
         Me.Label34.Location = New System.Drawing.Point(543, 146)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(90, 12)
@@ -271,6 +275,7 @@ Partial Class f利用管理_居住利用_個人別
         'Label33
         '
         Me.Label33.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label33.AutoSize = True
         Me.Label33.Location = New System.Drawing.Point(634, 146)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(90, 12)
@@ -280,6 +285,7 @@ Partial Class f利用管理_居住利用_個人別
         'Label4
         '
         Me.Label4.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label4.AutoSize = True
         Me.Label4.Location = New System.Drawing.Point(725, 146)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(90, 12)
@@ -354,7 +360,7 @@ Partial Class f利用管理_居住利用_個人別
         Me.Label15.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label15.Location = New System.Drawing.Point(160, 610)
         Me.Label15.Name = "Label15"
-        Me.Label15.Size = New System.Drawing.Size(90, 12)
+        Me.Label15.Size = New System.Drawing.Size(90, 14)
         Me.Label15.TabIndex = 30
         Me.Label15.Text = ""
         '
@@ -364,7 +370,7 @@ Partial Class f利用管理_居住利用_個人別
         Me.Label3.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label3.Location = New System.Drawing.Point(308, 592)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(78, 12)
+        Me.Label3.Size = New System.Drawing.Size(78, 14)
         Me.Label3.TabIndex = 31
         Me.Label3.Text = ""
         '
@@ -374,7 +380,7 @@ Partial Class f利用管理_居住利用_個人別
         Me.Label6.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label6.Location = New System.Drawing.Point(399, 592)
         Me.Label6.Name = "Label6"
-        Me.Label6.Size = New System.Drawing.Size(78, 12)
+        Me.Label6.Size = New System.Drawing.Size(78, 14)
         Me.Label6.TabIndex = 32
         Me.Label6.Text = ""
         '
@@ -384,7 +390,7 @@ Partial Class f利用管理_居住利用_個人別
         Me.Label10.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label10.Location = New System.Drawing.Point(490, 592)
         Me.Label10.Name = "Label10"
-        Me.Label10.Size = New System.Drawing.Size(78, 12)
+        Me.Label10.Size = New System.Drawing.Size(78, 14)
         Me.Label10.TabIndex = 33
         Me.Label10.Text = ""
         '
@@ -394,7 +400,7 @@ Partial Class f利用管理_居住利用_個人別
         Me.Label40.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label40.Location = New System.Drawing.Point(581, 592)
         Me.Label40.Name = "Label40"
-        Me.Label40.Size = New System.Drawing.Size(78, 12)
+        Me.Label40.Size = New System.Drawing.Size(78, 14)
         Me.Label40.TabIndex = 34
         Me.Label40.Text = ""
         '
@@ -404,7 +410,7 @@ Partial Class f利用管理_居住利用_個人別
         Me.Label42.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label42.Location = New System.Drawing.Point(672, 592)
         Me.Label42.Name = "Label42"
-        Me.Label42.Size = New System.Drawing.Size(78, 12)
+        Me.Label42.Size = New System.Drawing.Size(78, 14)
         Me.Label42.TabIndex = 35
         Me.Label42.Text = ""
         '
@@ -414,7 +420,7 @@ Partial Class f利用管理_居住利用_個人別
         Me.Label11.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label11.Location = New System.Drawing.Point(763, 592)
         Me.Label11.Name = "Label11"
-        Me.Label11.Size = New System.Drawing.Size(78, 12)
+        Me.Label11.Size = New System.Drawing.Size(78, 14)
         Me.Label11.TabIndex = 36
         Me.Label11.Text = ""
         '
@@ -424,7 +430,7 @@ Partial Class f利用管理_居住利用_個人別
         Me.Label22.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label22.Location = New System.Drawing.Point(308, 610)
         Me.Label22.Name = "Label22"
-        Me.Label22.Size = New System.Drawing.Size(78, 12)
+        Me.Label22.Size = New System.Drawing.Size(78, 14)
         Me.Label22.TabIndex = 37
         Me.Label22.Text = ""
         '
@@ -434,7 +440,7 @@ Partial Class f利用管理_居住利用_個人別
         Me.Label21.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label21.Location = New System.Drawing.Point(399, 610)
         Me.Label21.Name = "Label21"
-        Me.Label21.Size = New System.Drawing.Size(78, 12)
+        Me.Label21.Size = New System.Drawing.Size(78, 14)
         Me.Label21.TabIndex = 38
         Me.Label21.Text = ""
         '
@@ -444,7 +450,7 @@ Partial Class f利用管理_居住利用_個人別
         Me.Label18.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label18.Location = New System.Drawing.Point(490, 610)
         Me.Label18.Name = "Label18"
-        Me.Label18.Size = New System.Drawing.Size(78, 12)
+        Me.Label18.Size = New System.Drawing.Size(78, 14)
         Me.Label18.TabIndex = 39
         Me.Label18.Text = ""
         '
@@ -454,7 +460,7 @@ Partial Class f利用管理_居住利用_個人別
         Me.Label38.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label38.Location = New System.Drawing.Point(581, 610)
         Me.Label38.Name = "Label38"
-        Me.Label38.Size = New System.Drawing.Size(78, 12)
+        Me.Label38.Size = New System.Drawing.Size(78, 14)
         Me.Label38.TabIndex = 40
         Me.Label38.Text = ""
         '
@@ -464,7 +470,7 @@ Partial Class f利用管理_居住利用_個人別
         Me.Label41.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label41.Location = New System.Drawing.Point(672, 610)
         Me.Label41.Name = "Label41"
-        Me.Label41.Size = New System.Drawing.Size(78, 12)
+        Me.Label41.Size = New System.Drawing.Size(78, 14)
         Me.Label41.TabIndex = 41
         Me.Label41.Text = ""
         '
@@ -474,7 +480,7 @@ Partial Class f利用管理_居住利用_個人別
         Me.Label16.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label16.Location = New System.Drawing.Point(763, 610)
         Me.Label16.Name = "Label16"
-        Me.Label16.Size = New System.Drawing.Size(78, 12)
+        Me.Label16.Size = New System.Drawing.Size(78, 14)
         Me.Label16.TabIndex = 42
         Me.Label16.Text = ""
         '

@@ -239,6 +239,7 @@ Partial Class f利用管理_居住利用_共通_全利用者
         'lbl家賃
         '
         Me.lbl家賃.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl家賃.AutoSize = True
         Me.lbl家賃.Location = New System.Drawing.Point(280, 146)
         Me.lbl家賃.Name = "lbl家賃"
         Me.lbl家賃.Size = New System.Drawing.Size(90, 12)
@@ -248,6 +249,7 @@ Partial Class f利用管理_居住利用_共通_全利用者
         'Label28
         '
         Me.Label28.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label28.AutoSize = True
         Me.Label28.Location = New System.Drawing.Point(370, 146)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(90, 12)
@@ -257,6 +259,7 @@ Partial Class f利用管理_居住利用_共通_全利用者
         'Label29
         '
         Me.Label29.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label29.AutoSize = True
         Me.Label29.Location = New System.Drawing.Point(460, 146)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(90, 12)
@@ -266,6 +269,7 @@ Partial Class f利用管理_居住利用_共通_全利用者
         'Label32
         '
         Me.Label32.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label32.AutoSize = True
         Me.Label32.Location = New System.Drawing.Point(550, 146)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(90, 12)
@@ -275,6 +279,7 @@ Partial Class f利用管理_居住利用_共通_全利用者
         'Label34
         '
         Me.Label34.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label34.AutoSize = True
         Me.Label34.Location = New System.Drawing.Point(640, 146)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(90, 12)
@@ -284,6 +289,7 @@ Partial Class f利用管理_居住利用_共通_全利用者
         'Label33
         '
         Me.Label33.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label33.AutoSize = True
         Me.Label33.Location = New System.Drawing.Point(730, 146)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(90, 12)
@@ -367,7 +373,7 @@ Partial Class f利用管理_居住利用_共通_全利用者
         Me.Label11.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label11.Location = New System.Drawing.Point(110, 592)
         Me.Label11.Name = "Label11"
-        Me.Label11.Size = New System.Drawing.Size(80, 12)
+        Me.Label11.Size = New System.Drawing.Size(80, 14)
         Me.Label11.TabIndex = 31
         Me.Label11.Text = ""
         '
@@ -377,7 +383,7 @@ Partial Class f利用管理_居住利用_共通_全利用者
         Me.Label16.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label16.Location = New System.Drawing.Point(110, 610)
         Me.Label16.Name = "Label16"
-        Me.Label16.Size = New System.Drawing.Size(80, 12)
+        Me.Label16.Size = New System.Drawing.Size(80, 14)
         Me.Label16.TabIndex = 32
         Me.Label16.Text = ""
         '
@@ -387,7 +393,7 @@ Partial Class f利用管理_居住利用_共通_全利用者
         Me.Label15.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label15.Location = New System.Drawing.Point(20, 610)
         Me.Label15.Name = "Label15"
-        Me.Label15.Size = New System.Drawing.Size(80, 12)
+        Me.Label15.Size = New System.Drawing.Size(80, 14)
         Me.Label15.TabIndex = 33
         Me.Label15.Text = ""
         '
@@ -397,7 +403,7 @@ Partial Class f利用管理_居住利用_共通_全利用者
         Me.Label1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label1.Location = New System.Drawing.Point(194, 592)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(78, 12)
+        Me.Label1.Size = New System.Drawing.Size(78, 14)
         Me.Label1.TabIndex = 34
         Me.Label1.Text = ""
         '
@@ -407,7 +413,7 @@ Partial Class f利用管理_居住利用_共通_全利用者
         Me.Label3.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label3.Location = New System.Drawing.Point(284, 592)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(78, 12)
+        Me.Label3.Size = New System.Drawing.Size(78, 14)
         Me.Label3.TabIndex = 35
         Me.Label3.Text = ""
         '
@@ -417,7 +423,7 @@ Partial Class f利用管理_居住利用_共通_全利用者
         Me.Label6.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label6.Location = New System.Drawing.Point(374, 592)
         Me.Label6.Name = "Label6"
-        Me.Label6.Size = New System.Drawing.Size(78, 12)
+        Me.Label6.Size = New System.Drawing.Size(78, 14)
         Me.Label6.TabIndex = 36
         Me.Label6.Text = ""
         '
@@ -427,7 +433,7 @@ Partial Class f利用管理_居住利用_共通_全利用者
         Me.Label10.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label10.Location = New System.Drawing.Point(464, 592)
         Me.Label10.Name = "Label10"
-        Me.Label10.Size = New System.Drawing.Size(78, 12)
+        Me.Label10.Size = New System.Drawing.Size(78, 14)
         Me.Label10.TabIndex = 37
         Me.Label10.Text = ""
         '
@@ -437,7 +443,7 @@ Partial Class f利用管理_居住利用_共通_全利用者
         Me.Label40.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label40.Location = New System.Drawing.Point(554, 592)
         Me.Label40.Name = "Label40"
-        Me.Label40.Size = New System.Drawing.Size(78, 12)
+        Me.Label40.Size = New System.Drawing.Size(78, 14)
         Me.Label40.TabIndex = 38
         Me.Label40.Text = ""
         '
@@ -447,7 +453,7 @@ Partial Class f利用管理_居住利用_共通_全利用者
         Me.Label42.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label42.Location = New System.Drawing.Point(644, 592)
         Me.Label42.Name = "Label42"
-        Me.Label42.Size = New System.Drawing.Size(78, 12)
+        Me.Label42.Size = New System.Drawing.Size(78, 14)
         Me.Label42.TabIndex = 39
         Me.Label42.Text = ""
         '
@@ -457,7 +463,7 @@ Partial Class f利用管理_居住利用_共通_全利用者
         Me.Label23.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label23.Location = New System.Drawing.Point(194, 610)
         Me.Label23.Name = "Label23"
-        Me.Label23.Size = New System.Drawing.Size(78, 12)
+        Me.Label23.Size = New System.Drawing.Size(78, 14)
         Me.Label23.TabIndex = 40
         Me.Label23.Text = ""
         '
@@ -467,7 +473,7 @@ Partial Class f利用管理_居住利用_共通_全利用者
         Me.Label22.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label22.Location = New System.Drawing.Point(284, 610)
         Me.Label22.Name = "Label22"
-        Me.Label22.Size = New System.Drawing.Size(78, 12)
+        Me.Label22.Size = New System.Drawing.Size(78, 14)
         Me.Label22.TabIndex = 41
         Me.Label22.Text = ""
         '
@@ -477,7 +483,7 @@ Partial Class f利用管理_居住利用_共通_全利用者
         Me.Label21.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label21.Location = New System.Drawing.Point(374, 610)
         Me.Label21.Name = "Label21"
-        Me.Label21.Size = New System.Drawing.Size(78, 12)
+        Me.Label21.Size = New System.Drawing.Size(78, 14)
         Me.Label21.TabIndex = 42
         Me.Label21.Text = ""
         '
@@ -487,7 +493,7 @@ Partial Class f利用管理_居住利用_共通_全利用者
         Me.Label18.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label18.Location = New System.Drawing.Point(464, 610)
         Me.Label18.Name = "Label18"
-        Me.Label18.Size = New System.Drawing.Size(78, 12)
+        Me.Label18.Size = New System.Drawing.Size(78, 14)
         Me.Label18.TabIndex = 43
         Me.Label18.Text = ""
         '
@@ -497,7 +503,7 @@ Partial Class f利用管理_居住利用_共通_全利用者
         Me.Label38.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label38.Location = New System.Drawing.Point(554, 610)
         Me.Label38.Name = "Label38"
-        Me.Label38.Size = New System.Drawing.Size(78, 12)
+        Me.Label38.Size = New System.Drawing.Size(78, 14)
         Me.Label38.TabIndex = 44
         Me.Label38.Text = ""
         '
@@ -507,7 +513,7 @@ Partial Class f利用管理_居住利用_共通_全利用者
         Me.Label41.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label41.Location = New System.Drawing.Point(644, 610)
         Me.Label41.Name = "Label41"
-        Me.Label41.Size = New System.Drawing.Size(78, 12)
+        Me.Label41.Size = New System.Drawing.Size(78, 14)
         Me.Label41.TabIndex = 45
         Me.Label41.Text = ""
         '
@@ -555,7 +561,7 @@ Partial Class f利用管理_居住利用_共通_全利用者
         Me.Controls.Add(Me.lbl居室情報)
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Button2)
-        Me.Controls.Add(Me.lbl家賃)
+        Me.PictureBox1.Controls.Add(Me.lbl家賃)
         Me.Controls.Add(Me.Label28)
         Me.Controls.Add(Me.Label29)
         Me.Controls.Add(Me.Label32)
