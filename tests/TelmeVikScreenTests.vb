@@ -127,7 +127,7 @@ Public Class TelmeVikClientScreenTests
     End Function
 
     ''' <summary>Adds a client through the basic screen's save path (which also selects the client); returns the client key.</summary>
-    Private Shared Function AddClient(sei As String, mei As String) As String
+    Private Shared Function AddClient(sei As String, mei As String, Optional mountainArea As Boolean = False) As String
         Dim s As New c利用者_基本画面
         s.InvokeClearData()
         C(Of TextBox)(s, "txt姓").Text = sei : C(Of TextBox)(s, "txt名").Text = mei
@@ -136,6 +136,7 @@ Public Class TelmeVikClientScreenTests
         C(Of MyDate)(s, "date生年月日")._My日付 = #3/4/1935#
         C(Of CheckBox)(s, "CheckBox16").Checked = True
         C(Of TextBox)(s, "txt住所１_本人").Text = "本町1-2"
+        C(Of CheckBox)(s, "CheckBox4").Checked = mountainArea
         Assert.True(s.InvokeScreen2Data() AndAlso s.IsDataOK(True) AndAlso s.InvokeSaveData(True))
         Return DirectCast(s.Getデータ_基本(), cデータ_利用者_基本).PK_利用者
     End Function
@@ -162,6 +163,14 @@ Public Class TelmeVikClientScreenTests
         Assert.False(C(Of CheckBox)(s2, "CheckBox1").Checked)
         mCashManager.ReloadCashData()
         Assert.True(mCashManager.Get利用者情報(key).IsYuko)
+    End Sub
+
+    ''' <summary>The 住所 group's 中山間地域に居住 box is saved with the client, so the cache the billing and the schedules read marks the client as living there (the box was captioned 「CheckBox4」 and saved nothing).</summary>
+    <Fact>
+    Public Sub ClientBasic_MountainAreaResidenceSaved()
+        Dim key = AddClient("中山", "太郎", True)
+        mCashManager.ReloadCashData()
+        Assert.True(mCashManager.Get利用者情報(key).Is中山間地域に居住)
     End Sub
 
     ''' <summary>Adds an insurer through the insurer master screen's save path; returns its record key.</summary>

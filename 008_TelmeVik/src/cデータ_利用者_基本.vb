@@ -37,6 +37,7 @@ Public Class cデータ_利用者_基本
     Public Email As String
     Public 世帯類型 As String
     Public 旧措置入所者 As Boolean
+    Public 中山間地域に居住 As Boolean
     Public 制度改正直前の短期入所利用_日数 As Integer
     Public 連絡先1_氏名, 連絡先1_関係, 連絡先1_郵便番号, 連絡先1_都道府県, 連絡先1_市区町村, 連絡先1_住所, 連絡先1_EMail As String
     Public 連絡先2_氏名, 連絡先2_関係, 連絡先2_郵便番号, 連絡先2_都道府県, 連絡先2_市区町村, 連絡先2_住所, 連絡先2_EMail As String

@@ -898,7 +898,8 @@ Partial Class f利用者_基本画面
         Me.CheckBox4.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.CheckBox4.AutoSize = True
         Me.CheckBox4.Name = "CheckBox4"
-        Me.CheckBox4.Text = "CheckBox4"
+        Me.CheckBox4.Tag = "中山間地域に居住,varchar"
+        Me.CheckBox4.Text = "中山間地域に居住"
         '
         'TextBox2
         '
