@@ -191,7 +191,7 @@ Partial Class f利用者_被保画面
         Me.lbl見出し_2.Name = "lbl見出し_2"
         Me.lbl見出し_2.Size = New System.Drawing.Size(126, 15)
         Me.lbl見出し_2.TabIndex = 10
-        Me.lbl見出し_2.Text = "支援事業者_担当者1"
+        Me.lbl見出し_2.Text = "支援事業者の担当者"
         Me.Controls.Add(Me.lbl見出し_2)
         '
         'hist支援事業者_担当者1
@@ -211,7 +211,7 @@ Partial Class f利用者_被保画面
         Me.lbl見出し_3.Name = "lbl見出し_3"
         Me.lbl見出し_3.Size = New System.Drawing.Size(126, 15)
         Me.lbl見出し_3.TabIndex = 12
-        Me.lbl見出し_3.Text = "支援事業者_担当者2"
+        Me.lbl見出し_3.Text = "2番目の担当者"
         Me.Controls.Add(Me.lbl見出し_3)
         '
         'hist支援事業者_担当者2
@@ -231,7 +231,7 @@ Partial Class f利用者_被保画面
         Me.lbl見出し_4.Name = "lbl見出し_4"
         Me.lbl見出し_4.Size = New System.Drawing.Size(126, 15)
         Me.lbl見出し_4.TabIndex = 14
-        Me.lbl見出し_4.Text = "支援事業者_担当者3"
+        Me.lbl見出し_4.Text = "3番目の担当者"
         Me.Controls.Add(Me.lbl見出し_4)
         '
         'hist支援事業者_担当者3
@@ -294,7 +294,7 @@ Partial Class f利用者_被保画面
         Me.lbl見出し_7.Name = "lbl見出し_7"
         Me.lbl見出し_7.Size = New System.Drawing.Size(90, 15)
         Me.lbl見出し_7.TabIndex = 20
-        Me.lbl見出し_7.Text = "認定申請_状態"
+        Me.lbl見出し_7.Text = "申請区分"
         Me.Controls.Add(Me.lbl見出し_7)
         '
         'cmb申請区分
@@ -316,7 +316,7 @@ Partial Class f利用者_被保画面
         Me.lbl見出し_8.Name = "lbl見出し_8"
         Me.lbl見出し_8.Size = New System.Drawing.Size(126, 15)
         Me.lbl見出し_8.TabIndex = 22
-        Me.lbl見出し_8.Text = "表示_有効期間_開始"
+        Me.lbl見出し_8.Text = "認定の有効期間(開始)"
         Me.Controls.Add(Me.lbl見出し_8)
         '
         'date有効期間_開始
@@ -336,7 +336,7 @@ Partial Class f利用者_被保画面
         Me.lbl見出し_9.Name = "lbl見出し_9"
         Me.lbl見出し_9.Size = New System.Drawing.Size(126, 15)
         Me.lbl見出し_9.TabIndex = 24
-        Me.lbl見出し_9.Text = "表示_有効期間_終了"
+        Me.lbl見出し_9.Text = "認定の有効期間(終了)"
         Me.Controls.Add(Me.lbl見出し_9)
         '
         'date有効期間_終了
@@ -356,7 +356,7 @@ Partial Class f利用者_被保画面
         Me.lbl見出し_10.Name = "lbl見出し_10"
         Me.lbl見出し_10.Size = New System.Drawing.Size(114, 15)
         Me.lbl見出し_10.TabIndex = 26
-        Me.lbl見出し_10.Text = "支援事業者_番号1"
+        Me.lbl見出し_10.Text = "居宅介護支援事業者"
         Me.Controls.Add(Me.lbl見出し_10)
         '
         'cmb支援事業者1
@@ -378,7 +378,7 @@ Partial Class f利用者_被保画面
         Me.lbl見出し_11.Name = "lbl見出し_11"
         Me.lbl見出し_11.Size = New System.Drawing.Size(170, 15)
         Me.lbl見出し_11.TabIndex = 28
-        Me.lbl見出し_11.Text = "支援事業者_名称1_届出年月日"
+        Me.lbl見出し_11.Text = "支援事業者の届出年月日"
         Me.Controls.Add(Me.lbl見出し_11)
         '
         'date支援事業者_届出年月日1
@@ -398,7 +398,7 @@ Partial Class f利用者_被保画面
         Me.lbl見出し_12.Name = "lbl見出し_12"
         Me.lbl見出し_12.Size = New System.Drawing.Size(170, 15)
         Me.lbl見出し_12.TabIndex = 30
-        Me.lbl見出し_12.Text = "支援事業者_名称2_届出年月日"
+        Me.lbl見出し_12.Text = "2番目の届出年月日"
         Me.Controls.Add(Me.lbl見出し_12)
         '
         'date支援事業者_届出年月日2
@@ -418,7 +418,7 @@ Partial Class f利用者_被保画面
         Me.lbl見出し_13.Name = "lbl見出し_13"
         Me.lbl見出し_13.Size = New System.Drawing.Size(170, 15)
         Me.lbl見出し_13.TabIndex = 32
-        Me.lbl見出し_13.Text = "支援事業者_名称3_届出年月日"
+        Me.lbl見出し_13.Text = "3番目の届出年月日"
         Me.Controls.Add(Me.lbl見出し_13)
         '
         'date支援事業者_届出年月日3
@@ -438,7 +438,7 @@ Partial Class f利用者_被保画面
         Me.lbl見出し_14.Name = "lbl見出し_14"
         Me.lbl見出し_14.Size = New System.Drawing.Size(114, 15)
         Me.lbl見出し_14.TabIndex = 34
-        Me.lbl見出し_14.Text = "支援事業者_番号3"
+        Me.lbl見出し_14.Text = "3番目の支援事業者"
         Me.Controls.Add(Me.lbl見出し_14)
         '
         'cmb支援事業者3
@@ -460,7 +460,7 @@ Partial Class f利用者_被保画面
         Me.lbl見出し_15.Name = "lbl見出し_15"
         Me.lbl見出し_15.Size = New System.Drawing.Size(114, 15)
         Me.lbl見出し_15.TabIndex = 36
-        Me.lbl見出し_15.Text = "支援事業者_番号2"
+        Me.lbl見出し_15.Text = "2番目の支援事業者"
         Me.Controls.Add(Me.lbl見出し_15)
         '
         'cmb支援事業者2
@@ -482,7 +482,7 @@ Partial Class f利用者_被保画面
         Me.lbl見出し_16.Name = "lbl見出し_16"
         Me.lbl見出し_16.Size = New System.Drawing.Size(170, 15)
         Me.lbl見出し_16.TabIndex = 38
-        Me.lbl見出し_16.Text = "地域包括支援センター事業者番号"
+        Me.lbl見出し_16.Text = "地域包括支援センター"
         Me.Controls.Add(Me.lbl見出し_16)
         '
         'cmb包括支援センター
@@ -599,7 +599,7 @@ Partial Class f利用者_被保画面
         Me.lbl見出し_20.Name = "lbl見出し_20"
         Me.lbl見出し_20.Size = New System.Drawing.Size(170, 15)
         Me.lbl見出し_20.TabIndex = 49
-        Me.lbl見出し_20.Text = "地域包括支援センター担当者専門員番号"
+        Me.lbl見出し_20.Text = "包括担当の専門員番号"
         Me.Controls.Add(Me.lbl見出し_20)
         '
         'TextBox6
@@ -620,7 +620,7 @@ Partial Class f利用者_被保画面
         Me.lbl見出し_21.Name = "lbl見出し_21"
         Me.lbl見出し_21.Size = New System.Drawing.Size(170, 15)
         Me.lbl見出し_21.TabIndex = 51
-        Me.lbl見出し_21.Text = "区分_訪問通所_サービス種類1"
+        Me.lbl見出し_21.Text = "サービスの種類1"
         Me.Controls.Add(Me.lbl見出し_21)
         '
         'cmb区分_訪問通所_サービス種類1
@@ -641,7 +641,7 @@ Partial Class f利用者_被保画面
         Me.lbl見出し_22.Name = "lbl見出し_22"
         Me.lbl見出し_22.Size = New System.Drawing.Size(170, 15)
         Me.lbl見出し_22.TabIndex = 53
-        Me.lbl見出し_22.Text = "区分_訪問通所_サービス種類2"
+        Me.lbl見出し_22.Text = "サービスの種類2"
         Me.Controls.Add(Me.lbl見出し_22)
         '
         'cmb区分_訪問通所_サービス種類2
@@ -662,7 +662,7 @@ Partial Class f利用者_被保画面
         Me.lbl見出し_23.Name = "lbl見出し_23"
         Me.lbl見出し_23.Size = New System.Drawing.Size(170, 15)
         Me.lbl見出し_23.TabIndex = 55
-        Me.lbl見出し_23.Text = "区分_訪問通所_サービス種類3"
+        Me.lbl見出し_23.Text = "サービスの種類3"
         Me.Controls.Add(Me.lbl見出し_23)
         '
         'cmb区分_訪問通所_サービス種類3
@@ -694,7 +694,7 @@ Partial Class f利用者_被保画面
         Me.lbl見出し_24.Name = "lbl見出し_24"
         Me.lbl見出し_24.Size = New System.Drawing.Size(90, 15)
         Me.lbl見出し_24.TabIndex = 58
-        Me.lbl見出し_24.Text = "住所_郵便番号"
+        Me.lbl見出し_24.Text = "住所　〒"
         Me.Controls.Add(Me.lbl見出し_24)
         '
         'zip住所
@@ -714,7 +714,7 @@ Partial Class f利用者_被保画面
         Me.lbl見出し_25.Name = "lbl見出し_25"
         Me.lbl見出し_25.Size = New System.Drawing.Size(90, 15)
         Me.lbl見出し_25.TabIndex = 60
-        Me.lbl見出し_25.Text = "住所_都道府県"
+        Me.lbl見出し_25.Text = "都道府県"
         Me.Controls.Add(Me.lbl見出し_25)
         '
         'hist都道府県
@@ -734,7 +734,7 @@ Partial Class f利用者_被保画面
         Me.lbl見出し_26.Name = "lbl見出し_26"
         Me.lbl見出し_26.Size = New System.Drawing.Size(90, 15)
         Me.lbl見出し_26.TabIndex = 62
-        Me.lbl見出し_26.Text = "住所_市区町村"
+        Me.lbl見出し_26.Text = "市区町村"
         Me.Controls.Add(Me.lbl見出し_26)
         '
         'hist市区町村
@@ -754,7 +754,7 @@ Partial Class f利用者_被保画面
         Me.lbl見出し_27.Name = "lbl見出し_27"
         Me.lbl見出し_27.Size = New System.Drawing.Size(78, 15)
         Me.lbl見出し_27.TabIndex = 64
-        Me.lbl見出し_27.Text = "住所_その他"
+        Me.lbl見出し_27.Text = "住所１"
         Me.Controls.Add(Me.lbl見出し_27)
         '
         'txt住所１
@@ -775,7 +775,7 @@ Partial Class f利用者_被保画面
         Me.lbl見出し_28.Name = "lbl見出し_28"
         Me.lbl見出し_28.Size = New System.Drawing.Size(90, 15)
         Me.lbl見出し_28.TabIndex = 66
-        Me.lbl見出し_28.Text = "住所_その他2"
+        Me.lbl見出し_28.Text = "住所２"
         Me.Controls.Add(Me.lbl見出し_28)
         '
         'txt住所2
