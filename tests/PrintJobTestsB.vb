@@ -186,4 +186,17 @@ Public Class PrintJobTestsB
         Xunit.Assert.Contains(texts, Function(t) t.Contains("申立花子"))
         Xunit.Assert.Contains(texts, Function(t) t.Contains("本人太郎"))
     End Sub
+
+    ''' <summary>The welfare-equipment plan's 利用計画 (H26) is one page holding the plan: its group header of no height put nothing on a page, but was counted as content, so the detail's page break left a blank page before it.</summary>
+    <Xunit.Fact>
+    Public Sub WelfareEquipmentUsePlan_OnePageHoldingThePlan()
+        CarePlanTests.SelectClient("KYB3")
+        Dim plan As New TelmeVik.cデータ_サービス計画_提供サービス計画書_福祉用具 With {.留意点 = "段差に注意する", .作成日 = Date.Today}
+        Dim rpt As New TelmeVik.rptサービス計画_提供サービス計画書_福祉用具_利用計画_H26(plan, New TelmeVik.cデータ_サービス計画_提供サービス計画書_福祉用具_印刷オプション(False, False, False, ""))
+        rpt.PageSettings.Margins.Top = 0.0F   ' as the plan's print sets them
+        rpt.PageSettings.Margins.Bottom = 0.28F
+        rpt.Run()
+        Xunit.Assert.Equal(1, rpt.Document.Pages.Count)
+        Xunit.Assert.Contains(rpt.Document.Pages(0).Items, Function(i) i.Text = "段差に注意する")
+    End Sub
 End Class

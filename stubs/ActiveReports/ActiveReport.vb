@@ -221,7 +221,8 @@ Namespace DataDynamics.ActiveReports
             h = SectionHeight(s)
             Draw(s, mY, h, subs)
             mY += h
-            If isBody Then mBodyOnPage = True
+            ' A section of no height puts nothing on the page.
+            If isBody AndAlso h > 0 Then mBodyOnPage = True
             For Each kv In saved
                 kv.Key.Height = kv.Value
             Next
