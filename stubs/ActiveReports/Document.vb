@@ -164,8 +164,15 @@ Namespace DataDynamics.ActiveReports.Document
                 Dim index = 0
                 AddHandler pd.PrintPage,
                     Sub(sender As Object, e As PrintPageEventArgs)
-                        e.Graphics.PageUnit = GraphicsUnit.Pixel
-                        If index < Pages.Count Then PagePainter.Paint(e.Graphics, Pages(index), PointF.Empty, e.Graphics.DpiX)
+                        ' Mono's printer surface draws no DrawString text, so the page is painted on a 300 dpi
+                        ' bitmap (as the viewer paints it) and the bitmap is printed on the sheet.
+                        If index < Pages.Count Then
+                            Using bmp As New Bitmap(CInt(Pages(index).Width * 300), CInt(Pages(index).Height * 300)), g = Graphics.FromImage(bmp)
+                                g.Clear(Color.White)
+                                PagePainter.Paint(g, Pages(index), PointF.Empty, 300)
+                                e.Graphics.DrawImage(bmp, e.PageBounds)
+                            End Using
+                        End If
                         index += 1
                         e.HasMorePages = index < Pages.Count
                     End Sub
