@@ -411,4 +411,27 @@ Public Class PrintJobTests
             Xunit.Assert.Equal(2, ctl.GetPreviewPageInfo().Length)
         Next
     End Sub
+
+    ''' <summary>The preview's 全ページ印刷, OK on the print dialog: both pages go to the printer, not to the preview's own controller that the preview left on the document.</summary>
+    <Xunit.Fact>
+    Public Sub Preview_PrintAllSendsEveryPageToThePrinter()
+        TelmeVik.m印刷処理.PrintDataListOfList = New List(Of List(Of TelmeVik.c印刷_Cell)) From {New List(Of TelmeVik.c印刷_Cell), New List(Of TelmeVik.c印刷_Cell)}
+        Dim pv As New TelmeVik.c印刷プレビュー(TelmeVik.en.印刷_方向.たて, "印刷")
+        Dim printed = 0, clicked = False
+        AddHandler pv.dForm.PrintDocument1.PrintPage, Sub(s, e) If Not pv.dForm.PrintDocument1.PrintController.IsPreview Then printed += 1
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               Dim dlg = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f IsNot pv.dForm AndAlso f.Visible AndAlso f.AcceptButton IsNot Nothing)
+                               If dlg IsNot Nothing Then
+                                   dlg.AcceptButton.PerformClick()
+                               ElseIf pv.dForm.btn全ページ印刷.Enabled AndAlso Not clicked Then
+                                   clicked = True
+                                   pv.dForm.BeginInvoke(New Action(AddressOf pv.dForm.btn全ページ印刷.PerformClick))
+                               End If
+                           End Sub
+        t.Start()
+        pv.Show(0, 1)
+        t.Stop()
+        Xunit.Assert.Equal(2, printed)
+    End Sub
 End Class

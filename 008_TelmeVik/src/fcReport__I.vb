@@ -176,6 +176,8 @@ Public Class c印刷プレビュー
                     ' The spinner is 1-based, PrintCurPageNo 0-based here: spinner 3 prints page
                     ' index 2.
                     m印刷処理.PrintCurPageNo = CType(Val(.numページ.Value), Integer) - 1
+                    ' A preview leaves its own controller on the document; printing goes to the printer.
+                    .PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController()
                     .PrintDocument1.Print()
                 Catch ex As Exception
                     MsgBox("印刷でエラーが発生しました。" & Chr(13) & Chr(13) & ex.Message)
@@ -231,6 +233,7 @@ Public Class c印刷プレビュー
                 m印刷処理.PrintCurPageNo = 0
                 m印刷処理.PrintAll = True
                 Try
+                    .PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController()
                     .PrintDocument1.Print()
                 Catch ex As Exception
                     MsgBox("印刷でエラーが発生しました。" & Chr(13) & Chr(13) & ex.Message)

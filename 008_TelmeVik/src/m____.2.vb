@@ -608,7 +608,21 @@ Public Module m印刷処理
         Try
             ' PrintCurPageNo counts from 0 while page numbers passed on count from 1. The caller
             ' sets PrintCurPageNo before the job starts.
-            ExecPrintPage(e, PrintCurPageNo + 1)
+            If IsPreview Then
+                ExecPrintPage(e, PrintCurPageNo + 1)
+            Else
+                ' Mono's printer surface puts DrawString text at 100/72 of its place, so the page is
+                ' drawn on a 300 dpi bitmap (as the preview draws it) and the bitmap is printed.
+                Using bmp As New Bitmap(e.PageBounds.Width * 3, e.PageBounds.Height * 3)
+                    bmp.SetResolution(100, 100)
+                    Using g As Graphics = Graphics.FromImage(bmp)
+                        g.Clear(Color.White)
+                        g.ScaleTransform(3, 3)
+                        ExecPrintPage(New System.Drawing.Printing.PrintPageEventArgs(g, e.MarginBounds, e.PageBounds, e.PageSettings), PrintCurPageNo + 1)
+                    End Using
+                    e.Graphics.DrawImage(bmp, e.PageBounds)
+                End Using
+            End If
             Call fc._DoEvents()
             ' Plain printing without PrintAll outputs just the current page and leaves
             ' PrintCurPageNo as it is.
