@@ -311,6 +311,15 @@ Public Class PrintJobTests
         Xunit.Assert.Contains(SavedAndPrinted(New TelmeVik.cサービス計画_サービス利用申込み, "13", ""), Function(x) x.Contains("山田 花子"))
     End Sub
 
+    ''' <summary>The home-help application's print: its 【利用申込内容】 section stands above the care-management office block and reception table at the foot of the page (it was placed after them, over the table).</summary>
+    <Xunit.Fact>
+    Public Sub ServiceApplication_ContentStandsAboveTheOfficeBlock()
+        SavedAndPrinted(New TelmeVik.cサービス計画_サービス利用申込み, "11", "")
+        Dim top = Function(t As String) _cells.First(Function(c) c.Text1 = t).top
+        Xunit.Assert.True(top("【利用申込内容】") < top("【居宅介護支援事業者】"))
+        Xunit.Assert.True(top("備　　考：") < top("【居宅介護支援事業者】"))
+    End Sub
+
     ''' <summary>The assessment list's guideline print: the chosen assessment prints every one of its pages, face sheet first.</summary>
     <Xunit.Fact>
     Public Sub GuidelineList_PrintsEveryPageOfTheAssessment()

@@ -28,16 +28,16 @@ Partial Public Class cデータ_サービス計画_サービス利用申込み
     Public 種類11_身体_その他 As String
 
     ''' <summary>
-    ''' Vertical cursor shared by both print methods. printFooter sets it to 2340, or 2440 for
-    ''' service codes 15 and 21. printSyurui11 then keeps adding row heights to it, so its rows are
-    ''' placed from whatever value printFooter left.
+    ''' Vertical cursor of the print pieces. printHeader leaves it under the header and
+    ''' printSyurui11 keeps adding row heights to it; printFooter, printed last, sets it to 2340, or
+    ''' 2440 for service codes 15 and 21, for its own rows.
     ''' </summary>
     Public 高さ基準変数 As Integer
 
     ''' <summary>
-    ''' Prints the provider block (name, staff, address, TEL/FAX) and the reception table, and sets
-    ''' 高さ基準変数 for printSyurui11. Rows use fixed positions from 2230 on, shifted by the service code
-    ''' and by a two-line address.
+    ''' Prints the provider block (name, staff, address, TEL/FAX) and the reception table at the foot
+    ''' of the page. Rows use fixed positions from 2230 on, shifted by the service code and by a
+    ''' two-line address.
     ''' </summary>
     Private Sub printFooter(ByRef pdList As List(Of c印刷_Cell), ByVal printWidth As Integer)
         Dim 借り事業所 As cCashJigyosyo

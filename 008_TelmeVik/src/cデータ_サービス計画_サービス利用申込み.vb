@@ -81,15 +81,14 @@ Partial Public Class cデータ_サービス計画_サービス利用申込み
     End Function
 
     ''' <summary>
-    ''' One page: the header, then the provider block and reception table (which sets where the
-    ''' kind's section starts), then the section of the application's service kind (通所リハ shares
-    ''' the 訪問リハ layout; short stay has none).
+    ''' One page: the header (which sets where the kind's section starts), the section of the
+    ''' application's service kind under it (通所リハ shares the 訪問リハ layout; short stay has none),
+    ''' then the provider block and reception table at their fixed places at the foot of the page.
     ''' </summary>
     Public Sub PrintKeikakusyo(ByVal PrintDataListOfList As List(Of List(Of c印刷_Cell)))
         Dim printWidth As Integer = m印刷処理.PrintableSize.Width
         Dim pdList As New List(Of c印刷_Cell)
         printHeader(pdList, printWidth)
-        printFooter(pdList, printWidth)
         Select Case Mid(サービス種類, 1, 2)
             Case "11" : printSyurui11(pdList, printWidth)
             Case "12" : printSyurui12(pdList, printWidth)
@@ -98,6 +97,7 @@ Partial Public Class cデータ_サービス計画_サービス利用申込み
             Case "15" : printSyurui15(pdList, printWidth)
             Case "17" : printSyurui17(pdList, printWidth)
         End Select
+        printFooter(pdList, printWidth)
         PrintDataListOfList.Add(pdList)
     End Sub
 End Class
