@@ -155,7 +155,15 @@ Namespace DataDynamics.ActiveReports.Document
             Using pd As New PrintDocument
                 pd.DocumentName = Name
                 pd.PrinterSettings = Printer.PrinterSettings
-                pd.DefaultPageSettings.Landscape = Printer.Landscape
+                ' The job takes the orientation of its pages. Mono hands CUPS "landscape" on top of a landscape
+                ' page it already lays out turned, so a landscape job goes out as upright paper of the turned
+                ' size (as 001's preview sends it).
+                AddHandler pd.BeginPrint,
+                    Sub(sender As Object, e As PrintEventArgs)
+                        With pd.DefaultPageSettings
+                            If Pages.Count > 0 AndAlso Pages(0).Width > Pages(0).Height Then .PaperSize = New PaperSize(.PaperSize.PaperName, .PaperSize.Height, .PaperSize.Width)
+                        End With
+                    End Sub
                 If showPrintDialog Then
                     Using dlg As New System.Windows.Forms.PrintDialog With {.Document = pd}
                         If dlg.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
