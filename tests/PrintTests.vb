@@ -311,6 +311,15 @@ Public Class PrintJobTests
         Xunit.Assert.Contains(SavedAndPrinted(New TelmeVik.cサービス計画_サービス利用申込み, "13", ""), Function(x) x.Contains("山田 花子"))
     End Sub
 
+    ''' <summary>The home-help application's print: its 【利用申込内容】 section stands above the care-management office block and reception table at the foot of the page (it was placed after them, over the table).</summary>
+    <Xunit.Fact>
+    Public Sub ServiceApplication_ContentStandsAboveTheOfficeBlock()
+        SavedAndPrinted(New TelmeVik.cサービス計画_サービス利用申込み, "11", "")
+        Dim top = Function(t As String) _cells.First(Function(c) c.Text1 = t).top
+        Xunit.Assert.True(top("【利用申込内容】") < top("【居宅介護支援事業者】"))
+        Xunit.Assert.True(top("備　　考：") < top("【居宅介護支援事業者】"))
+    End Sub
+
     ''' <summary>The assessment list's guideline print: the chosen assessment prints every one of its pages, face sheet first.</summary>
     <Xunit.Fact>
     Public Sub GuidelineList_PrintsEveryPageOfTheAssessment()
@@ -410,5 +419,28 @@ Public Class PrintJobTests
             pv.dForm.PrintDocument1.Print()
             Xunit.Assert.Equal(2, ctl.GetPreviewPageInfo().Length)
         Next
+    End Sub
+
+    ''' <summary>The preview's 全ページ印刷, OK on the print dialog: both pages go to the printer, not to the preview's own controller that the preview left on the document.</summary>
+    <Xunit.Fact>
+    Public Sub Preview_PrintAllSendsEveryPageToThePrinter()
+        TelmeVik.m印刷処理.PrintDataListOfList = New List(Of List(Of TelmeVik.c印刷_Cell)) From {New List(Of TelmeVik.c印刷_Cell), New List(Of TelmeVik.c印刷_Cell)}
+        Dim pv As New TelmeVik.c印刷プレビュー(TelmeVik.en.印刷_方向.たて, "印刷")
+        Dim printed = 0, clicked = False
+        AddHandler pv.dForm.PrintDocument1.PrintPage, Sub(s, e) If Not pv.dForm.PrintDocument1.PrintController.IsPreview Then printed += 1
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               Dim dlg = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f IsNot pv.dForm AndAlso f.Visible AndAlso f.AcceptButton IsNot Nothing)
+                               If dlg IsNot Nothing Then
+                                   dlg.AcceptButton.PerformClick()
+                               ElseIf pv.dForm.btn全ページ印刷.Enabled AndAlso Not clicked Then
+                                   clicked = True
+                                   pv.dForm.BeginInvoke(New Action(AddressOf pv.dForm.btn全ページ印刷.PerformClick))
+                               End If
+                           End Sub
+        t.Start()
+        pv.Show(0, 1)
+        t.Stop()
+        Xunit.Assert.Equal(2, printed)
     End Sub
 End Class

@@ -155,7 +155,15 @@ Namespace DataDynamics.ActiveReports.Document
             Using pd As New PrintDocument
                 pd.DocumentName = Name
                 pd.PrinterSettings = Printer.PrinterSettings
-                pd.DefaultPageSettings.Landscape = Printer.Landscape
+                ' The job takes the orientation of its pages. Mono hands CUPS "landscape" on top of a landscape
+                ' page it already lays out turned, so a landscape job goes out as upright paper of the turned
+                ' size (as 001's preview sends it).
+                AddHandler pd.BeginPrint,
+                    Sub(sender As Object, e As PrintEventArgs)
+                        With pd.DefaultPageSettings
+                            If Pages.Count > 0 AndAlso Pages(0).Width > Pages(0).Height Then .PaperSize = New PaperSize(.PaperSize.PaperName, .PaperSize.Height, .PaperSize.Width)
+                        End With
+                    End Sub
                 If showPrintDialog Then
                     Using dlg As New System.Windows.Forms.PrintDialog With {.Document = pd}
                         If dlg.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
@@ -164,8 +172,15 @@ Namespace DataDynamics.ActiveReports.Document
                 Dim index = 0
                 AddHandler pd.PrintPage,
                     Sub(sender As Object, e As PrintPageEventArgs)
-                        e.Graphics.PageUnit = GraphicsUnit.Pixel
-                        If index < Pages.Count Then PagePainter.Paint(e.Graphics, Pages(index), PointF.Empty, e.Graphics.DpiX)
+                        ' Mono's printer surface draws no DrawString text, so the page is painted on a 300 dpi
+                        ' bitmap (as the viewer paints it) and the bitmap is printed on the sheet.
+                        If index < Pages.Count Then
+                            Using bmp As New Bitmap(CInt(Pages(index).Width * 300), CInt(Pages(index).Height * 300)), g = Graphics.FromImage(bmp)
+                                g.Clear(Color.White)
+                                PagePainter.Paint(g, Pages(index), PointF.Empty, 300)
+                                e.Graphics.DrawImage(bmp, e.PageBounds)
+                            End Using
+                        End If
                         index += 1
                         e.HasMorePages = index < Pages.Count
                     End Sub
