@@ -189,6 +189,18 @@ Public Class ScheduleTests
         Assert.Equal(1250, row.表示用_利用単位数)
     End Sub
 
+    ''' <summary>The office cache holds the day-service office's 療養通所介護 setting as the 通所介護 pop-up takes it, a flag: an office saved with it unticked (NULL, as cAdo.SetBoolean stores False) is no 療養通所 office, a ticked one is (the cache kept the text "", which the pop-up's Boolean could not take).</summary>
+    <Fact>
+    Public Sub DayServiceOfficeCache_HoldsTheCareTypeSettingsAsFlags()
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[地域区分],[有効フラグ],[種類15_通所介護],[詳細_通所介護_施設区分_優先_療養型通所介護],[詳細_短期生活_看護体制加算_デフォルト値_加算1]) Values ('J15A','1370000151','通所A','1級地','1','1',Null,Null),('J15B','1370000152','通所B','1級地','1','1','1','1');Update [K_管理情報] Set [サービス事業所情報_更新日] = GetDate()")
+        End Using
+        mCashManager.ReloadCashData(True)
+        Dim a = mCashManager.Get_サービス事業所情報_PK_Key("J15A"), b = mCashManager.Get_サービス事業所情報_PK_Key("J15B")
+        Assert.False(a.詳細_通所介護_施設区分_優先_療養型通所介護 OrElse a.詳細_短期生活_看護体制加算_デフォルト値_加算1)
+        Assert.True(b.詳細_通所介護_施設区分_優先_療養型通所介護 AndAlso b.詳細_短期生活_看護体制加算_デフォルト値_加算1)
+    End Sub
+
     ''' <summary>Provider mode over 2026/12 with the own 訪問入浴 office J12 (as 自社情報 registers it), after the given rows; the caches reloaded.</summary>
     Friend Shared Sub ProviderMonth(fx As TelmeVikDbFixture, ParamArray rows As String())
         Using c = fx.Open(SqlServerFixture.Db)
