@@ -201,6 +201,32 @@ Public Class ScheduleTests
         Assert.True(b.詳細_通所介護_施設区分_優先_療養型通所介護 AndAlso b.詳細_短期生活_看護体制加算_デフォルト値_加算1)
     End Sub
 
+    ''' <summary>予定管理 → 一覧表示 in care-manager mode: a client's plan confirmed for the month shows its state, confirmation date and planned units under the form's headers.</summary>
+    <Fact>
+    Public Sub ScheduleList_ShowsTheMonthsStateConfirmationAndUnitsUnderTheirHeaders()
+        Using c = _fx.Open(SqlServerFixture.Db)
+            For Each r In {"Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[名_ﾌﾘｶﾞﾅ],[性別],[生年月日],[有効フラグ]) Values ('KYL1','一覧','太郎','ｲﾁﾗﾝ','ﾀﾛｳ','男','1940/02/03','1')",
+                           "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[PK_被保険者証],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了]) Values ('KYL1','HL1','131011','0000066666','要介護２','2024/04/01','2027/03/31','2024/04/01','2027/03/31')",
+                           "Insert Into [T_予定管理_月単位情報] ([FK_利用者],[PK_プラン_メイン],[ケアプラン_対象年月],[ケアプラン_状態],[最終確定日時]) Values ('KYL1','KYL1_202612_0','202612','確定','2026/12/05')",
+                           "Insert Into [T_予定管理_単位数管理] ([FK_利用者],[FK_メイン],[年月],[サービス種類コード],[FK_サービス提供事業所番号],[訪通_当月単位数],[訪通_保険対象_当月単位数]) Values ('KYL1','KYL1_202612_0','202612','12.訪問入浴','J12',1250,1250)",
+                           "Update [K_管理情報] Set [利用者_基本_更新日] = GetDate()"}
+                SqlServerFixture.Run(c, r)
+            Next
+        End Using
+        fc.Isサービス提供モード = False
+        mCashManager.ReloadCashData(True)
+        GetType(fc).Assembly.GetType("TelmeVik.mFirstCare_共通情報").GetField("Selected基準年月").SetValue(Nothing, 202612)
+        GetType(fc).Assembly.GetType("TelmeVik.Run").GetField("PageNo").SetValue(Nothing, 0)
+        fc.IniColor = New _請求viewer.cIniFile("Color.Ini")
+        Dim s As New c予定管理_一覧
+        Dim cd As New c一覧ComboData(False, "", "", "")
+        s.Display1行分(cd, s.一覧データリスト.Single(Function(d) d.利用者キャッシュデータ IsNot Nothing AndAlso d.利用者キャッシュデータ.PK_Key = "KYL1"))
+        Dim under = Function(header As String) cd.表示テキスト情報.Single(Function(t) t.表示位置 = s.Getフォーム_クライアント().Controls.Find("Panel1", True)(0).Controls.Cast(Of Control)().Single(Function(l) l.Text = header).Left).表示テキスト
+        Assert.Equal("確定", under("状態"))
+        Assert.Equal("12月05日", under("確定・再確定日時"))
+        Assert.Equal(" 1,250", under("予定分"))
+    End Sub
+
     ''' <summary>Provider mode over 2026/12 with the own 訪問入浴 office J12 (as 自社情報 registers it), after the given rows; the caches reloaded.</summary>
     Friend Shared Sub ProviderMonth(fx As TelmeVikDbFixture, ParamArray rows As String())
         Using c = fx.Open(SqlServerFixture.Db)

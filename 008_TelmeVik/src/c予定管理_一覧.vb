@@ -112,20 +112,21 @@ Public Class c予定管理_一覧
 
   ''' <summary>
   ''' The base builds one row per listed user; the month's plan rows then add the plan state, the
-  ''' staff in charge and the unit totals over all of the user's services ('試算' plans are left out).
+  ''' confirmation date, the staff in charge and the unit totals over all of the user's services
+  ''' ('試算' plans are left out).
   ''' </summary>
   Public Overrides Sub Make初期データリスト(ByVal LoadList() As Object)
     MyBase.Make初期データリスト(LoadList)
 
     Dim rows As New Dictionary(Of String, c一覧表示_データクラス)
     For Each d In Me.一覧データリスト
-      If d Is Nothing OrElse "" = d.内部キー_FK_利用者 Then Continue For
+      If d Is Nothing OrElse d.利用者キャッシュデータ Is Nothing Then Continue For
       d.表示用_プラン状態 = "" : d.表示用_利用単位数 = 0 : d.表示用_給付単位数 = 0 : d.表示用_自費単位数 = 0
-      rows(d.内部キー_FK_利用者) = d
+      rows(d.利用者キャッシュデータ.PK_Key) = d
     Next
 
     Dim sSql As String = String.Format(
-      "Select M.[FK_利用者] As [利用者], M.[ケアプラン_状態], M.[ケアプラン_担当者コード], K.[訪通_当月単位数], K.[訪通_保険対象_当月単位数], K.[自費分振分け単位数] " &
+      "Select M.[FK_利用者] As [利用者], M.[ケアプラン_状態], M.[ケアプラン_担当者コード], M.[最終確定日時], K.[訪通_当月単位数], K.[訪通_保険対象_当月単位数], K.[自費分振分け単位数] " &
       "From {0} M Left Outer Join {1} K On K.[レコード削除情報] Is Null And K.[年月] = M.[ケアプラン_対象年月] And K.[FK_利用者] = M.[FK_利用者] " &
       "{2} M.[ケアプラン_状態] <> '試算' And M.[ケアプラン_対象年月] = @対象年月 Order By M.[FK_利用者]",
       "T_予定管理_月単位情報", "T_予定管理_単位数管理", mAdo.AdoMakeSqlWhere("M", False))
@@ -140,6 +141,7 @@ Public Class c予定管理_一覧
           Dim st As String = .GetString("ケアプラン_状態")
           If "" = row.表示用_プラン状態 OrElse "確定" = row.表示用_プラン状態 Then row.表示用_プラン状態 = st
           If "" <> .GetString("ケアプラン_担当者コード") Then row.一覧表示用_担当者ID = .GetString("ケアプラン_担当者コード")
+          row.表示用_更新日時 = .GetDate("最終確定日時")
           row.表示用_利用単位数 += mAdo.Null2Int(.GetInt("訪通_当月単位数"))
           row.表示用_給付単位数 += mAdo.Null2Int(.GetInt("訪通_保険対象_当月単位数"))
           row.表示用_自費単位数 += mAdo.Null2Int(.GetInt("自費分振分け単位数"))
@@ -154,21 +156,26 @@ Public Class c予定管理_一覧
     If id.利用者キャッシュデータ Is Nothing Then Return
 
     Dim k As Color = Color.Black
-    Dim state As String = id.表示用_プラン状態
-    If "" = state Then state = "(当月分なし)"
-    Call Create表示項目(cd, state, 420, IIf("確定" = id.表示用_プラン状態, k, Color.FromArgb(192, 0, 0)), False, False, 9)
+    ' Each column is drawn at its header's place on the form (状態 312, 担当者 353, 週月スケジュール 442,
+    ' 確定・再確定日時 550, 予定分 672, 国保請求 725, 超過分 799).
+    If "" = id.表示用_プラン状態 Then
+      Call Create表示項目(cd, "(当月分なし)", 442, Color.FromArgb(192, 0, 0), False, False, 9)
+    Else
+      Call Create表示項目(cd, id.表示用_プラン状態, 312, IIf("確定" = id.表示用_プラン状態, k, Color.FromArgb(192, 0, 0)), False, False, 9)
+    End If
 
     Dim tanto As String = id.Dis担当者名
     If "" <> id.一覧表示用_担当者ID Then
       Dim t As cデータ_ログイン = mCashManager.Get職員情報(id.一覧表示用_担当者ID)
       If "" <> t.Sei Then tanto = t.Sei
     End If
-    Call Create表示項目(cd, tanto, 520, k, False, False, 9)
+    Call Create表示項目(cd, tanto, 353, k, False, False, 9)
 
     If "" = id.表示用_プラン状態 Then Return
-    Call Create表示項目(cd, fc.s文字関係.To文字列_半角文字数桁固定(Format(id.表示用_利用単位数, "##,##0"), 6, False), 620, k, False, False, 9)
-    Call Create表示項目(cd, fc.s文字関係.To文字列_半角文字数桁固定(Format(id.表示用_給付単位数, "##,##0"), 6, False), 690, k, False, False, 9)
-    Call Create表示項目(cd, fc.s文字関係.To文字列_半角文字数桁固定(Format(id.表示用_自費単位数, "##,##0"), 6, False), 760, k, False, False, 9)
+    Call Create表示項目(cd, fc.d日付関係.和暦MD(id.表示用_更新日時, True), 550, k, False, False, 9)
+    Call Create表示項目(cd, fc.s文字関係.To文字列_半角文字数桁固定(Format(id.表示用_利用単位数, "##,##0"), 6, False), 672, k, False, False, 9)
+    Call Create表示項目(cd, fc.s文字関係.To文字列_半角文字数桁固定(Format(id.表示用_給付単位数, "##,##0"), 6, False), 725, k, False, False, 9)
+    Call Create表示項目(cd, fc.s文字関係.To文字列_半角文字数桁固定(Format(id.表示用_自費単位数, "##,##0"), 6, False), 799, k, False, False, 9)
   End Sub
 
   Public Overrides Function Get選択済みキー情報() As String
