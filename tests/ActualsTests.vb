@@ -24,4 +24,44 @@ Public Class ActualsTests
         Dim names = s.一覧データリスト.Where(Function(d) s.Is条件_一致(d)).Select(Function(d) d.内部キー_FK_利用者).ToList()
         Assert.Contains("KYJ1", names)
     End Sub
+
+    ''' <summary>実績管理 → 加減算設定 in care-manager mode: the month's 居宅介護支援 add-on saved on the screen is stored with the month's other settings and shown again when the screen reopens.</summary>
+    <Fact>
+    Public Sub CareManagerAddOns_SavedAndShownAgain()
+        Dim s = CareManagerAddOns(#12/1/2026#)
+        TelmeVikClientScreenTests.C(Of RadioButton)(s, "RadioButton2").Checked = True
+        Assert.True(TelmeVikClientScreenTests.Answered(Function() s.InvokeSaveData(False)))
+        Assert.True(TelmeVikClientScreenTests.C(Of RadioButton)(CareManagerAddOns(#12/1/2026#), "RadioButton2").Checked)
+    End Sub
+
+    ''' <summary>The add-on is saved for the month chosen on the 加減算設定 screen when 付帯サービス was last shown for that month (the screen compared that page's date and kept the month it opened with).</summary>
+    <Fact>
+    Public Sub CareManagerAddOns_SavedForTheChosenMonth()
+        Dim s = CareManagerAddOns(#12/1/2026#)
+        GetType(fc).Assembly.GetType("TelmeVik.mFirstCare_共通情報").GetField("Selected付帯サービス_基準年月日").SetValue(Nothing, #11/4/2026#)
+        Dim cmb = TelmeVikClientScreenTests.C(Of ComboBox)(s, "cmb基準年月")
+        cmb.SelectedItem = cmb.Items.Cast(Of _請求viewer.cComboData)().First(Function(i) CDate(i.内部キー) = #11/1/2026#)
+        TelmeVikClientScreenTests.C(Of RadioButton)(s, "RadioButton2").Checked = True
+        Assert.True(TelmeVikClientScreenTests.Answered(Function() s.InvokeSaveData(False)))
+        Dim v = ""
+        mCashManager.GetJissekiJisyo_Inf_支援_集中減算44_中山間事業所48_事業所加算49(#11/1/2026#, 44, v)
+        Assert.Equal("2.あり", v)
+    End Sub
+
+    ''' <summary>The 加減算設定 screen in care-manager mode with the own care office J43 (as 自社情報 registers it), opened on the month.</summary>
+    Private Function CareManagerAddOns(month As Date) As c実績管理_居宅介護支援_New加算設定と表示
+        Using c = _fx.Open(SqlServerFixture.Db)
+            If SqlServerFixture.Rows(c, "Select * From [M_登録情報_自社]").Rows.Count = 0 Then SqlServerFixture.Run(c, "Insert Into [M_登録情報_自社] ([自己_PK_事業所_43]) Values ('J43')")
+            SqlServerFixture.Run(c, "Update [M_登録情報_自社] Set [自己_PK_事業所_43] = 'J43';Update [K_管理情報] Set [自社情報_更新日] = GetDate()")
+        End Using
+        fc.Isサービス提供モード = False
+        ' The cache reload reads the month's add-on rows back (a missing column ends in a message).
+        TelmeVikClientScreenTests.Answered(Function()
+                                               mCashManager.ReloadCashData(True)
+                                               Return True
+                                           End Function)
+        mCashManager.Set認証適用後の自社のFK_サービス提供事業所List(Nothing)
+        GetType(fc).Assembly.GetType("TelmeVik.mFirstCare_共通情報").GetField("Selected実績一覧用_基準年月日").SetValue(Nothing, month)
+        Return DailyWorkTests.Started(Of c実績管理_居宅介護支援_New加算設定と表示)()
+    End Function
 End Class

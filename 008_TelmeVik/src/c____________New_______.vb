@@ -1087,7 +1087,7 @@ Public Class c実績管理_居宅介護支援_New加算設定と表示
             Show表示件数()
         End If
         With クライアントForm
-            If fc.d日付関係.西暦YM_Int(mFirstCare_共通情報.Selected付帯サービス_基準年月日) <> fc.d日付関係.西暦YM_Int(CDate(CType(.cmb基準年月.SelectedItem, cComboData).内部キー)) Then
+            If fc.d日付関係.西暦YM_Int(mクリック直前_Cmb対象年月日) <> fc.d日付関係.西暦YM_Int(CDate(CType(.cmb基準年月.SelectedItem, cComboData).内部キー)) Then
                 mクリック直前_Cmb対象年月日 = CDate(CType(.cmb基準年月.SelectedItem, cComboData).内部キー)
                 mFirstCare_共通情報.Selected実績一覧用_基準年月日 = mクリック直前_Cmb対象年月日
 
