@@ -611,17 +611,7 @@ Public Module m印刷処理
             If IsPreview Then
                 ExecPrintPage(e, PrintCurPageNo + 1)
             Else
-                ' Mono's printer surface puts DrawString text at 100/72 of its place, so the page is
-                ' drawn on a 300 dpi bitmap (as the preview draws it) and the bitmap is printed.
-                Using bmp As New Bitmap(e.PageBounds.Width * 3, e.PageBounds.Height * 3)
-                    bmp.SetResolution(100, 100)
-                    Using g As Graphics = Graphics.FromImage(bmp)
-                        g.Clear(Color.White)
-                        g.ScaleTransform(3, 3)
-                        ExecPrintPage(New System.Drawing.Printing.PrintPageEventArgs(g, e.MarginBounds, e.PageBounds, e.PageSettings), PrintCurPageNo + 1)
-                    End Using
-                    e.Graphics.DrawImage(bmp, e.PageBounds)
-                End Using
+                xData.gグラフィック関係_Data.ビットマップで印刷(e, Sub(p) ExecPrintPage(p, PrintCurPageNo + 1))
             End If
             Call fc._DoEvents()
             ' Plain printing without PrintAll outputs just the current page and leaves

@@ -15,6 +15,21 @@ Namespace xData
         Public Sub Init()
             mFont = New Font("ＭＳ ゴシック", 9)
         End Sub
+        ''' <summary>
+        ''' Prints the page 描画 draws: Mono's printer surface puts DrawString text at 100/72 of its place,
+        ''' so the page is drawn on a 300 dpi bitmap (as the preview draws it) and the bitmap is printed.
+        ''' </summary>
+        Public Shared Sub ビットマップで印刷(ByVal e As Printing.PrintPageEventArgs, ByVal 描画 As Action(Of Printing.PrintPageEventArgs))
+            Using bmp As New Bitmap(e.PageBounds.Width * 3, e.PageBounds.Height * 3)
+                bmp.SetResolution(100, 100)
+                Using g As Graphics = Graphics.FromImage(bmp)
+                    g.Clear(Color.White)
+                    g.ScaleTransform(3, 3)
+                    描画(New Printing.PrintPageEventArgs(g, e.MarginBounds, e.PageBounds, e.PageSettings))
+                End Using
+                e.Graphics.DrawImage(bmp, e.PageBounds)
+            End Using
+        End Sub
         ''' <summary>Hundredths of an inch to tenths of a millimetre.</summary>
         Public Function Inch2Mili(ByVal v As Single) As Integer
             Return CInt(v * 2.54F)
