@@ -117,7 +117,7 @@ Public Class CarePlanTests
         Assert.Equal("福祉用具貸与（車いす）", C(Of TextBox)(s2, "txt週単位以外のサービス").Text)
     End Sub
 
-    ''' <summary>A service staff meeting for the client's plan (sheet 4) opens, is saved with its place and read back when the screen reopens (its text columns sit in text boxes: a check box on one stopped the screen from opening).</summary>
+    ''' <summary>A service staff meeting for the client's plan (sheet 4) opens, is saved with its place and its 開催時間 and read back and listed as from～to when the screen reopens (its text columns sit in text boxes: a check box on one stopped the screen from opening; date boxes stood on the time columns, so the list showed 00:00～00:00).</summary>
     <Fact>
     Public Sub ServiceMeeting_SavedAndReopened()
         Dim plan = AddPlan1("KY会議_1")
@@ -126,22 +126,6 @@ Public Class CarePlanTests
         s.InvokeClearData()
         s.Invoke新規作成時DataSet(#5/10/2024#, plan, "", Nothing)
         C(Of TextBox)(s, "chk場所").Text = "自宅"
-        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True))
-
-        Dim s2 As New c計画書_サービス担当者会議
-        s2.クライアントForm_Myプログラム開始()
-        Assert.Equal(1, C(Of ComboBox)(s2, "cmb会議作成日").Items.Count)
-        Assert.Equal("自宅", C(Of TextBox)(s2, "chk場所").Text)
-    End Sub
-
-    ''' <summary>A service staff meeting's 開催時間 are entered in time boxes, saved and listed as from～to (date boxes stood on the time columns, so the list showed 00:00～00:00).</summary>
-    <Fact>
-    Public Sub ServiceMeeting_TimesSavedAndListed()
-        Dim plan = AddPlan1("KY会議_2")
-        Dim s As New c計画書_サービス担当者会議
-        s.クライアントForm_Myプログラム開始()
-        s.InvokeClearData()
-        s.Invoke新規作成時DataSet(#5/10/2024#, plan, "", Nothing)
         C(Of MyDate)(s, "date開催日")._My日付 = #5/10/2024#
         C(Of MyTime)(s, "date開始時間").Text = "10:00"
         C(Of MyTime)(s, "date終了時間").Text = "11:30"
@@ -149,7 +133,9 @@ Public Class CarePlanTests
 
         Dim s2 As New c計画書_サービス担当者会議
         s2.クライアントForm_Myプログラム開始()
+        Assert.Equal(1, C(Of ComboBox)(s2, "cmb会議作成日").Items.Count)
         Assert.EndsWith(" 10:00～11:30", C(Of ComboBox)(s2, "cmb会議作成日").Text)
+        Assert.Equal("自宅", C(Of TextBox)(s2, "chk場所").Text)
         Assert.Equal("11:30", C(Of MyTime)(s2, "date終了時間").Text)
     End Sub
 
