@@ -28,25 +28,29 @@ Public Class ActualsTests
     ''' <summary>実績管理 → 加減算設定 in care-manager mode: the month's 居宅介護支援 add-on saved on the screen is stored with the month's other settings and shown again when the screen reopens.</summary>
     <Fact>
     Public Sub CareManagerAddOns_SavedAndShownAgain()
-        Dim s = CareManagerAddOns(#12/1/2026#)
+        Dim s = CareManagerAddOns(ThisMonth)
         TelmeVikClientScreenTests.C(Of RadioButton)(s, "RadioButton2").Checked = True
         Assert.True(TelmeVikClientScreenTests.Answered(Function() s.InvokeSaveData(False)))
-        Assert.True(TelmeVikClientScreenTests.C(Of RadioButton)(CareManagerAddOns(#12/1/2026#), "RadioButton2").Checked)
+        Assert.True(TelmeVikClientScreenTests.C(Of RadioButton)(CareManagerAddOns(ThisMonth), "RadioButton2").Checked)
     End Sub
 
     ''' <summary>The add-on is saved for the month chosen on the 加減算設定 screen when 付帯サービス was last shown for that month (the screen compared that page's date and kept the month it opened with).</summary>
     <Fact>
     Public Sub CareManagerAddOns_SavedForTheChosenMonth()
-        Dim s = CareManagerAddOns(#12/1/2026#)
-        GetType(fc).Assembly.GetType("TelmeVik.mFirstCare_共通情報").GetField("Selected付帯サービス_基準年月日").SetValue(Nothing, #11/4/2026#)
+        Dim s = CareManagerAddOns(ThisMonth)
+        Dim lastMonth As Date = ThisMonth.AddMonths(-1)
+        GetType(fc).Assembly.GetType("TelmeVik.mFirstCare_共通情報").GetField("Selected付帯サービス_基準年月日").SetValue(Nothing, lastMonth.AddDays(3))
         Dim cmb = TelmeVikClientScreenTests.C(Of ComboBox)(s, "cmb基準年月")
-        cmb.SelectedItem = cmb.Items.Cast(Of _請求viewer.cComboData)().First(Function(i) CDate(i.内部キー) = #11/1/2026#)
+        cmb.SelectedItem = cmb.Items.Cast(Of _請求viewer.cComboData)().First(Function(i) CDate(i.内部キー) = lastMonth)
         TelmeVikClientScreenTests.C(Of RadioButton)(s, "RadioButton2").Checked = True
         Assert.True(TelmeVikClientScreenTests.Answered(Function() s.InvokeSaveData(False)))
         Dim v = ""
-        mCashManager.GetJissekiJisyo_Inf_支援_集中減算44_中山間事業所48_事業所加算49(#11/1/2026#, 44, v)
+        mCashManager.GetJissekiJisyo_Inf_支援_集中減算44_中山間事業所48_事業所加算49(lastMonth, 44, v)
         Assert.Equal("2.あり", v)
     End Sub
+
+    ''' <summary>The month the screen opens with.</summary>
+    Private Shared ReadOnly ThisMonth As Date = New Date(Today.Year, Today.Month, 1)
 
     ''' <summary>The 加減算設定 screen in care-manager mode with the own care office J43 (as 自社情報 registers it), opened on the month.</summary>
     Private Function CareManagerAddOns(month As Date) As c実績管理_居宅介護支援_New加算設定と表示
