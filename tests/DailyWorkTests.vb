@@ -210,6 +210,21 @@ Public Class DailyWorkTests
         Assert.True(greyed())
     End Sub
 
+    ''' <summary>通所日付別: the selected row shows its own painting, the selection grey the row's painter draws, which the grid does not fill over with its selection colour.</summary>
+    <Fact>
+    Public Sub DayServiceByDate_SelectedRowShowsItsOwnPainting()
+        Dim s = Started(Of c日常業務_サービス提供_通所系日付別設定)()
+        s._p表示用_利用者データ_リスト.Add(New c日常業務_サービス提供_通所系日付別設定.c通所系日付別設定DataSet With {.利用者キャッシュ = New cCashRiyosya With {.PK_Key = "KYG2"}})
+        Dim v = C(Of DataGridView)(s, "view日付別利用者一覧")
+        v.Rows.Add()
+        v.Rows(0).Selected = True
+        Dim r = v.GetCellDisplayRectangle(v.Columns("利用者名").Index, 0, False)
+        Using bmp As New Bitmap(v.Width, v.Height)
+            v.DrawToBitmap(bmp, New Rectangle(0, 0, v.Width, v.Height))
+            Assert.Equal(Color.FromArgb(136, 136, 136), bmp.GetPixel(r.Right - 3, r.Top + 3))
+        End Using
+    End Sub
+
     ''' <summary>A report entered in a new row of the report/contact screen is saved and shows again when the screen reopens.</summary>
     <Fact>
     Public Sub Report_SavedAndShownAgain()

@@ -346,7 +346,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
 			End Using
 
 			'背景描画完了
-			targetPaintPaste = targetPaintPaste And Not DataGridViewPaintParts.Background
+			targetPaintPaste = targetPaintPaste And Not DataGridViewPaintParts.Background And Not DataGridViewPaintParts.SelectionBackground
 
 		End If
 
