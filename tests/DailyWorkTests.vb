@@ -210,18 +210,22 @@ Public Class DailyWorkTests
         Assert.True(greyed())
     End Sub
 
-    ''' <summary>通所日付別: the selected row shows its own painting, the selection grey the row's painter draws, which the grid does not fill over with its selection colour.</summary>
+    ''' <summary>通所日付別: the selected row shows its own painting, the selection grey the row's painter draws, which the grid does not fill over with its selection colour; the next row's reading stays in its own row (measured as one line, not as the cell's three).</summary>
     <Fact>
     Public Sub DayServiceByDate_SelectedRowShowsItsOwnPainting()
         Dim s = Started(Of c日常業務_サービス提供_通所系日付別設定)()
-        s._p表示用_利用者データ_リスト.Add(New c日常業務_サービス提供_通所系日付別設定.c通所系日付別設定DataSet With {.利用者キャッシュ = New cCashRiyosya With {.PK_Key = "KYG2"}})
         Dim v = C(Of DataGridView)(s, "view日付別利用者一覧")
-        v.Rows.Add()
+        For Each name In {"ｱｵｷ ｲﾁﾛｳ" & vbCr & "青木 一郎" & vbCr, "ﾊﾞﾊﾞ ﾊﾅｺ" & vbCr & "馬場 花子" & vbCr}
+            s._p表示用_利用者データ_リスト.Add(New c日常業務_サービス提供_通所系日付別設定.c通所系日付別設定DataSet With {.利用者キャッシュ = New cCashRiyosya With {.PK_Key = "KYG2"}})
+            v.Rows(v.Rows.Add()).Height = 51
+            v.Rows(v.Rows.Count - 1).Cells("利用者名").Value = name
+        Next
         v.Rows(0).Selected = True
         Dim r = v.GetCellDisplayRectangle(v.Columns("利用者名").Index, 0, False)
         Using bmp As New Bitmap(v.Width, v.Height)
             v.DrawToBitmap(bmp, New Rectangle(0, 0, v.Width, v.Height))
             Assert.Equal(Color.FromArgb(136, 136, 136), bmp.GetPixel(r.Right - 3, r.Top + 3))
+            Assert.Empty(From x In Enumerable.Range(r.Left, r.Width - 1), y In Enumerable.Range(r.Top, r.Height - 1) Where bmp.GetPixel(x, y).R < 100)
         End Using
     End Sub
 

@@ -444,7 +444,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
 
 		Using brush As SolidBrush = New SolidBrush(c)
 			Using font As Font = New Font("ＭＳ ゴシック", 9.0!)
-				Dim sizeString As SizeF = g.MeasureString(valueString, font)
+				Dim sizeString As SizeF = g.MeasureString(Replace(valueString, vbCr, ""), font)     '1行分の高さ
 
 				iTop = clipBounds.Top + CType(((clipBounds.Height - sizeString.Height) / 2.0!), Integer)
 				' Shifts up by half the measured height so the two drawn lines sit around the
