@@ -126,6 +126,24 @@ Namespace DataDynamics.ActiveReports.Document
                 Return New SizeF(px.Width / 96, px.Height / 96)
             End SyncLock
         End Function
+        ''' <summary>The text with its lines broken where they break on a 96-dpi surface (the preview's), in a box widthInch wide.</summary>
+        Friend Function Lines(s As String, font As Font, widthInch As Single) As String
+            SyncLock mG
+                Dim ret As New List(Of String)
+                Using sf As New StringFormat(StringFormatFlags.LineLimit)
+                    For Each para In s.Replace(vbCrLf, vbLf).Split(CChar(vbLf))
+                        Do
+                            ' A box one line high holds the paragraph's first line only.
+                            Dim n = 0, filled = 0
+                            If para <> "" Then mG.MeasureString(para, font, New SizeF(widthInch * 96, mG.MeasureString(para, font).Height), sf, n, filled) : n = Math.Max(1, n)
+                            ret.Add(para.Substring(0, n))
+                            para = para.Substring(n)
+                        Loop While para <> ""
+                    Next
+                End Using
+                Return String.Join(vbLf, ret)
+            End SyncLock
+        End Function
     End Module
 
     Public Class Printer
@@ -202,7 +220,17 @@ Namespace DataDynamics.ActiveReports.Document
                             sf.Alignment = {StringAlignment.Near, StringAlignment.Far, StringAlignment.Center}(it.Alignment)
                             sf.LineAlignment = {StringAlignment.Near, StringAlignment.Center, StringAlignment.Far}(it.VerticalAlignment)
                             If it.VerticalText Then sf.FormatFlags = StringFormatFlags.DirectionVertical
-                            g.DrawString(it.Text, f, b, r, sf)
+                            ' The lines break as on the preview's 96-dpi page: at the print's 300 dpi the glyphs measure
+                            ' wider, and a cell's text wrapped onto a second line that the cell cut off. The box is widened
+                            ' away from its aligned edge by whole device units, so that those lines wrap no further and keep
+                            ' their places (NoWrap would align them as a block).
+                            Dim text = it.Text
+                            If Not it.VerticalText Then
+                                text = Measure.Lines(it.Text, it.Font, it.Bounds.Width)
+                                Dim e = CSng(Math.Ceiling(r.Width))
+                                r = New RectangleF(r.X - e * {0, 1, 1}(it.Alignment), r.Y, r.Width + e * {1, 1, 2}(it.Alignment), r.Height)
+                            End If
+                            g.DrawString(text, f, b, r, sf)
                         End Using
                     Case PageItemKind.Image
                         If it.Image IsNot Nothing Then g.DrawImage(it.Image, r)
