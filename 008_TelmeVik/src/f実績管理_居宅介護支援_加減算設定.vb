@@ -121,7 +121,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         Me.btn居宅.Name = "btn居宅"
         Me.btn居宅.Size = New System.Drawing.Size(74, 24)
         Me.btn居宅.TabIndex = 2
-        Me.btn居宅.Text = "居宅"
+        Me.btn居宅._My文字列 = "居宅"
         Me.Controls.Add(Me.btn居宅)
         '
         'btn予防
@@ -130,7 +130,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         Me.btn予防.Name = "btn予防"
         Me.btn予防.Size = New System.Drawing.Size(74, 24)
         Me.btn予防.TabIndex = 3
-        Me.btn予防.Text = "予防"
+        Me.btn予防._My文字列 = "予防"
         Me.Controls.Add(Me.btn予防)
         '
         'lbl担当者
@@ -259,7 +259,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         Me.MyButton1.Name = "MyButton1"
         Me.MyButton1.Size = New System.Drawing.Size(66, 22)
         Me.MyButton1.TabIndex = 17
-        Me.MyButton1.Text = "初回"
+        Me.MyButton1._My文字列 = "初回"
         Me.Controls.Add(Me.MyButton1)
         '
         'Label1
@@ -277,7 +277,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         Me.MyButton2.Name = "MyButton2"
         Me.MyButton2.Size = New System.Drawing.Size(66, 22)
         Me.MyButton2.TabIndex = 19
-        Me.MyButton2.Text = "退院退所"
+        Me.MyButton2._My文字列 = "退院退所"
         Me.Controls.Add(Me.MyButton2)
         '
         'Label3
@@ -295,7 +295,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         Me.MyButton3.Name = "MyButton3"
         Me.MyButton3.Size = New System.Drawing.Size(66, 22)
         Me.MyButton3.TabIndex = 21
-        Me.MyButton3.Text = "認知症"
+        Me.MyButton3._My文字列 = "認知症"
         Me.Controls.Add(Me.MyButton3)
         '
         'Label6
@@ -313,7 +313,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         Me.MyButton4.Name = "MyButton4"
         Me.MyButton4.Size = New System.Drawing.Size(66, 22)
         Me.MyButton4.TabIndex = 23
-        Me.MyButton4.Text = "独居"
+        Me.MyButton4._My文字列 = "独居"
         Me.Controls.Add(Me.MyButton4)
         '
         'Label10
@@ -331,7 +331,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         Me.MyButton5.Name = "MyButton5"
         Me.MyButton5.Size = New System.Drawing.Size(66, 22)
         Me.MyButton5.TabIndex = 25
-        Me.MyButton5.Text = "中山間"
+        Me.MyButton5._My文字列 = "中山間"
         Me.Controls.Add(Me.MyButton5)
         '
         'Label11
@@ -349,7 +349,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         Me.MyButton6.Name = "MyButton6"
         Me.MyButton6.Size = New System.Drawing.Size(66, 22)
         Me.MyButton6.TabIndex = 27
-        Me.MyButton6.Text = "入院連携"
+        Me.MyButton6._My文字列 = "入院連携"
         Me.Controls.Add(Me.MyButton6)
         '
         'Label14
@@ -367,7 +367,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         Me.MyButton10.Name = "MyButton10"
         Me.MyButton10.Size = New System.Drawing.Size(66, 22)
         Me.MyButton10.TabIndex = 29
-        Me.MyButton10.Text = "緊急ｶﾝﾌｧ"
+        Me.MyButton10._My文字列 = "緊急ｶﾝﾌｧ"
         Me.Controls.Add(Me.MyButton10)
         '
         'Label18
@@ -385,7 +385,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         Me.MyButton7.Name = "MyButton7"
         Me.MyButton7.Size = New System.Drawing.Size(66, 22)
         Me.MyButton7.TabIndex = 31
-        Me.MyButton7.Text = "小規模連携"
+        Me.MyButton7._My文字列 = "小規模連携"
         Me.Controls.Add(Me.MyButton7)
         '
         'Label13
@@ -403,7 +403,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         Me.MyButton11.Name = "MyButton11"
         Me.MyButton11.Size = New System.Drawing.Size(66, 22)
         Me.MyButton11.TabIndex = 33
-        Me.MyButton11.Text = "複合連携"
+        Me.MyButton11._My文字列 = "複合連携"
         Me.Controls.Add(Me.MyButton11)
         '
         'Label19
@@ -421,7 +421,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         Me.MyButton8.Name = "MyButton8"
         Me.MyButton8.Size = New System.Drawing.Size(66, 22)
         Me.MyButton8.TabIndex = 35
-        Me.MyButton8.Text = "運営基準"
+        Me.MyButton8._My文字列 = "運営基準"
         Me.Controls.Add(Me.MyButton8)
         '
         'Label63
@@ -761,7 +761,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         Me.btnサンプル.Name = "btnサンプル"
         Me.btnサンプル.Size = New System.Drawing.Size(180, 22)
         Me.btnサンプル.TabIndex = 72
-        Me.btnサンプル.Text = "要確認"
+        Me.btnサンプル._My文字列 = "要確認"
         Me.btnサンプル._My通常_表面色 = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(200, Byte), Integer), CType(CType(200, Byte), Integer))
         Me.btnサンプル.Enabled = False
         Me.Controls.Add(Me.btnサンプル)
