@@ -49,6 +49,15 @@ Public Class ActualsTests
         Assert.Equal("2.あり", v)
     End Sub
 
+    ''' <summary>The 加減算設定 screen's add-on columns, 居宅/予防 and the 要確認 sample carry the captions MyButton draws (the layout set Text, which it never draws, so the columns stood blank).</summary>
+    <Fact>
+    Public Sub CareManagerAddOns_ColumnsCaptioned()
+        Dim s = CareManagerAddOns(ThisMonth)
+        Dim names = {"btn居宅", "btn予防", "MyButton1", "MyButton2", "MyButton3", "MyButton4", "MyButton5", "MyButton6", "MyButton10", "MyButton7", "MyButton11", "MyButton8", "btnサンプル"}
+        Assert.Equal({"居宅", "予防", "初回", "退院退所", "認知症", "独居", "中山間", "入院連携", "緊急ｶﾝﾌｧ", "小規模連携", "複合連携", "運営基準", "要確認"},
+                     names.Select(Function(n) TelmeVikClientScreenTests.C(Of MyButton)(s, n)._My文字列))
+    End Sub
+
     ''' <summary>The month the screen opens with.</summary>
     Private Shared ReadOnly ThisMonth As Date = New Date(Today.Year, Today.Month, 1)
 
