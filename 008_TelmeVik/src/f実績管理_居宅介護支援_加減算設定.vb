@@ -122,6 +122,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         Me.btn居宅.Size = New System.Drawing.Size(74, 24)
         Me.btn居宅.TabIndex = 2
         Me.btn居宅._My文字列 = "居宅"
+        Me.btn居宅._Myボタンタイプ = TelmeVik.en.ButtonType.トグル_ボタン動作
         Me.Controls.Add(Me.btn居宅)
         '
         'btn予防
@@ -131,6 +132,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         Me.btn予防.Size = New System.Drawing.Size(74, 24)
         Me.btn予防.TabIndex = 3
         Me.btn予防._My文字列 = "予防"
+        Me.btn予防._Myボタンタイプ = TelmeVik.en.ButtonType.トグル_ボタン動作
         Me.Controls.Add(Me.btn予防)
         '
         'lbl担当者
