@@ -58,6 +58,14 @@ Public Class ActualsTests
                      names.Select(Function(n) TelmeVikClientScreenTests.C(Of MyButton)(s, n)._My文字列))
     End Sub
 
+    ''' <summary>A press on 居宅 on the 加減算設定 screen sets its list to the 居宅 clients (the layout left it a command button, which raises no _MyClicking, so it filtered nothing).</summary>
+    <Fact>
+    Public Sub CareManagerAddOns_居宅ButtonFilters()
+        Dim s = CareManagerAddOns(ThisMonth)
+        ControlsTests.Press(TelmeVikClientScreenTests.C(Of MyButton)(s, "btn居宅"))
+        Assert.Equal(1, s.Option居宅予防)
+    End Sub
+
     ''' <summary>The month the screen opens with.</summary>
     Private Shared ReadOnly ThisMonth As Date = New Date(Today.Year, Today.Month, 1)
 

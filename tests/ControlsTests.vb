@@ -161,7 +161,7 @@ Public Class ControlsTests
     End Sub
 
     ' Presses a MyButton as the mouse does (its picture takes the press).
-    Private Shared Sub Press(b As MyButton)
+    Friend Shared Sub Press(b As MyButton)
         Raise(b.Controls.OfType(Of System.Windows.Forms.PictureBox).Single, "OnMouseDown", New System.Windows.Forms.MouseEventArgs(System.Windows.Forms.MouseButtons.Left, 1, 2, 2, 0))
     End Sub
 
