@@ -142,6 +142,48 @@ Public Class FCtoolTests
         Close(f)
     End Sub
 
+    ''' <summary>リセット承認 with the administrator's ID ends both dialogs, shows that the first send follows, and the menu's sync runs after it.</summary>
+    <Fact>
+    Public Sub ApprovedResetEndsBothDialogsAndTheMenuStillSyncs()
+        Helper("00000000", "111,KEY1", "2100/01/01 12:30:00", "00000001 KEY2")
+        Dim f As New Form1 With {.ShowInTaskbar = False}
+        f.Show()
+        Pump(Function() Calls().Count(Function(l) l = "gum 0.0.0.0") = 2 AndAlso Not f.nowExec) ' the start and the timer's first pass
+        Helper("00000000", "111,KEY2", "2100/01/01 12:30:00", "00000000 KEY2") ' the web side takes the new key
+        Dim dlg = CType(M(f, "m_FcリセットDlg"), Form), admin As Form = Nothing, deadline As Date = Now.AddSeconds(20)
+        Using t As New Timer With {.Interval = 200}
+            ' answers the administrator's dialog, and records and closes each message box shown
+            AddHandler t.Tick, Sub()
+                                   Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(w) w.Visible AndAlso w.GetType().Name = "MessageBoxForm")
+                                   If box IsNot Nothing Then
+                                       messages.Add(CStr(box.GetType().GetField("msgbox_text", Flags).GetValue(box)))
+                                       box.DialogResult = DialogResult.OK
+                                   ElseIf admin Is Nothing AndAlso Application.OpenForms.OfType(Of Fc施設管理者確認Dlg)().Any(Function(w) w.Visible) Then
+                                       admin = CType(M(f, "m_Fc施設管理者確認Dlg"), Form)
+                                       CType(M(admin, "TxtユーザID"), TextBox).Text = "kanri"
+                                       CType(M(admin, "Txtパスワード"), TextBox).Text = "pass1"
+                                       admin.BeginInvoke(New MethodInvoker(AddressOf CType(M(admin, "Btnリセット承認"), Button).PerformClick)) ' from the message loop, as a click comes
+                                   ElseIf Now > deadline Then
+                                       Throw New TimeoutException("the reset dialog's ShowDialog never returned") ' leaves the loop it hangs in
+                                   End If
+                               End Sub
+            t.Start()
+            CType(M(dlg, "Btnリセット"), Button).PerformClick()
+            deadline = Date.MaxValue
+            Assert.Equal({"リセットが完了しました。続けて初回のデータ送信を開始します。"}, messages)
+            Assert.True(dlg.IsDisposed AndAlso admin.IsDisposed)
+            ' the first send runs at once; then the menu's sync
+            Pump(Function() Calls().Contains("pnn") AndAlso Not f.nowExec)
+            Dim menu = CType(M(f, "ContextMenuStrip1"), ContextMenuStrip)
+            menu.Show(Cursor.Position)
+            CType(M(f, "データを送信ToolStripMenuItem"), ToolStripMenuItem).PerformClick()
+            Pump(Function() messages.Count = 2)
+            menu.Close()
+        End Using
+        Assert.Equal("送信を正常終了しました。", messages.Last())
+        Assert.Equal(2, Close(f).Count(Function(l) l = "pnn"))
+    End Sub
+
     <Fact>
     Public Sub SyncNowUploadsAndReportsTheResult()
         Helper("00000000", "111,KEY1", "2100/01/01 12:30:00")

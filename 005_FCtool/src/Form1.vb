@@ -828,7 +828,20 @@ Public Class Form1
 
             End If
             ' Modal to the reset dialog.
-            m_Fc施設管理者確認Dlg.ShowDialog(m_FcリセットDlg)
+            If m_Fc施設管理者確認Dlg.ShowDialog(m_FcリセットDlg) = Windows.Forms.DialogResult.OK Then
+                m_Fc施設管理者確認Dlg.Dispose()
+                m_FcリセットDlg.Close()
+                m_FcリセットDlg.Dispose()
+
+                MsgBox_Normal("リセットが完了しました。続けて初回のデータ送信を開始します。")
+                ' Runs the whole start-up again: ini values, contract state, menus, the timer and
+                ' the update check.
+                FCTool_init()
+
+                If Timer_Enabled Then
+                    MsgBox_Fctool("クラウドサービス利用の準備ができました。")
+                End If
+            End If
         End With
     End Sub
 
@@ -856,20 +869,8 @@ Public Class Form1
             ' Only an exact eight-zero result counts as a successful reset.
             If retVal Like "00000000" Then
                 IsDB不整合 = False
-                .Close()
-                .Dispose()
-
-                m_FcリセットDlg.Close()
-                m_FcリセットDlg.Dispose()
-
-                MsgBox_Normal("リセットが完了しました。続けて初回のデータ送信を開始します。")
-                ' Runs the whole start-up again: ini values, contract state, menus, the timer and
-                ' the update check.
-                FCTool_init()
-
-                If Timer_Enabled Then
-                    MsgBox_Fctool("クラウドサービス利用の準備ができました。")
-                End If
+                ' ends its ShowDialog, after which dlgbtnリセット_Click ends both dialogs: Mono never ended the loop of a dialog disposed inside it
+                .DialogResult = System.Windows.Forms.DialogResult.OK
             Else
                 ' "####9901" and "####9902" are reported as a wrong administrator ID or password.
                 If retVal Like "####9901" OrElse retVal Like "####9902" Then
