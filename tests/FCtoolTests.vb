@@ -119,30 +119,7 @@ Public Class FCtoolTests
         Assert.Equal({"gsv", "ufi", "gum 0.0.0.0"}, calls)
     End Sub
 
-    ''' <summary>When the web server reports that the office key differs from the database's, the tool starts with its reset dialog open, whose リセット asks for the office administrator.</summary>
-    <Fact>
-    Public Sub KeyMismatchOpensTheResetDialog()
-        Helper("00000000", "111,KEY1", "2100/01/01 12:30:00", "00000001 KEY2")
-        Dim f As New Form1 With {.ShowInTaskbar = False}
-        f.Show()
-        Pump(Function() Calls().Contains("gum 0.0.0.0"))
-        Dim dlg = TryCast(M(f, "m_FcリセットDlg"), Form)
-        Assert.True(dlg IsNot Nothing AndAlso dlg.Visible)
-        Dim admin As Form = Nothing
-        Using t As New Timer With {.Interval = 200}
-            AddHandler t.Tick, Sub()
-                                   admin = Application.OpenForms.OfType(Of Fc施設管理者確認Dlg)().FirstOrDefault()
-                                   If admin IsNot Nothing Then admin.Close()
-                               End Sub
-            t.Start()
-            CType(M(dlg, "Btnリセット"), Button).PerformClick()
-        End Using
-        Assert.NotNull(admin)
-        dlg.Close()
-        Close(f)
-    End Sub
-
-    ''' <summary>リセット承認 with the administrator's ID ends both dialogs, shows that the first send follows, and the menu's sync runs after it.</summary>
+    ''' <summary>When the web server reports that the office key differs from the database's, the tool starts with its reset dialog open; リセット asks for the office administrator, and リセット承認 with the administrator's ID ends both dialogs, shows that the first send follows, and the menu's sync runs after it.</summary>
     <Fact>
     Public Sub ApprovedResetEndsBothDialogsAndTheMenuStillSyncs()
         Helper("00000000", "111,KEY1", "2100/01/01 12:30:00", "00000001 KEY2")
@@ -151,6 +128,7 @@ Public Class FCtoolTests
         Pump(Function() Calls().Count(Function(l) l = "gum 0.0.0.0") = 2 AndAlso Not f.nowExec) ' the start and the timer's first pass
         Helper("00000000", "111,KEY2", "2100/01/01 12:30:00", "00000000 KEY2") ' the web side takes the new key
         Dim dlg = CType(M(f, "m_FcリセットDlg"), Form), admin As Form = Nothing, deadline As Date = Now.AddSeconds(20)
+        Assert.True(dlg IsNot Nothing AndAlso dlg.Visible)
         Using t As New Timer With {.Interval = 200}
             ' answers the administrator's dialog, and records and closes each message box shown
             AddHandler t.Tick, Sub()
