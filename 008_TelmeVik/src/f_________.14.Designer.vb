@@ -837,7 +837,7 @@ Partial Class f登録_初期情報画面
         Me.cmb定期巡回_基準時間.Name = "cmb定期巡回_基準時間"
         Me.cmb定期巡回_基準時間.Size = New System.Drawing.Size(54, 20)
         Me.cmb定期巡回_基準時間.TabIndex = 397
-        Me.cmb定期巡回_基準時間.Tag = "定期巡回_76_デフォルト時間,int"
+        Me.cmb定期巡回_基準時間.Tag = "定期巡回_76_デフォルト分数,int"
         '
         'grp定期巡回_訪問介護看護費区分
         '
