@@ -246,6 +246,13 @@ Public Class cデータ_登録_初期値情報
     End Sub
     Public Sub New(ByVal itemList As List(Of cItemData), ByVal tblName As String)
         MyBase.New(itemList, tblName)
+        ' The screen's record-count and print-offset boxes carry no Tag; the screen copies them in
+        ' after the bound values, so they are listed here to be loaded and saved.
+        Me.ModifyList("介護経過記録読込み件数")
+        Me.ModifyList("印刷_A4よこ_左位置")
+        Me.ModifyList("印刷_A4よこ_上位置")
+        Me.ModifyList("印刷_A4たて_左位置")
+        Me.ModifyList("印刷_A4たて_上位置")
     End Sub
 
     Public Overrides Function GetDataClassType() As System.Type
