@@ -109,11 +109,13 @@ Public Module mAdo
             Return True
         End If
 
-        ' Null means text that is not a date, 1900-01-01, or any time in year 1. A date in year
-        ' 1899 counts only at exactly midnight, because And binds tighter than OrElse.
+        ' Null means text that is not a date, 1900-01-01 at midnight, or any time in year 1. A date
+        ' in year 1899 counts only at exactly midnight, because And binds tighter than OrElse. A
+        ' time box's time is held on 1900-01-01 and is not null.
         If DatePart("yyyy", d) = 1900 AndAlso _
         DatePart("m", d) = 1 AndAlso _
-        DatePart("d", d) = 1 Then
+        DatePart("d", d) = 1 AndAlso _
+        TimeValue(d) = Date.MinValue Then
             Return True
         ElseIf DatePart("yyyy", d) = 1 OrElse _
         DatePart("yyyy", d) = mAdo.NULL_DATE_YEAR And _
