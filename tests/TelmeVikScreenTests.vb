@@ -594,6 +594,29 @@ Public Class TelmeVikClientScreenTests
         Assert.True(mCashManager.m初期値情報.各種登録情報_部屋情報の家賃を使う)
     End Sub
 
+    ''' <summary>定期巡回's 基準時間, the record count and an A4 print offset saved on 初期値情報 are shown again when the screen reopens, and the meal times a save leaves untouched are kept.</summary>
+    <Fact>
+    Public Sub Defaults_ValuesSavedShownAgainAndMealTimesKept()
+        Using c = _fx.Open(SqlServerFixture.Db)
+            ' The meal times a new database is given at the program's start.
+            SqlServerFixture.Run(c, "Insert Into [M_初期値情報] ([更新キー]) Select NewID() Where Not Exists (Select 1 From [M_初期値情報]); Update [M_初期値情報] Set [食事時間_朝食] = '1900-01-01 07:00:00.000', [食事時間_pmおやつ] = '1900-01-01 15:00:00.000'")
+        End Using
+        Dim s As New c登録_初期値情報画面
+        s.クライアントForm_Myプログラム開始()
+        C(Of ComboBox)(s, "cmb定期巡回_基準時間").SelectedIndex = 3
+        C(Of MyNumeric)(s, "num介護経過読込み件数").Controls.Find("TextBox1", False)(0).Text = "40"
+        C(Of MyNumeric)(s, "numA4よこ_左位置").Controls.Find("TextBox1", False)(0).Text = "3"
+        C(Of MyNumeric)(s, "txtNum週当たりの常勤勤務時間数").Controls.Find("TextBox1", False)(0).Text = "40"
+        Assert.True(Answered(Function() s.InvokeScreen2Data() AndAlso s.IsDataOK(False) AndAlso s.InvokeSaveData("" = s.Getデータ_基本().更新キー)))
+
+        Dim s2 As New c登録_初期値情報画面
+        s2.クライアントForm_Myプログラム開始()
+        Assert.Equal("45", C(Of ComboBox)(s2, "cmb定期巡回_基準時間").Text)
+        Assert.Equal("40", C(Of MyNumeric)(s2, "num介護経過読込み件数").Controls.Find("TextBox1", False)(0).Text)
+        Assert.Equal("3", C(Of MyNumeric)(s2, "numA4よこ_左位置").Controls.Find("TextBox1", False)(0).Text)
+        Assert.Equal("07:00|15:00", C(Of MyTime)(s2, "MyTime1").Text & "|" & C(Of MyTime)(s2, "MyTime3").Text)
+    End Sub
+
     ''' <summary>A caution entered in a new row for the selected client (kind, text, importance 高) is saved and shows again when the screen reopens.</summary>
     <Fact>
     Public Sub Cautions_RowSavedAndShownAgain()
