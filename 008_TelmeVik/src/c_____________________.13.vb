@@ -2415,7 +2415,7 @@ Public Class cサービス計画_提供サービス計画書_福祉用具 : Inhe
 
                 ' When the row itself takes focus, focus passes to the issue field unless either
                 ' text field already has it.
-                .Txt課題.Select()
+                .Txt課題.Focus()
 
             End If
 
