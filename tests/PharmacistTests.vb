@@ -11,7 +11,7 @@ Public Class PharmacistTests
     End Sub
 
     ''' <summary>Runs the action and presses OK on the new-record dialog it shows.</summary>
-    Private Shared Sub AnswerNew(start As Action)
+    Friend Shared Sub AnswerNew(start As Action)
         Dim t As New Timer With {.Interval = 300}
         AddHandler t.Tick, Sub()
                                For Each f In Application.OpenForms.OfType(Of d島村_新規作成_基本Dlg)().Where(Function(x) x.Visible).ToList()

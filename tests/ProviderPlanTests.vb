@@ -400,6 +400,17 @@ Public Class ProviderPlanTests
         Assert.Equal(#3/31/2027#, d.認定期間_終了_年月日)
     End Sub
 
+    ''' <summary>As 保存 does: both row lists read back into the plan, then the plan saved; the screen opened again on it.</summary>
+    Private Shared Function SavedAndReopened(s As cサービス計画_提供サービス計画書_福祉用具) As cサービス計画_提供サービス計画書_福祉用具
+        For Each rows In {"選定福祉用具_行InvokeScreen2Data", "課題と目標_行InvokeScreen2Data"}
+            GetType(cサービス計画_提供サービス計画書_福祉用具).GetMethod(rows, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, Nothing)
+        Next
+        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True))
+        Dim s2 As New cサービス計画_提供サービス計画書_福祉用具
+        s2.クライアントForm_Myプログラム開始()
+        Return s2
+    End Function
+
     ''' <summary>行追加 → 白紙の行を追加する closes the chooser and adds a blank row (the row's line-limited boxes were counted one line too many under Mono, so their trimming never ended and the program froze); the plan with two rows is saved and read back.</summary>
     <Fact>
     Public Sub WelfareEquipmentPlan_BlankRowsAddedSavedAndReopened()
@@ -424,12 +435,7 @@ Public Class ProviderPlanTests
                         Dim rows = CarePlanTests.C(Of TableLayoutPanel)(s, "Tbl選定福祉用具一覧").Controls
                         rows(rows.Count - 1).Controls.Find("Txt選定理由", True)(0).Text = reason
                     Next
-                    ' As 保存 does: the rows read back into the plan, then the plan saved.
-                    GetType(cサービス計画_提供サービス計画書_福祉用具).GetMethod("選定福祉用具_行InvokeScreen2Data", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, Nothing)
-                    Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True))
-
-                    Dim s2 As New cサービス計画_提供サービス計画書_福祉用具
-                    s2.クライアントForm_Myプログラム開始()
+                    Dim s2 = SavedAndReopened(s)
                     Assert.Equal({"歩行器", "車いす"}, CarePlanTests.C(Of TableLayoutPanel)(s2, "Tbl選定福祉用具一覧").Controls.Cast(Of Control)().Select(Function(r) r.Controls.Find("Txt選定理由", True)(0).Text))
                 Catch ex As Exception
                     failure = ex
@@ -439,6 +445,34 @@ Public Class ProviderPlanTests
         screen.Start()
         Assert.True(screen.Join(60000), "白紙の行を追加する did not return")
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
+    ''' <summary>課題・目標 → 行追加 adds a row with the cursor in its 課題; two rows typed are saved and read back (the row's Enter selected 課題 again before the focus had moved, which under Mono raised the row's Enter again without end: the program died of a stack overflow).</summary>
+    <Fact>
+    Public Sub WelfareEquipmentPlan_IssueRowsAddedWithTheCursorInTheIssue()
+        AddClient("KY用具_4")
+        Dim s As New cサービス計画_提供サービス計画書_福祉用具
+        s.クライアントForm_Myプログラム開始()
+        s.Getフォーム_クライアント().Show()
+        PharmacistTests.AnswerNew(Sub() s.Click_新規ボタン(Nothing, Nothing))
+        CarePlanTests.C(Of TabControl)(s, "Tab福祉用具計画書").SelectedTab = CarePlanTests.C(Of TabPage)(s, "Tab課題目標")
+        Dim add = CarePlanTests.C(Of Button)(s, "btn課題目標_行追加")
+        add.Focus()
+        ' Each time the row is entered again the button is left again: a bound there turns the endless re-entry into a failure.
+        Dim leaves = 0
+        AddHandler add.Leave, Sub()
+                                  leaves += 1
+                                  If leaves > 10 Then Throw New InvalidOperationException("the new row is entered again and again")
+                              End Sub
+        Dim rows = CarePlanTests.C(Of TableLayoutPanel)(s, "Tbl課題と目標一覧").Controls
+        For Each issue In {"歩行が不安定", "入浴時の立ち上がりが困難"}
+            add.PerformClick()
+            Dim txt = rows(rows.Count - 1).Controls.Find("Txt課題", True)(0)
+            Assert.True(txt.Focused)
+            txt.Text = issue
+        Next
+        Dim s2 = SavedAndReopened(s)
+        Assert.Equal({"歩行が不安定", "入浴時の立ち上がりが困難"}, CarePlanTests.C(Of TableLayoutPanel)(s2, "Tbl課題と目標一覧").Controls.Cast(Of Control)().Select(Function(r) r.Controls.Find("Txt課題", True)(0).Text))
     End Sub
 
     ''' <summary>The functional-training print's right-aligned captions (作成者氏名：, 作成年月日：) end in full-width spaces that leave room for the author and date printed beside them: the print's measure counts those spaces (it dropped them, and the caption stood over the name).</summary>
