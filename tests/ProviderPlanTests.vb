@@ -229,6 +229,19 @@ Public Class ProviderPlanTests
         Assert.Equal("歩行器で屋内を移動する", CarePlanTests.C(Of TextBox)(s2, "txt福祉用具利用目標").Text)
     End Sub
 
+    ''' <summary>The consultation typed on the welfare-equipment plan's 相談内容 tab is saved and shown there again (the tab stood empty; its boxes stood on 介護環境, bound to no column).</summary>
+    <Fact>
+    Public Sub WelfareEquipmentPlan_ConsultationSavedAndReopened()
+        CarePlanTests.SelectClient("KY用具_4")
+        Dim s As New cサービス計画_提供サービス計画書_福祉用具
+        NewPlan(s, #6/1/2024#, Sub() CarePlanTests.C(Of TextBox)(s, "txtご相談内容").Text = "歩行が不安定で転倒が心配")
+        Dim s2 As New cサービス計画_提供サービス計画書_福祉用具
+        s2.クライアントForm_Myプログラム開始()
+        Dim box = CarePlanTests.C(Of TextBox)(s2, "txtご相談内容")
+        Assert.Equal("歩行が不安定で転倒が心配", box.Text)
+        Assert.Same(CarePlanTests.C(Of TabPage)(s2, "Tab相談内容"), box.Parent)
+    End Sub
+
     ''' <summary>The visiting-nursing month list holds no empty entry once more than a hundred months lie between April 2012 and today.</summary>
     <Fact>
     Public Sub VisitingNursingMonthList_HasNoEmptyEntry()

@@ -429,696 +429,236 @@ Partial Class fサービス計画_提供サービス計画書_福祉用具
         'Tab相談内容
         '
         Me.Tab福祉用具計画書.Controls.Add(Me.Tab相談内容)
-        Me.Tab相談内容.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Tab相談内容.Location = New System.Drawing.Point(10, 470)
+        Me.Tab相談内容.Controls.Add(Me.lbl相談者)
+        Me.Tab相談内容.Controls.Add(Me.txt相談者)
+        Me.Tab相談内容.Controls.Add(Me.lbl本人との続柄)
+        Me.Tab相談内容.Controls.Add(Me.cmb緊急_ご本人との続柄)
+        Me.Tab相談内容.Controls.Add(Me.Label13)
+        Me.Tab相談内容.Controls.Add(Me.date相談日)
+        Me.Tab相談内容.Controls.Add(Me.lbl相談内容)
+        Me.Tab相談内容.Controls.Add(Me.txtご相談内容)
+        Me.Tab相談内容.Controls.Add(Me.Label10)
+        Me.Tab相談内容.Controls.Add(Me.dateケアマネジャーとの相談日)
+        Me.Tab相談内容.Controls.Add(Me.Label9)
+        Me.Tab相談内容.Controls.Add(Me.txtケアマネジャーとの相談記録)
+        Me.Tab相談内容.Location = New System.Drawing.Point(4, 22)
         Me.Tab相談内容.Name = "Tab相談内容"
-        Me.Tab相談内容.Size = New System.Drawing.Size(150, 20)
+        Me.Tab相談内容.Size = New System.Drawing.Size(946, 438)
         Me.Tab相談内容.Text = "相談内容"
+        '
+        'lbl相談者
+        '
+        Me.lbl相談者.AutoSize = True
+        Me.lbl相談者.Location = New System.Drawing.Point(15, 24)
+        Me.lbl相談者.Name = "lbl相談者"
+        Me.lbl相談者.Text = "相談者"
+        '
+        'txt相談者
+        '
+        Me.txt相談者.Location = New System.Drawing.Point(185, 20)
+        Me.txt相談者.Name = "txt相談者"
+        Me.txt相談者.Size = New System.Drawing.Size(160, 19)
+        Me.txt相談者.TabIndex = 0
+        Me.txt相談者.Tag = "相談者,varchar,24"
+        '
+        'lbl本人との続柄
+        '
+        Me.lbl本人との続柄.Location = New System.Drawing.Point(365, 24)
+        Me.lbl本人との続柄.Name = "lbl本人との続柄"
+        Me.lbl本人との続柄.Size = New System.Drawing.Size(90, 12)
+        '
+        'cmb緊急_ご本人との続柄
+        '
+        Me.cmb緊急_ご本人との続柄._Myかな漢字モード = True
+        Me.cmb緊急_ご本人との続柄.BackColor = System.Drawing.Color.White
+        Me.cmb緊急_ご本人との続柄._Myヒストリ項目名 = "続柄"
+        Me.cmb緊急_ご本人との続柄.Location = New System.Drawing.Point(460, 20)
+        Me.cmb緊急_ご本人との続柄.Name = "cmb緊急_ご本人との続柄"
+        Me.cmb緊急_ご本人との続柄.Size = New System.Drawing.Size(120, 20)
+        Me.cmb緊急_ご本人との続柄.TabIndex = 1
+        Me.cmb緊急_ご本人との続柄.Tag = "ご本人との続柄,varchar,28"
+        '
+        'Label13
+        '
+        Me.Label13.AutoSize = True
+        Me.Label13.Location = New System.Drawing.Point(610, 24)
+        Me.Label13.Name = "Label13"
+        Me.Label13.Text = "相談日"
+        '
+        'date相談日
+        '
+        Me.date相談日.Location = New System.Drawing.Point(660, 20)
+        Me.date相談日.Name = "date相談日"
+        Me.date相談日.Size = New System.Drawing.Size(126, 19)
+        Me.date相談日.TabIndex = 2
+        Me.date相談日.Tag = "相談日,datetime"
+        '
+        'lbl相談内容
+        '
+        Me.lbl相談内容.Location = New System.Drawing.Point(15, 60)
+        Me.lbl相談内容.Name = "lbl相談内容"
+        Me.lbl相談内容.Size = New System.Drawing.Size(150, 12)
+        '
+        'txtご相談内容
+        '
+        Me.txtご相談内容.Location = New System.Drawing.Point(185, 56)
+        Me.txtご相談内容.Multiline = True
+        Me.txtご相談内容.Name = "txtご相談内容"
+        Me.txtご相談内容.Size = New System.Drawing.Size(680, 44)
+        Me.txtご相談内容.TabIndex = 3
+        Me.txtご相談内容.Tag = "ご相談内容,varchar,336,L3"
+        '
+        'Label10
+        '
+        Me.Label10.AutoSize = True
+        Me.Label10.Location = New System.Drawing.Point(15, 116)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Text = "ケアマネジャー" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "との相談日"
+        '
+        'dateケアマネジャーとの相談日
+        '
+        Me.dateケアマネジャーとの相談日.Location = New System.Drawing.Point(185, 120)
+        Me.dateケアマネジャーとの相談日.Name = "dateケアマネジャーとの相談日"
+        Me.dateケアマネジャーとの相談日.Size = New System.Drawing.Size(126, 19)
+        Me.dateケアマネジャーとの相談日.TabIndex = 4
+        Me.dateケアマネジャーとの相談日.Tag = "ケアマネジャーとの相談日,datetime"
+        '
+        'Label9
+        '
+        Me.Label9.AutoSize = True
+        Me.Label9.Location = New System.Drawing.Point(15, 160)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Text = "ケアマネジャーとの相談記録"
+        '
+        'txtケアマネジャーとの相談記録
+        '
+        Me.txtケアマネジャーとの相談記録.Location = New System.Drawing.Point(185, 156)
+        Me.txtケアマネジャーとの相談記録.Multiline = True
+        Me.txtケアマネジャーとの相談記録.Name = "txtケアマネジャーとの相談記録"
+        Me.txtケアマネジャーとの相談記録.Size = New System.Drawing.Size(540, 58)
+        Me.txtケアマネジャーとの相談記録.TabIndex = 5
+        Me.txtケアマネジャーとの相談記録.Tag = "ケアマネジャーとの相談記録,varchar,352,L4"
         '
         'Tab身体状況ADL
         '
         Me.Tab福祉用具計画書.Controls.Add(Me.Tab身体状況ADL)
-        Me.Tab身体状況ADL.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Tab身体状況ADL.Location = New System.Drawing.Point(170, 470)
+        Me.Tab身体状況ADL.Controls.Add(Me.pnl身体状況_ADL_固定)
+        Me.Tab身体状況ADL.Controls.Add(Me.pnl身体状況ADL)
+        Me.Tab身体状況ADL.Location = New System.Drawing.Point(4, 22)
         Me.Tab身体状況ADL.Name = "Tab身体状況ADL"
-        Me.Tab身体状況ADL.Size = New System.Drawing.Size(150, 20)
+        Me.Tab身体状況ADL.Size = New System.Drawing.Size(946, 438)
         Me.Tab身体状況ADL.Text = "身体状況・ADL"
+        '
+        'pnl身体状況_ADL_固定
+        '
+        Me.pnl身体状況_ADL_固定.Controls.Add(Me.lbl日付)
+        Me.pnl身体状況_ADL_固定.Controls.Add(Me.date身体状況ADL_現在日付_年月日)
+        Me.pnl身体状況_ADL_固定.Controls.Add(Me.lbl現在)
+        Me.pnl身体状況_ADL_固定.Controls.Add(Me.lbl身長)
+        Me.pnl身体状況_ADL_固定.Controls.Add(Me.cmb身長)
+        Me.pnl身体状況_ADL_固定.Controls.Add(Me.lblDot)
+        Me.pnl身体状況_ADL_固定.Controls.Add(Me.cmb身長_小数点第一位)
+        Me.pnl身体状況_ADL_固定.Controls.Add(Me.lblCM)
+        Me.pnl身体状況_ADL_固定.Controls.Add(Me.lbl体重)
+        Me.pnl身体状況_ADL_固定.Controls.Add(Me.cmb体重)
+        Me.pnl身体状況_ADL_固定.Controls.Add(Me.lblDot2)
+        Me.pnl身体状況_ADL_固定.Controls.Add(Me.cmb体重_小数点第一位)
+        Me.pnl身体状況_ADL_固定.Controls.Add(Me.lblKg)
+        Me.pnl身体状況_ADL_固定.Location = New System.Drawing.Point(0, 0)
+        Me.pnl身体状況_ADL_固定.Name = "pnl身体状況_ADL_固定"
+        Me.pnl身体状況_ADL_固定.Size = New System.Drawing.Size(900, 62)
+        '
+        'lbl日付
+        '
+        Me.lbl日付.AutoSize = True
+        Me.lbl日付.Location = New System.Drawing.Point(14, 16)
+        Me.lbl日付.Name = "lbl日付"
+        Me.lbl日付.Text = "日付"
+        '
+        'cmb身長_小数点第一位
+        '
+        Me.cmb身長_小数点第一位.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.cmb身長_小数点第一位.ImeMode = System.Windows.Forms.ImeMode.Disable
+        Me.cmb身長_小数点第一位.Location = New System.Drawing.Point(165, 35)
+        Me.cmb身長_小数点第一位.MaxLength = 2
+        Me.cmb身長_小数点第一位.Name = "cmb身長_小数点第一位"
+        Me.cmb身長_小数点第一位.Size = New System.Drawing.Size(36, 23)
+        Me.cmb身長_小数点第一位.TabIndex = 3
+        '
+        'lblCM
+        '
+        Me.lblCM.AutoSize = True
+        Me.lblCM.Location = New System.Drawing.Point(203, 46)
+        Me.lblCM.Name = "lblCM"
+        Me.lblCM.Text = "ｃｍ"
+        '
+        'lbl体重
+        '
+        Me.lbl体重.AutoSize = True
+        Me.lbl体重.Location = New System.Drawing.Point(245, 46)
+        Me.lbl体重.Name = "lbl体重"
+        Me.lbl体重.Text = "体重"
+        '
+        'cmb体重_小数点第一位
+        '
+        Me.cmb体重_小数点第一位.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.cmb体重_小数点第一位.ImeMode = System.Windows.Forms.ImeMode.Disable
+        Me.cmb体重_小数点第一位.Location = New System.Drawing.Point(380, 35)
+        Me.cmb体重_小数点第一位.MaxLength = 2
+        Me.cmb体重_小数点第一位.Name = "cmb体重_小数点第一位"
+        Me.cmb体重_小数点第一位.Size = New System.Drawing.Size(36, 23)
+        Me.cmb体重_小数点第一位.TabIndex = 5
+        '
+        'pnl身体状況ADL
+        '
+        Me.pnl身体状況ADL.AutoScroll = True
+        Me.pnl身体状況ADL.Controls.Add(Me.lbl寝返り)
+        Me.pnl身体状況ADL.Controls.Add(Me.p_寝返り)
+        Me.pnl身体状況ADL.Controls.Add(Me.lbl起き上がり)
+        Me.pnl身体状況ADL.Controls.Add(Me.p_起き上がり)
+        Me.pnl身体状況ADL.Controls.Add(Me.lbl立ち上がり)
+        Me.pnl身体状況ADL.Controls.Add(Me.p_立ち上がり)
+        Me.pnl身体状況ADL.Controls.Add(Me.lbl歩行)
+        Me.pnl身体状況ADL.Controls.Add(Me.p_歩行)
+        Me.pnl身体状況ADL.Controls.Add(Me.lbl移乗)
+        Me.pnl身体状況ADL.Controls.Add(Me.p_移乗)
+        Me.pnl身体状況ADL.Controls.Add(Me.lbl座位)
+        Me.pnl身体状況ADL.Controls.Add(Me.p_座位)
+        Me.pnl身体状況ADL.Controls.Add(Me.lbl屋内歩行)
+        Me.pnl身体状況ADL.Controls.Add(Me.p_屋内歩行)
+        Me.pnl身体状況ADL.Controls.Add(Me.lbl屋外歩行)
+        Me.pnl身体状況ADL.Controls.Add(Me.pnl屋外歩行)
+        Me.pnl身体状況ADL.Controls.Add(Me.lbl移動)
+        Me.pnl身体状況ADL.Controls.Add(Me.p_移動)
+        Me.pnl身体状況ADL.Controls.Add(Me.lbl排泄)
+        Me.pnl身体状況ADL.Controls.Add(Me.p_排泄)
+        Me.pnl身体状況ADL.Controls.Add(Me.lbl入浴)
+        Me.pnl身体状況ADL.Controls.Add(Me.p_入浴)
+        Me.pnl身体状況ADL.Controls.Add(Me.lbl食事)
+        Me.pnl身体状況ADL.Controls.Add(Me.pnl食事)
+        Me.pnl身体状況ADL.Controls.Add(Me.lbl更衣)
+        Me.pnl身体状況ADL.Controls.Add(Me.pnl更衣)
+        Me.pnl身体状況ADL.Controls.Add(Me.lbl意思の伝達)
+        Me.pnl身体状況ADL.Controls.Add(Me.pnl意思の伝達)
+        Me.pnl身体状況ADL.Controls.Add(Me.lblその他)
+        Me.pnl身体状況ADL.Controls.Add(Me.txt身体状況ADL_その他)
+        Me.pnl身体状況ADL.Controls.Add(Me.lbl視覚聴覚)
+        Me.pnl身体状況ADL.Controls.Add(Me.txt身体状況ADL_視覚聴覚)
+        Me.pnl身体状況ADL.Controls.Add(Me.lbl疾病)
+        Me.pnl身体状況ADL.Controls.Add(Me.txt身体状況ADL_疾病)
+        Me.pnl身体状況ADL.Controls.Add(Me.lbl麻痺)
+        Me.pnl身体状況ADL.Controls.Add(Me.txt身体状況ADL_麻痺)
+        Me.pnl身体状況ADL.Controls.Add(Me.grp日常生活自立度判定基準)
+        Me.pnl身体状況ADL.Controls.Add(Me.lbl特記事項)
+        Me.pnl身体状況ADL.Controls.Add(Me.txt身体状況ADL_特記事項)
+        Me.pnl身体状況ADL.Location = New System.Drawing.Point(0, 0)
+        Me.pnl身体状況ADL.Name = "pnl身体状況ADL"
+        Me.pnl身体状況ADL.Size = New System.Drawing.Size(946, 438)
+        Me.pnl身体状況ADL.TabIndex = 1
         '
         'Tab介護環境
         '
         Me.Tab福祉用具計画書.Controls.Add(Me.Tab介護環境)
-        Me.Tab介護環境.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Tab介護環境.Location = New System.Drawing.Point(330, 470)
-        Me.Tab介護環境.Name = "Tab介護環境"
-        Me.Tab介護環境.Size = New System.Drawing.Size(150, 20)
-        Me.Tab介護環境.Text = "介護環境"
-        '
-        'Label8
-        '
-        Me.Tab介護環境.Controls.Add(Me.Label8)
-        Me.Label8.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label8.AutoSize = True
-        Me.Label8.Location = New System.Drawing.Point(10, 10)
-        Me.Label8.Name = "Label8"
-        Me.Label8.Size = New System.Drawing.Size(120, 12)
-        Me.Label8.Text = "Label8"
-        '
-        'Label9
-        '
-        Me.Tab介護環境.Controls.Add(Me.Label9)
-        Me.Label9.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label9.AutoSize = True
-        Me.Label9.Location = New System.Drawing.Point(140, 10)
-        Me.Label9.Name = "Label9"
-        Me.Label9.Size = New System.Drawing.Size(120, 12)
-        Me.Label9.Text = "Label9"
-        '
-        'txtケアマネジャーとの相談記録
-        '
-        Me.Tab介護環境.Controls.Add(Me.txtケアマネジャーとの相談記録)
-        Me.txtケアマネジャーとの相談記録.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txtケアマネジャーとの相談記録.Location = New System.Drawing.Point(270, 10)
-        Me.txtケアマネジャーとの相談記録.Name = "txtケアマネジャーとの相談記録"
-        Me.txtケアマネジャーとの相談記録.Size = New System.Drawing.Size(300, 19)
-        '
-        'Label10
-        '
-        Me.Tab介護環境.Controls.Add(Me.Label10)
-        Me.Label10.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label10.AutoSize = True
-        Me.Label10.Location = New System.Drawing.Point(580, 10)
-        Me.Label10.Name = "Label10"
-        Me.Label10.Size = New System.Drawing.Size(120, 12)
-        Me.Label10.Text = "Label10"
-        '
-        'dateケアマネジャーとの相談日
-        '
-        Me.Tab介護環境.Controls.Add(Me.dateケアマネジャーとの相談日)
-        Me.dateケアマネジャーとの相談日.Location = New System.Drawing.Point(710, 10)
-        Me.dateケアマネジャーとの相談日.Name = "dateケアマネジャーとの相談日"
-        Me.dateケアマネジャーとの相談日.Size = New System.Drawing.Size(125, 19)
-        '
-        'Label11
-        '
-        Me.Tab介護環境.Controls.Add(Me.Label11)
-        Me.Label11.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label11.AutoSize = True
-        Me.Label11.Location = New System.Drawing.Point(10, 38)
-        Me.Label11.Name = "Label11"
-        Me.Label11.Size = New System.Drawing.Size(120, 12)
-        Me.Label11.Text = "Label11"
-        '
-        'txtご相談内容
-        '
-        Me.Tab介護環境.Controls.Add(Me.txtご相談内容)
-        Me.txtご相談内容.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txtご相談内容.Location = New System.Drawing.Point(140, 38)
-        Me.txtご相談内容.Name = "txtご相談内容"
-        Me.txtご相談内容.Size = New System.Drawing.Size(300, 19)
-        '
-        'lbl相談内容
-        '
-        Me.Tab介護環境.Controls.Add(Me.lbl相談内容)
-        Me.lbl相談内容.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl相談内容.AutoSize = True
-        Me.lbl相談内容.Location = New System.Drawing.Point(450, 38)
-        Me.lbl相談内容.Name = "lbl相談内容"
-        Me.lbl相談内容.Size = New System.Drawing.Size(120, 12)
-        Me.lbl相談内容.Text = "lbl相談内容"
-        '
-        'date相談日
-        '
-        Me.Tab介護環境.Controls.Add(Me.date相談日)
-        Me.date相談日.Location = New System.Drawing.Point(580, 38)
-        Me.date相談日.Name = "date相談日"
-        Me.date相談日.Size = New System.Drawing.Size(125, 19)
-        '
-        'Label13
-        '
-        Me.Tab介護環境.Controls.Add(Me.Label13)
-        Me.Label13.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label13.AutoSize = True
-        Me.Label13.Location = New System.Drawing.Point(715, 38)
-        Me.Label13.Name = "Label13"
-        Me.Label13.Size = New System.Drawing.Size(120, 12)
-        Me.Label13.Text = "Label13"
-        '
-        'lbl本人との続柄
-        '
-        Me.Tab介護環境.Controls.Add(Me.lbl本人との続柄)
-        Me.lbl本人との続柄.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl本人との続柄.AutoSize = True
-        Me.lbl本人との続柄.Location = New System.Drawing.Point(10, 66)
-        Me.lbl本人との続柄.Name = "lbl本人との続柄"
-        Me.lbl本人との続柄.Size = New System.Drawing.Size(120, 12)
-        Me.lbl本人との続柄.Text = "lbl本人との続柄"
-        '
-        'txt相談者
-        '
-        Me.Tab介護環境.Controls.Add(Me.txt相談者)
-        Me.txt相談者.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt相談者.Location = New System.Drawing.Point(140, 66)
-        Me.txt相談者.Name = "txt相談者"
-        Me.txt相談者.Size = New System.Drawing.Size(300, 19)
-        '
-        'lbl相談者
-        '
-        Me.Tab介護環境.Controls.Add(Me.lbl相談者)
-        Me.lbl相談者.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl相談者.AutoSize = True
-        Me.lbl相談者.Location = New System.Drawing.Point(450, 66)
-        Me.lbl相談者.Name = "lbl相談者"
-        Me.lbl相談者.Size = New System.Drawing.Size(120, 12)
-        Me.lbl相談者.Text = "lbl相談者"
-        '
-        'txt身体状況ADL_麻痺
-        '
-        Me.Tab介護環境.Controls.Add(Me.txt身体状況ADL_麻痺)
-        '
-        'lbl麻痺
-        '
-        Me.Tab介護環境.Controls.Add(Me.lbl麻痺)
-        '
-        'txt身体状況ADL_疾病
-        '
-        Me.Tab介護環境.Controls.Add(Me.txt身体状況ADL_疾病)
-        '
-        'lbl疾病
-        '
-        Me.Tab介護環境.Controls.Add(Me.lbl疾病)
-        '
-        'txt身体状況ADL_その他
-        '
-        Me.Tab介護環境.Controls.Add(Me.txt身体状況ADL_その他)
-        '
-        'lblその他
-        '
-        Me.Tab介護環境.Controls.Add(Me.lblその他)
-        Me.lblその他.Location = New System.Drawing.Point(580, 66)
-        Me.lblその他.Name = "lblその他"
-        Me.lblその他.Size = New System.Drawing.Size(120, 12)
-        Me.lblその他.Text = "lblその他"
-        '
-        'p_入浴
-        '
-        Me.Tab介護環境.Controls.Add(Me.p_入浴)
-        Me.p_入浴.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.p_入浴.Location = New System.Drawing.Point(10, 132)
-        Me.p_入浴.Name = "p_入浴"
-        Me.p_入浴.Size = New System.Drawing.Size(440, 60)
-        '
-        'RadioButton29
-        '
-        Me.Tab介護環境.Controls.Add(Me.RadioButton29)
-        Me.RadioButton29.AutoSize = True
-        Me.RadioButton29.Location = New System.Drawing.Point(460, 132)
-        Me.RadioButton29.Name = "RadioButton29"
-        Me.RadioButton29.Size = New System.Drawing.Size(150, 20)
-        Me.RadioButton29.Text = "RadioButton29"
-        '
-        'RadioButton30
-        '
-        Me.Tab介護環境.Controls.Add(Me.RadioButton30)
-        Me.RadioButton30.AutoSize = True
-        Me.RadioButton30.Location = New System.Drawing.Point(620, 132)
-        Me.RadioButton30.Name = "RadioButton30"
-        Me.RadioButton30.Size = New System.Drawing.Size(150, 20)
-        Me.RadioButton30.Text = "RadioButton30"
-        '
-        'RadioButton31
-        '
-        Me.Tab介護環境.Controls.Add(Me.RadioButton31)
-        Me.RadioButton31.AutoSize = True
-        Me.RadioButton31.Location = New System.Drawing.Point(780, 132)
-        Me.RadioButton31.Name = "RadioButton31"
-        Me.RadioButton31.Size = New System.Drawing.Size(150, 20)
-        Me.RadioButton31.Text = "RadioButton31"
-        '
-        'RadioButton32
-        '
-        Me.Tab介護環境.Controls.Add(Me.RadioButton32)
-        Me.RadioButton32.AutoSize = True
-        Me.RadioButton32.Location = New System.Drawing.Point(10, 158)
-        Me.RadioButton32.Name = "RadioButton32"
-        Me.RadioButton32.Size = New System.Drawing.Size(150, 20)
-        Me.RadioButton32.Text = "RadioButton32"
-        '
-        'p_排泄
-        '
-        Me.Tab介護環境.Controls.Add(Me.p_排泄)
-        Me.p_排泄.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.p_排泄.Location = New System.Drawing.Point(170, 158)
-        Me.p_排泄.Name = "p_排泄"
-        Me.p_排泄.Size = New System.Drawing.Size(440, 60)
-        '
-        'RadioButton24
-        '
-        Me.Tab介護環境.Controls.Add(Me.RadioButton24)
-        Me.RadioButton24.AutoSize = True
-        Me.RadioButton24.Location = New System.Drawing.Point(620, 158)
-        Me.RadioButton24.Name = "RadioButton24"
-        Me.RadioButton24.Size = New System.Drawing.Size(150, 20)
-        Me.RadioButton24.Text = "RadioButton24"
-        '
-        'RadioButton25
-        '
-        Me.Tab介護環境.Controls.Add(Me.RadioButton25)
-        Me.RadioButton25.AutoSize = True
-        Me.RadioButton25.Location = New System.Drawing.Point(780, 158)
-        Me.RadioButton25.Name = "RadioButton25"
-        Me.RadioButton25.Size = New System.Drawing.Size(150, 20)
-        Me.RadioButton25.Text = "RadioButton25"
-        '
-        'RadioButton26
-        '
-        Me.Tab介護環境.Controls.Add(Me.RadioButton26)
-        Me.RadioButton26.AutoSize = True
-        Me.RadioButton26.Location = New System.Drawing.Point(10, 184)
-        Me.RadioButton26.Name = "RadioButton26"
-        Me.RadioButton26.Size = New System.Drawing.Size(150, 20)
-        Me.RadioButton26.Text = "RadioButton26"
-        '
-        'RadioButton27
-        '
-        Me.Tab介護環境.Controls.Add(Me.RadioButton27)
-        Me.RadioButton27.AutoSize = True
-        Me.RadioButton27.Location = New System.Drawing.Point(170, 184)
-        Me.RadioButton27.Name = "RadioButton27"
-        Me.RadioButton27.Size = New System.Drawing.Size(150, 20)
-        Me.RadioButton27.Text = "RadioButton27"
-        '
-        'p_移動
-        '
-        Me.Tab介護環境.Controls.Add(Me.p_移動)
-        Me.p_移動.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.p_移動.Location = New System.Drawing.Point(330, 184)
-        Me.p_移動.Name = "p_移動"
-        Me.p_移動.Size = New System.Drawing.Size(440, 60)
-        '
-        'RadioButton20
-        '
-        Me.Tab介護環境.Controls.Add(Me.RadioButton20)
-        Me.RadioButton20.AutoSize = True
-        Me.RadioButton20.Location = New System.Drawing.Point(780, 184)
-        Me.RadioButton20.Name = "RadioButton20"
-        Me.RadioButton20.Size = New System.Drawing.Size(150, 20)
-        Me.RadioButton20.Text = "RadioButton20"
-        '
-        'RadioButton21
-        '
-        Me.Tab介護環境.Controls.Add(Me.RadioButton21)
-        Me.RadioButton21.AutoSize = True
-        Me.RadioButton21.Location = New System.Drawing.Point(10, 210)
-        Me.RadioButton21.Name = "RadioButton21"
-        Me.RadioButton21.Size = New System.Drawing.Size(150, 20)
-        Me.RadioButton21.Text = "RadioButton21"
-        '
-        'RadioButton22
-        '
-        Me.Tab介護環境.Controls.Add(Me.RadioButton22)
-        Me.RadioButton22.AutoSize = True
-        Me.RadioButton22.Location = New System.Drawing.Point(170, 210)
-        Me.RadioButton22.Name = "RadioButton22"
-        Me.RadioButton22.Size = New System.Drawing.Size(150, 20)
-        Me.RadioButton22.Text = "RadioButton22"
-        '
-        'RadioButton23
-        '
-        Me.Tab介護環境.Controls.Add(Me.RadioButton23)
-        Me.RadioButton23.AutoSize = True
-        Me.RadioButton23.Location = New System.Drawing.Point(330, 210)
-        Me.RadioButton23.Name = "RadioButton23"
-        Me.RadioButton23.Size = New System.Drawing.Size(150, 20)
-        Me.RadioButton23.Text = "RadioButton23"
-        '
-        'p_座位
-        '
-        Me.Tab介護環境.Controls.Add(Me.p_座位)
-        Me.p_座位.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.p_座位.Location = New System.Drawing.Point(490, 210)
-        Me.p_座位.Name = "p_座位"
-        Me.p_座位.Size = New System.Drawing.Size(440, 60)
-        '
-        'RadioButton16
-        '
-        Me.Tab介護環境.Controls.Add(Me.RadioButton16)
-        Me.RadioButton16.AutoSize = True
-        Me.RadioButton16.Location = New System.Drawing.Point(10, 276)
-        Me.RadioButton16.Name = "RadioButton16"
-        Me.RadioButton16.Size = New System.Drawing.Size(150, 20)
-        Me.RadioButton16.Text = "RadioButton16"
-        '
-        'RadioButton17
-        '
-        Me.Tab介護環境.Controls.Add(Me.RadioButton17)
-        Me.RadioButton17.AutoSize = True
-        Me.RadioButton17.Location = New System.Drawing.Point(170, 276)
-        Me.RadioButton17.Name = "RadioButton17"
-        Me.RadioButton17.Size = New System.Drawing.Size(150, 20)
-        Me.RadioButton17.Text = "RadioButton17"
-        '
-        'RadioButton18
-        '
-        Me.Tab介護環境.Controls.Add(Me.RadioButton18)
-        Me.RadioButton18.AutoSize = True
-        Me.RadioButton18.Location = New System.Drawing.Point(330, 276)
-        Me.RadioButton18.Name = "RadioButton18"
-        Me.RadioButton18.Size = New System.Drawing.Size(150, 20)
-        Me.RadioButton18.Text = "RadioButton18"
-        '
-        'RadioButton19
-        '
-        Me.Tab介護環境.Controls.Add(Me.RadioButton19)
-        Me.RadioButton19.AutoSize = True
-        Me.RadioButton19.Location = New System.Drawing.Point(490, 276)
-        Me.RadioButton19.Name = "RadioButton19"
-        Me.RadioButton19.Size = New System.Drawing.Size(150, 20)
-        Me.RadioButton19.Text = "RadioButton19"
-        '
-        'lbl入浴
-        '
-        Me.Tab介護環境.Controls.Add(Me.lbl入浴)
-        Me.lbl入浴.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl入浴.AutoSize = True
-        Me.lbl入浴.Location = New System.Drawing.Point(650, 276)
-        Me.lbl入浴.Name = "lbl入浴"
-        Me.lbl入浴.Size = New System.Drawing.Size(120, 12)
-        Me.lbl入浴.Text = "lbl入浴"
-        '
-        'lbl排泄
-        '
-        Me.Tab介護環境.Controls.Add(Me.lbl排泄)
-        '
-        'lbl移動
-        '
-        Me.Tab介護環境.Controls.Add(Me.lbl移動)
-        '
-        'lbl座位
-        '
-        Me.Tab介護環境.Controls.Add(Me.lbl座位)
-        '
-        'p_移乗
-        '
-        Me.Tab介護環境.Controls.Add(Me.p_移乗)
-        '
-        'lbl移乗
-        '
-        Me.Tab介護環境.Controls.Add(Me.lbl移乗)
-        '
-        'p_歩行
-        '
-        Me.Tab介護環境.Controls.Add(Me.p_歩行)
-        '
-        'lbl歩行
-        '
-        Me.Tab介護環境.Controls.Add(Me.lbl歩行)
-        '
-        'p_立ち上がり
-        '
-        Me.Tab介護環境.Controls.Add(Me.p_立ち上がり)
-        '
-        'lbl立ち上がり
-        '
-        Me.Tab介護環境.Controls.Add(Me.lbl立ち上がり)
-        '
-        'p_起き上がり
-        '
-        Me.Tab介護環境.Controls.Add(Me.p_起き上がり)
-        '
-        'lbl起き上がり
-        '
-        Me.Tab介護環境.Controls.Add(Me.lbl起き上がり)
-        '
-        'p_寝返り
-        '
-        Me.Tab介護環境.Controls.Add(Me.p_寝返り)
-        '
-        'lbl寝返り
-        '
-        Me.Tab介護環境.Controls.Add(Me.lbl寝返り)
-        '
-        'lblKg
-        '
-        Me.Tab介護環境.Controls.Add(Me.lblKg)
-        '
-        'lbl体重
-        '
-        Me.Tab介護環境.Controls.Add(Me.lbl体重)
-        Me.lbl体重.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl体重.AutoSize = True
-        Me.lbl体重.Location = New System.Drawing.Point(780, 276)
-        Me.lbl体重.Name = "lbl体重"
-        Me.lbl体重.Size = New System.Drawing.Size(120, 12)
-        Me.lbl体重.Text = "lbl体重"
-        '
-        'lblCM
-        '
-        Me.Tab介護環境.Controls.Add(Me.lblCM)
-        Me.lblCM.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lblCM.AutoSize = True
-        Me.lblCM.Location = New System.Drawing.Point(10, 294)
-        Me.lblCM.Name = "lblCM"
-        Me.lblCM.Size = New System.Drawing.Size(120, 12)
-        Me.lblCM.Text = "lblCM"
-        '
-        'lbl身長
-        '
-        Me.Tab介護環境.Controls.Add(Me.lbl身長)
-        '
-        'lbl現在
-        '
-        Me.Tab介護環境.Controls.Add(Me.lbl現在)
-        '
-        'date身体状況ADL_現在日付_年月日
-        '
-        Me.Tab介護環境.Controls.Add(Me.date身体状況ADL_現在日付_年月日)
-        '
-        'lbl日付
-        '
-        Me.Tab介護環境.Controls.Add(Me.lbl日付)
-        Me.lbl日付.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl日付.AutoSize = True
-        Me.lbl日付.Location = New System.Drawing.Point(140, 294)
-        Me.lbl日付.Name = "lbl日付"
-        Me.lbl日付.Size = New System.Drawing.Size(120, 12)
-        Me.lbl日付.Text = "lbl日付"
-        '
-        'gb_本人の気持ち
-        '
-        Me.Tab介護環境.Controls.Add(Me.gb_本人の気持ち)
-        Me.gb_本人の気持ち.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.gb_本人の気持ち.Location = New System.Drawing.Point(270, 294)
-        Me.gb_本人の気持ち.Name = "gb_本人の気持ち"
-        Me.gb_本人の気持ち.Size = New System.Drawing.Size(440, 120)
-        Me.gb_本人の気持ち.Text = "gb_本人の気持ち"
-        '
-        'p_本人の気持ち
-        '
-        Me.Tab介護環境.Controls.Add(Me.p_本人の気持ち)
-        Me.p_本人の気持ち.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.p_本人の気持ち.Location = New System.Drawing.Point(10, 360)
-        Me.p_本人の気持ち.Name = "p_本人の気持ち"
-        Me.p_本人の気持ち.Size = New System.Drawing.Size(440, 60)
-        '
-        'RadioButton37
-        '
-        Me.Tab介護環境.Controls.Add(Me.RadioButton37)
-        Me.RadioButton37.AutoSize = True
-        Me.RadioButton37.Location = New System.Drawing.Point(460, 360)
-        Me.RadioButton37.Name = "RadioButton37"
-        Me.RadioButton37.Size = New System.Drawing.Size(150, 20)
-        Me.RadioButton37.Text = "RadioButton37"
-        '
-        'RadioButton38
-        '
-        Me.Tab介護環境.Controls.Add(Me.RadioButton38)
-        Me.RadioButton38.AutoSize = True
-        Me.RadioButton38.Location = New System.Drawing.Point(620, 360)
-        Me.RadioButton38.Name = "RadioButton38"
-        Me.RadioButton38.Size = New System.Drawing.Size(150, 20)
-        Me.RadioButton38.Text = "RadioButton38"
-        '
-        'RadioButton39
-        '
-        Me.Tab介護環境.Controls.Add(Me.RadioButton39)
-        Me.RadioButton39.AutoSize = True
-        Me.RadioButton39.Location = New System.Drawing.Point(780, 360)
-        Me.RadioButton39.Name = "RadioButton39"
-        Me.RadioButton39.Size = New System.Drawing.Size(150, 20)
-        Me.RadioButton39.Text = "RadioButton39"
-        '
-        'txtご本人の気持ち_内容
-        '
-        Me.Tab介護環境.Controls.Add(Me.txtご本人の気持ち_内容)
-        Me.txtご本人の気持ち_内容.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txtご本人の気持ち_内容.Location = New System.Drawing.Point(10, 386)
-        Me.txtご本人の気持ち_内容.Name = "txtご本人の気持ち_内容"
-        Me.txtご本人の気持ち_内容.Size = New System.Drawing.Size(300, 19)
-        '
-        'gb_特記事項
-        '
-        Me.Tab介護環境.Controls.Add(Me.gb_特記事項)
-        Me.gb_特記事項.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.gb_特記事項.Location = New System.Drawing.Point(320, 386)
-        Me.gb_特記事項.Name = "gb_特記事項"
-        Me.gb_特記事項.Size = New System.Drawing.Size(440, 120)
-        Me.gb_特記事項.Text = "gb_特記事項"
-        '
-        'txt特記事項
-        '
-        Me.Tab介護環境.Controls.Add(Me.txt特記事項)
-        Me.txt特記事項.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt特記事項.Location = New System.Drawing.Point(10, 414)
-        Me.txt特記事項.Name = "txt特記事項"
-        Me.txt特記事項.Size = New System.Drawing.Size(300, 19)
-        '
-        'gb_利用福祉用具
-        '
-        Me.Tab介護環境.Controls.Add(Me.gb_利用福祉用具)
-        Me.gb_利用福祉用具.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.gb_利用福祉用具.Location = New System.Drawing.Point(320, 414)
-        Me.gb_利用福祉用具.Name = "gb_利用福祉用具"
-        Me.gb_利用福祉用具.Size = New System.Drawing.Size(440, 120)
-        Me.gb_利用福祉用具.Text = "gb_利用福祉用具"
-        '
-        'txt利用している福祉用具
-        '
-        Me.Tab介護環境.Controls.Add(Me.txt利用している福祉用具)
-        Me.txt利用している福祉用具.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt利用している福祉用具.Location = New System.Drawing.Point(10, 442)
-        Me.txt利用している福祉用具.Name = "txt利用している福祉用具"
-        Me.txt利用している福祉用具.Size = New System.Drawing.Size(300, 19)
-        '
-        'gb_家族主介護者
-        '
-        Me.Tab介護環境.Controls.Add(Me.gb_家族主介護者)
-        Me.gb_家族主介護者.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.gb_家族主介護者.Location = New System.Drawing.Point(320, 442)
-        Me.gb_家族主介護者.Name = "gb_家族主介護者"
-        Me.gb_家族主介護者.Size = New System.Drawing.Size(440, 120)
-        Me.gb_家族主介護者.Text = "gb_家族主介護者"
-        '
-        'txt家族構成_主介護者
-        '
-        Me.Tab介護環境.Controls.Add(Me.txt家族構成_主介護者)
-        Me.txt家族構成_主介護者.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt家族構成_主介護者.Location = New System.Drawing.Point(10, 470)
-        Me.txt家族構成_主介護者.Name = "txt家族構成_主介護者"
-        Me.txt家族構成_主介護者.Size = New System.Drawing.Size(300, 19)
-        '
-        'gb_自立度
-        '
-        Me.Tab介護環境.Controls.Add(Me.gb_自立度)
-        Me.gb_自立度.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.gb_自立度.Location = New System.Drawing.Point(320, 470)
-        Me.gb_自立度.Name = "gb_自立度"
-        Me.gb_自立度.Size = New System.Drawing.Size(440, 120)
-        Me.gb_自立度.Text = "gb_自立度"
-        '
-        'cmb日常生活自立度_認知症
-        '
-        Me.Tab介護環境.Controls.Add(Me.cmb日常生活自立度_認知症)
-        Me.cmb日常生活自立度_認知症.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.cmb日常生活自立度_認知症.Location = New System.Drawing.Point(770, 470)
-        Me.cmb日常生活自立度_認知症.Name = "cmb日常生活自立度_認知症"
-        Me.cmb日常生活自立度_認知症.Size = New System.Drawing.Size(150, 20)
-        '
-        'cmb日常生活自立度_障害
-        '
-        Me.Tab介護環境.Controls.Add(Me.cmb日常生活自立度_障害)
-        Me.cmb日常生活自立度_障害.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.cmb日常生活自立度_障害.Location = New System.Drawing.Point(10, 496)
-        Me.cmb日常生活自立度_障害.Name = "cmb日常生活自立度_障害"
-        Me.cmb日常生活自立度_障害.Size = New System.Drawing.Size(150, 20)
-        '
-        'Label38
-        '
-        Me.Tab介護環境.Controls.Add(Me.Label38)
-        Me.Label38.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label38.AutoSize = True
-        Me.Label38.Location = New System.Drawing.Point(170, 496)
-        Me.Label38.Name = "Label38"
-        Me.Label38.Size = New System.Drawing.Size(120, 12)
-        Me.Label38.Text = "Label38"
-        '
-        'Label39
-        '
-        Me.Tab介護環境.Controls.Add(Me.Label39)
-        Me.Label39.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label39.AutoSize = True
-        Me.Label39.Location = New System.Drawing.Point(300, 496)
-        Me.Label39.Name = "Label39"
-        Me.Label39.Size = New System.Drawing.Size(120, 12)
-        Me.Label39.Text = "Label39"
-        '
-        'grp他のサービス利用状況
-        '
-        Me.Tab介護環境.Controls.Add(Me.grp他のサービス利用状況)
-        Me.grp他のサービス利用状況.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.grp他のサービス利用状況.Location = New System.Drawing.Point(430, 496)
-        Me.grp他のサービス利用状況.Name = "grp他のサービス利用状況"
-        Me.grp他のサービス利用状況.Size = New System.Drawing.Size(440, 120)
-        Me.grp他のサービス利用状況.Text = "grp他のサービス利用状況"
-        '
-        'Label35
-        '
-        Me.Tab介護環境.Controls.Add(Me.Label35)
-        Me.Label35.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label35.AutoSize = True
-        Me.Label35.Location = New System.Drawing.Point(10, 524)
-        Me.Label35.Name = "Label35"
-        Me.Label35.Size = New System.Drawing.Size(120, 12)
-        Me.Label35.Text = "Label35"
-        '
-        'Label36
-        '
-        Me.Tab介護環境.Controls.Add(Me.Label36)
-        Me.Label36.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label36.AutoSize = True
-        Me.Label36.Location = New System.Drawing.Point(140, 524)
-        Me.Label36.Name = "Label36"
-        Me.Label36.Size = New System.Drawing.Size(120, 12)
-        Me.Label36.Text = "Label36"
-        '
-        'Label37
-        '
-        Me.Tab介護環境.Controls.Add(Me.Label37)
-        Me.Label37.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label37.AutoSize = True
-        Me.Label37.Location = New System.Drawing.Point(270, 524)
-        Me.Label37.Name = "Label37"
-        Me.Label37.Size = New System.Drawing.Size(120, 12)
-        Me.Label37.Text = "Label37"
-        '
-        'Label40
-        '
-        Me.Tab介護環境.Controls.Add(Me.Label40)
-        Me.Label40.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label40.AutoSize = True
-        Me.Label40.Location = New System.Drawing.Point(400, 524)
-        Me.Label40.Name = "Label40"
-        Me.Label40.Size = New System.Drawing.Size(120, 12)
-        Me.Label40.Text = "Label40"
-        '
-        'Label41
-        '
-        Me.Tab介護環境.Controls.Add(Me.Label41)
-        Me.Label41.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label41.AutoSize = True
-        Me.Label41.Location = New System.Drawing.Point(530, 524)
-        Me.Label41.Name = "Label41"
-        Me.Label41.Size = New System.Drawing.Size(120, 12)
-        Me.Label41.Text = "Label41"
-        '
-        'Label42
-        '
-        Me.Tab介護環境.Controls.Add(Me.Label42)
-        Me.Label42.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label42.AutoSize = True
-        Me.Label42.Location = New System.Drawing.Point(660, 524)
-        Me.Label42.Name = "Label42"
-        Me.Label42.Size = New System.Drawing.Size(120, 12)
-        Me.Label42.Text = "Label42"
-        '
-        'Label43
-        '
-        Me.Tab介護環境.Controls.Add(Me.Label43)
-        Me.Label43.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label43.AutoSize = True
-        Me.Label43.Location = New System.Drawing.Point(790, 524)
-        Me.Label43.Name = "Label43"
-        Me.Label43.Size = New System.Drawing.Size(120, 12)
-        Me.Label43.Text = "Label43"
-        '
-        'Label44
-        '
-        Me.Tab介護環境.Controls.Add(Me.Label44)
-        Me.Label44.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label44.AutoSize = True
-        Me.Label44.Location = New System.Drawing.Point(10, 542)
-        Me.Label44.Name = "Label44"
-        Me.Label44.Size = New System.Drawing.Size(120, 12)
-        Me.Label44.Text = "Label44"
         '
         'Tab居宅サービス計画
         '
@@ -1195,403 +735,230 @@ Partial Class fサービス計画_提供サービス計画書_福祉用具
         '
         Me.Tab福祉用具計画書.Controls.Add(Me.Tab住環境)
         '
-        'cmb緊急_ご本人との続柄
-        '
-        Me.Tab住環境.Controls.Add(Me.cmb緊急_ご本人との続柄)
-        Me.cmb緊急_ご本人との続柄.Location = New System.Drawing.Point(10, 181)
-        Me.cmb緊急_ご本人との続柄.Name = "cmb緊急_ご本人との続柄"
-        Me.cmb緊急_ご本人との続柄.Size = New System.Drawing.Size(200, 20)
-        '
         'Tab利用者情報
         '
         Me.Tab福祉用具計画書.Controls.Add(Me.Tab利用者情報)
-        Me.Tab利用者情報.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Tab利用者情報.Location = New System.Drawing.Point(650, 470)
-        Me.Tab利用者情報.Name = "Tab利用者情報"
-        Me.Tab利用者情報.Size = New System.Drawing.Size(150, 20)
-        Me.Tab利用者情報.Text = "利用者情報"
-        '
-        'txt利用者_住所_番地以下
-        '
-        Me.Tab利用者情報.Controls.Add(Me.txt利用者_住所_番地以下)
-        Me.txt利用者_住所_番地以下.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt利用者_住所_番地以下.Location = New System.Drawing.Point(10, 10)
-        Me.txt利用者_住所_番地以下.Name = "txt利用者_住所_番地以下"
-        Me.txt利用者_住所_番地以下.Size = New System.Drawing.Size(300, 19)
-        '
-        'Label5
-        '
-        Me.Tab利用者情報.Controls.Add(Me.Label5)
-        Me.Label5.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label5.AutoSize = True
-        Me.Label5.Location = New System.Drawing.Point(320, 10)
-        Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(120, 12)
-        Me.Label5.Text = "Label5"
-        '
-        'MyTel1
-        '
-        Me.Tab利用者情報.Controls.Add(Me.MyTel1)
-        Me.MyTel1.Location = New System.Drawing.Point(450, 10)
-        Me.MyTel1.Name = "MyTel1"
-        Me.MyTel1.Size = New System.Drawing.Size(120, 19)
-        '
-        'lblTEL
-        '
-        Me.Tab利用者情報.Controls.Add(Me.lblTEL)
-        Me.lblTEL.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lblTEL.AutoSize = True
-        Me.lblTEL.Location = New System.Drawing.Point(580, 10)
-        Me.lblTEL.Name = "lblTEL"
-        Me.lblTEL.Size = New System.Drawing.Size(120, 12)
-        Me.lblTEL.Text = "lblTEL"
-        '
-        'Label6
-        '
-        Me.Tab利用者情報.Controls.Add(Me.Label6)
-        Me.Label6.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label6.AutoSize = True
-        Me.Label6.Location = New System.Drawing.Point(710, 10)
-        Me.Label6.Name = "Label6"
-        Me.Label6.Size = New System.Drawing.Size(120, 12)
-        Me.Label6.Text = "Label6"
-        '
-        'cmb要介護度
-        '
-        Me.Tab利用者情報.Controls.Add(Me.cmb要介護度)
-        Me.cmb要介護度.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.cmb要介護度.Location = New System.Drawing.Point(10, 38)
-        Me.cmb要介護度.Name = "cmb要介護度"
-        Me.cmb要介護度.Tag = "介護度,varchar,255"
-        Me.cmb要介護度.Size = New System.Drawing.Size(150, 20)
-        '
-        'lbl介護度
-        '
-        Me.Tab利用者情報.Controls.Add(Me.lbl介護度)
-        Me.lbl介護度.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl介護度.AutoSize = True
-        Me.lbl介護度.Location = New System.Drawing.Point(170, 38)
-        Me.lbl介護度.Name = "lbl介護度"
-        Me.lbl介護度.Size = New System.Drawing.Size(120, 12)
-        Me.lbl介護度.Text = "lbl介護度"
-        '
-        'Date有効TO
-        '
-        Me.Tab利用者情報.Controls.Add(Me.Date有効TO)
-        Me.Date有効TO.Location = New System.Drawing.Point(300, 38)
-        Me.Date有効TO.Name = "Date有効TO"
-        Me.Date有効TO.Tag = "認定期間_終了_年月日,datetime"
-        Me.Date有効TO.Size = New System.Drawing.Size(125, 19)
-        '
-        'Label51
-        '
-        Me.Tab利用者情報.Controls.Add(Me.Label51)
-        Me.Label51.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label51.AutoSize = True
-        Me.Label51.Location = New System.Drawing.Point(435, 38)
-        Me.Label51.Name = "Label51"
-        Me.Label51.Size = New System.Drawing.Size(120, 12)
-        Me.Label51.Text = "Label51"
-        '
-        'Label52
-        '
-        Me.Tab利用者情報.Controls.Add(Me.Label52)
-        Me.Label52.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label52.AutoSize = True
-        Me.Label52.Location = New System.Drawing.Point(565, 38)
-        Me.Label52.Name = "Label52"
-        Me.Label52.Size = New System.Drawing.Size(120, 12)
-        Me.Label52.Text = "Label52"
-        '
-        'Date有効FROM
-        '
-        Me.Tab利用者情報.Controls.Add(Me.Date有効FROM)
-        Me.Date有効FROM.Location = New System.Drawing.Point(695, 38)
-        Me.Date有効FROM.Name = "Date有効FROM"
-        Me.Date有効FROM.Tag = "認定期間_開始_年月日,datetime"
-        Me.Date有効FROM.Size = New System.Drawing.Size(125, 19)
-        '
-        'GroupBox7
-        '
-        Me.Tab利用者情報.Controls.Add(Me.GroupBox7)
-        Me.GroupBox7.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.GroupBox7.Location = New System.Drawing.Point(10, 164)
-        Me.GroupBox7.Name = "GroupBox7"
-        Me.GroupBox7.Size = New System.Drawing.Size(440, 120)
-        Me.GroupBox7.Text = "GroupBox7"
-        '
-        'cmb支援事業所名
-        '
-        Me.Tab利用者情報.Controls.Add(Me.cmb支援事業所名)
-        Me.cmb支援事業所名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.cmb支援事業所名.Location = New System.Drawing.Point(460, 164)
-        Me.cmb支援事業所名.Name = "cmb支援事業所名"
-        Me.cmb支援事業所名.Size = New System.Drawing.Size(150, 20)
-        '
-        'cmb担当ケアマネ
-        '
-        Me.Tab利用者情報.Controls.Add(Me.cmb担当ケアマネ)
-        Me.cmb担当ケアマネ.Location = New System.Drawing.Point(620, 164)
-        Me.cmb担当ケアマネ.Name = "cmb担当ケアマネ"
-        Me.cmb担当ケアマネ.Size = New System.Drawing.Size(200, 20)
-        '
-        'lbl居宅介護支援事業所名
-        '
-        Me.Tab利用者情報.Controls.Add(Me.lbl居宅介護支援事業所名)
-        Me.lbl居宅介護支援事業所名.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl居宅介護支援事業所名.AutoSize = True
-        Me.lbl居宅介護支援事業所名.Location = New System.Drawing.Point(830, 164)
-        Me.lbl居宅介護支援事業所名.Name = "lbl居宅介護支援事業所名"
-        Me.lbl居宅介護支援事業所名.Size = New System.Drawing.Size(120, 12)
-        Me.lbl居宅介護支援事業所名.Text = "lbl居宅介護支援事業所名"
-        '
-        'Label53
-        '
-        Me.Tab利用者情報.Controls.Add(Me.Label53)
-        Me.Label53.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label53.AutoSize = True
-        Me.Label53.Location = New System.Drawing.Point(10, 182)
-        Me.Label53.Name = "Label53"
-        Me.Label53.Size = New System.Drawing.Size(120, 12)
-        Me.Label53.Text = "Label53"
-        '
-        'GroupBox5
-        '
+        Me.Tab利用者情報.Controls.Add(Me.GroupBox4)
         Me.Tab利用者情報.Controls.Add(Me.GroupBox5)
-        Me.GroupBox5.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.GroupBox5.Location = New System.Drawing.Point(140, 182)
-        Me.GroupBox5.Name = "GroupBox5"
-        Me.GroupBox5.Size = New System.Drawing.Size(440, 120)
-        Me.GroupBox5.Text = "GroupBox5"
+        Me.Tab利用者情報.Controls.Add(Me.GroupBox7)
+        Me.Tab利用者情報.Location = New System.Drawing.Point(4, 22)
+        Me.Tab利用者情報.Name = "Tab利用者情報"
+        Me.Tab利用者情報.Size = New System.Drawing.Size(946, 438)
+        Me.Tab利用者情報.Text = "利用者情報"
         '
         'GroupBox4
         '
-        Me.Tab利用者情報.Controls.Add(Me.GroupBox4)
-        Me.GroupBox4.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.GroupBox4.Location = New System.Drawing.Point(10, 308)
+        Me.GroupBox4.Controls.Add(Me.lbl介護度)
+        Me.GroupBox4.Controls.Add(Me.cmb要介護度)
+        Me.GroupBox4.Controls.Add(Me.Label52)
+        Me.GroupBox4.Controls.Add(Me.Date有効FROM)
+        Me.GroupBox4.Controls.Add(Me.Label51)
+        Me.GroupBox4.Controls.Add(Me.Date有効TO)
+        Me.GroupBox4.Controls.Add(Me.btn複写)
+        Me.GroupBox4.Location = New System.Drawing.Point(15, 15)
         Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Size = New System.Drawing.Size(440, 120)
-        Me.GroupBox4.Text = "GroupBox4"
+        Me.GroupBox4.Size = New System.Drawing.Size(800, 55)
+        Me.GroupBox4.TabIndex = 0
+        Me.GroupBox4.TabStop = False
+        Me.GroupBox4.Text = "介護度・認定期間"
         '
-        'gb_生活全般の解決すべき課題
+        'lbl介護度
         '
-        Me.Tab利用者情報.Controls.Add(Me.gb_生活全般の解決すべき課題)
-        Me.gb_生活全般の解決すべき課題.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.gb_生活全般の解決すべき課題.Location = New System.Drawing.Point(460, 308)
-        Me.gb_生活全般の解決すべき課題.Name = "gb_生活全般の解決すべき課題"
-        Me.gb_生活全般の解決すべき課題.Size = New System.Drawing.Size(440, 120)
-        Me.gb_生活全般の解決すべき課題.Text = "gb_生活全般の解決すべき課題"
+        Me.lbl介護度.Location = New System.Drawing.Point(15, 26)
+        Me.lbl介護度.Name = "lbl介護度"
+        Me.lbl介護度.Size = New System.Drawing.Size(70, 12)
         '
-        'txt生活全般の解決すべき課題
+        'cmb要介護度
         '
-        Me.Tab利用者情報.Controls.Add(Me.txt生活全般の解決すべき課題)
-        Me.txt生活全般の解決すべき課題.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt生活全般の解決すべき課題.Location = New System.Drawing.Point(10, 434)
-        Me.txt生活全般の解決すべき課題.Name = "txt生活全般の解決すべき課題"
-        Me.txt生活全般の解決すべき課題.Size = New System.Drawing.Size(300, 19)
+        Me.cmb要介護度.Location = New System.Drawing.Point(90, 22)
+        Me.cmb要介護度.Name = "cmb要介護度"
+        Me.cmb要介護度.Size = New System.Drawing.Size(100, 20)
+        Me.cmb要介護度.TabIndex = 0
+        Me.cmb要介護度.Tag = "介護度,varchar,255"
         '
-        'zip本人
+        'Label52
         '
-        Me.Tab利用者情報.Controls.Add(Me.zip本人)
-        Me.zip本人.Location = New System.Drawing.Point(320, 434)
-        Me.zip本人.Name = "zip本人"
-        Me.zip本人.Size = New System.Drawing.Size(80, 19)
+        Me.Label52.AutoSize = True
+        Me.Label52.Location = New System.Drawing.Point(220, 26)
+        Me.Label52.Name = "Label52"
+        Me.Label52.Text = "認定期間"
         '
-        'hist市区町村_本人
+        'Date有効FROM
         '
-        Me.Tab利用者情報.Controls.Add(Me.hist市区町村_本人)
-        Me.hist市区町村_本人.Location = New System.Drawing.Point(410, 434)
-        Me.hist市区町村_本人.Name = "hist市区町村_本人"
-        Me.hist市区町村_本人.Size = New System.Drawing.Size(200, 20)
+        Me.Date有効FROM.Location = New System.Drawing.Point(280, 22)
+        Me.Date有効FROM.Name = "Date有効FROM"
+        Me.Date有効FROM.Size = New System.Drawing.Size(126, 19)
+        Me.Date有効FROM.TabIndex = 1
+        Me.Date有効FROM.Tag = "認定期間_開始_年月日,datetime"
         '
-        'hist都道府県_本人
+        'Label51
         '
-        Me.Tab利用者情報.Controls.Add(Me.hist都道府県_本人)
-        Me.hist都道府県_本人.Location = New System.Drawing.Point(620, 434)
-        Me.hist都道府県_本人.Name = "hist都道府県_本人"
-        Me.hist都道府県_本人.Size = New System.Drawing.Size(200, 20)
+        Me.Label51.AutoSize = True
+        Me.Label51.Location = New System.Drawing.Point(412, 26)
+        Me.Label51.Name = "Label51"
+        Me.Label51.Text = "～"
         '
-        'cmb他のサービス利用状況8
+        'Date有効TO
         '
-        Me.Tab利用者情報.Controls.Add(Me.cmb他のサービス利用状況8)
-        Me.cmb他のサービス利用状況8.Location = New System.Drawing.Point(10, 462)
-        Me.cmb他のサービス利用状況8.Name = "cmb他のサービス利用状況8"
-        Me.cmb他のサービス利用状況8.Size = New System.Drawing.Size(200, 20)
-        '
-        'cmb他のサービス利用状況4
-        '
-        Me.Tab利用者情報.Controls.Add(Me.cmb他のサービス利用状況4)
-        Me.cmb他のサービス利用状況4.Location = New System.Drawing.Point(220, 462)
-        Me.cmb他のサービス利用状況4.Name = "cmb他のサービス利用状況4"
-        Me.cmb他のサービス利用状況4.Size = New System.Drawing.Size(200, 20)
-        '
-        'cmb他のサービス利用状況7
-        '
-        Me.Tab利用者情報.Controls.Add(Me.cmb他のサービス利用状況7)
-        Me.cmb他のサービス利用状況7.Location = New System.Drawing.Point(430, 462)
-        Me.cmb他のサービス利用状況7.Name = "cmb他のサービス利用状況7"
-        Me.cmb他のサービス利用状況7.Size = New System.Drawing.Size(200, 20)
-        '
-        'cmb他のサービス利用状況3
-        '
-        Me.Tab利用者情報.Controls.Add(Me.cmb他のサービス利用状況3)
-        Me.cmb他のサービス利用状況3.Location = New System.Drawing.Point(640, 462)
-        Me.cmb他のサービス利用状況3.Name = "cmb他のサービス利用状況3"
-        Me.cmb他のサービス利用状況3.Size = New System.Drawing.Size(200, 20)
-        '
-        'cmb他のサービス利用状況6
-        '
-        Me.Tab利用者情報.Controls.Add(Me.cmb他のサービス利用状況6)
-        Me.cmb他のサービス利用状況6.Location = New System.Drawing.Point(10, 490)
-        Me.cmb他のサービス利用状況6.Name = "cmb他のサービス利用状況6"
-        Me.cmb他のサービス利用状況6.Size = New System.Drawing.Size(200, 20)
-        '
-        'cmb他のサービス利用状況2
-        '
-        Me.Tab利用者情報.Controls.Add(Me.cmb他のサービス利用状況2)
-        Me.cmb他のサービス利用状況2.Location = New System.Drawing.Point(220, 490)
-        Me.cmb他のサービス利用状況2.Name = "cmb他のサービス利用状況2"
-        Me.cmb他のサービス利用状況2.Size = New System.Drawing.Size(200, 20)
-        '
-        'cmb他のサービス利用状況5
-        '
-        Me.Tab利用者情報.Controls.Add(Me.cmb他のサービス利用状況5)
-        Me.cmb他のサービス利用状況5.Location = New System.Drawing.Point(430, 490)
-        Me.cmb他のサービス利用状況5.Name = "cmb他のサービス利用状況5"
-        Me.cmb他のサービス利用状況5.Size = New System.Drawing.Size(200, 20)
-        '
-        'cmb他のサービス利用状況1
-        '
-        Me.Tab利用者情報.Controls.Add(Me.cmb他のサービス利用状況1)
-        Me.cmb他のサービス利用状況1.Location = New System.Drawing.Point(640, 490)
-        Me.cmb他のサービス利用状況1.Name = "cmb他のサービス利用状況1"
-        Me.cmb他のサービス利用状況1.Size = New System.Drawing.Size(200, 20)
-        '
-        'MyTel2
-        '
-        Me.Tab利用者情報.Controls.Add(Me.MyTel2)
-        Me.MyTel2.Location = New System.Drawing.Point(10, 518)
-        Me.MyTel2.Name = "MyTel2"
-        Me.MyTel2.Size = New System.Drawing.Size(120, 19)
-        '
-        'lblFAX
-        '
-        Me.Tab利用者情報.Controls.Add(Me.lblFAX)
-        Me.lblFAX.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lblFAX.AutoSize = True
-        Me.lblFAX.Location = New System.Drawing.Point(140, 518)
-        Me.lblFAX.Name = "lblFAX"
-        Me.lblFAX.Size = New System.Drawing.Size(120, 12)
-        Me.lblFAX.Text = "lblFAX"
+        Me.Date有効TO.Location = New System.Drawing.Point(432, 22)
+        Me.Date有効TO.Name = "Date有効TO"
+        Me.Date有効TO.Size = New System.Drawing.Size(126, 19)
+        Me.Date有効TO.TabIndex = 2
+        Me.Date有効TO.Tag = "認定期間_終了_年月日,datetime"
         '
         'btn複写
         '
-        Me.Tab利用者情報.Controls.Add(Me.btn複写)
-        Me.btn複写.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.btn複写.Location = New System.Drawing.Point(270, 518)
+        Me.btn複写.Location = New System.Drawing.Point(690, 20)
         Me.btn複写.Name = "btn複写"
         Me.btn複写.Size = New System.Drawing.Size(90, 22)
-        Me.btn複写.Text = "btn複写"
+        Me.btn複写.TabIndex = 3
+        Me.btn複写.Text = "複写"
         '
-        'cmb身長_小数点第一位
+        'GroupBox5
         '
-        Me.Tab利用者情報.Controls.Add(Me.cmb身長_小数点第一位)
-        Me.cmb身長_小数点第一位.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.cmb身長_小数点第一位.Location = New System.Drawing.Point(370, 518)
-        Me.cmb身長_小数点第一位.Name = "cmb身長_小数点第一位"
-        Me.cmb身長_小数点第一位.Size = New System.Drawing.Size(150, 20)
+        Me.GroupBox5.Controls.Add(Me.Label5)
+        Me.GroupBox5.Controls.Add(Me.Label6)
+        Me.GroupBox5.Controls.Add(Me.zip本人)
+        Me.GroupBox5.Controls.Add(Me.hist都道府県_本人)
+        Me.GroupBox5.Controls.Add(Me.hist市区町村_本人)
+        Me.GroupBox5.Controls.Add(Me.txt利用者_住所_番地以下)
+        Me.GroupBox5.Controls.Add(Me.lblTEL)
+        Me.GroupBox5.Controls.Add(Me.MyTel1)
+        Me.GroupBox5.Controls.Add(Me.lblFAX)
+        Me.GroupBox5.Controls.Add(Me.MyTel2)
+        Me.GroupBox5.Location = New System.Drawing.Point(15, 80)
+        Me.GroupBox5.Name = "GroupBox5"
+        Me.GroupBox5.Size = New System.Drawing.Size(800, 110)
+        Me.GroupBox5.TabIndex = 1
+        Me.GroupBox5.TabStop = False
+        Me.GroupBox5.Text = "住所・連絡先"
         '
-        'lblDot
+        'Label5
         '
-        Me.Tab利用者情報.Controls.Add(Me.lblDot)
+        Me.Label5.AutoSize = True
+        Me.Label5.Location = New System.Drawing.Point(15, 26)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Text = "住所"
         '
-        'cmb身長
+        'Label6
         '
-        Me.Tab利用者情報.Controls.Add(Me.cmb身長)
+        Me.Label6.AutoSize = True
+        Me.Label6.Location = New System.Drawing.Point(60, 26)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Text = "〒"
         '
-        'cmb体重_小数点第一位
+        'zip本人
         '
-        Me.Tab利用者情報.Controls.Add(Me.cmb体重_小数点第一位)
-        Me.cmb体重_小数点第一位.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.cmb体重_小数点第一位.Location = New System.Drawing.Point(530, 518)
-        Me.cmb体重_小数点第一位.Name = "cmb体重_小数点第一位"
-        Me.cmb体重_小数点第一位.Size = New System.Drawing.Size(150, 20)
+        Me.zip本人.Location = New System.Drawing.Point(75, 22)
+        Me.zip本人.Name = "zip本人"
+        Me.zip本人.Size = New System.Drawing.Size(70, 20)
+        Me.zip本人.TabIndex = 0
+        Me.zip本人.Tag = "利用者_住所_郵便番号,varchar,8"
         '
-        'lblDot2
+        'hist都道府県_本人
         '
-        Me.Tab利用者情報.Controls.Add(Me.lblDot2)
+        Me.hist都道府県_本人._Myかな漢字モード = True
+        Me.hist都道府県_本人.BackColor = System.Drawing.Color.White
+        Me.hist都道府県_本人._Myヒストリ項目名 = "都道府県"
+        Me.hist都道府県_本人.Location = New System.Drawing.Point(150, 22)
+        Me.hist都道府県_本人.Name = "hist都道府県_本人"
+        Me.hist都道府県_本人.Size = New System.Drawing.Size(86, 20)
+        Me.hist都道府県_本人.TabIndex = 1
+        Me.hist都道府県_本人.Tag = "利用者_住所_都道府県,varchar,20"
         '
-        'cmb体重
+        'hist市区町村_本人
         '
-        Me.Tab利用者情報.Controls.Add(Me.cmb体重)
+        Me.hist市区町村_本人._Myかな漢字モード = True
+        Me.hist市区町村_本人.BackColor = System.Drawing.Color.White
+        Me.hist市区町村_本人._Myヒストリ項目名 = "市区町村"
+        Me.hist市区町村_本人.Location = New System.Drawing.Point(240, 22)
+        Me.hist市区町村_本人.Name = "hist市区町村_本人"
+        Me.hist市区町村_本人.Size = New System.Drawing.Size(150, 20)
+        Me.hist市区町村_本人.TabIndex = 2
+        Me.hist市区町村_本人.Tag = "利用者_住所_市区町村,varchar,28"
         '
-        'pnl身体状況ADL
+        'txt利用者_住所_番地以下
         '
-        Me.Tab利用者情報.Controls.Add(Me.pnl身体状況ADL)
-        Me.pnl身体状況ADL.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.pnl身体状況ADL.Location = New System.Drawing.Point(10, 584)
-        Me.pnl身体状況ADL.Name = "pnl身体状況ADL"
-        Me.pnl身体状況ADL.Size = New System.Drawing.Size(440, 60)
+        Me.txt利用者_住所_番地以下.Location = New System.Drawing.Point(75, 50)
+        Me.txt利用者_住所_番地以下.Name = "txt利用者_住所_番地以下"
+        Me.txt利用者_住所_番地以下.Size = New System.Drawing.Size(400, 19)
+        Me.txt利用者_住所_番地以下.TabIndex = 3
+        Me.txt利用者_住所_番地以下.Tag = "利用者_住所_番地以下,varchar,80"
         '
-        'lbl意思の伝達
+        'lblTEL
         '
-        Me.Tab利用者情報.Controls.Add(Me.lbl意思の伝達)
+        Me.lblTEL.AutoSize = True
+        Me.lblTEL.Location = New System.Drawing.Point(15, 82)
+        Me.lblTEL.Name = "lblTEL"
+        Me.lblTEL.Text = "TEL"
         '
-        'pnl意思の伝達
+        'MyTel1
         '
-        Me.Tab利用者情報.Controls.Add(Me.pnl意思の伝達)
+        Me.MyTel1.Location = New System.Drawing.Point(75, 78)
+        Me.MyTel1.Name = "MyTel1"
+        Me.MyTel1.Size = New System.Drawing.Size(120, 19)
+        Me.MyTel1.TabIndex = 4
+        Me.MyTel1.Tag = "利用者_TEL,varchar,18"
         '
-        'lbl更衣
+        'lblFAX
         '
-        Me.Tab利用者情報.Controls.Add(Me.lbl更衣)
+        Me.lblFAX.AutoSize = True
+        Me.lblFAX.Location = New System.Drawing.Point(220, 82)
+        Me.lblFAX.Name = "lblFAX"
+        Me.lblFAX.Text = "FAX"
         '
-        'pnl更衣
+        'MyTel2
         '
-        Me.Tab利用者情報.Controls.Add(Me.pnl更衣)
+        Me.MyTel2.Location = New System.Drawing.Point(260, 78)
+        Me.MyTel2.Name = "MyTel2"
+        Me.MyTel2.Size = New System.Drawing.Size(120, 19)
+        Me.MyTel2.TabIndex = 5
+        Me.MyTel2.Tag = "利用者_FAX,varchar,18"
         '
-        'lbl食事
+        'GroupBox7
         '
-        Me.Tab利用者情報.Controls.Add(Me.lbl食事)
+        Me.GroupBox7.Controls.Add(Me.lbl居宅介護支援事業所名)
+        Me.GroupBox7.Controls.Add(Me.cmb支援事業所名)
+        Me.GroupBox7.Controls.Add(Me.Label53)
+        Me.GroupBox7.Controls.Add(Me.cmb担当ケアマネ)
+        Me.GroupBox7.Location = New System.Drawing.Point(15, 200)
+        Me.GroupBox7.Name = "GroupBox7"
+        Me.GroupBox7.Size = New System.Drawing.Size(800, 85)
+        Me.GroupBox7.TabIndex = 2
+        Me.GroupBox7.TabStop = False
+        Me.GroupBox7.Text = "支援事業所・担当ケアマネジャー"
         '
-        'pnl食事
+        'lbl居宅介護支援事業所名
         '
-        Me.Tab利用者情報.Controls.Add(Me.pnl食事)
+        Me.lbl居宅介護支援事業所名.Location = New System.Drawing.Point(15, 26)
+        Me.lbl居宅介護支援事業所名.Name = "lbl居宅介護支援事業所名"
+        Me.lbl居宅介護支援事業所名.Size = New System.Drawing.Size(130, 12)
         '
-        'lbl屋外歩行
+        'cmb支援事業所名
         '
-        Me.Tab利用者情報.Controls.Add(Me.lbl屋外歩行)
+        Me.cmb支援事業所名.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmb支援事業所名.Location = New System.Drawing.Point(150, 22)
+        Me.cmb支援事業所名.Name = "cmb支援事業所名"
+        Me.cmb支援事業所名.Size = New System.Drawing.Size(350, 20)
+        Me.cmb支援事業所名.TabIndex = 0
+        Me.cmb支援事業所名.Tag = "支援事業所_PK_事業所キー,varchar,255"
         '
-        'pnl屋外歩行
+        'Label53
         '
-        Me.Tab利用者情報.Controls.Add(Me.pnl屋外歩行)
+        Me.Label53.AutoSize = True
+        Me.Label53.Location = New System.Drawing.Point(15, 56)
+        Me.Label53.Name = "Label53"
+        Me.Label53.Text = "担当ケアマネジャー"
         '
-        'lbl屋内歩行
+        'cmb担当ケアマネ
         '
-        Me.Tab利用者情報.Controls.Add(Me.lbl屋内歩行)
-        '
-        'p_屋内歩行
-        '
-        Me.Tab利用者情報.Controls.Add(Me.p_屋内歩行)
-        '
-        'txt身体状況ADL_視覚聴覚
-        '
-        Me.Tab利用者情報.Controls.Add(Me.txt身体状況ADL_視覚聴覚)
-        '
-        'lbl視覚聴覚
-        '
-        Me.Tab利用者情報.Controls.Add(Me.lbl視覚聴覚)
-        '
-        'txt身体状況ADL_特記事項
-        '
-        Me.Tab利用者情報.Controls.Add(Me.txt身体状況ADL_特記事項)
-        '
-        'lbl特記事項
-        '
-        Me.Tab利用者情報.Controls.Add(Me.lbl特記事項)
-        '
-        'grp日常生活自立度判定基準
-        '
-        Me.Tab利用者情報.Controls.Add(Me.grp日常生活自立度判定基準)
+        Me.cmb担当ケアマネ._Myかな漢字モード = True
+        Me.cmb担当ケアマネ.BackColor = System.Drawing.Color.White
+        Me.cmb担当ケアマネ.Location = New System.Drawing.Point(150, 52)
+        Me.cmb担当ケアマネ.Name = "cmb担当ケアマネ"
+        Me.cmb担当ケアマネ.Size = New System.Drawing.Size(200, 20)
+        Me.cmb担当ケアマネ.TabIndex = 1
+        Me.cmb担当ケアマネ.Tag = "担当ケアマネジャー,varchar,48"
         '
         'Tab意欲意向
         '
@@ -1734,14 +1101,6 @@ Partial Class fサービス計画_提供サービス計画書_福祉用具
         Me.lbl特記事項_注意.Name = "lbl特記事項_注意"
         Me.lbl特記事項_注意.Size = New System.Drawing.Size(120, 12)
         Me.lbl特記事項_注意.Text = "lbl特記事項_注意"
-        '
-        'pnl身体状況_ADL_固定
-        '
-        Me.Tab課題目標.Controls.Add(Me.pnl身体状況_ADL_固定)
-        Me.pnl身体状況_ADL_固定.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.pnl身体状況_ADL_固定.Location = New System.Drawing.Point(300, 142)
-        Me.pnl身体状況_ADL_固定.Name = "pnl身体状況_ADL_固定"
-        Me.pnl身体状況_ADL_固定.Size = New System.Drawing.Size(440, 60)
         Me.InitializeComponentPart2()
         Me.InitializeComponentPart3()
         Me.InitializeComponentPart4()
