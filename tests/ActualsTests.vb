@@ -66,6 +66,54 @@ Public Class ActualsTests
         Assert.Equal(1, s.Option居宅予防)
     End Sub
 
+    ''' <summary>加減算設定 at 平成28年10月 lists the own office's clients with confirmed actuals of the month as the month's 居宅介護支援 (支援費Ⅰ; 【予防】 for the 要支援 one), not 実績なし: the 居宅介護支援費 cell shows on the 要介護 rows and takes another choice, 給付管理延べ件数 and 支援費Ⅰ count them, and 初回 asks for a check only where the two months before hold no confirmed actuals (the month table defined columns named as the list's aliases, the month's units and the two earlier months' states, which came first through * and were empty).</summary>
+    <Fact>
+    Public Sub CareManagerAddOns_ConfirmedClientsShowTheirSupportFee()
+        Using c = _fx.Open(SqlServerFixture.Db)
+            For Each r In {"Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[名_ﾌﾘｶﾞﾅ],[性別],[生年月日],[有効フラグ]) Values ('KYS1','加算','一郎','ｶｻﾝ','ｲﾁﾛｳ','男','1936/05/06','1'),('KYS2','加算','次郎','ｶｻﾝ','ｼﾞﾛｳ','男','1937/06/07','1'),('KYS3','加算','三子','ｶｻﾝ','ﾐﾂｺ','女','1938/07/08','1')",
+                           "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[PK_被保険者証],[保険者番号],[被保険者番号],[要介護状態区分等],[認定申請_状態],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了],[支援事業者_番号1],[支援事業者_名称1_届出年月日]) Values " &
+                               "('KYS1','HS1','131011','0000055501','要介護１','4.認定済（新規）','2016/04/01','2018/03/31','2016/04/01','2018/03/31','1370000043','2016/04/01')," &
+                               "('KYS2','HS2','131011','0000055502','要介護３','4.認定済（新規）','2016/04/01','2018/03/31','2016/04/01','2018/03/31','1370000043','2016/04/01')," &
+                               "('KYS3','HS3','131011','0000055503','要支援２','4.認定済（新規）','2016/04/01','2018/03/31','2016/04/01','2018/03/31','1370000043','2016/04/01')",
+                           "Insert Into [T_実績管理_月単位情報] ([FK_利用者],[PK_実績_メイン],[実績_対象年月],[実績_状態]) Values ('KYS1','KYS1_201610','201610','確定'),('KYS2','KYS2_201610','201610','確定'),('KYS3','KYS3_201610','201610','確定'),('KYS1','KYS1_201609','201609','確定'),('KYS3','KYS3_201608','201608','確定')",
+                           "Insert Into [T_実績管理_単位数管理] ([FK_利用者],[FK_メイン],[PK_単位数管理],[年月],[サービス種類コード],[訪通_当月単位数]) Values ('KYS1','KYS1_201610','KYS1_201610_1','201610','15.通所介護',814),('KYS2','KYS2_201610','KYS2_201610_1','201610','13.訪問看護',4205),('KYS3','KYS3_201610','KYS3_201610_1','201610','65.予防通所介護',708)",
+                           "Update [K_管理情報] Set [利用者_基本_更新日] = GetDate()"}
+                SqlServerFixture.Run(c, r)
+            Next
+        End Using
+        Dim s = CareManagerAddOns(ThisMonth)
+        Dim cmb = TelmeVikClientScreenTests.C(Of ComboBox)(s, "cmb基準年月")
+        cmb.SelectedItem = cmb.Items.Cast(Of _請求viewer.cComboData)().First(Function(i) CDate(i.内部キー) = #10/1/2016#)
+        Dim rows = s.表示データリスト
+        Dim row = Function(key As String) rows.Single(Function(d) d.利用者キャッシュデータ.PK_Key = key)
+        Dim fee = Function(key As String)
+                      Dim cd As c一覧ComboData = Nothing
+                      s.Display1行分(cd, row(key))
+                      Return cd.表示テキスト情報.Single(Function(t) t.表示位置 = 243).表示テキスト
+                  End Function
+        Assert.Equal({" 支援費Ⅰ", " 支援費Ⅰ", " 【予防】"}, {fee("KYS1"), fee("KYS2"), fee("KYS3")})
+        Assert.Equal({False, True, False}, {row("KYS1").居宅支援_Is初回加算_要確認, row("KYS2").居宅支援_Is初回加算_要確認, row("KYS3").居宅支援_Is初回加算_要確認})
+        Dim label = Function(name As String) TelmeVikClientScreenTests.C(Of Label)(s, name).Text
+        Assert.Equal({"2.5件", "2件", "0件"}, {label("Label52"), label("Label43"), label("Label44")})
+
+        ' The rows as the list paints them: the 要介護 rows show their 居宅介護支援費 cell, and a click on the second's chooses 支援費Ⅱ.
+        s.Getフォーム_クライアント().Show()
+        Dim list = TelmeVikClientScreenTests.C(Of My一覧SelectListコントロール付き)(s, "My一覧SelectListコントロール付き1")
+        For Each line In list.Controls.Find("MyGradSelectList1", True)(0).Controls.Find("Panel1", False)(0).Controls.OfType(Of MyButton)()
+            Dim picture = line.Controls.OfType(Of PictureBox)().Single()
+            Using b As New Drawing.Bitmap(picture.Width, picture.Height)
+                picture.DrawToBitmap(b, New Drawing.Rectangle(0, 0, b.Width, b.Height))
+            End Using
+        Next
+        Dim cells = DirectCast(PrintJobTests.Friendly(list, "mButton_List"), Control(,))
+        Dim feeCell = Function(key As String) DirectCast(cells(rows.IndexOf(row(key)) - DirectCast(PrintJobTests.Friendly(list, "My一覧SelectList1"), My一覧SelectList)._My行頭Index, 0), MyComboButton)
+        Assert.True(feeCell("KYS1").Visible AndAlso feeCell("KYS2").Visible)
+        Assert.Equal("1.Ⅰ", feeCell("KYS2").Text)
+        ControlsTests.Click(feeCell("KYS2"))
+        Assert.Equal("2.Ⅱ", row("KYS2").居宅支援_居宅介護支援費)
+        Assert.Equal({"1件", "1件"}, {label("Label43"), label("Label44")})
+    End Sub
+
     ''' <summary>The month the screen opens with.</summary>
     Private Shared ReadOnly ThisMonth As Date = New Date(Today.Year, Today.Month, 1)
 
@@ -76,6 +124,7 @@ Public Class ActualsTests
             SqlServerFixture.Run(c, "Update [M_登録情報_自社] Set [自己_PK_事業所_43] = 'J43';Update [K_管理情報] Set [自社情報_更新日] = GetDate()")
         End Using
         fc.Isサービス提供モード = False
+        fc.Is体験版モード = True ' as the trial the program starts in here: the own offices of every kind count
         ' The cache reload reads the month's add-on rows back (a missing column ends in a message).
         TelmeVikClientScreenTests.Answered(Function()
                                                mCashManager.ReloadCashData(True)

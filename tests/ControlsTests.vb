@@ -165,6 +165,13 @@ Public Class ControlsTests
         Raise(b.Controls.OfType(Of System.Windows.Forms.PictureBox).Single, "OnMouseDown", New System.Windows.Forms.MouseEventArgs(System.Windows.Forms.MouseButtons.Left, 1, 2, 2, 0))
     End Sub
 
+    ' Clicks a MyComboButton with the left button as the mouse does (its picture takes the press and the click), which moves it to its next choice.
+    Friend Shared Sub Click(b As MyComboButton)
+        Dim p = b.Controls.OfType(Of System.Windows.Forms.PictureBox).Single
+        Raise(p, "OnMouseDown", New System.Windows.Forms.MouseEventArgs(System.Windows.Forms.MouseButtons.Left, 1, 2, 2, 0))
+        Raise(p, "OnClick", EventArgs.Empty)
+    End Sub
+
     Private Shared Sub Raise(c As System.Windows.Forms.Control, name As String, e As EventArgs)
         GetType(System.Windows.Forms.Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {e})
     End Sub
