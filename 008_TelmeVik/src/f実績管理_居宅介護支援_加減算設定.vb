@@ -38,6 +38,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         Me.Button2 = New System.Windows.Forms.Button()
         Me.btn印刷 = New System.Windows.Forms.Button()
         Me.btn保存 = New System.Windows.Forms.Button()
+        Me.pnl居宅介護支援費 = New System.Windows.Forms.Panel()
         Me.lbl居宅介護支援費 = New System.Windows.Forms.Label()
         Me.MyButton1 = New TelmeVik.MyButton()
         Me.Label1 = New System.Windows.Forms.Label()
@@ -244,20 +245,27 @@ Public Class f実績管理_居宅介護支援_加減算設定
         Me.btn保存.Text = "保存"
         Me.Controls.Add(Me.btn保存)
         '
+        'pnl居宅介護支援費
+        '
+        Me.pnl居宅介護支援費.Location = New System.Drawing.Point(29, 96)
+        Me.pnl居宅介護支援費.Name = "pnl居宅介護支援費"
+        Me.pnl居宅介護支援費.Size = New System.Drawing.Size(300, 22)
+        Me.Controls.Add(Me.pnl居宅介護支援費)
+        '
         'lbl居宅介護支援費
         '
-        Me.lbl居宅介護支援費.Location = New System.Drawing.Point(212, 96)
+        Me.lbl居宅介護支援費.Location = New System.Drawing.Point(214, 0)
         Me.lbl居宅介護支援費.Name = "lbl居宅介護支援費"
-        Me.lbl居宅介護支援費.Size = New System.Drawing.Size(90, 22)
+        Me.lbl居宅介護支援費.Size = New System.Drawing.Size(86, 22)
         Me.lbl居宅介護支援費.TabIndex = 16
         Me.lbl居宅介護支援費.Text = "居宅介護支援費"
         Me.lbl居宅介護支援費.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.lbl居宅介護支援費.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Controls.Add(Me.lbl居宅介護支援費)
+        Me.pnl居宅介護支援費.Controls.Add(Me.lbl居宅介護支援費)
         '
         'MyButton1
         '
-        Me.MyButton1.Location = New System.Drawing.Point(306, 96)
+        Me.MyButton1.Location = New System.Drawing.Point(331, 96)
         Me.MyButton1.Name = "MyButton1"
         Me.MyButton1.Size = New System.Drawing.Size(66, 22)
         Me.MyButton1.TabIndex = 17
@@ -266,7 +274,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(306, 520)
+        Me.Label1.Location = New System.Drawing.Point(331, 520)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(66, 14)
         Me.Label1.TabIndex = 18
@@ -275,7 +283,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'MyButton2
         '
-        Me.MyButton2.Location = New System.Drawing.Point(376, 96)
+        Me.MyButton2.Location = New System.Drawing.Point(398, 96)
         Me.MyButton2.Name = "MyButton2"
         Me.MyButton2.Size = New System.Drawing.Size(66, 22)
         Me.MyButton2.TabIndex = 19
@@ -284,7 +292,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(376, 520)
+        Me.Label3.Location = New System.Drawing.Point(398, 520)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(66, 14)
         Me.Label3.TabIndex = 20
@@ -293,7 +301,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'MyButton3
         '
-        Me.MyButton3.Location = New System.Drawing.Point(446, 96)
+        Me.MyButton3.Location = New System.Drawing.Point(465, 96)
         Me.MyButton3.Name = "MyButton3"
         Me.MyButton3.Size = New System.Drawing.Size(66, 22)
         Me.MyButton3.TabIndex = 21
@@ -302,7 +310,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(446, 520)
+        Me.Label6.Location = New System.Drawing.Point(465, 520)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(66, 14)
         Me.Label6.TabIndex = 22
@@ -311,7 +319,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'MyButton4
         '
-        Me.MyButton4.Location = New System.Drawing.Point(516, 96)
+        Me.MyButton4.Location = New System.Drawing.Point(532, 96)
         Me.MyButton4.Name = "MyButton4"
         Me.MyButton4.Size = New System.Drawing.Size(66, 22)
         Me.MyButton4.TabIndex = 23
@@ -320,7 +328,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(516, 520)
+        Me.Label10.Location = New System.Drawing.Point(532, 520)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(66, 14)
         Me.Label10.TabIndex = 24
@@ -329,7 +337,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'MyButton5
         '
-        Me.MyButton5.Location = New System.Drawing.Point(586, 96)
+        Me.MyButton5.Location = New System.Drawing.Point(599, 96)
         Me.MyButton5.Name = "MyButton5"
         Me.MyButton5.Size = New System.Drawing.Size(66, 22)
         Me.MyButton5.TabIndex = 25
@@ -338,7 +346,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(586, 520)
+        Me.Label11.Location = New System.Drawing.Point(599, 520)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(66, 14)
         Me.Label11.TabIndex = 26
@@ -347,7 +355,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'MyButton6
         '
-        Me.MyButton6.Location = New System.Drawing.Point(656, 96)
+        Me.MyButton6.Location = New System.Drawing.Point(666, 96)
         Me.MyButton6.Name = "MyButton6"
         Me.MyButton6.Size = New System.Drawing.Size(66, 22)
         Me.MyButton6.TabIndex = 27
@@ -356,7 +364,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(656, 520)
+        Me.Label14.Location = New System.Drawing.Point(666, 520)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(66, 14)
         Me.Label14.TabIndex = 28
@@ -365,7 +373,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'MyButton10
         '
-        Me.MyButton10.Location = New System.Drawing.Point(726, 96)
+        Me.MyButton10.Location = New System.Drawing.Point(733, 96)
         Me.MyButton10.Name = "MyButton10"
         Me.MyButton10.Size = New System.Drawing.Size(66, 22)
         Me.MyButton10.TabIndex = 29
@@ -374,7 +382,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(726, 520)
+        Me.Label18.Location = New System.Drawing.Point(733, 520)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(66, 14)
         Me.Label18.TabIndex = 30
@@ -383,7 +391,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'MyButton7
         '
-        Me.MyButton7.Location = New System.Drawing.Point(796, 96)
+        Me.MyButton7.Location = New System.Drawing.Point(800, 96)
         Me.MyButton7.Name = "MyButton7"
         Me.MyButton7.Size = New System.Drawing.Size(66, 22)
         Me.MyButton7.TabIndex = 31
@@ -392,7 +400,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(796, 520)
+        Me.Label13.Location = New System.Drawing.Point(800, 520)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(66, 14)
         Me.Label13.TabIndex = 32
@@ -401,7 +409,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'MyButton11
         '
-        Me.MyButton11.Location = New System.Drawing.Point(866, 96)
+        Me.MyButton11.Location = New System.Drawing.Point(867, 96)
         Me.MyButton11.Name = "MyButton11"
         Me.MyButton11.Size = New System.Drawing.Size(66, 22)
         Me.MyButton11.TabIndex = 33
@@ -410,7 +418,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(866, 520)
+        Me.Label19.Location = New System.Drawing.Point(867, 520)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(66, 14)
         Me.Label19.TabIndex = 34
@@ -419,7 +427,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'MyButton8
         '
-        Me.MyButton8.Location = New System.Drawing.Point(936, 96)
+        Me.MyButton8.Location = New System.Drawing.Point(934, 96)
         Me.MyButton8.Name = "MyButton8"
         Me.MyButton8.Size = New System.Drawing.Size(66, 22)
         Me.MyButton8.TabIndex = 35
@@ -428,7 +436,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'Label63
         '
-        Me.Label63.Location = New System.Drawing.Point(936, 520)
+        Me.Label63.Location = New System.Drawing.Point(934, 520)
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(66, 14)
         Me.Label63.TabIndex = 36
@@ -437,17 +445,17 @@ Public Class f実績管理_居宅介護支援_加減算設定
         '
         'MySelectYomi1
         '
-        Me.MySelectYomi1.Location = New System.Drawing.Point(4, 120)
+        Me.MySelectYomi1.Location = New System.Drawing.Point(414, 66)
         Me.MySelectYomi1.Name = "MySelectYomi1"
-        Me.MySelectYomi1.Size = New System.Drawing.Size(26, 396)
+        Me.MySelectYomi1.Size = New System.Drawing.Size(223, 19)
         Me.MySelectYomi1.TabIndex = 37
         Me.Controls.Add(Me.MySelectYomi1)
         '
         'My一覧SelectListコントロール付き1
         '
-        Me.My一覧SelectListコントロール付き1.Location = New System.Drawing.Point(32, 120)
+        Me.My一覧SelectListコントロール付き1.Location = New System.Drawing.Point(0, 120)
         Me.My一覧SelectListコントロール付き1.Name = "My一覧SelectListコントロール付き1"
-        Me.My一覧SelectListコントロール付き1.Size = New System.Drawing.Size(975, 396)
+        Me.My一覧SelectListコントロール付き1.Size = New System.Drawing.Size(1007, 396)
         Me.My一覧SelectListコントロール付き1.TabIndex = 38
         Me.Controls.Add(Me.My一覧SelectListコントロール付き1)
         '
@@ -796,6 +804,7 @@ Public Class f実績管理_居宅介護支援_加減算設定
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents btn印刷 As System.Windows.Forms.Button
     Friend WithEvents btn保存 As System.Windows.Forms.Button
+    Friend WithEvents pnl居宅介護支援費 As System.Windows.Forms.Panel
     Friend WithEvents lbl居宅介護支援費 As System.Windows.Forms.Label
     Friend WithEvents MyButton1 As TelmeVik.MyButton
     Friend WithEvents Label1 As System.Windows.Forms.Label
