@@ -45,11 +45,11 @@ Partial Public Class f吹き出し_14_訪問リハ
         Me.CheckBox1.Location = New System.Drawing.Point(162, 73)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.AutoSize = True
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = "訪問介護連携加算"
         '
         'CheckBox3
         '
-        Me.CheckBox3.Location = New System.Drawing.Point(255, 73)
+        Me.CheckBox3.Location = New System.Drawing.Point(288, 73)
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.AutoSize = True
         Me.CheckBox3.Text = "サービス提供強化加算"

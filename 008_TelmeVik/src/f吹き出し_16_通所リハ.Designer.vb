@@ -70,32 +70,32 @@ Partial Public Class f吹き出し_16_通所リハ
         Me.CheckBox1.Location = New System.Drawing.Point(162, 73)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.AutoSize = True
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = "重度療養管理加算"
         '
         'CheckBox5
         '
-        Me.CheckBox5.Location = New System.Drawing.Point(255, 73)
+        Me.CheckBox5.Location = New System.Drawing.Point(288, 73)
         Me.CheckBox5.Name = "CheckBox5"
         Me.CheckBox5.AutoSize = True
         Me.CheckBox5.Text = "通所_送迎減算"
         Dim _l3 As New System.Windows.Forms.Label
-        _l3.Location = New System.Drawing.Point(364, 75)
-        _l3.Size = New System.Drawing.Size(69, 14)
-        _l3.Text = "ComboBox1"
+        _l3.Location = New System.Drawing.Point(392, 75)
+        _l3.Size = New System.Drawing.Size(75, 14)
+        _l3.Text = "利用者の状態"
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(433, 71)
+        Me.ComboBox1.Location = New System.Drawing.Point(467, 71)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 20)
         Dim _l4 As New System.Windows.Forms.Label
         _l4.Location = New System.Drawing.Point(162, 103)
-        _l4.Size = New System.Drawing.Size(69, 14)
-        _l4.Text = "ComboBox2"
+        _l4.Size = New System.Drawing.Size(75, 14)
+        _l4.Text = "個別リハ回数"
         '
         'ComboBox2
         '
-        Me.ComboBox2.Location = New System.Drawing.Point(231, 99)
+        Me.ComboBox2.Location = New System.Drawing.Point(237, 99)
         Me.ComboBox2.Name = "ComboBox2"
         Me.ComboBox2.Size = New System.Drawing.Size(150, 20)
         Dim _l5 As New System.Windows.Forms.GroupBox
