@@ -56,14 +56,14 @@ Partial Public Class fNew吹き出し_22_短期老健
         '
         'CheckBox4
         '
-        Me.CheckBox4.Location = New System.Drawing.Point(319, 49)
+        Me.CheckBox4.Location = New System.Drawing.Point(162, 75)
         Me.CheckBox4.Name = "CheckBox4"
         Me.CheckBox4.AutoSize = True
-        Me.CheckBox4.Text = "CheckBox4"
+        Me.CheckBox4.Text = "重度療養管理加算"
         Dim _l1 As New System.Windows.Forms.Label
         _l1.Location = New System.Drawing.Point(412, 51)
         _l1.Size = New System.Drawing.Size(83, 14)
-        _l1.Text = "MyCalendar1"
+        _l1.Text = "個別リハ実施日"
         '
         'MyCalendar1
         '
@@ -267,7 +267,7 @@ Partial Public Class fNew吹き出し_22_短期老健
         Dim _l7 As New System.Windows.Forms.Label
         _l7.Location = New System.Drawing.Point(162, 397)
         _l7.Size = New System.Drawing.Size(63, 14)
-        _l7.Text = "lbl終了日"
+        _l7.Text = "終了日"
         '
         'lbl期間_終了日
         '
@@ -277,7 +277,7 @@ Partial Public Class fNew吹き出し_22_短期老健
         Dim _l8 As New System.Windows.Forms.Label
         _l8.Location = New System.Drawing.Point(355, 397)
         _l8.Size = New System.Drawing.Size(63, 14)
-        _l8.Text = "lbl開始日"
+        _l8.Text = "開始日"
         '
         'lbl期間_開始日
         '
@@ -376,6 +376,7 @@ Partial Public Class fNew吹き出し_22_短期老健
         Me.btnOK.Location = New System.Drawing.Point(589, 502)
         Me.btnCancel.Location = New System.Drawing.Point(673, 502)
         Me.lblMsg.Location = New System.Drawing.Point(6, 489)
+        Me.lblDuration.Location = New System.Drawing.Point(545, 397)
         Me.lbl単位数.Location = New System.Drawing.Point(6, 506)
         Me.picタイトル.Size = New System.Drawing.Size(754, 18)
         Me.Controls.Add(Me.CheckBox2)

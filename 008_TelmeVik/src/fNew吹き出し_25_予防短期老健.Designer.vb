@@ -49,7 +49,7 @@ Partial Public Class fNew吹き出し_25_予防短期老健
         Dim _l1 As New System.Windows.Forms.Label
         _l1.Location = New System.Drawing.Point(319, 51)
         _l1.Size = New System.Drawing.Size(83, 14)
-        _l1.Text = "MyCalendar1"
+        _l1.Text = "個別リハ実施日"
         '
         'MyCalendar1
         '
@@ -207,7 +207,7 @@ Partial Public Class fNew吹き出し_25_予防短期老健
         Dim _l6 As New System.Windows.Forms.Label
         _l6.Location = New System.Drawing.Point(419, 343)
         _l6.Size = New System.Drawing.Size(63, 14)
-        _l6.Text = "lbl終了日"
+        _l6.Text = "終了日"
         '
         'lbl期間_終了日
         '
@@ -217,7 +217,7 @@ Partial Public Class fNew吹き出し_25_予防短期老健
         Dim _l7 As New System.Windows.Forms.Label
         _l7.Location = New System.Drawing.Point(162, 371)
         _l7.Size = New System.Drawing.Size(63, 14)
-        _l7.Text = "lbl開始日"
+        _l7.Text = "開始日"
         '
         'lbl期間_開始日
         '
@@ -313,6 +313,7 @@ Partial Public Class fNew吹き出し_25_予防短期老健
         Me.btnOK.Location = New System.Drawing.Point(589, 492)
         Me.btnCancel.Location = New System.Drawing.Point(673, 492)
         Me.lblMsg.Location = New System.Drawing.Point(6, 479)
+        Me.lblDuration.Location = New System.Drawing.Point(608, 343)
         Me.lbl単位数.Location = New System.Drawing.Point(6, 496)
         Me.picタイトル.Size = New System.Drawing.Size(754, 18)
         Me.Controls.Add(Me.CheckBox2)

@@ -54,21 +54,21 @@ Partial Public Class f吹き出し_21_短期生活
         Me.CheckBox3.Location = New System.Drawing.Point(319, 49)
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.AutoSize = True
-        Me.CheckBox3.Text = "CheckBox3"
+        Me.CheckBox3.Text = "看護体制Ⅰ"
         '
         'CheckBox4
         '
         Me.CheckBox4.Location = New System.Drawing.Point(412, 49)
         Me.CheckBox4.Name = "CheckBox4"
         Me.CheckBox4.AutoSize = True
-        Me.CheckBox4.Text = "CheckBox4"
+        Me.CheckBox4.Text = "看護体制Ⅱ"
         '
         'CheckBox6
         '
-        Me.CheckBox6.Location = New System.Drawing.Point(162, 75)
+        Me.CheckBox6.Location = New System.Drawing.Point(312, 305)
         Me.CheckBox6.Name = "CheckBox6"
         Me.CheckBox6.AutoSize = True
-        Me.CheckBox6.Text = "CheckBox6"
+        Me.CheckBox6.Text = "緊急短期入所体制確保加算"
         Dim _l1 As New System.Windows.Forms.GroupBox
         _l1.Location = New System.Drawing.Point(255, 73)
         _l1.Size = New System.Drawing.Size(230, 38)
@@ -220,7 +220,7 @@ Partial Public Class f吹き出し_21_短期生活
         Dim _l5 As New System.Windows.Forms.Label
         _l5.Location = New System.Drawing.Point(162, 361)
         _l5.Size = New System.Drawing.Size(63, 14)
-        _l5.Text = "lbl終了日"
+        _l5.Text = "終了日"
         '
         'lbl期間_終了日
         '
@@ -230,7 +230,7 @@ Partial Public Class f吹き出し_21_短期生活
         Dim _l6 As New System.Windows.Forms.Label
         _l6.Location = New System.Drawing.Point(162, 387)
         _l6.Size = New System.Drawing.Size(63, 14)
-        _l6.Text = "lbl開始日"
+        _l6.Text = "開始日"
         '
         'lbl期間_開始日
         '
@@ -326,6 +326,7 @@ Partial Public Class f吹き出し_21_短期生活
         Me.btnOK.Location = New System.Drawing.Point(334, 534)
         Me.btnCancel.Location = New System.Drawing.Point(418, 534)
         Me.lblMsg.Location = New System.Drawing.Point(6, 521)
+        Me.lblDuration.Location = New System.Drawing.Point(351, 361)
         Me.lbl単位数.Location = New System.Drawing.Point(6, 538)
         Me.picタイトル.Size = New System.Drawing.Size(499, 18)
         Me.Controls.Add(Me.CheckBox2)

@@ -240,7 +240,7 @@ Partial Public Class f吹き出し_23_短期医療
         Dim _l6 As New System.Windows.Forms.Label
         _l6.Location = New System.Drawing.Point(162, 371)
         _l6.Size = New System.Drawing.Size(63, 14)
-        _l6.Text = "lbl終了日"
+        _l6.Text = "終了日"
         '
         'lbl期間_終了日
         '
@@ -250,7 +250,7 @@ Partial Public Class f吹き出し_23_短期医療
         Dim _l7 As New System.Windows.Forms.Label
         _l7.Location = New System.Drawing.Point(162, 397)
         _l7.Size = New System.Drawing.Size(63, 14)
-        _l7.Text = "lbl開始日"
+        _l7.Text = "開始日"
         '
         'lbl期間_開始日
         '
@@ -353,6 +353,7 @@ Partial Public Class f吹き出し_23_短期医療
         Me.btnOK.Location = New System.Drawing.Point(334, 544)
         Me.btnCancel.Location = New System.Drawing.Point(418, 544)
         Me.lblMsg.Location = New System.Drawing.Point(6, 531)
+        Me.lblDuration.Location = New System.Drawing.Point(351, 371)
         Me.lbl単位数.Location = New System.Drawing.Point(6, 548)
         Me.picタイトル.Size = New System.Drawing.Size(499, 18)
         Me.Controls.Add(_l1)

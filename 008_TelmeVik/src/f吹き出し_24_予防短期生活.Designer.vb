@@ -172,7 +172,7 @@ Partial Public Class f吹き出し_24_予防短期生活
         Dim _l5 As New System.Windows.Forms.Label
         _l5.Location = New System.Drawing.Point(162, 309)
         _l5.Size = New System.Drawing.Size(63, 14)
-        _l5.Text = "lbl終了日"
+        _l5.Text = "終了日"
         '
         'lbl期間_終了日
         '
@@ -182,7 +182,7 @@ Partial Public Class f吹き出し_24_予防短期生活
         Dim _l6 As New System.Windows.Forms.Label
         _l6.Location = New System.Drawing.Point(162, 335)
         _l6.Size = New System.Drawing.Size(63, 14)
-        _l6.Text = "lbl開始日"
+        _l6.Text = "開始日"
         '
         'lbl期間_開始日
         '
@@ -278,6 +278,7 @@ Partial Public Class f吹き出し_24_予防短期生活
         Me.btnOK.Location = New System.Drawing.Point(334, 482)
         Me.btnCancel.Location = New System.Drawing.Point(418, 482)
         Me.lblMsg.Location = New System.Drawing.Point(6, 469)
+        Me.lblDuration.Location = New System.Drawing.Point(351, 309)
         Me.lbl単位数.Location = New System.Drawing.Point(6, 486)
         Me.picタイトル.Size = New System.Drawing.Size(499, 18)
         Me.Controls.Add(_l1)

@@ -196,7 +196,7 @@ Partial Public Class f吹き出し_26_予防短期医療
         Dim _l5 As New System.Windows.Forms.Label
         _l5.Location = New System.Drawing.Point(162, 303)
         _l5.Size = New System.Drawing.Size(63, 14)
-        _l5.Text = "lbl終了日"
+        _l5.Text = "終了日"
         '
         'lbl期間_終了日
         '
@@ -206,7 +206,7 @@ Partial Public Class f吹き出し_26_予防短期医療
         Dim _l6 As New System.Windows.Forms.Label
         _l6.Location = New System.Drawing.Point(162, 329)
         _l6.Size = New System.Drawing.Size(63, 14)
-        _l6.Text = "lbl開始日"
+        _l6.Text = "開始日"
         '
         'lbl期間_開始日
         '
@@ -306,6 +306,7 @@ Partial Public Class f吹き出し_26_予防短期医療
         Me.btnOK.Location = New System.Drawing.Point(334, 476)
         Me.btnCancel.Location = New System.Drawing.Point(418, 476)
         Me.lblMsg.Location = New System.Drawing.Point(6, 463)
+        Me.lblDuration.Location = New System.Drawing.Point(351, 303)
         Me.lbl単位数.Location = New System.Drawing.Point(6, 480)
         Me.picタイトル.Size = New System.Drawing.Size(499, 18)
         Me.Controls.Add(_l1)

@@ -19,10 +19,10 @@ Partial Public Class f吹き出し_27_短期特定
         '
         'CheckBox1
         '
-        Me.CheckBox1.Location = New System.Drawing.Point(162, 49)
+        Me.CheckBox1.Location = New System.Drawing.Point(320, 133)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.AutoSize = True
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = "夜間看護体制加算"
         Dim _l1 As New System.Windows.Forms.GroupBox
         _l1.Location = New System.Drawing.Point(255, 47)
         _l1.Size = New System.Drawing.Size(230, 38)
@@ -90,7 +90,7 @@ Partial Public Class f吹き出し_27_短期特定
         Dim _l3 As New System.Windows.Forms.Label
         _l3.Location = New System.Drawing.Point(162, 161)
         _l3.Size = New System.Drawing.Size(63, 14)
-        _l3.Text = "lbl終了日"
+        _l3.Text = "終了日"
         '
         'lbl期間_終了日
         '
@@ -100,7 +100,7 @@ Partial Public Class f吹き出し_27_短期特定
         Dim _l4 As New System.Windows.Forms.Label
         _l4.Location = New System.Drawing.Point(162, 187)
         _l4.Size = New System.Drawing.Size(63, 14)
-        _l4.Text = "lbl開始日"
+        _l4.Text = "開始日"
         '
         'lbl期間_開始日
         '
@@ -122,6 +122,7 @@ Partial Public Class f吹き出し_27_短期特定
         Me.btnOK.Location = New System.Drawing.Point(334, 273)
         Me.btnCancel.Location = New System.Drawing.Point(418, 273)
         Me.lblMsg.Location = New System.Drawing.Point(6, 260)
+        Me.lblDuration.Location = New System.Drawing.Point(351, 161)
         Me.lbl単位数.Location = New System.Drawing.Point(6, 277)
         Me.picタイトル.Size = New System.Drawing.Size(499, 18)
         Me.Controls.Add(Me.CheckBox1)

@@ -149,7 +149,7 @@ Partial Public Class f吹き出し_38_GH短期
         Dim _l4 As New System.Windows.Forms.Label
         _l4.Location = New System.Drawing.Point(162, 255)
         _l4.Size = New System.Drawing.Size(63, 14)
-        _l4.Text = "lbl終了日"
+        _l4.Text = "終了日"
         '
         'lbl期間_終了日
         '
@@ -159,7 +159,7 @@ Partial Public Class f吹き出し_38_GH短期
         Dim _l5 As New System.Windows.Forms.Label
         _l5.Location = New System.Drawing.Point(162, 281)
         _l5.Size = New System.Drawing.Size(63, 14)
-        _l5.Text = "lbl開始日"
+        _l5.Text = "開始日"
         '
         'lbl期間_開始日
         '
@@ -219,6 +219,7 @@ Partial Public Class f吹き出し_38_GH短期
         Me.btnOK.Location = New System.Drawing.Point(334, 386)
         Me.btnCancel.Location = New System.Drawing.Point(418, 386)
         Me.lblMsg.Location = New System.Drawing.Point(6, 373)
+        Me.lblDuration.Location = New System.Drawing.Point(351, 255)
         Me.lbl単位数.Location = New System.Drawing.Point(6, 390)
         Me.picタイトル.Size = New System.Drawing.Size(499, 18)
         Me.Controls.Add(_l1)
