@@ -69,11 +69,11 @@ Partial Public Class f吹き出し_65_予防通所介護
         Me.CheckBox1.Location = New System.Drawing.Point(162, 73)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.AutoSize = True
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = "生活機能向上グループ活動加算"
         '
         'CheckBox5
         '
-        Me.CheckBox5.Location = New System.Drawing.Point(255, 73)
+        Me.CheckBox5.Location = New System.Drawing.Point(356, 73)
         Me.CheckBox5.Name = "CheckBox5"
         Me.CheckBox5.AutoSize = True
         Me.CheckBox5.Text = "通所_送迎減算"
@@ -211,7 +211,7 @@ Partial Public Class f吹き出し_65_予防通所介護
         Dim _l6 As New System.Windows.Forms.Label
         _l6.Location = New System.Drawing.Point(162, 279)
         _l6.Size = New System.Drawing.Size(94, 14)
-        _l6.Text = "cmb日割_終了日"
+        _l6.Text = "日割終了日"
         '
         'cmb日割_終了日
         '
@@ -221,7 +221,7 @@ Partial Public Class f吹き出し_65_予防通所介護
         Dim _l7 As New System.Windows.Forms.Label
         _l7.Location = New System.Drawing.Point(162, 307)
         _l7.Size = New System.Drawing.Size(94, 14)
-        _l7.Text = "cmb日割_開始日"
+        _l7.Text = "日割開始日"
         '
         'cmb日割_開始日
         '
@@ -233,8 +233,8 @@ Partial Public Class f吹き出し_65_予防通所介護
         '
         Me.lbl日割り期間.Location = New System.Drawing.Point(162, 333)
         Me.lbl日割り期間.Name = "lbl日割り期間"
-        Me.lbl日割り期間.AutoSize = True
-        Me.lbl日割り期間.Text = "lbl日割_期間"
+        Me.lbl日割り期間.Size = New System.Drawing.Size(90, 14)
+        Me.lbl日割り期間.Text = ""
         Dim _l8 As New System.Windows.Forms.GroupBox
         _l8.Location = New System.Drawing.Point(254, 331)
         _l8.Size = New System.Drawing.Size(230, 38)

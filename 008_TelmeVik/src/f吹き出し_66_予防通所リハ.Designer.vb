@@ -203,7 +203,7 @@ Partial Public Class f吹き出し_66_予防通所リハ
         Dim _l6 As New System.Windows.Forms.Label
         _l6.Location = New System.Drawing.Point(162, 279)
         _l6.Size = New System.Drawing.Size(94, 14)
-        _l6.Text = "cmb日割_終了日"
+        _l6.Text = "日割終了日"
         '
         'cmb日割_終了日
         '
@@ -213,7 +213,7 @@ Partial Public Class f吹き出し_66_予防通所リハ
         Dim _l7 As New System.Windows.Forms.Label
         _l7.Location = New System.Drawing.Point(162, 307)
         _l7.Size = New System.Drawing.Size(94, 14)
-        _l7.Text = "cmb日割_開始日"
+        _l7.Text = "日割開始日"
         '
         'cmb日割_開始日
         '
@@ -225,8 +225,8 @@ Partial Public Class f吹き出し_66_予防通所リハ
         '
         Me.lbl日割り期間.Location = New System.Drawing.Point(162, 333)
         Me.lbl日割り期間.Name = "lbl日割り期間"
-        Me.lbl日割り期間.AutoSize = True
-        Me.lbl日割り期間.Text = "lbl日割_期間"
+        Me.lbl日割り期間.Size = New System.Drawing.Size(90, 14)
+        Me.lbl日割り期間.Text = ""
         Dim _l8 As New System.Windows.Forms.GroupBox
         _l8.Location = New System.Drawing.Point(254, 331)
         _l8.Size = New System.Drawing.Size(230, 38)

@@ -112,7 +112,7 @@ Partial Public Class f吹き出し_71_夜間訪問介護
         Dim _l5 As New System.Windows.Forms.Label
         _l5.Location = New System.Drawing.Point(162, 171)
         _l5.Size = New System.Drawing.Size(94, 14)
-        _l5.Text = "cmb日割_終了日"
+        _l5.Text = "日割終了日"
         '
         'cmb日割_終了日
         '
@@ -122,7 +122,7 @@ Partial Public Class f吹き出し_71_夜間訪問介護
         Dim _l6 As New System.Windows.Forms.Label
         _l6.Location = New System.Drawing.Point(162, 199)
         _l6.Size = New System.Drawing.Size(94, 14)
-        _l6.Text = "cmb日割_開始日"
+        _l6.Text = "日割開始日"
         '
         'cmb日割_開始日
         '
@@ -148,8 +148,8 @@ Partial Public Class f吹き出し_71_夜間訪問介護
         '
         Me.lbl日割り期間.Location = New System.Drawing.Point(226, 225)
         Me.lbl日割り期間.Name = "lbl日割り期間"
-        Me.lbl日割り期間.AutoSize = True
-        Me.lbl日割り期間.Text = "lbl日割_期間"
+        Me.lbl日割り期間.Size = New System.Drawing.Size(90, 14)
+        Me.lbl日割り期間.Text = ""
         Dim _l7 As New System.Windows.Forms.GroupBox
         _l7.Location = New System.Drawing.Point(162, 243)
         _l7.Size = New System.Drawing.Size(230, 38)

@@ -69,14 +69,14 @@ Partial Public Class f吹き出し_73_小規模多機能
         Me.CheckBox1.Location = New System.Drawing.Point(162, 73)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.AutoSize = True
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = "過少サービス減算"
         '
         'CheckBox2
         '
-        Me.CheckBox2.Location = New System.Drawing.Point(255, 73)
+        Me.CheckBox2.Location = New System.Drawing.Point(330, 369)
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.AutoSize = True
-        Me.CheckBox2.Text = "CheckBox2"
+        Me.CheckBox2.Text = "事業開始時支援加算"
         '
         'CheckBox5
         '
@@ -94,21 +94,21 @@ Partial Public Class f吹き出し_73_小規模多機能
         Me.RadioButton1.Location = New System.Drawing.Point(8, 16)
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(106, 18)
-        Me.RadioButton1.Text = "RadioButton1"
+        Me.RadioButton1.Text = "Ⅱ"
         '
         'RadioButton6
         '
         Me.RadioButton6.Location = New System.Drawing.Point(114, 16)
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(106, 18)
-        Me.RadioButton6.Text = "RadioButton6"
+        Me.RadioButton6.Text = "Ⅰ"
         '
         'RadioButton7
         '
         Me.RadioButton7.Location = New System.Drawing.Point(220, 16)
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(106, 18)
-        Me.RadioButton7.Text = "RadioButton7"
+        Me.RadioButton7.Text = "なし"
         Dim _l4 As New System.Windows.Forms.GroupBox
         _l4.Location = New System.Drawing.Point(162, 139)
         _l4.Size = New System.Drawing.Size(230, 38)
@@ -183,21 +183,21 @@ Partial Public Class f吹き出し_73_小規模多機能
         Me.RadioButton393.Location = New System.Drawing.Point(8, 16)
         Me.RadioButton393.Name = "RadioButton393"
         Me.RadioButton393.Size = New System.Drawing.Size(120, 18)
-        Me.RadioButton393.Text = "RadioButton393"
+        Me.RadioButton393.Text = "Ⅱ"
         '
         'RadioButton394
         '
         Me.RadioButton394.Location = New System.Drawing.Point(128, 16)
         Me.RadioButton394.Name = "RadioButton394"
         Me.RadioButton394.Size = New System.Drawing.Size(120, 18)
-        Me.RadioButton394.Text = "RadioButton394"
+        Me.RadioButton394.Text = "Ⅰ"
         '
         'RadioButton395
         '
         Me.RadioButton395.Location = New System.Drawing.Point(8, 36)
         Me.RadioButton395.Name = "RadioButton395"
         Me.RadioButton395.Size = New System.Drawing.Size(120, 18)
-        Me.RadioButton395.Text = "RadioButton395"
+        Me.RadioButton395.Text = "なし"
         Dim _l7 As New System.Windows.Forms.Label
         _l7.Location = New System.Drawing.Point(162, 289)
         _l7.Size = New System.Drawing.Size(90, 14)
@@ -211,7 +211,7 @@ Partial Public Class f吹き出し_73_小規模多機能
         Dim _l8 As New System.Windows.Forms.Label
         _l8.Location = New System.Drawing.Point(162, 317)
         _l8.Size = New System.Drawing.Size(94, 14)
-        _l8.Text = "cmb日割_終了日"
+        _l8.Text = "日割終了日"
         '
         'cmb日割_終了日
         '
@@ -221,7 +221,7 @@ Partial Public Class f吹き出し_73_小規模多機能
         Dim _l9 As New System.Windows.Forms.Label
         _l9.Location = New System.Drawing.Point(162, 345)
         _l9.Size = New System.Drawing.Size(94, 14)
-        _l9.Text = "cmb日割_開始日"
+        _l9.Text = "日割開始日"
         '
         'cmb日割_開始日
         '
@@ -247,8 +247,8 @@ Partial Public Class f吹き出し_73_小規模多機能
         '
         Me.lbl日割り期間.Location = New System.Drawing.Point(226, 371)
         Me.lbl日割り期間.Name = "lbl日割り期間"
-        Me.lbl日割り期間.AutoSize = True
-        Me.lbl日割り期間.Text = "lbl日割_期間"
+        Me.lbl日割り期間.Size = New System.Drawing.Size(90, 14)
+        Me.lbl日割り期間.Text = ""
         Dim _l10 As New System.Windows.Forms.GroupBox
         _l10.Location = New System.Drawing.Point(162, 389)
         _l10.Size = New System.Drawing.Size(337, 58)

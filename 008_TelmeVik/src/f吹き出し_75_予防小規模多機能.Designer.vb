@@ -62,14 +62,14 @@ Partial Public Class f吹き出し_75_予防小規模多機能
         Me.CheckBox1.Location = New System.Drawing.Point(162, 73)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.AutoSize = True
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = "過少サービス減算"
         '
         'CheckBox2
         '
-        Me.CheckBox2.Location = New System.Drawing.Point(255, 73)
+        Me.CheckBox2.Location = New System.Drawing.Point(330, 237)
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.AutoSize = True
-        Me.CheckBox2.Text = "CheckBox2"
+        Me.CheckBox2.Text = "事業開始時支援加算"
         '
         'CheckBox5
         '
@@ -144,7 +144,7 @@ Partial Public Class f吹き出し_75_予防小規模多機能
         Dim _l5 As New System.Windows.Forms.Label
         _l5.Location = New System.Drawing.Point(162, 185)
         _l5.Size = New System.Drawing.Size(94, 14)
-        _l5.Text = "cmb日割_終了日"
+        _l5.Text = "日割終了日"
         '
         'cmb日割_終了日
         '
@@ -154,7 +154,7 @@ Partial Public Class f吹き出し_75_予防小規模多機能
         Dim _l6 As New System.Windows.Forms.Label
         _l6.Location = New System.Drawing.Point(162, 213)
         _l6.Size = New System.Drawing.Size(94, 14)
-        _l6.Text = "cmb日割_開始日"
+        _l6.Text = "日割開始日"
         '
         'cmb日割_開始日
         '
@@ -180,8 +180,8 @@ Partial Public Class f吹き出し_75_予防小規模多機能
         '
         Me.lbl日割り期間.Location = New System.Drawing.Point(226, 239)
         Me.lbl日割り期間.Name = "lbl日割り期間"
-        Me.lbl日割り期間.AutoSize = True
-        Me.lbl日割り期間.Text = "lbl日割_期間"
+        Me.lbl日割り期間.Size = New System.Drawing.Size(90, 14)
+        Me.lbl日割り期間.Text = ""
         Dim _l7 As New System.Windows.Forms.GroupBox
         _l7.Location = New System.Drawing.Point(162, 257)
         _l7.Size = New System.Drawing.Size(337, 58)
