@@ -49,7 +49,7 @@ Partial Public Class f吹き出し_31_療養指導
         Me.CheckBox1.Location = New System.Drawing.Point(162, 73)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.AutoSize = True
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = "准看護師"
         '
         'CheckBox5
         '
@@ -105,7 +105,7 @@ Partial Public Class f吹き出し_31_療養指導
         Me.GroupBox2.Location = New System.Drawing.Point(6, 204)
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(493, 26)
-        Me.GroupBox2.Text = "GroupBox2"
+        Me.GroupBox2.Text = "看護職員"
         '
         'Panel2
         '
