@@ -86,14 +86,16 @@ Public Class ScheduleTests
         Assert.True(n >= 30, n.ToString())
     End Sub
 
-    ''' <summary>The 訪問看護 pop-up draws its common parts: none of its own controls is zero-sized (Mono unmaps a zero-sized child window and stacked the controls after it over the background picture, which then hid the title, office, calendar, times and buttons), and its qualification list offers the codes its class maps to positions 1–3.</summary>
-    <Fact>
-    Public Sub VisitingNursingPopup_HasNoZeroSizedControlAndOffersTheQualifications()
-        Using f = NewForm("f吹き出し_13_訪問看護")
+    ''' <summary>The pop-ups on the common layout draw their common parts: none of their own controls is zero-sized (Mono unmaps a zero-sized child window and stacked the controls after it over the background picture, which then hid the title, office, calendar, times and buttons), and the nursing ones' qualification list offers the codes their classes map to positions 1–3 (定期巡回's start selects one of them).</summary>
+    <Theory>
+    <InlineData("f吹き出し_13_訪問看護", True)>
+    <InlineData("f吹き出し_63_予防訪問看護", True)>
+    Public Sub Popups_HaveNoZeroSizedControlAndOfferTheQualifications(name As String, nursing As Boolean)
+        Using f = NewForm(name)
             For Each c As Control In f.Controls
                 Assert.True(c.Width > 0 AndAlso c.Height > 0, c.Name)
             Next
-            Assert.Equal({"", "00.正看護師", "01.准看護師", "02.理学/作業療法士"}, DirectCast(f.Controls.Find("cmb資格者区分", False)(0), ComboBox).Items.Cast(Of String)())
+            If nursing Then Assert.Equal({"", "00.正看護師", "01.准看護師", "02.理学/作業療法士"}, DirectCast(f.Controls.Find("cmb資格者区分", False)(0), ComboBox).Items.Cast(Of String)())
         End Using
     End Sub
 

@@ -65,7 +65,7 @@ Partial Public Class f吹き出し_63_予防訪問看護
         '
         Me.Label16.Location = New System.Drawing.Point(288, 73)
         Me.Label16.Name = "Label16"
-        Me.Label16.AutoSize = True
+        Me.Label16.Size = New System.Drawing.Size(60, 14)
         Me.Label16.Text = ""
         '
         'chk1時間30分以上
@@ -144,6 +144,8 @@ Partial Public Class f吹き出し_63_予防訪問看護
         '
         'cmb資格者区分
         '
+        Me.cmb資格者区分.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmb資格者区分.Items.AddRange(New Object() {"", "00.正看護師", "01.准看護師", "02.理学/作業療法士"})
         Me.cmb資格者区分.Location = New System.Drawing.Point(228, 227)
         Me.cmb資格者区分.Name = "cmb資格者区分"
         Me.cmb資格者区分.Size = New System.Drawing.Size(150, 20)
