@@ -90,6 +90,8 @@ Public Class ScheduleTests
     <Theory>
     <InlineData("f吹き出し_13_訪問看護", True)>
     <InlineData("f吹き出し_63_予防訪問看護", True)>
+    <InlineData("f吹き出し_77_複合型サービス", False)>
+    <InlineData("f吹き出し_部屋予約", False)>
     Public Sub Popups_HaveNoZeroSizedControlAndOfferTheQualifications(name As String, nursing As Boolean)
         Using f = NewForm(name)
             For Each c As Control In f.Controls

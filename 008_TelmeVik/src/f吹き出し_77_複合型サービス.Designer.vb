@@ -94,7 +94,7 @@ Partial Public Class f吹き出し_77_複合型サービス
         '
         Me.Label3.Location = New System.Drawing.Point(255, 73)
         Me.Label3.Name = "Label3"
-        Me.Label3.AutoSize = True
+        Me.Label3.Size = New System.Drawing.Size(50, 14)
         Me.Label3.Text = ""
         Dim _l3 As New System.Windows.Forms.GroupBox
         _l3.Location = New System.Drawing.Point(313, 71)

@@ -39,14 +39,14 @@ Partial Public Class f吹き出し_部屋予約
         '
         Me.Label3.Location = New System.Drawing.Point(6, 30)
         Me.Label3.Name = "Label3"
-        Me.Label3.AutoSize = True
+        Me.Label3.Size = New System.Drawing.Size(50, 14)
         Me.Label3.Text = ""
         '
         'Label4
         '
         Me.Label4.Location = New System.Drawing.Point(64, 30)
         Me.Label4.Name = "Label4"
-        Me.Label4.AutoSize = True
+        Me.Label4.Size = New System.Drawing.Size(50, 14)
         Me.Label4.Text = ""
         '
         'chk予約確定
