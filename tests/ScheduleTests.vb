@@ -90,6 +90,7 @@ Public Class ScheduleTests
     <Theory>
     <InlineData("f吹き出し_13_訪問看護", True)>
     <InlineData("f吹き出し_63_予防訪問看護", True)>
+    <InlineData("f吹き出し_76_定期巡回随時訪問介護看護", True)>
     <InlineData("f吹き出し_77_複合型サービス", False)>
     <InlineData("f吹き出し_部屋予約", False)>
     Public Sub Popups_HaveNoZeroSizedControlAndOfferTheQualifications(name As String, nursing As Boolean)
@@ -98,6 +99,22 @@ Public Class ScheduleTests
                 Assert.True(c.Width > 0 AndAlso c.Height > 0, c.Name)
             Next
             If nursing Then Assert.Equal({"", "00.正看護師", "01.准看護師", "02.理学/作業療法士"}, DirectCast(f.Controls.Find("cmb資格者区分", False)(0), ComboBox).Items.Cast(Of String)())
+        End Using
+    End Sub
+
+    ''' <summary>定期巡回's pop-up lets a service type and its care or nursing choice stay checked together (定期巡回 with 看護サービス, 随時訪問 with 介護サービス), keeps them out of GroupBox3, which its class enables only once nursing is chosen, and offers Ⅰ（１）, Ⅰ（２） and Ⅱ as one choice.</summary>
+    <Fact>
+    Public Sub RegularRoundPopup_TypeAndCareOrNursingAreChosenTogether()
+        Using f = NewForm("f吹き出し_76_定期巡回随時訪問介護看護")
+            Dim r = Function(n As String) DirectCast(f.Controls.Find(n, True)(0), RadioButton)
+            Dim g3 = f.Controls.Find("GroupBox3", False)(0)
+            For Each pair In {({"RadioButton6", "RadioButton1"}), ({"RadioButton17", "RadioButton20"})}
+                r(pair(0)).Checked = True : r(pair(1)).Checked = True
+                Assert.True(r(pair(0)).Checked, pair(0))
+                Assert.False(g3.Contains(r(pair(0))) OrElse g3.Contains(r(pair(1))), pair(1))
+            Next
+            r("RadioButton7").Checked = True : r("RadioButton22").Checked = True
+            Assert.False(r("RadioButton7").Checked)
         End Using
     End Sub
 

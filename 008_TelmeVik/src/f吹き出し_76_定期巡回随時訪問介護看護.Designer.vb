@@ -86,7 +86,7 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         '
         Me.Label16.Location = New System.Drawing.Point(162, 73)
         Me.Label16.Name = "Label16"
-        Me.Label16.AutoSize = True
+        Me.Label16.Size = New System.Drawing.Size(60, 14)
         Me.Label16.Text = ""
         Dim _l3 As New System.Windows.Forms.GroupBox
         _l3.Location = New System.Drawing.Point(227, 71)
@@ -162,28 +162,28 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         Me.RadioButton16.Location = New System.Drawing.Point(8, 16)
         Me.RadioButton16.Name = "RadioButton16"
         Me.RadioButton16.Size = New System.Drawing.Size(113, 18)
-        Me.RadioButton16.Text = "RadioButton16"
+        Me.RadioButton16.Text = "随時対応"
         '
         'RadioButton17
         '
         Me.RadioButton17.Location = New System.Drawing.Point(121, 16)
         Me.RadioButton17.Name = "RadioButton17"
         Me.RadioButton17.Size = New System.Drawing.Size(113, 18)
-        Me.RadioButton17.Text = "RadioButton17"
+        Me.RadioButton17.Text = "随時訪問"
         '
         'RadioButton20
         '
-        Me.RadioButton20.Location = New System.Drawing.Point(234, 16)
+        Me.RadioButton20.Location = New System.Drawing.Point(8, 16)
         Me.RadioButton20.Name = "RadioButton20"
         Me.RadioButton20.Size = New System.Drawing.Size(113, 18)
-        Me.RadioButton20.Text = "RadioButton20"
+        Me.RadioButton20.Text = "介護サービス"
         '
         'RadioButton21
         '
-        Me.RadioButton21.Location = New System.Drawing.Point(347, 16)
+        Me.RadioButton21.Location = New System.Drawing.Point(114, 16)
         Me.RadioButton21.Name = "RadioButton21"
         Me.RadioButton21.Size = New System.Drawing.Size(113, 18)
-        Me.RadioButton21.Text = "RadioButton21"
+        Me.RadioButton21.Text = "看護サービス"
         '
         'radioサービス種別_初期加算
         '
@@ -194,14 +194,14 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         '
         'radioサービス種別_通常サービス
         '
-        Me.radioサービス種別_通常サービス.Location = New System.Drawing.Point(8, 36)
+        Me.radioサービス種別_通常サービス.Location = New System.Drawing.Point(114, 16)
         Me.radioサービス種別_通常サービス.Name = "radioサービス種別_通常サービス"
         Me.radioサービス種別_通常サービス.Size = New System.Drawing.Size(94, 18)
         Me.radioサービス種別_通常サービス.Text = "通常サービス"
         '
         'radioサービス種別_通所利用減算
         '
-        Me.radioサービス種別_通所利用減算.Location = New System.Drawing.Point(102, 36)
+        Me.radioサービス種別_通所利用減算.Location = New System.Drawing.Point(347, 16)
         Me.radioサービス種別_通所利用減算.Name = "radioサービス種別_通所利用減算"
         Me.radioサービス種別_通所利用減算.Size = New System.Drawing.Size(94, 18)
         Me.radioサービス種別_通所利用減算.Text = "通所利用減算"
@@ -212,17 +212,17 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         '
         'RadioButton23
         '
-        Me.RadioButton23.Location = New System.Drawing.Point(8, 16)
+        Me.RadioButton23.Location = New System.Drawing.Point(148, 16)
         Me.RadioButton23.Name = "RadioButton23"
-        Me.RadioButton23.Size = New System.Drawing.Size(113, 18)
-        Me.RadioButton23.Text = "RadioButton23"
+        Me.RadioButton23.Size = New System.Drawing.Size(70, 18)
+        Me.RadioButton23.Text = "Ⅱ"
         '
         'RadioButton7
         '
-        Me.RadioButton7.Location = New System.Drawing.Point(121, 16)
+        Me.RadioButton7.Location = New System.Drawing.Point(8, 16)
         Me.RadioButton7.Name = "RadioButton7"
-        Me.RadioButton7.Size = New System.Drawing.Size(106, 18)
-        Me.RadioButton7.Text = "RadioButton7"
+        Me.RadioButton7.Size = New System.Drawing.Size(70, 18)
+        Me.RadioButton7.Text = "Ⅰ（１）"
         '
         'btn介護保険情報
         '
@@ -278,7 +278,7 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         Dim _l8 As New System.Windows.Forms.Label
         _l8.Location = New System.Drawing.Point(412, 247)
         _l8.Size = New System.Drawing.Size(94, 14)
-        _l8.Text = "cmb日割_終了日"
+        _l8.Text = "日割終了日"
         '
         'cmb日割_終了日
         '
@@ -288,7 +288,7 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         Dim _l9 As New System.Windows.Forms.Label
         _l9.Location = New System.Drawing.Point(162, 275)
         _l9.Size = New System.Drawing.Size(94, 14)
-        _l9.Text = "cmb日割_開始日"
+        _l9.Text = "日割開始日"
         '
         'cmb日割_開始日
         '
@@ -302,6 +302,8 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         '
         'cmb資格者区分
         '
+        Me.cmb資格者区分.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmb資格者区分.Items.AddRange(New Object() {"", "00.正看護師", "01.准看護師", "02.理学/作業療法士"})
         Me.cmb資格者区分.Location = New System.Drawing.Point(482, 271)
         Me.cmb資格者区分.Name = "cmb資格者区分"
         Me.cmb資格者区分.Size = New System.Drawing.Size(150, 20)
@@ -354,8 +356,8 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         '
         Me.lbl日割り期間.Location = New System.Drawing.Point(594, 329)
         Me.lbl日割り期間.Name = "lbl日割り期間"
-        Me.lbl日割り期間.AutoSize = True
-        Me.lbl日割り期間.Text = "lbl日割_期間"
+        Me.lbl日割り期間.Size = New System.Drawing.Size(90, 14)
+        Me.lbl日割り期間.Text = ""
         Dim _l14 As New System.Windows.Forms.GroupBox
         _l14.Location = New System.Drawing.Point(162, 355)
         _l14.Size = New System.Drawing.Size(230, 38)
@@ -397,44 +399,44 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         '
         Me.GroupBox1.Location = New System.Drawing.Point(6, 399)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(748, 26)
-        Me.GroupBox1.Text = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(748, 60)
+        Me.GroupBox1.Text = "介護サービス・看護サービス"
         '
         'GroupBox3
         '
         Dim _l16 As New System.Windows.Forms.GroupBox
         _l16.Location = New System.Drawing.Point(6, 16)
         _l16.Size = New System.Drawing.Size(230, 38)
-        _l16.Text = "サービス種別"
+        _l16.Text = "定期巡回"
         '
         'RadioButton1
         '
         Me.RadioButton1.Location = New System.Drawing.Point(8, 16)
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(106, 18)
-        Me.RadioButton1.Text = "RadioButton1"
+        Me.RadioButton1.Text = "看護サービス"
         '
         'RadioButton6
         '
-        Me.RadioButton6.Location = New System.Drawing.Point(114, 16)
+        Me.RadioButton6.Location = New System.Drawing.Point(234, 16)
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(106, 18)
-        Me.RadioButton6.Text = "RadioButton6"
+        Me.RadioButton6.Text = "定期巡回"
         Dim _l17 As New System.Windows.Forms.GroupBox
         _l17.Location = New System.Drawing.Point(242, 16)
         _l17.Size = New System.Drawing.Size(230, 38)
-        _l17.Text = "訪問介護看護費区分"
+        _l17.Text = "随時訪問"
         '
         'RadioButton22
         '
-        Me.RadioButton22.Location = New System.Drawing.Point(8, 16)
+        Me.RadioButton22.Location = New System.Drawing.Point(78, 16)
         Me.RadioButton22.Name = "RadioButton22"
-        Me.RadioButton22.Size = New System.Drawing.Size(113, 18)
-        Me.RadioButton22.Text = "RadioButton22"
-        Me.GroupBox3.Location = New System.Drawing.Point(6, 429)
+        Me.RadioButton22.Size = New System.Drawing.Size(70, 18)
+        Me.RadioButton22.Text = "Ⅰ（２）"
+        Me.GroupBox3.Location = New System.Drawing.Point(6, 463)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(748, 60)
-        Me.GroupBox3.Text = "GroupBox3"
+        Me.GroupBox3.Size = New System.Drawing.Size(748, 26)
+        Me.GroupBox3.Text = "看護サービス"
         '
         'Panel16
         '
@@ -443,7 +445,7 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         '
         Me.Label13.Location = New System.Drawing.Point(6, 6)
         Me.Label13.Name = "Label13"
-        Me.Label13.AutoSize = True
+        Me.Label13.Size = New System.Drawing.Size(60, 14)
         Me.Label13.Text = ""
         Me.Panel16.Location = New System.Drawing.Point(6, 493)
         Me.Panel16.Name = "Panel16"
@@ -501,22 +503,22 @@ Partial Public Class f吹き出し_76_定期巡回随時訪問介護看護
         _l4.Controls.Add(Me.RadioButton15)
         _l5.Controls.Add(Me.RadioButton16)
         _l5.Controls.Add(Me.RadioButton17)
-        _l5.Controls.Add(Me.RadioButton20)
-        _l5.Controls.Add(Me.RadioButton21)
+        _l17.Controls.Add(Me.RadioButton20)
+        _l17.Controls.Add(Me.RadioButton21)
         _l5.Controls.Add(Me.radioサービス種別_初期加算)
-        _l5.Controls.Add(Me.radioサービス種別_通常サービス)
+        _l16.Controls.Add(Me.radioサービス種別_通常サービス)
         _l5.Controls.Add(Me.radioサービス種別_通所利用減算)
         _l6.Controls.Add(Me.RadioButton23)
         _l6.Controls.Add(Me.RadioButton7)
+        _l6.Controls.Add(Me.RadioButton22)
         _l14.Controls.Add(Me.radio給付単位_日割り)
         _l14.Controls.Add(Me.radio給付単位_１ヶ月)
         _l15.Controls.Add(Me.rdo特別管理加算Ⅰ)
         _l15.Controls.Add(Me.rdo特別管理加算Ⅱ)
-        Me.GroupBox3.Controls.Add(_l16)
-        Me.GroupBox3.Controls.Add(_l17)
+        Me.GroupBox1.Controls.Add(_l16)
+        Me.GroupBox1.Controls.Add(_l17)
         _l16.Controls.Add(Me.RadioButton1)
-        _l16.Controls.Add(Me.RadioButton6)
-        _l17.Controls.Add(Me.RadioButton22)
+        _l5.Controls.Add(Me.RadioButton6)
         Me.Panel16.Controls.Add(Me.Label13)
         Me.Panel5.Controls.Add(Me.CheckBox1)
         Me.Panel5.Controls.Add(Me.CheckBox4)
