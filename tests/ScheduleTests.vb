@@ -118,6 +118,22 @@ Public Class ScheduleTests
         End Using
     End Sub
 
+    ''' <summary>The equipment pop-ups' OK, cancel and delete buttons show their text: Mono draws a button's text only when a whole line fits inside its border, which their 19-pixel height left no room for.</summary>
+    <Theory>
+    <InlineData("f吹き出し_17_福祉用具")>
+    <InlineData("f吹き出し_67_予防福祉用具")>
+    Public Sub EquipmentPopups_ButtonsShowTheirText(name As String)
+        Using f = NewForm(name)
+            For Each n In {"btnOK", "btnCancel", "btn削除"}
+                Dim b = f.Controls.Find(n, True)(0)
+                Using bmp As New Bitmap(b.Width, b.Height)
+                    b.DrawToBitmap(bmp, New Rectangle(0, 0, b.Width, b.Height))
+                    Assert.True(Enumerable.Range(4, b.Width - 8).Any(Function(x) Enumerable.Range(4, b.Height - 8).Any(Function(y) bmp.GetPixel(x, y).GetBrightness() < 0.3)), n)
+                End Using
+            Next
+        End Using
+    End Sub
+
     ''' <summary>The residence-use sheet changes page through its page bar: the pages on forms of their own (all residents, per resident) carry it too, so every page can be reached.</summary>
     <Fact>
     Public Sub ResidencePages_CarryThePageBar()

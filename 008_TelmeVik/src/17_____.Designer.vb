@@ -83,7 +83,7 @@ Partial Class f吹き出し_17_福祉用具
         '
         Me.btnOK.Location = New System.Drawing.Point(337, 156)
         Me.btnOK.Name = "btnOK"
-        Me.btnOK.Size = New System.Drawing.Size(74, 19)
+        Me.btnOK.Size = New System.Drawing.Size(74, 21)
         Me.btnOK.TabIndex = 11
         Me.btnOK.Text = "ＯＫ"
         Me.btnOK.UseVisualStyleBackColor = True
@@ -92,7 +92,7 @@ Partial Class f吹き出し_17_福祉用具
         '
         Me.btnCancel.Location = New System.Drawing.Point(421, 156)
         Me.btnCancel.Name = "btnCancel"
-        Me.btnCancel.Size = New System.Drawing.Size(74, 19)
+        Me.btnCancel.Size = New System.Drawing.Size(74, 21)
         Me.btnCancel.TabIndex = 12
         Me.btnCancel.Text = "ｷｬﾝｾﾙ"
         Me.btnCancel.UseVisualStyleBackColor = True
@@ -132,7 +132,7 @@ Partial Class f吹き出し_17_福祉用具
         '
         Me.btn削除.Location = New System.Drawing.Point(257, 156)
         Me.btn削除.Name = "btn削除"
-        Me.btn削除.Size = New System.Drawing.Size(54, 19)
+        Me.btn削除.Size = New System.Drawing.Size(54, 21)
         Me.btn削除.TabIndex = 342
         Me.btn削除.Text = "削除"
         Me.btn削除.UseVisualStyleBackColor = True
