@@ -134,6 +134,24 @@ Public Class ScheduleTests
         End Using
     End Sub
 
+    ''' <summary>Escape closes a monthly pop-up as its cancel button does.</summary>
+    <Theory>
+    <InlineData("f吹き出し_63_予防訪問看護")>
+    <InlineData("f吹き出し_76_定期巡回随時訪問介護看護")>
+    <InlineData("f吹き出し_77_複合型サービス")>
+    <InlineData("f吹き出し_17_福祉用具")>
+    <InlineData("f吹き出し_67_予防福祉用具")>
+    Public Sub Popups_EscapePressesCancel(name As String)
+        Using f = NewForm(name)
+            Dim pressed = False
+            AddHandler f.Controls.Find("btnCancel", True)(0).Click, Sub() pressed = True
+            f.Show()
+            Dim m = Message.Create(f.Handle, &H100, New IntPtr(Keys.Escape), IntPtr.Zero)
+            f.PreProcessMessage(m)
+            Assert.True(pressed)
+        End Using
+    End Sub
+
     ''' <summary>The residence-use sheet changes page through its page bar: the pages on forms of their own (all residents, per resident) carry it too, so every page can be reached.</summary>
     <Fact>
     Public Sub ResidencePages_CarryThePageBar()

@@ -574,6 +574,7 @@ Partial Class f吹き出し_17_福祉用具
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(505, 340)
         Me.Controls.Add(Me.baseサービス種類)
+        Me.CancelButton = Me.btnCancel
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "f吹き出し_17_福祉用具"
         Me.ShowInTaskbar = False

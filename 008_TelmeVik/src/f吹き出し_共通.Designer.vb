@@ -110,6 +110,7 @@ Partial Public Class f吹き出し_共通
         Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.btn削除)
         Me.Controls.Add(Me.base背景)
+        Me.CancelButton = Me.btnCancel
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "f吹き出し_共通"
         Me.ShowInTaskbar = False
