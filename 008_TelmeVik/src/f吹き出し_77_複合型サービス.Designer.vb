@@ -88,7 +88,7 @@ Partial Public Class f吹き出し_77_複合型サービス
         Me.CheckBox1.Location = New System.Drawing.Point(162, 73)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.AutoSize = True
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = "過少サービス減算"
         '
         'Label3
         '
@@ -99,28 +99,28 @@ Partial Public Class f吹き出し_77_複合型サービス
         Dim _l3 As New System.Windows.Forms.GroupBox
         _l3.Location = New System.Drawing.Point(313, 71)
         _l3.Size = New System.Drawing.Size(330, 38)
-        _l3.Text = "db認知症加算"
+        _l3.Text = "認知症加算"
         '
         'RadioButton1
         '
         Me.RadioButton1.Location = New System.Drawing.Point(8, 16)
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(106, 18)
-        Me.RadioButton1.Text = "RadioButton1"
+        Me.RadioButton1.Text = "Ⅱ"
         '
         'RadioButton6
         '
         Me.RadioButton6.Location = New System.Drawing.Point(114, 16)
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(106, 18)
-        Me.RadioButton6.Text = "RadioButton6"
+        Me.RadioButton6.Text = "Ⅰ"
         '
         'RadioButton7
         '
         Me.RadioButton7.Location = New System.Drawing.Point(220, 16)
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(106, 18)
-        Me.RadioButton7.Text = "RadioButton7"
+        Me.RadioButton7.Text = "なし"
         Dim _l4 As New System.Windows.Forms.GroupBox
         _l4.Location = New System.Drawing.Point(162, 113)
         _l4.Size = New System.Drawing.Size(230, 38)
@@ -205,7 +205,7 @@ Partial Public Class f吹き出し_77_複合型サービス
         Dim _l7 As New System.Windows.Forms.Label
         _l7.Location = New System.Drawing.Point(412, 159)
         _l7.Size = New System.Drawing.Size(94, 14)
-        _l7.Text = "cmb日割_終了日"
+        _l7.Text = "日割終了日"
         '
         'cmb日割_終了日
         '
@@ -215,7 +215,7 @@ Partial Public Class f吹き出し_77_複合型サービス
         Dim _l8 As New System.Windows.Forms.Label
         _l8.Location = New System.Drawing.Point(162, 187)
         _l8.Size = New System.Drawing.Size(94, 14)
-        _l8.Text = "cmb日割_開始日"
+        _l8.Text = "日割開始日"
         '
         'cmb日割_開始日
         '
@@ -251,8 +251,8 @@ Partial Public Class f吹き出し_77_複合型サービス
         '
         Me.lbl日割り期間.Location = New System.Drawing.Point(162, 213)
         Me.lbl日割り期間.Name = "lbl日割り期間"
-        Me.lbl日割り期間.AutoSize = True
-        Me.lbl日割り期間.Text = "lbl日割_期間"
+        Me.lbl日割り期間.Size = New System.Drawing.Size(90, 14)
+        Me.lbl日割り期間.Text = ""
         Dim _l10 As New System.Windows.Forms.GroupBox
         _l10.Location = New System.Drawing.Point(254, 211)
         _l10.Size = New System.Drawing.Size(436, 38)
@@ -356,7 +356,7 @@ Partial Public Class f吹き出し_77_複合型サービス
         Me.GroupBox1.Location = New System.Drawing.Point(6, 339)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(748, 60)
-        Me.GroupBox1.Text = "GroupBox1"
+        Me.GroupBox1.Text = "初期加算"
         '
         'GroupBox3
         '
@@ -381,7 +381,7 @@ Partial Public Class f吹き出し_77_複合型サービス
         Me.GroupBox3.Location = New System.Drawing.Point(6, 403)
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(748, 60)
-        Me.GroupBox3.Text = "GroupBox3"
+        Me.GroupBox3.Text = "訪問看護減算"
         '
         'Panel10
         '
@@ -412,7 +412,7 @@ Partial Public Class f吹き出し_77_複合型サービス
         Me.CheckBox2.Location = New System.Drawing.Point(6, 6)
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.AutoSize = True
-        Me.CheckBox2.Text = "CheckBox2"
+        Me.CheckBox2.Text = "事業開始時支援加算"
         Me.Panel2.Location = New System.Drawing.Point(6, 521)
         Me.Panel2.Name = "Panel2"
         Me.Panel2.Size = New System.Drawing.Size(748, 32)

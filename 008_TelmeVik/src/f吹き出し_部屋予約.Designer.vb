@@ -92,7 +92,7 @@ Partial Public Class f吹き出し_部屋予約
         Dim _l3 As New System.Windows.Forms.Label
         _l3.Location = New System.Drawing.Point(196, 60)
         _l3.Size = New System.Drawing.Size(109, 14)
-        _l3.Text = "カレンダー_終了日"
+        _l3.Text = "終了日"
         '
         'dateカレンダー_終了日
         '
@@ -102,7 +102,7 @@ Partial Public Class f吹き出し_部屋予約
         Dim _l4 As New System.Windows.Forms.Label
         _l4.Location = New System.Drawing.Point(465, 60)
         _l4.Size = New System.Drawing.Size(94, 14)
-        _l4.Text = "dateカレンダー"
+        _l4.Text = "開始日"
         '
         'dateカレンダー_開始日
         '
