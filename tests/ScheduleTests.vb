@@ -86,14 +86,69 @@ Public Class ScheduleTests
         Assert.True(n >= 30, n.ToString())
     End Sub
 
-    ''' <summary>The 訪問看護 pop-up draws its common parts: none of its own controls is zero-sized (Mono unmaps a zero-sized child window and stacked the controls after it over the background picture, which then hid the title, office, calendar, times and buttons), and its qualification list offers the codes its class maps to positions 1–3.</summary>
-    <Fact>
-    Public Sub VisitingNursingPopup_HasNoZeroSizedControlAndOffersTheQualifications()
-        Using f = NewForm("f吹き出し_13_訪問看護")
+    ''' <summary>The pop-ups on the common layout draw their common parts: none of their own controls is zero-sized (Mono unmaps a zero-sized child window and stacked the controls after it over the background picture, which then hid the title, office, calendar, times and buttons), and the nursing ones' qualification list offers the codes their classes map to positions 1–3 (定期巡回's start selects one of them).</summary>
+    <Theory>
+    <InlineData("f吹き出し_13_訪問看護", True)>
+    <InlineData("f吹き出し_63_予防訪問看護", True)>
+    <InlineData("f吹き出し_76_定期巡回随時訪問介護看護", True)>
+    <InlineData("f吹き出し_77_複合型サービス", False)>
+    <InlineData("f吹き出し_部屋予約", False)>
+    Public Sub Popups_HaveNoZeroSizedControlAndOfferTheQualifications(name As String, nursing As Boolean)
+        Using f = NewForm(name)
             For Each c As Control In f.Controls
                 Assert.True(c.Width > 0 AndAlso c.Height > 0, c.Name)
             Next
-            Assert.Equal({"", "00.正看護師", "01.准看護師", "02.理学/作業療法士"}, DirectCast(f.Controls.Find("cmb資格者区分", False)(0), ComboBox).Items.Cast(Of String)())
+            If nursing Then Assert.Equal({"", "00.正看護師", "01.准看護師", "02.理学/作業療法士"}, DirectCast(f.Controls.Find("cmb資格者区分", False)(0), ComboBox).Items.Cast(Of String)())
+        End Using
+    End Sub
+
+    ''' <summary>定期巡回's pop-up lets a service type and its care or nursing choice stay checked together (定期巡回 with 看護サービス, 随時訪問 with 介護サービス), keeps them out of GroupBox3, which its class enables only once nursing is chosen, and offers Ⅰ（１）, Ⅰ（２） and Ⅱ as one choice.</summary>
+    <Fact>
+    Public Sub RegularRoundPopup_TypeAndCareOrNursingAreChosenTogether()
+        Using f = NewForm("f吹き出し_76_定期巡回随時訪問介護看護")
+            Dim r = Function(n As String) DirectCast(f.Controls.Find(n, True)(0), RadioButton)
+            Dim g3 = f.Controls.Find("GroupBox3", False)(0)
+            For Each pair In {({"RadioButton6", "RadioButton1"}), ({"RadioButton17", "RadioButton20"})}
+                r(pair(0)).Checked = True : r(pair(1)).Checked = True
+                Assert.True(r(pair(0)).Checked, pair(0))
+                Assert.False(g3.Contains(r(pair(0))) OrElse g3.Contains(r(pair(1))), pair(1))
+            Next
+            r("RadioButton7").Checked = True : r("RadioButton22").Checked = True
+            Assert.False(r("RadioButton7").Checked)
+        End Using
+    End Sub
+
+    ''' <summary>The equipment pop-ups' OK, cancel and delete buttons show their text: Mono draws a button's text only when a whole line fits inside its border, which their 19-pixel height left no room for.</summary>
+    <Theory>
+    <InlineData("f吹き出し_17_福祉用具")>
+    <InlineData("f吹き出し_67_予防福祉用具")>
+    Public Sub EquipmentPopups_ButtonsShowTheirText(name As String)
+        Using f = NewForm(name)
+            For Each n In {"btnOK", "btnCancel", "btn削除"}
+                Dim b = f.Controls.Find(n, True)(0)
+                Using bmp As New Bitmap(b.Width, b.Height)
+                    b.DrawToBitmap(bmp, New Rectangle(0, 0, b.Width, b.Height))
+                    Assert.True(Enumerable.Range(4, b.Width - 8).Any(Function(x) Enumerable.Range(4, b.Height - 8).Any(Function(y) bmp.GetPixel(x, y).GetBrightness() < 0.3)), n)
+                End Using
+            Next
+        End Using
+    End Sub
+
+    ''' <summary>Escape closes a monthly pop-up as its cancel button does.</summary>
+    <Theory>
+    <InlineData("f吹き出し_63_予防訪問看護")>
+    <InlineData("f吹き出し_76_定期巡回随時訪問介護看護")>
+    <InlineData("f吹き出し_77_複合型サービス")>
+    <InlineData("f吹き出し_17_福祉用具")>
+    <InlineData("f吹き出し_67_予防福祉用具")>
+    Public Sub Popups_EscapePressesCancel(name As String)
+        Using f = NewForm(name)
+            Dim pressed = False
+            AddHandler f.Controls.Find("btnCancel", True)(0).Click, Sub() pressed = True
+            f.Show()
+            Dim m = Message.Create(f.Handle, &H100, New IntPtr(Keys.Escape), IntPtr.Zero)
+            f.PreProcessMessage(m)
+            Assert.True(pressed)
         End Using
     End Sub
 
