@@ -218,25 +218,18 @@ Public Class ProviderPlanTests
         Assert.Equal(2, CarePlanTests.C(Of ComboBox)(s3, "cmb計画作成日").Items.Count)
     End Sub
 
-    ''' <summary>The welfare-equipment plan loads its multi-line boxes (their line count came from user32) and is saved and read back.</summary>
+    ''' <summary>The welfare-equipment plan loads its multi-line boxes (their line count came from user32) and is saved and read back, the consultation typed on its 相談内容 tab too (the tab stood empty; its boxes stood on 介護環境, bound to no column).</summary>
     <Fact>
     Public Sub WelfareEquipmentPlan_SavedAndReopened()
         CarePlanTests.SelectClient("KY用具_1")
         Dim s As New cサービス計画_提供サービス計画書_福祉用具
-        NewPlan(s, #6/1/2024#, Sub() CarePlanTests.C(Of TextBox)(s, "txt福祉用具利用目標").Text = "歩行器で屋内を移動する")
+        NewPlan(s, #6/1/2024#, Sub()
+                                   CarePlanTests.C(Of TextBox)(s, "txt福祉用具利用目標").Text = "歩行器で屋内を移動する"
+                                   CarePlanTests.C(Of TextBox)(s, "txtご相談内容").Text = "歩行が不安定で転倒が心配"
+                               End Sub)
         Dim s2 As New cサービス計画_提供サービス計画書_福祉用具
         s2.クライアントForm_Myプログラム開始()
         Assert.Equal("歩行器で屋内を移動する", CarePlanTests.C(Of TextBox)(s2, "txt福祉用具利用目標").Text)
-    End Sub
-
-    ''' <summary>The consultation typed on the welfare-equipment plan's 相談内容 tab is saved and shown there again (the tab stood empty; its boxes stood on 介護環境, bound to no column).</summary>
-    <Fact>
-    Public Sub WelfareEquipmentPlan_ConsultationSavedAndReopened()
-        CarePlanTests.SelectClient("KY用具_4")
-        Dim s As New cサービス計画_提供サービス計画書_福祉用具
-        NewPlan(s, #6/1/2024#, Sub() CarePlanTests.C(Of TextBox)(s, "txtご相談内容").Text = "歩行が不安定で転倒が心配")
-        Dim s2 As New cサービス計画_提供サービス計画書_福祉用具
-        s2.クライアントForm_Myプログラム開始()
         Dim box = CarePlanTests.C(Of TextBox)(s2, "txtご相談内容")
         Assert.Equal("歩行が不安定で転倒が心配", box.Text)
         Assert.Same(CarePlanTests.C(Of TabPage)(s2, "Tab相談内容"), box.Parent)
