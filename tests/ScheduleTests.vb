@@ -227,6 +227,52 @@ Public Class ScheduleTests
         Assert.Equal(" 1,250", under("予定分"))
     End Sub
 
+    ''' <summary>月間個人予定 on a new database (its tables created, then the start-up maintenance): 短期生活 dragged onto day 10 of the short-stay view opens its pop-up on that day (the drag image took its width from M_初期値情報's default days, which a new database left empty: a width of -1, an overflow that ended the program).</summary>
+    <Fact>
+    Public Sub ShortStay_DraggedOntoADayOfANewDatabaseOpensItsPopup()
+        Dim asm = GetType(c画面_基本).Assembly, run = asm.GetType("TelmeVik.Run")
+        TelmeVikClientScreenTests.Answered(Function()
+                                               mMaintenance.DoMaintenance()
+                                               Return True
+                                           End Function)
+        Using c = _fx.Open(SqlServerFixture.Db)
+            For Each r In {"Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[名_ﾌﾘｶﾞﾅ],[性別],[生年月日],[有効フラグ]) Values ('KYS21','短期','花子','ﾀﾝｷ','ﾊﾅｺ','女','1935/03/04','1')",
+                           "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[PK_被保険者証],[保険者番号],[被保険者番号],[要介護状態区分等],[認定申請_状態],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了],[支援事業者_番号1],[支援事業者_名称1_届出年月日]) Values ('KYS21','HS21','131011','0000021021','要介護２','4.認定済（新規）','2024/04/01','2027/03/31','2024/04/01','2027/03/31','1370000043','2024/04/01')",
+                           "Update [M_登録情報_自社] Set [自己_PK_事業所_43] = 'J43'",
+                           "Update [K_管理情報] Set [利用者_基本_更新日] = GetDate(), [自社情報_更新日] = GetDate()"}
+                SqlServerFixture.Run(c, r)
+            Next
+        End Using
+        fc.Is居宅支援モード = True
+        fc.Is体験版モード = True
+        mCashManager.ReloadCashData(True)
+        mCashManager.Set認証適用後の自社のFK_サービス提供事業所List(Nothing)
+        fc.IniColor = New _請求viewer.cIniFile("Color.Ini")
+        ' The client chosen in the list for 2026/12, the monthly view; the client and office lists the pop-up hides and fills.
+        asm.GetType("TelmeVik.mFirstCare_共通情報").GetField("Selected対象年月日").SetValue(Nothing, #12/1/2026#)
+        CarePlanTests.SelectClient("KYS21")
+        run.GetField("PageNo").SetValue(Nothing, 1)
+        run.GetField("利用者リストForm").SetValue(Nothing, Activator.CreateInstance(asm.GetType("TelmeVik.f利用者リスト"), True))
+        asm.GetType("TelmeVik.m事業所リスト").GetMethod("事業所リスト_Init").Invoke(Nothing, {New ComboBox})
+        Dim s = DailyWorkTests.Started(Of c予定管理_スケジュール画面)()
+        run.GetField("クライアントClass").SetValue(Nothing, s)
+        run.GetField("クライアントForm").SetValue(Nothing, s.Getフォーム_クライアント())
+        Dim ctl = Function(n As String) s.Getフォーム_クライアント().Controls.Find(n, True)(0)
+        Dim raise = Sub(c As Control, name As String, e As MouseEventArgs) GetType(Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {e})
+        ' The pointer over 短期生活, then pressed on the drag image laid over it, moved to day 10 of the short-stay view and let go.
+        raise(DirectCast(ctl("btn種類_21"), MyButton).Controls.OfType(Of PictureBox).Single, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 5, 5, 0))
+        Dim drag = DirectCast(PrintJobTests.Friendly(s, "btnドラッグ中サービス種類"), Control), view = DirectCast(ctl("My月間_短期系_福祉用具ビュー1"), Myビュー_月間_短期系_福祉用具)
+        Dim target = ctl("baseビュー").Location + view.Location + New Size(view._MyDayWidth * 9 + 5, 5)
+        TelmeVikClientScreenTests.Answered(Function()
+                                               raise(drag, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                                               raise(drag, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, target.X - drag.Left, target.Y - drag.Top, 0))
+                                               raise(drag, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                                               Return True
+                                           End Function)
+        Assert.IsType(Of c吹き出し_月間_21_短期生活)(run.GetField("クライアントClass").GetValue(Nothing))
+        Assert.Equal(#12/10/2026#, view._My表示ViewManager.表示用スケジュールリスト.Single().サービス開始日時)
+    End Sub
+
     ''' <summary>Provider mode over 2026/12 with the own 訪問入浴 office J12 (as 自社情報 registers it), after the given rows; the caches reloaded.</summary>
     Friend Shared Sub ProviderMonth(fx As TelmeVikDbFixture, ParamArray rows As String())
         Using c = fx.Open(SqlServerFixture.Db)

@@ -103,6 +103,19 @@ Partial Module mMaintenance
         buf.GetRs_Update(C_M_初期値情報)
         If buf.EOF Then
             buf.Append()
+            ' The length the monthly schedule gives a dropped service, which no screen sets: an hour
+            ' for a visit, four hours for a day service, a day for a stay or equipment.
+            buf.SetInt("訪問介護_11_デフォルト分数", 60)
+            buf.SetInt("訪問入浴_12_デフォルト分数", 60)
+            buf.SetInt("訪問看護_13_デフォルト分数", 60)
+            buf.SetInt("訪問リハ_14_デフォルト分数", 60)
+            buf.SetInt("夜間訪問_71_デフォルト分数", 60)
+            buf.SetInt("居宅療養_31_デフォルト分数", 60)
+            buf.SetInt("通所介護_15_デフォルト分数", 240)
+            buf.SetInt("通所介護_16_デフォルト分数", 240)
+            buf.SetInt("認知通所_72_デフォルト分数", 240)
+            buf.SetInt("小規模_73_デフォルト分数", 240)
+            buf.SetInt("短期生活_21_デフォルト日数", 1)
             buf.Update()
             Dim dtmNow As DateTime = buf.GetObjDate
             buf.GetRs_Update(C_K_管理情報)
