@@ -383,7 +383,10 @@ Public Class cCashJigyosyo
             "種類75_介護予防小規模多機能", _
             "種類76_定期巡回随時訪問介護看護", _
             "種類77_複合型サービス", _
-            "種類28_短期地域密着型特定施設"}
+            "種類27_短期特定施設", _
+            "種類28_短期地域密着型特定施設", _
+            "種類38_短期痴呆共同", _
+            "種類39_介護予防短期痴呆共同"}
 
             ' Any non-empty column value marks the kind as offered. This loop only ever sets True,
             ' so a second load into the same object keeps flags from the first.
