@@ -123,7 +123,7 @@ Public Class ActualsTests
             If SqlServerFixture.Rows(c, "Select * From [M_登録情報_自社]").Rows.Count = 0 Then SqlServerFixture.Run(c, "Insert Into [M_登録情報_自社] ([自己_PK_事業所_43]) Values ('J43')")
             SqlServerFixture.Run(c, "Update [M_登録情報_自社] Set [自己_PK_事業所_43] = 'J43';Update [K_管理情報] Set [自社情報_更新日] = GetDate()")
         End Using
-        fc.Isサービス提供モード = False
+        fc.Is居宅支援モード = True
         fc.Is体験版モード = True ' as the trial the program starts in here: the own offices of every kind count
         ' The cache reload reads the month's add-on rows back (a missing column ends in a message).
         TelmeVikClientScreenTests.Answered(Function()

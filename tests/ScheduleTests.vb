@@ -268,7 +268,7 @@ Public Class ScheduleTests
                 SqlServerFixture.Run(c, r)
             Next
         End Using
-        fc.Isサービス提供モード = False
+        fc.Is居宅支援モード = True
         mCashManager.ReloadCashData(True)
         GetType(fc).Assembly.GetType("TelmeVik.mFirstCare_共通情報").GetField("Selected基準年月").SetValue(Nothing, 202612)
         GetType(fc).Assembly.GetType("TelmeVik.Run").GetField("PageNo").SetValue(Nothing, 0)
