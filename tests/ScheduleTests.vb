@@ -97,6 +97,16 @@ Public Class ScheduleTests
         End Using
     End Sub
 
+    ''' <summary>The 療養指導 and 予防療養指導 pop-ups offer the qualifications their classes map (1 医師 to 6 看護職員, as a saved line's service name gives them back), so a 資格者区分 can be chosen and a service code found.</summary>
+    <Theory>
+    <InlineData("f吹き出し_31_療養指導")>
+    <InlineData("f吹き出し_34_予防療養指導")>
+    Public Sub MedicalGuidancePopups_OfferTheQualifications(name As String)
+        Using f = NewForm(name)
+            Assert.Equal({"", "1.医師", "2.歯科医師", "3.薬剤師", "4.管理栄養士", "5.歯科衛生士等", "6.看護職員"}, DirectCast(f.Controls.Find("cmb資格者区分", False)(0), ComboBox).Items.Cast(Of String)())
+        End Using
+    End Sub
+
     ''' <summary>The residence-use sheet changes page through its page bar: the pages on forms of their own (all residents, per resident) carry it too, so every page can be reached.</summary>
     <Fact>
     Public Sub ResidencePages_CarryThePageBar()

@@ -78,6 +78,8 @@ Partial Public Class f吹き出し_34_予防療養指導
         '
         'cmb資格者区分
         '
+        Me.cmb資格者区分.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmb資格者区分.Items.AddRange(New Object() {"", "1.医師", "2.歯科医師", "3.薬剤師", "4.管理栄養士", "5.歯科衛生士等", "6.看護職員"})
         Me.cmb資格者区分.Location = New System.Drawing.Point(228, 123)
         Me.cmb資格者区分.Name = "cmb資格者区分"
         Me.cmb資格者区分.Size = New System.Drawing.Size(150, 20)
