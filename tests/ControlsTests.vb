@@ -172,7 +172,7 @@ Public Class ControlsTests
         Raise(p, "OnClick", EventArgs.Empty)
     End Sub
 
-    Private Shared Sub Raise(c As System.Windows.Forms.Control, name As String, e As EventArgs)
+    Friend Shared Sub Raise(c As System.Windows.Forms.Control, name As String, e As EventArgs)
         GetType(System.Windows.Forms.Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {e})
     End Sub
 
