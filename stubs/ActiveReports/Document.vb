@@ -132,10 +132,11 @@ Namespace DataDynamics.ActiveReports.Document
                 Dim ret As New List(Of String)
                 Using sf As New StringFormat(StringFormatFlags.LineLimit)
                     For Each para In s.Replace(vbCrLf, vbLf).Split(CChar(vbLf))
+                        ' A box one line high holds the paragraph's first line only.
+                        Dim box As New SizeF(widthInch * 96, mG.MeasureString(para, font).Height)
                         Do
-                            ' A box one line high holds the paragraph's first line only.
                             Dim n = 0, filled = 0
-                            If para <> "" Then mG.MeasureString(para, font, New SizeF(widthInch * 96, mG.MeasureString(para, font).Height), sf, n, filled) : n = Math.Max(1, n)
+                            If para <> "" Then mG.MeasureString(para, font, box, sf, n, filled) : n = Math.Max(1, n)
                             ret.Add(para.Substring(0, n))
                             para = para.Substring(n)
                         Loop While para <> ""
