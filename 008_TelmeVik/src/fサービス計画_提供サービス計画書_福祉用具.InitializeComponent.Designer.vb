@@ -379,16 +379,20 @@ Partial Class fサービス計画_提供サービス計画書_福祉用具
         'GroupBox3
         '
         Me.GroupBox3.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.GroupBox3.Location = New System.Drawing.Point(420, 20)
+        Me.GroupBox3.Controls.Add(Me.DateS計画変更日)
+        Me.GroupBox3.Location = New System.Drawing.Point(28, 107)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(100, 20)
+        Me.GroupBox3.Size = New System.Drawing.Size(156, 47)
+        Me.GroupBox3.Text = "作成日"
         '
         'grp福祉用具専門相談員
         '
         Me.grp福祉用具専門相談員.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.grp福祉用具専門相談員.Location = New System.Drawing.Point(420, 20)
+        Me.grp福祉用具専門相談員.Controls.Add(Me.ComboBox1)
+        Me.grp福祉用具専門相談員.Location = New System.Drawing.Point(190, 107)
         Me.grp福祉用具専門相談員.Name = "grp福祉用具専門相談員"
-        Me.grp福祉用具専門相談員.Size = New System.Drawing.Size(100, 20)
+        Me.grp福祉用具専門相談員.Size = New System.Drawing.Size(156, 47)
+        Me.grp福祉用具専門相談員.Text = "作成者"
         '
         'Tab福祉用具計画書
         '
@@ -399,19 +403,17 @@ Partial Class fサービス計画_提供サービス計画書_福祉用具
         '
         'DateS計画変更日
         '
-        Me.Controls.Add(Me.DateS計画変更日)
-        Me.DateS計画変更日.Location = New System.Drawing.Point(10, 677)
+        Me.DateS計画変更日.Location = New System.Drawing.Point(19, 19)
         Me.DateS計画変更日.Name = "DateS計画変更日"
         Me.DateS計画変更日.Size = New System.Drawing.Size(125, 19)
         Me.DateS計画変更日.Tag = "作成日,datetime"
         '
         'ComboBox1
         '
-        Me.Controls.Add(Me.ComboBox1)
         Me.ComboBox1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.ComboBox1.Location = New System.Drawing.Point(145, 677)
+        Me.ComboBox1.Location = New System.Drawing.Point(19, 18)
         Me.ComboBox1.Name = "ComboBox1"
-        Me.ComboBox1.Size = New System.Drawing.Size(150, 20)
+        Me.ComboBox1.Size = New System.Drawing.Size(121, 20)
         Me.ComboBox1.Tag = "作成者,varchar,25"
         '
         'Tab福祉用具利用目標
@@ -1020,32 +1022,6 @@ Partial Class fサービス計画_提供サービス計画書_福祉用具
         Me.Tab課題目標.Name = "Tab課題目標"
         Me.Tab課題目標.Size = New System.Drawing.Size(150, 20)
         Me.Tab課題目標.Text = "課題・目標"
-        '
-        'pnl課題目標_ヘッダ
-        '
-        Me.Tab課題目標.Controls.Add(Me.pnl課題目標_ヘッダ)
-        Me.pnl課題目標_ヘッダ.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.pnl課題目標_ヘッダ.Location = New System.Drawing.Point(10, 10)
-        Me.pnl課題目標_ヘッダ.Name = "pnl課題目標_ヘッダ"
-        Me.pnl課題目標_ヘッダ.Size = New System.Drawing.Size(440, 60)
-        '
-        'pnl課題目標_福祉用具利用目標
-        '
-        Me.Tab課題目標.Controls.Add(Me.pnl課題目標_福祉用具利用目標)
-        Me.pnl課題目標_福祉用具利用目標.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.pnl課題目標_福祉用具利用目標.AutoSize = True
-        Me.pnl課題目標_福祉用具利用目標.Location = New System.Drawing.Point(460, 10)
-        Me.pnl課題目標_福祉用具利用目標.Name = "pnl課題目標_福祉用具利用目標"
-        Me.pnl課題目標_福祉用具利用目標.Size = New System.Drawing.Size(120, 12)
-        Me.pnl課題目標_福祉用具利用目標.Text = "pnl課題目標_福祉用具利用目標"
-        '
-        'pnl課題目標_課題
-        '
-        Me.Tab課題目標.Controls.Add(Me.pnl課題目標_課題)
-        Me.pnl課題目標_課題.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.pnl課題目標_課題.AutoSize = True
-        Me.pnl課題目標_課題.Location = New System.Drawing.Point(590, 10)
-        Me.pnl課題目標_課題.Name = "pnl課題目標_課題"
         '
         'btn課題目標_下へ移動
         '
