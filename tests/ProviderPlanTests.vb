@@ -406,6 +406,25 @@ Public Class ProviderPlanTests
         Assert.Equal(#3/31/2027#, d.認定期間_終了_年月日)
     End Sub
 
+    ''' <summary>A staff member ticked as 福祉用具専門相談員 on the staff screen's 福祉用具貸与 page is offered as the welfare-equipment plan's 作成者, chosen, saved and shown again (the box stored him as サービス提供責任者: the list stayed empty and the plan's author NULL).</summary>
+    <Fact>
+    Public Sub WelfareEquipmentPlan_AuthorIsAStaffMemberTickedAsSpecialist()
+        Dim st As New c登録_職員画面
+        st.InvokeClearData()
+        CarePlanTests.C(Of TextBox)(st, "txt職員コード").Text = "000017"
+        CarePlanTests.C(Of TextBox)(st, "txt姓").Text = "福祉" : CarePlanTests.C(Of TextBox)(st, "txt名").Text = "花子"
+        CarePlanTests.C(Of TextBox)(st, "txt姓_かな").Text = "ふくし" : CarePlanTests.C(Of TextBox)(st, "txt名_かな").Text = "はなこ"
+        CarePlanTests.C(Of CheckBox)(st, "CheckBox103").Checked = True
+        Assert.True(TelmeVikClientScreenTests.Answered(Function() st.InvokeScreen2Data() AndAlso st.IsDataOK(True) AndAlso st.InvokeSaveData(True)))
+        AddClient("KY用具_5")
+        Dim s As New cサービス計画_提供サービス計画書_福祉用具
+        Dim author = DirectCast(s.Getフォーム_クライアント().Controls.Find("ComboBox1", True).First(Function(x) x.Parent.Name = "grp福祉用具専門相談員"), ComboBox)
+        NewPlan(s, #6/1/2024#, Sub() author.SelectedItem = author.Items.Cast(Of _請求viewer.cComboData)().First(Function(i) i.内部キー = "000017"))
+        Dim s2 As New cサービス計画_提供サービス計画書_福祉用具
+        s2.クライアントForm_Myプログラム開始()
+        Assert.Equal("福祉 花子", s2.Getフォーム_クライアント().Controls.Find("ComboBox1", True).First(Function(x) x.Parent.Name = "grp福祉用具専門相談員").Text)
+    End Sub
+
     ''' <summary>As 保存 does: both row lists read back into the plan, then the plan saved; the screen opened again on it.</summary>
     Private Shared Function SavedAndReopened(s As cサービス計画_提供サービス計画書_福祉用具) As cサービス計画_提供サービス計画書_福祉用具
         For Each rows In {"選定福祉用具_行InvokeScreen2Data", "課題と目標_行InvokeScreen2Data"}

@@ -2386,8 +2386,8 @@ Partial Class f登録_職員画面
         Me.CheckBox103.Name = "CheckBox103"
         Me.CheckBox103.Size = New System.Drawing.Size(140, 16)
         Me.CheckBox103.TabIndex = 1
-        Me.CheckBox103.Tag = "担当業務_サービス提供責任者,varchar,1"
-        Me.CheckBox103.Text = "サービス提供責任者"
+        Me.CheckBox103.Tag = "担当業務_訪福祉用具専門相談員,varchar,1"
+        Me.CheckBox103.Text = "福祉用具専門相談員"
         '
         'CheckBox105
         '
