@@ -59,6 +59,15 @@ Public Class TelmeVikScreenTests
         Assert.Equal(#5/1/2024#, l(0).サービス終了日時)
     End Sub
 
+    ''' <summary>When the main frame has closed, its handler closes every other open form, while the open-forms list shrinks under it.</summary>
+    <Fact>
+    Public Sub MainFrameClosed_ClosesEveryOpenForm()
+        Dim forms = {New System.Windows.Forms.Form, New System.Windows.Forms.Form}
+        For Each f In forms : f.Show() : Next
+        GetType(c画面_基本).Assembly.GetType("TelmeVik.Run").GetMethod("メインフレームForm_Closed", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, {Nothing, Nothing})
+        Assert.All(forms, Sub(f) Assert.True(f.IsDisposed))
+    End Sub
+
     <Xunit.Fact>
     Public Sub NoLicenceNumberPasses()
         For Each n In {"", "D1-2345-6789", "11-0000-0000-0000", New String("9"c, 40)}

@@ -1236,7 +1236,7 @@ Module Run
     ' Formを全て閉じる
     Dim iForm As Form
     ' ActiveReports forms are skipped and left open.
-    For Each iForm In My.Application.OpenForms
+    For Each iForm In New ArrayList(My.Application.OpenForms)
       If iForm.ProductName.ToUpper.Contains("ActiveReports".ToUpper) Then Continue For
 
       ' データベースメンテナンスは当プロシージャ実行のタイムラグでNothingが返る場合がある
