@@ -72,7 +72,7 @@ Public Class ProviderPlanTests
         Assert.Equal("一人で買い物に行ける", CarePlanTests.C(Of TextBox)(s2, "txt長期目標").Text)
     End Sub
 
-    ''' <summary>The home-help plan prints from its page: the pages hold the plan under its title, with its goals and service content (nothing printed but the status record, the plan's table being taken for empty).</summary>
+    ''' <summary>The home-help plan prints from its page: the pages hold the plan under its title, with its goals and service content (nothing printed but the status record, the plan's table being taken for empty); a paragraph break typed in the content (a lone LF from the text box) prints as a break (both paragraphs were drawn in one line's cell).</summary>
     <Fact>
     Public Sub HomeHelpPlan_PrintsItsGoalsAndServiceContent()
         AddClient("KY提供_3", "Insert Into [M_初期値情報] ([レコード作成情報]) Select GetDate() Where Not Exists (Select 1 From [M_初期値情報])")
@@ -80,12 +80,13 @@ Public Class ProviderPlanTests
         Dim s As New c提供サービス計画書_訪問介護計画書
         s.クライアントForm_Myプログラム開始()
         CarePlanTests.C(Of TextBox)(s, "txt長期目標").Text = "一人で買い物に行ける"
-        CarePlanTests.C(Of TextBox)(s, "txtサービス内容").Text = "買い物同行　６０分"
+        CarePlanTests.C(Of TextBox)(s, "txtサービス内容").Text = "買い物同行　６０分" & vbLf & "掃除　３０分"
         Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(s.Getデータ_基本().更新キー = ""))
         Dim texts = PrintJobTestsB.Preview(Sub() s.InvokePrintData())
         Assert.Contains("訪問介護計画書", texts)
         Assert.Contains("一人で買い物に行ける", texts)
         Assert.Contains("買い物同行　６０分", texts)
+        Assert.Contains("掃除　３０分", texts)
     End Sub
 
     ''' <summary>The rehabilitation plan prints its entered items under the captions of its screen, grouped under the screen's tabs (a long caption wraps as a long text does), and not its keys (it printed a list of field names, keys first).</summary>

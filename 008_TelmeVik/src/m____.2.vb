@@ -1428,6 +1428,7 @@ L0:
     ''' Splits at splitChar, then wraps each part so its width stays within mojiLen * 2. A character
     ''' counts 2 when StrConv to wide leaves it unchanged and 1 otherwise. Lines start at index 1;
     ''' index 0 stays Nothing.
+    ''' With splitChar vbCrLf a lone LF splits as well: a break typed in a text box is one on Mono.
     ''' </summary>
     Public Function MakeSentence(ByVal inSentence As String, ByVal mojiLen As Integer _
                                  , Optional ByVal splitChar As String = vbCrLf _
@@ -1441,6 +1442,7 @@ L0:
         Dim i3 As Integer
         Dim k As Integer
 
+        If splitChar = vbCrLf Then inSentence = VB.Replace(VB.Replace(inSentence, vbCrLf, vbLf), vbLf, vbCrLf)
         sentence = VB.Split(inSentence, splitChar)
 
 
