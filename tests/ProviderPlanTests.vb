@@ -1,4 +1,4 @@
-Imports Xunit
+﻿Imports Xunit
 Imports TelmeVik
 
 ''' <summary>The service-provider plans and records (provider mode of the care-plan tab) as the program joins them: client class, its form (off-screen), data class, SQL stand-in.</summary>
@@ -280,6 +280,19 @@ Public Class ProviderPlanTests
         Dim d2 As New cデータ_提供サービス計画書_訪問看護計画書() With {.FK_利用者 = "KY看護_3", .PK_計画書基準 = d.PK_計画書基準}
         d2.s_Load処置の内容()
         Assert.Equal("ガーゼ", Assert.Single(d2._pCls処置の内容リスト).p衛生材料等)
+    End Sub
+
+    ''' <summary>The visiting-nursing plan prints a paragraph break typed in a problem (a lone LF from the text box) as two lines of its cell (this print wraps with the viewer's string helper, which broke only on CRLF).</summary>
+    <Fact>
+    Public Sub VisitingNursingPlan_ProblemParagraphsPrintAsTwoLines()
+        Dim d As New cデータ_提供サービス計画書_訪問看護計画書()
+        d._pCls問題点解決策リスト.Add(New cデータ_提供サービス計画書_訪問看護計画書_問題点解決策(Guid.NewGuid().ToString(), #6/1/2024#, "転倒の恐れ" & vbLf & "服薬忘れ", "見守り", "", 0))
+        Dim page As New List(Of c印刷_Cell)
+        m印刷処理.PrintDataListOfList = New List(Of List(Of c印刷_Cell)) From {page}
+        d.PrintKeikakusyo(New cデータ_提供サービス計画書_基本情報_訪問看護, 2000, page, 0, 0, 0, True, False)
+        Dim texts = m印刷処理.PrintDataListOfList.SelectMany(Function(p) p).Select(Function(c) c.Text1).ToList()
+        Assert.Contains("転倒の恐れ", texts)
+        Assert.Contains("服薬忘れ", texts)
     End Sub
 
     ''' <summary>A doctor's instruction keeps its condition text (bound to a column name its data class does not spell) and joins the instruction list the print reads once saved.</summary>

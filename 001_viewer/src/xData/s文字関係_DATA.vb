@@ -148,9 +148,11 @@ Namespace xData
         ''' Wraps each line (split at splitChar) to mojiLen full-width characters (mojiLen * 2 bytes).
         ''' Index 0 is always "" and the lines start at 1; an empty line stays "" (vbCr when
         ''' isKaigyoChar). The last empty line is dropped on request when two or more lines remain.
+        ''' With splitChar vbCrLf a lone LF splits as well: a break typed in a text box is one on Mono.
         ''' </summary>
         Public Function MakeSentence(ByVal inSentence As String, ByVal mojiLen As Integer, Optional ByVal splitChar As String = vbCrLf, Optional ByVal isKaigyoChar As Boolean = False, Optional ByVal is最終行の空行は無視する As Boolean = False) As String()
             Dim ret As New List(Of String) From {""}
+            If splitChar = vbCrLf Then inSentence = Null2String(inSentence).Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
             For Each line As String In Split(Null2String(inSentence), splitChar)
                 If line = "" Then ret.Add(If(isKaigyoChar, vbCr, "")) : Continue For
                 Do While line <> ""
