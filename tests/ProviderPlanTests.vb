@@ -1,4 +1,4 @@
-Imports Xunit
+﻿Imports Xunit
 Imports TelmeVik
 
 ''' <summary>The service-provider plans and records (provider mode of the care-plan tab) as the program joins them: client class, its form (off-screen), data class, SQL stand-in.</summary>
@@ -72,7 +72,7 @@ Public Class ProviderPlanTests
         Assert.Equal("一人で買い物に行ける", CarePlanTests.C(Of TextBox)(s2, "txt長期目標").Text)
     End Sub
 
-    ''' <summary>The home-help plan prints from its page: the pages hold the plan under its title, with its goals and service content (nothing printed but the status record, the plan's table being taken for empty).</summary>
+    ''' <summary>The home-help plan prints from its page: the pages hold the plan under its title, with its goals and service content (nothing printed but the status record, the plan's table being taken for empty); a paragraph break typed in the content (a lone LF from the text box) prints as a break (both paragraphs were drawn in one line's cell).</summary>
     <Fact>
     Public Sub HomeHelpPlan_PrintsItsGoalsAndServiceContent()
         AddClient("KY提供_3", "Insert Into [M_初期値情報] ([レコード作成情報]) Select GetDate() Where Not Exists (Select 1 From [M_初期値情報])")
@@ -80,12 +80,13 @@ Public Class ProviderPlanTests
         Dim s As New c提供サービス計画書_訪問介護計画書
         s.クライアントForm_Myプログラム開始()
         CarePlanTests.C(Of TextBox)(s, "txt長期目標").Text = "一人で買い物に行ける"
-        CarePlanTests.C(Of TextBox)(s, "txtサービス内容").Text = "買い物同行　６０分"
+        CarePlanTests.C(Of TextBox)(s, "txtサービス内容").Text = "買い物同行　６０分" & vbLf & "掃除　３０分"
         Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(s.Getデータ_基本().更新キー = ""))
         Dim texts = PrintJobTestsB.Preview(Sub() s.InvokePrintData())
         Assert.Contains("訪問介護計画書", texts)
         Assert.Contains("一人で買い物に行ける", texts)
         Assert.Contains("買い物同行　６０分", texts)
+        Assert.Contains("掃除　３０分", texts)
     End Sub
 
     ''' <summary>The rehabilitation plan prints its entered items under the captions of its screen, grouped under the screen's tabs (a long caption wraps as a long text does), and not its keys (it printed a list of field names, keys first).</summary>
@@ -279,6 +280,19 @@ Public Class ProviderPlanTests
         Dim d2 As New cデータ_提供サービス計画書_訪問看護計画書() With {.FK_利用者 = "KY看護_3", .PK_計画書基準 = d.PK_計画書基準}
         d2.s_Load処置の内容()
         Assert.Equal("ガーゼ", Assert.Single(d2._pCls処置の内容リスト).p衛生材料等)
+    End Sub
+
+    ''' <summary>The visiting-nursing plan prints a paragraph break typed in a problem (a lone LF from the text box) as two lines of its cell (this print wraps with the viewer's string helper, which broke only on CRLF).</summary>
+    <Fact>
+    Public Sub VisitingNursingPlan_ProblemParagraphsPrintAsTwoLines()
+        Dim d As New cデータ_提供サービス計画書_訪問看護計画書()
+        d._pCls問題点解決策リスト.Add(New cデータ_提供サービス計画書_訪問看護計画書_問題点解決策(Guid.NewGuid().ToString(), #6/1/2024#, "転倒の恐れ" & vbLf & "服薬忘れ", "見守り", "", 0))
+        Dim page As New List(Of c印刷_Cell)
+        m印刷処理.PrintDataListOfList = New List(Of List(Of c印刷_Cell)) From {page}
+        d.PrintKeikakusyo(New cデータ_提供サービス計画書_基本情報_訪問看護, 2000, page, 0, 0, 0, True, False)
+        Dim texts = m印刷処理.PrintDataListOfList.SelectMany(Function(p) p).Select(Function(c) c.Text1).ToList()
+        Assert.Contains("転倒の恐れ", texts)
+        Assert.Contains("服薬忘れ", texts)
     End Sub
 
     ''' <summary>A doctor's instruction keeps its condition text (bound to a column name its data class does not spell) and joins the instruction list the print reads once saved.</summary>
