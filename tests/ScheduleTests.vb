@@ -292,17 +292,16 @@ Public Class ScheduleTests
         Assert.Equal(" 1,250", under("予定分"))
     End Sub
 
-    ''' <summary>月間個人予定 on a new database (its tables created, then the start-up maintenance): 短期生活 dragged onto day 10 of the short-stay view opens its pop-up on that day (the drag image took its width from M_初期値情報's default days, which a new database left empty: a width of -1, an overflow that ended the program).</summary>
-    <Fact>
-    Public Sub ShortStay_DraggedOntoADayOfANewDatabaseOpensItsPopup()
+    ''' <summary>月間個人予定 on a new database (its tables created, then the start-up maintenance) in care-manager mode, for a 要介護 client with a card (2016/04 to 2027/03) and the month of the day given: the screen started on the monthly view, as the client list and the main frame hold it.</summary>
+    Private Function NewDatabaseSchedule(client As String, month As Date) As c予定管理_スケジュール画面
         Dim asm = GetType(c画面_基本).Assembly, run = asm.GetType("TelmeVik.Run")
         TelmeVikClientScreenTests.Answered(Function()
                                                mMaintenance.DoMaintenance()
                                                Return True
                                            End Function)
         Using c = _fx.Open(SqlServerFixture.Db)
-            For Each r In {"Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[名_ﾌﾘｶﾞﾅ],[性別],[生年月日],[有効フラグ]) Values ('KYS21','短期','花子','ﾀﾝｷ','ﾊﾅｺ','女','1935/03/04','1')",
-                           "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[PK_被保険者証],[保険者番号],[被保険者番号],[要介護状態区分等],[認定申請_状態],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了],[支援事業者_番号1],[支援事業者_名称1_届出年月日]) Values ('KYS21','HS21','131011','0000021021','要介護２','4.認定済（新規）','2024/04/01','2027/03/31','2024/04/01','2027/03/31','1370000043','2024/04/01')",
+            For Each r In {"Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[名_ﾌﾘｶﾞﾅ],[性別],[生年月日],[有効フラグ]) Values ('" & client & "','予定','花子','ﾖﾃｲ','ﾊﾅｺ','女','1935/03/04','1')",
+                           "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[PK_被保険者証],[保険者番号],[被保険者番号],[要介護状態区分等],[認定申請_状態],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了],[支援事業者_番号1],[支援事業者_名称1_届出年月日]) Values ('" & client & "','H" & client & "','131011','" & Right(client, 2).PadLeft(10, "0"c) & "','要介護２','4.認定済（新規）','2016/04/01','2027/03/31','2016/04/01','2027/03/31','1370000043','2016/04/01')",
                            "Update [M_登録情報_自社] Set [自己_PK_事業所_43] = 'J43'",
                            "Update [K_管理情報] Set [利用者_基本_更新日] = GetDate(), [自社情報_更新日] = GetDate()"}
                 SqlServerFixture.Run(c, r)
@@ -313,28 +312,61 @@ Public Class ScheduleTests
         mCashManager.ReloadCashData(True)
         mCashManager.Set認証適用後の自社のFK_サービス提供事業所List(Nothing)
         fc.IniColor = New _請求viewer.cIniFile("Color.Ini")
-        ' The client chosen in the list for 2026/12, the monthly view; the client and office lists the pop-up hides and fills.
-        asm.GetType("TelmeVik.mFirstCare_共通情報").GetField("Selected対象年月日").SetValue(Nothing, #12/1/2026#)
-        CarePlanTests.SelectClient("KYS21")
+        ' The client chosen in the list for that month, the monthly view; the client and office lists the pop-up hides and fills.
+        asm.GetType("TelmeVik.mFirstCare_共通情報").GetField("Selected対象年月日").SetValue(Nothing, month)
+        CarePlanTests.SelectClient(client)
         run.GetField("PageNo").SetValue(Nothing, 1)
         run.GetField("利用者リストForm").SetValue(Nothing, Activator.CreateInstance(asm.GetType("TelmeVik.f利用者リスト"), True))
         asm.GetType("TelmeVik.m事業所リスト").GetMethod("事業所リスト_Init").Invoke(Nothing, {New ComboBox})
         Dim s = DailyWorkTests.Started(Of c予定管理_スケジュール画面)()
         run.GetField("クライアントClass").SetValue(Nothing, s)
         run.GetField("クライアントForm").SetValue(Nothing, s.Getフォーム_クライアント())
-        Dim ctl = Function(n As String) s.Getフォーム_クライアント().Controls.Find(n, True)(0)
-        ' The pointer over 短期生活, then pressed on the drag image laid over it, moved to day 10 of the short-stay view and let go.
-        ControlsTests.Raise(DirectCast(ctl("btn種類_21"), MyButton).Controls.OfType(Of PictureBox).Single, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 5, 5, 0))
-        Dim drag = DirectCast(PrintJobTests.Friendly(s, "btnドラッグ中サービス種類"), Control), view = DirectCast(ctl("My月間_短期系_福祉用具ビュー1"), Myビュー_月間_短期系_福祉用具)
-        Dim target = ctl("baseビュー").Location + view.Location + New Size(view._MyDayWidth * 9 + 5, 5)
+        Return s
+    End Function
+
+    ''' <summary>The pointer over the service button, then pressed on the drag image laid over it, moved to the given point of the form and let go (the message boxes answered; a dialog it opens is the caller's to answer).</summary>
+    Private Shared Sub Drag(s As c予定管理_スケジュール画面, button As String, target As Drawing.Point)
+        ControlsTests.Raise(DirectCast(s.Getフォーム_クライアント().Controls.Find(button, True)(0), MyButton).Controls.OfType(Of PictureBox).Single, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 5, 5, 0))
+        Dim img = DirectCast(PrintJobTests.Friendly(s, "btnドラッグ中サービス種類"), Control)
         TelmeVikClientScreenTests.Answered(Function()
-                                               ControlsTests.Raise(drag, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
-                                               ControlsTests.Raise(drag, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, target.X - drag.Left, target.Y - drag.Top, 0))
-                                               ControlsTests.Raise(drag, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                                               ControlsTests.Raise(img, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                                               ControlsTests.Raise(img, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, target.X - img.Left, target.Y - img.Top, 0))
+                                               ControlsTests.Raise(img, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
                                                Return True
                                            End Function)
-        Assert.IsType(Of c吹き出し_月間_21_短期生活)(run.GetField("クライアントClass").GetValue(Nothing))
+    End Sub
+
+    ''' <summary>月間個人予定 on a new database: 短期生活 dragged onto day 10 of the short-stay view opens its pop-up on that day (the drag image took its width from M_初期値情報's default days, which a new database left empty: a width of -1, an overflow that ended the program).</summary>
+    <Fact>
+    Public Sub ShortStay_DraggedOntoADayOfANewDatabaseOpensItsPopup()
+        Dim s = NewDatabaseSchedule("KYS21", #12/1/2026#)
+        Dim ctl = Function(n As String) s.Getフォーム_クライアント().Controls.Find(n, True)(0)
+        Dim view = DirectCast(ctl("My月間_短期系_福祉用具ビュー1"), Myビュー_月間_短期系_福祉用具)
+        Drag(s, "btn種類_21", ctl("baseビュー").Location + view.Location + New Size(view._MyDayWidth * 9 + 5, 5))
+        Assert.IsType(Of c吹き出し_月間_21_短期生活)(GetType(c画面_基本).Assembly.GetType("TelmeVik.Run").GetField("クライアントClass").GetValue(Nothing))
         Assert.Equal(#12/10/2026#, view._My表示ViewManager.表示用スケジュールリスト.Single().サービス開始日時)
+    End Sub
+
+    ''' <summary>月間個人予定 on a new database: 地域密着 (btn種類_73 in care-manager mode) dragged onto day 10 and 76 chosen in its dialog opens the 76 pop-up, the entry ending at its start plus 初期値情報's 基準時間, (なし) = 0 minutes (a new database left that column empty, read as Integer.MinValue minutes: an un-representable end that ended the program).</summary>
+    <Fact>
+    Public Sub RegularVisit76_DroppedOnADayOfANewDatabaseOpensItsPopup()
+        Dim s = NewDatabaseSchedule("KYS76", #10/1/2016#)
+        Dim ctl = Function(n As String) s.Getフォーム_クライアント().Controls.Find(n, True)(0)
+        Dim view = DirectCast(ctl("My月間_スケジュールビュー1"), Myビュー_月間_スケジュール)
+        Using tm As New Timer With {.Interval = 200}
+            AddHandler tm.Tick, Sub()
+                                    For Each d In Application.OpenForms.OfType(Of dlg地域密着型サービス種類選択)().Where(Function(x) x.Visible).ToList()
+                                        DirectCast(PrintJobTests.Friendly(d, "radio76_定期巡回随時訪問介護看護"), RadioButton).Checked = True
+                                        DirectCast(PrintJobTests.Friendly(d, "OK_Button"), Button).PerformClick()
+                                    Next
+                                End Sub
+            tm.Start()
+            Drag(s, "btn種類_73", ctl("baseビュー").Location + view.Location + New Size(view._MyDayWidth * 9 + 5, view._MyTimeHeight * 2))
+        End Using
+        Assert.IsType(Of c吹き出し_月間_76_定期巡回随時訪問介護看護)(GetType(c画面_基本).Assembly.GetType("TelmeVik.Run").GetField("クライアントClass").GetValue(Nothing))
+        Dim sd = view._My表示ViewManager.表示用スケジュールリスト.Single()
+        Assert.Equal(#10/10/2016#, sd.サービス開始日時.Date)
+        Assert.Equal(sd.サービス開始日時, sd.サービス終了日時)
     End Sub
 
     ''' <summary>The office list a 短期特定 (27) pop-up shows in 予定管理 lists the offices registered with that kind, as 28's does (the office cache did not read the 27, 38 and 39 flags, so those lists stayed empty).</summary>

@@ -103,8 +103,9 @@ Partial Module mMaintenance
         buf.GetRs_Update(C_M_初期値情報)
         If buf.EOF Then
             buf.Append()
-            ' The length the monthly schedule gives a dropped service, which no screen sets: an hour
-            ' for a visit, four hours for a day service, a day for a stay or equipment.
+            ' The length the monthly schedule gives a dropped service. Where no screen sets it: an
+            ' hour for a visit, four hours for a day service, a day for a stay or equipment. 76's is
+            ' 初期値情報's 基準時間, at the first choice that screen starts from: (なし), 0 minutes.
             buf.SetInt("訪問介護_11_デフォルト分数", 60)
             buf.SetInt("訪問入浴_12_デフォルト分数", 60)
             buf.SetInt("訪問看護_13_デフォルト分数", 60)
@@ -116,6 +117,7 @@ Partial Module mMaintenance
             buf.SetInt("認知通所_72_デフォルト分数", 240)
             buf.SetInt("小規模_73_デフォルト分数", 240)
             buf.SetInt("短期生活_21_デフォルト日数", 1)
+            buf.SetInt("定期巡回_76_デフォルト分数", 0)
             buf.Update()
             Dim dtmNow As DateTime = buf.GetObjDate
             buf.GetRs_Update(C_K_管理情報)
