@@ -253,6 +253,20 @@ Public Class cデータ_登録_初期値情報
         Me.ModifyList("印刷_A4よこ_上位置")
         Me.ModifyList("印刷_A4たて_左位置")
         Me.ModifyList("印刷_A4たて_上位置")
+        ' The 通所日付別 settings have no box either: the screen's tree is built from these fields
+        ' and writes its ticks back into them.
+        Me.ModifyList("通所日付別設定_表示有無_バイタル記録_SpO2")
+        Me.ModifyList("通所日付別設定_表示有無_バイタル記録_体温")
+        Me.ModifyList("通所日付別設定_表示有無_バイタル記録_脈拍")
+        Me.ModifyList("通所日付別設定_表示有無_バイタル記録_血圧")
+        Me.ModifyList("通所日付別設定_表示有無_入浴記録")
+        Me.ModifyList("通所日付別設定_表示有無_機能訓練記録")
+        Me.ModifyList("通所日付別設定_表示有無_食事摂取記録_amおやつ")
+        Me.ModifyList("通所日付別設定_表示有無_食事摂取記録_pmおやつ")
+        Me.ModifyList("通所日付別設定_表示有無_食事摂取記録_夕食")
+        Me.ModifyList("通所日付別設定_表示有無_食事摂取記録_昼食")
+        Me.ModifyList("通所日付別設定_表示有無_食事摂取記録_朝食")
+        Me.ModifyList("通所日付別設定_表示有無_食事摂取記録_水分")
     End Sub
 
     Public Overrides Function GetDataClassType() As System.Type
