@@ -273,6 +273,13 @@ Public Class cデータ_登録_初期値情報
         Return Me.GetType
     End Function
 
+    Public Overrides Function SaveData_Ado(ByVal adoObj As cAdo, ByVal isNew As Boolean) As Boolean
+        If Not MyBase.SaveData_Ado(adoObj, isNew) Then Return False
+        ' Stamps 初期値情報_更新日, so the cache that the other screens read reloads the saved values.
+        mCashManager.Update管理情報_初期値情報(adoObj)
+        Return True
+    End Function
+
     ''' <summary>
     ''' Sets every val対象_* from its stored choice. Check-box add-ons become "1.なし"/"2.あり"; those the
     ''' own office of the kind has no set-up for (its detail setting is not 2, or below 2 for
