@@ -617,6 +617,26 @@ Public Class TelmeVikClientScreenTests
         Assert.Equal("07:00|15:00", C(Of MyTime)(s2, "MyTime1").Text & "|" & C(Of MyTime)(s2, "MyTime3").Text)
     End Sub
 
+    ''' <summary>The 通所日付別 records ticked on 初期値情報's tree (入浴記録, 体温 and 水分 unticked, the rest, 機能訓練記録 too, ticked) are saved, ticked so again when the screen reopens and reach the cache 通所日付別 reads.</summary>
+    <Fact>
+    Public Sub Defaults_DayServiceRecordTicksSavedAndShownAgain()
+        Dim leaves = Function(x As c画面_基本) From n In C(Of TreeView)(x, "TreeView1").Nodes.Cast(Of TreeNode)() From l In If(0 = n.Nodes.Count, {n}, n.Nodes.Cast(Of TreeNode)()) Select l
+        Dim s As New c登録_初期値情報画面
+        s.クライアントForm_Myプログラム開始()
+        For Each n In leaves(s)
+            n.Checked = Not {"入浴記録", "体温", "水分"}.Contains(n.Text)
+        Next
+        C(Of MyNumeric)(s, "txtNum週当たりの常勤勤務時間数").Controls.Find("TextBox1", False)(0).Text = "40"
+        Assert.True(Answered(Function() s.InvokeScreen2Data() AndAlso s.IsDataOK(False) AndAlso s.InvokeSaveData("" = s.Getデータ_基本().更新キー)))
+
+        Dim s2 As New c登録_初期値情報画面
+        s2.クライアントForm_Myプログラム開始()
+        Assert.Equal(12, leaves(s2).Count())
+        Assert.Equal(String.Join(",", From n In leaves(s) Select n.Text & n.Checked), String.Join(",", From n In leaves(s2) Select n.Text & n.Checked))
+        mCashManager.ReloadCashData()
+        Assert.True(mCashManager.m初期値情報.通所日付別設定_表示有無_機能訓練記録 AndAlso Not mCashManager.m初期値情報.通所日付別設定_表示有無_入浴記録)
+    End Sub
+
     ''' <summary>A caution entered in a new row for the selected client (kind, text, importance 高) is saved and shows again when the screen reopens.</summary>
     <Fact>
     Public Sub Cautions_RowSavedAndShownAgain()
