@@ -1,4 +1,4 @@
-﻿Imports Xunit
+Imports Xunit
 Imports TelmeVik
 
 ''' <summary>The service-provider plans and records (provider mode of the care-plan tab) as the program joins them: client class, its form (off-screen), data class, SQL stand-in.</summary>
