@@ -116,6 +116,7 @@ Partial Public Class c請求viewer_メイン画面
                 クライアントForm_btn様式印刷Click(クライアントForm.btn様式印刷, Nothing)
             End If
         End If
+        dlg印刷設定form.Dispose()
     End Sub
     Private Sub クライアントForm_btnデータ読み込みClick(ByVal sender As Object, ByVal e As System.EventArgs)
         'データ読み込み
@@ -146,6 +147,7 @@ Partial Public Class c請求viewer_メイン画面
 
         ' A fresh, empty selection with a Nothing argument below prints every entry.
         Me.selected様式リスト = New c様式リスト()
+        Me.selectedListViewIndex = -1
 
         btn様式.ForeColor = Color.Blue
         If btn様式.Name = "btn様式印刷" Then
@@ -271,6 +273,7 @@ Partial Public Class c請求viewer_メイン画面
             Dim ErrorMsgList As New List(Of String)
 
             Dim f As New System.IO.StreamReader(csvFileName, System.Text.Encoding.GetEncoding("Shift-JIS"))
+            Try
             Dim line As String = f.ReadLine()
             Dim OneGyoValues() As String
             Dim i As Integer
@@ -308,7 +311,9 @@ Partial Public Class c請求viewer_メイン画面
             Else
                 List_ReadOneCsvFile_List.Add(OneCsvFile_List)
             End If
+            Finally
             f.Close()
+            End Try
         Next
 
         ' ここから　古いファイルの抹消   
@@ -458,6 +463,8 @@ Partial Public Class c請求viewer_メイン画面
                 Case "2"
                     ' Val turns the exchange ID text into a number, so "7111" and " 7111" land in
                     ' the same Case.
+                    ' Short rows are padded in a local copy so that missing fields read as empty.
+                    If 6 > NowLine.Length Then ReDim Preserve NowLine(5)
                     Dim dis交換情報 As Double = Val(NowLine(2))
                     Select Case dis交換情報
                         Case 7111
