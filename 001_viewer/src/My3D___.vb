@@ -59,13 +59,13 @@ Public Class My3Dパネル
                 Exit Property
             End If
             Dim isFontChanged As Boolean
-            ' The font is rebuilt only when name or size differ, the new font is bold, or the
+            ' The font is rebuilt only when name or size differ, the new font has any style, or the
             ' stored style is not Regular. Otherwise the setter exits and keeps the current font.
             If mTextFont Is Nothing OrElse mTextFontName <> textFont.Name OrElse _
                 mTextFontSize <> textFont.Size Then
                 ' something else changes
                 isFontChanged = True
-            ElseIf textFont.Bold OrElse _
+            ElseIf textFont.Style <> FontStyle.Regular OrElse _
                 mTextFontStyle <> FontStyle.Regular Then
                 isFontChanged = True
             Else
@@ -152,7 +152,7 @@ Public Class My3Dパネル
             ' delays are in milliseconds.
             If Value <> "" Then
                 mToolTipText = Value
-                Me.ToolTip1.AutomaticDelay = 500000
+                Me.ToolTip1.AutomaticDelay = 500
                 Me.ToolTip1.AutoPopDelay = 50000000
             Else
                 Me.ToolTip1.AutomaticDelay = 0
@@ -171,12 +171,12 @@ Public Class My3Dパネル
         RaiseEvent _MyClick(sender, e)
     End Sub
     Private Sub picturebox1_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.MouseEnter
-        ' Passing the stored text back through the setter reapplies the delays and the tip. After
-        ' MouseLeave has cleared it, this passes an empty string.
+        ' Passing the stored text back through the setter reapplies the delays and the tip. MouseLeave
+        ' only hides the tip and keeps the stored text.
         Me._Myツールチップ = Me._Myツールチップ
     End Sub
     Private Sub picturebox1_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.MouseLeave
-        mToolTipText = ""
+        Me.ToolTip1.Hide(Me.PictureBox1)
     End Sub
 
     Private Sub picturebox1_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox1.Paint
@@ -246,6 +246,11 @@ Public Class My3Dパネル
         fc.gグラフィック関係.draw3Dボタン(g, 0, 0, Me.PictureBox1.Width - 1, Me.PictureBox1.Height - 1, g3dList, True)
         If Data.文字フォント IsNot Nothing Then Data.文字フォント.Dispose()
         RaiseEvent _MyPainted(Me, g, g3dList)
+    End Sub
+
+    Private Sub My3Dパネル_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        If mTextFont IsNot Nothing Then mTextFont.Dispose()
+        mTextFont = Nothing
     End Sub
 
     Sub New()

@@ -119,7 +119,7 @@ Public Class My3Dパネル
             ' still takes the tooltip off.
             If Value <> "" Then
                 mToolTipText = Value
-                Me.ToolTip1.AutomaticDelay = 500000
+                Me.ToolTip1.AutomaticDelay = 500
                 ' AutoPopDelay is set after AutomaticDelay because setting AutomaticDelay
                 ' recalculates AutoPopDelay.
                 Me.ToolTip1.AutoPopDelay = 50000000
