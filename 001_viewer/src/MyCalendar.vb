@@ -47,13 +47,14 @@ Public Class MyCalendar
             Return mIsFixMonth
         End Get
         Set(ByVal value As Boolean)
-            ' Only shows or hides the navigation buttons. Enabling of neighbouring-month cells is
-            ' recomputed the next time makeDayInf runs, for example on a date change.
+            ' Shows or hides the navigation buttons and rebuilds the cells, so the enabling of
+            ' neighbouring-month cells follows at once.
             mIsFixMonth = value
             PrevMonth.Visible = Not value
             NextMonth.Visible = Not value
             PrevYear.Visible = Not value
             NextYear.Visible = Not value
+            makeDayInf()
         End Set
     End Property
     Public Property _Myデフォルト日付() As Date
@@ -77,6 +78,7 @@ Public Class MyCalendar
         End Get
         Set(ByVal value As System.Drawing.Font)
             mTextFont = value
+            makeDayInf()
         End Set
     End Property
 
@@ -308,7 +310,7 @@ Public Class MyCalendar
 
 
         If mTextFont Is Nothing Then
-            mTextFont = fc.gグラフィック関係.drawフォント作成("ＭＳ 明朝", 9, False)
+            mTextFont = fc.gグラフィック関係.drawフォント作成("Times New Roman", 10, True)
         End If
 
         Dim PicStd As MyButton = MyButton1
@@ -439,7 +441,7 @@ Public Class MyCalendar
                     ' month, so all 42 cells get a real date without separate month arithmetic.
                     rDate = DateSerial(iYear, iMonth, idx + st + 1)
 
-                    pic._My文字列フォント = fc.gグラフィック関係.drawフォント作成("Times New Roman", 10, True)
+                    pic._My文字列フォント = mTextFont
                     pic._My文字列 = CStr(DatePart(DateInterval.Day, rDate, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1))
 
                     pic._My通常_文字色 = _My通常_文字色
@@ -889,11 +891,19 @@ Public Class MyCalendar
 
                 Dim pD As xData.g3D_Data = CType(g3dList(1), xData.g3D_Data)
 
-                ' Only the displayed year and month are used, with the day number taken from the
-                ' first item (Collection indexes from 1). Unlike MyButton1_MyClick, leading and
-                ' trailing cells get no month adjustment.
+                ' The displayed year and month are used, with the day number taken from the
+                ' first item (Collection indexes from 1). As in MyButton1_MyClick, leading and
+                ' trailing cells get a month adjustment.
+                Dim idx As Integer = CInt(Val(Mid(sender.Name, Len(mPicDateName) + 1)))
+                Dim idx2 As Integer = CInt(Val(pD.文字列))
+                Dim month As Integer = Microsoft.VisualBasic.DateAndTime.Month(_Myデフォルト日付)
+                If idx <= 7 And 7 < idx2 Then
+                    month -= 1
+                ElseIf 29 <= idx And idx2 <= 14 Then
+                    month += 1
+                End If
                 Dim [cDate] As Date = DateSerial(Microsoft.VisualBasic.DateAndTime.Year(_Myデフォルト日付) _
-                          , Microsoft.VisualBasic.DateAndTime.Month(_Myデフォルト日付), CInt(Val(pD.文字列)))
+                          , month, idx2)
                 RaiseEvent MyPainted(sender, g, Status, [cDate])
 
             End If

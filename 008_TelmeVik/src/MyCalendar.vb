@@ -261,6 +261,7 @@ Public Class MyCalendar
         End Get
         Set(ByVal Value As Font)
             mTextFont = Value
+            Call makeDayInf()
         End Set
     End Property
     Private mTodayTextColor As System.Drawing.Color = Color.White
@@ -546,7 +547,7 @@ Public Class MyCalendar
                         ' Other days stay Nothing.
                         mDayButtonList(i日付) = btn
                     End If
-                    btn1._My文字列フォント = fc.gグラフィック関係.drawフォント作成("Times New Roman", 10, True)
+                    btn1._My文字列フォント = Me.mTextFont
                     btn1._My文字列 = CStr(i日付)
                     btn1._My通常_文字色 = Me._My通常_文字色
 
@@ -1173,7 +1174,7 @@ Public Class MyCalendar
             Me.mDisableDarkShadowColor = Me.mDisableFaceColor
         End If
         If Me.mTextFont Is Nothing Then
-            Me.mTextFont = fc.gグラフィック関係.drawフォント作成("ＭＳ ゴシック", 9, False)
+            Me.mTextFont = fc.gグラフィック関係.drawフォント作成("Times New Roman", 10, True)
         End If
 
         With Me.MyButton1
