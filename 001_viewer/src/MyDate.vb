@@ -9,9 +9,9 @@ Public Class MyDate
             Return mDateBtnDisp
         End Get
         Set(ByVal value As Boolean)
-            ' This value is only stored. Button visibility is read from it once, in the
-            ' constructor.
+            ' This value is stored and applied to the button's visibility.
             mDateBtnDisp = value
+            PictureBox1.Visible = value
         End Set
     End Property
 
@@ -196,8 +196,8 @@ Public Class MyDate
                     '戻り位置は先頭
                     selectionStart = 0
                     TextBox1.SelectionStart = selectionStart
-                ElseIf selectionStart = 3 Then
-                    selectionStart = 4
+                ElseIf selectionStart = 2 Then
+                    selectionStart = 3
                     TextBox1.SelectionStart = selectionStart
                 ElseIf _
                     selectionStart = 6 Or selectionStart = 9 Or selectionStart = 12 Then
@@ -247,7 +247,7 @@ Public Class MyDate
                     (Mid(TextBox1.Text, 1, 2) = "明治" And Asc("0") <= key And key <= Asc("4")) Or _
                     (Mid(TextBox1.Text, 1, 2) = "大正" And Asc("0") <= key And key <= Asc("1")) Or _
                     (Mid(TextBox1.Text, 1, 2) = "昭和" And Asc("0") <= key And key <= Asc("6")) Or _
-                    (Mid(TextBox1.Text, 1, 2) = "平成" And Asc("0") <= key And key <= Asc("1")) _
+                    (Mid(TextBox1.Text, 1, 2) = "平成" And Asc("0") <= key And key <= Asc("3")) _
                     Then
 
                     TextBox1.SelectionStart = 3
@@ -355,6 +355,8 @@ Public Class MyDate
                     ValAfterKeyDown = valAfterBS
                 End If
                 PosAfterKeyDown = 12
+            Else
+                e.SuppressKeyPress = True
             End If
         Else
             '数字キー以外は入力無視
@@ -520,6 +522,8 @@ Public Class MyDate
                         ansDateStr = Mid(tmpG & "　　", 1, 2) & _
                                      " " & Microsoft.VisualBasic.Right("  " & Format(_MaxValue(0, _
                                      ryear), "##"), 2) & "年" & Format(rmonth, "00") & "月30日"
+                        inDateStr = ansDateStr
+                        error_mark_y = 30
                     End If
                 ElseIf rmonth = 2 Then
                     ' February days above 29 are clamped to 29 here, whatever the year.
@@ -527,6 +531,8 @@ Public Class MyDate
                         ansDateStr = Mid(tmpG & "　　", 1, 2) & _
                                      " " & Microsoft.VisualBasic.Right("  " & Format(_MaxValue(0, _
                                      ryear), "##"), 2) & "年" & Format(rmonth, "00") & "月29日"
+                        inDateStr = ansDateStr
+                        error_mark_y = 29
                     End If
                 End If
                 If tmpG = "" Or ryear < 0 Then
@@ -559,8 +565,8 @@ Public Class MyDate
         End If
 
         d = Nothing
-        ' This resets any day clamp made above, so only the era-bound results below replace the
-        ' typed string.
+        ' This restores the string with any day clamp made above, so only the era-bound results
+        ' below replace it.
         ansDateStr = inDateStr
         If d日付関係.__Is和暦日付_MyDate内部用(ansDateStr) Then
             Return True

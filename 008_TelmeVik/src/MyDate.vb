@@ -244,9 +244,9 @@ Public Class MyDate
                 If selectionStart = 1 Then
                     selectionStart = 0
                     TextBox1.SelectionStart = selectionStart
-                ElseIf selectionStart = 3 Then
+                ElseIf selectionStart = 2 Then
                     '明治～平成と年の間で削除したら、年だけ削除
-                    selectionStart = 4
+                    selectionStart = 3
                     TextBox1.SelectionStart = selectionStart
                 ElseIf selectionStart = 6 Or selectionStart = 9 Or selectionStart = 12 Then
                     '年と月と日と右端で削除したら、１つ戻る
