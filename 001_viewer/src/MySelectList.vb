@@ -22,6 +22,7 @@ Public Class MySelectList
         End Get
         Set(ByVal Value As Integer)
             m行の高さ = Value
+            MyButton1.Height = Value
             repositioning()
         End Set
     End Property
@@ -45,8 +46,8 @@ Public Class MySelectList
             End If
         End Get
         Set(ByVal Value As Integer)
-            ' An empty list, or a value past List.Count, leaves the scroll position as it is.
-            If List.Count = 0 OrElse List.Count < Value Then
+            ' An empty list, or a value at or past List.Count, leaves the scroll position as it is.
+            If List.Count = 0 OrElse List.Count <= Value Then
                 Exit Property
             End If
             VScrollBar1.Value = Value
@@ -64,7 +65,7 @@ Public Class MySelectList
             If List.Count = 0 Then
                 Return -1
             Else
-                Return VScrollBar1.Value
+                Return mListIndex
             End If
         End Get
         Set(ByVal value As Integer)
@@ -109,6 +110,11 @@ Public Class MySelectList
 
     Public Sub ListDel(Index As Integer)
         List.RemoveAt(Index)
+        If mListIndex = Index Then
+            mListIndex = -1
+        ElseIf mListIndex > Index Then
+            mListIndex -= 1
+        End If
         refreshScrollBar()
     End Sub
 
@@ -133,6 +139,7 @@ Public Class MySelectList
                 .Enabled = False
             End If
         End With
+        Me.Refresh()
     End Sub
 
     Public Sub ListClear()
@@ -145,6 +152,7 @@ Public Class MySelectList
             If _btn IsNot Nothing Then
                 _btn._MyIs選択状態 = False
                 _btn._My文字列 = ""
+                _btn.Enabled = False
                 If mIsNoInvalidateFlag = False Then
                     _btn.Refresh()
                 End If
@@ -453,6 +461,7 @@ Public Class MySelectList
                 For Each _btn In delArray
                     Debug.Print("Del " & _btn.Name & _btn.Tag.ToString())
                     Panel1.Controls.Remove(_btn)
+                    _btn.Dispose()
                 Next
             Else
                 ' Adds rows while one more still fits. With height 17, spacing 0 and a 250-pixel
@@ -554,6 +563,7 @@ Public Class MySelectList
     ByVal sender As Object, ByVal e As System.EventArgs) _
     Handles VScrollBar1.SizeChanged
         repositioning()
+        refreshScrollBar()
     End Sub
 
     Private Sub VScrollBar1_ValueChanged( _

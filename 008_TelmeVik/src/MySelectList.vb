@@ -62,9 +62,10 @@ Public Class MySelectList
             Return m行の高さ
         End Get
         Set(ByVal value As Integer)
-            ' Sets the row pitch together with _My行間. Each button's own height is copied from
-            ' MyButton1 in setMyButton.
+            ' Sets the row pitch together with _My行間, and MyButton1's height, which setMyButton
+            ' copies to each button.
             m行の高さ = value
+            Me.MyButton1.Height = value
             repositioning()
         End Set
     End Property
@@ -175,8 +176,13 @@ Public Class MySelectList
         refreshScrollBar()
     End Sub
     Public Sub ListDel(ByVal Index As Integer)
-        ' RemoveAt throws for an index outside the list. mListIndex is left as it is.
+        ' RemoveAt throws for an index outside the list. mListIndex keeps pointing at the same item.
         List.RemoveAt(Index)
+        If mListIndex = Index Then
+            mListIndex = -1
+        ElseIf mListIndex > Index Then
+            mListIndex -= 1
+        End If
         refreshScrollBar()
     End Sub
     Private Sub refreshScrollBar()
@@ -194,6 +200,7 @@ Public Class MySelectList
                 .Enabled = False
             End If
         End With
+        Me.Refresh()
     End Sub
     Public Sub ListClear()
         List.Clear()
@@ -204,6 +211,7 @@ Public Class MySelectList
             Else
                 b._MyIs選択状態 = False
                 b._My文字列 = ""
+                b.Enabled = False
                 If mIsNoInvalidateFlag = False Then b.Refresh()
             End If
         Next
@@ -299,10 +307,6 @@ Public Class MySelectList
         If isCancel OrElse clickedIndex = mListIndex Then mIsDisable_Between_Clicking_And_Click = False
     End Sub
 
-    ''' <summary>
-    ''' Changing the visible row count here does not update LargeChange. That happens on the next
-    ''' ListAdd, ListDel or EndUpadte.
-    ''' </summary>
     Private Sub repositioning()
         MyButton1.Width = Panel1.Width - VScrollBar1.Width
 
@@ -451,6 +455,7 @@ Public Class MySelectList
     End Sub
     Private Sub VScrollBar1_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles VScrollBar1.SizeChanged
         repositioning()
+        refreshScrollBar()
     End Sub
     ''' <summary>
     ''' Every scroll repaints all rows from the new top index.
