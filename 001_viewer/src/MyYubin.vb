@@ -23,7 +23,8 @@ Public Class MyYubin
     ''' <remarks></remarks>
     Public Overrides Property Text() As String
         Get
-            Dim fullZipCode As String = Me.TextBox1.Text
+            Dim fullZipCode As String = Trim(Me.TextBox1.Text)
+            If fullZipCode = "-" Then fullZipCode = ""
             ' A lone "123-" is reported as "123".
             If fullZipCode.Length = 4 And Mid(fullZipCode, 4) = "-" Then
                 fullZipCode = Mid(fullZipCode, 1, 3)
@@ -136,7 +137,7 @@ Public Class MyYubin
 
         Dim cursor_pos As Integer
         For i As Integer = 1 To strbld.Length
-            If Len(src_txt) < i Then Exit For
+            If Len(src_txt) < src_idx Then Exit For
             If Mid(strbld.ToString, i, 1) = "-" Then
                 Continue For
             Else
@@ -154,6 +155,11 @@ Public Class MyYubin
             fc._DoEvents()
             src_idx += 1
         Next
+        If Me.TextBox1.Text <> src_txt Then
+            mIsChanging = False
+            TextBox1_TextChanged(sender, e)
+            Return
+        End If
         ' Assigning Text moves the caret to the start, so its position is saved here and put back
         ' below.
         cursor_pos = Me.TextBox1.SelectionStart
@@ -194,6 +200,7 @@ Public Class MyYubin
             )) Then
             searchYubinData(Me.TextBox1.Text)
         End If
+        mPreChangeText = Me.TextBox1.Text
         mIsChanging = False
     End Sub
     ''' <summary>

@@ -24,11 +24,13 @@ Public Class MyYubin
     End Property
 
     ''' <summary>
-    ''' Only a four-character text ending in a hyphen is trimmed, e.g. "123-" returns "123".
+    ''' The mask's blanks are trimmed, and a text ending in the hyphen loses it, e.g. "123-    "
+    ''' returns "123" and "   -    " returns "".
     ''' </summary>
     Public Overrides Property Text() As String
         Get
-            Dim mTxt As String = TextBox1.Text
+            Dim mTxt As String = Trim(TextBox1.Text)
+            If "-" = mTxt Then mTxt = ""
             If 4 = mTxt.Length And Mid(mTxt, 4) = "-" Then mTxt = Mid(mTxt, 1, 3)
             Return mTxt
         End Get
@@ -195,6 +197,7 @@ Public Class MyYubin
             Call searchYubinData(TextBox1.Text)
 
         End If
+        mPreChangeText = TextBox1.Text
         mIsChanging = False
     End Sub
     Event Searched(sender As MyYubin, jusyoData As Yubin_Address)
