@@ -2015,11 +2015,41 @@ Public Class cPirntModule_様式第一
       MaxFrameRow = 13
     End If
 
+    Dim tokuKensu As Double
+    Dim tokuHiyou As Double
+    Dim tokuKouhi As Double
+    Dim tokuPos As Integer
+
     For i = 1 To MaxRow
       wakuT = wakuT.CellCopy(wakuL, pDataList, en.印刷セル_コピー方向.下, 1)
       wakuL = wakuT
       wakuT.height = 84
       wakuW = wakuT
+      ' The plain rows are, from the bottom, 25 (only from 200804 on), 58 and 66.
+      tokuKensu = 0
+      tokuHiyou = 0
+      tokuKouhi = 0
+      If i > MaxFrameRow Then
+        tokuPos = MaxRow - i
+        If CInt(yd._サービス提供年月) < 200804 Then tokuPos = tokuPos + 1
+        Select Case tokuPos
+          Case 0
+            tokuKensu = yd.Y1_残留法人25_特定入所者介護サービス費等件数
+            tokuHiyou = yd.Y1_残留法人25_特定入所者介護サービス費等費用合計
+            tokuKouhi = yd.Y1_残留法人25_特定入所者介護サービス費等公費請求額
+          Case 1
+            tokuKensu = yd.Y1_障害58_特定入所者介護サービス費等件数
+            tokuHiyou = yd.Y1_障害58_特定入所者介護サービス費等費用合計
+            tokuKouhi = yd.Y1_障害58_特定入所者介護サービス費等公費請求額
+          Case 2
+            tokuKensu = yd.Y1_石綿66_特定入所者介護サービス費等件数
+            tokuHiyou = yd.Y1_石綿66_特定入所者介護サービス費等費用合計
+            tokuKouhi = yd.Y1_石綿66_特定入所者介護サービス費等公費請求額
+        End Select
+        wk = CStr(CInt(tokuKensu))
+        If wk = "0" Then wk = ""
+        wakuT.Text1 = wk
+      End If
       ' Only the first MaxFrameRow rows get the struck-through overlay. The last MaxRow -
       ' MaxFrameRow rows stay as plain boxes.
       If i <= MaxFrameRow Then
@@ -2033,6 +2063,11 @@ Public Class cPirntModule_様式第一
 
       wakuT = wakuT.CellCopy(wakuW, pDataList, en.印刷セル_コピー方向.右, 1)
       wakuW = wakuT
+      If i > MaxFrameRow Then
+        wk = CStr(CInt(tokuHiyou))
+        If wk = "0" Then wk = ""
+        wakuT.Text1 = wk
+      End If
 
       If i <= MaxFrameRow Then
         wakuT = wakuT.CellCopy(wakuT, pDataList, en.印刷セル_コピー方向.同位置, 1)
@@ -2046,6 +2081,11 @@ Public Class cPirntModule_様式第一
       wakuT = wakuT.CellCopy(wakuW, pDataList, en.印刷セル_コピー方向.右, 1)
       wakuW = wakuT
       wakuT.width = m共通情報.printWidth - wakuT.left
+      If i > MaxFrameRow Then
+        wk = CStr(CInt(tokuKouhi))
+        If wk = "0" Then wk = ""
+        wakuT.Text1 = wk
+      End If
 
       If i <= MaxFrameRow Then
         wakuT = wakuT.CellCopy(wakuT, pDataList, en.印刷セル_コピー方向.同位置, 1)
