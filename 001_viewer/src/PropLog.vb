@@ -23,7 +23,7 @@ Module PropLog
         sql.Append(",'" & Replace(level, "'", "''") & "'")
         sql.Append(",'" & Replace(action, "'", "''") & "'")
         sql.Append(",'" & midByte(Replace(msg, "'", "&Q_"), 5990) & "'")           'ＳＱＬコマンドのため
-        sql.Append(",'" & Replace(PropRes.LoginUser, "'", "''") & "@" & Replace(PropRes.LoginUser, "'", "''") & "'")
+        sql.Append(",'" & Replace(funcName, "'", "''") & "@" & Replace(PropRes.LoginUser, "'", "''") & "'")
         sql.Append(",'" & Replace(AdoObj.ClientPCName, "'", "''") & "'")
         sql.Append(")")
         AdoObj.ExecCmd(sql, False)
