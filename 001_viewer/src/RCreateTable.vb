@@ -271,23 +271,23 @@ Public Class cFC事業所データ
             End If
 
             If b_k = True Then
-                ReDim Preserve drug(drug.Length + 1 - 1)
-                drug(drug.Length - 1) = "種類36_名称"
+                ReDim Preserve SvMeisyou(SvMeisyou.Length + 1 - 1)
+                SvMeisyou(SvMeisyou.Length - 1) = "種類36_名称"
 
             End If
 
 
             If b_kt = True Then
-                ReDim Preserve drug(drug.Length + 1 - 1)
-                drug(drug.Length - 1) = "種類27_名称"
+                ReDim Preserve SvMeisyou(SvMeisyou.Length + 1 - 1)
+                SvMeisyou(SvMeisyou.Length - 1) = "種類27_名称"
 
             End If
 
             If b_k2 = True Then
-                ReDim Preserve drug(drug.Length + 3 - 1)
-                drug(drug.Length - 3) = "種類76_名称"
-                drug(drug.Length - 2) = "種類77_名称"
-                drug(drug.Length - 1) = "種類28_名称"
+                ReDim Preserve SvMeisyou(SvMeisyou.Length + 3 - 1)
+                SvMeisyou(SvMeisyou.Length - 3) = "種類76_名称"
+                SvMeisyou(SvMeisyou.Length - 2) = "種類77_名称"
+                SvMeisyou(SvMeisyou.Length - 1) = "種類28_名称"
 
             End If
 
