@@ -263,8 +263,13 @@ Partial Module Run
     If childForm Is Nothing Then
       Exit Sub
     End If
-    ' The offset is taken from the parent's client area and turned into screen coordinates.
-    wp = parentForm.PointToScreen(New Point(x, y))
+    ' The offset is taken from the parent's client area. An MDI child uses it as is; other windows
+    ' get it turned into screen coordinates.
+    If childForm.IsMdiChild Then
+      wp = New Point(x, y)
+    Else
+      wp = parentForm.PointToScreen(New Point(x, y))
+    End If
     childForm.Location = wp
   End Sub
 
@@ -595,9 +600,9 @@ Partial Module Run
         Exit Sub
       End If
 
-      ' This keeps the 1-based value; StartPage below takes it minus one.
-      m印刷処理.PrintCurPageNo = Convert.ToInt32(.numページ.Value)
-      .PrintPreviewControl1.StartPage = m印刷処理.PrintCurPageNo - 1
+      ' The selector's 1-based value becomes a 0-based page number, also used as StartPage.
+      m印刷処理.PrintCurPageNo = Convert.ToInt32(.numページ.Value) - 1
+      .PrintPreviewControl1.StartPage = m印刷処理.PrintCurPageNo
       .PrintPreviewControl1.Refresh()
 
     End With
