@@ -75,7 +75,7 @@ Partial Module Ver4対応_サービスコード
         ' there. A shorter string leaves the bare prefix, which matches no row and ends in the
         ' not-found message.
         Dim vStr As String : vStr = "予防訪問介護" & Mid(iHomonKaigoHi, 2, 1)
-        If iIs3kyu Then vStr = vStr & "・３級"
+        If iIs3kyu Then vStr = vStr & "・２級"
         ' Suffixes are appended in the order the table names use, so the per-diem suffix must come
         ' last.
         If Not isNullInt(iHiwariNissu) Then vStr = vStr & "・日割"
@@ -308,6 +308,7 @@ Partial Module Ver4対応_サービスコード
         ' A category other than 1 or 2 leaves the bare prefix, which matches no row.
         If InStr(iServiceHi, "基本") > 0 Then
             vStr = vStr & "Ⅰ基本"
+            If Not isNullInt(iHiwariNissu) Then vStr = vStr & "・日割"
         ElseIf fc.ToInt(iKubun) = 1 Then
             If InStr(iServiceHi, "定期") > 0 Then
                 vStr = vStr & "Ⅰ定期巡回"
@@ -319,7 +320,7 @@ Partial Module Ver4対応_サービスコード
             If iIs3kyu Then vStr = vStr & "・３級"
         ElseIf fc.ToInt(iKubun) = 2 Then
             vStr = vStr & "Ⅱ"
-            ' Only category 2 takes the per-diem suffix; category 1 takes only the ３級 suffix.
+            ' Category 2 and the basic fee take the per-diem suffix; category 1 visits take only the ３級 suffix.
             If Not isNullInt(iHiwariNissu) Then vStr = vStr & "・日割"
         End If
 
