@@ -62,10 +62,10 @@ Partial Module Ver4対応_サービスコード
         End If
 
 
-        ' Bands use the rounded unit: 150–180 is band １ with ・時減, 210–240 is band １, 270–360 is
+        ' Bands use the rounded unit: 120–180 is band １ with ・時減, 210–240 is band １, 270–360 is
         ' band ２, 390–480 is band ３, and 510–540 and 570–600 are band ３ with ・延１ and ・延２. A unit
-        ' of exactly 120 passes the range check above but matches no band and ends in the Else.
-        If Service_Tanni > 120 And Service_Tanni <= 180 Then
+        ' outside these bands ends in the Else.
+        If Service_Tanni >= 120 And Service_Tanni <= 180 Then
             StFrit_Service = StFrit_Service & "１"
             iFrit_Com = "・時減"
         ElseIf Service_Tanni > 180 And Service_Tanni <= 240 Then
@@ -285,7 +285,7 @@ Partial Module Ver4対応_サービスコード
        ByRef oMeisyo As String, ByRef oCode As String, ByRef oMsg As String)
         oMeisyo = "" : oCode = "" : oMsg = ""
 
-        Dim StFrit_Service As String = "小規模多機能型居宅介護"
+        Dim StFrit_Service As String = "小規模多機能"
 
         ' The initial-care add-on uses a fixed name and skips the care-level check and every other
         ' input.
@@ -298,11 +298,10 @@ Partial Module Ver4対応_サービスコード
                 strKasan = "・過少"
             End If
 
-            ' With 欠 or 超 the prefix shortens. If isNullInt reports the day count as null, the
+            ' With 欠 or 超 the prefix stays the same. If isNullInt reports the day count as null, the
             ' monthly mark (・人欠 or ・定超) is used. Otherwise the daily mark (・欠 or ・超) is used and
             ' ・過少 becomes ・少. 欠 is tested first, so it wins if both appear.
             If 0 < InStr(iGenzanKubun, "欠") Then
-                StFrit_Service = "小多機能型居宅介護"
                 If isNullInt(iHiwariNissu) Then
                     strGenzan = "・人欠"
                 Else
@@ -310,7 +309,6 @@ Partial Module Ver4対応_サービスコード
                     If "" <> strKasan Then strKasan = "・少" '"・欠少"を許さない
                 End If
             ElseIf 0 < InStr(iGenzanKubun, "超") Then
-                StFrit_Service = "小多機能型居宅介護"
                 If isNullInt(iHiwariNissu) Then
                     strGenzan = "・定超"
                 Else
@@ -335,7 +333,7 @@ Partial Module Ver4対応_サービスコード
             End Select
             ' The order is prefix, care-level digit, reduction mark, under-service mark, then ・日割
             ' last. For example, 要介護３ with 超, a day count and iServiceGenzan gives
-            ' 小多機能型居宅介護３・超・少・日割.
+            ' 小規模多機能３・超・少・日割.
             StFrit_Service = StFrit_Service & strGenzan & strKasan
             If isNullInt(iHiwariNissu) = False Then
                 StFrit_Service = StFrit_Service & "・日割"
