@@ -75,7 +75,7 @@ Partial Module Ver4対応_サービスコード
         ' Type 5 ignores care level and the time suffix.
         If fc.ToInt(jjV2_詳細_通所介護_施設区分) = 5 Then
             obufM = "療養通所介護"
-            If (jikan > 180) AndAlso (jikan <= 360) Then
+            If (jikan >= 180) AndAlso (jikan <= 360) Then
                 obufM = obufM & "１"
             ElseIf (jikan > 360) AndAlso (jikan <= 480) Then
                 obufM = obufM & "２"
@@ -95,7 +95,7 @@ Partial Module Ver4対応_サービスコード
                 obufM = obufM & "Ⅳ"
             End If
 
-            If (jikan > 120) AndAlso (jikan <= 180) Then
+            If (jikan >= 120) AndAlso (jikan <= 180) Then
                 obufM = obufM & "１"
                 obufN = "・時減"
             ElseIf (jikan > 180) AndAlso (jikan <= 240) Then
