@@ -69,8 +69,8 @@ Partial Module Ver4対応_サービスコード
             code += "Ⅲ"
         End If
         ' With trained staff, every length above 60 takes band １ and never gets a reduction or
-        ' extension suffix. Exactly 60 minutes matches no branch and falls to the error.
-        If 60 < 正規化サービス提供秒数 AndAlso (iIs研修を終了した資格者によるサービス提供 OrElse 正規化サービス提供秒数 <= 120) Then
+        ' extension suffix. Exactly 60 minutes also takes band １.
+        If 60 <= 正規化サービス提供秒数 AndAlso (iIs研修を終了した資格者によるサービス提供 OrElse 正規化サービス提供秒数 <= 120) Then
             code += "１"
         ElseIf 120 < 正規化サービス提供秒数 AndAlso 正規化サービス提供秒数 <= 180 Then
             code += "２"
