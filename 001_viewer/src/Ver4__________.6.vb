@@ -82,9 +82,9 @@ Partial Module Ver4対応_サービスコード
         ' 超 takes precedence, so if iGenzanKubun contains both 超 and 欠, only the 超 suffix is
         ' added.
         If InStr(iGenzanKubun, "超") > 0 Then
-            sSabisu = sSabisu & "・定超"
+            sSabisu = sSabisu & "・超"
         ElseIf InStr(iGenzanKubun, "欠") > 0 Then
-            sSabisu = sSabisu & "・人欠"
+            sSabisu = sSabisu & "・欠"
         End If
 
         ' The first exact match wins, so a duplicate name further down the table is never reached.
@@ -208,7 +208,7 @@ Partial Module Ver4対応_サービスコード
         End Select
 
         If Mid(iYakanKubun, 1, 1) = "2" Then
-            sSabisu = sSabisu & "・夜減"
+            sSabisu = sSabisu & "・夜"
         End If
 
         If InStr(iGenzanKubun, "超") > 0 Then
@@ -300,9 +300,9 @@ Partial Module Ver4対応_サービスコード
         ' compared as one string; reordering these blocks changes the key so rows no longer match.
         Select Case fc.ToInt(iGenzanKubun)
             Case 2
-                sSabisu = sSabisu & "・運１"
+                sSabisu = sSabisu & "・運"
             Case 3
-                sSabisu = sSabisu & "・運２"
+                sSabisu = sSabisu & "・運"
         End Select
 
         '地域
