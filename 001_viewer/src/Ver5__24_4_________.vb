@@ -270,7 +270,7 @@ Partial Module Ver4対応_サービスコード
                     If "生活" = Mid(work, 4, 2) Then
                         oSeikatuJikan = fc.ToInt(StrConv(Mid(work, 6, 1), vbNarrow)) * 30
                     ElseIf "生" = Mid(work, 3, 1) Then
-                        oSeikatuJikan = fc.ToInt(StrConv(Mid(work, 2, 1), vbNarrow)) * 30
+                        oSeikatuJikan = fc.ToInt(StrConv(Mid(work, 4, 1), vbNarrow)) * 30
                     End If
 
                     totalMin = CInt(Fix((DateDiff(DateInterval.Minute, iKaisiDateTime, iSyuryoDateTime) + 29) / 30))
