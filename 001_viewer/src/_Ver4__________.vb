@@ -15,7 +15,7 @@ Partial Module Ver4対応_サービスコード
         oMeisyo = ""
         oCode = ""
         oMsg = ""
-        sKasan = "予防小多機能型居宅介護"
+        sKasan = "予小規模多機能"
         If isSyokiKasan = True Then
             sKasan = "予防小多機能型居宅介護初期加算"
             ' The initial add skips every deduction, level and day-rate suffix and is looked up by
@@ -30,11 +30,11 @@ Partial Module Ver4対応_サービスコード
         sHiwari = ""
 
         If 0 < InStr(iGenzanKubun, "欠") Then
-            sKasan = "予小多機能型居宅"
-            ' The suffix depends on what isNullInt reports for the day count: ・人欠 or ・定超 for one
-            ' result, ・欠 or ・超 for the other.
+            If True <> isNullInt(iHiwariNissu) Then sKasan = "予小多機能"
+            ' The suffix is ・欠 or ・超 for both results of isNullInt on the day count; day-rate
+            ' names use the shorter prefix.
             If True = isNullInt(iHiwariNissu) Then
-                sHiwari = "・人欠"
+                sHiwari = "・欠"
             Else
                 sHiwari = "・欠"
                 ' Day-rate names shorten ・過少 to ・少 (e.g. 予小規模多機能１・少・日割), so it is only rewritten
@@ -42,9 +42,9 @@ Partial Module Ver4対応_サービスコード
                 If "" <> sGenzan Then sGenzan = "・少"
             End If
         ElseIf 0 < InStr(iGenzanKubun, "超") Then
-            sKasan = "予小多機能型居宅"
+            If True <> isNullInt(iHiwariNissu) Then sKasan = "予小多機能"
             If True = isNullInt(iHiwariNissu) Then
-                sHiwari = "・定超"
+                sHiwari = "・超"
             Else
                 sHiwari = "・超"
                 If "" <> sGenzan Then sGenzan = "・少"
@@ -253,6 +253,7 @@ loop1:
                 sKasan = sKasan & "５"
             Case Else
                 oMsg = "要介護度が未設定"
+                Exit Sub
         End Select
 
         'iYakan
