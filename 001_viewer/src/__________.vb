@@ -13,7 +13,7 @@ Module _プログラム開始
         Call DoMaintenance()
         起動時データパス = fc.aシステム関係.実行時のEXEパス & "\請求temp"
         If fc.fファイル関係.Isフォルダが存在(起動時データパス) = False Then
-            起動時データパス = "D:\TelmeVik\TelmeVik\bin\Debug\\請求temp"
+            System.IO.Directory.CreateDirectory(起動時データパス)
         End If
         伝送データパス = "C:\kaigo\kaigo_d\Datasend"
         '引数の検証
