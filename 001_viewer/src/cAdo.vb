@@ -64,7 +64,7 @@ Public Class cAdo
         On Error GoTo L0
         IsConnectionError = False
 
-        If openCon(ds, db) = False Then Exit Function
+        If openCon(ds, db) = False Then Err.Raise(5, , Err.Description)
 
         'データベースの時刻
         Dim cmd As SqlCommand = New SqlCommand("Select GetDate() as DateStr", con)
@@ -481,7 +481,9 @@ L0:
             Select Case MsgBox("データベース関連のエラーです(" & Me.mTableName & " フィールド読込み) - " & ex.Message & vbCr & vbCr & aシステム関係.Editスタックトレース(ex.StackTrace))
                 Case vbOK
             End Select
-            Stop
+            If _IsDebug() Then
+                Stop
+            End If
             Return Integer.MinValue
         End Try
     End Function
@@ -521,7 +523,9 @@ L0:
             Select Case MsgBox("データベース関連のエラーです(" & Me.mTableName & " フィールド読込み) - " & ex.Message & vbCr & vbCr & aシステム関係.Editスタックトレース(ex.StackTrace))
                 Case vbOK
             End Select
-            Stop
+            If _IsDebug() Then
+                Stop
+            End If
             Return False
         End Try
     End Function
@@ -548,7 +552,9 @@ L0:
             Select Case MsgBox("データベース関連のエラーです(" & Me.mTableName & " フィールド読込み) - " & ex.Message & vbCr & vbCr & aシステム関係.Editスタックトレース(ex.StackTrace))
                 Case vbOK
             End Select
-            Stop
+            If _IsDebug() Then
+                Stop
+            End If
             Return Date.MinValue
         End Try
     End Function
@@ -785,7 +791,9 @@ L0:
             Select Case MsgBox("データベース関連のエラーです(" & Me.mTableName & " フィールド書込み) - " & ex.Message & vbCr & vbCr & aシステム関係.Editスタックトレース(ex.StackTrace))
                 Case vbOK
             End Select
-            Stop
+            If _IsDebug() Then
+                Stop
+            End If
         End Try
     End Sub
 
@@ -814,7 +822,9 @@ L0:
             Select Case MsgBox("データベース関連のエラーです(" & Me.mTableName & " フィールド書込み) - " & ex.Message & vbCr & vbCr & aシステム関係.Editスタックトレース(ex.StackTrace))
                 Case vbOK
             End Select
-            Stop
+            If _IsDebug() Then
+                Stop
+            End If
         End Try
     End Sub
     Public Sub SetLong(ByVal fieldName As String, ByVal value As Integer)
@@ -845,7 +855,9 @@ L0:
             Select Case MsgBox("データベース関連のエラーです(" & Me.mTableName & " フィールド書込み) - " & ex.Message & vbCr & vbCr & aシステム関係.Editスタックトレース(ex.StackTrace))
                 Case vbOK
             End Select
-            Stop
+            If _IsDebug() Then
+                Stop
+            End If
         End Try
     End Sub
     ''' <summary>
@@ -874,7 +886,9 @@ L0:
             Select Case MsgBox("データベース関連のエラーです(" & Me.mTableName & " フィールド書込み) - " & ex.Message & vbCr & vbCr & aシステム関係.Editスタックトレース(ex.StackTrace))
                 Case vbOK
             End Select
-            Stop
+            If _IsDebug() Then
+                Stop
+            End If
         End Try
     End Sub
 
@@ -1036,7 +1050,16 @@ L0:
         ' AcceptChanges runs only after something was sent. It turns Modified and Added rows to
         ' Unchanged and drops Deleted rows, so the next Update does not send them again.
         If isDataSetUpdate Then
+            For iRec = mCurRecord - 1 To 0 Step -1
+                If dset.Tables(0).Rows(iRec).RowState = DataRowState.Deleted Then
+                    mCurRecord -= 1
+                End If
+            Next
             dset.AcceptChanges()
+            mRecordCount = dset.Tables(0).Rows.Count
+            If mCurRecord >= mRecordCount Then
+                mEOF = True
+            End If
         End If
 
         ' Queued deletes are dropped whether or not they were sent.
