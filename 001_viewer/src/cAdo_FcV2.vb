@@ -45,7 +45,11 @@ Public Class cAdo_FcV2
         PropDB.IsConnectionError = False
         ' Errors inside openCon are absorbed there, so a failed connect returns Nothing here
         ' without a message.
-        If openCon(ds, db) = False Then Exit Function
+        If openCon(ds, db) = False Then
+            PropDB.IsConnectionError = True
+            PropDB.IsIgnoreConnectionError = False
+            Exit Function
+        End If
 
         ' Server time is read so that update stamps share one clock across client PCs.
         Dim cmd As New SqlCommand("Select GetDate() as DateStr", con)
@@ -150,6 +154,7 @@ Public Class cAdo_FcV2
                     IsRetry = True
                     Err.Clear()
                 Else
+                    con = Nothing
                     Return False
                 End If
             End If
