@@ -221,7 +221,7 @@ Public Class cCashRiyosya
 	'*      : sortType As Integer                  			(省略時 0:なし)	0:なし 1:Key 2:仮名氏名
 	'*	結果：該当する保険証のレコードセット配列
 	'*******************************************************************************
-	Public Sub ExecSelect(ByVal cr() As cCashRiyosya, ByVal sl() As Integer, Optional ByVal yomi As Integer = 1, Optional ByVal sortType As Integer = 0, Optional ByVal isIncludeMuko As Boolean = False)
+	Public Sub ExecSelect(ByVal cr() As cCashRiyosya, ByRef sl() As Integer, Optional ByVal yomi As Integer = 1, Optional ByVal sortType As Integer = 0, Optional ByVal isIncludeMuko As Boolean = False)
 		Dim cnt As Integer
 		Dim isOK As Boolean
 		Dim i As Integer
