@@ -207,7 +207,7 @@ Public Class cItemData
                 '----- カレンダー
             ElseIf .画面_項目タイプ = "MyCalendar" Then
                 myDt = CType(.画面_コントロール, MyCalendar)
-                myDt._Myデフォルト日付 = CType(getTextValue(item, dataInstance), DateTime)
+                myDt._Myデフォルト日付 = CType(.FI_項目.GetValue(dataInstance), DateTime)
 
                 '----- チェックボックス 
             ElseIf .画面_項目タイプ = "CheckBox" Then
@@ -235,12 +235,12 @@ Public Class cItemData
             If .画面_項目タイプ = "TextBox" Then    '"TextBox" ,"RadioButton",..
                 Dim myTb As TextBox
                 myTb = CType(.画面_コントロール, TextBox)
-                ' CDate raises an exception on empty or non-date text. CInt(Val(...)) reads
-                ' leading digits and gives 0 otherwise, so "12abc" becomes 12 and "abc" becomes 0.
+                ' Empty text stores the null marker. CDate raises an exception on non-date text. CInt(Val(...))
+                ' reads leading digits and gives 0 otherwise, so "12abc" becomes 12 and "abc" becomes 0.
                 If .DB_タイプ = "datetime" Then
-                    .FI_項目.SetValue(dataInstance, CDate(myTb.Text))
+                    .FI_項目.SetValue(dataInstance, If(myTb.Text = "", DateTime.MinValue, CDate(myTb.Text)))
                 ElseIf .DB_タイプ = "int" Then
-                    .FI_項目.SetValue(dataInstance, CInt(Val(myTb.Text)))
+                    .FI_項目.SetValue(dataInstance, If(myTb.Text = "", Integer.MinValue, CInt(Val(myTb.Text))))
                 Else
                     .FI_項目.SetValue(dataInstance, myTb.Text)
                 End If
@@ -250,7 +250,7 @@ Public Class cItemData
                 Dim myMTb As MaskedTextBox
                 myMTb = CType(.画面_コントロール, MaskedTextBox)
                 If .DB_タイプ = "datetime" Then
-                    .FI_項目.SetValue(dataInstance, CDate(myMTb.Text))
+                    .FI_項目.SetValue(dataInstance, If(myMTb.Text = "", DateTime.MinValue, CDate(myMTb.Text)))
                 ElseIf .DB_タイプ = "int" Then
                     .FI_項目.SetValue(dataInstance, CInt(Val(myMTb.Text)))
                 Else
@@ -263,11 +263,13 @@ Public Class cItemData
                 myCb = CType(.画面_コントロール, ComboBox)
                 If myCb.DropDownStyle = ComboBoxStyle.DropDownList Then
                     ' No selection stores the empty marker: DateTime.MinValue for datetime,
-                    ' otherwise an empty string.
+                    ' Integer.MinValue for int, otherwise an empty string.
                     If myCb.SelectedIndex < 0 Then
                         '"datetime", Integer, 文字列(enum(or temp)を含む),
                         If .DB_タイプ = "datetime" Then
                             .FI_項目.SetValue(dataInstance, DateTime.MinValue)
+                        ElseIf .DB_タイプ = "int" Then
+                            .FI_項目.SetValue(dataInstance, Integer.MinValue)
                         Else
                             .FI_項目.SetValue(dataInstance, "")
                         End If
