@@ -126,6 +126,8 @@ Partial Public Class cListRecord
             Dim lowCNT_rec10 As Integer = 0
             Dim lowCNT_rec11 As Integer = 0
             Dim lowCNT_rec04 As Integer = 0
+            Dim lowCNT_rec03 As Integer = 0
+            Dim lowCNT_rec12 As Integer = 0
 
             Dim comp介護 As Double = 0
             Dim comp訪問 As Double = 0
@@ -146,6 +148,10 @@ Partial Public Class cListRecord
                         lowCNT_rec11 += 1
                     Case "04"
                         lowCNT_rec04 += 1
+                    Case "03", "13"
+                        lowCNT_rec03 += 1
+                    Case "12"
+                        lowCNT_rec12 += 1
 
 
                 End Select
@@ -159,7 +165,11 @@ Partial Public Class cListRecord
             comp訪問 = lowCNT_rec10 / m食_Max
             comp特別 = lowCNT_rec11 / m特定_Max
             Max添付数 = lowCNT_rec04 / m4_Max支援を越えた回数
-            Dim listComp() As Double = {comp介護, comp訪問, comp特別, Max添付数}
+            Dim comp緊急 As Double = 0
+            Dim compサービス As Double = 0
+            If m特別療養_Max > 0 Then comp緊急 = lowCNT_rec03 / m特別療養_Max
+            If mサービス_Max > 0 Then compサービス = lowCNT_rec12 / mサービス_Max
+            Dim listComp() As Double = {comp介護, comp訪問, comp特別, Max添付数, comp緊急, compサービス}
             For Each cntPage支援を越えた回数 In listComp
                 If cntPage支援を越えた回数 > Max添付ファイル数 Then Max添付ファイル数 = cntPage支援を越えた回数
             Next
@@ -237,6 +247,7 @@ Partial Public Class cListRecord
             CNT = 1
             lowCNT_rec11 = 1
             Dim lowCNT_rec04seq As Integer = 1
+            Dim cnt12Page As Integer = 0
             lowCNT_rec04 = 1
             Dim listNo As Integer = 0
             Dim cnt食Max支援を越えた回数 As Integer = 0
@@ -267,13 +278,13 @@ Partial Public Class cListRecord
 
                     Case "03", "13"
 
-                        ' Records of types "03", "13" and "12" are always written to page 0.
-                        ' icpageNo counts overflow here but is not used for placement.
+                        ' Once a page's slots for "03" and "13" are full, icpageNo moves to the
+                        ' next page.
                         If m特別療養_Max + 1 = lowCNT_rec04seq Then
-                            icpageNo = icpageNo + 1
+                            If m特別療養_Max > 0 Then icpageNo = icpageNo + 1
                             lowCNT_rec04seq = 1
                         End If
-                        m被保険者List(0).ListOfRecord.Item(m療養_Max + lowCNT_rec04seq) = bwith_rec
+                        m被保険者List(icpageNo).ListOfRecord.Item(m療養_Max + lowCNT_rec04seq) = bwith_rec
                         lowCNT_rec04seq += 1
 
                     Case "04"
@@ -311,11 +322,13 @@ Partial Public Class cListRecord
                         m被保険者List(cnt請求Max支援を越えた回数).ListOfRecord.Item(m療養_Max + m特別療養_Max + m4_Max支援を越えた回数 + m食_Max + lowCNT_rec11) = bwith_rec
                         lowCNT_rec11 += 1
                     Case "12"
-                        If mサービス_Max + 2 = CNT Then
-                            icpageNo = icpageNo + 1
+                        ' A form with no slots of this type has nowhere to print the record.
+                        If mサービス_Max = 0 Then Continue For
+                        If mサービス_Max + 1 = CNT Then
+                            cnt12Page = cnt12Page + 1
                             CNT = 1
                         End If
-                        m被保険者List(0).ListOfRecord.Item(m療養_Max + m特別療養_Max + m4_Max支援を越えた回数 + m食_Max + m特定_Max + 0 + CNT) = bwith_rec
+                        m被保険者List(cnt12Page).ListOfRecord.Item(m療養_Max + m特別療養_Max + m4_Max支援を越えた回数 + m食_Max + m特定_Max + 0 + CNT) = bwith_rec
                         CNT += 1
 
                 End Select
@@ -363,6 +376,7 @@ Partial Public Class cListRecord
 
                 ' Lists without a public-funding entry stay empty and print nothing.
                 If listRecow.Count = 0 Then
+                    m印刷fileName += 1
                     Continue For
                 End If
                 Dim m印刷行数 As Integer = 0
