@@ -1081,8 +1081,8 @@ Partial Public Class cListRecord
             .FrameBold = 5
             .width = 98
             .height = 60
-            ' The era comes from the service month, not from the certification start date. The
-            ' end-date row below does the same.
+            ' The era starts from the service month and is replaced by the era of the
+            ' certification start date when one is set. The end-date row below does the same.
             .Text1 = Mid(fc.d日付関係.和暦YM(d請求期間), 1, 2)
             .TextAlignH = en.印刷セル_テキスト印刷位置.センター
         End With
@@ -1110,6 +1110,7 @@ Partial Public Class cListRecord
             ss = "  年  月  日"
         Else
             ss = Mid(fc.d日付関係.和暦YMD(d認定有効期間開始年月日), 3, 9)
+            cFirstCell.Text1 = Mid(fc.d日付関係.和暦YM(d認定有効期間開始年月日), 1, 2)
         End If
 
         ' Fixed at nine boxes of 56 = 504, framed as 112, 56, 112, 56, 112, 56 by the c2 steps
@@ -1175,6 +1176,7 @@ Partial Public Class cListRecord
             ss = "  年  月  日"
         Else
             ss = Mid(fc.d日付関係.和暦YMD(d認定有効期間終了年月日), 3, 9)
+            cFirstCell.Text1 = Mid(fc.d日付関係.和暦YM(d認定有効期間終了年月日), 1, 2)
         End If
 
         For i = 1 To 9
@@ -1280,8 +1282,8 @@ Partial Public Class cListRecord
             .width = 650
             strArray1 = MakeSentence(Data.サービス別名称, 17, vbCrLf, False)
             ' Grows the array to indices 0 to 3 so the reads below stay in range when MakeSentence
-            ' returns fewer lines. Any element past index 3 is dropped. The name prints elements 1
-            ' and 2; the address prints 0 to 2.
+            ' returns fewer lines. Any element past index 3 is dropped. Lines start at index 1: the
+            ' name prints elements 1 and 2; the address prints 1 to 3.
             ReDim Preserve strArray1(3)
             .Text1 = strArray1(1)
             .Text2 = strArray1(2)
@@ -1330,9 +1332,9 @@ Partial Public Class cListRecord
             .height -= 60
             strArray1 = MakeSentence(Data.住所, 19, vbCrLf, False)
             ReDim Preserve strArray1(3)
-            .Text1 = strArray1(0)
-            .Text2 = strArray1(1)
-            .Text3 = strArray1(2)
+            .Text1 = strArray1(1)
+            .Text2 = strArray1(2)
+            .Text3 = strArray1(3)
         End With
 
         c被保所在地 = c被保所在地.CellCopy(cFirstCell, pDataList, en.印刷セル_コピー方向.下, 1)
