@@ -11,7 +11,7 @@ Partial Public Class cListRecord
     Private Sub print様式3_4_支援事業者_入退所情報(ByRef pDataList As List(Of c印刷_Cell), ByVal yd As cRecord, ByVal ydSyukei As cRecord, ByRef endOfTop As Integer)
         Dim 入所年月日 As Date
         Dim 退所年月日 As Date
-        Dim 更新年月日 As Date
+        Dim 更新年月日 As Date = Date.Today
         Dim wkStr As String
 
         Dim 年 As String
