@@ -72,7 +72,7 @@ Partial Public Class cListRecord
             .NoFrame = True
             ' The six title characters stack 40 each, taking 240 in total. The start offset
             ' depends only on the row count.
-            If rowCounter < 5 Then
+            If rowCounter <= 5 Then
                 .top = .top + 30
             Else
                 .top = .top + 150
