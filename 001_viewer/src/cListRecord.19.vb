@@ -141,23 +141,23 @@ Partial Public Class cListRecord
         ' 軽減率
         If yd.Length >= 2 Then
             ' 予防の「月額報酬算定」、２つめと３つめは必ずブランクサービス
-            If yd(1).軽減率 > 0 Then
+            If yd(1) IsNot Nothing AndAlso yd(1).軽減率 > 0 Then
                 mRate = CLng(yd(1).軽減率)
             Else
-                If yd(0).軽減率 > 0 Then
+                If yd(0) IsNot Nothing AndAlso yd(0).軽減率 > 0 Then
                     mRate = CLng(yd(0).軽減率)
                 End If
             End If
             If yd.Length >= 3 Then
-                If yd(2).軽減率 > 0 Then
+                If yd(2) IsNot Nothing AndAlso yd(2).軽減率 > 0 Then
                     mRate = CLng(yd(2).軽減率)
                 End If
                 If yd.Length >= 4 Then
-                    If yd(3).軽減率 > 0 Then
+                    If yd(3) IsNot Nothing AndAlso yd(3).軽減率 > 0 Then
                         mRate = CLng(yd(3).軽減率)
                     End If
                     If yd.Length >= 5 Then
-                        If yd(4).軽減率 > 0 Then
+                        If yd(4) IsNot Nothing AndAlso yd(4).軽減率 > 0 Then
                             mRate = CLng(yd(4).軽減率)
                         End If
                     End If
@@ -166,7 +166,7 @@ Partial Public Class cListRecord
         ElseIf 1 = yd.Length Then
             ' With a single record its rate is used even when zero. An empty yd leaves the
             ' rate at 0.
-            mRate = CLng(yd(0).軽減率)
+            If yd(0) IsNot Nothing Then mRate = CLng(yd(0).軽減率)
         End If
         ' Right-aligns the rate in four characters, e.g. 25 gives "  25". A zero rate formats
         ' as empty with "####", so the boxes print blank. Rates longer than four digits keep
