@@ -47,13 +47,13 @@ Partial Public Class cListRecord
                         End If
 
                     Case "10"
-                        ' These are plain assignments, not sums, so when a beneficiary has several
-                        ' "10" records the last one's medical amounts win. Every "10" record is
+                        ' These are sums, so when a beneficiary has several "10" records their
+                        ' medical amounts add up. Every "10" record is
                         ' still added to the summary list and becomes its own print row.
-                        p.特定診療と特別療養費分_保険請求額 = Val(Record.保険分出来高医療費請求額)
-                        p.特定診療と特別療養費分_利用者負担額 = Val(Record.保険分出来高医療費利用者負担額)
-                        p.特定診療と特別療養費分_公費請求額 = Val(Record.公費1_保険分出来高医療費請求額) + Val(Record.公費2_保険分出来高医療費請求額) + Val(Record.公費3_保険分出来高医療費請求額)
-                        p.特定診療と特別療養費分_公費本人負担額 = Val(Record.公費1_保険分出来高医療費利用者負担額) + Val(Record.公費2_保険分出来高医療費利用者負担額) + Val(Record.公費3_保険分出来高医療費利用者負担額)
+                        p.特定診療と特別療養費分_保険請求額 += Val(Record.保険分出来高医療費請求額)
+                        p.特定診療と特別療養費分_利用者負担額 += Val(Record.保険分出来高医療費利用者負担額)
+                        p.特定診療と特別療養費分_公費請求額 += Val(Record.公費1_保険分出来高医療費請求額) + Val(Record.公費2_保険分出来高医療費請求額) + Val(Record.公費3_保険分出来高医療費請求額)
+                        p.特定診療と特別療養費分_公費本人負担額 += Val(Record.公費1_保険分出来高医療費利用者負担額) + Val(Record.公費2_保険分出来高医療費利用者負担額) + Val(Record.公費3_保険分出来高医療費利用者負担額)
                         p.集計行リスト.Add(Record)
                 End Select
             Next
