@@ -144,6 +144,9 @@ Partial Public Class cListRecord
                 .NoFrame = True
                 .height = height_B / 3
                 .Text1 = str開始年月日(i)
+                If list緊急時傷病名1(i)(1) <> "" Then
+                    .Text1 = VB.Mid(str開始年月日(i), 1, 1) & VB.Mid(fc.d日付関係.和暦YMD(Pinrt西暦年月日StrToData(list緊急時傷病名1(i)(1))), 1, 2)
+                End If
             End With
         Next
         ' The nine 60-wide cells form the date as two year digits, 年, two month digits, 月, two day
