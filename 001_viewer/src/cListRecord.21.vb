@@ -521,7 +521,11 @@ Partial Public Class cListRecord
                 .TextAlignH = en.印刷セル_テキスト印刷位置.センター
                 .NoFrame = True
                 .height = 30
-                .Text1 = 平成(ii)
+                If Str病名List(ii)(1) <> "" Then
+                    .Text1 = 丸数字(ii) & Mid(fc.d日付関係.和暦YMD(m共通情報.Pinrt西暦年月日StrToData(Str病名List(ii)(1))), 1, 2)
+                Else
+                    .Text1 = 平成(ii)
+                End If
             End With
         Next
 
