@@ -38,6 +38,7 @@ Partial Public Class cListRecord
 
         ' Groups are kept in first-seen order, and Nothing records are skipped.
         For i As Integer = 0 To TmpRecordListArray_In同じ保険者and事業者.Length - 1
+            If TmpRecordListArray_In同じ保険者and事業者(i) Is Nothing Then Continue For
             TmpInsurerRecordListArray_In同じ保険者and事業者 = New List(Of cRecord)
             For Each Re As cRecord In TmpRecordListArray_In同じ保険者and事業者(i)
                 If Re IsNot Nothing Then
