@@ -1068,6 +1068,7 @@ Partial Public Class cListRecord
             Next
             pDataList.Add(BufCell)
             'W居宅支援作成依頼届出年月日
+            W居宅支援作成依頼届出年月日 = Nothing
             If "" <> yd(ttt).居宅S計画作成依頼届出年月日 Then
                 W様式7_サービス提供年 = Left(yd(ttt).居宅S計画作成依頼届出年月日, 4)
                 W様式7_サービス提供月 = Mid(yd(ttt).居宅S計画作成依頼届出年月日, 5, 2)
@@ -1267,6 +1268,7 @@ Partial Public Class cListRecord
             End With
             NwCnt3 = CkCell3
 
+            W有効期間開始_ = Nothing
             If "" <> yd(ttt).認定有効期間_開始 Then
 
                 W様式7_サービス提供年 = Left(yd(ttt).認定有効期間_開始, 4)
@@ -1343,6 +1345,7 @@ Partial Public Class cListRecord
                 .Text1 = "から"
             End With
 
+            W有効期間終了 = Nothing
             If "" <> yd(ttt).認定有効期間_終了 Then
 
                 W様式7_サービス提供年 = Left(yd(ttt).認定有効期間_終了, 4)
