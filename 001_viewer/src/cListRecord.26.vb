@@ -13,6 +13,7 @@ Partial Public Class cListRecord
         Dim sw As Integer
         For Each m In _MyList利用者毎_ソート(_MyList利用者毎)
             sw = 0
+            ReDim cr(19)
             ' Unused slots hold empty records, not Nothing.
             For i As Integer = 0 To 19
                 cr(i) = New cRecord
@@ -21,6 +22,7 @@ Partial Public Class cListRecord
             For Each r As cRecord In m.ListOfRecord
                 Select Case r._給付管理票明細行番号
                     Case "01"
+                        If sw > UBound(cr) Then ReDim Preserve cr(sw)
                         cr(sw) = r
                         sw += 1
                     Case "99"
@@ -37,6 +39,7 @@ Partial Public Class cListRecord
                         Call print様式11_Detail(ListOf_c印刷_Cell, ItemCount, cr, Detail_Count)
                         Call print様式11_Footer(ListOf_c印刷_Cell, ItemCount, r, Detail_Count)
                     Case Else
+                        If sw > UBound(cr) Then ReDim Preserve cr(sw)
                         cr(sw) = r
                         sw += 1
                 End Select
