@@ -821,9 +821,9 @@ Partial Public Class cListRecord
         With cell
             .height = セル2段高
             .width = 270
-            .Text1 = "平成"
-            ' The era label is fixed text. Only the part of the 和暦YM text from the third character
-            ' on comes from the date.
+            .Text1 = Mid(fc.d日付関係.和暦YM(審査年月), 1, 2)
+            ' The era label is the first two characters of the 和暦YM text. The part from the third
+            ' character on follows it.
             .Text2 = Space(5) & Mid(fc.d日付関係.和暦YM(審査年月), 3)
             .TextAlignH = 印刷セル_テキスト印刷位置.左寄せ
         End With
@@ -848,7 +848,7 @@ Partial Public Class cListRecord
 
         With cell
             .width = 270
-            .Text1 = "平成"
+            .Text1 = Mid(fc.d日付関係.和暦YM(ed), 1, 2)
             .Text2 = Space(5) & Mid(fc.d日付関係.和暦YM(ed), 3)
             .TextAlignH = 印刷セル_テキスト印刷位置.左寄せ
         End With
@@ -995,7 +995,7 @@ Partial Public Class cListRecord
             .Text1 = "１．"
             .TextAlignH = 印刷セル_テキスト印刷位置.左寄せ
 
-            ' Only codes "1" and "3" get a circle in this group.
+            ' Codes "1", "2" and "3" circle the matching option in this group.
             If "1" = yd.居宅S計画作成区分コード Then
                 .WithCircle = 20
             End If
@@ -1020,6 +1020,10 @@ Partial Public Class cListRecord
             .width = 60
             .Text1 = "２．"
             .TextAlignH = 印刷セル_テキスト印刷位置.左寄せ
+
+            If "2" = yd.居宅S計画作成区分コード Then
+                .WithCircle = 20
+            End If
 
         End With
 
