@@ -44,7 +44,7 @@ Partial Public Class cListRecord
         wMonth = Mid(d.提出年月日, 5, 2)
         ' Year is read from characters 1 to 4 of 提出年月日 and month from 5 to 6. The day is always
         ' the 1st.
-        TargetDate = CDate(wDate + "/" + wMonth + "/01 00:00:00")
+        If "" <> d.提出年月日 Then TargetDate = CDate(wDate + "/" + wMonth + "/01 00:00:00")
 
         cel = cel.CellCopy(cel, pDataList, en.印刷セル_コピー方向.下, 1)
 
@@ -52,8 +52,8 @@ Partial Public Class cListRecord
             cel.Text1 = "平成  年　月提出分"
         Else
             ' Era year and month are cut from the 和暦YM result at characters 3-4 and 6-7, so both
-            ' depend on that result keeping a fixed width. The era name is written as fixed text.
-            cel.Text1 = "平成" + Mid(fc.d日付関係.和暦YM(TargetDate), 3, 2) + "年" + Mid(fc.d日付関係.和暦YM(TargetDate), 6, 2) + "月提出分"
+            ' depend on that result keeping a fixed width. The era name is its first two characters.
+            cel.Text1 = Mid(fc.d日付関係.和暦YM(TargetDate), 1, 2) + Mid(fc.d日付関係.和暦YM(TargetDate), 3, 2) + "年" + Mid(fc.d日付関係.和暦YM(TargetDate), 6, 2) + "月提出分"
         End If
 
         cel.Fontsize = 11
