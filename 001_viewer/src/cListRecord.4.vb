@@ -420,7 +420,7 @@ Partial Public Class cListRecord
         Dim v要介護状態区分コード As Double
         v要介護状態区分コード = Val(code)
         If v要介護状態区分コード = 1 Then Return "非該当"
-        If v要介護状態区分コード = 2 Then Return "経過的要介護"
+        If v要介護状態区分コード = 11 Then Return "経過的要介護"
         If v要介護状態区分コード = 12 Then Return "要支援１"
         If v要介護状態区分コード = 13 Then Return "要支援２"
         If v要介護状態区分コード = 21 Then Return "要介護１"
