@@ -729,7 +729,7 @@ Partial Public Class cListRecord
         m給付管理_修正件数 = 0
         m給付管理_取消件数 = 0
 
-        ' curNo advances once per user, so each user owns one slot. Several "99" rows for the same
+        ' curNo advances once per user with a "99" row, so each such user owns one slot. Several "99" rows for the same
         ' user write into the same slot, add to 単位数 and count once each.
         For Each pReps In Me._MyList利用者毎_ソート(Me._MyList利用者毎)
             For Each pRe In pReps.ListOfRecord
@@ -772,7 +772,7 @@ Partial Public Class cListRecord
                 Else
                 End If
             Next
-            curNo += 1
+            If UBound(Me.m給付管理一覧) = curNo Then curNo += 1
         Next
         Call Me.print様式11_一覧表_JOB印刷(Me.m給付管理一覧)
 
