@@ -582,7 +582,9 @@ Partial Public Class cListRecord
 
             ' p給付明細rowCnt - XC is the index of the first row added for this person, so only that
             ' row is flagged Is先頭行.
-            m給付明細_様式6_8_9_一覧List(p給付明細rowCnt - XC).Is先頭行 = True
+            If XC > 0 Then
+                m給付明細_様式6_8_9_一覧List(p給付明細rowCnt - XC).Is先頭行 = True
+            End If
 
         Next
 
