@@ -356,7 +356,7 @@ Public Class cRecord
             End If
 
             Str戻り値 = Str戻り値 & "《保険 合計》 緊急:" & Format(合計情報_保険緊急時施設療養費請求額, "00000") & " 診療:" & Format(合計情報_保険特定診療費請求額, "0000") & " 食居:" & Format(合計情報_保険特定入所者介護サービス費等請求額, "0000") & _
-                " 《保険 合計》緊急:" & Format(合計情報_公費1緊急時施設療養費請求額, "00000") & " 診療:" & Format(合計情報_公費1特定診療費請求額, "0000") & " 食居:" & Format(合計情報_公費1特定入所者介護サービス費請求額, "0000")
+                " 《公費1 合計》緊急:" & Format(合計情報_公費1緊急時施設療養費請求額, "00000") & " 診療:" & Format(合計情報_公費1特定診療費請求額, "0000") & " 食居:" & Format(合計情報_公費1特定入所者介護サービス費請求額, "0000")
 
         ElseIf "02" = _レコード種別コード Then
             Str戻り値 = Str戻り値 & "【02:明細情報】"
@@ -390,7 +390,7 @@ Public Class cRecord
             End If
         ElseIf "11" = _レコード種別コード Then
             Str戻り値 = Str戻り値 & "【11:特定入所者費】" & IIf("99" = 特定入所レコード順次番号, "《最終》", "(明細)")
-            Str戻り値 = Str戻り値 & サービスコード & サービス項目コード
+            Str戻り値 = Str戻り値 & サービス種類コード & サービス項目コード
             ' Mid from position 3 takes everything after the first two characters, so only a
             ' four-character item code can match: "1211" gives "11".
             If "11" = Mid(サービス項目コード, 3) Then
@@ -967,7 +967,7 @@ Public Class cRecord
         軽減率 = csvdata(8)
 
         サービス種類コード = csvdata(9)
-        軽減額_サービス名称 = Getサービス名称(軽減率 & サービス種類コード)
+        軽減額_サービス名称 = mComSub.Get_サービス種類名称(CInt(Val(サービス種類コード)))
 
         受領すべき利用者負担額の総額 = csvdata(10)
         軽減額 = csvdata(11)
