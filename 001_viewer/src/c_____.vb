@@ -22,6 +22,11 @@ Public MustInherit Class c画面_基本
     Public mBtn削除 As Button = Nothing
     Public mBtn印刷 As Button = Nothing
     Public mBtnクリア As Button = Nothing
+    Private mMyBtn登録 As MyButton = Nothing
+    Private mMyBtn変更 As MyButton = Nothing
+    Private mMyBtn削除 As MyButton = Nothing
+    Private mMyBtn印刷 As MyButton = Nothing
+    Private mMyBtnクリア As MyButton = Nothing
 
     ''' <summary>
     ''' 画面のオープン
@@ -206,23 +211,28 @@ Public MustInherit Class c画面_基本
             End If
 
         ElseIf TypeOf (ctl) Is MyButton Then
-            ' A MyButton is not stored in an mBtn field, so the SetForm...ボタン methods never change
-            ' its Enabled state after this.
+            ' A MyButton is stored in an mMyBtn field, so the SetForm...ボタン methods change its
+            ' Enabled state after this.
             Dim xCtl159 As MyButton = CType(ctl, MyButton)
             ' **** アクション関係 ****
             If ctlTag = "登録" Then
+                mMyBtn登録 = xCtl159
                 AddHandler xCtl159._MyClick, New EventHandler(AddressOf _myEventBtnNewClick)
                 xCtl159.Enabled = False
             ElseIf ctlTag = "変更" Then
+                mMyBtn変更 = xCtl159
                 AddHandler xCtl159._MyClick, New EventHandler(AddressOf _myEventBtnUpdClick)
                 xCtl159.Enabled = False
             ElseIf ctlTag = "削除" Then
+                mMyBtn削除 = xCtl159
                 AddHandler xCtl159._MyClick, New EventHandler(AddressOf _myEventBtnDelClick)
                 xCtl159.Enabled = False
             ElseIf ctlTag = "印刷" Then
+                mMyBtn印刷 = xCtl159
                 AddHandler xCtl159._MyClick, New EventHandler(AddressOf _myEventBtnPrtClick)
                 xCtl159.Enabled = False
             ElseIf ctlTag = "クリア" Then
+                mMyBtnクリア = xCtl159
                 AddHandler xCtl159._MyClick, New EventHandler(AddressOf _myEventBtnClrClick)
                 xCtl159.Enabled = False
             End If
@@ -323,6 +333,7 @@ Public MustInherit Class c画面_基本
         If mBtn登録 IsNot Nothing Then
             mBtn登録.Enabled = isEnabled
         End If
+        If mMyBtn登録 IsNot Nothing Then mMyBtn登録.Enabled = isEnabled
     End Sub
     Public Overridable Sub SetForm変更ボタン(ByVal isEnabled As Boolean)
         If mBtn変更 IsNot Nothing Then
@@ -333,6 +344,7 @@ Public MustInherit Class c画面_基本
             End If
             mBtn変更.Enabled = isEnabled
         End If
+        If mMyBtn変更 IsNot Nothing Then mMyBtn変更.Enabled = isEnabled AndAlso Getデータ_基本().更新キー <> ""
     End Sub
     Public Overridable Sub SetForm削除ボタン(ByVal isEnabled As Boolean)
         If mBtn削除 IsNot Nothing Then
@@ -341,6 +353,7 @@ Public MustInherit Class c画面_基本
             End If
             mBtn削除.Enabled = isEnabled
         End If
+        If mMyBtn削除 IsNot Nothing Then mMyBtn削除.Enabled = isEnabled AndAlso Getデータ_基本().更新キー <> ""
     End Sub
     Public Overridable Sub SetForm印刷ボタン(ByVal isEnabled As Boolean)
         If mBtn印刷 IsNot Nothing Then
@@ -349,11 +362,13 @@ Public MustInherit Class c画面_基本
             End If
             mBtn印刷.Enabled = isEnabled
         End If
+        If mMyBtn印刷 IsNot Nothing Then mMyBtn印刷.Enabled = isEnabled AndAlso Getデータ_基本().更新キー <> ""
     End Sub
     Public Overridable Sub SetFormクリアボタン(ByVal isEnabled As Boolean)
         If mBtnクリア IsNot Nothing Then
             mBtnクリア.Enabled = isEnabled
         End If
+        If mMyBtnクリア IsNot Nothing Then mMyBtnクリア.Enabled = isEnabled
     End Sub
 
     '画面が閉じられるとき((mbase_FCを閉じる時などもここを呼びこむ))
@@ -401,15 +416,15 @@ Public MustInherit Class c画面_基本
                 End If
                 Return True
             End If
-            xRet_IsExecute = Screen2Data()
+            xRet_IsExecute = Screen2Data() Or cmd = "クリア"
             If xRet_IsExecute = True Then
                 ' Print skips IsDataOK and the question. vAns keeps its Yes default, so a
                 ' successful Screen2Data leads straight to InvokePrintData.
                 If cmd = "印刷" Then
                 Else
-                    ' isNew is True only for register. Delete and clear are checked as an existing
-                    ' record, so a failed check blocks them too.
-                    xRet_IsExecute = IsDataOK(cmd = "登録")
+                    ' isNew is True only for register. Delete is checked as an existing record, so a
+                    ' failed check blocks it too. Clear is not checked.
+                    xRet_IsExecute = (cmd = "クリア") OrElse IsDataOK(cmd = "登録")
                     If xRet_IsExecute = True Then
                         If cmd = "変更" Or cmd = "印刷" Then
                             vAns = MsgBox(String.Format("データが更新されています。変更しますか？", cmd), MsgBoxStyle.YesNoCancel)
