@@ -183,6 +183,7 @@ Public Class cデータ_自社
             Me.Old委託者コード = Me.委託者コード
             Me.委託者名上 = .GetString("委託者名上")
             Me.Old委託者名上 = Me.委託者名上
+            Me.委託者名下 = .GetString("委託者名下")
             Me.Old委託者名下 = Me.委託者名下
             Me.取引銀行番号 = .GetString("取引銀行番号")
             Me.Old取引銀行番号 = Me.取引銀行番号
