@@ -321,6 +321,7 @@ Err0:
         .Clear()
         For Each data As T In dataList
           Dim view As cデータ_基本 = CType(CType(data, Object), cデータ_基本)
+          If view Is Nothing Then Exit For
           For i As Integer = 0 To viewTagArr.Length - 1
             Dim isFind As Boolean = False
             Dim item As System.Reflection.FieldInfo = Nothing
@@ -353,7 +354,10 @@ Err0:
   End Function
   ' View選択時にデータ取得
   Public Overridable Sub View2Data(lv As ListView, viewList() As cデータ_基本)
-    If lv.SelectedIndices.Count = 0 Then If _IsDebug() Then MsgBox("cデータ_基本:View2Data() : 行が未選択") : Stop
+    If lv.SelectedIndices.Count = 0 Then
+      If _IsDebug() Then MsgBox("cデータ_基本:View2Data() : 行が未選択") : Stop
+      Exit Sub
+    End If
     ' The selected row index is used directly into viewList, so the view rows must be in viewList
     ' order.
     CopyTo(viewList(lv.SelectedIndices(0)), Me)
@@ -446,6 +450,7 @@ Err0:
   Public Overridable Sub Combo2Data(combo As System.Windows.Forms.ComboBox, comboList() As cデータ_基本)
     If combo.SelectedIndex < 0 Then
       If _IsDebug() Then MsgBox("cデータ_基本:Combo2Data() : 行が未選択") : Stop
+      Exit Sub
     End If
     ' The combo's selected index is used directly into comboList, so the combo entries must line
     ' up one-to-one with the list.
@@ -455,6 +460,7 @@ Err0:
   Public Overridable Sub Combo2Data(ListBox1 As System.Windows.Forms.ListBox, comboList() As cデータ_基本)
     If ListBox1.SelectedIndex < 0 Then
       If _IsDebug() Then MsgBox("cデータ_基本:Combo2Data() : 行が未選択") : Stop
+      Exit Sub
     End If
     ' The list box's selected index is used directly into comboList, so its entries must line up
     ' one-to-one with the list.
