@@ -71,7 +71,7 @@ Partial Public Class c請求viewer_データ読み込み : Inherits c画面_基�
                 .treevファイル.Nodes.Clear()
                 Call ツリービュー表示(起動時データパス)
                 .btnフロッピー.Enabled = False
-                .btn実行.Enabled = True
+                .btn実行.Enabled = (List_CSVファイルリスト.Count <> 0)
                 .btn伝送.Enabled = True
                 .cmbフロッピー.Enabled = True
                 .btn更新.Enabled = True
@@ -95,7 +95,7 @@ Partial Public Class c請求viewer_データ読み込み : Inherits c画面_基�
                     Call ツリービュー表示(伝送データパス)
                     .btn伝送.Enabled = False
                     .btnフロッピー.Enabled = True
-                    .btn実行.Enabled = True
+                    .btn実行.Enabled = (List_CSVファイルリスト.Count <> 0)
                     .cmbフロッピー.Enabled = False
                     .btn更新.Enabled = False
 
@@ -160,8 +160,8 @@ Partial Public Class c請求viewer_データ読み込み : Inherits c画面_基�
 
                 Next
 
-                ' The whole list is replaced with every CSV under csvfiles, not only those
-                ' from these archives; nothing here deletes earlier extractions.
+                ' The whole list is replaced with every CSV under csvfiles; Lzh解凍 empties
+                ' csvfiles first, so only CSVs from these archives are listed.
                 List_CSVファイルリスト = Lzh解凍(List_LZHファイルリスト)
 
             Else
@@ -225,9 +225,10 @@ Partial Public Class c請求viewer_データ読み込み : Inherits c画面_基�
         ' Archives are unpacked under the application folder, not next to the source archives.
         ZipFilePath = My.Application.Info.DirectoryPath & "\csvfiles"
 
-        If System.IO.Directory.Exists(ZipFilePath) = False Then
-            System.IO.Directory.CreateDirectory(ZipFilePath)
+        If System.IO.Directory.Exists(ZipFilePath) Then
+            System.IO.Directory.Delete(ZipFilePath, True)
         End If
+        System.IO.Directory.CreateDirectory(ZipFilePath)
 
         For Each file As List(Of String) In p_LzhFilesList
 
