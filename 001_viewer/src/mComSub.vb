@@ -21,7 +21,7 @@ Module mComSub
                 Or TypeOf ctl Is GroupBox _
                 Or TypeOf ctl Is TabControl _
                 Or TypeOf ctl Is TableLayoutPanel Then
-                list.AddRange(GetChildControlsList(ctl))
+                list.AddRange(GetChildControlsList(ctl, isSetTagOnly))
             Else
                 If isSetTagOnly = False OrElse ctl.Tag IsNot Nothing Then
                     If TypeOf ctl Is ListView = False Then
