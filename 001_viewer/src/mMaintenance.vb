@@ -212,7 +212,7 @@ Module mMaintenance
         ' The done-mark is written only after the initialisation returns, so a failure there
         ' leaves the patch to run again.
         ad.GetRs_Update("K_管理情報", "")
-        ad.SetString(iItemNm, String.Format("済,{0}", d日付関係.西暦YMDHMS(Date.MinValue)))
+        ad.SetString(iItemNm, String.Format("済,{0}", d日付関係.西暦YMDHMS(Date.Now)))
         ad.Update()
     End Sub
 
