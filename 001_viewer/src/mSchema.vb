@@ -36,6 +36,7 @@ Module mSchema
         Dim jx As Integer
         Dim Cols As Integer
         Dim wk1 As String
+        ReDim SchemaAllTables(0)
         For ix = 0 To CreateSql.Length - 1
             rec = CreateSql(ix)
 
@@ -73,8 +74,9 @@ Module mSchema
                 If (InStr(rec, "[") > 0) And (InStr(rec, "]") > 0) Then
                     ' The column name is the text between the first "[" and the first "]".
                     SchemaAllTables(jx).cols(Cols).colName = Mid(rec, InStr(rec, "[") + 1, InStr(rec, "]") - InStr(rec, "[") - 1)
+                    Dim wkType As String = LCase(Mid(rec, InStr(rec, "]") + 1))
 
-                    If InStr(LCase(rec), "varchar") > 0 Then
+                    If InStr(wkType, "varchar") > 0 Then
                         SchemaAllTables(jx).cols(Cols).colType = "varchar"
                         If (InStr(rec, "(") > 0) And (InStr(rec, ")") > 0) Then
                             ' Val reads the leading digits after the first "(", so "(30) COLLATE"
@@ -82,13 +84,13 @@ Module mSchema
                             SchemaAllTables(jx).cols(Cols).colLen = Val(Mid(rec, InStr(rec, "(") + 1))
                         End If
 
-                    ElseIf InStr(LCase(rec), "int") > 0 Then
+                    ElseIf InStr(wkType, "int") > 0 Then
                         SchemaAllTables(jx).cols(Cols).colType = "int"
 
-                    ElseIf InStr(LCase(rec), "datetime") > 0 Then
+                    ElseIf InStr(wkType, "datetime") > 0 Then
                         SchemaAllTables(jx).cols(Cols).colType = "datetime"
 
-                    ElseIf InStr(LCase(rec), "uniqueidentifier") > 0 Then
+                    ElseIf InStr(wkType, "uniqueidentifier") > 0 Then
                         SchemaAllTables(jx).cols(Cols).colType = "uniqueidentifier"
 
                     End If
