@@ -254,18 +254,17 @@ Public Module m預り金Cash
 		End If
 
 
-		' riyosyaJohoDate is a new empty local on each call, so isUpdate returns True here every
-		' time and timeTmp becomes the management table's 利用者情報_更新日, used as the lower bound of
-		' the incremental read.
-		Dim riyosyaJohoDate As DateTime = Nothing
+		' riyosyaJohoDate is the 利用者情報_更新日 seen at the previous load and is used as the lower
+		' bound of the incremental read; mRiyosyaJohoDate takes the new date after the read.
+		Dim riyosyaJohoDate As DateTime = mRiyosyaJohoDate
 		timeTmp = riyosyaJohoDate
 		If isUpdate(RiyosyaJoho_更新日, timeTmp) Then
-			If mIsRefresh Then
+			If mIsRefresh Or mAdo.isNullDate(riyosyaJohoDate) Then
 			Load_RiyosyaRireki(mRiyosya)
 			Else
-			Load_RiyosyaRireki(mRiyosya, d日付関係.西暦YMDHMS(timeTmp))
+			Load_RiyosyaRireki(mRiyosya, d日付関係.西暦YMDHMS(riyosyaJohoDate))
 			End If
-			riyosyaJohoDate = timeTmp
+			mRiyosyaJohoDate = timeTmp
 		End If
 
 		mIsRefresh = False
@@ -655,7 +654,7 @@ Public Module m預り金Cash
 				End If
 				adoObj.MoveNext()
 				iCntRiyosya = iCntRiyosya + 1
-				If iCntRiyosya > 50 Then
+				If iCntRiyosya > 50 And bHint = False Then
 					bHint = True
 					iMax = UBound(mRiyosya)
 					pg = New cProgress
@@ -784,7 +783,7 @@ Public Module m預り金Cash
 				If JigyosyoNo43 = "" Or JigyosyoNo43 = jigyosyono Then
 					' The first character of KanaSei is turned into half-width katakana so
 					' hiragana and full-width surnames match the half-width row.
-					If yomi <= 1 Or InStr(ws1, StrConv(StrConv(Mid(mRiyosya(i).KanaSei, 1, 1), VbStrConv.Katakana), VbStrConv.Narrow)) > 0 Then
+					If yomi <= 1 Or InStr(ws1, Mid(StrConv(StrConv(Mid(mRiyosya(i).KanaSei, 1, 1), VbStrConv.Katakana), VbStrConv.Narrow), 1, 1)) > 0 Then
 						If TantosyaId = "" Or TantosyaId = "無効" _
 								Or TantosyaId = mRiyosya(i).TantosyaId Then
 							' serviceType 0 takes all, 1 excludes 要支援１ and 要支援２, 2 takes only
@@ -869,6 +868,7 @@ Public Module m預り金Cash
 			' Unlike the other lists, banks and branches start at slot 0; ReDim to -1 gives an
 			' empty array so the For Each lookups find nothing.
 			ReDim BankJoho(-1)
+			ReDim SitenJoho(-1)
 		Else
 			ReDim BankJoho(100)
 			Dim iCntBank As Integer = 0
