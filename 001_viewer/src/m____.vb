@@ -179,8 +179,8 @@ Module m印刷処理
                             "行番号：" & gyoNo _
                             & "　ページ内リストクリア:１行でページはみ出しした場合" _
                         )
-                        ページ内Listlist = New List(Of List(Of m印刷処理.c複数行))
                     End If
+                    ページ内Listlist = New List(Of List(Of m印刷処理.c複数行))
 
                     ページ内List = New List(Of m印刷処理.c複数行)
                 Loop
@@ -301,8 +301,11 @@ Module m印刷処理
             End If
 
         Catch ex As Exception
-            ' Errors are swallowed and HasMorePages stays False, so the job ends without a
-            ' message.
+            ' On an error the job ends with a message and the end event is raised.
+            IsPrinting = False
+            e.HasMorePages = False
+            MsgBox("印刷エラー：" & ex.Message, MsgBoxStyle.OkOnly)
+            RaiseEvent _EndOfPrintPage()
             Exit Sub
         Finally
             fc.gグラフィック関係.Is単位_ミリ = False
@@ -722,9 +725,9 @@ L0:
         Dim fzen As Integer
 
         sen = Split(inSentence, splitChar)
-        ' Results start at index 1 and index 0 stays Nothing. More than 1024 output lines overflow
-        ' this array and throw.
-        Dim outSen(1024) As String
+        ' Results start at index 1 and index 0 stays Nothing. The array is sized for the most
+        ' lines the input can yield.
+        Dim outSen(Len(inSentence) + UBound(sen) + 1) As String
         JB = 0
         For il = 0 To UBound(sen)
             sl = 0
