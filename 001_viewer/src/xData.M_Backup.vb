@@ -187,9 +187,10 @@ Friend Module mBackup
 					If tableName.ToUpper = "CreateTable.SQL".ToUpper Then
 						Continue For
 					End If
-					' The result is ignored; rows are inserted whether or not the table was
-					' recreated.
+					' A table that cannot be recreated is skipped, so rows are only inserted
+					' into a recreated table.
 					If mMaintenance.ReCreateTable(tableName) = False Then
+						Continue For
 					End If
 					If lblMsg Is Nothing = False Then
 						lblMsg.Text = String.Format("{0}を読込んでいます...", tableName)
