@@ -208,6 +208,7 @@ Public Class ReturnHandler
                                 MessageBoxIcon.Warning)
                             終了フラグ = 1
                             Application.Exit()
+                            Exit Sub
                         End If
                         currentRowN = currentRowN + 1
                     End If
@@ -220,8 +221,8 @@ Public Class ReturnHandler
             Dim jpcalendar As System.Globalization.Calendar = New System.Globalization.JapaneseCalendar()
             Dim ja As New System.Globalization.CultureInfo("ja-JP", True)
             ja.DateTimeFormat.Calendar = jpcalendar
-            ' The era comes from 1 January of the month's year. Example: 201204 gives 平成24年04月分.
-            Dim myDate As New DateTime(Left(ちゃっくん, 4), 1, 1)
+            ' The era comes from the first day of the month. Example: 201204 gives 平成24年04月分.
+            Dim myDate As New DateTime(Left(ちゃっくん, 4), Mid(ちゃっくん, 5, 2), 1)
             Dim 年号 As String = myDate.ToString("ggyy年", ja)
             ' The month string is compared numerically. 201203 and earlier are labelled ver3, and
             ' 201204 and later ver4.
@@ -268,7 +269,7 @@ Public Class ReturnHandler
         Dim ja As New System.Globalization.CultureInfo("ja-JP")
         ja.DateTimeFormat.Calendar = jpcalendar
         Wareki = ya1.ToString("yyMM", ja)
-        Using writer As New StreamWriter(Fname & "\" & "K" & Wareki & "_" & "99.csv")
+        Using writer As New StreamWriter(Fname & "\" & "K" & Wareki & "_" & "99.csv", False, System.Text.Encoding.GetEncoding("Shift_JIS"))
             writer.NewLine = vbCrLf ' as on Windows on every platform: 008 splits the merged file on vbCrLf
 
             For Each kobun As ClaimRecord In 出力構造体
