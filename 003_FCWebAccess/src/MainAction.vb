@@ -244,7 +244,7 @@ Module MainAction
                 Dim workBuff As String = CmdArgs(0)
                 ' CmdArgs(0) is the command word from Main. Only "pkn" carries a parameter, and
                 ' that one value feeds all four modes.
-                Select Case workBuff
+                Select Case workBuff.ToLower
                     Case "pkn"                      'パッケージ１コマンド
                         isFc_file = False
                         'パッケージ１　コマンド
@@ -410,7 +410,7 @@ Module MainAction
 #End Region
 #Region "送信処理と復帰処理"
                     WriteTraceLog("送信開始", Nothing, "デバッグ", True)
-                    ' Sends every zip in strSendFileNames; ret is the reply to the last one sent.
+                    ' Sends every zip in strSendFileNames; ret is the first failing reply, or the last reply when all succeed.
                     ret = UploadUpdateFile_(jigyosho_num, cloud_id)
                     WriteTraceLog("送信完了", Nothing, "デバッグ", True)
                     '戻り値
@@ -697,9 +697,9 @@ Module MainAction
                     Dim buffers(chunkSize - 1) As Byte
                     Dim bytes As Integer = 1
                     'ファイルストリームリソースの生成
-                    Dim fs As FileStream = New FileStream(filename, FileMode.Create)
+                    Using fs As FileStream = New FileStream(filename, FileMode.Create)
                     'バッファ読み込み
-                    ssl.Read(buffers, 0, chunkSize)
+                    SkipHttpHeader(ssl)
                     Dim debugoutput As String = System.Text.Encoding.UTF8.GetString(buffers)
                     'ファイル内へバッファの読み込み分書き込み
                     While 0 < bytes
@@ -707,6 +707,7 @@ Module MainAction
                         fs.Write(buffers, 0, bytes)
                     End While
                     fs.Close()
+                    End Using
                 Catch ex As ArgumentException
                     WriteTraceLog("予期せぬエラー：", ex, "", False)
                     is通信エラー = True
@@ -720,6 +721,21 @@ Module MainAction
         End Try
         Return ret
     End Function
+
+    Private Sub SkipHttpHeader(ByVal s As Stream)
+        Dim matched As Integer = 0
+        While matched < 4
+            Dim b As Integer = s.ReadByte()
+            If b < 0 Then Exit While
+            If b = If(matched Mod 2 = 0, 13, 10) Then
+                matched += 1
+            ElseIf b = 13 Then
+                matched = 1
+            Else
+                matched = 0
+            End If
+        End While
+    End Sub
 
     ''' <summary>
     ''' POSTs jn, ci, ver and addpostData as a form. Returns the last line of the reply, trimmed, or
@@ -778,19 +794,20 @@ Module MainAction
 
     Private Function ExecResetFacl(jgNum As String, cId As String, 管理者ID As String, 管理者PW As String) As String
         Dim uri As New Uri(strURLresetfacl)
-        Dim その他 As String = "&ad=" & 管理者ID & "&pw=" & 管理者PW
+        Dim その他 As String = "&ad=" & 管理者ID & "&pw=" & Uri.EscapeDataString(管理者PW)
         Dim logname As String = "del"
         Return PostStreem(jgNum, cId, uri, その他, logname)
     End Function
 
     ''' <summary>
     ''' Uploads each recorded zip on its own connection as multipart/form-data. Returns the first
-    ''' four characters of the reply to the last zip sent.
+    ''' four characters of the first reply that is not "0000", or of the last reply when all succeed.
     ''' </summary>
     Private Function UploadUpdateFile_(ByVal jgNum As String, ByVal cId As String) As String
         'アップロード
         Dim printFolder As String
         Dim ret_str As String = ""
+        Dim isFirstReply As Boolean = True
         printFolder = My.Application.Info.DirectoryPath
         For Each crrFilename As String In strSendFileNames
             'ufファイルの存在チェック
@@ -799,6 +816,7 @@ Module MainAction
                 Return "0000"
             End If
             Dim strZipFilename As String = Path.GetFileName(crrFilename)
+            Dim crr_ret As String = ""
             ' Millisecond tick count as the boundary; it must not occur inside the zip bytes.
             Dim delimiter As String = System.Environment.TickCount.ToString()
             Dim uri As New Uri(strURLupload)
@@ -828,7 +846,7 @@ Module MainAction
                     Try
                         'ヘッダ書き込み
                         Dim bwS As New BinaryWriter(sslS)
-                        bwS.Write(enc.GetBytes("POST " & uri.PathAndQuery & " HTTP/1.1" & ControlChars.CrLf))
+                        bwS.Write(enc.GetBytes("POST " & uri.PathAndQuery & " HTTP/1.0" & ControlChars.CrLf))
                         bwS.Write(enc.GetBytes("HOST: " & uri.Host & ControlChars.CrLf))
                         bwS.Write(enc.GetBytes("Content-Type:multipart/form-data; boundary=""" & delimiter & """" & ControlChars.CrLf))
                         bwS.Write(enc.GetBytes("Content-Length:" & length & ControlChars.CrLf))
@@ -862,7 +880,7 @@ Module MainAction
                         ' A last line shorter than four characters throws
                         ' ArgumentOutOfRangeException. The handler below catches it and sets the
                         ' communication-error flag.
-                        ret_str = sbS.ToString().Substring(0, 4)
+                        crr_ret = sbS.ToString().Substring(0, 4)
                     Catch ex As ArgumentException
                         WriteTraceLog("予期せぬエラー：", ex, "", False)
                         is通信エラー = True
@@ -875,6 +893,8 @@ Module MainAction
                 WriteTraceLog("予期せぬエラー：", ex, "", False)
             End Try
             fsZip.Close()
+            If isFirstReply OrElse ret_str = "0000" Then ret_str = crr_ret
+            isFirstReply = False
         Next
         Return ret_str
     End Function
@@ -1112,7 +1132,7 @@ Module MainAction
                 Try
                     'ヘッダ書き込み
                     Dim bw As New BinaryWriter(ssl)
-                    bw.Write(enc.GetBytes("POST " & uri.PathAndQuery & " HTTP/1.1" & ControlChars.CrLf))
+                    bw.Write(enc.GetBytes("POST " & uri.PathAndQuery & " HTTP/1.0" & ControlChars.CrLf))
                     bw.Write(enc.GetBytes("HOST: " & uri.Host & ControlChars.CrLf))
                     bw.Write(enc.GetBytes("Content-Type:multipart/form-data; boundary=""" & delimiter & """" & ControlChars.CrLf))
                     bw.Write(enc.GetBytes("Content-Length:" & length & ControlChars.CrLf))
@@ -1643,6 +1663,7 @@ Module MainAction
 
         Catch ex As Exception
             WriteTraceLog("予期せぬエラー：", ex, "", False)
+            errRet = INNERRET_DOWNLOAD_EXCEPTION
         End Try
         Return errRet & ret2
 
@@ -1753,7 +1774,7 @@ Module MainAction
 
     ''' <summary>
     ''' Resets the facility on the server using the administrator id and password from CmdArgs(1)
-    ''' and (2). The empty handler at the end means an exception prints nothing and logs nothing.
+    ''' and (2). An exception is logged and reported with the exception code.
     ''' </summary>
     Private Sub FcWebReset(ByVal CmdArgs() As String)
         '戻り値
@@ -1797,7 +1818,10 @@ Module MainAction
                 ReturnWriteLine(String.Concat(innerret, ret))
             End Using
         Catch ex As Exception
-
+            WriteTraceLog("予期せぬエラー：", ex, "", False)
+            innerret = INNERRET_FCCERT_EXCEPTION
+            ret = "0000"
+            ReturnWriteLine(String.Concat(innerret, ret))
         End Try
     End Sub
 
