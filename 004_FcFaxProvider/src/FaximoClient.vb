@@ -32,15 +32,19 @@ Friend Class FaximoClient
     Private Class SecurityProtocolChanger
         Implements IDisposable
 
+        Private Shared ReadOnly _protocolLock As New Object()
+
         Private ReadOnly _originalType As SecurityProtocolType
 
         Public Sub New()
+            System.Threading.Monitor.Enter(_protocolLock)
             _originalType = ServicePointManager.SecurityProtocol
             ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12 Or SecurityProtocolType.Tls11 Or SecurityProtocolType.Tls
         End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose
             ServicePointManager.SecurityProtocol = _originalType
+            System.Threading.Monitor.Exit(_protocolLock)
         End Sub
     End Class
 
@@ -69,7 +73,7 @@ Friend Class FaximoClient
 
     Private Shared Function CreateProcessKey(processName As String) As faximoAPIFS.procstr
         Dim p As New faximoAPIFS.procstr()
-        p.Text = New String() {String.Format("{0}.{1:yyyyMMddhhmmssffff}", processName, Date.Now)}
+        p.Text = New String() {String.Format("{0}.{1:yyyyMMddHHmmssffff}", processName, Date.Now)}
         Return p
     End Function
 
@@ -90,7 +94,7 @@ Friend Class FaximoClient
     ''' </summary>
     ''' <param name="connectionResult">接続時の応答コード</param>
     Public Shared Function GetConnectionErrorDescription(connectionResult As String) As String
-        If (connectionResult = "000000") Then
+        If (connectionResult.PadLeft(6, "0"c) = "000000") Then
             Return Nothing
         End If
         Dim errCd As String = connectionResult.PadLeft(6, "0"c)
