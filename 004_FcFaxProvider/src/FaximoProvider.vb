@@ -278,7 +278,7 @@ Public Class FaximoProvider
             If param.SendDateFrom IsNot Nothing Then
                 .from = TruncateMilliseconds(param.SendDateFrom.Value.ToUniversalTime())
                 .fromSpecified = True
-                .to = TruncateMilliseconds(DateTime.Now.ToUniversalTime())
+                .to = TruncateMilliseconds(If(param.SendDateTo, DateTime.Now).ToUniversalTime())
                 .toSpecified = True
             ElseIf param.SendDateTo IsNot Nothing Then
                 .from = TruncateMilliseconds(If(param.SendDateFrom, DateTime.Now.AddHours(_listStrageHours * -1)).ToUniversalTime())
