@@ -11,7 +11,12 @@ Public Class LogWriter
         End Get
         Set(ByVal value As Boolean)
             _enabled = value
-            _writer = Nothing
+            SyncLock _writersyncobj
+                If _writer IsNot Nothing Then
+                    _writer.Writer.Close()
+                End If
+                _writer = Nothing
+            End SyncLock
         End Set
     End Property
 
