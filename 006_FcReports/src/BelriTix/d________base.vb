@@ -321,7 +321,11 @@ Public Class d印刷プレビュー_base
                     ' The folder is remembered before the export runs, so it is kept even if
                     ' pdf.Export throws.
                     c印刷_個人設定.印刷_前回PDF格納フォルダ = IO.Path.GetDirectoryName(sf.FileName)
-                    pdf.Export(document, sf.FileName)
+                    Try
+                        pdf.Export(document, sf.FileName)
+                    Catch ex As Exception
+                        MsgBox("PDFファイルの出力に失敗しました" + vbCrLf + vbCrLf + ex.Message)
+                    End Try
                 End If
             End Using
         End Using
@@ -357,7 +361,9 @@ Public Class d印刷プレビュー_base
 
         If ofd.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Viewer.Document.Pages.Clear()
-            rpt.LoadLayout(New System.Xml.XmlTextReader(ofd.FileName))
+            Using reader As New System.Xml.XmlTextReader(ofd.FileName)
+                rpt.LoadLayout(reader)
+            End Using
             Viewer.Document = rpt.Document
             rpt.Run()
 
