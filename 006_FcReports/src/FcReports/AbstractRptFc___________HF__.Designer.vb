@@ -41,7 +41,7 @@ Public Class AbstractRptFc標準フォーマット_縦_HF無し
         Me.PageSettings.Margins.Left = 0.1968504!
         Me.PageSettings.Margins.Right = 0.5905512!
         Me.PageSettings.Margins.Top = 0.1968504!
-        Me.PageSettings.Orientation = DataDynamics.ActiveReports.Document.PageOrientation.Landscape
+        Me.PageSettings.Orientation = DataDynamics.ActiveReports.Document.PageOrientation.Portrait
         Me.PageSettings.PaperHeight = 11.69291!
         Me.PageSettings.PaperKind = System.Drawing.Printing.PaperKind.A4
         Me.PageSettings.PaperWidth = 8.267716!
