@@ -384,12 +384,11 @@ Public Class rpt印刷プレビュー変換
         Dim wVerticalLabel As New DataDynamics.ActiveReports.Label
         wVerticalLabel.Left = M2I(x)
         wVerticalLabel.Top = M2I(y)
-        Dim wFont As New Font("ＭＳ ゴシック", 9)
-        wVerticalLabel.Font = wFont
+        wVerticalLabel.Font = fontObj
+        wVerticalLabel.ForeColor = c
         ' The size is given by the caller and is not measured from the text.
         wVerticalLabel.Width = M2I(width)
         wVerticalLabel.Height = M2I(height)
-        wFont.Dispose()
 
         wVerticalLabel.VerticalText = True
         wVerticalLabel.Text = 文字列チェック_AR(text)
@@ -433,7 +432,7 @@ Public Class rpt印刷プレビュー変換
         ' Leading spaces become "1" so they take up width. The width difference between this
         ' string and the trimmed one is the leading-space offset, e.g. "  abc" is measured as
         ' "11abc".
-        Dim i半角スペースの_左余白分を加算 As String = i文字列.TrimEnd.Replace(" ", "1") 'スペースが ActiveReportsでは認識されないため
+        Dim i半角スペースの_左余白分を加算 As String = New String("1"c, i文字列.TrimEnd.Length - i文字列.TrimEnd.TrimStart(" "c).Length) & i文字列.TrimEnd.TrimStart(" "c) 'スペースが ActiveReportsでは認識されないため
 
         Dim scapeRetSize As SizeF = calc文字列_高さと幅(i半角スペースの_左余白分を加算, wFont, True, False)
 
