@@ -349,10 +349,10 @@ Public Class c印刷関連
 
 
                 Case "ー", "(", "（", ")", "）"
-                    角度 = 90
                     ' Rotating turns the next DrawString sideways. In the rotated frame the
                     ' drawing x runs down the page, so y位置 is passed as x.
-                    g.RotateTransform(角度)
+                    g.RotateTransform(90 - 角度)
+                    角度 = 90
                     g.DrawString(Mid(text, i, 1), fontObj, p1_AzbyRect, y位置 - 1, -16)
 
 
@@ -372,6 +372,7 @@ Public Class c印刷関連
             ' beyond one unit per character.
             y位置 += CInt(行高さ)
         Next
+        g.RotateTransform(-角度)
 
 
         p1_AzbyRect.Dispose()
@@ -537,7 +538,7 @@ Public Class c印刷関連
 
             If ダイアログ有無 = True Then
                 '保存ダイアログ起動
-                Dim buf_saveFileDialog1 As New System.Windows.Forms.SaveFileDialog()
+                Using buf_saveFileDialog1 As New System.Windows.Forms.SaveFileDialog()
 
                 If 保存先フォルダ <> "" Then
                     buf_saveFileDialog1.InitialDirectory = 保存先フォルダ
@@ -554,6 +555,7 @@ Public Class c印刷関連
                     保存先フォルダ = IO.Path.GetDirectoryName(buf_saveFileDialog1.FileName)
 
                 End If
+                End Using
             Else
                 'pass
             End If
