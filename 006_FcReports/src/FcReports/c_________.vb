@@ -202,6 +202,7 @@ Public Class c印刷プレビュー変換
                     End With
                 End If
 
+                Try
                 For Each kv In PageIndexesByFileName
                     Dim fileName = kv.Key
                     Dim pageIndexes = kv.Value
@@ -236,10 +237,11 @@ Public Class c印刷プレビュー変換
                         d印刷インジケータ.現在値更新(-1)
                     End If
                 Next
-
+                Finally
                 If d印刷インジケータ IsNot Nothing Then
                     d印刷インジケータ.Close()
                 End If
+                End Try
 
                 ' Clears the flag so the next export is not refused at the start, and skips
                 ' opening the folder.
