@@ -66,9 +66,9 @@ Partial Public Class c印刷関連
                 ' The height is measured only while 行高さ_タイトル is 0, so later assignments keep the
                 ' first height until it is reset to 0.
                 If 行高さ_タイトル = 0 Then
-                    ' 表示高さ取得 measures with the page font, so the font must be set before
+                    ' 表示高さ取得 measures with the page font, so a given font is set before
                     ' measuring.
-                    Page.Font = mタイトル.フォント
+                    If mタイトル.フォント IsNot Nothing Then Page.Font = mタイトル.フォント
                     行高さ_タイトル = 表示高さ取得(Page, mタイトル.値, mタイトル.幅)
                 End If
             End Set
