@@ -25,6 +25,7 @@ Public Class fファイル関係
                 str_filename = Mid(ファイルフルパス, InStrRev(ファイルフルパス, "\") + 1)
 
                 If InStr(str_filename, "*") > 0 OrElse InStr(str_filename, "?") > 0 Then
+                    If Not Directory.Exists(str_folder) Then Return False
                     ary = ファイル名の全取得(str_folder, str_filename)
                     ' The list always holds an empty entry at index 0, so a UBound above 0 means
                     ' at least one file matched.
