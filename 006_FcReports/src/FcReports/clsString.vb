@@ -107,9 +107,10 @@ Public Class s文字関係
             iWidth = iWidth + 1
             If 半角文字数 < iWidth Then
                 If is文字数オーバー時に三点リーダを付加 Then
-                    ' On overflow, the last kept character is replaced by "…", but only when more
-                    ' than 2 characters were kept.
+                    ' On overflow, the last kept character (two, when it is one-byte and the width is full) is
+                    ' replaced by "…", but only when more than 2 characters were kept.
                     If 2 < Len(s) Then
+                        If s文字関係.LenB(Mid(s, Len(s), 1)) = 1 AndAlso s文字関係.LenB(s) = 半角文字数 Then s = Mid(s, 1, Len(s) - 1)
                         s = Mid(s, 1, Len(s) - 1) & "…"
                     End If
                 End If
@@ -260,7 +261,7 @@ Public Class s文字関係
         For i = 2 To (sa.Length - 1)
             ' Only the first character counts. It is converted to half-width katakana so that
             ' hiragana and full-width katakana also match.
-            If InStr(sa(i), s文字関係.To半角カタカナ(Mid(かな文字列, 1, 1))) > 0 Then
+            If InStr(sa(i), Mid(s文字関係.To半角カタカナ(Mid(かな文字列, 1, 1)), 1, 1)) > 0 Then
                 Return i
             End If
         Next i
@@ -500,7 +501,7 @@ Public Class s文字関係
             End If
         Next
 
-        sResult = Format(iAddResult, "00")
+        sResult = Format(iAddResult Mod 100, "00")
         ' For a two-digit sum, the second character is its ones digit. A ones digit of 0 gives
         ' "10", whose second character is "0".
         sResult = Format(10 - (s文字関係.ToInt(Mid(sResult, 2, 1))), "00")
@@ -515,8 +516,12 @@ Public Class s文字関係
 
         ' A decimal is cut at the point, and Val reads only the last 9 integer digits.
         If InStr(s, ".") > 0 Then
+            If isマイナス記号_許可 AndAlso "-" = Mid(s, 1, 1) Then
+                sign = -1
+                s = Mid(s, 2)
+            End If
             s = Right("000000000" & Mid(s, 1, InStr(s, ".") - 1), 9)
-            Return CInt(Val(s))
+            Return CInt(Val(s) * sign)
         End If
 
         If isマイナス記号_許可 Then
