@@ -261,7 +261,7 @@ Namespace FcReports
                                            Optional ByVal 印刷日付 As Date = #12:00:00 AM#, Optional ByVal 日付印刷する場合の見出し As String = "印刷") As c印刷_Cell
             ' Fixed height 50 with text aligned to the bottom, so the title sits just above the
             ' band drawn below it.
-            Dim base_cell As c印刷_Cell = New c印刷_Cell(pdList, 0, top, width, 50, System.Drawing.Color.White, タイトル, AR_en.印刷_枠指定.なし)
+            Dim base_cell As c印刷_Cell = New c印刷_Cell(pdList, left, top, width, 50, System.Drawing.Color.White, タイトル, AR_en.印刷_枠指定.なし)
             With base_cell
                 .TextAlignV = AR_en.印刷セル_テキスト印刷位置.下寄せ
                 .TextAlignH = AR_en.印刷セル_テキスト印刷位置.センター
