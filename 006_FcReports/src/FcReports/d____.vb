@@ -342,6 +342,8 @@ Public Class d日付関係
             ss = "S"
         ElseIf 0 < InStr(ss, "大正") Then
             ss = "T"
+        ElseIf 0 < InStr(ss, "令和") Then
+            ss = "R"
         Else
             ss = "H"
         End If
@@ -367,8 +369,7 @@ Public Class d日付関係
         DD = d.ToString("dd")
 
         If isNullDate(d) Then Return ""
-        ' The prefix is always "H" whatever the era.
-        Return "H" & ww & "年" & MM & "月" & DD & "日"
+        Return Left(__和暦HYYdotMMdotDD_内部用(d), 1) & ww & "年" & MM & "月" & DD & "日"
     End Function
     Public Shared Function __和暦YYYYMM_内部用(ByVal d As Date) As String
         If isNullDate(d) Then Return ""
@@ -428,6 +429,8 @@ Public Class d日付関係
             ss = "T"
         ElseIf d.ToString("ggg", jp) = "昭和" Then
             ss = "S"
+        ElseIf d.ToString("ggg", jp) = "令和" Then
+            ss = "R"
         End If
 
         Return ss & d.ToString("yy.MM.dd", jp)
@@ -443,6 +446,8 @@ Public Class d日付関係
             ss = "T"
         ElseIf d.ToString("ggg", jp) = "昭和" Then
             ss = "S"
+        ElseIf d.ToString("ggg", jp) = "令和" Then
+            ss = "R"
         End If
 
         Return ss & d.ToString("yy年MM月dd日", jp)
@@ -458,6 +463,8 @@ Public Class d日付関係
             ss = "T"
         ElseIf d.ToString("ggg", jp) = "昭和" Then
             ss = "S"
+        ElseIf d.ToString("ggg", jp) = "令和" Then
+            ss = "R"
         End If
 
         Return ss & d.ToString("yy年MM月", jp)
