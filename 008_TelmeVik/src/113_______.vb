@@ -751,7 +751,7 @@ Module m事業所リスト
             ' index at 0, which becomes the catch-all row 11.
             iサ行 = 10 '検索対象の行があれば、上書き
             Do
-                If InStr(col着信履歴段数(iサ行), fc.s文字関係.To全角ひらがな(Mid(j事業所情報.名称_フリガナ, 1, 1))) > 0 Then Exit Do
+                If "" <> fc.s文字関係.To全角ひらがな(Mid(j事業所情報.名称_フリガナ, 1, 1)) AndAlso InStr(col着信履歴段数(iサ行), fc.s文字関係.To全角ひらがな(Mid(j事業所情報.名称_フリガナ, 1, 1))) > 0 Then Exit Do
                 iサ行 -= 1
             Loop While iサ行 >= 1
             If iサ行 = 0 Then iサ行 = 11 'Zend
@@ -876,6 +876,7 @@ AndAlso 優先JigyosyoList(ref列挙方法_見出し_適用) IsNot Nothing AndAl
             ReDim JigyosyoList(-1)
             Dim is登録済み As Boolean = True
             For I = 0 To t優先List.Count - 1
+                is登録済み = True
                 If JigyosyoList IsNot Nothing Then
                     For Each j As cCashJigyosyo In JigyosyoList
                         If j Is Nothing = False AndAlso "" = j.PK_サービス事業者 Then Exit For
@@ -890,7 +891,7 @@ AndAlso 優先JigyosyoList(ref列挙方法_見出し_適用) IsNot Nothing AndAl
                     JigyosyoList(UBound(JigyosyoList)) = t優先List(I)
                 End If
             Next
-            sC = t優先List.Count
+            sC = JigyosyoList.Length
             ReDim Preserve JigyosyoList(UBound(JigyosyoList) + JigyosyoList_temp.Length)
         Else
             ' Sized one above the temp list, which leaves a trailing Nothing. Every reader of
