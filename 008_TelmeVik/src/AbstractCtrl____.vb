@@ -912,7 +912,7 @@ Public MustInherit Class Abstract画面_記録系クラス
             MsgBox("最上段の行を選択しています。")
         Else
             For CyclCount As Integer = 0 To 行データリスト.Count - 1 Step 1
-                If m画面_詳細_選択行.行番号 = 行データリスト(CyclCount).行番号 Then
+                If m画面_詳細_選択行._更新キー = 行データリスト(CyclCount).更新キー Then
                     num = CyclCount
                     Exit For
                 End If
@@ -963,7 +963,7 @@ Public MustInherit Class Abstract画面_記録系クラス
             MsgBox("最下段の行を選択しています。")
         Else
             For CyclCount As Integer = 0 To 行データリスト.Count Step 1
-                If m画面_詳細_選択行.行番号 = 行データリスト(CyclCount).行番号 Then
+                If m画面_詳細_選択行._更新キー = 行データリスト(CyclCount).更新キー Then
                     num = CyclCount
                     Exit For
                 End If
@@ -1251,6 +1251,7 @@ Public MustInherit Class Abstract画面_記録系クラス
         表示開始行数 = 表示開始桁 * 表示行数
         If 行データ検索後リスト.Count = 表示開始行数 Then
             表示開始行数 = 表示開始行数 - 表示行数
+            表示開始桁 = 表示開始桁 - 1
         End If
 
         行Screen2Data()
