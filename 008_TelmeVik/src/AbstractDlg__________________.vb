@@ -10,6 +10,9 @@ Public Class AbstractDlg印刷_サービス計画_居宅サービス計画
         With Me
             AddHandler .chk交付者署名.CheckedChanged, AddressOf chk署名欄_代筆者名_CheckedChanged
             AddHandler .chk利用者同意署名.CheckedChanged, AddressOf chk署名欄_代筆者名_CheckedChanged
+            AddHandler .chkサービス計画書1.CheckedChanged, AddressOf chk署名欄_代筆者名_CheckedChanged
+            AddHandler .chk交付者署名.CheckedChanged, AddressOf chk署名欄_CheckedChanged
+            AddHandler .chk利用者同意署名.CheckedChanged, AddressOf chk署名欄_CheckedChanged
             ' Shown also runs the check once at display, so the proxy-signer box starts in the
             ' right state; the designer leaves it enabled.
             AddHandler .Shown, AddressOf chk署名欄_代筆者名_CheckedChanged
