@@ -277,7 +277,7 @@ Public MustInherit Class Abstractアセスメント_ガイドライン
                 '-------------------------------------------------------
                 ' コンボボックスによる選択
                 '  前回と同じものを選択（先頭に新規追加なので）
-                .SelectedIndex = mSelIndex - 1
+                .SelectedIndex = System.Math.Min(mSelIndex, .Items.Count - 1)
             Else
                 .SelectedIndex = -1
             End If
@@ -612,7 +612,7 @@ Public MustInherit Class Abstractアセスメント_ガイドライン
             mClick保存ボタン_ステータス = en.保存ボタン_ステータス.成功 Then
 
             '名前を入力
-            Dim nc As New d島村_新規作成_基本Dlg(画面_アセスメントSelectList.Items.Count)
+            Using nc As New d島村_新規作成_基本Dlg(画面_アセスメントSelectList.Items.Count)
 
             If nc.ShowDialog = Windows.Forms.DialogResult.OK Then
                 NewDate = nc.新規作成日
@@ -624,6 +624,7 @@ Public MustInherit Class Abstractアセスメント_ガイドライン
             Else
                 Exit Sub
             End If
+            End Using
 
             If isNeedClear = True Then
                 InvokeClearData()
