@@ -191,8 +191,10 @@ Public Class c計画書_活動状況リスト
             idx = fc.ToInt(mString, False) - 1
         End If
 
-        ' Turns the row number into a slot index using the scroll position.
-        idx += mScrl.Value
+        ' Turns the row number into a slot index using the top hour shown.
+        Dim 時間60オフセット As Integer = 0
+        RaiseEvent _MyNeedViewTop時間(時間60オフセット)
+        idx += 時間60オフセット * 2
 
         ' An edit that maps outside Items is dropped without an event.
         If 0 <= idx And idx < Items.Length Then
