@@ -110,8 +110,8 @@ Public Class c週間DB_計画書
         ' 更新キー.
         PK_計画_居宅週間 = c利用者.simei & "_" & FK_計画_基準 & "_" & Mid(更新キー, 1, 6)
         ' Outside the 居宅サービス計画 tab, the type field itself is rewritten to its numbered name, with
-        ' ":" replaced by ".".
-        If Run.MajorNo <> en.タブボタン_番号.居宅サービス計画 Then
+        ' ":" replaced by ".", except for type 99, which keeps its non-insurance service name.
+        If Run.MajorNo <> en.タブボタン_番号.居宅サービス計画 AndAlso 99 <> fc.ToInt(対象_サービス種類, False) Then
             対象_サービス種類 = Replace(c請求_基本.Getサービス種類名称(fc.ToInt(対象_サービス種類, False), en.Getサービス種類名称_オプション.番号つき), ":", ".")
         End If
 
