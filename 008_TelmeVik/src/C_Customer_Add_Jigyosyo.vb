@@ -309,6 +309,7 @@ Partial Public Class c登録_事業所画面
                         OrElse .radio短期医療_減算_a正看.Checked _
                         OrElse .radio短期医療_減算_c届無.Checked _
                        Then
+                        .radio短期医療_減算_1なし.Checked = True
                     End If
                 End If
             ElseIf "2" = 施設区分 OrElse "7" = 施設区分 Then
@@ -363,6 +364,7 @@ Partial Public Class c登録_事業所画面
                         OrElse .radio介護予防短期医療_減算_a正看.Checked _
                         OrElse .radio介護予防短期医療_減算_c届無.Checked _
                       Then
+                        .radio介護予防短期医療_減算_1なし.Checked = True
                     End If
                 End If
 
@@ -379,6 +381,7 @@ Partial Public Class c登録_事業所画面
                         OrElse .radio介護予防短期医療_減算_a正看.Checked _
                         OrElse .radio介護予防短期医療_減算_c届無.Checked _
                        Then
+                        .radio介護予防短期医療_減算_1なし.Checked = True
                     End If
                 End If
             ElseIf "2" = 施設区分 OrElse "7" = 施設区分 Then
