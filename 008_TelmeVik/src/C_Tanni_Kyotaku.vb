@@ -316,9 +316,9 @@ f_get指定サービス種類と事業所の検索_リスト(i既存の月間ス
 
                 '上のbase呼び出しで、IGNOREして欲しい情報:未設定
 
-                Dim int73 As c介護保険_73小規模多機能 = Nothing
-                ' The copy loops below read int73, so they need the source to be a 77 combined
-                ' monthly schedule.
+                Dim int73 As c介護保険_73小規模多機能 = Me
+                ' The copy loops below read int73; a 77 combined monthly schedule supplies its own
+                ' instance, otherwise this one is used.
                 If TypeOf i元となるスケジュール Is c月間スケジュール77_複合型サービス Then
                     int73 = DirectCast(i元となるスケジュール, c月間スケジュール77_複合型サービス).介護保険情報_77複合型サービス
                 End If
