@@ -535,10 +535,10 @@ Public Class c吹き出し_月間_16_通所リハ
                         w対象_訪問指導加算_FK_事業所 = ""
                     End If
                 End If
-                ' When ticked with a provider assigned, the provider key is stored rather than a
-                ' "2." code. Otherwise the value stays "1.非該当".
+                ' When ticked with a provider assigned, the "2." code is stored. Otherwise the
+                ' value stays "1.非該当".
                 If .chk老健での通所リハビリ計画の作成.Checked And Me.mData.スケジュールデータ.FK_事業所 <> "" Then
-                    w有無_訪問指導 = Me.mData.スケジュールデータ.FK_事業所
+                    w有無_訪問指導 = "2" & "." & "該当"
 
                 End If
                 w退院日 = .date退院日._My日付
