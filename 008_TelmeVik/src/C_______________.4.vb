@@ -504,7 +504,8 @@ Partial Public Class cデータ_利用者情報_認定調査票
             End If
             Dim TimeCount As Integer
             Dim 全を改ページして返す As New List(Of List(Of List(Of m印刷処理.c複数行)))
-            全を改ページして返す = m印刷処理.ChangePageList(TokkiJikou_SentenceList, 55 - pageNum, 55, True)
+            全を改ページして返す = m印刷処理.ChangePageList(TokkiJikou_SentenceList, _
+                System.Math.Max(1, 55 - pageNum - m印刷処理.MakeSentence(str_Section(i需給計画名称), 55, vbCrLf, False).Length), 55, True)
 
             TimeCount = 0
             Dim ページ分 As List(Of List(Of m印刷処理.c複数行))
@@ -543,7 +544,7 @@ Partial Public Class cデータ_利用者情報_認定調査票
             Next
             ' A chapter that filled the page forces a fresh header page, so the next chapter's
             ' title starts there.
-            If pageNum >= 55 Then
+            If pageNum >= 55 AndAlso i需給計画名称 < 6 Then
                 rowCount = 0
                 pageNum = 0
 
