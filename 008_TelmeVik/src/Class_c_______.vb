@@ -93,10 +93,11 @@ Public Class c請求_公費情報
 		Dim o2 As c請求_公費情報
 		For Each o2 In io公費リスト
 			If o2.制度 = i制度 Then
-				' Only checks whether the new start or the new end falls inside the existing
-				' period.
+				' Checks whether the new start or the new end falls inside the existing
+				' period, or the new period contains the existing one.
 				If (o2.有効期間_開始 <= i有効期間_開始 AndAlso i有効期間_開始 <= o2.有効期間_終了) Then
 				ElseIf (o2.有効期間_開始 <= i有効期間_終了 AndAlso i有効期間_終了 <= o2.有効期間_終了) Then
+				ElseIf (i有効期間_開始 <= o2.有効期間_開始 AndAlso o2.有効期間_終了 <= i有効期間_終了) Then
 				Else
 					Continue For
 				End If
@@ -195,7 +196,7 @@ Public Class c請求_公費情報
 
 		'同一の主体で同じ期間が２回出現してる場合には同一にする
 		For i = 0 To io公費テーブル.Count - 1
-			If i > 0 AndAlso io公費テーブル(i - 1).Is該当公費 AndAlso io公費テーブル(i - 1).公費負担者番号 = io公費テーブル(i).公費負担者番号 Then
+			If i > 0 AndAlso Not io公費テーブル(i - 1).Is該当公費 AndAlso io公費テーブル(i - 1).公費負担者番号 = io公費テーブル(i).公費負担者番号 Then
 				With io公費テーブル(i - 1)
 					If .本人負担額1 = 0 And io公費テーブル(i).本人負担額1 > 0 Then
 						.本人負担額1 = io公費テーブル(i).本人負担額1
@@ -205,7 +206,7 @@ Public Class c請求_公費情報
 								.公費対象_サービス種類リスト(iサービス) = io公費テーブル(i).公費対象_サービス種類リスト(iサービス)
 							End If
 						Next
-						io公費テーブル(i).Is該当公費 = False
+						io公費テーブル(i).Is該当公費 = True
 					End If
 				End With
 			End If
