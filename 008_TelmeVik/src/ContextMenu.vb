@@ -243,8 +243,7 @@ Public Class ContItem履歴
         If mField_NAME = "経過記録_内容" Then
             mField_NAME = "支援経過内容"
         End If
-        Dim dlg As Dlg履歴
-        dlg = New Dlg履歴(mTbl_NAME, mField_NAME, tb.MaxLength, Me.DisplayString, "")
+        Using dlg As New Dlg履歴(mTbl_NAME, mField_NAME, tb.MaxLength, Me.DisplayString, "")
 
         dlg.ShowDialog(tb.TopLevelControl)
         ' Overwrite clears the box first. The dialog value then goes in through SelectedText
@@ -274,6 +273,7 @@ Public Class ContItem履歴
             End If
             tb.SelectedText = dlg.値
         End If
+        End Using
 
     End Sub
 End Class
@@ -305,7 +305,7 @@ Public Class ContItem文例
         ' 経過記録_内容 uses its own dialog. That dialog can also fill the classification and place
         ' combos.
         If mField_NAME <> "経過記録_内容" Then
-            Dim Dlg As New Dlg文例(mTbl_NAME, mField_NAME, tb.MaxLength, Me.DisplayString)
+            Using Dlg As New Dlg文例(mTbl_NAME, mField_NAME, tb.MaxLength, Me.DisplayString)
 
             Dlg.ShowDialog(tb.TopLevelControl)
             If Dlg.Flg上書 Then
@@ -330,9 +330,10 @@ Public Class ContItem文例
                 End If
                 tb.SelectedText = Dlg.値
             End If
+            End Using
         Else
 
-            Dim Dlg As New Dlg経過記録_内容(mTbl_NAME, mField_NAME, tb.MaxLength, "経過記録 内容")
+            Using Dlg As New Dlg経過記録_内容(mTbl_NAME, mField_NAME, tb.MaxLength, "経過記録 内容")
 
             Dlg.ShowDialog(tb.TopLevelControl)
             If Dlg.Flg上書 Then
@@ -377,6 +378,7 @@ Public Class ContItem文例
                     cmb場所.ComboBox1.Text = Dlg.get場所
                 End If
             End If
+            End Using
 
 
         End If
@@ -394,6 +396,7 @@ Public Class ContItemヒストリー
         Dim dlg As New Dlg計画書_ヒストリー挿入(mField_NAME)
         dlg.ShowDialog(tb.TopLevelControl)
         tb.SelectedText = dlg.値
+        dlg.Dispose()
 
     End Sub
 
@@ -414,6 +417,7 @@ Public Class ContItem期間
         Dim Dlg As New Dlg期間挿入
         Dlg.ShowDialog(tb.TopLevelControl)
         tb.SelectedText = Dlg.期間Str
+        Dlg.Dispose()
 
     End Sub
     Sub New()
@@ -432,6 +436,7 @@ Public Class ContItem日付
         Dim Dlg As New Dlg日付挿入
         Dlg.ShowDialog(tb.TopLevelControl)
         tb.SelectedText = Dlg.日付Str
+        Dlg.Dispose()
 
     End Sub
     Sub New()
@@ -451,6 +456,7 @@ Public Class ContItem事業所
         Dim Dlg As New Dlg計画書_事業所挿入(tb.Name)
         Dlg.ShowDialog(tb.TopLevelControl)
         tb.SelectedText = Dlg.値
+        Dlg.Dispose()
 
     End Sub
     Sub New()
