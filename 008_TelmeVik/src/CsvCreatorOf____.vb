@@ -229,7 +229,7 @@ Public Class CsvCreatorOf医療請求
                                 sumData.件数.ToString, sumData.日数.ToString, sumData.金額.ToString, _
                                 " ", _
                                 " ", _
-                                " " _
+                                " ", " " _
                     })
                     様式データ一.Add(valList)
                 End If
@@ -255,8 +255,8 @@ Public Class CsvCreatorOf医療請求
 
         For Each getData1 As cデータ_医療_保険請求 In wTaisyokushaData
             ' InStr looks for 保険種類 inside the literal "退職者", not the other way round, so this is
-            ' true only when 保険種類 is part of that text. The same argument order applies to the
-            ' checks further down.
+            ' true only when 保険種類 is part of that text. The checks further down search the other
+            ' way round.
             If 0 < InStr("退職者", getData1.保険種類) Then
                 ' For 退職者 the first two characters are dropped from the break key. For example,
                 ' Mid("12345678", 3) gives "345678", so the record compares equal to a record
@@ -346,14 +346,14 @@ Public Class CsvCreatorOf医療請求
                     myData.公費(houbetu).add(getData1.実日数_公費２, getData1.請求金額_公費２, getData1.負担金額_公費２)
                 End If
             End If
-            If 0 < InStr("国保", getData1.保険種類) Then
+            If 0 < InStr(getData1.保険種類, "国保") Then
                 Select Case getData1.本人_家族
                     Case "高齢" : myData.国保_高齢一般.add(getData1.実日数_保険, getData1.請求金額_保険, getData1.様式記載用_負担額)
                     Case "高齢７" : myData.国保_高齢７割.add(getData1.実日数_保険, getData1.請求金額_保険, getData1.様式記載用_負担額)
                     Case "本人", "家族" : myData.国保_本人家族.add(getData1.実日数_保険, getData1.請求金額_保険, getData1.様式記載用_負担額)
                     Case "６歳" : myData.国保_６歳.add(getData1.実日数_保険, getData1.請求金額_保険, getData1.様式記載用_負担額)
                 End Select
-            ElseIf 0 < InStr("退職者", getData1.保険種類) Then
+            ElseIf 0 < InStr(getData1.保険種類, "退職者") Then
                 Select Case getData1.本人_家族
                     Case "本人" : myData.退職者_本人.add(getData1.実日数_保険, getData1.請求金額_保険, getData1.様式記載用_負担額)
                     Case "家族" : myData.退職者_家族.add(getData1.実日数_保険, getData1.請求金額_保険, getData1.様式記載用_負担額)
@@ -402,9 +402,9 @@ Public Class CsvCreatorOf医療請求
                         keyValue = kouFu.ToString
                     End If
                     If kouFu = 4 OrElse kouFu = 5 Then
-                        valList.Add("67" & beforeSya.保険者番号)
+                        valList.Add("67" & getData1.保険者番号)
                     ElseIf kouFu = 6 Then
-                        valList.Add("67" & beforeSya.保険者番号)
+                        valList.Add("67" & getData1.保険者番号)
                     Else
                         valList.Add(getData1.保険者番号)
                     End If
@@ -427,6 +427,7 @@ Public Class CsvCreatorOf医療請求
                     End If
                     valList = New List(Of String)
                 Next
+                myData.clear_国保()
             Else
                 beforeSyaNo = sya
                 beforeSya = getData1
