@@ -235,9 +235,9 @@ NEXT_RECORD:
             Exit Sub
         End If
 
-        ' The next sequence number is the current maximum plus one, read before the lock is taken.
-        Dim max As Integer = Get最大_計画基準番号("M_文例設定", "登録Seq番号", "") + 1
         Dim ado As cAdo = mLock.LockDB(en.LOCK_TYPE.LOCK_RIYOSYA)
+        ' The next sequence number is the current maximum plus one, read after the lock is taken.
+        Dim max As Integer = Get最大_計画基準番号("M_文例設定", "登録Seq番号", "") + 1
         With ado
             '新レコード作成
             .GetRs_Update("M_文例設定", String.Format("[{0}] Is Null", "更新キー"))
@@ -270,9 +270,9 @@ NEXT_RECORD:
         With ado
             .GetRs_Update("M_文例設定", String.Format("[更新キー] = '{0}'", Replace(SelectedObj.内部キー, "'", "''")))
             .SetString("文例", Me.TextBox.Text)
-            ' Updating also stamps the current table name, so a row saved under the V4 name moves
-            ' to the new one.
-            .SetString("テーブル名", mTBLName)
+            ' Updating also stamps the current table name on a row that has one, so a row saved under
+            ' the V4 name moves to the new one.
+            If .GetString("テーブル名") <> "" Then .SetString("テーブル名", mTBLName)
             .Update()
         End With
         mLock.UnLockDB(ado, "", Date.MinValue)
