@@ -85,7 +85,7 @@ Public Class Dlg履歴
             Do Until .EOF
                 ' 項目設定処理
                 ListCmbData  = New cComboData(" ", CStr(rCount))
-                rCount = 1
+                rCount += 1
 
                 ' 日付設定処理
                 With List履歴
