@@ -501,6 +501,8 @@ Public Class Dlg家族図
             Else
                 Me._家族図データ = Data_利用者_基本.家族図
                 Data2Screen()
+
+                Screen2CashDataList()
             End If
         Else
             MsgBox(msg)
