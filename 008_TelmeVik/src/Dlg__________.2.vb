@@ -63,7 +63,7 @@ Public Class Dlg印刷_利用者注意事項
         For Each curCombo2 In cmb担当者.Items
             If cmb利用者リスト.SelectedIndex = 0 Then
                 If curCombo2.内部キー = PropRes.LoginUserId Then
-                    cmb担当者.SelectedIndex = 0
+                    cmb担当者.SelectedItem = curCombo2
                 End If
             Else
                 ' For a single recipient, staff is preset to that recipient's assigned staff
