@@ -171,7 +171,7 @@ Public Class dlg初期値情報_選択肢_設定
         End If
         ' Reads from the grid rather than the list, so the row index must match array分類list, which
         ' set分類 keeps by rebuilding in list order.
-        setText(fc.s文字関係.DecodeChar(Me.lbBunrui.Item(0, Me.lbBunrui.CurrentCell.RowIndex).Value.ToString, True))
+        setText(Me.lbBunrui.Item(0, Me.lbBunrui.CurrentCell.RowIndex).Value.ToString)
     End Sub
 
     Private Sub btn新規_Click(sender As Object, e As EventArgs) Handles btn新規.Click
@@ -185,7 +185,7 @@ Public Class dlg初期値情報_選択肢_設定
             Return
         End If
         Dim wk分類 As New cデータ_記録設定_選択項目
-        wk分類.値 = getText()
+        wk分類.値 = fc.s文字関係.EncodeChar(getText(), True)
 
         ' Inserting at 0 puts the new entry at the top, where the highest sequence number lands on
         ' save.
@@ -218,7 +218,7 @@ Public Class dlg初期値情報_選択肢_設定
 
         If Me.lbBunrui.CurrentCell.RowIndex > -1 Then
 
-            array分類list.Item(Me.lbBunrui.CurrentCell.RowIndex).値 = getText()
+            array分類list.Item(Me.lbBunrui.CurrentCell.RowIndex).値 = fc.s文字関係.EncodeChar(getText(), True)
             set分類()
             lbBunrui.CurrentCell = lbBunrui.Item(0, 行)
             btn保存.Enabled = True
@@ -333,7 +333,9 @@ Public Class dlg初期値情報_選択肢_設定
         End If
 
         SaveData()
-        Close()
+        If Not btn保存.Enabled Then
+            Close()
+        End If
 
     End Sub
 
@@ -345,7 +347,9 @@ Public Class dlg初期値情報_選択肢_設定
             If dlgRet = MsgBoxResult.Yes Then
                 If isSkipTextBoxText_保存時() Then
                     SaveData()
-                    Me.Close()
+                    If Not btn保存.Enabled Then
+                        Me.Close()
+                    End If
                 End If
             ElseIf dlgRet = MsgBoxResult.No Then
                 'DialogResultをキャンセルにする
@@ -427,8 +431,7 @@ Public Class dlg初期値情報_選択肢_設定
 
                 wk分類.項目名 = 取得項目名
                 wk分類.登録seq番号 = 登録seq番号Max
-                ' 値 is encoded in place, so the list holds encoded values after this point.
-                wk分類.値 = fc.s文字関係.EncodeChar(wk分類.値, True)
+                ' 値 is already encoded when it is put in the list.
 
                 If is新規登録 Then
 
@@ -459,6 +462,7 @@ Public Class dlg初期値情報_選択肢_設定
             Next
 
             isDataSaved = True
+            btn保存.Enabled = False
 
         Catch ex As Exception
             MsgBox("更新に失敗しました - " & ex.Message)
