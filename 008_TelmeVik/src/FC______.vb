@@ -82,8 +82,8 @@ Partial Public Class c請求_基本
         End If
         If 32 = syurui Then w名称 = "認知症共同生活合計"
         If 33 = syurui Then w名称 = "特定施設合計"
-        If 35 = syurui Then w名称 = "短期入所生活介護合計"
-        If 37 = syurui Then w名称 = "短期入所生活介護合計"
+        If 35 = syurui Then w名称 = "介護予防特定施設合計"
+        If 37 = syurui Then w名称 = "介護予防認知症共同生活合計"
         If 51 = syurui Then w名称 = "介護老人福祉施設合計"
         If 61 = syurui Then w名称 = "介護予防訪問介護合計"
         If 62 = syurui Then w名称 = "介護予防訪問入浴介護合計"
@@ -511,12 +511,12 @@ Partial Public Class c請求_基本
             w利用提供票用集計キー = Split(o1.利用提供票用集計キー, ".")
 
             w利用提供票用集計キー = s文字関係.RedimPreserve(w利用提供票用集計キー, 7)
-            w1 = o1.画面表示用ソートキー
+            w1 = Join(w利用提供票用集計キー, ".")
 
             w利用提供票用集計キー = Split(o2.利用提供票用集計キー, ".")
 
             w利用提供票用集計キー = s文字関係.RedimPreserve(w利用提供票用集計キー, 7)
-            w2 = o2.画面表示用ソートキー
+            w2 = Join(w利用提供票用集計キー, ".")
 
             If w1 > w2 Then
                 Return 1
