@@ -3,6 +3,5 @@ Public Class FcColeredRectangleCreater
         Dim p As New Pen(Color.FromArgb(61, 123, 173), 2)
         g.DrawRectangle(p, rect)
         p.Dispose()
-        g.Dispose()
     End Sub
 End Class
