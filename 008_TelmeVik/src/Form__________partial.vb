@@ -746,13 +746,14 @@ Partial Public Class c予定管理_スケジュール画面
 
         ' The weekly plan has no proration check. A standalone reduction row is kept if any
         ' matching type-76 row of the same provider exists in the week. Candidates here are every
-        ' standalone reduction row in the weekly plan.
+        ' standalone type-76 reduction row in the weekly plan.
         If Me.mView表示形式 = en.View表示形式.週間 Then
 
             Dim list_Del_週 As List(Of c週間DB_データ) = New List(Of c週間DB_データ)
 
             For Each wCostモデル_週 As c週間DB_データ In m請求計算情報.DB週間プラン_リスト
-                If wCostモデル_週.Is地域密着型_7X_減算独立行 Then
+                If wCostモデル_週.Intサービス種類 = 76 AndAlso _
+                 wCostモデル_週.Is地域密着型_7X_減算独立行 Then
                     list_Del_週.Add(wCostモデル_週)
                 End If
             Next
