@@ -159,8 +159,8 @@ Partial Public Class c画面_請求_医療保険請求
             ' month is always listed.
             If minDate > dt Then Exit Do
 
+            If 99 <= iList Then Exit Do
             iList = iList + 1
-            If 99 < iList Then Exit Do
         Loop
         ' After the minDate exit iList is the last filled index, so the array is trimmed to
         ' exactly the items written.
@@ -192,7 +192,7 @@ Partial Public Class c画面_請求_医療保険請求
         order = ""
         limit = ""
         find = ""
-        Me.m請求JOBリスト = cデータ_基本.MakeList(Of cデータ_請求手順定義)(Me.mData.SQL_TblName, String.Format(Me.mFindStr, Me.mKey1, Me.mKey2, Me.mKey3, Me.mKey4), orderStr, find)
+        Me.m請求JOBリスト = cデータ_基本.MakeList(Of cデータ_請求手順定義)(Me.mData.SQL_TblName, String.Format(Me.mFindStr, Me.mKey1, Me.mKey2, Me.mKey3, Me.mKey4), Me.mOrderStr, find)
 
     End Sub
 
