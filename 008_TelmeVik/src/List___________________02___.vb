@@ -28,7 +28,7 @@ Public Class Listデータ_提供サービス計画_機能訓練計画02_詳細
                                               Nothing)
             Dim cls機能訓練計画02_詳細 As New cデータ_提供サービス計画_機能訓練計画02_詳細
             ' The fields are filled by reflection over the class's public fields.
-            adoobj.Load_1レコード(cls機能訓練計画02_詳細, cls機能訓練計画02_詳細.GetType.GetFields())
+            ado.Load_1レコード(cls機能訓練計画02_詳細, cls機能訓練計画02_詳細.GetType.GetFields())
             Me.Add(cls機能訓練計画02_詳細)
         Next
         ' Always returns True.
