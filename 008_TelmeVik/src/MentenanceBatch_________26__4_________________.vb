@@ -17,9 +17,13 @@ Public Class MentenanceBatch医療訪問看護_平成26年度4月報酬改定_�
     Protected Overrides Sub execute(Optional lblMsg As Windows.Forms.Label = Nothing, Optional pbar As Windows.Forms.ProgressBar = Nothing)
         Dim cSys = LockDB(LOCK_TYPE.LOCK_RIYOSYA)                   '利用者
 
-        reCalculate医療請求金額(cSys, プランまたは実績.プラン, lblMsg, pbar)
-        reCalculate医療請求金額(cSys, プランまたは実績.実績, lblMsg, pbar)
-
+        Try
+            reCalculate医療請求金額(cSys, プランまたは実績.プラン, lblMsg, pbar)
+            reCalculate医療請求金額(cSys, プランまたは実績.実績, lblMsg, pbar)
+        Catch
+            CancelLockDB(cSys)
+            Throw
+        End Try
         UnLockDB(cSys, "", Date.MinValue)
     End Sub
 
