@@ -5,6 +5,7 @@ Public Class MentenanceBatch訪問看護指示書_最新の開始日を再セッ
 
         ' The user lock is held for the whole run and released at the end.
         Dim cSys = LockDB(LOCK_TYPE.LOCK_RIYOSYA)                   '利用者
+        Try
         Dim c訪問看護指示期間 As New List(Of cデータ_提供サービス計画書_訪問看護指示書)
         ' One entry per record, so a user with several instructions of the same kind is reset once
         ' per record.
@@ -22,6 +23,10 @@ Public Class MentenanceBatch訪問看護指示書_最新の開始日を再セッ
             c提供サービス計画書_訪問看護指示書.s_Set最新指示書期間(cSys, 訪問看護指示期間.FK_利用者, 訪問看護指示期間.指示書区分 = System.Enum.GetName(GetType(My訪問看護指示期間.en訪問看護指示書区分), My訪問看護指示期間.en訪問看護指示書区分.特別指示書))
             count += 1
         Next
+        Catch
+        CancelLockDB(cSys)
+        Throw
+        End Try
         UnLockDB(cSys, "", Date.MinValue)
 
     End Sub
