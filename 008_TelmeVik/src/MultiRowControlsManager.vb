@@ -80,7 +80,12 @@ Public Class MultiRowControlsManager(Of T As cデータ_基本)
         mSelectedRow = Nothing
         ' Leaves a single auto-sized row style, so rows size to their controls.
         With Me.myTableLayout
+            Dim oldControls(.Controls.Count - 1) As Control
+            .Controls.CopyTo(oldControls, 0)
             .Controls.Clear()
+            For Each oldControl As Control In oldControls
+                oldControl.Dispose()
+            Next
             .RowStyles.Clear()  '8a9333　追加
             Dim rw_Style As New RowStyle()
             rw_Style.Height = 30
@@ -373,6 +378,7 @@ Public Class MultiRowControlsManager(Of T As cデータ_基本)
                     g = .CreateGraphics()
                     r = New Rectangle(0, 0, .Width, .Height)
                     FcColeredRectangleCreater.Draw(g, r)
+                    g.Dispose()
 
                 End With
             End If
