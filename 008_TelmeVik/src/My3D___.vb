@@ -41,9 +41,9 @@ Public Class My3Dパネル
         Set(ByVal Value As System.Drawing.Font)
             If Value IsNot Nothing Then
                 ' The font is rebuilt only when none is stored yet, the name or size changes, the
-                ' value is bold, or a non-Regular style is replaced by a non-bold value.
+                ' value is bold, or the value's style differs from the stored style.
                 If (mTextFont Is Nothing) OrElse (mTextFontName <> Value.Name) OrElse (mTextFontSize <> Value.Size) OrElse (Value.Bold) OrElse _
-                         ((mTextFontStyle <> Drawing.FontStyle.Regular) AndAlso (Not Value.Bold)) Then
+                         ((mTextFontStyle <> Drawing.FontStyle.Regular) AndAlso (Not Value.Bold)) OrElse (mTextFontStyle <> Value.Style) Then
                     If mTextFont IsNot Nothing Then mTextFont.Dispose()
                     mTextFontName = Value.Name
                     mTextFontSize = Value.Size
@@ -146,7 +146,7 @@ Public Class My3Dパネル
     End Sub
 
     Private Sub picturebox1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox1.MouseLeave
-        Me.mToolTipText = ""
+        Me.ToolTip1.Hide(PictureBox1)
     End Sub
 
     Private Sub picturebox1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox1.Paint
@@ -224,6 +224,11 @@ Public Class My3Dパネル
         If g3dData.文字フォント IsNot Nothing Then g3dData.文字フォント.Dispose()
 
         RaiseEvent _MyPainted(Me, g, g3dList)
+    End Sub
+
+    Private Sub My3Dパネル_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        If mTextFont IsNot Nothing Then mTextFont.Dispose()
+        mTextFont = Nothing
     End Sub
 
     Public Sub New()
