@@ -102,11 +102,11 @@ Public Class MyButton
             If value Is Nothing Then
                 Exit Property
             End If
-            ' The font is rebuilt when the name or size differs, when the incoming font is bold,
+            ' The font is rebuilt when the name or size differs, when the incoming font is not Regular,
             ' or when the stored style is not Regular. An identical Regular font keeps the current
             ' instance.
             If mTextFont Is Nothing OrElse mTextFontName <> value.Name OrElse mTextFontSize <> value.Size OrElse
-            value.Bold OrElse mTextFontStyle <> FontStyle.Regular Then
+            value.Style <> FontStyle.Regular OrElse mTextFontStyle <> FontStyle.Regular Then
                 ' The previous copy is disposed, so a Font taken from the getter is unusable after
                 ' a later set.
                 If mTextFont IsNot Nothing Then mTextFont.Dispose()
@@ -308,7 +308,7 @@ Public Class MyButton
         If value <> "" Then
             ' Setting AutomaticDelay also resets the other ToolTip delays, so AutoPopDelay is set
             ' again after it.
-            ToolTip1.AutomaticDelay = 500000
+            ToolTip1.AutomaticDelay = 500
             ToolTip1.AutoPopDelay = 50000000
         Else
             ToolTip1.AutomaticDelay = 0
