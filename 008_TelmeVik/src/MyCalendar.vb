@@ -77,6 +77,7 @@ Public Class MyCalendar
             Me.NextMonth.Visible = Not (value)
             Me.PrevYear.Visible = Not (value)
             Me.NextYear.Visible = Not (value)
+            Call makeDayInf()
         End Set
     End Property
     Private mHeaderFaceColor As System.Drawing.Color = Color.LightSteelBlue
@@ -1066,7 +1067,7 @@ Public Class MyCalendar
         If Not g3dList Is Nothing AndAlso g3dList.Count > 0 Then
             ' VB Collection indexes start at 1.
             Dim d As xData.g3D_Data = CType(g3dList(1), xData.g3D_Data)
-            Dim dte As Date = DateSerial(Year(Me._Myデフォルト年月), Month(Me._Myデフォルト年月), fc.ToInt(d.文字列, False))
+            Dim dte As Date = Me._My表示開始年月日.AddDays(fc.ToInt(Mid(sender.Name, Len(mPicDateName) + 1), False) - 1)
             RaiseEvent _MyPainted(sender, g, Status, dte)
             If Me._MyIsExtraデータ表示 = True Then
                 Dim iCount As Integer = CInt(DateDiff(DateInterval.Day, Me._My表示開始年月日, dte))
