@@ -23,9 +23,9 @@ Public Class MyComboBox自社事業所名称リスト
 
     Public ReadOnly Property _Selected住宅施設() As Boolean
         Get
-            ' 5 is the number _SeletetedIndexBy業務モード gives the facility entry; the facility entry
-            ' from _InitCombo_認証適用後 has 0, so only this flag tells them apart.
-            Return jd_NameList.Item(Me.SelectedIndex + 1).サービス番号 = 5
+            ' _SeletetedIndexBy業務モード gives the facility entry 5 and _InitCombo_認証適用後 gives
+            ' it 0; both carry the facility flag, which slot entries never do.
+            Return jd_NameList.Item(Me.SelectedIndex + 1).Is施設名称
         End Get
     End Property
     Public ReadOnly Property _SelectedIs施設名称() As Boolean
@@ -38,14 +38,15 @@ Public Class MyComboBox自社事業所名称リスト
 
         With Me
             Dim i As Integer
-            ' Only Items is cleared; jd_NameList keeps entries from earlier calls, and they are
-            ' listed again below.
+            ' Items and jd_NameList are both rebuilt on each call.
             .Items.Clear()
+            Me.jd_NameList.Clear()
+            Me.自社支援事業所Index = -1
 
             For i = 0 To 99
                 Dim isContain As Boolean = False
                 For Each jd_Tiem As データ_事業所名称リスト In Me.jd_NameList
-                    ' Deduplication is by PK only. The first unused slot with an empty PK is
+                    ' Deduplication is by PK only. The first named slot with an empty PK is
                     ' added; later empty-PK slots are skipped. The slot index i is stored as
                     ' サービス番号.
                     If jd_Tiem.PK_事業所番号 = mCashManager.Get自社情報.自己_PK_事業者リスト(i) Then
@@ -53,10 +54,13 @@ Public Class MyComboBox自社事業所名称リスト
                     End If
                 Next
 
-                If isContain = False Then
+                If isContain = False AndAlso mCashManager.Get自社情報.自己_事業所名称リスト(i) <> "" Then
                     Me.jd_NameList.Add(New データ_事業所名称リスト(mCashManager.Get自社情報.自己_事業所名称リスト(i), mCashManager.Get自社情報.自己_PK_事業者リスト(i), i))
                 End If
             Next
+
+            ' Blank entry first, so combo item n pairs with jd_NameList(n + 1).
+            Me.jd_NameList.Insert(0, New データ_事業所名称リスト("", "", 0))
 
             For Each jd_Time As データ_事業所名称リスト In Me.jd_NameList
                 ' Entries with an empty name stay in jd_NameList but get no combo item.
@@ -65,9 +69,9 @@ Public Class MyComboBox自社事業所名称リスト
                     .Items.Add(c自社支所)
                 End If
 
-                If jd_Time.サービス番号 = 43 Then
-                    ' Points at the last item added so far. If slot 43 has an empty name, this is
-                    ' the previous item, or -1 when there is none.
+                If jd_Time.PK_事業所番号 = mCashManager.Get自社情報.自己_PK_事業者リスト(43) Then
+                    ' Points at the item of slot 43's office, which an earlier slot with the same PK
+                    ' may have listed; it stays -1 when that office has no named slot.
                     Me.自社支援事業所Index = .Items.Count - 1
                 End If
             Next
@@ -81,6 +85,7 @@ Public Class MyComboBox自社事業所名称リスト
     Public Sub _InitCombo_認証適用後()
         With Me
             .Items.Clear()
+            Me.jd_NameList.Clear()
 
             ' Blank entry first, so combo item n pairs with jd_NameList(n + 1).
             Me.Add事業所ListIfNotExists(Nothing, Nothing, 0, False, True)
@@ -152,18 +157,18 @@ Public Class MyComboBox自社事業所名称リスト
     Public Sub _SeletetedIndexBy業務モード(Optional ByVal defaultIndex As Integer = 0)
         With Me
             If fc.Is居宅支援モード Then
-                ' Stays 0 if _InitCombo never set it; it is -1 when that method found no items.
+                ' Stays 0 if _InitCombo never ran; it is -1 when that method found no named slot 43.
                 .SelectedIndex = Me.自社支援事業所Index
 
             Else
                 If fc.Is居住モード Then
                     If mCashManager.Get自社情報.施設_名称 <> "" Then
-                        ' No duplicate check: each call in this mode appends another facility
-                        ' entry and item. Space(11) is the facility PK that SelectItemBy事業所PK_Key
-                        ' skips for non-facility lookups.
-                        Me.jd_NameList.Add(New データ_事業所名称リスト(mCashManager.Get自社情報.施設_名称, Space(11), 5, True))
-                        .Items.Add(New cComboData(Space(11) & mCashManager.Get自社情報.施設_名称, mCashManager.Get自社情報.施設_名称))
-                        Me.SelectedIndex = .Items.Count - 1
+                        ' The facility entry and item are added only once. Space(11) is the facility
+                        ' PK that SelectItemBy事業所PK_Key skips for non-facility lookups.
+                        If Me.Add事業所ListIfNotExists(mCashManager.Get自社情報.施設_名称, Space(11), 5, True, False) Then
+                            .Items.Add(New cComboData(Space(11) & mCashManager.Get自社情報.施設_名称, mCashManager.Get自社情報.施設_名称))
+                        End If
+                        Me.SelectItemBy事業所PK_Key(Space(11), True, mCashManager.Get自社情報.施設_名称)
                         Exit Sub
                     End If
                 End If
