@@ -357,7 +357,7 @@ Public Class MyComboButton
         If value <> "" Then
             ' Setting AutomaticDelay also resets AutoPopDelay and the other delays, so
             ' AutoPopDelay has to be assigned after it or it would be overwritten.
-            ToolTip1.AutomaticDelay = 500000
+            ToolTip1.AutomaticDelay = 500
             ToolTip1.AutoPopDelay = 50000000
         Else
             ToolTip1.AutomaticDelay = 0
@@ -480,6 +480,7 @@ Public Class MyComboButton
         ' discarded menu does not keep this control's handler.
         If Not mコンテキストメニュー Is Nothing Then
             RemoveHandler mコンテキストメニュー.Click, AddressOf ポップアップメニュー_Click
+            mコンテキストメニュー.Dispose()
         End If
         mコンテキストメニュー = _
                 New ContextMenuStrip(New System.ComponentModel.Container)
@@ -548,7 +549,7 @@ Public Class MyComboButton
                 End If
 
                 If Me.Is直接値入力あり AndAlso "(直接入力)" = toolMenu.Text Then
-                    Dim dlg As New dlgComboButton
+                    Using dlg As New dlgComboButton
 
                     Dim s As String = ""
                     If 0 <= SelectedIndex Then
@@ -620,6 +621,7 @@ Public Class MyComboButton
                         ' A cancelled dialog leaves the selection unchanged.
                         Return
                     End If
+                    End Using
                 End If
 
                 Dim j As Integer
