@@ -14,6 +14,7 @@ Public Class MyDate
         End Get
         Set(ByVal value As Boolean)
             mDateBtnDisp = value
+            Me.PictureBox1.Visible = value
         End Set
     End Property
 
@@ -46,7 +47,7 @@ Public Class MyDate
             ' Otherwise the event is raised only when the formatted value differs from the text
             ' shown.
             If mAdo.isNullDate(value) AndAlso Trim(Me.initialValue) = Trim(Me.TextBox1.Text) Then
-            ElseIf fc.d日付関係.和暦YMD(value, False) <> Me.TextBox1.Text Then
+            ElseIf Mid(fc.d日付関係.和暦YMD(value, False), 1, 2) & " " & Mid(fc.d日付関係.和暦YMD(value, False), 3) <> Me.TextBox1.Text Then
                 isInitialValue = True
             End If
             ' Clearing this first stops TextBox1_TextChanged from putting back the last keyed text
@@ -375,6 +376,8 @@ Public Class MyDate
                 End If
                 Me.PosAfterKeyDown = 12
 
+            Else
+                e.SuppressKeyPress = True
             End If
         Else
             ' Navigation keys and Ctrl pass through unchanged; every other key is suppressed, so
@@ -526,10 +529,14 @@ Public Class MyDate
                     If dayNum > 30 Then
                         ' Format(0, "##") is empty, so an unknown year shows as two blanks.
                         ansDateStr = Mid(adaval & "　　", 1, 2) & " " & Strings.Right("  " & Format(Math.Max(0, i), "##"), 2) & "年" & Format(d, "00") & "月30日"
+                        inDateStr = ansDateStr
+                        dayNum = 30
                     End If
                 ElseIf d = 2 Then
                     If dayNum > 29 Then
                         ansDateStr = Mid(adaval & "　　", 1, 2) & " " & Strings.Right("  " & Format(Math.Max(0, i), "##"), 2) & "年" & Format(d, "00") & "月29日"
+                        inDateStr = ansDateStr
+                        dayNum = 29
                     End If
                 End If
                 If "" = adaval Or i < 0 Then Return True
@@ -616,7 +623,9 @@ Public Class MyDate
         ' Runs only for text prepared in KeyDown. Setters that write the text directly clear
         ' ValAfterKeyDown first, so this handler does not overwrite them.
         If Me.ValAfterKeyDown <> "" Then
-            Me.TextBox1.Text = Mid(Me.ValAfterKeyDown, 1, 12)
+            Dim wkVal As String = Me.ValAfterKeyDown
+            Me.ValAfterKeyDown = ""
+            Me.TextBox1.Text = Mid(wkVal, 1, 12)
             Me.TextBox1.SelectionStart = Me.PosAfterKeyDown
             Me.TextBox1.SelectionLength = 0
             If Me._MyIsDate(TextBox1.Text) Then
