@@ -332,6 +332,7 @@ Public Class MyGradSelectList
                 ' When everything fits, the bar returns to the top so the first item shows in row
                 ' 1.
                 .Value = 0
+                .Maximum = 0
                 .Enabled = False
             End If
         End With
@@ -703,6 +704,7 @@ Public Class MyGradSelectList
             If cCnt.Count > 0 Then
                 For Each mb In cCnt
                     Panel1.Controls.Remove(mb)
+                    mb.Dispose()
                 Next
             Else
                 ' New rows are added only on a pass that removed nothing, and only while the next
@@ -723,9 +725,9 @@ Public Class MyGradSelectList
 
                     LastBtnTop = LastBtnTop + m行の高さ + m行間
                 Loop
-                ' Rounds up, so a partly visible last row is counted and 行間 is ignored. With
+                ' Rounds up and ignores 行間, then is capped at the number of row buttons. With
                 ' height 150 and row height 17: 150 / 17 = 8.82, which becomes 9.
-                m行数 = CType(Fix(VScrollBar1.Height / m行の高さ + 0.99999), Integer)
+                m行数 = Math.Min(m行数, CType(Fix(VScrollBar1.Height / m行の高さ + 0.99999), Integer))
                 If m行数 = 19 Then
                     m行数 = m行数
                 End If
@@ -748,6 +750,11 @@ Public Class MyGradSelectList
             If b IsNot Nothing Then
                 With b
                     Dim index As Integer = VScrollBar1.Value + fc.ToInt(b.Tag, False) - 1
+                    '無効
+                    ._My無効_文字色 = _My無効_文字色
+                    ._My無効_表面色 = _My無効_表面色
+                    ._My無効_左上枠色 = _My無効_左上枠色
+                    ._My無効_右下枠色 = _My無効_右下枠色
                     '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
                     '++   テキストと選択状態設定                               ++
                     '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
@@ -760,9 +767,9 @@ Public Class MyGradSelectList
                             ._MyIs選択状態 = False
                         End If
                     Else
-                        _My無効_表面色 = _My通常_表面明色
-                        _My無効_左上枠色 = _My通常_表面明色
-                        _My無効_右下枠色 = _My通常_表面明色
+                        ._My無効_表面色 = _My通常_表面明色
+                        ._My無効_左上枠色 = _My通常_表面明色
+                        ._My無効_右下枠色 = _My通常_表面明色
                         ._My文字列 = ""
                         .Enabled = False
                     End If
@@ -787,11 +794,6 @@ Public Class MyGradSelectList
                     ._My選択中_表面色 = _My選択中_表面色
                     ._My選択中_左上枠色 = _My選択中_左上枠色
                     ._My選択中_右下枠色 = _My選択中_右下枠色
-                    '無効
-                    ._My無効_文字色 = _My無効_文字色
-                    ._My無効_表面色 = _My無効_表面色
-                    ._My無効_左上枠色 = _My無効_左上枠色
-                    ._My無効_右下枠色 = _My無効_右下枠色
 
                     .Refresh()
                 End With
