@@ -44,7 +44,7 @@ Public Class MyForeColorCell
                 If kuhaku <> "" Then kuhaku &= " "
                 ' Red for a line whose character after its first "\" is "-", black otherwise;
                 ' cellStyle is changed before each pass.
-                If s1.Contains("\") AndAlso s1(1 + s1.IndexOf("\")) = "-" Then
+                If s1.Contains("\") AndAlso s1.IndexOf("\") + 1 < s1.Length AndAlso s1(1 + s1.IndexOf("\")) = "-" Then
                     cellStyle.ForeColor = Color.FromArgb(192, 0, 0)
                 Else
                     cellStyle.ForeColor = Color.Black
