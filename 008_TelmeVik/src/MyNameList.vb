@@ -33,20 +33,20 @@ Public Class MyNameList
             .Top = Me.My3Dパネル1.Top + Me.My3Dパネル1.Height
             h = Me.Panel1.Height - Me.MySelectYomi1.Height - Me.My3Dパネル1.Height - Me.My3Dパネル2.Height
             unit = Me.MySelectList1._My行の高さ + Me.MySelectList1._My行間
-            ' Rows are rounded to a whole count, and CInt rounds half to even, so the list can be
-            ' one row taller than the space left. With the designer sizes, h = 321 - 19 - 19 - 19
-            ' = 264 and unit = 17, so 264 / 17 = 15.53 rounds to 16 rows and the height is 273.
-            ' Unit must be above zero, or CInt throws.
-            .Height = 1 + CInt(h / unit) * unit
+            ' Rows are cut down to a whole count, so the list is never taller than the space
+            ' left. With the designer sizes, h = 321 - 19 - 19 - 19 = 264 and unit = 17, so
+            ' 264 \ 17 = 15 rows and the height is 256.
+            ' Unit must be above zero, or the division throws.
+            .Height = 1 + (h \ unit) * unit
         End With
         With Me.My3Dパネル2
             .Left = 0
             .Width = Me.My3Dパネル1.Width
             .Top = Me.MySelectList1.Top + Me.MySelectList1.Height + 0
         End With
-        ' This only ever grows the control. In the example above the footer ends at 330, so the
-        ' height becomes 330. Panel1 fills the control, so its SizeChanged runs this layout again:
-        ' 273 / 17 rounds to 16, which then fits.
+        ' This only ever grows the control. In the example above the footer ends at 314, so the
+        ' height stays as set. Panel1 fills the control, so if it grows, its SizeChanged runs
+        ' this layout again.
         If Me.Height < Me.My3Dパネル2.Top + Me.My3Dパネル2.Height Then
             Me.Height = Me.My3Dパネル2.Top + Me.My3Dパネル2.Height
         End If
