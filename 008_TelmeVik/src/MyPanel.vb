@@ -61,9 +61,8 @@ Public Class MyPanel
         setテキストボックスのイベント(Me)
     End Sub
     Public Sub s_AddHandler()
-        ' The flag is set only when a TextBox was hooked, so this reruns only while none has been
-        ' found.
-        If isAddHandler済み Then Exit Sub
+        ' Each handler is removed before it is added, so a rerun hooks new TextBoxes and never
+        ' hooks one twice.
         setテキストボックスのイベント(Me)
 
     End Sub
@@ -76,6 +75,7 @@ Public Class MyPanel
                 setテキストボックスのイベント(ctl)
             Else
                 If TypeOf ctl Is TextBox Then
+                    RemoveHandler DirectCast(ctl, TextBox).PreviewKeyDown, AddressOf evTextBox_SenseKey
                     AddHandler DirectCast(ctl, TextBox).PreviewKeyDown, AddressOf evTextBox_SenseKey
                     isAddHandler済み = True
                 End If
