@@ -248,7 +248,7 @@ Public Class MyPicButton
     End Sub
     Private Sub PictureBox1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picCur.MouseUp
         Dim isCancel As Boolean = False
-        If e.Button = Windows.Forms.MouseButtons.Right Then Exit Sub
+        If e.Button <> Windows.Forms.MouseButtons.Left Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Left Then
             ' Handlers set isCancel ByRef to clear the selection and skip _MyClick.
             RaiseEvent _MyClicking(Me, isCancel)
