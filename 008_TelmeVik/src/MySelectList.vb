@@ -93,8 +93,8 @@ Public Class MySelectList
         End Get
         Set(ByVal value As Integer)
 
-            ' Empty lists, negative values and values above Count are ignored.
-            If List.Count = 0 OrElse List.Count < value Then
+            ' Empty lists, negative values and values at or above Count are ignored.
+            If List.Count = 0 OrElse List.Count <= value Then
                 Exit Property
             Else
                 If value < 0 Then Exit Property
@@ -340,6 +340,11 @@ Public Class MySelectList
             If delBtnList.Count > 0 Then
                 For Each bb As MyButton In delBtnList
                     Panel1.Controls.Remove(bb)
+                    RemoveHandler bb._MyClicking, AddressOf ComMyButton_BeforeClick
+                    RemoveHandler bb._MyClick, AddressOf ComMyButton_Click
+                    RemoveHandler bb._MyDoubleClick, AddressOf ComMyButton_DoubleClick
+                    RemoveHandler bb._MyPainting, AddressOf MyButton1_MyBeforePaint
+                    bb.Dispose()
                 Next
             Else
                 '以下行高さに伴ってボタン追加
