@@ -58,7 +58,7 @@ Public Class MyTel
         Dim ok As Boolean = False
         ' Digits, editing and arrow keys, and the minus, comma and period keys pass. Any other key
         ' has its character suppressed.
-        If System.Windows.Forms.Keys.D0 <= e.KeyCode And e.KeyCode <= System.Windows.Forms.Keys.D9 Then
+        If System.Windows.Forms.Keys.D0 <= e.KeyCode And e.KeyCode <= System.Windows.Forms.Keys.D9 And Not e.Shift Then
             ok = True
         ElseIf System.Windows.Forms.Keys.NumPad0 <= e.KeyCode And e.KeyCode <= System.Windows.Forms.Keys.NumPad9 Then
             ok = True
