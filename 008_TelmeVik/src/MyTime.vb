@@ -202,6 +202,10 @@ Public Class MyTime
         ElseIf 3 = num Then
             strtime = Mid(inTimeStr & "  ", 1, 5)
         End If
+        If "" <> strtime Then
+            inTimeStr = strtime
+            num = 3
+        End If
 
         val1 = Mid(inTimeStr, 1, 2)
         value = Val(val1)
