@@ -14,11 +14,10 @@ Public Class MyToggleList
 
         ToggleInt += 1
         ' Wraps to the first item after the last one: with 3 items, 2 becomes 3 and then 0.
-        If Me.ComboBox1.Items.Count = ToggleInt Then
+        If ToggleInt >= Me.ComboBox1.Items.Count Then
             ToggleInt = 0
         End If
-        ' Keeps SelectedIndex in range when the list is empty or ToggleInt is past the end, as
-        ' after unmatched text.
+        ' Keeps SelectedIndex in range when the list is empty.
         If Not ToggleInt > Me.ComboBox1.Items.Count - 1 Then
             Me.ComboBox1.SelectedIndex = ToggleInt
         End If
