@@ -63,7 +63,7 @@ Partial Public Class MyTreeList
             mItems = value
             If (value Is Nothing) Then
                 Me.List = New List(Of cComboData)
-                ListIndex = -1
+                mListIndex = -1
                 Me.Refresh()
                 Return
             End If
@@ -377,6 +377,7 @@ Partial Public Class MyTreeList
         Else
             v.Minimum = 0
             v.Value = 0
+            v.Maximum = 0
             v.Enabled = False
         End If
         v = Nothing
