@@ -151,7 +151,7 @@ Public Class MyYubin
         Dim txtstr As String = TextBox1.Text
         Dim pIdx As Integer = 1
         For i = 1 To sb.Length
-            If Len(txtstr) < i Then
+            If Len(txtstr) < pIdx Then
                 Exit For
             End If
             If "-" = Mid(sb.ToString, i, 1) Then
