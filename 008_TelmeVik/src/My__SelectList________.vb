@@ -234,6 +234,7 @@ Partial Public Class My一覧SelectList_日常業務_付帯
         ' cannot report clicks.
         If mコンテキストメニュー IsNot Nothing Then
             RemoveHandler mコンテキストメニュー.Click, AddressOf Me.ポップアップメニュー_Click
+            mコンテキストメニュー.Dispose()
         End If
         mコンテキストメニュー = New ContextMenuStrip(button._MyGetComponents())
 
@@ -320,7 +321,7 @@ Partial Public Class My一覧SelectList_日常業務_付帯
         Next
         Exit Sub
     End Sub
-    Private Sub My一覧SelectList_日常業務_付帯__MyListDoubleClick(ByVal Index As Integer, ByRef obj As c一覧ComboData) Handles Me._MyListDoubleClick
+    Private Sub My一覧SelectList_日常業務_付帯__MyListDoubleClick(ByVal Index As Integer, ByRef obj As c一覧ComboData) Handles My一覧SelectList1._MyListDoubleClick
         RaiseEvent _MyListDoubleClick(Index, obj)
     End Sub
     ''' <summary>
