@@ -29,16 +29,20 @@ Public Class My家族図Box
             With Me.PictureBox1
                 ' Each assignment draws a fresh bitmap of the current box size, so _文字列 must be
                 ' set after Width and Height, or the image keeps the old size.
+                If .Image IsNot Nothing Then .Image.Dispose()
                 .Image = New Bitmap(Me.Width, Me.Height)
                 Dim g As Graphics = Graphics.FromImage(.Image)
                 Dim r As New Rectangle(0, 0, Me.Width - x2Rand, Me.Height - y2Rand)
-                g.DrawRectangle(New Pen(Color.FromArgb(235, 235, 235)), r)
+                Using p As New Pen(Color.FromArgb(235, 235, 235))
+                    g.DrawRectangle(p, r)
+                End Using
                 ' The font size comes from FontSize, so set it before _文字列 as well; the grid uses
                 ' 8.
                 Dim f As New Font("ＭＳ ゴシック", FontSize)
 
 
                 DrawPicture(m文字列, g, f, Me.Width, Me.Height)
+                f.Dispose()
                 g.Dispose()
 
             End With
@@ -345,6 +349,7 @@ Public Class My家族図Box
                         Dim f As New Font("ＭＳ ゴシック", 13)
                         ' Icons are 35 pixels, so the double-line gap is widened to 2.
                         DrawPicture(s, g, f, w, h, 2)
+                        f.Dispose()
                         AddHandler item.Click, AddressOf Me.ConItemClick
                         .ImageAlign = System.Drawing.ContentAlignment.MiddleCenter
                         .Image = .Image
