@@ -144,14 +144,13 @@ Public Class My印刷_Cell
             Me.Refresh()
         End Set
         Get
-            Return Me.m文字列1
+            Return If(Me.m文字列1, Me.Name)
         End Get
     End Property
     ''' <summary>
-    ''' The initializer reads Name once, when the cell is built, so renaming the cell later does not
-    ''' change this text.
+    ''' Until a value is set, this text follows the cell's current Name.
     ''' </summary>
-    Private m文字列1 As String = Me.Name '  ##\\直接バインドさせよう（初期値は名前にしとく）！
+    Private m文字列1 As String = Nothing '  ##\\直接バインドさせよう（初期値は名前にしとく）！
     Public Property _文字列2() As String
         Set(ByVal Value As String)
             Me.m文字列2 = Value
