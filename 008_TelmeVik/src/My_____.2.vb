@@ -66,9 +66,9 @@ Public Class My照会内容行
         txt回答_内容.グループ最大行数 = gyoMax
 
         MaxGyo = gyoMax
-        ' Below five lines the row stays six font heights tall; with a font height of 12, that is
+        ' Below six lines the row stays six font heights tall; with a font height of 12, that is
         ' 72.
-        If gyoMax < 5 Then
+        If gyoMax < 6 Then
             Me.Height = CInt(txt照会_依頼先.fontHeight * 6.0F)
         Else
             Me.Height = maxheight
@@ -88,7 +88,7 @@ Public Class My照会内容行
     Dim MaxGyo As Integer
     Public Event SizeChanged(ByVal sender As Object, ByVal e As EventArgs)
 
-    Private Sub My照会内容行_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
+    Private Sub My照会内容行_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.SizeChanged
         RaiseEvent SizeChanged(sender, e)
     End Sub
 
