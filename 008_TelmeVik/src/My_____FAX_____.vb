@@ -63,6 +63,7 @@ Public Class My日常業務_FAX連絡票_行
         Me.txt表題.Clear()
         Me.txt送信先.Clear()
         Me.txt担当者1.Clear()
+        Me.txt担当者2.Clear()
 		Me.txtTEL._My電話番号 = ""
 		Me.txtFAX._My電話番号 = ""
         Me.txt送信枚数.Clear()
