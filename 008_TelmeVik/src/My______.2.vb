@@ -126,7 +126,7 @@ Public Sub New()
     End Property
 
     ''' <summary>
-    ''' Index 0 is drawn in this colour, not in Items(0).色.
+    ''' Once set, index 0 is drawn in this colour, not in Items(0).色.
     ''' </summary>
     Public Property _MyTotalColor() As Color
         Get
@@ -276,7 +276,7 @@ Public Sub New()
         For グラフ As Integer = mグラフ_パラメータ.Count - 1 To 0 Step -1
             Dim i0グラフ As グラフ_パラメータ = mグラフ_パラメータ(グラフ)
             Dim c As Color = i0グラフ.色
-            If 0 = グラフ Then c = _MyTotalColor
+            If 0 = グラフ AndAlso Not _MyTotalColor.IsEmpty Then c = _MyTotalColor
             ' Leading segments that start on the bottom line (value zero) are skipped until the
             ' first non-zero start. The last segment is always drawn, and a series with one value
             ' draws nothing.
