@@ -10,10 +10,10 @@ Public Class My居宅_計画書PageButton
     '' </summary>
     Public Sub 計画書1未作成時(ByVal isEnabled As Boolean)
         ' btn計画書1 and btn週間計画表 are not toggled here and stay enabled.
-        btn計画書2.Enabled = isEnabled
-        btn担当者会議.Enabled = isEnabled
-        btn照会内容.Enabled = isEnabled
-        btnモニタリング.Enabled = isEnabled
+        btn計画書2.Enabled = isEnabled AndAlso btn計画書2.TabIndex <> PageNo
+        btn担当者会議.Enabled = isEnabled AndAlso btn担当者会議.TabIndex <> PageNo
+        btn照会内容.Enabled = isEnabled AndAlso btn照会内容.TabIndex <> PageNo
+        btnモニタリング.Enabled = isEnabled AndAlso btnモニタリング.TabIndex <> PageNo
     End Sub
 
     Private Sub My居宅_計画書PageButton_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -68,6 +68,7 @@ Public Class My居宅_計画書PageButton
             btn週間計画表._MyClick, btn担当者会議._MyClick, btn照会内容._MyClick, _
             btnモニタリング._MyClick
 
+        RaiseEvent _MyButtonsClick(sender, e)
 
         ' TabIndex is the page number passed to DispatchPage, so reordering tabs changes each
         ' button's page.
