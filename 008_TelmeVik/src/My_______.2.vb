@@ -1137,6 +1137,8 @@ Partial Public Class Myビュー_提供票
             Else
                 If "" = wサービス.更新キー Then
                     wサービス = 利用提供票_予定と実績マージ済み_リスト(is番号).予定_提供票
+                    s開始 = wサービス.サービス開始_日時
+                    s終了 = wサービス.サービス終了_日時
                 Else
                     If action = en.提供票_日付ボタン.新規 Then
                         If wサービス.日付リスト.サービス日(8, mDay_フォーカスボタン) > 0 Then
