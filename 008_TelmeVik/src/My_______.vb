@@ -8,6 +8,7 @@ Public Class My家族図_画面用
             mybox = TryCast(con, My家族図Box)
             mybox._文字列 = ""
         Next
+        m家族図Data = ""
     End Sub
 
     Public Sub Data2Screen(ByVal s As String, Optional ByVal DlgClosed As Boolean = False)
@@ -44,6 +45,7 @@ Public Class My家族図_画面用
             RaiseEvent _MyChanged(sender, e)
         End If
         m家族図Data = Dlg._家族図データ
+        Dlg.Dispose()
 
     End Sub
 
@@ -56,8 +58,10 @@ Public Class My家族図_画面用
         End Get
         Set(ByVal value As Boolean)
             Me.btn家族図.Visible = value
-            Me.Height = Me.Height - 30
-            Me.Pnl家族図.Top = 10
+            If Me.編集ボタンVisible AndAlso Not value Then
+                Me.Height = Me.Height - 30
+                Me.Pnl家族図.Top = 10
+            End If
             Me.編集ボタンVisible = value
         End Set
     End Property
