@@ -168,7 +168,7 @@ Public Class My詳細行_計画書2
     End Sub
 
     Public Event SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-    Private Sub My詳細行_計画書2_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
+    Private Sub My詳細行_計画書2_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.SizeChanged
         RaiseEvent SizeChanged(sender, e)
     End Sub
 End Class
