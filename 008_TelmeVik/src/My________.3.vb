@@ -240,8 +240,9 @@ Partial Public Class My訪問看護記録書Ⅱ
 
     Public Function f_GetControlList() As ArrayList
         Dim c As Object
+        mControlList = New ArrayList
         For Each c In Me.Controls
-            mControlList = f_GetChildControlsList(c)
+            mControlList.AddRange(f_GetChildControlsList(c))
         Next
         Return mControlList
     End Function
