@@ -104,7 +104,7 @@ Partial Public Class My訪問看護記録書Ⅱ
         grp作成者.Top = grp作成日.Top + 7
         grp訪問日時.Top = grp作成者.Top + grp作成者.Height + 7
         grp訪問者.Top = grp訪問日時.Top + grp訪問日時.Height + 7
-        grp加算.Top = grp訪問者.Top + grp訪問日時.Height + 5
+        grp加算.Top = grp訪問者.Top + grp訪問者.Height + 5
         grp施設名.Top = grp加算.Top + grp加算.Height + 7
     End Sub
     Private Sub s_Resizeバイタル()
