@@ -260,7 +260,9 @@ Public Class My記録系_行_基本
     ''' </summary>
     Private Sub EventHandlerPaint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
 
-        Me.CreateGraphics.Clear(Me.BackColor)
+        Using cg As Graphics = Me.CreateGraphics
+            cg.Clear(Me.BackColor)
+        End Using
 
         If _Selected Then
             Dim g As Graphics = Me.CreateGraphics
@@ -268,6 +270,7 @@ Public Class My記録系_行_基本
 
 
             FcColeredRectangleCreater.Draw(g, r)
+            g.Dispose()
         End If
 
     End Sub
