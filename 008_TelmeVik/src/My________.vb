@@ -197,8 +197,8 @@ Public Class My訪問看護指示期間
     End Sub
 
     ''' <summary>
-    ''' Dates are cleared before the boxes are unticked. The resulting CheckedChanged then copies
-    ''' the empty dates into the buffers, so nothing old comes back on the next tick.
+    ''' Dates are cleared before the boxes are unticked. The buffers are then emptied as well,
+    ''' so nothing old comes back on the next tick.
     ''' </summary>
     Public Sub ClearData()
         Me.MyD指示期間_開始._My日付 = Nothing
@@ -207,6 +207,10 @@ Public Class My訪問看護指示期間
         Me.MyD点滴期間_終了._My日付 = Nothing
         Me.chk訪問看護期間.Checked = False
         Me.chk点滴注射期間.Checked = False
+        _DateBuf指示期間_開始 = Nothing
+        _DateBuf指示期間_終了 = Nothing
+        _DateBuf点滴期間_開始 = Nothing
+        _DateBuf点滴期間_終了 = Nothing
     End Sub
 
     Function f_Is指示期間OK() As en看護指示期間状態
