@@ -40,7 +40,16 @@ Partial Public Class My詳細行パネル_基本
         ReDim 行データリスト(0)
         Me.行合計 = 0
         Me.削除行データ.Clear()
+        Me.行コントロール破棄()
+    End Sub
+
+    Private Sub 行コントロール破棄()
+        Dim ctls(Me.画面_Pnl追加行.Controls.Count - 1) As System.Windows.Forms.Control
+        Me.画面_Pnl追加行.Controls.CopyTo(ctls, 0)
         Me.画面_Pnl追加行.Controls.Clear()
+        For Each ctl As System.Windows.Forms.Control In ctls
+            ctl.Dispose()
+        Next
     End Sub
 
     Public Overridable Sub 行Data2Screen(ByVal gdList() As cデータ_基本, Optional ByVal IsNotLoadData As Boolean = False)
@@ -55,7 +64,7 @@ Partial Public Class My詳細行パネル_基本
     End Sub
 
     Private Sub CashData2Screen(ByVal gdList() As cデータ_基本, Optional ByVal IsNotLoadData As Boolean = False)
-        Me.画面_Pnl追加行.Controls.Clear()
+        Me.行コントロール破棄()
         Dim n_Cnt As Integer = 0
         For Each gd As cデータ_基本 In gdList
             Dim Gyo As My詳細行_基本 = Me.InvokeMakeGyoData
@@ -142,9 +151,10 @@ Partial Public Class My詳細行パネル_基本
         Dim cnt As Integer = 0
         For Each Gyo As My詳細行_基本 In Me.画面_Pnl追加行.Controls
             ' A removed row's data is kept in 削除行データ and then taken out of 行データリスト.
-            If 選択行.Name = Gyo.Name Then
+            If 選択行 Is Gyo Then
                 削除行データ.Add(Gyo.mData)
                 Me.画面_Pnl追加行.Controls.Remove(Gyo)
+                Gyo.Dispose()
             End If
             cnt += 1
         Next
@@ -161,7 +171,7 @@ Partial Public Class My詳細行パネル_基本
         Dim Idx_Selected As Integer = 0
         Dim gyoList As New List(Of My詳細行_基本)
         For Each Gyo As My詳細行_基本 In Me.画面_Pnl追加行.Controls
-            If 選択行.Name = Gyo.Name Then
+            If 選択行 Is Gyo Then
                 Idx_Selected = cnt
             End If
             gyoList.Add(Gyo)
@@ -218,7 +228,7 @@ Partial Public Class My詳細行パネル_基本
 #Region "元データを参照する行の共通処理"
 
     ''' <summary>
-    ''' Names rows 行Name_n; delete and move find the selected row by this Name.
+    ''' Names rows 行Name_n.
     ''' </summary>
     Public Sub 行_Init(ByRef 行 As My詳細行_基本, ByVal n As Integer)
 
