@@ -8,9 +8,9 @@ Public Class My日常業務_日誌_行
     Private Sub EventHandlerPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         ' Clears to the back colour first, so the selection frame from an earlier paint does not
         ' remain after deselection.
-        Me.CreateGraphics.Clear(Me.BackColor)
+        e.Graphics.Clear(Me.BackColor)
         If _Selected Then
-            FcColeredRectangleCreater.Draw(Me.CreateGraphics, New Rectangle(0, 0, Me.Width, Me.Height))
+            FcColeredRectangleCreater.Draw(e.Graphics, New Rectangle(0, 0, Me.Width, Me.Height))
         End If
     End Sub
 
@@ -100,7 +100,7 @@ Public Class My日常業務_日誌_行
 
 
 
-    Private Sub My日常業務_日誌_行_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
+    Private Sub My日常業務_日誌_行_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.SizeChanged
         ' Forwards size changes through this class's own event so the container can lay out the
         ' rows again.
         RaiseEvent SizeChanged(sender, e)
