@@ -165,7 +165,9 @@ Public Class Myサービス種類ボタン
                 ' Several rows take the full 4 * 58 = 232 width. A single row drops its trailing 2
                 ' px gap.
                 Me.Width = IIf(0 < y, cw * cx, x - 2)
-                Me.Height = y + ary(0).Height + CInt(IIf(0 < y, -2, 0)) + 2
+                Dim yLast As Integer = y
+                If 0 = x Then yLast = y - (ary(0).Height + 2)
+                Me.Height = yLast + ary(0).Height + CInt(IIf(0 < yLast, -2, 0)) + 2
 
             End If
         End If
