@@ -210,9 +210,15 @@ Public Class Myビュー_カレンダー
                             End If
                             Dim startDateIdx As Integer
                             Dim endDateIdx As Integer
-                            ' Only the day of month is compared, not the month or year.
+                            ' Days before or after the shown month are placed at its edges.
                             startDateIdx = fc.d日付関係.日付D_Int(スケジュール.サービス開始日時)
                             endDateIdx = fc.d日付関係.日付D_Int(スケジュール.サービス終了日時)
+                            If スケジュール.サービス開始日時 < fc.d日付関係.月初(_My当月) Then
+                                startDateIdx = 0
+                            End If
+                            If スケジュール.サービス終了日時 >= DateAdd(DateInterval.Month, 1, fc.d日付関係.月初(_My当月)) Then
+                                endDateIdx = st末 + 1
+                            End If
                             If endDateIdx < startDateIdx Then
                                 ' An end day smaller than the start day becomes start + 1.
                                 ' Example: start 30, end 2 gives a range covering 30 and 31.
@@ -299,15 +305,15 @@ Public Class Myビュー_カレンダー
                 Else
                     ' The period bar is 68 wide, which leaves the right part of the header row
                     ' free for the day number.
-                    draw短期系スケジュール(g, S, w右ドット, w上ドット, 68, height)
                     With S
-                        ' Bounds for hit testing are stored here, because draw短期系スケジュール does not
-                        ' set them.
+                        ' Bounds for hit testing are stored here; draw短期系スケジュール clears them
+                        ' for a schedule it does not draw.
                         .left = w右ドット
                         .top = w上ドット
                         .width = 68
                         .height = height
                     End With
+                    draw短期系スケジュール(g, S, w右ドット, w上ドット, 68, height)
                 End If
                 w上ドット = w上ドット + 1
 
@@ -373,6 +379,8 @@ Public Class Myビュー_カレンダー
 
                 If sd.Is地域密着型_7X_減算行 Then
                     'サービスコード「地密減算」が来た場合、非表示にする
+                    sd.width = 0
+                    sd.height = 0
                     Return
                 End If
 
@@ -526,7 +534,7 @@ Public Class Myビュー_カレンダー
             If sd.Isボタン_状態 = en.ボタン_状態.選択中 Then
                 '上下線
                 If height > 1 Then
-                    fc.gグラフィック関係.draw四角形(g, left + 1, top + 1, left + Me._MyDayWidth - 1 - 1, top + height - 1 - 1, Color.Blue, 1)
+                    fc.gグラフィック関係.draw四角形(g, left + 1, top + 1, left + width - 1 - 1, top + height - 1 - 1, Color.Blue, 1)
                 End If
             End If
         End With
@@ -650,7 +658,7 @@ Public Class Myビュー_カレンダー
 
                     f = New Font("Times New Roman", 40, FontStyle.Bold)
 
-                    Dim month As Integer = fc.ToInt(Format(_My当月, "M"), False)
+                    Dim month As Integer = _My当月.Month
                     Dim str月 As String = month
                     Dim sizeM As SizeF = fc.gグラフィック関係.calc文字列_高さと幅(g, str月, f)
 
