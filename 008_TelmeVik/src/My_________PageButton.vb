@@ -90,7 +90,7 @@ Public Class My日常業務_予定表_PageButton
 
     Private Sub 画面遷移ボタン_MyClicking(ByVal sender As MyButton, ByRef isCancel As Boolean) _
     Handles btn自己行動予定表._MyClicking, btn職員行動予定表._MyClicking, btn事業所予定表._MyClicking
-        RaiseEvent _MyButtonsClicking(sender, isCancel)
+        If isCancel Then Exit Sub
 
         'カテゴリ別共通リストの処理
         Run.クライアントClass.Is他の画面へ移ろうとしているとき = True
