@@ -192,7 +192,7 @@ Public Class Myビュー_日常業務デイ
                     '------------------
                     '[0]へ持ってくる
                     '------------------
-                    If 0 < mIdx Then
+                    If 0 < mIdx AndAlso Not mD.スケジュール_リスト(mIdx - 1).Is小規模多機能_宿泊スケジュール Then
                         Dim mSyukuHakujin As c月間DB_データ = mD.スケジュール_リスト(mIdx)
                         '※↑ コピーしないと、Remove後 Collectionに戻る !!
                         mD.スケジュール_リスト.Remove(mSyukuHakujin)
@@ -1226,7 +1226,7 @@ Public Class Myビュー_日常業務デイ
         End If
         mEndDateTime = CDate(DateSerial(fc.d日付関係.西暦Y_Int(mStartDateTime), _
                                         fc.d日付関係.西暦M_Int(mStartDateTime), _
-                                        fc.d日付関係.日付D_Int(mStartDateTime) + 1) & " " & _
+                                        fc.d日付関係.日付D_Int(mStartDateTime) + CInt(IIf(mビュー_開始時間 = 0, 0, 1))) & " " & _
                             n & ":" & _
                             "59:59")      ' ※ケタが分かれると、CDATEが認識しない (1:00:02とかね）
 
