@@ -81,7 +81,7 @@ Public Class My詳細行パネル_計画書2
         Dim endRow As Integer
         For Each myTB As System.Windows.Forms.TextBox In aTB
             '終わりの行数を数える
-            endRow = myTB.Lines.Length - 1
+            endRow = -1
 
             ' Scans from the last line upward. For {"a","b","",""}, index 1 is the first non-empty
             ' line, so endRow = 1 and two lines remain.
