@@ -166,10 +166,13 @@ Public Class My訪問看護報告書_訪問日
     Public Sub SetbyDate(ByVal SetDate As Date, ByVal value As String)
         ' Only the day of month of SetDate is compared. The grid is built for _Myデフォルト年月, so a
         ' date from another month lands on that month's same-numbered day.
-        Me.lbl_List(Me.getLabelIndexByDate(SetDate) - 1).Text = value
+        Dim mIndex As Integer = Me.getLabelIndexByDate(SetDate)
+        If mIndex = 0 Then Exit Sub
+        Me.lbl_List(mIndex - 1).Text = value
     End Sub
 
     Public Sub SetbyDate上書きしない(ByVal SetDate As Date, ByVal value As String)
+        If Me.getLabelIndexByDate(SetDate) = 0 Then Exit Sub
         If Me.lbl_List(Me.getLabelIndexByDate(SetDate) - 1).Text = "" Then
             Me.lbl_List(Me.getLabelIndexByDate(SetDate) - 1).Text = value
         End If
