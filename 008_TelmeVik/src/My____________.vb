@@ -62,8 +62,8 @@ Public Class My予防支援計画_ポイント行
 
         MaxGyo = intLines
 
-        ' Below 5 lines the row keeps a minimum of six font heights, e.g. fontHeight 12 gives 72.
-        If intLines < 5 Then
+        ' Below 6 lines the row keeps a minimum of six font heights, e.g. fontHeight 12 gives 72.
+        If intLines < 6 Then
             Me.Height = CInt(txt1_ポイント.fontHeight * 6.0F)
         Else
             Me.Height = intHeight
