@@ -45,6 +45,8 @@ Public Class My包括的自立支援プログラムPageButton
     ''' 押されたページボタンが持つ画面番号に遷移する
     ''' </summary>
     Private Sub 画面遷移ボタン_MyClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn検討._MyClick, btnチェック1._MyClick, btnチェック2._MyClick, btnチェック3._MyClick, btnチェック4._MyClick, btnチェック5._MyClick, btnチェック6._MyClick, btnチェック7._MyClick
+        RaiseEvent _MyButtonsClick(sender, e)
+
         Run.DispatchPage(en.タブボタン_番号.アセスメント, en.タブシート_番号.アセスメント_包括的自立支援, CType(sender, MyButton).TabIndex, False)
     End Sub
 
