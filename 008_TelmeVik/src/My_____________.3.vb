@@ -868,7 +868,7 @@ Public Class Myバイタル_折れ線_面グラフ
                     If iIndex = wData.数値.Length - 1 Then b線グラフ = False
                     b線グラフ = False
                     xPos = x1 + CInt(i列幅 * ((iIndex - 0) * 2 + 1))
-                    fc.gグラフィック関係.draw直線(g, iPos, CInt(dbl始点位置), xPos, CInt(dbl終点位置), c線グラフ色, 30)
+                    fc.gグラフィック関係.draw直線(g, iPos, CInt(dbl始点位置), xPos, CInt(dbl終点位置), c線グラフ色, 1)
                     ' An 8 px square marks both ends, so each inner point is painted twice, once
                     ' as an end and once as the next start.
                     fc.gグラフィック関係.draw四角形_塗りつぶし(g, iPos - 4, CInt(dbl始点位置) - 4, iPos + 4, CInt(dbl始点位置) + 4, c線グラフ色, c線グラフ色, 1)
