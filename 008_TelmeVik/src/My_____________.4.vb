@@ -78,7 +78,7 @@ Public Class Myモニタリング_目標別評価行
 
     Public Event SizeChanged(sender As System.Object, e As System.EventArgs)
 
-    Private Sub Myモニタリング_目標別評価行_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
+    Private Sub Myモニタリング_目標別評価行_SizeChanged(sender As Object, e As EventArgs) Handles MyBase.SizeChanged
         RaiseEvent SizeChanged(sender, e)
     End Sub
 End Class
