@@ -242,9 +242,10 @@ Public Class Myビュー_日常業務_排泄管理
         Dim ih_dot As Integer
         For i = 1 To 24
             ih_dot = i * CInt(m週間ビュー高さ / 24) - 1
+            im = 0
             For j As Integer = 1 To 7
                 dotWidth = im + CInt(m週間ビュー幅 / 7) - 1
-                If i = 1 Then dotWidth = dotWidth + lx
+                If j = 1 Then dotWidth = dotWidth + lx
                 fc.gグラフィック関係.draw点(g, dotWidth, ih_dot, drect.表面色)
                 im = dotWidth + 1
             Next
@@ -317,6 +318,7 @@ Public Class Myビュー_日常業務_排泄管理
                     drect.明影色 = Color.White
                     dotWidth = dotWidth + CInt(dWidth / 2)
                     fc.gグラフィック関係.draw3Dボタン(g, dotWidth, ly + dLeft, dotWidth + CInt(dWidth / 2) - 2, ly + CInt(dLeft) + CInt((dtop - 0)), drect)
+                    dotWidth = dotWidth - CInt(dWidth / 2)
                 Else
                     Dim 背景色 As Color = Items(kx)._色
                     drect = New xData.g3D_Data
@@ -376,7 +378,7 @@ Public Class Myビュー_日常業務_排泄管理
 
         '2013/04/24追加
         If e.X > m週間ビュー幅 + 60 OrElse e.X < 60 Then Exit Sub
-        If e.Y > m週間ビュー高さ OrElse e.Y < 10 Then Exit Sub
+        If e.Y > m週間ビュー高さ + 10 OrElse e.Y < 10 Then Exit Sub
         Dim mEvent As New cV4_日常業務_排泄管理_利用者.c排泄_Data
         Dim Selectdate1 As Date
         Dim Selectdate2 As Date
