@@ -27,6 +27,7 @@ Public Class My排泄記録_排泄用具_更新編集
 
         Me.ListBox1.EndUpdate()
 
+        buttonsEnableChange(False)
     End Sub
 
     Public Sub ClearTextBox()
@@ -65,7 +66,7 @@ Public Class My排泄記録_排泄用具_更新編集
 
         Dim index As Integer = Me.ListBox1.SelectedIndex - 1
         Dim selectItem As Object = Me.ListBox1.SelectedItem
-        Me.ListBox1.Items.Remove(selectItem)
+        Me.ListBox1.Items.RemoveAt(index + 1)
         Me.ListBox1.Items.Insert(index, selectItem)
         Me.ListBox1.SelectedIndex = index
 
@@ -80,7 +81,7 @@ Public Class My排泄記録_排泄用具_更新編集
 
         Dim index As Integer = Me.ListBox1.SelectedIndex + 1
         Dim selectItem As Object = Me.ListBox1.SelectedItem
-        Me.ListBox1.Items.Remove(selectItem)
+        Me.ListBox1.Items.RemoveAt(index - 1)
         Me.ListBox1.Items.Insert(index, selectItem)
         Me.ListBox1.SelectedIndex = index
 
@@ -130,6 +131,7 @@ Public Class My排泄記録_排泄用具_更新編集
     ''' after an item is selected.
     ''' </summary>
     Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEdit.Click
+        If Me.TextBox1.Text = MSG_入力呼びかけ Then Exit Sub
         Me.ListBox1.BeginUpdate()
         Me.ListBox1.Items(Me.ListBox1.SelectedIndex) = Me.TextBox1.Text
         Me.ListBox1.Refresh()
