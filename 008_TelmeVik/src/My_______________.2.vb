@@ -1139,13 +1139,13 @@ TOOLTIP_DISPLAY:
 
             w日付情報List.Add(wHeya_Data)
 
-            ' The room's gender comes from the first stay found in days 1 to 31 on the first of
+            ' The room's gender comes from the first stay found in the viewed month's days on the first of
             ' its beds that has one. A bed of the same room with a stay of another gender turns it
             ' to 不明, and a room with no stay is drawn as 不明.
             If w性別 = en.部屋情報_性別.未定義 Then
 
                 Dim d As Integer
-                For d = 1 To 31
+                For d = 1 To d日付関係.日付D_Int(d日付関係.月末(対象日))
                     Dim w対象日 As Date = DateSerial(Year(対象日), Month(対象日), d)
                     Dim w予約 As cデータ_予約情報
                     w予約 = wHeya_Data.Get予約情報(w日付情報List, wHeya_Data.コード, w対象日)
@@ -1158,7 +1158,7 @@ TOOLTIP_DISPLAY:
 
             If en.部屋情報_性別.男性 = w性別 Then
                 Dim d As Integer
-                For d = 1 To 31
+                For d = 1 To d日付関係.日付D_Int(d日付関係.月末(対象日))
                     Dim w対象日 As Date = DateSerial(Year(対象日), Month(対象日), d)
                     Dim w予約 As cデータ_予約情報
                     w予約 = wHeya_Data.Get予約情報(w日付情報List, wHeya_Data.コード, w対象日)
@@ -1171,7 +1171,7 @@ TOOLTIP_DISPLAY:
                 Next
             ElseIf en.部屋情報_性別.女性 = w性別 Then
                 Dim d As Integer
-                For d = 1 To 31
+                For d = 1 To d日付関係.日付D_Int(d日付関係.月末(対象日))
                     Dim w対象日 As Date = DateSerial(Year(対象日), Month(対象日), d)
                     Dim w予約 As cデータ_予約情報
                     w予約 = wHeya_Data.Get予約情報(w日付情報List, wHeya_Data.コード, w対象日)
