@@ -995,7 +995,7 @@ ToolTip非表示:
             ' column.
             For iX2 As Integer = 0 To Me.表示用_Items.Item(i表示用index).ベッド情報リスト.Count - 1
                 If Me.表示用_Items.Item(i表示用index).ベッド情報リスト(iX2) IsNot Nothing Then
-                    If iStart <= x AndAlso x <= iStart + iEnd Then
+                    If iStart <= x AndAlso x < iStart + iEnd Then
                         result.Add(Me.表示用_Items.Item(i表示用index).ベッド情報リスト(iX2))
                         ' Callers treat item 1 as this incoming occupant.
                         If result(0).同一日に入所してくる利用者情報 IsNot Nothing Then result.Add(result(0).同一日に入所してくる利用者情報)
@@ -1223,11 +1223,11 @@ ToolTip非表示:
         ' to even, so a Delta of 60 gives CInt(0.5) = 0 and no movement, and 180 gives CInt(1.5) =
         ' 2.
         Dim iNext As Integer = CInt(e.Delta * 1 / 120) * -1 + VScrollBar1.Value
-        If iNext < VScrollBar1.Minimum Then iNext = VScrollBar1.Minimum
         ' Clamps to the highest value a user can reach, Maximum - LargeChange + 1. With 30 rooms,
         ' Maximum is 29 and LargeChange 23, so the top row stops at index 7 and the last page
         ' shows rooms 7 to 29.
         If iNext + VScrollBar1.LargeChange > VScrollBar1.Maximum + 1 Then iNext = VScrollBar1.Maximum - VScrollBar1.LargeChange + 1
+        If iNext < VScrollBar1.Minimum Then iNext = VScrollBar1.Minimum
         VScrollBar1.Value = iNext
     End Sub
 
@@ -1453,7 +1453,7 @@ ToolTip非表示:
                             Next
                             ' 部屋は存在するが、ベッド情報は初期化
                             Dim oベッド情報 As New Myビュー_予約管理_日付別_Data.ベッド情報リスト_Data
-                            Myビュー_予約管理_日付別_Data.setベッド情報(iコード, iベッド名称, i対象日, oベッド情報, iFK_利用者, i利用開始日, i利用終了日, is予約確定, iベッドの種類, i利用形態)
+                            Myビュー_予約管理_日付別_Data.setベッド情報(iコード, iベッド名称, i対象日, oベッド情報, iFK_利用者, i利用開始日, i利用終了日, is予約確定, iベッドの種類, i利用形態, i予約のみ利用者名, i予約のみ利用者_性別)
                             For i As Integer = 0 To .ベッド情報リスト.Count - 1
                                 ' Keeps beds ordered by name: inserting "B" into "A","C" gives
                                 ' "A","B","C".
@@ -1497,6 +1497,7 @@ ToolTip非表示:
                                       , Optional ByVal i予約のみ利用者名 As String = "", Optional ByVal i予約のみ利用者_性別 As en.部屋情報_性別 = en.部屋情報_性別.不明)
 
             For Each oCAS As Myビュー_予約管理_日付別_Data In ioリスト
+                If oCAS.ベッド情報リスト Is Nothing Then Continue For
                 For Each oベッド情報 As Myビュー_予約管理_日付別_Data.ベッド情報リスト_Data In oCAS.ベッド情報リスト
                     If iベッドコード = oベッド情報.コード Then
                         Myビュー_予約管理_日付別_Data.set利用者情報(i対象日, oベッド情報, iFK_利用者, i利用開始日, i利用終了日, is予約確定, iベッドの種類, i利用形態, i予約のみ利用者名, i予約のみ利用者_性別)
@@ -1512,6 +1513,7 @@ ToolTip非表示:
         ''' </summary>
         Public Sub Set入退居関連情報(ByVal ioリスト As List(Of Myビュー_予約管理_日付別_Data), ByVal i全部屋予約情報リスト As List(Of cデータ_予約情報))
             For Each oCAS As Myビュー_予約管理_日付別_Data In ioリスト
+                If oCAS.ベッド情報リスト Is Nothing Then Continue For
                 For Each oベッド情報 As Myビュー_予約管理_日付別_Data.ベッド情報リスト_Data In oCAS.ベッド情報リスト
                     oベッド情報._pIs翌日_入居あり = False
                     oベッド情報._pIs前日_退居あり = False
@@ -1540,6 +1542,7 @@ ToolTip非表示:
             End If
             For Each oCas As Myビュー_予約管理_日付別_Data In ioリスト
                 With oCas
+                    If .ベッド情報リスト Is Nothing Then Continue For
                     For Each oBed As Myビュー_予約管理_日付別_Data.ベッド情報リスト_Data In .ベッド情報リスト
                         With oBed
                             If .コード = iコード Then
@@ -1571,9 +1574,10 @@ ToolTip非表示:
 
             For Each oCas As Myビュー_予約管理_日付別_Data In ioリスト
                 With oCas
+                    If .ベッド情報リスト Is Nothing Then Continue For
                     For Each oBed As Myビュー_予約管理_日付別_Data.ベッド情報リスト_Data In .ベッド情報リスト
                         With oBed
-                            If Not .ベッド_予約日List(iビュー表示月の初日からの日数 - 1) Then
+                            If 0 < .ベッド_予約日List.Length AndAlso Not .ベッド_予約日List(iビュー表示月の初日からの日数 - 1) Then
                                 '-- 指定された滞在日数より連続して誰も予約していない場合は、空きベッドとしてカウントする。
                                 Dim i空き日数 As Integer = 0
                                 Dim i As Integer = 0
