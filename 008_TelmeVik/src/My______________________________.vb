@@ -300,10 +300,10 @@ Public Class Myサービス計画_提供サービス計画書_福祉用具_選�
     Public Shadows Event Click(ByVal sender As Object, ByVal e As EventArgs)
 
     Private Sub EventHandlerPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
-        Me.CreateGraphics.Clear(Me.BackColor)
+        e.Graphics.Clear(Me.BackColor)
 
         If mSelected = True Then
-            FcColeredRectangleCreater.Draw(Me.CreateGraphics, New Rectangle(0, 0, Me.Width, Me.Height))
+            FcColeredRectangleCreater.Draw(e.Graphics, New Rectangle(0, 0, Me.Width, Me.Height))
         End If
     End Sub
 
