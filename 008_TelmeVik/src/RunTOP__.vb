@@ -406,7 +406,11 @@ Module RunTOP画面
                         Debug.Print(ex.Message)
                     End Try
 
-                    If IsDBAttach = False Then Continue Do
+                    If IsDBAttach = False Then
+                        PropRes.IsSQL_Server_ログイン成功 = False
+                        WinId = ""
+                        Continue Do
+                    End If
                 End If
 
 
