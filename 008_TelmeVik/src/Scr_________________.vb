@@ -113,7 +113,7 @@ Public Class c予防_基本チェックリスト
             .lblBMI.Text = ""
         End With
 
-        Call MyBase.InvokeClearData()
+        Return MyBase.InvokeClearData()
     End Function
     Public Overrides Sub クライアントForm_DataListSelected(ByVal sender As Object, ByVal e As System.EventArgs)
         Call MyBase.クライアントForm_DataListSelected(sender, e)
@@ -271,6 +271,11 @@ Public Class c予防_基本チェックリスト
             .質問事項25 = ""
             .身長 = ""
             .体重 = ""
+        End With
+        With クライアントForm
+            .mtb身長.Clear()
+            .mtb体重.Clear()
+            .lblBMI.Text = ""
         End With
         Call InvokeData2Screen()
         IsUpdate = True
