@@ -45,7 +45,7 @@ Public Class ScrollableFixedHeaderPanel
 
         ' Order matters. The second frame is placed from the first, the detail frame from both,
         ' and the scroll bars from the finished frames.
-        Me.constructPanels(PanelColumHeaderFrame, PanelColumHeaderBody, New Size(PanelColumHeaderBody.Width, FrameSize.Height), New Point(FramePoint.X, PanelLinesHeaderBody.Height), New Size(PanelColumHeaderBody.Width, PanelColumHeaderBody.Height))
+        Me.constructPanels(PanelColumHeaderFrame, PanelColumHeaderBody, New Size(PanelColumHeaderBody.Width, FrameSize.Height), New Point(FramePoint.X, FramePoint.Y + PanelLinesHeaderBody.Height), New Size(PanelColumHeaderBody.Width, PanelColumHeaderBody.Height))
         Me.constructPanels(PanelLinesHeaderFrame, PanelLinesHeaderBody, New Size(FrameSize.Width, PanelLinesHeaderBody.Height), New Point(PanelColumHeaderFrame.Left + PanelColumHeaderFrame.Width, PanelColumHeaderFrame.Top - PanelLinesHeaderBody.Height), New Size(PanelLinesHeaderBody.Width, PanelLinesHeaderBody.Height))
         ' The one-pixel shift left and down makes the single-line borders overlap instead of
         ' doubling. Example: left frame top 100 and top body height 30 give top 71, so its bottom
