@@ -189,7 +189,7 @@ Public Class TelmeVikFaxTests
             ' Its image button writes the fax's TIFF and opens it with the desktop's viewer (here a script on PATH that keeps it).
             Dim bin = IO.Path.Combine(IO.Path.GetTempPath(), "t008fax_" & Guid.NewGuid().ToString("N"))
             IO.Directory.CreateDirectory(bin)
-            IO.File.WriteAllText(IO.Path.Combine(bin, "xdg-open"), "#!/bin/sh" & vbLf & "cp ""$1"" """ & bin & "/shown.tif""" & vbLf)
+            IO.File.WriteAllText(IO.Path.Combine(bin, "xdg-open"), "#!/bin/sh" & vbLf & "cp ""$1"" """ & bin & "/shown.tmp"" && mv """ & bin & "/shown.tmp"" """ & bin & "/shown.tif""" & vbLf)
             Process.Start("chmod", "+x """ & bin & "/xdg-open""").WaitForExit()
             Environment.SetEnvironmentVariable("PATH", bin & ":" & Environment.GetEnvironmentVariable("PATH"))
             t.GetMethod("DownloadImage", Flags).Invoke(dlg, {row("送信キー"), row("送信サブキー"), row("FAX種別識別文字")})
