@@ -23,7 +23,7 @@ Module PropLog
         ' Single quotes become "&Q_" here rather than doubled. That lengthens the text, so the cut
         ' to 5990 bytes happens after the replacement.
         sql.Append(",'" & midByte(Replace(msg, "'", "&Q_"), 5990) & "'") 'SQLServer 2000の __varchar  の最大バイト数?
-        sql.Append(",'" & Replace(PropRes.LoginUser, "'", "''") & "@" & Replace(PropRes.LoginUser, "'", "''") & "'")
+        sql.Append(",'" & Replace(funcName, "'", "''") & "@" & Replace(PropRes.LoginUser, "'", "''") & "'")
         sql.Append(",'" & Replace(fc.AdoObj_Upd.ClientPCName, "'", "''") & "'")
         sql.Append(")")
         fc.AdoObj_Upd.ExecCmd(sql, False)
