@@ -154,9 +154,9 @@ Public Class c印刷プレビュー
 	Private Sub numページ_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 		With dForm
 			If .numページ.Visible Then
-				' Keeps the one-based value. StartPage is zero-based, so page 3 shows StartPage 2.
-				m印刷処理.PrintCurPageNo = System.Convert.ToInt32(.numページ.Value)
-				.PrintPreviewControl1.StartPage = m印刷処理.PrintCurPageNo - 1
+				' The one-based value becomes a zero-based page number, also used as StartPage.
+				m印刷処理.PrintCurPageNo = System.Convert.ToInt32(.numページ.Value) - 1
+				.PrintPreviewControl1.StartPage = m印刷処理.PrintCurPageNo
 				.PrintPreviewControl1.Refresh()
 			End If
 		End With
