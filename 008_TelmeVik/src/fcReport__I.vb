@@ -247,9 +247,9 @@ Public Class c印刷プレビュー
     Private Sub numページ_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         With dForm
             If .numページ.Visible Then
-                ' Stores the 1-based spinner value; StartPage is zero-based, hence minus 1.
-                m印刷処理.PrintCurPageNo = Convert.ToInt32(.numページ.Value)
-                .PrintPreviewControl1.StartPage = m印刷処理.PrintCurPageNo - 1
+                ' The 1-based spinner value becomes a 0-based page number, also used as StartPage.
+                m印刷処理.PrintCurPageNo = Convert.ToInt32(.numページ.Value) - 1
+                .PrintPreviewControl1.StartPage = m印刷処理.PrintCurPageNo
                 .PrintPreviewControl1.Refresh()
             End If
         End With
