@@ -481,6 +481,9 @@ Public MustInherit Class cデータ_基本
             .Items.Clear()
             For Each cbdt In dataList
                 Dim dt As cデータ_基本 = CType(CType(cbdt, Object), cデータ_基本)
+                If dt Is Nothing Then
+                    Exit For
+                End If
 
                 For col As Integer = 0 To viewColList.Length - 1
                     Dim is発見 As Boolean = False
@@ -518,6 +521,7 @@ Public MustInherit Class cデータ_基本
                 MsgBox("cデータ_基本:View2Data() : 行が未選択")
                 Stop
             End If
+            Exit Sub
         End If
         CopyTo(viewList(lv.SelectedIndices(0)), Me)
 
@@ -648,6 +652,7 @@ Public MustInherit Class cデータ_基本
                 MsgBox("cデータ_基本:Combo2Data() : 行が未選択")
                 Stop
             End If
+            Exit Sub
         End If
         CopyTo(comboList(combo.SelectedIndex), Me)
 
@@ -661,6 +666,7 @@ Public MustInherit Class cデータ_基本
                 MsgBox("cデータ_基本:Combo2Data() : 行が未選択")
                 Stop
             End If
+            Exit Sub
         End If
         CopyTo(comboList(ListBox1.SelectedIndex), Me)
 
