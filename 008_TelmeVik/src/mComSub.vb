@@ -12,9 +12,7 @@ Friend Module mComSub
                 TypeOf ctl Is GroupBox OrElse
                 TypeOf ctl Is TabControl OrElse
                 TypeOf ctl Is TableLayoutPanel Then
-                ' The recursive call does not pass isSetTagOnly, so controls inside containers are
-                ' always filtered by Tag.
-                lst.AddRange(GetChildControlsList(ctl))
+                lst.AddRange(GetChildControlsList(ctl, isSetTagOnly))
             Else
                 If isSetTagOnly = False OrElse Not ctl.Tag Is Nothing Then
                     If Not (TypeOf ctl Is ListView) Then
