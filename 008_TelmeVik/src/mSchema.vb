@@ -343,8 +343,9 @@ Public Module mSchema
                     Else
                         SchemaAllTables(cntTbl).cols(i).colName = strColName
                     End If
+                    Dim wkType As String = LCase(Mid(ln, InStr(ln, "]") + 1))
 
-                    If 0 < InStr(LCase(ln), "varchar") Then
+                    If 0 < InStr(wkType, "varchar") Then
                         SchemaAllTables(cntTbl).cols(i).colType = "varchar"
                         If 0 < InStr(ln, "(") And 0 < InStr(ln, ")") Then
                             If LCase("max") = LCase(Mid(ln, InStr(ln, "(") + 1, 3)) Then
@@ -355,11 +356,11 @@ Public Module mSchema
                                 SchemaAllTables(cntTbl).cols(i).colLen = ToInt(Mid(ln, InStr(ln, "(") + 1), False)
                             End If
                         End If
-                    ElseIf 0 < InStr(LCase(ln), "int") Then
+                    ElseIf 0 < InStr(wkType, "int") Then
                         SchemaAllTables(cntTbl).cols(i).colType = "int"
-                    ElseIf 0 < InStr(LCase(ln), "datetime") Then
+                    ElseIf 0 < InStr(wkType, "datetime") Then
                         SchemaAllTables(cntTbl).cols(i).colType = "datetime"
-                    ElseIf 0 < InStr(LCase(ln), "uniqueidentifier") Then
+                    ElseIf 0 < InStr(wkType, "uniqueidentifier") Then
                         SchemaAllTables(cntTbl).cols(i).colType = "uniqueidentifier"
                     End If
                 End If
