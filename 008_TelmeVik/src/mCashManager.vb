@@ -1735,7 +1735,7 @@ End_Of_line:
                 If JigyosyoNo43 = "" Or JigyosyoNo43 = 事業所No43 Then
                     ' The first char of KanaSei is turned into katakana and then into half width
                     ' before the lookup, so hiragana and full-width readings can match the table.
-                    If yomi <= 1 Or InStr(yomiTxt, StrConv(StrConv(Mid(mRiyosya(i).KanaSei, 1, 1), VbStrConv.Katakana), VbStrConv.Narrow)) > 0 Then
+                    If yomi <= 1 Or InStr(yomiTxt, Mid(StrConv(StrConv(Mid(mRiyosya(i).KanaSei, 1, 1), VbStrConv.Katakana), VbStrConv.Narrow), 1, 1)) > 0 Then
                         If TantosyaId = "" Or TantosyaId = "無効" Or TantosyaId = mRiyosya(i).TantosyaId Then
                             If serviceType = 0 _
                                 Or (serviceType = 1 And flg96日数限度 = False) _
@@ -2431,8 +2431,8 @@ End_Of_line:
     '戻値：
     '*********************************************************************************
     Public Sub Load銀行情報()
-        ' Branches are read only when at least one bank exists; otherwise SitenJoho keeps its
-        ' previous contents. Both arrays grow 100 slots at a time and are trimmed to the rows
+        ' Branches are read only when at least one bank exists; otherwise SitenJoho is emptied
+        ' too. Both arrays grow 100 slots at a time and are trimmed to the rows
         ' read.
         Dim adoObj As cAdo
         adoObj = fc.__キャッシュ読込み専用_AdoObj
@@ -2440,6 +2440,7 @@ End_Of_line:
         adoObj.GetRs(String.Format(mAdo.AdoMakeSqlSelectAll("銀行マスタTBL", "", True), New Object() {}))
         If adoObj.EOF Then
             ReDim BankJoho(-1)
+            ReDim SitenJoho(-1)
         Else
             ReDim BankJoho(100)
             Dim i As Integer
