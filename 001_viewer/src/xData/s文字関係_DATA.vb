@@ -64,7 +64,8 @@ Namespace xData
         End Function
         ''' <summary>
         ''' Keeps whole characters while the byte width fits. With the flag, an overflow replaces
-        ''' the last kept character by "…" when more than two were kept.
+        ''' the last kept character (two, when it is one-byte and the width is full) by "…" when more
+        ''' than two were kept.
         ''' </summary>
         Public Function Mid_半角文字数指定(ByVal 入力文字列 As String, ByVal 半角文字数 As Integer, Optional ByVal is三点リーダ付加 As Boolean = False) As String
             Dim sb As New StringBuilder
@@ -72,7 +73,7 @@ Namespace xData
             For Each c As Char In Null2String(入力文字列)
                 width += LenB(c)
                 If width > 半角文字数 Then
-                    If is三点リーダ付加 AndAlso sb.Length > 2 Then sb.Length -= 1 : sb.Append("…")
+                    If is三点リーダ付加 AndAlso sb.Length > 2 Then sb.Length -= If(LenB(sb(sb.Length - 1)) = 1 AndAlso width - LenB(c) = 半角文字数, 2, 1) : sb.Append("…")
                     Exit For
                 End If
                 sb.Append(c)
