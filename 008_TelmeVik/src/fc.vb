@@ -381,20 +381,20 @@ Public Module fc
         If s Is Nothing Then
             Return 0
         End If
+        Dim sign As Integer = 1
+        If isマイナス記号_許可 Then
+            If "-" = Mid(s, 1, 1) Then
+                sign = -1
+                s = Mid(s, 2)
+            End If
+        End If
         If 0 < InStr(s, ".") Then
             ' A decimal string keeps only its integer part, left-padded with zeros and cut to the
             ' last nine characters, so the value always fits in an Integer. Example: "12.7"
             ' becomes "000000012", giving 12.
             s = Right("000000000" & Mid(s, 1, InStr(s, ".") - 1), 9)
-            ToInt = CInt(Val(s))
+            ToInt = CInt(Val(s) * sign)
         Else
-            Dim sign As Integer = 1
-            If isマイナス記号_許可 Then
-                If "-" = Mid(s, 1, 1) Then
-                    sign = -1
-                    s = Mid(s, 2)
-                End If
-            End If
             If (s文字関係.Is数値(s, True, True)) Then
                 ' Padding then keeping the right nine characters limits the result to nine digits
                 ' (at most 999,999,999). Example: "1234567890" becomes "234567890".
