@@ -109,6 +109,12 @@ Public Class FaxTests
     End Sub
 
     <Xunit.Fact>
+    Public Sub GetSendList_keeps_the_end_date_given_with_a_start_date()
+        Send(_tag & "|同|E", "0311112222", 1)
+        Xunit.Assert.Empty(ListBy(New FcFaxProvider.FaxGetSendListParameter With {.SendDateFrom = Date.Now.AddDays(-1), .SendDateTo = Date.Now.AddHours(-1), .Subject = "%" & _tag & "%"}))
+    End Sub
+
+    <Xunit.Fact>
     Public Sub Sent_fax_shows_its_image_and_is_resent_to_the_same_number()
         Dim key = Send(_tag & "|同|R", "0355556666", 1).SendKeys.Single()
         Dim detail = _provider.GetSendDetails(key, "1")
