@@ -172,6 +172,19 @@ Public Class ControlsTests
         Raise(p, "OnClick", EventArgs.Empty)
     End Sub
 
+    ' A day past the month's end typed into the date box becomes that month's last day (30 April), not the 28th.
+    <Fact>
+    Public Sub 日付ボックスは月末を超える日を月末にする()
+        Dim d As New MyDate With {._My日付 = #4/3/2016#}
+        Dim tb = d.Controls.OfType(Of System.Windows.Forms.TextBox)().Single
+        For Each k In {System.Windows.Forms.Keys.D3, System.Windows.Forms.Keys.D1}
+            tb.SelectionStart = If(k = System.Windows.Forms.Keys.D3, 9, 10)
+            Raise(tb, "OnKeyDown", New System.Windows.Forms.KeyEventArgs(k))
+            tb.Text = ""
+        Next
+        Assert.Equal(#4/30/2016#, d._My日付)
+    End Sub
+
     Friend Shared Sub Raise(c As System.Windows.Forms.Control, name As String, e As EventArgs)
         GetType(System.Windows.Forms.Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {e})
     End Sub
