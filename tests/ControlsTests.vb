@@ -160,6 +160,19 @@ Public Class ControlsTests
         Assert.Equal(1, clicks)
     End Sub
 
+    ' A toggle list whose text is not one of its choices goes back to the first choice when clicked.
+    <Fact>
+    Public Sub トグルリストは選択肢にない文字列から先頭へ戻る()
+        Dim t As New MyToggleList
+        Dim cb = CType(t.Controls.Find("ComboBox1", True).Single, System.Windows.Forms.ComboBox)
+        cb.Items.AddRange({"有", "無"})
+        cb.Text = "不明"
+        Dim p = t.Controls.Find("MyButton1", True).Single.Controls.OfType(Of System.Windows.Forms.PictureBox).Single
+        Raise(p, "OnMouseDown", New System.Windows.Forms.MouseEventArgs(System.Windows.Forms.MouseButtons.Left, 1, 2, 2, 0))
+        Raise(p, "OnMouseUp", New System.Windows.Forms.MouseEventArgs(System.Windows.Forms.MouseButtons.Left, 1, 2, 2, 0))
+        Assert.Equal("有", cb.Text)
+    End Sub
+
     ' Presses a MyButton as the mouse does (its picture takes the press).
     Friend Shared Sub Press(b As MyButton)
         Raise(b.Controls.OfType(Of System.Windows.Forms.PictureBox).Single, "OnMouseDown", New System.Windows.Forms.MouseEventArgs(System.Windows.Forms.MouseButtons.Left, 1, 2, 2, 0))
