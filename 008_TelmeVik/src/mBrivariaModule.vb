@@ -186,8 +186,8 @@ Module mBrivariaModule
     Public Sub SaveHistory(ByVal KoumokuMei As String, ByVal Str値 As String)
         Dim ado As cAdo
         ' The new history row takes the highest 登録Seq番号 plus one, so 41 becomes 42.
-        Dim iSeq As Integer = Get最大_計画基準番号("M_履歴", "登録Seq番号", "") + 1
         ado = mLock.LockDB(en.LOCK_TYPE.LOCK_RIYOSYA)
+        Dim iSeq As Integer = Get最大_計画基準番号("M_履歴", "登録Seq番号", "") + 1
         ado.GetRs_Update("M_履歴", String.Format("[{0}] Is Null", "更新キー"))
         ado.Append()
         ado.SetInt("登録Seq番号", iSeq)
