@@ -989,7 +989,7 @@ Public Module fc
     Public ReadOnly Property _よみインデックス(ByVal iカナ文字 As String) As Integer
         Get
             For i As Integer = 1 To mYomiList.Length - 1
-                If InStr(mYomiList(i), s文字関係.To全角ひらがな(Mid(iカナ文字, 1, 1))) > 0 Then
+                If "" <> iカナ文字 AndAlso InStr(mYomiList(i), s文字関係.To全角ひらがな(Mid(iカナ文字, 1, 1))) > 0 Then
                     Return i
                 End If
             Next
