@@ -1245,7 +1245,7 @@ Public MustInherit Class c一覧表示_基本クラス
         ' With no match the loop ends at 0. Example: a reading starting with "ぱ" is found in row
         ' 6.
         For nIndex = UBound(kana) To 1 Step -1
-            If VB.InStr(kana(nIndex), fc.s文字関係.To全角ひらがな(Mid(id.よみ, 1, 1))) > 0 Then
+            If "" <> id.よみ AndAlso VB.InStr(kana(nIndex), fc.s文字関係.To全角ひらがな(Mid(id.よみ, 1, 1))) > 0 Then
                 Exit For
             End If
         Next
