@@ -574,7 +574,7 @@ Module m職員リスト
                 '-------------------------------------------------------------------
                 '       検索：　　職員名→？行
                 '-------------------------------------------------------------------
-                If InStr(ひらがな(ii), fc.s文字関係.To全角ひらがな(Mid(obj.SeiFurigana, 1, 1))) > 0 Then
+                If "" <> obj.SeiFurigana AndAlso InStr(ひらがな(ii), fc.s文字関係.To全角ひらがな(Mid(obj.SeiFurigana, 1, 1))) > 0 Then
                     Exit Do
                 End If
                 ii -= 1
