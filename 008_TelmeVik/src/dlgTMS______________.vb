@@ -67,7 +67,7 @@ Public Class dlgTMS_アップロード利用者一覧選択
             ' If the first character is in none of the rows, the loop ends with wIndex at 0. Such
             ' a user is then hidden whenever a specific row is chosen.
             For wIndex = 10 To 1 Step -1
-                If (0 < InStr(wよみ配列(wIndex), s文字関係.To全角ひらがな(Mid(i請求_利用者.氏名_フリガナ, 1, 1)))) Then
+                If "" <> i請求_利用者.氏名_フリガナ AndAlso (0 < InStr(wよみ配列(wIndex), s文字関係.To全角ひらがな(Mid(i請求_利用者.氏名_フリガナ, 1, 1)))) Then
                     Exit For
                 End If
             Next
