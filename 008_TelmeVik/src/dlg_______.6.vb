@@ -372,7 +372,7 @@ Public Class dlg経過記録_設定
         End If
 
         SaveData()
-        Me.Close()
+        If Not Me.btn保存.Enabled Then Me.Close()
 
     End Sub
 
@@ -384,7 +384,7 @@ Public Class dlg経過記録_設定
             If msgResult = MsgBoxResult.Yes Then
                 If isSkipTextBoxText_保存時() Then
                     SaveData()
-                    Me.Close()
+                    If Not Me.btn保存.Enabled Then Me.Close()
                 Else
                     Exit Sub
                 End If
@@ -484,6 +484,7 @@ Public Class dlg経過記録_設定
             Next
 
             isSuccess = True
+            Me.btn保存.Enabled = False
         Catch ex As Exception
             MsgBox("更新に失敗しました - " & ex.Message)
         Finally
