@@ -266,7 +266,7 @@ Public Class dlg初期値情報_排泄記録アイコン_設定
         Else
             If CheckInputData(1) Then
                 SaveData()
-                Me.Close()
+                If Not btn保存.Enabled Then Me.Close()
             End If
         End If
     End Sub
@@ -278,6 +278,7 @@ Public Class dlg初期値情報_排泄記録アイコン_設定
                 Dim ans As MsgBoxResult = MsgBox("現在のデータを保存しますか？", MsgBoxStyle.YesNoCancel)
                 If (ans = MsgBoxResult.Yes) Then
                     SaveData()
+                    If btn保存.Enabled Then Exit Sub
                 End If
             End If
         End If
@@ -317,6 +318,7 @@ Public Class dlg初期値情報_排泄記録アイコン_設定
                 intSeq += 1
             Next
             bLock = True
+            btn保存.Enabled = False
         Catch ex As Exception
             MsgBox("更新に失敗しました - " & ex.Message)
         Finally
