@@ -328,6 +328,27 @@ Public Class CarePlanTests
         Assert.Equal("１.はい||1|0", d.質問事項14 & "|" & d.質問事項1 & d.質問事項13 & d.質問事項15 & "|" & d.口腔内_数 & "|" & d.生活管理_数)
     End Sub
 
+    ''' <summary>The basic checklist's clear button empties height and weight, so the save after it stores them empty (the boxes kept the old figures, which the save wrote back).</summary>
+    <Fact>
+    Public Sub BasicChecklist_ClearEmptiesHeightAndWeight()
+        SelectClient("KY予防_3")
+        Dim p As New c予防計画書_基本情報1
+        p.クライアントForm_Myプログラム開始()
+        p.InvokeClearData()
+        p.Invoke新規作成時DataSet(#8/1/2024#, Nothing, "", Nothing)
+        Assert.True(p.InvokeScreen2Data() AndAlso p.InvokeSaveData(True))
+        Dim s As New c予防_基本チェックリスト
+        s.クライアントForm_Myプログラム開始()
+        C(Of MaskedTextBox)(s, "mtb身長").Text = "160"
+        C(Of MaskedTextBox)(s, "mtb体重").Text = "055"
+        GetType(c予防_基本チェックリスト).GetMethod("クライアントForm_クリアClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, {Nothing, EventArgs.Empty})
+        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(False))
+        Dim s2 As New c予防_基本チェックリスト
+        s2.クライアントForm_Myプログラム開始()
+        Dim d = DirectCast(s2.Getデータ_基本(), cデータ_予防_基本チェックリスト)
+        Assert.Equal("|", d.身長 & "|" & d.体重)
+    End Sub
+
     ''' <summary>The progress-record print dialog: its groups and buttons lie inside the dialog, none over another.</summary>
     <Fact>
     Public Sub ProgressRecordPrintDialog_ControlsDoNotOverlap()
