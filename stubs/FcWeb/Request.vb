@@ -1,7 +1,7 @@
 ' Stand-in for the vendor's web server that 003_FCWebAccess talks to: one HTTP request as it arrives.
 ''' <summary>
 ''' One HTTP request as the helper sends it: GET with a query, POST as a form
-''' (jn=..&amp;ci=..&amp;…, values not URL-encoded) or as multipart/form-data with one file.
+''' (jn=..&amp;ci=..&amp;…, values read URL-decoded, as a web server reads them) or as multipart/form-data with one file.
 ''' </summary>
 Public Class Request
     Public Class Part
@@ -69,7 +69,7 @@ Public Class Request
     Private Sub AddForm(text As String)
         For Each pair In text.Split("&"c)
             Dim e As Integer = pair.IndexOf("="c)
-            If e > 0 Then Pairs.Add(New KeyValuePair(Of String, String)(pair.Substring(0, e), pair.Substring(e + 1)))
+            If e > 0 Then Pairs.Add(New KeyValuePair(Of String, String)(pair.Substring(0, e), Uri.UnescapeDataString(pair.Substring(e + 1).Replace("+", " "))))
         Next
     End Sub
 
