@@ -40,10 +40,10 @@ Public Class MyNameList
             .Top = My3Dパネル1.Top + My3Dパネル1.Height
             remains = Panel1.Height - MySelectYomi1.Height - My3Dパネル1.Height - My3Dパネル2.Height
             pitch = MySelectList1._My行の高さ + MySelectList1._My行間
-            ' CInt rounds to the nearest whole row rather than down, and the extra 1 pixel is
-            ' added after that. Example: remains 264 and pitch 17 give 15.53, which rounds to 16
-            ' rows, so the height is 1 + 272 = 273. Pitch must not be zero.
-            .Height = 1 + CInt(remains / pitch) * pitch
+            ' Rows are cut down to a whole count, and the extra 1 pixel is added after that.
+            ' Example: remains 264 and pitch 17 give 15 rows, so the height is 1 + 255 = 256.
+            ' Pitch must not be zero.
+            .Height = 1 + (remains \ pitch) * pitch
         End With
 
         With My3Dパネル2
