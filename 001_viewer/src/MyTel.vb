@@ -50,9 +50,8 @@ Public Class MyTel
     ''' <remarks></remarks>
     Private Sub TextBox1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox1.KeyDown
         Dim no_supress As Boolean = False
-        ' &H30-&H39 are the top-row digit keys and &H60-&H69 the keypad digits. Modifiers are not
-        ' checked, so Shift plus a digit key also gets through.
-        If (&H30 <= e.KeyCode And e.KeyCode <= &H39) Then
+        ' &H30-&H39 are the top-row digit keys (without Shift) and &H60-&H69 the keypad digits.
+        If (&H30 <= e.KeyCode And e.KeyCode <= &H39) And Not e.Shift Then
             ''メイン数字列が押された。
             no_supress = True
         ElseIf (&H60 <= e.KeyCode And e.KeyCode <= &H69) Then
