@@ -168,11 +168,12 @@ Public Class My提供_計画書PageButton
 #End Region
 
     ''' <summary>
-    ''' The user status record and report buttons are always enabled or disabled together.
+    ''' The user status record and report buttons are enabled or disabled together; the current
+    ''' page's button stays disabled.
     ''' </summary>
     Public Sub 計画書1未作成時(ByVal isEnabled As Boolean)
-        Me.btn利用者状況.Enabled = isEnabled
-        Me.btn訪問看護報告書.Enabled = isEnabled
+        Me.btn利用者状況.Enabled = isEnabled AndAlso Me.btn利用者状況.TabIndex <> Run.PageNo
+        Me.btn訪問看護報告書.Enabled = isEnabled AndAlso Me.btn訪問看護報告書.TabIndex <> Run.PageNo
     End Sub
 
 #Region "ページ読込時"
