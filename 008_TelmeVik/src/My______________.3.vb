@@ -95,7 +95,7 @@ Public Class My予防支援計画_アセスメント行
 #Region "サイズ変更時"
 
     Public Event SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-    Private Sub My_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
+    Private Sub My_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.SizeChanged
         RaiseEvent SizeChanged(sender, e)
     End Sub
 
