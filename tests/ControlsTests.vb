@@ -261,6 +261,21 @@ Public Class ControlsTests
         Assert.Equal(New Size(4, 3), m._MyOrgImage.Size)
     End Sub
 
+    ' Deleting the chosen row removes that row alone, also when a row added after an earlier delete repeats a kept row's number.
+    <Fact>
+    Public Sub 詳細行の削除は選んだ行だけを消す()
+        Dim p As New My照会内容パネル
+        p.行Data2Screen(New cデータ_基本() {})
+        p.行追加(Nothing, EventArgs.Empty) : p.行追加(Nothing, EventArgs.Empty)
+        p.選択行 = CType(p.画面_Pnl追加行.Controls(0), My詳細行_基本)
+        p.行削除(Nothing, EventArgs.Empty)
+        p.行追加(Nothing, EventArgs.Empty)
+        Dim kept = p.画面_Pnl追加行.Controls(0)
+        p.選択行 = CType(p.画面_Pnl追加行.Controls(1), My詳細行_基本)
+        p.行削除(Nothing, EventArgs.Empty)
+        Assert.Same(kept, p.画面_Pnl追加行.Controls.Cast(Of System.Windows.Forms.Control).Single)
+    End Sub
+
 End Class
 
 ' 008: controls that read and keep their choices in the 008 database.
