@@ -64,9 +64,9 @@ Public Class My予防支援計画_目標行
 
         Me.MaxGyo = MaxGyo
 
-        ' Below 5 lines the row keeps six font heights; fontHeight 12 gives 72, the designed
+        ' Below 6 lines the row keeps six font heights; fontHeight 12 gives 72, the designed
         ' height.
-        If MaxGyo < 5 Then
+        If MaxGyo < 6 Then
             Me.Height = Me.txt1_総合的課題.fontHeight * 6
         Else
             Me.Height = myHeight
@@ -78,7 +78,7 @@ Public Class My予防支援計画_目標行
 
     End Sub
 
-    Private Sub My_SizeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
+    Private Sub My_SizeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.SizeChanged
         RaiseEvent SizeChanged(sender, e)
     End Sub
 
