@@ -52,7 +52,7 @@ Public Class Myモニタリング_サービス評価行
 
     End Sub
 
-    Private Sub Myモニタリング_サービス評価行_SizeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
+    Private Sub Myモニタリング_サービス評価行_SizeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.SizeChanged
         RaiseEvent SizeChanged(sender, e)
     End Sub
 
