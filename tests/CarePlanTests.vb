@@ -309,14 +309,7 @@ Public Class CarePlanTests
     ''' <summary>The basic checklist (予防計画書): the answer beside question 14's text, clicked to its counted answer, is saved in 質問事項14 alone, counted for 口腔内 and shown again when the page reopens (the answers were unlabelled free-text boxes out of order, so input landed in another question).</summary>
     <Fact>
     Public Sub BasicChecklist_AnswerSavedInItsOwnQuestion()
-        SelectClient("KY予防_2")
-        Dim p As New c予防計画書_基本情報1
-        p.クライアントForm_Myプログラム開始()
-        p.InvokeClearData()
-        p.Invoke新規作成時DataSet(#8/1/2024#, Nothing, "", Nothing)
-        Assert.True(p.InvokeScreen2Data() AndAlso p.InvokeSaveData(True))
-        Dim s As New c予防_基本チェックリスト
-        s.クライアントForm_Myプログラム開始()
+        Dim s = NewBasicChecklist("KY予防_2")
         Dim f = s.Getフォーム_クライアント()
         Dim q = f.Controls.OfType(Of Label)().Single(Function(l) l.Text.EndsWith("お茶や汁物等でむせることがありますか"))
         Dim answer = f.Controls.OfType(Of MyToggleList)().Single(Function(t) t.Left > q.Left AndAlso t.Top <= q.Top AndAlso q.Top < t.Bottom)
@@ -331,14 +324,7 @@ Public Class CarePlanTests
     ''' <summary>The basic checklist's clear button empties height and weight, so the save after it stores them empty (the boxes kept the old figures, which the save wrote back).</summary>
     <Fact>
     Public Sub BasicChecklist_ClearEmptiesHeightAndWeight()
-        SelectClient("KY予防_3")
-        Dim p As New c予防計画書_基本情報1
-        p.クライアントForm_Myプログラム開始()
-        p.InvokeClearData()
-        p.Invoke新規作成時DataSet(#8/1/2024#, Nothing, "", Nothing)
-        Assert.True(p.InvokeScreen2Data() AndAlso p.InvokeSaveData(True))
-        Dim s As New c予防_基本チェックリスト
-        s.クライアントForm_Myプログラム開始()
+        Dim s = NewBasicChecklist("KY予防_3")
         C(Of MaskedTextBox)(s, "mtb身長").Text = "160"
         C(Of MaskedTextBox)(s, "mtb体重").Text = "055"
         GetType(c予防_基本チェックリスト).GetMethod("クライアントForm_クリアClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, {Nothing, EventArgs.Empty})
@@ -348,6 +334,19 @@ Public Class CarePlanTests
         Dim d = DirectCast(s2.Getデータ_基本(), cデータ_予防_基本チェックリスト)
         Assert.Equal("|", d.身長 & "|" & d.体重)
     End Sub
+
+    ''' <summary>The basic checklist of a client whose 予防計画書 of 2024/8/1 is saved first.</summary>
+    Private Shared Function NewBasicChecklist(key As String) As c予防_基本チェックリスト
+        SelectClient(key)
+        Dim p As New c予防計画書_基本情報1
+        p.クライアントForm_Myプログラム開始()
+        p.InvokeClearData()
+        p.Invoke新規作成時DataSet(#8/1/2024#, Nothing, "", Nothing)
+        Assert.True(p.InvokeScreen2Data() AndAlso p.InvokeSaveData(True))
+        Dim s As New c予防_基本チェックリスト
+        s.クライアントForm_Myプログラム開始()
+        Return s
+    End Function
 
     ''' <summary>The progress-record print dialog: its groups and buttons lie inside the dialog, none over another.</summary>
     <Fact>

@@ -372,39 +372,34 @@ Public Class ScheduleTests
     ''' <summary>The office list a 短期特定 (27) pop-up shows in 予定管理 lists the offices registered with that kind, as 28's does (the office cache did not read the 27, 38 and 39 flags, so those lists stayed empty).</summary>
     <Fact>
     Public Sub ShortStayPopupOfficeList_ListsTheOfficesOfKind27()
-        Using c = _fx.Open(SqlServerFixture.Db)
-            SqlServerFixture.Run(c, "Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[地域区分],[有効フラグ],[種類27_短期特定施設]) Values ('J27','1370000027','特定施設二七','1級地','1','1');Update [K_管理情報] Set [サービス事業所情報_更新日] = GetDate()")
-        End Using
-        mCashManager.ReloadCashData(True)
-        Dim asm = GetType(c画面_基本).Assembly, m = asm.GetType("TelmeVik.m事業所リスト")
-        asm.GetType("TelmeVik.Run").GetField("MajorNo").SetValue(Nothing, en.タブボタン_番号.予定管理)
-        m.GetMethod("事業所リスト_Init").Invoke(Nothing, {New ComboBox})
-        m.GetField("JigyosyoListOptionFukidasiSyurui").SetValue(Nothing, 27)
-        m.GetMethod("Renew事業所リスト").Invoke(Nothing, {True})
-        Dim lst = DirectCast(PrintJobTests.Friendly(asm.GetType("TelmeVik.Run").GetField("事業所リストForm").GetValue(Nothing), "MyNameList1"), MyNameList)
-        Assert.Contains("J27", Enumerable.Range(0, lst.ListCount).Select(Function(i) lst.ListGet(i).内部キー))
+        Assert.Contains("J27", OfficeListOfKind27("J27", "1370000027", "特定施設二七", 1))
     End Sub
 
     ''' <summary>An office registered without a reading is listed under the その他 row, not under わ (an empty reading was found in the first row tried).</summary>
     <Fact>
     Public Sub OfficeWithoutReading_IsListedUnderTheOtherRow()
+        Assert.Contains("J27Y", OfficeListOfKind27("J27Y", "1370000270", "読みなし特定", 12))
+    End Sub
+
+    ''' <summary>The keys the 27 pop-up's office list shows on reading row yomi, once an office of kind 27 (without a reading) is registered.</summary>
+    Private Function OfficeListOfKind27(pk As String, number As String, name As String, yomi As Integer) As List(Of String)
         Using c = _fx.Open(SqlServerFixture.Db)
-            SqlServerFixture.Run(c, "Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[地域区分],[有効フラグ],[種類27_短期特定施設]) Values ('J27Y','1370000270','読みなし特定','1級地','1','1');Update [K_管理情報] Set [サービス事業所情報_更新日] = GetDate()")
+            SqlServerFixture.Run(c, "Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[地域区分],[有効フラグ],[種類27_短期特定施設]) Values ('" & pk & "','" & number & "','" & name & "','1級地','1','1');Update [K_管理情報] Set [サービス事業所情報_更新日] = GetDate()")
         End Using
         mCashManager.ReloadCashData(True)
         Dim asm = GetType(c画面_基本).Assembly, m = asm.GetType("TelmeVik.m事業所リスト")
         asm.GetType("TelmeVik.Run").GetField("MajorNo").SetValue(Nothing, en.タブボタン_番号.予定管理)
         m.GetMethod("事業所リスト_Init").Invoke(Nothing, {New ComboBox})
         m.GetField("JigyosyoListOptionFukidasiSyurui").SetValue(Nothing, 27)
-        m.GetField("JigyosyoListOptionYomi").SetValue(Nothing, 12)
+        m.GetField("JigyosyoListOptionYomi").SetValue(Nothing, yomi)
         Try
             m.GetMethod("Renew事業所リスト").Invoke(Nothing, {True})
             Dim lst = DirectCast(PrintJobTests.Friendly(asm.GetType("TelmeVik.Run").GetField("事業所リストForm").GetValue(Nothing), "MyNameList1"), MyNameList)
-            Assert.Contains("J27Y", Enumerable.Range(0, lst.ListCount).Select(Function(i) lst.ListGet(i).内部キー))
+            Return Enumerable.Range(0, lst.ListCount).Select(Function(i) lst.ListGet(i).内部キー).ToList()
         Finally
             m.GetField("JigyosyoListOptionYomi").SetValue(Nothing, 1)
         End Try
-    End Sub
+    End Function
 
     ''' <summary>Provider mode over 2026/12 with the own 訪問入浴 office J12 (as 自社情報 registers it), after the given rows; the caches reloaded.</summary>
     Friend Shared Sub ProviderMonth(fx As TelmeVikDbFixture, ParamArray rows As String())
