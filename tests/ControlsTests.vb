@@ -160,6 +160,19 @@ Public Class ControlsTests
         Assert.Equal(1, clicks)
     End Sub
 
+    ' A toggle list whose text is not one of its choices goes back to the first choice when clicked.
+    <Fact>
+    Public Sub トグルリストは選択肢にない文字列から先頭へ戻る()
+        Dim t As New MyToggleList
+        Dim cb = CType(t.Controls.Find("ComboBox1", True).Single, System.Windows.Forms.ComboBox)
+        cb.Items.AddRange({"有", "無"})
+        cb.Text = "不明"
+        Dim p = t.Controls.Find("MyButton1", True).Single.Controls.OfType(Of System.Windows.Forms.PictureBox).Single
+        Raise(p, "OnMouseDown", New System.Windows.Forms.MouseEventArgs(System.Windows.Forms.MouseButtons.Left, 1, 2, 2, 0))
+        Raise(p, "OnMouseUp", New System.Windows.Forms.MouseEventArgs(System.Windows.Forms.MouseButtons.Left, 1, 2, 2, 0))
+        Assert.Equal("有", cb.Text)
+    End Sub
+
     ' Presses a MyButton as the mouse does (its picture takes the press).
     Friend Shared Sub Press(b As MyButton)
         Raise(b.Controls.OfType(Of System.Windows.Forms.PictureBox).Single, "OnMouseDown", New System.Windows.Forms.MouseEventArgs(System.Windows.Forms.MouseButtons.Left, 1, 2, 2, 0))
@@ -170,6 +183,19 @@ Public Class ControlsTests
         Dim p = b.Controls.OfType(Of System.Windows.Forms.PictureBox).Single
         Raise(p, "OnMouseDown", New System.Windows.Forms.MouseEventArgs(System.Windows.Forms.MouseButtons.Left, 1, 2, 2, 0))
         Raise(p, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ' A day past the month's end typed into the date box becomes that month's last day (30 April), not the 28th.
+    <Fact>
+    Public Sub 日付ボックスは月末を超える日を月末にする()
+        Dim d As New MyDate With {._My日付 = #4/3/2016#}
+        Dim tb = d.Controls.OfType(Of System.Windows.Forms.TextBox)().Single
+        For Each k In {System.Windows.Forms.Keys.D3, System.Windows.Forms.Keys.D1}
+            tb.SelectionStart = If(k = System.Windows.Forms.Keys.D3, 9, 10)
+            Raise(tb, "OnKeyDown", New System.Windows.Forms.KeyEventArgs(k))
+            tb.Text = ""
+        Next
+        Assert.Equal(#4/30/2016#, d._My日付)
     End Sub
 
     Friend Shared Sub Raise(c As System.Windows.Forms.Control, name As String, e As EventArgs)
@@ -233,6 +259,21 @@ Public Class ControlsTests
         Raise(m, "OnDragDrop", New System.Windows.Forms.DragEventArgs(d, 0, 0, 0, System.Windows.Forms.DragDropEffects.Copy, System.Windows.Forms.DragDropEffects.Copy))
         Assert.Equal(1, n)
         Assert.Equal(New Size(4, 3), m._MyOrgImage.Size)
+    End Sub
+
+    ' Deleting the chosen row removes that row alone, also when a row added after an earlier delete repeats a kept row's number.
+    <Fact>
+    Public Sub 詳細行の削除は選んだ行だけを消す()
+        Dim p As New My照会内容パネル
+        p.行Data2Screen(New cデータ_基本() {})
+        p.行追加(Nothing, EventArgs.Empty) : p.行追加(Nothing, EventArgs.Empty)
+        p.選択行 = CType(p.画面_Pnl追加行.Controls(0), My詳細行_基本)
+        p.行削除(Nothing, EventArgs.Empty)
+        p.行追加(Nothing, EventArgs.Empty)
+        Dim kept = p.画面_Pnl追加行.Controls(0)
+        p.選択行 = CType(p.画面_Pnl追加行.Controls(1), My詳細行_基本)
+        p.行削除(Nothing, EventArgs.Empty)
+        Assert.Same(kept, p.画面_Pnl追加行.Controls.Cast(Of System.Windows.Forms.Control).Single)
     End Sub
 
 End Class

@@ -109,6 +109,12 @@ Public Class FaxTests
     End Sub
 
     <Xunit.Fact>
+    Public Sub GetSendList_keeps_the_end_date_given_with_a_start_date()
+        Send(_tag & "|同|E", "0311112222", 1)
+        Xunit.Assert.Empty(ListBy(New FcFaxProvider.FaxGetSendListParameter With {.SendDateFrom = Date.Now.AddDays(-1), .SendDateTo = Date.Now.AddHours(-1), .Subject = "%" & _tag & "%"}))
+    End Sub
+
+    <Xunit.Fact>
     Public Sub Sent_fax_shows_its_image_and_is_resent_to_the_same_number()
         Dim key = Send(_tag & "|同|R", "0355556666", 1).SendKeys.Single()
         Dim detail = _provider.GetSendDetails(key, "1")
@@ -189,7 +195,7 @@ Public Class TelmeVikFaxTests
             ' Its image button writes the fax's TIFF and opens it with the desktop's viewer (here a script on PATH that keeps it).
             Dim bin = IO.Path.Combine(IO.Path.GetTempPath(), "t008fax_" & Guid.NewGuid().ToString("N"))
             IO.Directory.CreateDirectory(bin)
-            IO.File.WriteAllText(IO.Path.Combine(bin, "xdg-open"), "#!/bin/sh" & vbLf & "cp ""$1"" """ & bin & "/shown.tif""" & vbLf)
+            IO.File.WriteAllText(IO.Path.Combine(bin, "xdg-open"), "#!/bin/sh" & vbLf & "cp ""$1"" """ & bin & "/shown.tmp"" && mv """ & bin & "/shown.tmp"" """ & bin & "/shown.tif""" & vbLf)
             Process.Start("chmod", "+x """ & bin & "/xdg-open""").WaitForExit()
             Environment.SetEnvironmentVariable("PATH", bin & ":" & Environment.GetEnvironmentVariable("PATH"))
             t.GetMethod("DownloadImage", Flags).Invoke(dlg, {row("送信キー"), row("送信サブキー"), row("FAX種別識別文字")})
