@@ -862,9 +862,16 @@ Public Class MyCalendar
     Private Sub MyButton1_MyClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyButton1._MyClick
         Dim btn As MyButton = CType(sender, MyButton)
 
-        ' The cell index comes from the name, and the day number from the text set in makeDayInf.
-        Dim idx As Integer = CInt(Val(Mid(btn.Name, Len(mPicDateName) + 1)))
-        Dim idx2 As Integer = CInt(Val(btn._My文字列))
+        ' The day number is the text set in makeDayInf.
+        RaiseEvent MyClick(btn, セルの日付(btn.Name, CInt(Val(btn._My文字列))))
+    End Sub
+
+    ''' <summary>
+    ''' The date of the day cell named cellName that shows day number idx2 in the displayed month.
+    ''' </summary>
+    Private Function セルの日付(ByVal cellName As String, ByVal idx2 As Integer) As Date
+        ' The cell index comes from the name.
+        Dim idx As Integer = CInt(Val(Mid(cellName, Len(mPicDateName) + 1)))
         Dim month As Integer = Microsoft.VisualBasic.DateAndTime.Month(_Myデフォルト日付)
 
         ' A number above 7 can appear in row one (cells 1-7) only if it belongs to the previous
@@ -876,12 +883,8 @@ Public Class MyCalendar
         ElseIf 29 <= idx And idx2 <= 14 Then
             month += 1
         End If
-        Dim [cDate] As Date = DateSerial(Microsoft.VisualBasic.DateAndTime.Year(_Myデフォルト日付) _
-                      , month, CInt(Val(btn._My文字列)))
-
-
-        RaiseEvent MyClick(btn, [cDate])
-    End Sub
+        Return DateSerial(Microsoft.VisualBasic.DateAndTime.Year(_Myデフォルト日付), month, idx2)
+    End Function
     Private Sub MyButton1_MyAfterPaint(ByVal sender As MyButton, ByVal g As System.Drawing.Graphics _
                                       , ByVal Status As MyButton.ボタン_表示状態 _
                                       , ByVal g3dList As Microsoft.VisualBasic.Collection) Handles MyButton1._MyPainted
@@ -891,20 +894,8 @@ Public Class MyCalendar
 
                 Dim pD As xData.g3D_Data = CType(g3dList(1), xData.g3D_Data)
 
-                ' The displayed year and month are used, with the day number taken from the
-                ' first item (Collection indexes from 1). As in MyButton1_MyClick, leading and
-                ' trailing cells get a month adjustment.
-                Dim idx As Integer = CInt(Val(Mid(sender.Name, Len(mPicDateName) + 1)))
-                Dim idx2 As Integer = CInt(Val(pD.文字列))
-                Dim month As Integer = Microsoft.VisualBasic.DateAndTime.Month(_Myデフォルト日付)
-                If idx <= 7 And 7 < idx2 Then
-                    month -= 1
-                ElseIf 29 <= idx And idx2 <= 14 Then
-                    month += 1
-                End If
-                Dim [cDate] As Date = DateSerial(Microsoft.VisualBasic.DateAndTime.Year(_Myデフォルト日付) _
-                          , month, idx2)
-                RaiseEvent MyPainted(sender, g, Status, [cDate])
+                ' The day number is taken from the first item (Collection indexes from 1).
+                RaiseEvent MyPainted(sender, g, Status, セルの日付(sender.Name, CInt(Val(pD.文字列))))
 
             End If
         End If

@@ -700,7 +700,6 @@ Module MainAction
                     Using fs As FileStream = New FileStream(filename, FileMode.Create)
                     'バッファ読み込み
                     SkipHttpHeader(ssl)
-                    Dim debugoutput As String = System.Text.Encoding.UTF8.GetString(buffers)
                     'ファイル内へバッファの読み込み分書き込み
                     While 0 < bytes
                         bytes = ssl.Read(buffers, 0, chunkSize)

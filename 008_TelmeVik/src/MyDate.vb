@@ -47,7 +47,7 @@ Public Class MyDate
             ' Otherwise the event is raised only when the formatted value differs from the text
             ' shown.
             If mAdo.isNullDate(value) AndAlso Trim(Me.initialValue) = Trim(Me.TextBox1.Text) Then
-            ElseIf Mid(fc.d日付関係.和暦YMD(value, False), 1, 2) & " " & Mid(fc.d日付関係.和暦YMD(value, False), 3) <> Me.TextBox1.Text Then
+            ElseIf 表示文字列(value) <> Me.TextBox1.Text Then
                 isInitialValue = True
             End If
             ' Clearing this first stops TextBox1_TextChanged from putting back the last keyed text
@@ -94,11 +94,15 @@ Public Class MyDate
             Me.TextBox1.Text = Me.initialValue
             Exit Sub
         End If
+        Me.TextBox1.Text = 表示文字列(value)
+    End Sub
+
+    Private Function 表示文字列(ByVal value As DateTime) As String
         Dim wkDate As String = fc.d日付関係.和暦YMD(value, False)
         ' Inserts a space after the two-character era so the text matches the fixed 12-character
         ' layout.
-        Me.TextBox1.Text = Mid(wkDate, 1, 2) & " " & Mid(wkDate, 3)
-    End Sub
+        Return Mid(wkDate, 1, 2) & " " & Mid(wkDate, 3)
+    End Function
 
     Private Sub TextBox1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.GotFocus
         Me.mIsGotFocus = True

@@ -172,9 +172,10 @@ Public Class My訪問看護報告書_訪問日
     End Sub
 
     Public Sub SetbyDate上書きしない(ByVal SetDate As Date, ByVal value As String)
-        If Me.getLabelIndexByDate(SetDate) = 0 Then Exit Sub
-        If Me.lbl_List(Me.getLabelIndexByDate(SetDate) - 1).Text = "" Then
-            Me.lbl_List(Me.getLabelIndexByDate(SetDate) - 1).Text = value
+        Dim mIndex As Integer = Me.getLabelIndexByDate(SetDate)
+        If mIndex = 0 Then Exit Sub
+        If Me.lbl_List(mIndex - 1).Text = "" Then
+            Me.lbl_List(mIndex - 1).Text = value
         End If
     End Sub
 
