@@ -453,9 +453,9 @@ Partial Public Class c請求_利用者情報
 					' 日割情報を得る
                        Me.保険証情報.Get日割_範囲日付(d開始日, Str要介護区分, True, intwk日割開始日, intwk日割終了日, str事業所ID, intサービス種類, List月間DB)
                        If isNullInt(iスケジュールObj.対象_XX_日割開始日) = True Then
-                           If isNullInt(i月単位Obj.対象_73_給付単位_日割日数) = False AndAlso i月単位Obj.対象_73_給付単位_日割日数 < (intwk日割終了日 - intwk日割開始日 + 1) Then
+                           If isNullInt(i月単位Obj.対象_77_給付単位_日割日数) = False AndAlso i月単位Obj.対象_77_給付単位_日割日数 < (intwk日割終了日 - intwk日割開始日 + 1) Then
                                iスケジュールObj.対象_XX_日割開始日 = intwk日割開始日
-                               iスケジュールObj.対象_XX_日割終了日 = intwk日割開始日 + i月単位Obj.対象_73_給付単位_日割日数 - 1
+                               iスケジュールObj.対象_XX_日割終了日 = intwk日割開始日 + i月単位Obj.対象_77_給付単位_日割日数 - 1
                            Else
                                iスケジュールObj.対象_XX_日割開始日 = intwk日割開始日
                                iスケジュールObj.対象_XX_日割終了日 = intwk日割終了日
@@ -499,6 +499,7 @@ Partial Public Class c請求_利用者情報
 					Next
 					If bln訪問看護flag = False Then
 						' 訪問など本体が存在していない場合は減算をつけない
+						Return True
 					End If
 				ElseIf int小規模ホーム_区分 = en.小規模多機能サービス種別.訪問 OrElse int小規模ホーム_区分 = en.小規模多機能サービス種別.通所 OrElse int小規模ホーム_区分 = en.小規模多機能サービス種別.宿泊 OrElse int小規模ホーム_区分 = en.小規模多機能サービス種別.複合型サービス_訪問看護 Then
 					' A 訪問, 通所, 宿泊 or 訪問看護 record removes one existing per-month main item of
@@ -585,7 +586,9 @@ Partial Public Class c請求_利用者情報
 		
 		' The item built in the matching case is appended to the plan or actual list chosen
 		' above.
-		Call List_サービス情報.Add(objスケジュール)
+		If objスケジュール IsNot Nothing Then
+			Call List_サービス情報.Add(objスケジュール)
+		End If
 
 		Return True
 
