@@ -42,7 +42,7 @@ Partial Module Ver4対応_サービスコード
 
         ' 時間が入力されている（通院乗降以外）---------------------------------
 
-        If Mid(iKaigoNaiyo, 1, 1) <> "2" And iStartTime >= iEndTime Then
+        If Mid(iKaigoNaiyo, 1, 1) <> "2" Then
 
             If mAdo.isNullDate(iStartTime) Then oMsg = "開始時間を指定してください" _
             Else If mAdo.isNullDate(iEndTime) Then oMsg = "終了時間を指定してください" _
@@ -507,7 +507,7 @@ Partial Module Ver4対応_サービスコード
                 oSelect = oFor._pInt処理中Index
             End If
         Next
-        If -1 < oSelect Then Return
+        If -1 < oSelect AndAlso 0 < InStr(oMeisyo(oSelect), str深夜) Then Return
 
         ' 深夜で再選択
         If (-1 = oSelect) OrElse (0 = InStr(oMeisyo(oSelect), str深夜)) Then
