@@ -735,14 +735,14 @@ Partial Module Ver4対応_サービスコード
         '   　定期巡回　を示す　複1←→複2　　としても、複数の事業所を示す　複1←→複2　としても問題はない
         '------------------------
         If iIs2staffs Then
-            ' Visits of 30 minutes or less always get "・複１". Above 30 minutes, iIs2staff_30min
+            ' Visits under 30 minutes always get "・複１". From 30 minutes on, iIs2staff_30min
             ' chooses between "・複１" and "・複２".
-            If min <= 30 Then       ' 30分以下の場合
+            If min < 30 Then        ' 30分未満の場合
                 '------------------------
                 '   30分(以下)用の複数の事業所
                 '------------------------
                 sample = sample & "・複１"
-            Else                    ' 31分(以上)の場合
+            Else                    ' 30分(以上)の場合
                 If iIs2staff_30min Then
                     '------------------------
                     '   30分用の複数の事業所
