@@ -243,4 +243,15 @@ Public Class BillingTests
             _fx.Sql("Delete From [T_利用者情報_負担額]")
         End Try
     End Sub
+
+    ''' <summary>Day-care (15) rules: a 療養通所介護 code name gives its hour range (3 to 6), and a daily-flagged visit of 12 hours or more is refused, not coded as the 11-hour extension.</summary>
+    <Xunit.Fact>
+    Public Sub DayCareHourRules()
+        Dim kaigo As String = "", kesson As String = "", ijo As Integer, miman As Integer
+        TelmeVik.Ver4対応_サービスコード.s_Get_15_プロパティ(15, "療養通所介護１", kaigo, kesson, ijo, miman)
+        Xunit.Assert.Equal({3, 6}, {ijo, miman})
+        Dim name As String = "", code As String = "", msg As String = ""
+        TelmeVik.Ver4対応_サービスコード.Get_15_ServiceCode("1.なし", True, "要介護３", #6/1/2015 8:00:00 AM#, #6/1/2015 8:30:00 PM#, name, code, msg, "3", "")
+        Xunit.Assert.Equal("指定可能な時間数は２時間以上、１２時間未満です", msg)
+    End Sub
 End Class

@@ -242,9 +242,9 @@ Skip1:
 
         '1Staff割 treat1staffの場合、30分を超えた場合1Staff(1-2を残して)
         If iIs2staffs = True Then
-            ' Up to and including 30 minutes, two staff give 複１. Longer visits give 複２ unless the
+            ' Under 30 minutes, two staff give 複１. From 30 minutes on, visits give 複２ unless the
             ' 30-minute flag marks that the second staff stayed only 30 minutes.
-            If i <= 30 Then
+            If i < 30 Then
                 サービスコード名 = サービスコード名 + "・複１"
             Else
                 If iIs2staff_30min = True Then
@@ -547,6 +547,7 @@ Skip1:
 
         '所要額の上下限値つかみは面倒なので、以上/未満指定で選択できるようにする。
         If 0 < InStr(iサービス名称, "療養") Then
+            s1桁 = Mid(o要介護度, Len(o要介護度), 1)
             o要介護度 = ""
             If "１" = s1桁 Then
                 o以上 = 3
@@ -677,7 +678,7 @@ Skip1:
                 サービスコード名 = サービスコード名 + "３"
                 s時減名 = "・延２"
 
-            ElseIf 660 <= i Then
+            ElseIf 660 <= i AndAlso i < 720 Then
                 '１１時間
                 サービスコード名 = サービスコード名 + "３"
                 s時減名 = "・延３"
@@ -970,7 +971,7 @@ Skip1:
             '８時間
             サービスコード名 = サービスコード名 + "５"
             s延名 = "・延１"
-        ElseIf 540 <= i Then
+        ElseIf 540 <= i AndAlso i < 600 Then
             '９時間
             サービスコード名 = サービスコード名 + "５"
             s延名 = "・延２"
