@@ -247,11 +247,10 @@ Partial Module Ver4対応_サービスコード
 
         ' Any night value containing "減算" is forced to code 5.
         If InStr(iYakan, "減算") > 0 Then iYakan = "5.減算型"
-        ' With no night value on the stay, the facility's setting is used only when it names 加算 or
-        ' 減算. Otherwise the value stays empty and is rejected at the night-shift step below.
+        ' With no night value on the stay, the facility's setting is used when it is set.
+        ' Otherwise the value stays empty and is rejected at the night-shift step below.
         If "" = iYakan Then
-            If InStr(jjV2_詳細_短期医療_夜間勤務条件, "加算") > 0 _
-                OrElse InStr(jjV2_詳細_短期医療_夜間勤務条件, "減算") > 0 Then
+            If "" <> jjV2_詳細_短期医療_夜間勤務条件 Then
                 iYakan = Mid(jjV2_詳細_短期医療_夜間勤務条件, 1, 1)
             End If
         End If
