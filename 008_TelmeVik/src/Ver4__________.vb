@@ -598,8 +598,8 @@ Partial Public Module Ver4対応_サービスコード
                         oSintaiJikan = sintaiNo * 30
                         ' After abbreviation, a combined name such as "身１生２" gives 30 body
                         ' minutes and 70 living minutes.
-                        If "生" = Mid(meisyo, 4, 1) Then
-                            seikatuNo = ToInt(StrConv(Mid(meisyo, 5, 1), VbStrConv.Narrow), False)
+                        If "生" = Mid(meisyo, 3, 1) Then
+                            seikatuNo = ToInt(StrConv(Mid(meisyo, 4, 1), VbStrConv.Narrow), False)
                             If 1 = seikatuNo Then
                                 oSeikatuJikan = 45
                             ElseIf 2 = seikatuNo Then
