@@ -522,10 +522,12 @@ Public MustInherit Class Z_c提供サービス計画書_基本
         If MyBase.InvokeSaveData(isNew) Then
             '一覧TBLの更新
             Me.mData.SaveData_グループTBL更新()
+        Else
+            Return False
         End If
 
-        ' The occupation history is saved whenever the group is visible, after the base save is
-        ' attempted.
+        ' The occupation history is saved whenever the group is visible, after the base save has
+        ' succeeded.
         If クライアントForm.grp職業.Visible Then
             クライアントForm.hist職業._Myデータ保存("")
         End If
