@@ -456,14 +456,14 @@ Public MustInherit Class c集金代行業者_0基本
         End With
     End Function
     ''' <summary>
-    ''' An empty lower name passes when messages are shown, but fails when they are suppressed.
+    ''' An empty lower name passes whether or not messages are shown.
     ''' </summary>
     Public Overridable Function f_IsDataOK_自社情報_委託者名_下() As Boolean
         With Me.mデータ_Cash_自社情報
             Dim c As Integer
             If Me.mIsエラーチェック時にメッセージ非表示 Then
                 If "" = .委託者名下 Then
-                    Return False
+                    Return True
                 End If
             End If
 
@@ -1049,7 +1049,7 @@ Public MustInherit Class c集金代行業者_0基本
     Public _消込み_エラー_補助情報 As String
     ''' <summary>
     ''' Splits one returned record into the mF fields of the given record kind, then runs each
-    ''' non-public _pIsOK_消込み用Text_ property whose name contains one of those field names. It
+    ''' _pIsOK_ property whose name contains one of those field names. It
     ''' returns False at the first check that fails, and shows a message only when that check has
     ''' set an error code.
     ''' </summary>
@@ -1086,10 +1086,10 @@ Public MustInherit Class c集金代行業者_0基本
 
         'プロパティ _pIsOK_消込み用Text_f*e*************
         '   を呼び、枠毎の期待値を調べる
-        Dim sチェックメソッド名 As String = "_pIsOK_消込み用Text_"
+        Dim sチェックメソッド名 As String = "_pIsOK_"
         ' Checks run only after every slot of the record is filled, so a check may read any field
-        ' of the same record. Only non-public instance properties are searched.
-        mis = Me.GetType.GetMembers(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        ' of the same record. Public and non-public instance properties are searched.
+        mis = Me.GetType.GetMembers(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
         For Each mi As System.Reflection.MemberInfo In mis
             If Not (mi.MemberType = Reflection.MemberTypes.Property AndAlso 0 < InStr(mi.Name, sチェックメソッド名)) Then
                 Continue For
