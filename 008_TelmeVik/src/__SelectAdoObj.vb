@@ -64,9 +64,9 @@ Public Class __SelectAdoObj
                     mAdoObj.GetRs_SelectAll(iテーブル名, iSQL検索条件, iSQLソート条件)
                 Else
                     Dim s1 As String = " Order By "
-                    ' If the sort text already contains ORDER, it is used as is. Otherwise " Order
-                    ' By " is prefixed, so "名前" becomes " Order By 名前".
-                    If 0 < InStr(UCase(iSQLソート条件), "ORDER") Then
+                    ' If the sort text already contains ORDER BY (also after a Group By), it is used as
+                    ' is. Otherwise " Order By " is prefixed, so "名前" becomes " Order By 名前".
+                    If 0 < InStr(UCase(iSQLソート条件), "ORDER BY") Then
                         s1 = ""
                     End If
                     Dim strSQL As String
