@@ -142,7 +142,7 @@ Public Class c計画書_モニタリング評価
             .Myモニタリング_サービス評価パネル1.行ClearData()
             .Myモニタリング_目標別評価パネル1.行ClearData()
         End With
-        MyBase.InvokeClearData()
+        ret = MyBase.InvokeClearData()
 
         Return ret
 
