@@ -99,7 +99,7 @@ Partial Public Class c予定管理_スケジュール画面
 
 
             上 = 上 + 17
-            fc.gグラフィック関係.draw直線(g, 左, 上, 左 + 幅 - 1, 上 + 縦, System.Drawing.Color.FromArgb(228, 230, 233), 1)
+            fc.gグラフィック関係.draw直線(g, 左, 上, 左 + 幅 - 1, 上, System.Drawing.Color.FromArgb(228, 230, 233), 1)
             上 = 上 + 1
             縦 = 16
 
@@ -333,9 +333,9 @@ Partial Public Class c予定管理_スケジュール画面
             '--------------------------------------------------------------------------
             クライアントForm.lst週間活動_提供回数.Refresh()
             g._My当月 = m請求計算情報.請求年月_月初
-            ' The weekly scroll bar counts half-hour rows, so halving it gives the top hour. CInt
-            ' rounds halves to even: a value of 3 gives hour 2, and 5 gives hour 2 as well.
-            g._MyTop時間 = CInt((クライアントForm.lst週間活動_提供回数.VScrollBar1.Value / 2))
+            ' The weekly scroll bar counts half-hour rows, so halving it gives the top hour.
+            ' Integer division drops the half: a value of 3 gives hour 1, and 5 gives hour 2.
+            g._MyTop時間 = (クライアントForm.lst週間活動_提供回数.VScrollBar1.Value \ 2)
             ' 17 pixels per half-hour row, the same band height the gauge reads to line up with
             ' this view.
             g._MyTimeHeight = 17
