@@ -47,8 +47,16 @@ Public Class cMy郵便番号
             AddHandler _p入力_市区町村.TextChanged, AddressOf ev都道府県か市区町村か住所_TextChanged
             AddHandler _p入力_市区町村.KeyDown, AddressOf JyusyoCotrollsKeyDown
         End If
-        AddHandler _p入力_住所.TextChanged, AddressOf ev都道府県か市区町村か住所_TextChanged
-        AddHandler _p入力_住所.KeyDown, AddressOf JyusyoCotrollsKeyDown
+        If TypeOf _p入力_住所 Is MyHistoryCombo Then
+            Dim mHc As MyHistoryCombo = TryCast(_p入力_住所, MyHistoryCombo)
+            AddHandler mHc._MyTextChanged, AddressOf ev都道府県か市区町村か住所_TextChanged
+            AddHandler mHc.ComboBox1.KeyDown, AddressOf JyusyoCotrollsKeyDown
+            AddHandler mHc._MySelectedValueChanged, AddressOf ev都道府県か市区町村か住所_TextChanged
+            AddHandler mHc.ComboBox1.Click, AddressOf JyusyoCotrollsSelectedValueChanged
+        Else
+            AddHandler _p入力_住所.TextChanged, AddressOf ev都道府県か市区町村か住所_TextChanged
+            AddHandler _p入力_住所.KeyDown, AddressOf JyusyoCotrollsKeyDown
+        End If
         ' 貼り付け時も郵便番号住所取得可能
         eventListenerZip = New WndProcListener(Me.TextBox1)
         eventListener都道府県 = New WndProcListener(_p入力_都道府県)
