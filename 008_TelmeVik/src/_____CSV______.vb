@@ -50,6 +50,7 @@ Public Class cCSV_利用者請求データ_詳細
             .InitialDirectory = strInitialDirectory
             .Filter = "CSVファイル(*.CSV)|*.CSV|全てのファイル(*.*)|*.*"
             If .ShowDialog() = Windows.Forms.DialogResult.Cancel Then
+                Dlg_Save.Dispose()
                 Exit Function
             End If
             RefFileName = .FileName
@@ -435,11 +436,11 @@ Public Class cCSV_利用者請求データ_詳細
         End If
         Dim WriteFile(印刷データリスト.Count + 1) As String   ' + 1：ヘッダー行用。ファイルの行数は１行目がヘッダー行, 請求データ、最後にトレーラー行となる。
         CuntCsvData = 0
+        WriteFile(0) = """ "",""氏名カナ"",""氏名"",""保険者番号"",""被保険者番号"",""保険請求額"",""保険対象分"",""保険対象外"",""付帯サービス"",""請求額"",""お支払方法"""
         For Each 利用者 In 印刷データリスト
             Dim data As cデータ_請求_利用者請求書 = cデータ_請求_利用者請求書.Find(c印刷_利用者請求書.請求書データ_リスト, 利用者.FK_利用者)
             If data Is Nothing Then Continue For
 
-            WriteFile(0) = """ "",""氏名カナ"",""氏名"",""保険者番号"",""被保険者番号"",""保険請求額"",""保険対象分"",""保険対象外"",""付帯サービス"",""請求額"",""お支払方法"""
             CuntCsvData += 1
             '請求データに書き換え
             With data
