@@ -115,7 +115,7 @@ Partial Public Class rpt連絡報告一覧
                 ' Arrays are read from index 1, so the longest upper bound minus one sets the
                 ' shared bound. At least 3 text lines are kept. Example: lengths 2, 3, 6, 4 give
                 ' 6, then bound 5, printing entries 1 to 5.
-                If LineLength <= 2 Then
+                If LineLength <= 3 Then
                     LineLength = 3
                 Else
                     LineLength -= 1
