@@ -996,11 +996,12 @@ NEXT実績_別表行:
                                         is3_生保負担 = is3_給付率支給の保険給付額 - Fix(is3_給付率支給の保険給付額 * i3給付率の場合 / 100)
                                     Else
                                         ' When the rule bases the reduction on the user share,
-                                        ' the 様式第二 burden is scaled by the rate gap over 10.
-                                        ' For example, 1000 with a gap of 5 gives 500.
+                                        ' the 様式第二 burden is scaled by the rate gap over the
+                                        ' burden rate (100 - 給付率). For example, 1000 at 給付率 90
+                                        ' with a gap of 5 gives 500.
                                         If t1._p軽減額の算定方法 = c請求_負担額減額.en制度3_軽減額の算定方法.利用者負担額から Then
                                             '負担額を基準に...
-                                            is3_生保負担 = Fix(t1._p小数点以下調整値 + is1_arrサービス種類別減額対象(is3_サービス種類) * (t1.率 - i3給付率の場合) / 10.0R)
+                                            is3_生保負担 = Fix(t1._p小数点以下調整値 + is1_arrサービス種類別減額対象(is3_サービス種類) * (t1.率 - i3給付率の場合) / (100.0R - i3給付率の場合))
                                         End If
                                     End If
 
@@ -1517,7 +1518,7 @@ NEXT実績_別表行:
                         End If
 
                         Dim 有料サービス As cデータ_登録_有料サービス = cデータ_登録_有料サービス.Find(i居住.課金コード)
-                        If 0 = i居住._金額 Then
+                        If 0 = i居住._金額 AndAlso Not i居住._Is家賃コード Then
                             Continue For
                         End If
                         i居住.Set月単位の日割り情報(scheduleInfo)
@@ -1811,18 +1812,15 @@ NEXT実績_別表行:
                                         社福軽減対象金額 = i69_真の時間単位 * 社福軽減対象回数
                                     Else
                                         ' Other lines accumulate time and count and bill the
-                                        ' row's price times the count. Only these lines go
-                                        ' into 単位を含む請求Data, so the rounding leftover below is
-                                        ' spread over them alone.
+                                        ' row's price times the count.
                                         i68_真の一日当たり = 単位を含む請求Data__合計行要素.公費含む回数(8)
                                         .保険外サービス用_課金時間 = .保険外サービス用_課金時間 + .保険外サービス用_刻み単位 * i68_真の一日当たり
                                         .回数 = .回数 + i68_真の一日当たり
                                         .利用者負担額 = .利用者負担額 + 単位を含む請求Data__合計行要素.保険外_単価 * i68_真の一日当たり
 
                                         社福軽減対象金額 = 単位を含む請求Data__合計行要素.保険外_単価 * 社福軽減対象回数
-
-                                        単位を含む請求Data.Add(i単位を含む算定)
                                     End If
+                                    単位を含む請求Data.Add(i単位を含む算定)
                                     .単位数単価 = i現段階での1日あたりの保険外単価
                                     .Is回数を印刷しない = 保険外_現在の単位.回数を印刷しない
                                 End If
@@ -1851,7 +1849,7 @@ NEXT実績_別表行:
                         o利用者請求書.社福軽減_食費のみ_単独サービス = Fix(_請求情報_介護保険.Get社福_小数点以下調整値() + o利用者請求書.社福軽減_食費のみ_単独サービス * _請求情報_介護保険.Get社福_食費のみ_軽減率() / 100)
                         o利用者請求書.社福軽減_居住費のみ_単独サービス = Fix(_請求情報_介護保険.Get社福_小数点以下調整値() + o利用者請求書.社福軽減_居住費のみ_単独サービス * _請求情報_介護保険.Get社福_居住費のみ_軽減率() / 100)
 
-                        ' Same rounding-leftover rule, applied to the per-time non-insurance
+                        ' Same rounding-leftover rule, applied to the non-insurance
                         ' lines.
                         If 0 < 単位を含む請求Data.Count Then
                             Dim 単位を含む請求Data_食費軽減 As cデータ_請求_利用者請求書.c請求_1行分_データ = Nothing
