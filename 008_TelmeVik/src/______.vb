@@ -906,7 +906,9 @@ Public Class c利用者_被保画面
                         Exit For
                     End If
                 Next
+                .cmb申請区分.Enabled = False
                 .cmb申請区分.SelectedItem = sCombo
+                .cmb申請区分.Enabled = True
 
                 Me.mIs画面切替え直前 = False
                 '要介護状態区分
@@ -1592,7 +1594,7 @@ Public Class c利用者_被保画面
 
             If Not oAdo.EOF Then
                 '重複データ
-                If (MsgBoxResult.No = PropMsg.Show("3340", vbYesNo, Me.クライアントForm.My利用者パネル1._My氏名_姓 & " " & Me.クライアントForm.My利用者パネル1._My氏名_名)) Then
+                If (MsgBoxResult.No = PropMsg.Show("3340", vbYesNo, mCashManager.Get利用者情報(oAdo.GetString("FK_利用者")).simei)) Then
                     Return False
                 End If
 
