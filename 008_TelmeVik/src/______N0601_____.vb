@@ -97,8 +97,7 @@ Public Class cガイドラインN0601_基本動作
     End Sub
 
     Public Overrides Function InvokeClearData() As Boolean
-        MyBase.InvokeClearData()
-        Dim ret As Boolean
+        Dim ret As Boolean = MyBase.InvokeClearData()
         Dim lbl As Label
         With クライアントForm
             ' txt1 must be emptied here because 認定調査Data2Screen appends notes to it instead of
@@ -270,7 +269,7 @@ Public Class cガイドラインN0601_基本動作
     Private Sub クライアントForm_CheckChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim chk As CheckBox = TryCast(sender, CheckBox)
         With クライアントForm
-            ' Option 1 excludes options 2 to 7. Checking it clears them, and any other change
+            ' Option 1 excludes options 2 to 7. Checking it clears them, and checking any of them
             ' clears option 1.
             If chk.Name = "chk1_14_1" And chk.Checked = True Then
                 .chk1_14_2.Checked = False
@@ -279,7 +278,7 @@ Public Class cガイドラインN0601_基本動作
                 .chk1_14_5.Checked = False
                 .chk1_14_6.Checked = False
                 .chk1_14_7.Checked = False
-            Else
+            ElseIf chk.Checked = True Then
                 .chk1_14_1.Checked = False
             End If
         End With
@@ -376,8 +375,7 @@ Public Class cガイドラインN0602_生活機能
     End Sub
 
     Public Overrides Function InvokeClearData() As Boolean
-        MyBase.InvokeClearData()
-        Dim ret As Boolean
+        Dim ret As Boolean = MyBase.InvokeClearData()
         Dim lbl As Label
         With クライアントForm
             ' Emptied here because 認定調査Data2Screen appends notes to txt1.
