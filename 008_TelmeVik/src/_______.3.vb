@@ -113,14 +113,14 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
           Do Until .EOF
             Dim sパラ As String = .GetString("PK_利用者")
             For Each row利用者 As c一覧_実績_加減算_日付別 In m利用者日付別_全利用者List
-              If sパラ = row利用者.cr.PK_Key Then
+              If sパラ = row利用者.cr.PK_Key AndAlso Not mAdo.isNullDate(row利用者.死亡日) Then
                 .SetString("サービス終了理由", "4.死亡")
-                .SetDate("サービス終了日", c対象者死亡日)
+                .SetDate("サービス終了日", row利用者.死亡日)
                 .Update()
                 Exit For
               End If
             Next
-            Exit Do
+            .MoveNext()
           Loop
         End If
       End With
