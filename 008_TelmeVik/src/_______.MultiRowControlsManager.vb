@@ -11,7 +11,7 @@ Public Class 機能訓練計画MultiRowControlsManager
     ''' row.
     ''' </summary>
     Protected Overloads Overrides Function add新規行追加(ByRef row_control As IMultiRowControl) As Boolean
-        Dim dlg As New dlg機能訓練メニュー選択
+        Using dlg As New dlg機能訓練メニュー選択
         Dim d As cデータ_提供サービス計画_機能訓練計画02_詳細
         With dlg
             If .ShowDialog = Windows.Forms.DialogResult.Cancel Then Return False
@@ -25,5 +25,6 @@ Public Class 機能訓練計画MultiRowControlsManager
             Return MyBase.add新規行追加(row_control)
 
         End With
+        End Using
     End Function
 End Class
