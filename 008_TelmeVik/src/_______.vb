@@ -9,6 +9,9 @@ Module m常駐ソフト関連
     Private Declare Function _
     WaitForSingleObject Lib "kernel32" (ByVal hHandle As Integer, ByVal dwMilliseconds As Integer) As Integer
 
+    Private Declare Function _
+    CloseHandle Lib "kernel32" (ByVal hObject As Integer) As Integer
+
     Const WAIT_TIMEOUT As Integer = &H102
 
     REM ＥＸＥ専用圧縮ファイルのフォルダネーム
@@ -131,7 +134,7 @@ Module m常駐ソフト関連
             End If
         End If
 
-        lcmd = String.Format("{0}\yz2.exe -e {0}\{1}", fc.aシステム関係.実行時のEXEパス(), Webダウンロードフォルダ名)
+        lcmd = String.Format("""{0}\yz2.exe"" -e ""{0}\{1}""", fc.aシステム関係.実行時のEXEパス(), Webダウンロードフォルダ名)
 
         If プログラムの起動(lcmd, True, AppWinStyle.Hide) = False Then
             MsgBox("プログラムの起動に失敗しました。")
@@ -302,6 +305,7 @@ Module m常駐ソフト関連
                     retval = WaitForSingleObject(hWndProc, 500)
                     fc._DoEvents()
                 Loop Until retval <> WAIT_TIMEOUT
+                CloseHandle(hWndProc)
             Else
                 Shell(プログラム名_フルパス, 起動後のウィンドウスタイル)
             End If
@@ -569,7 +573,7 @@ Module m常駐ソフト関連
             フォルダを作成(lダウンロードフォルダ)
         End If
 
-        lcmd = String.Format("{0}\yz2.exe -d {0}\{1}", fc.aシステム関係.実行時のEXEパス(), Webダウンロードフォルダ名)
+        lcmd = String.Format("""{0}\yz2.exe"" -d ""{0}\{1}""", fc.aシステム関係.実行時のEXEパス(), Webダウンロードフォルダ名)
 
         If fc.aシステム関係.プログラムの起動(lcmd, True, AppWinStyle.Hide) = False Then
             MsgBox("プログラムの起動に失敗しました。")
@@ -601,6 +605,7 @@ Module m常駐ソフト関連
         Dim r As String
 
         r = p.StandardOutput.ReadToEnd()
+        p.Dispose()
 
         r = r.Replace(vbCr & vbCrLf, vbLf)
         Return r.Trim
