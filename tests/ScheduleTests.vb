@@ -420,4 +420,15 @@ Public Class ScheduleTests
         mCashManager.Set認証適用後の自社のFK_サービス提供事業所List(Nothing)
         GetType(fc).Assembly.GetType("TelmeVik.mFirstCare_共通情報").GetField("Selected基準年月").SetValue(Nothing, 202612)
     End Sub
+
+    ''' <summary>精神基本療養費Ⅱ is limited to three days a week: two visits on one of three visit days in a week are all kept, none is removed as over the limit.</summary>
+    <Fact>
+    Public Sub PsychiatricNursingII_TwoVisitsOnOneOfThreeDaysAreKept()
+        Dim list As New List(Of c医療_月間DB_データ)
+        For Each t In {#6/14/2016 10:00:00 AM#, #6/14/2016 3:00:00 PM#, #6/15/2016 10:00:00 AM#, #6/16/2016 10:00:00 AM#}
+            list.Add(New c医療_月間DB_データ With {.サービス開始日時 = t, .サービス終了日時 = t.AddHours(1), ._療養費区分 = c医療_月間DB_データ.en療養費区分.精神療養費Ⅱ})
+        Next
+        Assert.False(c月間スケジュール13_訪問看護.calculate精神基本療養費Ⅱ回数(list, en.プランまたは実績.プラン))
+        Assert.Equal(4, list.Count)
+    End Sub
 End Class

@@ -531,6 +531,7 @@ Public Class c月間スケジュール13_訪問看護
                 End If
             End If
             If Not mAdo.isNullDate(Me.死亡日) AndAlso
+                Not MyBase.Isターミナルケア加算のみ算定 AndAlso
                 0 < Me.オプション行リスト.Count Then
                 Me.オプション行リスト(Me.オプション行リスト.Count - 1).摘要 = fc.d日付関係.__西暦YYYYMMDD_内部用(Me.死亡日)
             End If
@@ -1031,7 +1032,7 @@ Public Class c月間スケジュール13_訪問看護
                     ' treats as empty becomes 23:59:59, so the row ends on its own day.
                     If mAdo.isNullDate(CDate(s時刻)) Then s時刻 = "23:59:59"
                 End If
-                .サービス終了日時 = CDate(fc.d日付関係.西暦YMD(fc.d日付関係.西暦YMD_Date日指定(iサービス終了日時, i日)) & " " & s時刻)
+                .サービス終了日時 = CDate(fc.d日付関係.西暦YMD(fc.d日付関係.西暦YMD_Date日指定(If(mAdo.isNullDate(iサービス終了日時), iサービス開始日時, iサービス終了日時), i日)) & " " & s時刻)
                 ' An end time earlier than the start time means the visit crosses midnight, so the
                 ' end moves to the next day. Example: 22:00 to 02:00 on day 5 ends at 02:00 on day
                 ' 6. On the last day of a month, DateSerial rolls the extra day into the next
@@ -1206,8 +1207,8 @@ Public Class c月間スケジュール13_訪問看護
 
 
     ''' <summary>
-    ''' Over-limit check for 精神療養費Ⅱ. Rows are counted per week, with the week start taken from
-    ''' fc.d日付関係.週初日, and the fourth and later rows in a week are collected. Returns True only when
+    ''' Over-limit check for 精神療養費Ⅱ. Days are counted per week, with the week start taken from
+    ''' fc.d日付関係.週初日, and rows on the fourth and later days in a week are collected. Returns True only when
     ''' at least one row was removed. The parameter is ByRef, so the caller's variable ends up
     ''' pointing at a new sorted list; other references to the old list see no removals.
     ''' </summary>
@@ -1225,6 +1226,7 @@ Public Class c月間スケジュール13_訪問看護
         Array.Sort(iol, New cCashComparer(Of c医療_月間DB_データ)(en.ソート順.昇順))
         i医療スケジュール_リスト = New List(Of c医療_月間DB_データ)(iol)
         Dim i週内回数 As Integer = 0
+        Dim i週内日リスト As New List(Of String)
         Dim d月初対象週 As Date = Nothing
 
         For Each Mdb As c医療_月間DB_データ In i医療スケジュール_リスト
@@ -1233,6 +1235,7 @@ Public Class c月間スケジュール13_訪問看護
                 d月初対象週 <> fc.d日付関係.週初日(Mdb.サービス開始日時) Then
                 d月初対象週 = fc.d日付関係.西暦YMD_Date(fc.d日付関係.週初日(Mdb.サービス開始日時))
                 i週内回数 = 0
+                i週内日リスト.Clear()
                 ' A week that began in the previous month starts its count from that month's
                 ' 精神療養費Ⅱ rows in the same week. Example: two such rows in the previous month's
                 ' last week, then this month's first row counts 3 and its second counts 4, so the
@@ -1241,14 +1244,19 @@ Public Class c月間スケジュール13_訪問看護
                     Dim i前月最終週データ_ As List(Of c医療_月間DB_データ) = Mdb.f_Get医療_前月最終週データ(Mdb, i予定or実績)
                     For Each i前月最終週 As c医療_月間DB_データ In i前月最終週データ_
                         If i前月最終週._療養費区分 <> c医療_月間DB_データ.en療養費区分.精神療養費Ⅱ Then Continue For
+                        If i週内日リスト.Contains(fc.d日付関係.西暦YMD(i前月最終週.サービス開始日時)) Then Continue For
+                        i週内日リスト.Add(fc.d日付関係.西暦YMD(i前月最終週.サービス開始日時))
                         i週内回数 += 1
                     Next
                 End If
             End If
             If Mdb._療養費区分 <> c医療_月間DB_データ.en療養費区分.精神療養費Ⅱ Then Continue For
-            i週内回数 += 1
+            If Not i週内日リスト.Contains(fc.d日付関係.西暦YMD(Mdb.サービス開始日時)) Then
+                i週内日リスト.Add(fc.d日付関係.西暦YMD(Mdb.サービス開始日時))
+                i週内回数 += 1
+            End If
 
-            ' Counts rows, one per schedule, not distinct days.
+            ' Counts distinct days, so rows on one day share one count.
             If (4 - 1) < i週内回数 Then
                 i対象リスト.Add(Mdb)
             End If
@@ -1307,7 +1315,7 @@ Public Class c月間スケジュール13_訪問看護
 
         Dim i不足精神療養費Ⅱ曜日リスト As New List(Of String)
 
-        If i週間リスト Is Nothing Then Return
+        If i週間リスト Is Nothing OrElse 0 = i週間リスト.Count Then Return
 
         ' Needs at least one row, because the target YYYYMM is read from characters 10 to 15 of
         ' the first row's FK_プラン_メイン.
