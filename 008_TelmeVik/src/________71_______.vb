@@ -646,7 +646,7 @@ Public Class c吹き出し_月間_71_夜間訪問介護
                 End If
             End If
 
-            If sender.Equals(.cmb市町村独自加算) AndAlso 1 < .cmb市町村独自加算.SelectedIndex AndAlso 1 >= fc.ToInt(m市町村独自加算_デフォルト値, False) Then
+            If sender.Equals(.cmb市町村独自加算) AndAlso 0 < .cmb市町村独自加算.SelectedIndex AndAlso 1 >= fc.ToInt(m市町村独自加算_デフォルト値, False) Then
                 If "" <> mData.スケジュールデータ.FK_事業所 Then
                     ShowMsg("事業所情報の「市町村独自加算(" & m市町村独自加算_デフォルト値 & ")」と異なる値を設定しました", MsgBoxStyle.OkOnly)
                 End If
@@ -758,7 +758,7 @@ Public Class c吹き出し_月間_71_夜間訪問介護
         AddHandler クライアントForm.cmb日割_終了日.SelectedIndexChanged, AddressOf クライアントForm_Value_Changed
         AddHandler クライアントForm.radio２４時間通報対応加算_対応不可.CheckedChanged, AddressOf クライアントForm_RadioButton_Changed
         AddHandler クライアントForm.radio２４時間通報対応加算_対応可.CheckedChanged, AddressOf クライアントForm_RadioButton_Changed
-        AddHandler クライアントForm.cmb市町村独自加算.SelectedIndexChanged, AddressOf クライアントForm_Value_Changed
+        AddHandler クライアントForm.cmb市町村独自加算.SelectedIndexChanged, AddressOf クライアントForm_RadioButton_Changed
     End Sub
 
     'base Class の場所移動
