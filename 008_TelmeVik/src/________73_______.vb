@@ -459,6 +459,7 @@ Public Class c吹き出し_月間_73_小規模多機能
                 If "" <> s1.FK_事業所 Then '既存スケジュール
                     直前のスケジュールのデフォルト事業所情報 = mCashManager.Get_サービス事業所情報_PK_Key(s1.FK_事業所)
                     クライアントForm_事業所選択後のデフォルト値を設定(直前のスケジュールのデフォルト事業所情報)
+                    InvokeScreen2Data()
                 End If
             End If
         End With
@@ -891,7 +892,7 @@ Public Class c吹き出し_月間_73_小規模多機能
 			GoTo L20
 L10: 
 			'-- 市町村独自加算 --
-			If sender.Equals(.cmb市町村独自加算) AndAlso 1 < .cmb市町村独自加算.SelectedIndex AndAlso 1 >= ToInt(m市町村独自加算_デフォルト値, False) Then
+			If sender.Equals(.cmb市町村独自加算) AndAlso 0 < .cmb市町村独自加算.SelectedIndex AndAlso 1 >= ToInt(m市町村独自加算_デフォルト値, False) Then
 				If "" <> mData.スケジュールデータ.FK_事業所 Then
 					ShowMsg("事業所情報の「市町村独自加算(" & m市町村独自加算_デフォルト値 & ")」と異なる値を設定しました", MsgBoxStyle.OkOnly)
 				End If
