@@ -141,7 +141,7 @@ Public Class c計画書_照会内容
          .ComboBox1.Items.Clear()
          .My照会内容パネル1.行ClearData()
       End With
-      MyBase.InvokeClearData()
+      Return MyBase.InvokeClearData()
    End Function
 
    Public Overrides Sub InvokeEnabledControls(ByRef itemList As List(Of cItemData), ByVal isEnabled As Boolean)
@@ -368,7 +368,7 @@ Public Class c計画書_照会内容
       With Me.クライアントForm
          ' Choosing the blank entry keeps the previous meeting here. InvokeScreen2Data replaces
          ' it with an empty meeting when saving.
-         If .ComboBox1.SelectedIndex <> 0 Then
+         If .ComboBox1.SelectedIndex > 0 Then
             mSelectedKaigiData = Me.mKaigiList((.ComboBox1.SelectedIndex - 1))
          End If
       End With
