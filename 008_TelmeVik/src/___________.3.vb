@@ -119,8 +119,8 @@ Partial Public MustInherit Class Abstract画面_基本_計画書関連
             cbo.Items.Add(InvokeMakeListData(MyData))
         Next
         If cbo.Items.Count > 0 Then
-            ' If mSelIndex is past the end of mViewList, the first entry is selected instead.
-            If (mSelIndex <= (mViewList.Length - 1)) Then
+            ' If mSelIndex is past the end of the combo list, the first entry is selected instead.
+            If (mSelIndex <= (cbo.Items.Count - 1)) Then
                 cbo.SelectedIndex = mSelIndex
             Else
                 If mViewList.Length <> 0 Then
@@ -166,12 +166,11 @@ Partial Public MustInherit Class Abstract画面_基本_計画書関連
             Dim Is変更キャンセル As Boolean = False
             カテゴリ別共通リスト_Clicking(Is変更キャンセル)
             If Is変更キャンセル = True Then
-                If mOldObj IsNot Nothing Then
-                    mIsIgnoreEvent = True
-                    画面_DataSelectList.SelectedItem = mOldObj
-                    mIsIgnoreEvent = False
-                    Exit Sub
-                End If
+                ' With no remembered item the list goes back to no selection.
+                mIsIgnoreEvent = True
+                画面_DataSelectList.SelectedItem = mOldObj
+                mIsIgnoreEvent = False
+                Exit Sub
             Else
                 InvokeDataSelectListChanged_Load前()
             End If
@@ -216,13 +215,21 @@ Partial Public MustInherit Class Abstract画面_基本_計画書関連
         Return True
     End Function
     Public Overrides Function InvokeDeleteData() As Boolean
-        ' Combo positions are used as mViewList positions. This holds only while no entry was
-        ' skipped when the list was filled.
-        Dim r As Boolean = mViewList(画面_DataSelectList.SelectedIndex).DeleteData("", "")
+        ' Combo positions are mapped to mViewList positions, taking skipped entries into account.
+        Dim r As Boolean = mViewList(ViewListIndexOfComboIndex(画面_DataSelectList.SelectedIndex)).DeleteData("", "")
         If r Then
             利用者リスト更新()
         End If
         Return r
+    End Function
+    Private Function ViewListIndexOfComboIndex(ByVal comboIndex As Integer) As Integer
+        Dim n As Integer = -1
+        For i As Integer = 0 To mViewList.Length - 1
+            If InvokeMakeListData(mViewList(i)).内部キー = "" Then Continue For
+            n += 1
+            If n = comboIndex Then Return i
+        Next
+        Return -1
     End Function
     Public Overridable Sub 利用者リスト更新()
         mCashManager.ReloadCashData(False)
