@@ -31,6 +31,11 @@ Public Class dlg機能訓練記録_基本設定
     ''' </summary>
     Private 編集用_機能訓練記録データ As New cデータ_機能訓練記録01_基本
 
+    ''' <summary>
+    ''' Details in the same order as the grid rows.
+    ''' </summary>
+    Private m表示順_詳細リスト As New List(Of cデータ_機能訓練記録02_詳細)
+
     '********************************************************************************
     ''' <summary>         OK Button</summary>
     ''' <remarks></remarks>
@@ -302,10 +307,15 @@ Public Class dlg機能訓練記録_基本設定
         Dim list_無効項目 As List(Of c機能訓練記録_詳細)
 
         With 編集用_機能訓練記録データ
-            ' The date and time fields always open at the current moment, not at the stored 記録日時,
-            ' and saving writes them back.
-            date記録日時._My日付 = fc.d日付関係.当日()
-            time記録日時.Text = fc.d日付関係.時間HM(fc.d日付関係.当日(), False)
+            ' A new record's date and time fields open at the current moment, an existing one's at
+            ' its stored 記録日時, and saving writes them back.
+            If is新規 Then
+                date記録日時._My日付 = fc.d日付関係.当日()
+                time記録日時.Text = fc.d日付関係.時間HM(fc.d日付関係.当日(), False)
+            Else
+                date記録日時._My日付 = .記録日時
+                time記録日時.Text = fc.d日付関係.時間HM(.記録日時, False)
+            End If
             m変更直前_記録日時 = date記録日時._My日付
 
             tgtSts = fc.ToInt(.機能訓練加算を算定, False)
@@ -364,6 +374,8 @@ Public Class dlg機能訓練記録_基本設定
             '・状態の設定
             list_アクティブ項目 = New List(Of c機能訓練記録_詳細)
             list_無効項目 = New List(Of c機能訓練記録_詳細)
+            m表示順_詳細リスト = New List(Of cデータ_機能訓練記録02_詳細)
+            Dim list_無効詳細 As New List(Of cデータ_機能訓練記録02_詳細)
 
             For Each 詳細デフォルト As cデータ_機能訓練記録02_詳細 In ._p詳細02データ_リスト.ToArray
 
@@ -399,14 +411,17 @@ Public Class dlg機能訓練記録_基本設定
 
                 If "" = st機能訓練.項番 Then    '記録されてなく、計画書にも無い場合
                     list_無効項目.Add(st機能訓練)
+                    list_無効詳細.Add(詳細)
                 Else
                     list_アクティブ項目.Add(st機能訓練)
+                    m表示順_詳細リスト.Add(詳細)
                 End If
             Next
             ' Items outside the plan are listed after all plan items.
             For Each item As c機能訓練記録_詳細 In list_無効項目
                 list_アクティブ項目.Add(item)
             Next
+            m表示順_詳細リスト.AddRange(list_無効詳細)
         End With
         With view機能訓練記録_詳細
             .DataSource = list_アクティブ項目
@@ -533,7 +548,7 @@ Public Class dlg機能訓練記録_基本設定
         With dlg
             selectedRowIndex = view機能訓練記録_詳細.SelectedRows(0).Index
             .対象年月日 = 対象年月日
-            .機能訓練記録_詳細 = 編集用_機能訓練記録データ._p詳細02データ_リスト.ToArray()(selectedRowIndex)
+            .機能訓練記録_詳細 = m表示順_詳細リスト(selectedRowIndex)
             .機能訓練計画書_基本 = 機能訓練計画書データ
             If .ShowDialog(Me) = Windows.Forms.DialogResult.Cancel Then Exit Sub
         End With
@@ -547,6 +562,7 @@ Public Class dlg機能訓練記録_基本設定
         ' by property. Values built from "@" placeholders are skipped, so 項番, categories, training
         ' name, goal and both special notes keep what the row already shows.
         If 編集用_機能訓練記録データ._p詳細02データ_リスト.f_Exchange詳細_データBy表示SEQ番号(dlg.機能訓練記録_詳細) Then
+            m表示順_詳細リスト(selectedRowIndex) = dlg.機能訓練記録_詳細
             For Each member As MemberInfo In GetType(c機能訓練記録_詳細).GetMembers(BindingFlags.Instance Or BindingFlags.Public)
                 If member.MemberType <> MemberTypes.Property Then Continue For
                 Dim class機能訓練記録の詳細_記述 As c機能訓練記録_詳細 = New c機能訓練記録_詳細("@項番", IIf("" = dlg.機能訓練記録_詳細.実施状況, "", dlg.機能訓練記録_詳細.報告者), _
@@ -620,6 +636,7 @@ Public Class dlg機能訓練記録_基本設定
         If MsgBox("全記録が削除されます。続行しますか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Information) = MsgBoxResult.No Then Exit Sub
         If fc.AdoObj_Upd.LockありのDB更新(AddressOf dbDeleteProc) = True Then
             編集用_機能訓練記録データ = cデータ_機能訓練記録01_基本.f_Create空の機能訓練記録データ基本と詳細(対象年月日, 機能訓練計画書データ, 実績スケジュール)
+            機能訓練記録データ = 編集用_機能訓練記録データ
         End If
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
