@@ -262,7 +262,7 @@ Public Class cサービス計画_基本調査票
             End If
 
             .cmb介護区分.Text = h.Yokaigodo
-            .Date有効FROM._My日付 = h(False)
+            .Date有効FROM._My日付 = h.kaisiBi(False)
             .Date有効TO._My日付 = h.syuryoBi(False)
 
             ' Selects the first item with a matching key. If none matches, the previous selection
