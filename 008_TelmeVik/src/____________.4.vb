@@ -429,14 +429,6 @@ Public Class cデータ_モニタリング評価
 
         PrintKeikakusyo6Henka(printType, pdList, pPageHeaderBottomLine, AllPageWidth)
 
-        ' grpCount is how many 37-unit lines fit between the current bottom and ContentBottom.
-        ' For example, a bottom of 1800 gives CInt(900 / 37) = 24. CInt rounds halves to even.
-        grpCount = CInt((ContentBottom - pPageHeaderBottomLine) / 37)
-
-        ' ChangePageList splits the goal rows into page groups. The first group is sized by
-        ' grpCount.
-        tGyoListOfList = m印刷処理.ChangePageList(dGyoListOfList, grpCount, 25 * 2, True)
-
         jj = 0
         If ContentBottom - pPageHeaderBottomLine <= 150 Then
             PrintDataListOfList.Add(pdList)
@@ -447,6 +439,15 @@ Public Class cデータ_モニタリング評価
             PrintKeikakusyo6Footer(printType, K1Data, pdList, pPageHeaderBottomLine, AllPageWidth)
 
         End If
+
+        ' grpCount is how many 37-unit lines fit between the current bottom and ContentBottom.
+        ' For example, a bottom of 1800 gives CInt(900 / 37) = 24. CInt rounds halves to even.
+        grpCount = CInt((ContentBottom - pPageHeaderBottomLine) / 37)
+
+        ' ChangePageList splits the goal rows into page groups. The first group is sized by
+        ' grpCount.
+        tGyoListOfList = m印刷処理.ChangePageList(dGyoListOfList, grpCount, 25 * 2, True)
+
         For Each dtGyoList As List(Of List(Of m印刷処理.c複数行)) In tGyoListOfList
             PageCount += 1
             ' The first group continues on the current page. Each later group starts a new
