@@ -118,11 +118,11 @@ Partial Public Class c画面_請求_医療保険請求
         '==========================================================================================
         '　CSVファイル書き出し
         '==========================================================================================
-        If 0 < m医療保険請求データリスト_社保.Count OrElse 0 < m医療保険請求データリスト_国保.Count OrElse 0 < m医療保険請求データリスト_後期.Count Then
+        If blnExec請求計算 AndAlso (0 < m医療保険請求データリスト_社保.Count OrElse 0 < m医療保険請求データリスト_国保.Count OrElse 0 < m医療保険請求データリスト_後期.Count) Then
             do医療請求CSVデータ作成(New List(Of cデータ_医療_保険請求)() {m医療保険請求データリスト_社保, m医療保険請求データリスト_国保, m医療保険請求データリスト_後期})
         End If
 
-        ' This is False after a cancel or an exception, even though preview or CSV output may
+        ' This is False after a cancel or an exception, even though preview output may
         ' already have happened.
         Return blnExec請求計算
     End Function
