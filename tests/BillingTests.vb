@@ -254,4 +254,18 @@ Public Class BillingTests
         TelmeVik.Ver4対応_サービスコード.Get_15_ServiceCode("1.なし", True, "要介護３", #6/1/2015 8:00:00 AM#, #6/1/2015 8:30:00 PM#, name, code, msg, "3", "")
         Xunit.Assert.Equal("指定可能な時間数は２時間以上、１２時間未満です", msg)
     End Sub
+
+    ''' <summary>Medical nursing counts: a base fee of the linked list (A311) loses only the days already billed by earlier linked records; an earlier unlinked record (基本療養費Ⅱ, A210) on the same days takes none of them.</summary>
+    <Xunit.Fact>
+    Public Sub MedicalBaseFeeCountKeepsDaysOfUnlinkedRecords()
+        Dim rows As New List(Of TelmeVik.c請求_基本)
+        For Each code In {"A210", "A311"}
+            Dim r As New TelmeVik.c請求_基本("", "J13", "1370000013", "1級地", "", "", "", "", "", "", "", "", 0, "", False, False, False, "", False, "", False, False, "", "13")
+            r.サービスコード = code
+            For Each d In {5, 12, 19} : r.日付リスト.サービス日(8, d) = 1 : Next
+            rows.Add(r)
+        Next
+        TelmeVik.c画面_請求_医療保険請求.Calc_医療_本体の保険分回数(rows)
+        Xunit.Assert.Equal(3, rows(1).公費含む回数(0))
+    End Sub
 End Class

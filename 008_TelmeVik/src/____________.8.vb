@@ -20,10 +20,10 @@ Partial Public Class c画面_請求_医療保険請求
                 Cs_1提供票分.Add(cs請求書)
             End If
         Next
-        ' This list is declared outside the record loop, so dates dropped while handling a
-        ' 精神基本療養費Ⅱ record are still present when later records run. A child record only picks them
+        ' Dates dropped while handling a 精神基本療養費Ⅱ record are kept per parent record, so they
+        ' are still present when later records run. A child record only picks them
         ' up if its parent comes earlier in Cs_1提供票分.
-        Dim cl減算対象日付 As New List(Of Integer)
+        Dim dic減算対象日付 As New Dictionary(Of Object, List(Of Integer))
         ' 回数計算処理
         For Each c1 As c請求_基本 In Cs_1提供票分
             Select Case c1.サービスコード
@@ -123,6 +123,8 @@ Partial Public Class c画面_請求_医療保険請求
                     Dim i精神療養費_２_公費以外レコードに移動した回数 As Integer = 0
                     Dim i精神療養費_２_今週実施した回数 As Integer = 0
                     Dim i As Integer = 1
+                    Dim cl減算対象日付 As New List(Of Integer)
+                    dic減算対象日付(c1) = cl減算対象日付
                     Do
                         ' A DateTime set to Nothing equals DateTime.MinValue, so this is true only
                         ' on the first pass.
@@ -223,6 +225,8 @@ Partial Public Class c画面_請求_医療保険請求
                 If Not c1.親データ Is Nothing Then
                     If c1.親データ.サービスコード = c月間スケジュール13_訪問看護.Code医療_精神基本療養費Ⅱ正看 OrElse _
                        c1.親データ.サービスコード = c月間スケジュール13_訪問看護.Code医療_精神基本療養費ⅡＯＴ Then
+                        Dim cl減算対象日付 As List(Of Integer) = Nothing
+                        dic減算対象日付.TryGetValue(c1.親データ, cl減算対象日付)
                         If Not cl減算対象日付 Is Nothing Then
                             For Each i As Integer In cl減算対象日付
                                 If 0 <> i Then
@@ -261,7 +265,7 @@ Partial Public Class c画面_請求_医療保険請求
                                 Exit For
                             End If
                             For Each s紐付具体コード As String In cs精神基本療養費IIIcode
-                                If s紐付具体コード = c1.サービスコード Then
+                                If s紐付具体コード = c_.サービスコード Then
                                     b紐付きコード表のメンバーコード = True
                                     Exit For
                                 End If
@@ -398,6 +402,7 @@ Partial Public Class c画面_請求_医療保険請求
     Public Shared Function do医療請求CSVデータ作成(ByVal i請求データ_リストOfList() As List(Of cデータ_医療_保険請求)) As Boolean
         Dim return_ As Boolean
         Dim create_return As Boolean = False
+        Dim b全月成功 As Boolean = True
         Dim lofl_対象年月別_all請求データ As New List(Of List(Of cデータ_医療_保険請求))
         lofl_対象年月別_all請求データ = create対象年月別_全請求データ_リストOfリスト(i請求データ_リストOfList)
         Dim csvCreator As New CsvCreatorOf医療請求
@@ -417,9 +422,12 @@ Partial Public Class c画面_請求_医療保険請求
                     Return return_
                 End Try
             End If
+            If Not create_return Then
+                b全月成功 = False
+            End If
         Next
-        ' Only the last month's result is returned. With no records the result is False.
-        return_ = create_return
+        ' The result is False if any month fails. With no records the result is False.
+        return_ = create_return AndAlso b全月成功
         Return return_
     End Function
 
