@@ -235,7 +235,7 @@ Partial Public Class c画面_請求_医療保険請求
                     Dim w小計 As 医療請求様式データ
                     w小計 = 医療請求様式データ.get小計(集計データ)
                     If w小計.件数 <> 0 Then
-                        l一時処理レコード.AddRange(New String() {" ", " ", "医療保険", w表題(0)(k), " ", "小計", " ", " ", w小計.件数.ToString, w小計.日数.ToString, w小計.金額.ToString, " ", " ", " "})
+                        l一時処理レコード.AddRange(New String() {" ", " ", "医療保険", w表題(0)(k), " ", "小計", " ", " ", w小計.件数.ToString, w小計.日数.ToString, w小計.金額.ToString, w小計.負担金額.ToString, " ", " ", " "})
                         l一時出力.Add(l一時処理レコード)
                     End If
                 End If
@@ -459,7 +459,7 @@ Partial Public Class c画面_請求_医療保険請求
 
                         If iii = 4 OrElse iii = 5 OrElse iii = 6 Then
                             w一時処理日付用 = "67"
-                            w一時処理日付用 = w一時処理日付用 & l前レコード.保険者番号
+                            w一時処理日付用 = w一時処理日付用 & l処理行.保険者番号
                             l一時処理レコード.Add(w一時処理日付用)
                         Else
                             l一時処理レコード.Add(l処理行.保険者番号)
@@ -485,7 +485,8 @@ Partial Public Class c画面_請求_医療保険請求
                         End If
                         l一時処理レコード = New List(Of String)
                     Next
-
+                    '国保集計クリア
+                    集計request.clear_国保()
 
                 Else
                     l前レコード保番 = l今レコード保番
