@@ -556,7 +556,7 @@ Partial Public Class c画面_請求_医療保険請求
 
             セル = セル.CellCopy(pdList, en.印刷セル_コピー方向.右)
             With セル
-                .Tag = "公費と公費の併用_2_3行目_その他_控除額" & 開始番号
+                .Tag = "公費と公費の併用_2_3行目_その他_控除額" & 行
                 .width = 300
                 If PropIni.PrintOption医療保険請求_様式四_Is公費の負担金額を記載 And 併用番号リスト.Count > 行 Then
                     If 0 = 併用データリスト(行).公費自己負担額 Then
