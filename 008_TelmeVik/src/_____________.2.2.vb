@@ -137,6 +137,7 @@ Public Class c月間スケジュール11_訪問介護
             If fサービス区分未指定 Then Me.ErrMsg = "サービス区分を指定してください" : Exit Sub
             If f開始未指定 Then Me.ErrMsg = "開始時間を指定してください" : Exit Sub
             If f終了未指定 Then Me.ErrMsg = "終了時間を指定してください" : Exit Sub
+            If f特定事業所加算未指定 Then Me.ErrMsg = "特定事業所加算を指定してください" : Exit Sub
             If fサービス項目未指定 Then Me.ErrMsg = "サービス項目を選択してください" : Exit Sub
             ' This check does not exit, so a later message can replace this one.
             If (f実サービス時間数オーバー) Then
