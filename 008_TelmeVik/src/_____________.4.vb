@@ -662,7 +662,7 @@ Partial Public Class c予定管理_スケジュール画面
 
                                 ' The second option (change day to month end) is preselected.
                                 ' Cancel leaves all three outputs as they were.
-                                Dim dlg As dlg要介護度確認 = New dlg要介護度確認()
+                                Using dlg As dlg要介護度確認 = New dlg要介護度確認()
 
                                 With dlg
                                     ' Example with a change on 15 and levels from day 1:
@@ -681,6 +681,7 @@ Partial Public Class c予定管理_スケジュール画面
                                         End If
                                     End If
                                 End With
+                                End Using
 
                             End If
                         End If
