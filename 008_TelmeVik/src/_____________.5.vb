@@ -242,7 +242,7 @@ Partial Public Class c予定管理_スケジュール画面
         End If
 
         ' All deletes below go through the locked connection. It is unlocked only on success and
-        ' cancelled on any exception, and the screen refresh after the Try still runs either way.
+        ' cancelled on any exception, and the screen refresh after the Try runs only on success.
         target = mLock.LockDB(en.LOCK_TYPE.LOCK_RIYOSYA)
         Try
             If "試算" <> プラン状態2 Then
@@ -385,6 +385,9 @@ Partial Public Class c予定管理_スケジュール画面
                 PropLog.ExceptionLog("プランのクリア()：" & text41)
             End If
         End Try
+        If Not isSuccess Then
+            Return
+        End If
 
         ' The month handler is detached so the programmatic changes below do not re-enter the
         ' click handler. It is reattached at the end.
@@ -408,7 +411,7 @@ Partial Public Class c予定管理_スケジュール画面
                 ' A cleared trial sheet whose preceding entry is the month it was based on is
                 ' removed from both the list and the combo. Selection then moves back one, and
                 ' that entry is kept rather than regenerated.
-                If (mCmb対象年月リスト.Count - 1) <> cmb.SelectedIndex Then
+                If (mCmb対象年月リスト.Count - 1) <> cmb.SelectedIndex AndAlso 0 < cmb.SelectedIndex Then
                     月単位Key = mCmb対象年月リスト(cmb.SelectedIndex - 1)
                     If 月単位Key.XX_対象年月 <> prevMonthint Then
                         月単位Key = Nothing
