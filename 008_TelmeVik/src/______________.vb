@@ -144,7 +144,7 @@ Public MustInherit Class c吹き出し_画面_計画書_共通
         Me.mArcSize = 10
         Dim path As Drawing2D.GraphicsPath = make吹き出し輪郭(0, 0, form.Width, form.Height)
         Dim region As New Region(path)
-        form.Region = region
+        form.Region = region.Clone()
         path.Dispose()
         region.Dispose()
     End Sub
@@ -276,6 +276,7 @@ Public MustInherit Class c吹き出し_画面_計画書_共通
         Dim d1 As Date = Nothing
         Dim d終日限定 As Date = Nothing
         Dim スケジュール As List(Of c週間DB_計画書) = スケジュール_計画書_基本()
+        Dim is格納 As Boolean = False
 
         ' Every entry in the schedule receives the same start and end times. OK is enabled only
         ' when both texts parse, and with an empty schedule the OK state is left unchanged.
@@ -285,11 +286,13 @@ Public MustInherit Class c吹き出し_画面_計画書_共通
                     .サービス開始日時 = CDate(Me.画面_text開始時間.Text)
                     .サービス終了日時 = CDate(Me.画面_text終了時間.Text)
                     Me.画面_OK_ボタン.Enabled = True
+                    is格納 = True
                 Else
                     Me.画面_OK_ボタン.Enabled = False
                 End If
             End With
         Next obj
+        Return is格納
     End Function
 
     ''' <summary>
