@@ -595,12 +595,14 @@ Partial Public MustInherit Class c提供サービス計画_訪問看護Renew_画
                     新規作成する = False
                 End If
             Else
+                sForm.Dispose()
                 Return
             End If
 
             ' The new plan uses the H26 format unless the old-format box was checked in the
             ' dialog.
             Me.mIsH26年度版様式で作成 = Not sForm.chk平成24年度版の旧様式で作成する.Checked
+            sForm.Dispose()
 
             If 新規作成する Then
                 InvokeClearData()
