@@ -274,8 +274,8 @@ t_key, fc.d日付関係.西暦YMD(mData.開始日), fc.d日付関係.西暦YMD(m
                     isCancel = True
                     Exit Sub
                 End If
+                Exit Sub
             Next
-            Exit For
         Next
 
     End Sub
