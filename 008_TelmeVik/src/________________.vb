@@ -10,7 +10,7 @@ Public Class c印刷_サービス計画_主治医意見書
   , ByVal argTargetデータ As cデータ_主治医意見書 _
   , ByVal argKeyOf関連データ As Integer _
   )
-    MyBase.New(ParentFom, argFK_利用者, argTargetデータ, argTargetデータ.FK_計画基準)
+    MyBase.New(ParentFom, argFK_利用者, argTargetデータ, argKeyOf関連データ)
   End Sub
 
   Protected Overrides ReadOnly Property Its印刷方向() As en.印刷_方向
