@@ -611,7 +611,7 @@ Public Class c提供サービス計画書_訪問看護計画書
                             newStr日付 = strA(i)
                             ' strB can have fewer lines than strA. Without this guard the index
                             ' would go out of range.
-                            If i <= UBound(strB) Then newStr問題点解決策 = strB(i)
+                            If i <= UBound(strB) Then newStr問題点解決策 = strB(i) Else newStr問題点解決策 = ""
                             ' Reset so the next entry with an unparseable date shows the dialog
                             ' again.
                             b_OK = False
@@ -637,10 +637,10 @@ Public Class c提供サービス計画書_訪問看護計画書
                         End If
                     Loop
                 End If
-                Me.mData.年月日 = ""
-                Me.mData.問題点解決策 = ""
                 PropLog.SqlLogPut(Me.mData.利用者_氏名 & " さんの訪問看護計画書から、年月日(" & _
                     Me.mData.年月日 & ")と問題点解決策(" & Me.mData.問題点解決策 & ")を新バージョンに読み替え、削除します", False)
+                Me.mData.年月日 = ""
+                Me.mData.問題点解決策 = ""
                 MsgBox("旧バージョンの訪問看護計画書から問題点と解決策を読み込みました。" & Chr(13) & Chr(10) & "必要に応じて、修正してください")
                 ' Loading old data counts as an edit, so the user is asked to save the converted
                 ' rows. 499 keeps this flag instead of clearing it.
