@@ -74,7 +74,12 @@ Public Class c居宅療養管理指導計画書_訪問記録簿
     Public Overrides Sub InvokeData2Screen()
         m行追加位置 = 0
 
+        Dim l_旧行Ctls(Me.クライアントForm.Pnl行.Controls.Count - 1) As System.Windows.Forms.Control
+        Me.クライアントForm.Pnl行.Controls.CopyTo(l_旧行Ctls, 0)
         Me.クライアントForm.Pnl行.Controls.Clear()
+        For Each l_旧行Ctl As System.Windows.Forms.Control In l_旧行Ctls
+            l_旧行Ctl.Dispose()
+        Next
 
         ' 行データ_リスト is reached through the class, not through mData. When it is empty, four blank
         ' rows are shown so a new log has space to fill in.
