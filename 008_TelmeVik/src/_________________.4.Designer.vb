@@ -1159,7 +1159,7 @@ Partial Class f利用管理_居住利用_日単位_個人別
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(89, 12)
         Me.Label52.TabIndex = 610
-        Me.Label52.Text = " 1月13日（土）"
+        Me.Label52.Text = " 1月23日（土）"
         '
         'Label53
         '
