@@ -85,8 +85,8 @@ Public Class My提供サービス計画_機能訓練計画_行
     Public ReadOnly Property myPaintRaiseControls() As Control() Implements IMultiRowControl.myPaintRaiseControls
         Get
             If PaintRaiseControls Is Nothing Then
-                ' Built once and cached. lbl量_セット is not in this list.
-                PaintRaiseControls = New Control() {Me.TableLayoutPanel1, Me.lbl強度_単位, Me.lbl量_単位}
+                ' Built once and cached.
+                PaintRaiseControls = New Control() {Me.TableLayoutPanel1, Me.lbl強度_単位, Me.lbl量_単位, Me.lbl量_セット}
             End If
             Return PaintRaiseControls
         End Get
@@ -289,6 +289,14 @@ Public Class My提供サービス計画_機能訓練計画_行
     End Sub
 
     Private Sub cmbList訓練内容_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbList訓練内容.SelectedValueChanged
+
+        If cmbList訓練内容.SelectedItem Is Nothing Then
+            lbl強度_単位.Text = ""
+            lbl量_単位.Text = ""
+            lbl量_セット.Text = ""
+            changeInputsEnable(False)
+            Exit Sub
+        End If
 
         Dim 訓練内容コード As Integer = CType(cmbList訓練内容.SelectedItem, cComboData).内部キー
 
