@@ -488,4 +488,11 @@ Public Class DailyWorkTests
             Assert.Equal("S12", SqlServerFixture.Rows(c, "Select [担当者_ID1] From [T_実績管理_居宅_月間] Where [PK_実績_居宅月間] = 'MS1_3'").Rows(0)(0))
         End Using
     End Sub
+    ''' <summary>通所日付別: the mouse passing over the header of a record column (入浴記録) leaves the list as it was; a header cell has no row to highlight.</summary>
+    <Fact>
+    Public Sub DayServiceByDate_MouseOverARecordColumnsHeader()
+        Dim s = Started(Of c日常業務_サービス提供_通所系日付別設定)()
+        Dim v = C(Of DataGridView)(s, "view日付別利用者一覧")
+        GetType(c日常業務_サービス提供_通所系日付別設定).GetMethod("クライアントForm_DataGridView1_CellMouseEnter", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, {v, New DataGridViewCellEventArgs(v.Columns("入浴記録").Index, -1)})
+    End Sub
 End Class

@@ -87,6 +87,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
                 ' charge dialog is offered. The other record dialogs do all three whatever the
                 ' result.
                 If .ShowDialog(クライアントForm) = DialogResult.Cancel Then
+                    .Dispose()
                     Return
                 End If
                 ' The edited record goes back into the shared list before the refresh, so the grid
@@ -96,6 +97,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
                 ' Uses the same 分類番号.分類 form as the other records, here 7.機能訓練記録.
                 dケア記録_課金記録.課金画面用ケア記録分類 = CStr(7) + ".機能訓練記録"
                 課金記録表示()
+                .Dispose()
             End With
         End If
     End Sub
@@ -171,8 +173,8 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
         Dim i行Index As Integer = e.RowIndex
         i列Index = e.ColumnIndex
         s列名 = クライアントForm.view日付別利用者一覧.Columns(i列Index).Name
-        ' Cells hidden because of absence get no hover highlight.
-        If is欠席による非表示セル(i行Index, i列Index) Then
+        ' Header cells and cells hidden because of absence get no hover highlight.
+        If i行Index < 0 OrElse is欠席による非表示セル(i行Index, i列Index) Then
         Else
             ' InStr matches substrings, so any column whose name contains one of these parts
             ' becomes hoverable.
