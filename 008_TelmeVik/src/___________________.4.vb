@@ -53,6 +53,7 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
                 ' Anything other than OK returns before IsUpdate, the schedule question and the
                 ' client loop.
                 If dlg11.ShowDialog <> System.Windows.Forms.DialogResult.OK Then
+                    dlg11.Dispose()
                     Exit Sub
                 End If
                 IsUpdate = True
@@ -91,6 +92,7 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
                     Me.mBase実績事象_11_lbl中山間事業所加算.Text = "該当"
                     mデータ_実績事象.中山間事業所(11) = "2." & Me.mBase実績事象_11_lbl中山間事業所加算.Text
                 End If
+                dlg11.Dispose()
                 dlg11 = Nothing
             Case 12
                 Dim dlg12 As New dlg加減算_12_訪問入浴
@@ -110,6 +112,7 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
                 End If
                 dlg加減算_12_訪問入浴.中山間事業所加算要件 = mBase実績事象_12_lbl中山間事業所加算要件.Text
                 If dlg12.ShowDialog <> System.Windows.Forms.DialogResult.OK Then
+                    dlg12.Dispose()
                     Exit Sub
                 End If
                 IsUpdate = True
@@ -133,6 +136,7 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
                     Me.mBase実績事象_12_lbl中山間事業所加算.Text = "該当"
                     mデータ_実績事象.中山間事業所(12) = "2." & Me.mBase実績事象_12_lbl中山間事業所加算.Text
                 End If
+                dlg12.Dispose()
                 dlg12 = Nothing
             Case 13
                 Dim dlg13 As New dlg加減算_13_訪問看護
@@ -148,6 +152,7 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
                 End If
                 dlg加減算_13_訪問看護.中山間事業所加算要件 = mBase実績事象_13_lbl中山間事業所加算要件.Text
                 If dlg13.ShowDialog <> System.Windows.Forms.DialogResult.OK Then
+                    dlg13.Dispose()
                     Exit Sub
                 End If
                 IsUpdate = True
@@ -171,6 +176,7 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
                     Me.mBase実績事象_13_lbl中山間事業所加算.Text = "該当"
                     mデータ_実績事象.中山間事業所(13) = "2." & Me.mBase実績事象_13_lbl中山間事業所加算.Text
                 End If
+                dlg13.Dispose()
                 dlg13 = Nothing
             Case 14
                 Dim dlg14 As New dlg加減算_14_訪問リハ
@@ -181,6 +187,7 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
                 End If
                 dlg加減算_14_訪問リハ.サービス提供体制強化加算要件 = mBase実績事象_14_lblサービス提供体制強化加算要件.Text
                 If dlg14.ShowDialog <> System.Windows.Forms.DialogResult.OK Then
+                    dlg14.Dispose()
                     Exit Sub
                 End If
                 IsUpdate = True
@@ -194,6 +201,7 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
                     Me.mBase実績事象_14_lblサービス提供体制強化加算.Text = "該当"
                     mデータ_実績事象.サービス提供体制強化(14) = "2." & Me.mBase実績事象_14_lblサービス提供体制強化加算.Text
                 End If
+                dlg14.Dispose()
                 dlg14 = Nothing
             Case 15
                 Dim dlg15 As New dlg加減算_15_通所介護
@@ -207,6 +215,7 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
                 dlg加減算_15_通所介護.減算指定 = mデータ_実績事象.Jisyo
                 dlg加減算_15_通所介護.減算指定要件 = mBase実績事象_15_lbl減算指定.Text
                 If dlg15.ShowDialog <> System.Windows.Forms.DialogResult.OK Then
+                    dlg15.Dispose()
                     Exit Sub
                 End If
                 IsUpdate = True
@@ -252,6 +261,7 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
                     Me.mBase実績事象_15_lbl減算指定.Text = "職員欠員"
                     mデータ_実績事象.Jisyo = "2." & Me.mBase実績事象_15_lbl減算指定.Text
                 End If
+                dlg15.Dispose()
                 dlg15 = Nothing
             Case 16
                 Dim dlg16 As New dlg加減算_16_通所リハ
@@ -265,6 +275,7 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
                 dlg加減算_16_通所リハ.減算指定 = mデータ_実績事象.Jisyo
                 dlg加減算_16_通所リハ.減算指定要件 = mBase実績事象_16_lbl減算指定.Text
                 If dlg16.ShowDialog <> System.Windows.Forms.DialogResult.OK Then
+                    dlg16.Dispose()
                     Exit Sub
                 End If
                 IsUpdate = True
@@ -301,6 +312,7 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
                     Me.mBase実績事象_16_lbl減算指定.Text = "職員欠員"
                     mデータ_実績事象.Jisyo = "2." & Me.mBase実績事象_16_lbl減算指定.Text
                 End If
+                dlg16.Dispose()
                 dlg16 = Nothing
 
             Case 72
@@ -315,6 +327,7 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
                 dlg加減算_72_認知通所.減算指定 = mデータ_実績事象.Jisyo
                 dlg加減算_72_認知通所.減算指定要件 = mBase実績事象_72_lbl減算指定.Text
                 If dlg72.ShowDialog <> System.Windows.Forms.DialogResult.OK Then
+                    dlg72.Dispose()
                     Exit Sub
                 End If
                 IsUpdate = True
@@ -349,6 +362,7 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
                     Me.mBase実績事象_72_lbl減算指定.Text = "職員欠員"
                     mデータ_実績事象.Jisyo = "2." & Me.mBase実績事象_72_lbl減算指定.Text
                 End If
+                dlg72.Dispose()
                 dlg72 = Nothing
 
             Case 73
@@ -364,6 +378,7 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
                 dlg加減算_73_小規模多機能.減算指定 = mデータ_実績事象.Jisyo
                 dlg加減算_73_小規模多機能.減算指定要件 = mBase実績事象_73_lbl減算指定.Text
                 If dlg73.ShowDialog <> System.Windows.Forms.DialogResult.OK Then
+                    dlg73.Dispose()
                     Exit Sub
                 End If
                 IsUpdate = True
@@ -403,6 +418,7 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
                     Me.mBase実績事象_73_lbl減算指定.Text = "職員欠員"
                     mデータ_実績事象.Jisyo = "2." & Me.mBase実績事象_73_lbl減算指定.Text
                 End If
+                dlg73.Dispose()
                 dlg73 = Nothing
             Case 17
                 Dim dlg17 As New dlg加減算_17_福祉用具
@@ -414,6 +430,7 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
                 End If
                 dlg加減算_17_福祉用具.中山間事業所加算要件 = mBase実績事象_17_lbl中山間事業所加算.Text
                 If dlg17.ShowDialog <> System.Windows.Forms.DialogResult.OK Then
+                    dlg17.Dispose()
                     Exit Sub
                 End If
                 IsUpdate = True
@@ -428,6 +445,7 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
                     Me.mBase実績事象_17_lbl中山間事業所加算.Text = "該当"
                     mデータ_実績事象.中山間事業所(17) = "2." & Me.mBase実績事象_17_lbl中山間事業所加算.Text
                 End If
+                dlg17.Dispose()
                 dlg17 = Nothing
 
         End Select
