@@ -47,9 +47,9 @@ Public Class cデータ_利用者請求書_訪問介護初回加算チェック
 
             Dim idi月_内容 As c訪問介護内容 = Nothing
 
-            ' Months are keyed by the first day of the month, so a date inside the month is not
-            ' found.
-            If di取得.Dic訪問介護内容_対象年月別.TryGetValue(i対象年月日, idi月_内容) Then
+            ' Months are keyed by the first day of the month, so the date is moved to its month
+            ' start before the lookup.
+            If di取得.Dic訪問介護内容_対象年月別.TryGetValue(fc.d日付関係.月初(i対象年月日), idi月_内容) Then
                 Return idi月_内容
             Else
                 Return Nothing
