@@ -75,9 +75,9 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護指示�
         i1ページ目印刷可能行数 = Int書き込み可能行数(i自ブロック累行数)
         ' The row budget for the next section comes from the rows left on the current page, minus
         ' one.
-        i1ページ目印刷可能行数 -= 1
         ' If nothing is left on this page, the budget is taken from a fresh page (Int2ページ目以降行数).
         If 0 >= i1ページ目印刷可能行数 Then i1ページ目印刷可能行数 = Int2ページ目以降行数
+        i1ページ目印刷可能行数 -= 1
         ' The budget is held between 1 and 5 rows. For example, 3 rows left gives 3 - 1 = 2, so 2
         ' rows; if a fresh page gives 40, the budget is capped at 5.
         i行数最大 = Math.Min(5, Math.Max(1, i1ページ目印刷可能行数))
