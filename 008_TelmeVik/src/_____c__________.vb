@@ -137,7 +137,7 @@ Public Class cデータ_食事管理情報
     End Sub
 
     Public Overrides Function LoadData_Ado(ByVal adoObj As cAdo) As Boolean
-        MyBase.LoadData_Ado(adoObj)
+        LoadData_Ado = MyBase.LoadData_Ado(adoObj)
         ' 作成日時 comes from the "レコード作成情報" column and is read after the base load.
         m作成日時 = adoObj.GetDate("レコード作成情報")
     End Function
