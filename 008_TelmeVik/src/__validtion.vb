@@ -20,6 +20,7 @@ Module m職員リスト_島村担当分
                         ' The caption sits at x=140, y=4, next to the date that 職員リスト_Extra表示処理
                         ' draws at x=150, y=3.
                         fc.gグラフィック関係.draw文字列(g, 140, 4, "最新作成日", Color.Black, "ＭＳ ゴシック", 9, True)
+                        Return True
                 End Select
 
             Case Else
