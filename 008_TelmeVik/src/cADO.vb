@@ -95,6 +95,7 @@ Public Class cAdo
         End Using
 
         PropRes.SQL_DbName = ""
+        Return True
     End Function
 
     Public Function OpenAdo(Optional ds As String = "", Optional db As String = "") As Common.DbConnection 'sqlConnection
@@ -244,9 +245,9 @@ L0:     '------------------
         If con IsNot Nothing Then
             IsCloseLogなし = True
             con.Close()
-            con.Dispose()
             Dim c As System.Data.SqlClient.SqlConnection = TryCast(con, System.Data.SqlClient.SqlConnection)
             If c IsNot Nothing Then System.Data.SqlClient.SqlConnection.ClearPool(c)
+            con.Dispose()
             con = Nothing
             IsCloseLogなし = False
         End If
@@ -275,7 +276,7 @@ L0:     '------------------
         End If
 
         Dim sql削除無し As String = mAdo.AdoMakeSqlWhere("", False) : If is削除済みも対象 = True Then sql削除無し = " Where "
-        SQL = String.Format("Select Count(*) As Cnt From [{0}] {1} {2} {3}", iテーブル名, sql削除無し, i検索条件, iソート条件)
+        SQL = String.Format("Select Count(*) As Cnt From [{0}] {1} {2}", iテーブル名, sql削除無し, i検索条件, iソート条件)
 
         Me.GetRs(SQL)
         If Me.EOF Then
@@ -442,7 +443,7 @@ L0:     '----------------------------------------------------
             If Is更新モード Then
                 mIsDataReader = False
                 '更新モード
-                If cAdo.Isロック中 Then
+                If cAdo.Isロック中 AndAlso cmdWithTransaction IsNot Nothing Then
                     cmd = cmdWithTransaction
                 Else
                     cmd = mFactory.CreateCommand()
@@ -591,6 +592,7 @@ L0:     '----------------------------------------------------
         '2.更新モード(NULL)
         '3.実体
         mCurRecord = 0
+        If Not mIsDataReader Then mEOF = False
     End Sub
 
     '------------
@@ -708,7 +710,9 @@ L0:     '----------------------------------------------------
             If Not fc.IsUnitTesting Then
                 MsgBox("データベース関連のエラーです(" & mTableName & " [" & fieldName & "] フィールド読込み) - " & ex.Message & vbCr & vbCr &
                      fc.aシステム関係.Editスタックトレース(ex.StackTrace))
-                Stop
+                If fc._IsDebug Then
+                    Stop
+                End If
             End If
             Return Integer.MinValue
         End Try
@@ -748,7 +752,7 @@ L0:     '----------------------------------------------------
                     Return False
                 End If
                 Dim tmp = dset.Tables(0).Rows(mCurRecord).Item(fieldName).ToString
-                If "2.あり" = tmp OrElse "1" = tmp OrElse Mid(tmp.ToUpper, 1, 1) = "Y" Then
+                If "2.あり" = tmp OrElse "2.該当" = tmp OrElse "1" = tmp OrElse Mid(tmp.ToUpper, 1, 1) = "Y" Then
                     Return True
                 End If
                 Return False
@@ -907,7 +911,7 @@ L0:     '----------------------------------------------------
         If dr IsNot Nothing Then dr.Close()
         '3.実体
         Dim cmd As Common.DbCommand
-        If cAdo.Isロック中 Then
+        If cAdo.Isロック中 AndAlso cmdWithTransaction IsNot Nothing Then
             cmd = cmdWithTransaction
         Else
             cmd = mFactory.CreateCommand()
@@ -1001,7 +1005,7 @@ L0:     '------------------
         If p検索条件 = "" Then 又は以降 = True
         SqlText = String.Format("Select {0} From [{1}] {2} {3}", SqlTextField.Text("", True, False), pテーブル名, mAdo.AdoMakeSqlWhere("", 又は以降), p検索条件)
 
-        If cAdo.Isロック中 Then
+        If cAdo.Isロック中 AndAlso cmdWithTransaction IsNot Nothing Then
             cmd = cmdWithTransaction
         Else
             cmd = mFactory.CreateCommand()
@@ -1048,7 +1052,9 @@ L0:     '------------------
     End Sub
 
     Public Sub UpdateCancel()
-        dset.Tables(0).Rows(mCurRecord).CancelEdit()
+        dset.Tables(0).Rows(mCurRecord).RejectChanges()
+        mRecordCount = dset.Tables(0).Rows.Count
+        If mCurRecord >= mRecordCount Then mEOF = True
     End Sub
 
     Public Sub SetString(fieldName As String, value As String)
