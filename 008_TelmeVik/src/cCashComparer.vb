@@ -310,9 +310,9 @@ Public Class cCashComparer(Of T)
     End Function
     Private Overloads Function makeSortKey氏名(ByVal i姓 As String, ByVal i名 As String) As String
         ' Each part is padded or cut to 50 characters, with a space between. Surname "ﾀﾅｶ" becomes
-        ' "0たなか" plus 46 spaces. Only the surname is normalised; the given name is padded as
-        ' given. The prefix counts toward the 50, so 49 kana of the surname are kept.
-        Return Mid(f_Adjustソート用_姓名(i姓) & fc.s文字関係.RepeatString(50, " "), 1, 50) & " " & Mid(i名 & fc.s文字関係.RepeatString(50, " "), 1, 50)
+        ' "0たなか" plus 46 spaces. The given name is widened and turned into hiragana, without a
+        ' prefix. The prefix counts toward the 50, so 49 kana of the surname are kept.
+        Return Mid(f_Adjustソート用_姓名(i姓) & fc.s文字関係.RepeatString(50, " "), 1, 50) & " " & Mid(StrConv(StrConv(i名, vbWide), vbHiragana) & fc.s文字関係.RepeatString(50, " "), 1, 50)
     End Function
 
 
