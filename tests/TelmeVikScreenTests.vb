@@ -691,6 +691,21 @@ Public Class TelmeVikClientScreenTests
             _請求viewer.PropRes.LoginUserId = was
         End Try
     End Sub
+
+    ''' <summary>The receivables list's print dialog keeps OK off for an end month before the start month, also after a client is picked (the pick turned it on and the list ran on the inverted months).</summary>
+    <Fact>
+    Public Sub ReceivablesListDialog_ClientPickKeepsInvertedMonthsRefused()
+        Dim key = AddClient("売掛", "一覧")
+        cDlg印刷_売掛入金管理一覧.選択済み対象年月_1日_終了 = #4/1/2016#
+        cDlg印刷_売掛入金管理一覧.支払い方法_リスト = New List(Of _請求viewer.cComboData) From {New _請求viewer.cComboData("(全てを対象)", "")}
+        Dim d As New cDlg印刷_売掛入金管理一覧
+        d.クライアントForm_Myプログラム開始()
+        Dim cmb終了 = C(Of ComboBox)(d, "cmb対象年月_終了")
+        cmb終了.SelectedIndex = cmb終了.Items.Count - 1
+        Assert.False(C(Of Button)(d, "OK_Button").Enabled)
+        d.カテゴリ別共通リスト_Click(key)
+        Assert.False(C(Of Button)(d, "OK_Button").Enabled)
+    End Sub
 End Class
 
 ''' <summary>The TOP screens' statistics as the program counts and shows them.</summary>

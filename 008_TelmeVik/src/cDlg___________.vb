@@ -74,7 +74,7 @@ Public Class cDlg印刷_売掛入金管理一覧
             ' The key is set first because checking this radio runs クライアントForm_radio利用者, which
             ' enables OK only for a non-empty key.
             .radio利用者指定印刷.Checked = True
-            .OK_Button.Enabled = True
+            .OK_Button.Enabled = (CDate(CType(.cmb対象年月_開始.SelectedItem, cComboData).内部キー) <= CDate(CType(.cmb対象年月_終了.SelectedItem, cComboData).内部キー))
 
         End With
     End Sub
