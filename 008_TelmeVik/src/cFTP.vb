@@ -99,6 +99,7 @@ Public Class cFTP
             End If
             Debug.Print("FTP UploadFile error - " & status)
             MsgBox("ファイルのアップロードでエラーが発生しました。- " & status)
+            Return False
         End Try
 
         Return True
