@@ -113,10 +113,11 @@ Public Class cFor(Of T)
 	End Function
 
 	''' <summary>
-	''' Once a For Each has run to the end, another For Each yields nothing until s_先頭に戻す is
-	''' called.
+	''' Each For Each starts again from the first (or last) item in the current order, as if
+	''' s_先頭に戻す had been called.
 	''' </summary>
 	Public Function GetEnumerator() As System.Collections.Generic.IEnumerator(Of T) Implements System.Collections.Generic.IEnumerable(Of T).GetEnumerator
+		s_先頭に戻す(m処理順)
 		Return Me
 	End Function
 
