@@ -78,9 +78,9 @@ Public Class cGridViewBind(Of T)
     '*****************************************************************
     ' データグリッドビューのロード
     Private Sub DataGridViewLoad()
-        mIsSelectionChanged_OFF = True
-
         If mViewList Is Nothing Then Exit Sub
+
+        mIsSelectionChanged_OFF = True
         ' Copied into a List because the header sort casts DataSource back to List(Of T) and
         ' sorts it in place.
         Dim mList As New List(Of T)
@@ -179,6 +179,7 @@ Public Class cGridViewBind(Of T)
         ' List(Of T) raises no change notifications, so the sorted order shows only after a
         ' repaint.
         mGridView.Refresh()
+        AutoSelection(m画面_基本.Getデータ_基本.更新キー)
     End Sub
 
 
