@@ -78,9 +78,9 @@ Public Class cIniFile
 
                 Me.FullPath = pInFileName
             Else
-                iniBuf = File.ReadAllLines(pInFileName, System.Text.Encoding.Default)
-
                 Me.FullPath = pInFileName
+
+                iniBuf = File.ReadAllLines(pInFileName, System.Text.Encoding.Default)
 
                 Me.fileTime = fc.fファイル関係.ファイルの更新日を取得(Me.FullPath)
             End If
