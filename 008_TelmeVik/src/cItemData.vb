@@ -401,7 +401,7 @@ Public Class cItemData
               End If
             Next
 
-            If (objCombo.SelectedItem IsNot Nothing) Then
+            If (tmpSelectedItem IsNot Nothing) Then
               objCombo.SelectedItem = tmpSelectedItem
             End If
 
