@@ -51,9 +51,8 @@ Public Class cLZH
 
             Try
                 result = Win32API.Unlha(hwnd, szCmdLine & " " & lzhPath & " " & Me.fileName, msg, 1024) '解凍、圧縮の実施
-                ' Success means only that the archive exists afterwards; result is ignored, so
-                ' extraction fails only on a missing archive.
-                If fc.fファイル関係.Isファイルが存在(lzhPath) = False Then
+                ' Success means the library returned 0 and the archive exists afterwards.
+                If result <> 0 OrElse fc.fファイル関係.Isファイルが存在(lzhPath) = False Then
                     MsgBox(messageAtFailed & " - " & lzhPath)
                     Me.IsFailed = True
                 End If
