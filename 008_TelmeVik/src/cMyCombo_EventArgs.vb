@@ -56,7 +56,7 @@ Public Class EventArgs_MyCombo各種
     ''' PK_サービス事業者.
     ''' </summary>
     Public Sub New(ByVal jjV2 As cCashJigyosyo, ByVal 指定サービス種類 As Integer, Optional ByVal is初期処理中 As Boolean = False)
-        _コンボの種類 = enコンボの種類.職員情報
+        _コンボの種類 = enコンボの種類.事業所情報
         Dim iComboData As cComboData = Nothing
         Dim c As String = jjV2.事業所番号 & " " & jjV2.GetKobetuMeisyo(指定サービス種類)
         If "" <> jjV2.有効フラグ Then
