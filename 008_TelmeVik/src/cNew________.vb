@@ -374,12 +374,11 @@ Public Class cNew印刷_利用者一覧
     End Sub
 
     Private Sub sInit利用者スケジュール情報()
-        If m利用者スケジュール情報 Is Nothing Then
-            ' Built once with a fixed date range and then reused by every later print from this
-            ' object.
-            m利用者スケジュール情報 = New cデータ_利用者_スケジュール情報(#2012/4/1#, "2020/12/31", 0, False)
+        ' Built again on every print for the chosen month, so the room data is current.
+        With dNew利用者一覧印刷._cl一覧_絞り込み条件やソート順
+            m利用者スケジュール情報 = New cデータ_利用者_スケジュール情報(.date対象年月_初日, fc.d日付関係.西暦YMD(fc.d日付関係.月末(.date対象年月_初日)), 0, False)
             '11/06/28 to 2020/12/31
-        End If
+        End With
     End Sub
 
 #End Region
