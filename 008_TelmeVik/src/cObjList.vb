@@ -287,6 +287,7 @@ Public Class cObjList
    idx = mScrl.Value + i
    If 0 <= idx AndAlso idx < Items.Count Then
     col1s(i).Visible = True
+    col2s(i).Visible = True
     ' Suppresses Event_TextChanged while values are loaded from Items, so these assignments
     ' neither write back into Items nor raise _MyValueChanged.
     mIsDisableEvent = True
