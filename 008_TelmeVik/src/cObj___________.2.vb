@@ -315,16 +315,16 @@ Public Class cObj国保連請求_利用者一覧
         For Each ld In Me.Items
             With ld
                 ' Only error-free rows are selected. Options are set only for columns shown, going
-                ' by the cached hidden flags.
+                ' by the same display rules that refreshControl applies.
                 If .エラー要因 = en.請求_利用者JOB_定義.エラー_なし Then
                     .Is選択行 = True
-                    If Not .Is非表示_給付 Then
+                    If Me.is給付管理_ラジオボタン表示(ld) Then
                         .列3様式11_区分 = en.請求_利用者JOB_様式11.新規
                     End If
-                    If Not .Is非表示_計画 Then
+                    If Me.is計画費_ラジオボタン表示(ld) Then
                         .列7様式7 = True
                     End If
-                    If Not .Is非表示_提供 Then
+                    If Me.is提供費_ラジオボタン表示(ld) Then
                         .列8様式2_3 = True
                     End If
                 End If
