@@ -2239,7 +2239,7 @@ Public Class c週間DB_データ
 
                 '選択的サービス複数実施加算 の選択肢制約対応
                 '一方が事業所体制なし =>なし
-                If 2 <> fc.ToInt(wObj事業所.f_Get事象優先_事業所体制_介護予防通所系_運動器機能向上体制(.Intサービス種類, 0, False), False) Then
+                If 2 <> fc.ToInt(wObj事業所.f_Get事象優先_事業所体制_介護予防通所系_運動器機能向上体制(.Intサービス種類, wYyyymm, False), False) Then
                     ' 対象_6X_選択的サービス複数実施加算 keeps only one value per missing setup. Value 4 survives
                     ' when exercise setup is missing, 3 when nutrition setup is missing, and 2
                     ' when oral setup is missing. Any other value is reset to "1.なし".
