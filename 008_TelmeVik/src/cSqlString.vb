@@ -122,7 +122,7 @@ Public Class cSqlString
     End Sub
     Public Sub Add(ByVal 値 As String, ByVal is値重複なし As Boolean, Optional ByVal 引用符 As String = "'", Optional ByVal 区切り文字 As String = ",", Optional ByVal 補助情報 As String = "")
         If is値重複なし = False Then
-            Me.Add(値, 引用符, 区切り文字)
+            Me.Add(値, 引用符, 区切り文字, 補助情報)
             Return
         End If
 
