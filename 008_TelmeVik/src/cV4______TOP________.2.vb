@@ -187,8 +187,8 @@ Public Class cV4_日常業務_TOP_送信メール画面
                     tAdo.Delete()
                     tAdo.Update()
                 Next
-                ' renewList clears the detail pane and disables the delete button, but it does
-                ' not reset m選択行_送信データ.
+                ' renewList clears the detail pane, disables the delete button and resets
+                ' m選択行_送信データ.
                 renewList()
                 MsgBox("削除しました")
             End If
@@ -431,6 +431,7 @@ Public Class cV4_日常業務_TOP_送信メール画面
         Dim LocalAdo As cAdo = fc.AdoObj_Seq
         With LocalAdo
             m送信データ_リスト = New List(Of 送信_Data)
+            m選択行_送信データ = Nothing
 
             Dim s送信Where As String
             Dim d30日前 As Date
