@@ -297,6 +297,8 @@ Public Class cV4_日常業務_TOP_受信メール画面
         With aAdo
 
             Me.m送信データ_リスト = New List(Of 送信_Data)
+            Me.m選択行_送信データ = Nothing
+            Me.クライアントForm.btn色変更.Enabled = False
             Dim 既読日時 As DateTime
             ' When the box is unchecked, the date keeps its default value and no 送信日時 filter is
             ' added.
