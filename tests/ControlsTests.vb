@@ -276,6 +276,18 @@ Public Class ControlsTests
         Assert.Same(kept, p.画面_Pnl追加行.Controls.Cast(Of System.Windows.Forms.Control).Single)
     End Sub
 
+    ' The last-page button shows the last full page whatever the total: of 20,000 records at 10 a page, from record 19,990.
+    <Fact>
+    Public Sub ページボタンの最終は最後のページを出す()
+        Using f As New System.Windows.Forms.Form
+            Dim moved As Integer = 0
+            Dim bar As New cV4_ページボタン(f, 0, 0, 20, 20, 20, 0, 20, 20, 40, 0, 20, 20, 60, 0, 20, 20, 80, 0, 20, 20, 100, 0, 20, 20, 10, 20000, Sub() moved += 1)
+            bar.Setデータ最終位置()
+            Assert.Equal(19990, bar.ページ先頭_Index)
+            Assert.Equal(1, moved)
+        End Using
+    End Sub
+
 End Class
 
 ' 008: controls that read and keep their choices in the 008 database.

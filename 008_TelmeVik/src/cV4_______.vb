@@ -187,9 +187,9 @@ Public Class cV4_ページボタン
             mページ先頭_Index += Me.一ページ当りの個数
         End If
         If sender.Equals(m頁ボタン_最終へ) Then
-            ' The adjustment below brings 9999 back to 全個数 - 一ページ当りの個数, so the last page is shown
+            ' The adjustment below brings 全個数 back to 全個数 - 一ページ当りの個数, so the last page is shown
             ' full. With 25 records and 10 per page this gives 15.
-            mページ先頭_Index = 9999
+            mページ先頭_Index = Me.全個数
         End If
 
         '調整
