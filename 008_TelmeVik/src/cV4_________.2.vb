@@ -229,6 +229,7 @@ Partial Public Class cV4_データ_売掛入金
     Public Shared Function Saveリスト内の全売掛入金データ保存_さらに保存直前に再計算あり(ByVal iリスト As List(Of cV4_データ_売掛入金), ByVal i指定_利用者 As String) As Boolean
         ' Recalculate first so the update flags include changes to derived fields.
         Dim is更新 As Boolean = Calc利用者指定_前月_次月繰越分と保留分(iリスト, i指定_利用者, Nothing)
+        Dim isOK As Boolean = True
         For Each item As cV4_データ_売掛入金 In iリスト
             If item.Is更新あり Then
                 is更新 = True
@@ -242,7 +243,8 @@ Partial Public Class cV4_データ_売掛入金
             Dim adoObj As cAdo = fc.AdoObj_Upd
             ' Flags are cleared only when the locked update succeeds; on failure they stay set and
             ' the next save writes the same records again.
-            If adoObj.LockありのDB更新(AddressOf dbUpdateProc) Then
+            isOK = adoObj.LockありのDB更新(AddressOf dbUpdateProc)
+            If isOK Then
                 For Each item As cV4_データ_売掛入金 In iリスト
                     If item.Is更新あり Then
                         item.Is更新あり = False
@@ -252,7 +254,7 @@ Partial Public Class cV4_データ_売掛入金
             End If
             dbUpdate用_更新データ_リスト = Nothing
         End If
-        Return True
+        Return isOK
     End Function
 
     Private Shared Function dbUpdateProc(ByVal adoObj As cAdo) As Boolean
