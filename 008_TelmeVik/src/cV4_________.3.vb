@@ -84,7 +84,7 @@ Partial Public Class cV4_データ_売掛入金
                                     ._p処理ログ = en売掛入金処理ログ.複数回の引落し処理です
                                     .ログ設定(" - 前回の振替結果 (" & ._p自動引落し_振替結果.ToString & ")")
                                 End If
-                                If "0" = Mid(i振替結果コード, 1, 1) Then
+                                If "" <> Trim(i振替結果コード) AndAlso "" = Replace(Trim(i振替結果コード), "0", "") Then
                                     ._p自動引落し_振替結果 = c集金代行業者_0基本.en振替結果.振替済み
                                 Else
                                     ._p自動引落し_振替結果 = c集金代行業者_0基本.en振替結果.不明
@@ -397,7 +397,7 @@ Partial Public Class cV4_データ_売掛入金
                 End Using
 
                 Dim lines() As String =
-                    System.IO.File.ReadAllLines(fullPath, System.Text.Encoding.Default)
+                    System.IO.File.ReadAllLines(fullPath, System.Text.Encoding.GetEncoding("shift_jis"))
                 ' The written file is read back and checked; on failure it stops unless Shift is
                 ' held and the user agrees to go on.
                 Dim i振替依頼出力用Textデータチェック結果 = f_Verify自動引落し_振替依頼出力用Textファイル(i自社情報, lines, True)
