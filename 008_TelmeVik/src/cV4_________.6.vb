@@ -190,7 +190,7 @@ Partial Public Class cV4_データ_売掛入金
 
         Case "8"
           'データレコード数チェック 
-          i削除レコード数 = i振替データList.Length - 3
+          i削除レコード数 = i - 1
           ret = f_Verify自動引落し振替用Textファイル_8_Trailer部(i集金代行業者, i + 1, strDataRecord, i削除レコード数, isメッセージ表示)
 
         Case "9"
