@@ -484,7 +484,7 @@ Public Class cV4_日常業務_外出外泊
     End Sub
 
     Private Sub count空きベッド数(ByVal i対象日 As Date, ByVal i介護施設_日数 As Integer, ByVal iショート_日数 As Integer, _
-                               ByRef o介護施設_ベッド数 As Integer, ByVal oショート_空きベッド数 As Integer)
+                               ByRef o介護施設_ベッド数 As Integer, ByRef oショート_空きベッド数 As Integer)
         o介護施設_ベッド数 = 0
         oショート_空きベッド数 = 0
 
@@ -650,10 +650,12 @@ Public Class cV4_日常業務_外出外泊
                 ' the deleted list are seen by the next save.
                 Dim dlg As New d外出外泊(aData.外出外泊_種別, aData, m全外出外泊データリスト, m削除済み_外出外泊データリスト, m全予約データリスト, True)
                 If dlg.ShowDialog(クライアントForm) = Windows.Forms.DialogResult.Cancel Then
+                    dlg.Dispose()
                     '再入チェック
                     mIs再入不可 = False
                     Return
                 End If
+                dlg.Dispose()
                 ' Is更新あり decides whether this entry writes a care record or mail on save.
                 aData.Is更新あり = True
                 IsUpdate = True
