@@ -322,7 +322,7 @@ Public Class cV4_データ_様式_共通
                                 wメッセージ &= w利用者名
                                 wメッセージ &= vbCr & "　理由：サ種(" & wサービス種類コード & ") 単位数の不一致。明細計 " & _
                                                 Format(wサービス毎単位数計(wサービス種類コード), "##,##0") & _
-                                                " ≠ 合計 " & Format(w利用者単位数, "##, ##0") & vbCr
+                                                " ≠ 合計 " & Format(w利用者単位数, "##,##0") & vbCr
                                 iエラーメッセージ_リスト.Add(wメッセージ)
                                 Check伝送データエラー_給付費明細書の明細行と合計行の単位数 = False
                             End If
@@ -402,7 +402,7 @@ Public Class cV4_データ_様式_共通
                             w利用者名 &= " " & w行フィールド_リスト(w保険者番号F) & "-" & w行フィールド_リスト(w被保険者番号F) & " "
                             wメッセージ &= w利用者名
                             wメッセージ &= vbCr & "　理由：単位数の不一致。 明細計 " & Format(w保険請求額_丙, "##,##0") & _
-                                            " ≠ 合計 " & Format(ToInt(w行フィールド_リスト(w保険請求額合計F), False), "##, ##0") & vbCr
+                                            " ≠ 合計 " & Format(ToInt(w行フィールド_リスト(w保険請求額合計F), False), "##,##0") & vbCr
                             iエラーメッセージ_リスト.Add(wメッセージ)
                             Check伝送データエラー_給付管理票の明細行と合計行の単位数 = False
                         End If
@@ -459,6 +459,7 @@ Public Class cV4_データ_様式_共通
             Next
         Catch ex As Exception
             MsgBox("請求計算エラーで中断 !!!!")
+            If 0 = iエラー情報.Count Then Exit Sub
         End Try
         If 0 = iエラー情報.Count Then
             MsgBox("エラーは見つかりませんでした")
