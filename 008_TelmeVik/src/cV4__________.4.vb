@@ -864,6 +864,7 @@ Public Class cV4_請求_売掛入金管理
         Dim e_前月売掛 As cV4_データ_売掛入金.en支払い方法 = i売掛入金データ._p支払い方法
         '
         Dim bRet As System.Windows.Forms.DialogResult = setダイアログ売掛入金管理金額設定(i売掛入金データ)
+        Dim isDlgUpS As Boolean = IsUpdate
         set更新情報(i売掛入金データ, データ絶対位置_Index)
 
         m利用者リスト.s_利用者リスト_行を選択(i売掛入金データ.FK_利用者)
@@ -871,7 +872,7 @@ Public Class cV4_請求_売掛入金管理
         Dim isUpS As Boolean = IsUpdate
         一覧表示データ_読み直し()
         IsUpdate = isUpS
-        IsUpdate = False
+        IsUpdate = isDlgUpS
     End Sub
     '========================================================================
     Private Function setダイアログ売掛入金管理金額設定(ByVal i売掛入金データ As cV4_データ_売掛入金) As System.Windows.Forms.DialogResult
@@ -1437,7 +1438,7 @@ Public Class cV4_請求_売掛入金管理
 
                 textLine += 1
                 If 10 < textLine Then
-                    str処理した利用者 &= vbCr & "　　　... 他" & (i消込み処理した利用者.Count - textLine + 1) & " 名"
+                    str処理した利用者 &= vbCr & "　　　... 他" & (i消込み処理した利用者.Count - textLine) & " 名"
                     Exit For
                 End If
 
