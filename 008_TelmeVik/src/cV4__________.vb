@@ -273,7 +273,7 @@ Public Class cV4_日常業務_苦情処理
         If mClick保存ボタン_ステータス = en.保存ボタン_ステータス.成功 Then
             'データ移し変えとComboの１行文字列移し変えを行う
             If frm.lst問合せ.ListIndex >= 0 Then
-                cデータ_基本.CopyTo(mData, mViewList(frm.lst問合せ.ListIndex))
+                cデータ_基本.CopyTo(mData, mViewList(ToViewIndex(frm.lst問合せ.ListIndex)))
                 frm.lst問合せ.List(frm.lst問合せ.ListIndex) = editLine(mData)
             End If
         End If
@@ -351,8 +351,8 @@ Public Class cV4_日常業務_苦情処理
                 If 0 <= .ListIndex Then
                     obj = New cデータ_苦情処理
                     cデータ_基本.CopyTo(mData, obj)
-                    mViewList(.ListIndex) = obj
-                    .List.Item(.ListIndex) = editLine(mViewList(.ListIndex))
+                    mViewList(ToViewIndex(.ListIndex)) = obj
+                    .List.Item(.ListIndex) = editLine(obj)
 
                 End If
                 .Refresh()
@@ -766,6 +766,18 @@ Public Class cV4_日常業務_苦情処理
 
     End Sub
 
+    ' Maps a row of lst問合せ to its position in mViewList, using the same rule as List2MySelectList.
+    Private Function ToViewIndex(ByVal listIndex As Integer) As Integer
+        Dim n As Integer = -1
+        For i As Integer = 0 To mViewList.Length - 1
+            If クライアントForm.chk全表示.Checked OrElse mViewList(i).非表示 = False Then
+                n += 1
+                If n = listIndex Then Return i
+            End If
+        Next
+        Return -1
+    End Function
+
     Public Sub InvokeLoadData(Optional ByVal findStr As String = "", _
                           Optional ByVal key1 As String = "", _
                           Optional ByVal key2 As String = "", _
@@ -863,7 +875,7 @@ Public Class cV4_日常業務_苦情処理
                         Dim obj As cデータ_苦情処理 = New cデータ_苦情処理
                         cデータ_基本.CopyTo(mData, obj)
 
-                        mViewList(クライアントForm.lst問合せ.ListIndex) = obj
+                        mViewList(ToViewIndex(クライアントForm.lst問合せ.ListIndex)) = obj
                         クライアントForm.lst問合せ.List(クライアントForm.lst問合せ.ListIndex) = editLine(obj)
                         クライアントForm.lst問合せ.Refresh()
                     Else
