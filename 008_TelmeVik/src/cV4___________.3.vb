@@ -866,6 +866,7 @@ Public Class cV4_吹き出し_New予約_部屋
             ' This must come after the name text is set, or the TextChanged handler would wipe the
             ' key again.
             mData.FK_利用者 = Cash_利用者.PK_Key
+            mOld_PK_Key = PK_Key
             If (InStr(Cash_利用者.seibetu, "男") > 0) Then
                 .cmb性別.SelectedIndex = 1
             ElseIf (InStr(Cash_利用者.seibetu, "女") > 0) Then
