@@ -147,6 +147,11 @@ Public Class cV4_登録_職員グループ画面
                 If .lst職員グループ情報.ListIndex >= 0 Then
                     Dim Data As New cデータ_職員グループ
                     Data.Clone(mData)
+                    Data.Oldグループ名 = Data.グループ名
+                    Data.職員コード_リスト = New List(Of String)
+                    For Each member As cデータ_ログイン In m全職員データ_リスト
+                        Data.職員コード_リスト.Add(member.SyokuinCode)
+                    Next
                     mViewList(.lst職員グループ情報.ListIndex) = Data
                     .lst職員グループ情報.List(.lst職員グループ情報.ListIndex) = editLine(Data)
                 End If
@@ -444,7 +449,7 @@ Public Class cV4_登録_職員グループ画面
     Public Overrides Function InvokeDeleteData() As Boolean
         Dim ret As Boolean = True
         If ret Then
-            fc.AdoObj_Upd.LockありのDB更新(New cAdo.updateProc(AddressOf dbDeleteProc))
+            ret = fc.AdoObj_Upd.LockありのDB更新(New cAdo.updateProc(AddressOf dbDeleteProc))
             クライアントForm_Myプログラム開始()
         End If
         Return ret
