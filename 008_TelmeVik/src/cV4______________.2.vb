@@ -684,9 +684,9 @@ Public Class cV4_日常業務_バイタル_利用者
                             ' the 000.0 shape.
                             Dim ii体重 = Format(Val(.体重), "000.0")
                             ii.SetString("体重", ii体重)
-                            adoObj.SetString("職員コード", .支援経過など_報告者)
-                            adoObj.SetString("職員名", .支援経過など_報告者_氏名)
-                            adoObj.SetString("連絡メール_グループ名", .連絡メール_グループ)
+                            ii.SetString("職員コード", .支援経過など_報告者)
+                            ii.SetString("職員名", .支援経過など_報告者_氏名)
+                            ii.SetString("連絡メール_グループ名", .連絡メール_グループ)
 
                             '=================================================================
                             ii.Update()
@@ -1368,6 +1368,7 @@ Public Class cV4_日常業務_バイタル_利用者
 
         i印刷用_バイタルデータ_リストOfリスト.Add(i印刷用_バイタルデータ_リスト)
         printMain(i印刷用_バイタルデータ_リストOfリスト, mOld_FK_利用者)
+        Return True
     End Function
     Private Sub printMain(ByVal i印刷用_バイタルデータ_リストOfリスト As List(Of List(Of cバイタル_Data)), ByVal iFK_利用者 As String)
         m印刷処理.PrintDataListOfList = New List(Of List(Of c印刷_Cell))()
