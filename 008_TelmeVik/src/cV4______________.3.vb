@@ -719,7 +719,8 @@ Public Class cV4_日常業務_排泄管理_利用者
 	End Sub
 
 	Private Sub クライアントForm_btn新規Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-		With New d排泄_利用者
+		Using dlg As New d排泄_利用者
+		With dlg
 
 			d排泄_利用者.Is続けて登録 = True
 			.Is新規ボタンClick = True
@@ -795,6 +796,10 @@ Public Class cV4_日常業務_排泄管理_利用者
 
 					' A record with exactly the same time is replaced, not duplicated.
 					If Added集計_Data.記録日時 = c排泄_利用者単位集計データ.排泄集計リスト(i).記録日時 Then
+						If "" <> c排泄_利用者単位集計データ.排泄集計リスト(i).更新キー Then
+							c排泄_利用者単位集計データ.排泄集計リスト(i).IsDelete = True
+							排泄削除_リスト.Add(c排泄_利用者単位集計データ.排泄集計リスト(i))
+						End If
 						c排泄_利用者単位集計データ.排泄集計リスト(i) = Added集計_Data
 						Isあらたに追加_Data = False
 						Exit For
@@ -813,6 +818,7 @@ Public Class cV4_日常業務_排泄管理_利用者
 			'   ビューに反映(コントロールがない場合、自動的にページ一番左が最新)
 			Call renew画面表示()
 		End With
+		End Using
 
 	End Sub
 
@@ -841,7 +847,8 @@ Public Class cV4_日常業務_排泄管理_利用者
 		End If
 
 
-		With New d排泄_利用者
+		Using dlg As New d排泄_利用者
+		With dlg
 
 			d排泄_利用者.Is続けて登録 = True
 			Dim cnt As Integer = 0
@@ -863,10 +870,10 @@ Public Class cV4_日常業務_排泄管理_利用者
 
 				d排泄_利用者.Is新規 = True
 				If .ShowDialog(クライアントForm) = Windows.Forms.DialogResult.Cancel Then
-					' Here cnt is raised only after the dialog. Cancel leaves the loop only from
-					' the third dialog; before that it exits the Sub without setting IsUpdate or
+					' Here cnt is raised only after the dialog. Cancel leaves the loop from the
+					' second dialog on; on the first it exits the Sub without setting IsUpdate or
 					' redrawing.
-					If d排泄_利用者.Is続けて登録 And (cnt > 1) Then
+					If d排泄_利用者.Is続けて登録 And (cnt > 0) Then
 						Exit Do
 					Else
 						Exit Sub
@@ -916,6 +923,10 @@ Public Class cV4_日常業務_排泄管理_利用者
 					End If
 
 					If 追加要素.記録日時 = c排泄_利用者単位集計データ.排泄集計リスト(i).記録日時 Then
+						If "" <> c排泄_利用者単位集計データ.排泄集計リスト(i).更新キー Then
+							c排泄_利用者単位集計データ.排泄集計リスト(i).IsDelete = True
+							排泄削除_リスト.Add(c排泄_利用者単位集計データ.排泄集計リスト(i))
+						End If
 						c排泄_利用者単位集計データ.排泄集計リスト(i) = 追加要素
 						Isあらたに追加_Data = False
 						Exit For
@@ -935,19 +946,21 @@ Public Class cV4_日常業務_排泄管理_利用者
 			'   ビューに反映(コントロールがない場合、自動的にページ一番左が最新)
 			Call renew画面表示()
 		End With
+		End Using
 
 	End Sub
 
 	Public Sub DoubleClick(ByVal Isビュー As Boolean, ByVal Selected排泄管理パラメータ As c排泄_Data, ByVal Key As String)
 
-		With New d排泄_利用者
+		Using dlg As New d排泄_利用者
+		With dlg
 
 			'   初期値以外の項目にセット
 			d排泄_利用者.ダイアログステータス = d排泄_利用者.numダイアログステータス.変更
 			setダイアログ初期値()
 
 
-			Dim cnt As Integer = 0
+			Dim cnt As Integer = -1
 			Dim 集計_Data As New c排泄_Data
 			If Selected排泄管理パラメータ Is Nothing Then Exit Sub
 
@@ -985,6 +998,8 @@ Public Class cV4_日常業務_排泄管理_利用者
 					End If
 				Next
 
+
+				If cnt < 0 Then Exit Sub
 
 				'   更新のためのデータ移送
 
@@ -1091,6 +1106,7 @@ Public Class cV4_日常業務_排泄管理_利用者
 			End If
 
 		End With
+		End Using
 
 	End Sub
 
@@ -1216,6 +1232,7 @@ Public Class cV4_日常業務_排泄管理_利用者
 		End While
 		印刷_list.Add(c_list)
 		printMain(印刷_list, mOld_FK_利用者)
+		Return True
 	End Function
 
 	Private Sub printMain(ByVal i印刷用_バイタルデータ_リストOfリスト As List(Of List(Of c排泄_Data)), ByVal iFK_利用者 As String)
