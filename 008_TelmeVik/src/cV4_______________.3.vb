@@ -114,6 +114,7 @@ Public Class cV4_日常業務_排泄管理_一覧設定
         With クライアントForm
             .My日付表示パネル1._My日付 = fc.d日付関係.当日
             .date対象年月日._My日付 = fc.d日付関係.当日
+            mOld_Date = .date対象年月日._My日付
 
 
             Dim OKコントロール As Control() = Nothing
@@ -438,6 +439,7 @@ Public Class cV4_日常業務_排泄管理_一覧設定
                 Me.クライアントForm.date対象年月日._My日付 = mOld_Date
             Else
                 mOldTime = Nothing
+                mOld_Date = Me.クライアントForm.date対象年月日._My日付
 
                 With クライアントForm
                     .Myビュー_日常業務_排泄一覧1.対象日 = .date対象年月日._My日付
