@@ -233,15 +233,14 @@ Public Class cV4_日常業務_食事摂取_一覧設定
             .btn一覧設定._MyIs選択状態 = True
             .btn食事_朝食._MyIs選択状態 = False
 
-            ' Times are compared as strings. At 23:59 or later no branch matches, so no meal
-            ' button is selected and the search key stays unset.
+            ' Times are compared as strings. From 18:00 until midnight 夕食 is selected.
             If fc.d日付関係.時間HM(fc.d日付関係.当日, False) < "12:00" Then
                 .btn食事_朝食._MyIs選択状態 = True
                 m検索条件_食事またはおやつ = "朝食"
             ElseIf fc.d日付関係.時間HM(fc.d日付関係.当日, False) < "18:00" Then
                 .btn食事_昼食._MyIs選択状態 = True
                 m検索条件_食事またはおやつ = "昼食"
-            ElseIf fc.d日付関係.時間HM(fc.d日付関係.当日, False) < "23:59" Then
+            Else
                 .btn食事_夕食._MyIs選択状態 = True
                 m検索条件_食事またはおやつ = "夕食"
             End If
