@@ -242,7 +242,7 @@ Public Class cV4_日常業務吹き出し_メール_新規作成
             strグループ名 = DirectCast(.cmbグループ選択.SelectedItem, cComboData).内部キー
             ' A group can be added once. A single recipient with the same key does not block it,
             ' because only entries with children are compared.
-            For Each d As MyTreeList.TreeView_Data In .lst送信先.Items
+            For Each d As MyTreeList.TreeView_Data In If(.lst送信先.Items, New List(Of MyTreeList.TreeView_Data))
                 If 0 < d.子リスト.Count Then
                     If strグループ名 = d.内部キー Then
                         MsgBox("同一グループが選択済みです")
@@ -422,7 +422,7 @@ Public Class cV4_日常業務吹き出し_メール_新規作成
             End If
             Dim strエラー As String = ""
             '重複チェック
-            For Each d_p_tm As MyTreeList.TreeView_Data In .Items
+            For Each d_p_tm As MyTreeList.TreeView_Data In If(.Items, New List(Of MyTreeList.TreeView_Data))
                 Dim b選択済_エラー As Boolean = False
 
                 If 0 < d_p_tm.子リスト.Count Then
