@@ -123,7 +123,7 @@ Public Class cView列フッタ
 
         ' Only background and text are drawn, with no frame lines.
         gDraw四角形塗りつぶし(pe.Graphics, 0, 0, Me.Width, Me.Height, backColor)
-        gDraw文字列(pe.Graphics, 0, 0, Me.Width, Me.Height, Me.FooterText, textColor)
+        gDraw文字列(pe.Graphics, 0, 0, Me.Width, Me.Height, Me.FooterText, textColor, Me.Text表示位置)
 
     End Sub
 
