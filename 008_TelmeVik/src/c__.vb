@@ -646,7 +646,7 @@ Partial Public Class c請求_月単位情報
                     b月単位タイプ = True
                 End If
 
-                If 0 < DB月間.対象_XX_日割開始日 AndAlso Not b既存_日割タイプ Then
+                If 0 < DB月間.対象_XX_日割開始日 AndAlso b月単位タイプ Then
                     lstエラーメッセージ.Add("『日割』と『月単位』のスケジュールを混在できません。")
                     Return lstエラーメッセージ
                 End If
