@@ -431,4 +431,12 @@ Public Class ScheduleTests
         Assert.False(c月間スケジュール13_訪問看護.calculate精神基本療養費Ⅱ回数(list, en.プランまたは実績.プラン))
         Assert.Equal(4, list.Count)
     End Sub
+
+    ''' <summary>Saving a month compares each stored row with the screen's row (c月間DB_データ.IsUpdate); rows that carry monthly medical data are compared by that data's own fields.</summary>
+    <Fact>
+    Public Sub MonthlyRowsWithMedicalData_ComparedOnSave()
+        Dim stored As New c月間DB_データ With {.対象_サービス種類 = "13", ._医療_月間DB_データ = New c医療_月間DB_データ}
+        Dim shown As New c月間DB_データ With {.対象_サービス種類 = "13", ._医療_月間DB_データ = New c医療_月間DB_データ}
+        Assert.False(c月間DB_データ.IsUpdate(stored, shown))
+    End Sub
 End Class

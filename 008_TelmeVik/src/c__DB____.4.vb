@@ -35,7 +35,7 @@ Partial Public Class c月間DB_データ
         ElseIf iOrgデータ._医療_月間DB_データ Is Nothing AndAlso iNewデータ._医療_月間DB_データ IsNot Nothing Then
             Return True '----------------->
         ElseIf iOrgデータ._医療_月間DB_データ IsNot Nothing AndAlso iNewデータ._医療_月間DB_データ IsNot Nothing Then
-            For Each fld As Reflection.FieldInfo In c医療_週間DB_データ.MyPublicFieldList
+            For Each fld As Reflection.FieldInfo In c医療_月間DB_データ.MyPublicFieldList
                 With fld
                     ' 更新キー is skipped so that a new key alone does not count as a change. Unlike
                     ' the main loop, Nothing against a value counts as a change here.
