@@ -436,9 +436,9 @@ Partial Public Class c月間DB_データ
                     ' Each slot runs while 要介護リスト matches the value on that slot's start day. A
                     ' difference closes the slot on the day before and opens the next one. Only
                     ' the care level is compared, so an insurance change that keeps the same level
-                    ' gives no split. A fourth distinct run in the month would index slot 3 and
-                    ' throw IndexOutOfRangeException.
-                    If i請求_利用者情報.保険証情報.要介護リスト(i) <> i請求_利用者情報.保険証情報.要介護リスト(対象日_開始日(Count)) Then
+                    ' gives no split. Slot 2 is the last slot, so any later distinct run in the
+                    ' month stays in it.
+                    If Count < 2 AndAlso i請求_利用者情報.保険証情報.要介護リスト(i) <> i請求_利用者情報.保険証情報.要介護リスト(対象日_開始日(Count)) Then
                         対象日_終了日(Count) = i - 1
                         Count += 1
                         対象日_開始日(Count) = i
