@@ -351,10 +351,10 @@ Public Class c印刷_Cell
     For idx = 1 To repeat
       cc = New c印刷_Cell()
       If CELL_DIRECT_XX = en.印刷セル_コピー方向.右 Then
-        If idx = repeat Then cc.left = base.left + base.width - 0 Else cc.left = ccBefore.left + ccBefore.width
+        If idx = 1 Then cc.left = base.left + base.width - 0 Else cc.left = ccBefore.left + ccBefore.width
         cc.top = base.top
       ElseIf CELL_DIRECT_XX = en.印刷セル_コピー方向.下 Then
-        If idx = repeat Then cc.top = base.top + base.height - 0 Else cc.top = ccBefore.top + ccBefore.height
+        If idx = 1 Then cc.top = base.top + base.height - 0 Else cc.top = ccBefore.top + ccBefore.height
         cc.left = base.left
       ElseIf CELL_DIRECT_XX = en.印刷セル_コピー方向.同位置 Then
         cc.top = base.top
