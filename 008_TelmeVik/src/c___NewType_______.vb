@@ -489,6 +489,11 @@ Public Class c登録_NewType_部屋情報画面
             ' The dementia wing exists only under the conventional type, so the checkbox follows
             ' that radio button.
             .chk検索_認知症専門棟.Enabled = .radio検索_居住区分_従来型.Checked
+            If .radio検索_居住区分_従来型.Checked = False Then
+                mIsIgnoreEvent = True
+                .chk検索_認知症専門棟.Checked = False
+                mIsIgnoreEvent = False
+            End If
 
             ' The list is sized for every loaded room, then cut to the rows that passed. When
             ' nothing passes, cnt stays -1 and ReDim Preserve gives an empty array, so the room
