@@ -518,7 +518,7 @@ Public Class cケア記録
             Me.EndDate = fc.d日付関係.西暦YMD(fc.d日付関係.当日()) & " 23:59"
         End If
         Me._pStrサービス種類 = 条件.サービス種類番号
-        ' When no reporter is chosen, the reporter number keeps its previous value.
+        ' Get報告者 never returns Nothing, so the number is always taken; "" means every reporter.
         If Not 条件.Get報告者() Is Nothing Then
             Me._pStr報告者番号 = 条件.報告者番号
         End If
@@ -607,6 +607,7 @@ Public Class cケア記録
     '画面設定-------------------------------------------------------------------------------------
     Dim mページ内相対位置 As Integer
     Dim m選択行_更新キー As String
+    Dim m直前登録_更新キー As String = ""
     Private Sub Data2Screen()
         Dim ActiveControl As ケア記録行表示Ctl
         クライアントForm.lbl表示件数.Text = "全 0 件"
@@ -890,11 +891,11 @@ Public Class cケア記録
             kensaku_subform = New cケア記録_画面制御_検索条件(IsOpen, 条件, False)
 
         End If
-        LoadData()
         Me.m現在表示ページ = 1
+        LoadData()
         Setページ遷移ボタン表示()
-        Data2Screen()
         クライアントForm.pnl表示部_外.ScrollControlIntoView(クライアントForm.pnl表示部_内.Controls(0))
+        Data2Screen()
     End Sub
     Private Sub getDefaultData()
         ' The third argument True builds the condition form with default conditions.
@@ -959,12 +960,15 @@ Public Class cケア記録
 
 
         dlg.ShowDialog(クライアントForm)
+        m直前登録_更新キー = ""
         If dlg.DialogResult = Windows.Forms.DialogResult.OK Then
             ' The saved record's key is remembered so the reload opens its page and highlights its
             ' row.
             m選択行_更新キー = mdata.更新キー
+            m直前登録_更新キー = m選択行_更新キー
             クライアントForm_Myプログラム開始()
         End If
+        dlg.Dispose()
     End Sub
 
     Private Sub クライアントForm_btn経過記録_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -976,6 +980,7 @@ Public Class cケア記録
         課金記録表示()
     End Sub
     Private Sub Remake分類ComboListAfter経過記録登録()
+        Me.m選択行_更新キー = Me.m直前登録_更新キー
         getData(False)
     End Sub
     Private Sub クライアントForm_btn食事水分_Click(ByVal sender As Object, ByVal e As System.EventArgs)
