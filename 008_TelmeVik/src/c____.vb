@@ -744,7 +744,7 @@ Public Class c統計情報
                     bOK = True
                 ElseIf is支援事業所指定 = en.居宅介護支援事業所_指定.自社のみ AndAlso Not ch.IsTajigyosyo Then
                     bOK = True
-                ElseIf is支援事業所指定 = en.居宅介護支援事業所_指定.他事業所のみ Then
+                ElseIf is支援事業所指定 = en.居宅介護支援事業所_指定.他事業所のみ AndAlso ch.IsTajigyosyo Then
                     bOK = True
                 End If
                 If "" = ch.HihoNo OrElse "" = ch.Yokaigodo Then
@@ -806,7 +806,8 @@ Public Class c統計情報
                 '実績 暫定確定
                 wCashRiyosya = mCashManager.Get利用者情報(cAdo.GetString("FK_利用者"))
                 wCashHokensyo = wCashRiyosya.GetHokensyoInf(i対象年月, False)
-                If is支援事業所指定 = en.居宅介護支援事業所_指定.自社のみ AndAlso wCashHokensyo.IsTajigyosyo Then
+                If (is支援事業所指定 = en.居宅介護支援事業所_指定.自社のみ AndAlso wCashHokensyo.IsTajigyosyo) OrElse _
+                    (is支援事業所指定 = en.居宅介護支援事業所_指定.他事業所のみ AndAlso Not wCashHokensyo.IsTajigyosyo) Then
                     '対象がいる場合、対象者なしの扱い。次のレコードへ
                 Else
                     If Not "" = wCashHokensyo.HihoNo Then
