@@ -117,7 +117,7 @@ Public Class cデータ_NewType_登録_部屋情報
                 更新キー = System.Guid.NewGuid.ToString
             End If
         End If
-        MyBase.SaveData_Ado(adoObj, isNew)
+        If Not MyBase.SaveData_Ado(adoObj, isNew) Then Return False
         ' Refreshes the cached room list after the row is written.
         mCashManager.Update管理情報_部屋情報(adoObj)
         Return True
@@ -201,6 +201,7 @@ Public Class cデータ_登録_祝祭日
         Dim ret As Boolean = MyBase.LoadData_Ado(adoObj)
         If Not ret Then Return False
 Rtn:
+        Return True
     End Function
 
     Public Overrides Function Is保存時に新規追加確認必要(ByRef oMsgInf As String) As Boolean
@@ -442,6 +443,7 @@ Public Class cデータ_登録_職員
                 担当業務_訪問介護員 = True
             End If
 Rtn:
+            Return True
         End If
     End Function
 
