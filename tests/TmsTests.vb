@@ -164,4 +164,15 @@ Public Class TmsTests
         Xunit.Assert.Equal(100, months.Length)
         Xunit.Assert.DoesNotContain(Nothing, months)
     End Sub
+
+    ''' <summary>The upload history reads the stored sales CSV back with the reader the TMS screen uses: a service name holding a comma keeps the columns of its row.</summary>
+    <Xunit.Fact>
+    Public Sub StoredSalesCsvWithACommaInANameReadsBack()
+        Dim sale As New TelmeVik.cデータ_TMS_アップロード用_売上情報データ.cTMS_売上情報データ With {.FK_利用者 = "K001", .名称 = "食費,おやつ代", .回数 = 3, .費用総額 = 1500}
+        Dim csv = TelmeVik.cデータ_TMS_アップロード用_売上情報データ.f_MakeFrom売上情報データ_リストToCSV行データ_リスト(New List(Of TelmeVik.cデータ_TMS_アップロード用_売上情報データ.cTMS_売上情報データ) From {sale})
+        Dim back = TelmeVik.cデータ_TMS_アップロード用_売上情報データ.f_MakeFromCSV行データListToTMS_売上情報データ_リスト(csv.ToArray()).Single()
+        Xunit.Assert.Equal("食費,おやつ代", back.名称)
+        Xunit.Assert.Equal(3, back.回数)
+        Xunit.Assert.Equal(1500, back.費用総額)
+    End Sub
 End Class
