@@ -1018,9 +1018,9 @@ Public MustInherit Class c画面_基本
             IsCancel = False
 
             isOK = データ保存確認(IsCancel, 画面上のコマンド, isSave確認ダイアログを表示しない)
-            ' A cancel in the confirmation is reported as ユーザが処理続行, not ユーザがキャンセル.
+            ' A cancel in the confirmation is reported as ユーザがキャンセル, so callers stop.
             If IsCancel Then
-                mClick保存ボタン_ステータス = en.保存ボタン_ステータス.ユーザが処理続行
+                mClick保存ボタン_ステータス = en.保存ボタン_ステータス.ユーザがキャンセル
             Else
                 If isOK Then
                     mClick保存ボタン_ステータス = en.保存ボタン_ステータス.成功
