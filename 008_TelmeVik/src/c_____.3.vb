@@ -259,7 +259,7 @@ Partial Public Class cデータ_利用者情報_認定調査票
         End With
         If UBound(aLine) > 2 Then
             For i As Integer = 2 To UBound(aLine)
-                pd = pd.CellCopy(pOrgCell, pdList, en.印刷セル_コピー方向.下, 1)
+                pd = pd.CellCopy(pd, pdList, en.印刷セル_コピー方向.下, 1)
                 With pd
                     .Text1 = aLine(i)
                 End With
