@@ -141,7 +141,7 @@ Partial Public Class c請求_基本
 					End Select
 
 					If Not mAdo.isNullInt(i残り最大_回数) Then
-						iAdd回数_サービス単位用 = Math.Min(iAdd回数, i残り最大_回数)
+						iAdd回数_サービス単位用 = Math.Min(iAdd回数_サービス単位用, i残り最大_回数)
 					End If
 
 					' Nothing to add: the count still goes to row 8. Period schedules move on to
