@@ -338,7 +338,7 @@ Partial Public Class c請求_基本
                     End If
 
 
-                    If (0 < iOp日付) OrElse ((i個別リハビリ有) AndAlso (cNew月間スケジュール22_短期老健.Code個別リハビリ加算 = o明細行.サービスコード)) Then
+                    If (0 < iOp日付) OrElse ((i個別リハビリ有) AndAlso (o明細行 IsNot Nothing) AndAlso (cNew月間スケジュール22_短期老健.Code個別リハビリ加算 = o明細行.サービスコード)) Then
                         fc._Assert(Not (Not o明細行.Isオプション行 Or Not (o最新のオプション_行.サービスコード = o明細行.サービスコード) Or Not (o最新のオプション_行.サービス種類 = o明細行.サービス種類)), "オプション行でない？！")
                         fc._Assert(Not (mAdo.isNullDate(o明細行.サービス開始_日時) AndAlso (o明細行.公費含む回数(0) <> 0)), "オプション<" & o明細行.サービス名称 & ">行の開始日時が未設定?")
                         Dim i支援事業等除く開始日_設定済み As Boolean = False
