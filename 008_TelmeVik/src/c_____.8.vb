@@ -637,6 +637,7 @@ Partial Public Class c請求_基本
                             Continue For
                         End If
                         .保険給付率 = i保険給付率
+                        公費リスト = Adj公費リスト(fc.ToInt(.サービス種類), i公費リスト)
                         calc別表_金額計算(w, 公費リスト, i公費リスト, is被保険者番号_H)
 
                         '月内の最後の分に自費分の請求（利用者全額負担分）を集約する
