@@ -70,8 +70,14 @@ Public Class cキャプチャ
         ' ReleaseDC takes the same window handle that was given to GetWindowDC.
         ReleaseDC(hDesk, hSrc)
 
-        bmp.Save("e:\キャプチャー.png")
-        bmp.Dispose()
+        Try
+            bmp.Save("e:\キャプチャー.png")
+        Catch ex As ExternalException
+            MsgBox(ex.Message)
+            Return
+        Finally
+            bmp.Dispose()
+        End Try
         MsgBox("キャプチャが終了しました")
     End Sub
 End Class
