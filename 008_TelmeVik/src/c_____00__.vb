@@ -344,7 +344,7 @@ Public MustInherit Class c介護保険_00基本
         Me.dbFK_利用者 = iFK_利用者
         Me.dbFK_サービス事業所 = i週間DB_スケジュール.FK_サービス事業所
 
-        Me._pM要介護度 = i要介護リスト(fc.d日付関係.日付D_Int(Me.dbサービス開始日時))
+        Me._pM要介護度 = i要介護リスト(fc.d日付関係.日付D_Int(i週間DB_スケジュール.サービス開始日時))
 
         Dim iみんなの_サービス種類 As Integer
         Dim i対象年月 As Integer
