@@ -352,10 +352,11 @@ Public Class c介護保険_13訪問看護_定期巡回
         ByVal i要介護度List() As String, ByVal i月単位情報 As c請求_月単位情報, ByVal i日割List() As String)
         Dim w月間スケジュール_リスト As List(Of c月間DB_データ)
         Dim w週間スケジュール_リスト As List(Of c週間DB_データ)
-        Dim w介護保険情報_訪看定期巡回 As c介護保険_13訪問看護_定期巡回 = Nothing
+        Dim w介護保険情報_訪看定期巡回 As c介護保険_13訪問看護_定期巡回 = Me
 
-        ' The values spread below come from the source schedule's own care-insurance info,
-        ' taken before the base call runs.
+        ' The values spread below come from the source schedule's own care-insurance info
+        ' when it is the monthly type-13 schedule, otherwise from this instance, taken before
+        ' the base call runs.
         If TypeOf (i元となるスケジュール) Is c月間スケジュール13_訪問看護_定期巡回 Then
             Dim w訪問看護 = TryCast(i元となるスケジュール, c月間スケジュール13_訪問看護_定期巡回)
             w介護保険情報_訪看定期巡回 = w訪問看護.介護保険情報_13訪問看護_定期巡回
