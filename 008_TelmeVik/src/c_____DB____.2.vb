@@ -65,7 +65,7 @@ Public Class c医療_週間DB_データ
 
     Public ReadOnly Property _Minute提供時間 As Integer
         Get
-            Return Me.サービス終了日時.Subtract(Me.サービス開始日時).Minutes
+            Return CInt(Me.サービス終了日時.Subtract(Me.サービス開始日時).TotalMinutes)
         End Get
     End Property
 
@@ -453,9 +453,9 @@ Public Class c医療_週間DB_データ
             Next
             For Each adoObj2 In New SelectUpdate(_TBL名, s更新キー.Text("更新キー", False, False), adoObj)
                 Dim c2 As New c医療_週間DB_データ
-                c2.LoadData_Ado(adoObj)
+                c2.LoadData_Ado(adoObj2)
                 For Each c更新対象 In c更新対象リスト
-                    If Isスケジュール_一致(c更新対象, c2) Then
+                    If c更新対象.更新キー = c2.更新キー Then
                         c更新対象.SaveData_Ado(adoObj2)
                         Exit For
                     End If
@@ -470,7 +470,7 @@ Public Class c医療_週間DB_データ
             Next
             For Each adoObj2 In New SelectUpdate(_TBL名, s更新キー.Text("更新キー", False, False), adoObj)
                 Dim c2 As New c医療_週間DB_データ
-                c2.LoadData_Ado(adoObj)
+                c2.LoadData_Ado(adoObj2)
                 For Each c更新対象 In c削除対象
                     If Isスケジュール_一致(c更新対象, c2) Then
                         c更新対象.DeleteData_Ado(adoObj2, "画面で削除")
