@@ -410,7 +410,7 @@ Public Class c日常業務_FAX連絡票
                 If .cmb検索_宛先.Text <> "" Then
                     If .cmb検索_宛先文字列._Myデータ取得または設定 = "" Then
                         IsOk(3) = True
-                    ElseIf .cmb検索_宛先.Text = 重要Data.宛先_内容 Then
+                    ElseIf .cmb検索_宛先.Text = 重要Data.宛先_種類 Then
                         If InStr(重要Data.宛先_内容, .cmb検索_宛先文字列._Myデータ取得または設定) > 0 Then
                             IsOk(3) = True
                         End If
@@ -453,8 +453,8 @@ Public Class c日常業務_FAX連絡票
         Next
         重要検索表示行 = 0
 
-        For Each ctl As Control In クライアントForm.Panel検索行.Controls
-            ctl.Dispose()
+        For i As Integer = クライアントForm.Panel検索行.Controls.Count - 1 To 0 Step -1
+            クライアントForm.Panel検索行.Controls(i).Dispose()
         Next
         クライアントForm.Panel検索行.Controls.Clear()
         Dim 検索結果行 As My日常業務_FAX連絡票_検索結果行
@@ -633,8 +633,9 @@ Public Class c日常業務_FAX連絡票
 
 
     Public Sub クライアントForm_btnlogoClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim myDlg As New dlg日常業務_FAX連絡票_ロゴ設定
-        myDlg.ShowDialog()
+        Using myDlg As New dlg日常業務_FAX連絡票_ロゴ設定
+            myDlg.ShowDialog()
+        End Using
     End Sub
 
     Public Overrides Sub rb降順_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
