@@ -770,6 +770,7 @@ Public Class c実績管理_TOP画面
             Dim simei As String = ""
 
             Dim cl_保険情報 As cCashHokensyo = Nothing
+            Dim cl_保険情報_集計 As cCashHokensyo = Nothing
 
             ' Rows arrive grouped by user. A user is classified only when a row with a different
             ' FK_利用者 appears, and the last user is classified after the loop.
@@ -853,10 +854,10 @@ Public Class c実績管理_TOP画面
                             ' Service type 43 is looked up, or 46 when the insurance info is
                             ' IsYobo. An empty office number means the user is not tallied per
                             ' office.
-                            If cl_保険情報.IsYobo Then iSvc2 = 46
+                            If cl_保険情報_集計.IsYobo Then iSvc2 = 46
                             Dim iSvcJigyosyoNo43_46 As String = ""
                             Dim 事業所番号サービス種類 As String = ""
-                            mCashManager.Get_サービス事業所情報_JigyosyoNo(iSvc2, cl_保険情報.SiteiJigyosyoNo43_Jno, _
+                            mCashManager.Get_サービス事業所情報_JigyosyoNo(iSvc2, cl_保険情報_集計.SiteiJigyosyoNo43_Jno, _
                                                                            iSvcJigyosyoNo43_46, _
                                                                            事業所番号サービス種類, _
                                                                            False, "", "")
@@ -878,6 +879,7 @@ Public Class c実績管理_TOP画面
                     End If
                     fk_利用者 = cn.GetString("FK_利用者")
                     simei = cl_利用者.simei
+                    cl_保険情報_集計 = cl_保険情報
                     ' Only rows with units in 訪通_当月単位数 or 自費分振分け単位数 change the flags. A user whose
                     ' rows all have zero units keeps isチェックあり False and is counted as チェックなし.
                     If 0 < mAdo.Null2Int(cn.GetInt("訪通_当月単位数")) OrElse 0 < mAdo.Null2Int(cn.GetInt("自費分振分け単位数")) Then
@@ -959,10 +961,10 @@ Public Class c実績管理_TOP画面
 
                     'サービス種類
                     Dim iSvc2 As Integer = 43
-                    If cl_保険情報.IsYobo Then iSvc2 = 46
+                    If cl_保険情報_集計.IsYobo Then iSvc2 = 46
                     Dim iSvcJigyosyoNo43_46 As String = ""
                     Dim 事業所番号サービス種類 As String = ""
-                    mCashManager.Get_サービス事業所情報_JigyosyoNo(iSvc2, cl_保険情報.SiteiJigyosyoNo43_Jno, _
+                    mCashManager.Get_サービス事業所情報_JigyosyoNo(iSvc2, cl_保険情報_集計.SiteiJigyosyoNo43_Jno, _
                                                                    iSvcJigyosyoNo43_46, _
                                                                    事業所番号サービス種類, _
                                                                    False, "", "")
