@@ -504,8 +504,8 @@ Public Class c維持管理_TOP画面
                                '新形式の場合のみチェック
                                If UCase(exs) = New拡張子 Then
                                    ' A new-format restore must run on the SQL server machine. The
-                                   ' names are compared here exactly as stored.
-                                   If fc.nネットワーク関係.コンピュータ名 <> PropRes.SQL_ServerName Then
+                                   ' names are compared here without regard to letter case.
+                                   If UCase(fc.nネットワーク関係.コンピュータ名) <> UCase(PropRes.SQL_ServerName) Then
                                        MsgBox("復旧は、サーバー機 <" & PropRes.SQL_ServerName & "> で行ってください")
                                        Return False
                                    End If
