@@ -277,6 +277,7 @@ Public Class c予定管理_TOP画面
             ' list that is about to be rebuilt.
             RemoveHandler iPic.Paint, AddressOf クライアントForm_ケアマネ行_Paint
             クライアントForm.zBase棒グラフ.Controls.Remove(iPic)
+            iPic.Dispose()
         Next
         mケアマネ行_コントロールリスト.Clear()
 
