@@ -266,7 +266,7 @@ Public Class c利用者_公費画面
                                     If is日割_有無(sData.Intサービス種類) Then
                                         '日割りデータが 日割り契約なのでOK
                                     Else
-                                        s_show公費月途中エラーメッセージ(vPrgOrJisseki, i月初, i月末, sData)
+                                        s_show公費月途中エラーメッセージ(vPrgOrJisseki, If(vTempI月 = fc.d日付関係.西暦YM_Int(.有効期間_開始), i月初, CType(Nothing, Date)), i月末, sData)
                                         Return False
                                     End If
                                 End If
