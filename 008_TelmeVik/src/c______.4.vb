@@ -409,7 +409,7 @@ Public Class c主治医意見書
 
     End With
 
-    MyBase.InvokeClearData()
+    Return MyBase.InvokeClearData()
   End Function
 
   Public Overrides Sub InvokeData2Screen()
