@@ -670,7 +670,7 @@ Public Class c担当職員管理
 
     Private mCmb担当職員List() As System.Windows.Forms.ComboBox
     Private Sub setCombo担当職員()
-        ' Room for indexes 0–100. The array is trimmed below to the number of eligible staff.
+        ' Starts with room for indexes 0–100 and grows as needed. The array is trimmed below to the number of eligible staff.
         Dim m職員List(100) As cデータ_ログイン
         Dim syokuinCnt As Integer = -1
         Dim mIsデフォルト As Boolean = (0 = Me.クライアントForm.Myサービス種類ボタン1._選択済み_サービス種類)
@@ -725,6 +725,7 @@ Public Class c担当職員管理
 
                     If 介護保険外職員を表示する Then
                         syokuinCnt += 1
+                        If syokuinCnt > UBound(m職員List) Then ReDim Preserve m職員List(syokuinCnt * 2)
                         m職員List(syokuinCnt) = syo
                     End If
                 End If
@@ -1034,15 +1035,17 @@ Public Class c担当職員管理
                 End If
             Next
         Else
-            ' Setting fills the first slot that is empty or already holds this code. When all four
-            ' hold other staff, nothing is added.
-            For Idx = 0 To o一覧利用者データ.担当職員コードList.Length - 1
-                If "---" = o一覧利用者データ.担当職員コードList(Idx) OrElse _
-                    i担当職員コード = o一覧利用者データ.担当職員コードList(Idx) Then
-                    o一覧利用者データ.担当職員コードList(Idx) = i担当職員コード
-                    Exit For
-                End If
-            Next
+            ' Setting does nothing when a slot already holds this code, and otherwise fills the
+            ' first empty slot. When all four hold other staff, nothing is added.
+            If Array.IndexOf(o一覧利用者データ.担当職員コードList, i担当職員コード) < 0 Then
+                For Idx = 0 To o一覧利用者データ.担当職員コードList.Length - 1
+                    If "---" = o一覧利用者データ.担当職員コードList(Idx) OrElse _
+                        i担当職員コード = o一覧利用者データ.担当職員コードList(Idx) Then
+                        o一覧利用者データ.担当職員コードList(Idx) = i担当職員コード
+                        Exit For
+                    End If
+                Next
+            End If
 
         End If
 
@@ -1603,11 +1606,11 @@ Public Class c担当職員管理
             End If
         End Try
 
-        SetForm保存ボタン(False)
+        If is成功 Then SetForm保存ボタン(False)
 
-        ' Always returns True. A failed save is recorded only through PropLog, and the save button
-        ' is disabled either way.
-        Return True
+        ' Returns whether the save succeeded. A failed save is recorded through PropLog, and the
+        ' save button stays enabled.
+        Return is成功
 
     End Function
 
