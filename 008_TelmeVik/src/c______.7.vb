@@ -123,7 +123,7 @@ Partial Public Class c医療_請求_利用者情報
                         Else
                             L_記号番号 &= "・" & Int10負担率 & "割負担)"
                         End If
-                        If 0 < l保険.請求金額_公費１ OrElse 0 < l保険.給付率_公費２ Then
+                        If 0 < l保険.請求金額_公費１ OrElse 0 < l保険.請求金額_公費２ Then
 
                             If 0 < InStr(L_記号番号, "公費") Then
                                 L_記号番号 = ""
