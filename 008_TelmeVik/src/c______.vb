@@ -953,7 +953,7 @@ Public MustInherit Class cデータ_基本
 
         End Try
 
-        Return True
+        Return retSaveData
     End Function
 
     Public Overridable Function SaveData_Lock直後(ByVal adoObj As cAdo, ByVal isNew As Boolean) As Boolean
@@ -1077,7 +1077,7 @@ Public MustInherit Class cデータ_基本
 
         End Try
 
-        Return True
+        Return retSaveData
     End Function
 
     ''' <summary>
