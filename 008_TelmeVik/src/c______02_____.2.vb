@@ -205,9 +205,9 @@ Public Class c伝送データ_02_明細情報
         End If
         If "" = Me.項番18_摘要 Then
             If 17 = iITypeCode OrElse 67 = iITypeCode Then
-                ' The code is compared as a number, so 8000 itself takes the product-code branch,
-                ' not the start-date one.
-                If 8000 < fc.ToInt(Me.項番08_サービス項目コード, False) Then
+                ' The code is compared as a number, so 8000 itself takes the start-date branch,
+                ' not the product-code one.
+                If 8000 <= fc.ToInt(Me.項番08_サービス項目コード, False) Then
                     '0159	福祉用具貸与の特地加算の開始日付が未設定
                     mエラー情報.Add(iプレフィックス & Ver4対応_伝送エラーコード表.Get伝送エラーメッセージ("QR") & " (サービスコード:" & Me.項番07_サービス種類コード & Me.項番08_サービス項目コード & ") 福祉用具貸与の特地加算の開始日付が未設定")
                 Else
