@@ -80,7 +80,7 @@ Public Class cガイドライン07_全体のまとめ
 
         End With
 
-        MyBase.InvokeClearData()
+        Return MyBase.InvokeClearData()
     End Function
     Public Overrides Sub InvokeData2Screen()
         'claer
@@ -213,6 +213,7 @@ Public Class cガイドライン07_全体のまとめ
                 End If
             End With
         End If
+        Dlg.Dispose()
 
     End Sub
 
