@@ -197,7 +197,7 @@ Public Class cV4_日常業務吹き出し_メール_送信ボックス
         With クライアントForm
             .lbl受信日時.Text = d日付関係.__和暦HYYdotMMdotDD_内部用(mData.送信日時) & " " & d日付関係.時間HM(mData.送信日時, False)
             .lblタイトル.Text = s文字関係.Mid_半角文字数指定(mData.タイトル, 30, False)
-            .txt内容.Text = s文字関係.DecodeChar(mData.内容, True)
+            .txt内容.Text = mData.内容
         End With
 
         画面_OK_ボタン.Enabled = True
