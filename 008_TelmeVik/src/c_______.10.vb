@@ -737,7 +737,7 @@ Public Class c登録_職員画面
             Me.mOrderStr = orderStr
         End If
 
-        Me.mData.LoadData("", String.Format(Me.mFindStr, key1, key2, key3, key4), "")
+        Me.mData.LoadData("", String.Format(Me.mFindStr, Replace(key1, "'", "''"), Replace(key2, "'", "''"), Replace(key3, "'", "''"), Replace(key4, "'", "''")), "")
 
         '補正処理
         If "" <> Me.mData.介護支援専門員番号 Then
