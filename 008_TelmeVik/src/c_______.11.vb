@@ -384,6 +384,7 @@ Public Class c登録_用具貸与
             dlg2.Show(0, m印刷処理.PrintDataListOfList.Count - 1)
             dlg.Close()
         End If
+        dlg.Dispose()
     End Function
     Public Overrides Function 選択タブとカテゴリ別_共通リスト表示() As en.XXリスト表示
         Return en.XXリスト表示.福祉用具貸与リスト
