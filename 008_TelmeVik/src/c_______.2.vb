@@ -14,8 +14,8 @@ Public Class cデータ_祝祭日
     End Function
 
     ''' <summary>
-    ''' nen = 0 loads every row; any other value loads only that year. The built-in years are added
-    ''' afterwards.
+    ''' nen = 0 loads every row; any other value loads only that year. The built-in years (only nen
+    ''' itself when nen is not 0) are added afterwards.
     ''' </summary>
     Public Sub LoadData(Optional ByVal nen As Integer = 0, Optional ByVal adoObj As cAdo = Nothing)
         Dim newC As Integer = 0 '追加データのカウンター
@@ -42,8 +42,8 @@ Public Class cデータ_祝祭日
                 StrBuf.Add(adoObj.GetString("コメント"))
                 adoObj.MoveNext()
             Loop
-            ReDim Preserve mHoliday(Date_buf.Count + 1)
-            ReDim Preserve mComment(mHoliday.Length + 1)
+            ReDim Preserve mHoliday(Date_buf.Count)
+            ReDim Preserve mComment(Date_buf.Count)
 
             ' Rows fill from index 1, keeping slot 0 unused.
             For newC = 1 To Date_buf.Count
@@ -54,12 +54,12 @@ Public Class cデータ_祝祭日
 
         ' Current year and next, plus 2013–2016. Years outside 2005–2016 have no built-in list, so
         ' for them only database rows count.
-        initialYear(d日付関係.西暦Y_Int(d日付関係.当日()))
-        initialYear(d日付関係.西暦Y_Int(d日付関係.当日()) + 1)
-        initialYear(2013)
-        initialYear(2014)
-        initialYear(2015)
-        initialYear(2016)
+        If (nen = 0 OrElse nen = d日付関係.西暦Y_Int(d日付関係.当日())) Then initialYear(d日付関係.西暦Y_Int(d日付関係.当日()))
+        If (nen = 0 OrElse nen = d日付関係.西暦Y_Int(d日付関係.当日()) + 1) Then initialYear(d日付関係.西暦Y_Int(d日付関係.当日()) + 1)
+        If (nen = 0 OrElse nen = 2013) Then initialYear(2013)
+        If (nen = 0 OrElse nen = 2014) Then initialYear(2014)
+        If (nen = 0 OrElse nen = 2015) Then initialYear(2015)
+        If (nen = 0 OrElse nen = 2016) Then initialYear(2016)
     End Sub
 
     ''' <summary>
