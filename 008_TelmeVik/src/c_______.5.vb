@@ -1968,9 +1968,9 @@ Public Class c実績管理_一覧
     ''' </summary>
     Private Sub クライアントForm_一覧リストCheckBoxClick(ByVal Index As Integer, ByRef obj As c一覧ComboData)
 
-        If 0 <= Index AndAlso Index < 一覧データリスト.Count Then
+        If 0 <= Index AndAlso Index < 表示データリスト.Count Then
 
-            Dim key As String = Me.一覧データリスト(Index).内部キー_実績単位数TBL_更新キー
+            Dim key As String = Me.表示データリスト(Index).内部キー_実績単位数TBL_更新キー
             Debug.Print("key=" & key)
 
             Dim Adox回収 As cAdo = mLock.LockDB(en.LOCK_TYPE.LOCK_RIYOSYA)
@@ -1979,7 +1979,7 @@ Public Class c実績管理_一覧
             Dim isLockSuccess As Boolean = False
             Try
                 With Adox回収
-                    .GetRs_Update("T_実績管理_単位数管理", String.Format("[更新キー] = '{0}'", Replace(Me.一覧データリスト(Index).内部キー_実績単位数TBL_更新キー, "'", "''")))
+                    .GetRs_Update("T_実績管理_単位数管理", String.Format("[更新キー] = '{0}'", Replace(Me.表示データリスト(Index).内部キー_実績単位数TBL_更新キー, "'", "''")))
                     If Not Adox回収.EOF Then
 
 
