@@ -315,9 +315,8 @@ Public Class c請求_履歴一覧
             NengetuList.Reverse()
 
             For Each s As String In NengetuList
-                ' The stored text is parsed back with CDate, so it must be a date string CDate
-                ' accepts.
-                .Add(New cComboData(fc.d日付関係.和暦YM(CDate(s)), s))
+                ' The stored text is already the era month that the list filter compares with.
+                .Add(New cComboData(s, s))
             Next
             クライアントForm.cmb請求対象年月.SelectedIndex = 0
 
