@@ -29,8 +29,8 @@ Public Class c印刷_カレンダ
     End Sub
 
     Private Sub makeCalendarData(i請求_利用者情報 As c請求_利用者情報)
-        ' Declared once for the whole method, so a record matching none of the branches below
-        ' keeps the kind set by an earlier record or day.
+        ' Declared once for the whole method and reset for each scheduled day below, so a record
+        ' matching none of the branches stays 未定義.
         Dim w小規模多機能サービス種別 As en.小規模多機能サービス種別 = en.小規模多機能サービス種別.未定義
 
         Dim i, j As Integer
@@ -123,6 +123,7 @@ Public Class c印刷_カレンダ
                                 End If
                                 txtServiceMeisyo = rec保険外サービス情報.課金名称
                             End If
+                            w小規模多機能サービス種別 = en.小規模多機能サービス種別.未定義
                             If fc.Is小規模多機能版_認証済み Then
                                 If .Is小規模多機能_提供票ビュー用_サービス種別_通い Then
                                     w小規模多機能サービス種別 = en.小規模多機能サービス種別.通所
