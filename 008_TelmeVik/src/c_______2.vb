@@ -181,7 +181,7 @@ Public Class c計画書_計画書2
             .My詳細行パネル_計画書21.行ClearData()
         End With
 
-        MyBase.InvokeClearData()
+        Return MyBase.InvokeClearData()
     End Function
 
     Public Overrides Sub InvokeDataSelectListChanged_Load前()
@@ -251,8 +251,9 @@ Public Class c計画書_計画書2
                 mData.計画書2_詳細行データ = .My詳細行パネル_計画書21.行Screen2Data(Of cデータ_計画書2_詳細)()
                 mData.削除行データ = .My詳細行パネル_計画書21.削除行データ
             End With
+            Return True
         End If
-        Return True
+        Return False
     End Function
 
     Public Overrides Function InvokeSaveData(ByVal isNew As Boolean) As Boolean
