@@ -72,15 +72,16 @@ Partial Public Class c請求_利用者情報
             ' Cleared on every considered entry, so only this pass's record kind is shown. Matched
             ' entries keep their status even when removal is declined.
             wC月間DB_データ._記録ステータス = ""
-            Dim wDBサービス開始終了_記録 As cデータ_サービス開始終了記録 = Me.f_Findサービス中止かキャンセル記録(wC月間DB_データ.サービス開始日時)
-            If wDBサービス開始終了_記録 Is Nothing = False Then
+            For Each wDBサービス開始終了_記録 As cデータ_サービス開始終了記録 In DBサービス開始終了_記録ListOfリスト(fc.d日付関係.日付D_Int(wC月間DB_データ.サービス開始日時))
+                If wDBサービス開始終了_記録._p記録区分 <> en.サービス開始終了記録.キャンセル AndAlso wDBサービス開始終了_記録._p記録区分 <> en.サービス開始終了記録.中止 AndAlso wDBサービス開始終了_記録._p記録区分 <> en.サービス開始終了記録.欠席 Then Continue For
                 ' The record must be for the same service type as the schedule; a cancellation of
                 ' another service on that day does not remove it.
                 If wDBサービス開始終了_記録.サービス種類 = CStr(c日常業務_サービス提供_通所系日付別設定.f_Get記録用_対象サービス種類(wC月間DB_データ)) Then
                     wリスト.Add(wC月間DB_データ)
                     wC月間DB_データ._記録ステータス = wDBサービス開始終了_記録._p記録区分.ToString
+                    Exit For
                 End If
-            End If
+            Next
         Next
         If 0 < wリスト.Count Then
             Dim w記録有りリスト As String = ""
