@@ -246,11 +246,11 @@ Partial Public Class c請求_利用者情報
                     If i曜日 = fc.d日付関係.曜日_Index(DateSerial(fc.d日付関係.西暦Y_Int(d開始日時), fc.d日付関係.西暦M_Int(d開始日時), i日), False) Then
 
                         Dim d新_開始日 As Date = DateSerial(fc.d日付関係.西暦Y_Int(d開始日時), fc.d日付関係.西暦M_Int(d開始日時), i日)
-                        Dim d新_終了日 As Date = DateSerial(fc.d日付関係.西暦Y_Int(d終了日時), fc.d日付関係.西暦M_Int(d終了日時), i日)
+                        Dim d新_終了日 As Date = d新_開始日
                         ' The end date moves one day past i日 only when the first occurrence's
-                        ' end falls in a later year or month than its start.
-                        If d新_開始日 < d新_終了日 Then
-                            d新_終了日 = DateSerial(fc.d日付関係.西暦Y_Int(d終了日時), fc.d日付関係.西暦M_Int(d終了日時), i日 + 1)
+                        ' end falls on a later day than its start.
+                        If d開始日時.Date < d終了日時.Date Then
+                            d新_終了日 = DateSerial(fc.d日付関係.西暦Y_Int(d開始日時), fc.d日付関係.西暦M_Int(d開始日時), i日 + 1)
                         End If
 
                         ' Keeps the first occurrence's clock times and replaces only the date
@@ -281,15 +281,15 @@ Partial Public Class c請求_利用者情報
 
 
             Dim DB月単位情報 As c請求_月単位情報 = Me.DB月単位情報_プラン
-            ' Sc月間ス and sc単位数 point at the member lists themselves, not at copies. The
-            ' terminal-care entries added below therefore land in 予定_/実績_月間スケジュールリスト and the
-            ' unit-management lists, and each call appends another schedule entry.
-            Dim Sc月間ス As List(Of c請求_基本) = Me.予定_月間スケジュールリスト
+            ' Sc月間ス is a copy of the member schedule list, so the terminal-care entries added
+            ' below stay out of 予定_/実績_月間スケジュールリスト. sc単位数 points at the
+            ' unit-management list itself.
+            Dim Sc月間ス As List(Of c請求_基本) = New List(Of c請求_基本)(Me.予定_月間スケジュールリスト)
             Dim sc単位数 As List(Of c単位数管理DB_データ) = Me.DB単位数管理プラン_リスト
 
             If is予定or実績 = en.プランまたは実績.実績 Then
                 DB月単位情報 = Me.DB月単位情報_実績
-                Sc月間ス = Me.実績_月間スケジュールリスト
+                Sc月間ス = New List(Of c請求_基本)(Me.実績_月間スケジュールリスト)
                 sc単位数 = Me.DB単位数管理実績_リスト
             End If
 
