@@ -188,10 +188,10 @@ Partial Public Class c請求_月単位情報
         Public Shadows Function ToString() As String
             Dim iStr As String = ""
 
-            ' Slots with a start of 0 are skipped, and the rest are joined with commas, e.g. " 3日-
+            ' Slots with a start of 0 or less are skipped, and the rest are joined with commas, e.g. " 3日-
             ' 5日,10日-12日".
             For i As Integer = 0 To Me.開始日フィールド_リスト.Count - 1
-                If (0 = CType(Me.開始日フィールド_リスト(i).GetValue(_月単位情報Obj), Integer)) Then
+                If (0 >= CType(Me.開始日フィールド_リスト(i).GetValue(_月単位情報Obj), Integer)) Then
                     Continue For
                 End If
                 If ("" <> iStr) Then
