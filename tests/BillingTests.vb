@@ -268,4 +268,22 @@ Public Class BillingTests
         TelmeVik.c画面_請求_医療保険請求.Calc_医療_本体の保険分回数(rows)
         Xunit.Assert.Equal(3, rows(1).公費含む回数(0))
     End Sub
+
+    ''' <summary>
+    ''' Two overlapping 社会福祉法人軽減 certificates in 平成28年6月: the older one (from 4月1日, 25%) keeps priority over the newer
+    ''' (from 6月15日, 50%) whichever is read first, and the kept one counts from the month's first day.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub OlderOfTwoOverlappingReductionCertificatesIsKept()
+        Dim kinds(99) As Boolean
+        kinds(12) = True
+        For Each olderFirst In {True, False}
+            Dim list As New List(Of TelmeVik.c請求_負担額減額)
+            Dim older = Sub() TelmeVik.c請求_負担額減額.Add(list, #6/1/2016#, "2.社会福祉法人軽減", #4/1/2016#, #3/31/2017#, "", Date.MinValue, 25, kinds, "", 0, 0, "")
+            Dim newer = Sub() TelmeVik.c請求_負担額減額.Add(list, #6/1/2016#, "2.社会福祉法人軽減", #6/15/2016#, #6/30/2017#, "", Date.MinValue, 50, kinds, "", 0, 0, "")
+            If olderFirst Then older() : newer() Else newer() : older()
+            Xunit.Assert.Equal(25.0, list.Single().率)
+            Xunit.Assert.Equal(#6/1/2016#, list.Single().有効期間_開始)
+        Next
+    End Sub
 End Class

@@ -118,13 +118,15 @@ Public Class c請求_負担額減額
         '期間が重複した場合の処理(古い方を優先で、それ以外は無視)
         Dim iFor As New cFor(Of c請求_負担額減額)(io減額認定リスト, cFor(Of c請求_負担額減額).en処理順.先頭から)
         ' Only one entry per 制度 is kept: a match always ends the call here, and the new item
-        ' replaces the existing one only when the existing stored start is earlier than the new
+        ' replaces the existing one only when the new start is earlier than the existing stored
         ' start.
         For Each 既存 As c請求_負担額減額 In iFor
             If (fc.ToInt(既存.制度, False) = fc.ToInt(i.制度, False)) Then
                 '期間が重複する場合
-                If (既存.m期間判定用_開始日 < i.有効期間_開始) Then
+                If (i.有効期間_開始 < 既存.m期間判定用_開始日) Then
                     '期間が重複する場合は、古い方を最優先
+                    i.m期間判定用_開始日 = i.有効期間_開始
+                    i.有効期間_開始 = i対象年月_開始日
                     io減額認定リスト(iFor._pInt処理中Index) = i  '上書き
                 End If
                 Return
