@@ -164,6 +164,7 @@ Public Class c登録_保険者画面
 
         frm = New dlg保険者県別設定
         r = frm.ShowDialog
+        frm.Dispose()
         If r = DialogResult.OK Then
 
         End If
