@@ -463,7 +463,7 @@ Partial Public Class c登録_事業所画面
         If orderStr <> "" Then mOrderStr = orderStr
         ''//ADD xxx 2010/01/21
 
-        Me.mData.LoadData("", String.Format(mFindStr, key1, key2, key3, key4), "")
+        Me.mData.LoadData("", String.Format(mFindStr, mKey1, mKey2, mKey3, mKey4), "")
 
     End Sub
 
