@@ -158,8 +158,8 @@ Public Class cデータ_予約情報
         '-複製
         '+********************************************************
 
-        kk.初期値項目リスト = New List(Of String)
         If Me.初期値項目リスト IsNot Nothing Then
+            kk.初期値項目リスト = New List(Of String)
             For Each s As String In Me.初期値項目リスト
                 kk.初期値項目リスト.Add(s)
             Next
@@ -185,7 +185,7 @@ Public Class cデータ_予約情報
 
     Public ReadOnly Property aDebug() As String
         Get
-            Return FK_部屋コード & "(" & 名称 & ") " & 利用者名 & " " & 性別.ToString & " 確定：" & 予約確定フラグ & " " & d日付関係.和暦YMD(開始日, False) & " ～ " & d日付関係.和暦YMD(終了日, False) & " 予約担当者：" & 担当者名 & " ベッドの種類:" & ベッドの種類 & " 利用形態：" & 利用形態
+            Return FK_部屋コード & "(" & 名称 & ") " & 利用者名 & " " & 性別 & " 確定：" & 予約確定フラグ & " " & d日付関係.和暦YMD(開始日, False) & " ～ " & d日付関係.和暦YMD(終了日, False) & " 予約担当者：" & 担当者名 & " ベッドの種類:" & ベッドの種類 & " 利用形態：" & 利用形態
         End Get
     End Property
 
