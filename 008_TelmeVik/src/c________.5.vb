@@ -632,7 +632,7 @@ Partial Public Class c利用者_負担画面
                                             mData.SQL_TblName, _
                                             String.Format(mFindStr, _
                                                           mKey1, mKey2, mKey3, mKey4), _
-                                            orderStr, _
+                                            mOrderStr, _
                                             KouikiHo)
 
         Call List2MySelectList()
