@@ -261,8 +261,8 @@ Public Class c利用者_注意事項
             Exit Sub
         End If
 
-        ' Adding is refused once the filtered row list reaches 30.
-        If Me.行データ検索後リスト.Count = 30 Then
+        ' Adding is refused once the user's full row list, rows added since loading included, reaches 30.
+        If Me.行データリスト.Count >= 30 Then
             MsgBox("「注意事項」は利用者一人につき３０件までです。")
         Else
             MyBase.btn行追加Click(sender, e)
