@@ -1933,7 +1933,7 @@ Public MustInherit Class c吹き出し_月間_03_医療訪問看護
     ''' check.
     ''' </summary>
     Private Sub クライアントForm_btn死亡の状況_ボタン_Click(ByVal sender As Object, ByVal e As EventArgs)
-        Dim dlg As New dlg詳細_死亡の状況
+        Using dlg As New dlg詳細_死亡の状況
         With dlg
             .d死亡の状況_場所 = Me.m月単位情報.死亡の状況_場所
             .d死亡の状況_場所_その他 = Me.m月単位情報.死亡の状況_場所_その他
@@ -1955,9 +1955,10 @@ Public MustInherit Class c吹き出し_月間_03_医療訪問看護
                 Me.InvokeScreen2Data()
             End If
         End With
+        End Using
     End Sub
     Private Sub クライアントForm_btn情報提供_ボタン_Click(ByVal sender As Object, ByVal e As EventArgs)
-        Dim dlg As New dlg詳細_情報提供
+        Using dlg As New dlg詳細_情報提供
         With dlg
             .d情報提供先の市区町村の名称 = Me.m月単位情報.情報提供先の市区町村の名称
             .d提供した情報の概要 = Me.m月単位情報.提供した情報の概要
@@ -1969,6 +1970,7 @@ Public MustInherit Class c吹き出し_月間_03_医療訪問看護
                 Me.InvokeScreen2Data()
             End If
         End With
+        End Using
     End Sub
 
     ''' <summary>開始時刻・終了時刻の変更時に行う処理</summary>
