@@ -142,11 +142,12 @@ Public Class c吹き出し_月間_03_医療訪問看護_H26
     Protected Overrides Sub extractChanged療養費区分ComboBox()
         'Action
         Select Case Me.selected療養費区分
-            ' Non-psychiatric categories clear only the 複数回訪問 add-on. The 早期集中支援管理連携 checkbox
-            ' keeps its state.
+            ' Non-psychiatric categories clear and disable both psychiatric add-ons.
             Case c医療_月間DB_データ.en療養費区分.療養費Ⅰ, c医療_月間DB_データ.en療養費区分.療養費Ⅱ, c医療_月間DB_データ.en療養費区分.療養費Ⅲ
                 Me.クライアントFormH26.chk精神科複数回訪問加算.Checked = False
                 Me.クライアントFormH26.chk精神科複数回訪問加算.Enabled = False
+                Me.クライアントFormH26.chk精神科重症患者早期集中支援管理連携加算.Checked = False
+                Me.クライアントFormH26.chk精神科重症患者早期集中支援管理連携加算.Enabled = False
             Case c医療_月間DB_データ.en療養費区分.精神療養費Ⅰ, c医療_月間DB_データ.en療養費区分.精神療養費Ⅱ, c医療_月間DB_データ.en療養費区分.精神療養費Ⅲ, c医療_月間DB_データ.en療養費区分.精神療養費Ⅳ
                 Me.クライアントFormH26.chk精神科複数回訪問加算.Enabled = True
                 Me.クライアントFormH26.chk精神科重症患者早期集中支援管理連携加算.Enabled = True
