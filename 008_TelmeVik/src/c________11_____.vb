@@ -513,6 +513,7 @@ Labe_sort:
                     End If
                     If IsDate(.time開始時間.Text) Then Str開始_時間 = Me.画面_text開始時間.Text
                     If IsDate(.time終了時間.Text) Then Str終了_時間 = Me.画面_text終了時間.Text
+                    If .radioサービス区分_乗降.Checked Then Str終了_時間 = Str開始_時間
                 End With
                 .サービス区分 = Strサービス区分
                 .Is通院乗降 = ("2" = Mid(Strサービス区分, 1, 1))
