@@ -556,7 +556,7 @@ Public Class c吹き出し_月間_13_訪問看護 : Inherits c吹き出し_画�
                 End If
             End If
             If .chk緊急時訪問加算.Checked And (mData.スケジュールデータ.FK_事業所 <> "") Then
-                setValue的 = mData.スケジュールデータ.FK_事業所
+                setValue的 = "2.該当"
             End If
             '特別管理加算____________________________________
             If Not (Me.mCtl_chk特別管理加算 Is Nothing) Then
