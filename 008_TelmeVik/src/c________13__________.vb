@@ -1337,13 +1337,12 @@ NEX1:
                 Next
             End If
 
-            ' The calendar's lists are reassigned only when some day differs in both the disabled
-            ' list and the selected list. This spares a redraw when they already match.
+            ' The calendar's lists are reassigned only when some day differs in either the disabled
+            ' list or the selected list. This spares a redraw when they already match.
             For i As Integer = 1 To 31
 
-                If Me.クライアントForm.dateカレンダー._My無効日付リスト Is Nothing = False AndAlso Me.クライアントForm.dateカレンダー._My無効日付リスト(i) = is無効日付(i) Then
+                If Me.クライアントForm.dateカレンダー._My無効日付リスト Is Nothing = False AndAlso Me.クライアントForm.dateカレンダー._My無効日付リスト(i) = is無効日付(i) AndAlso Me.クライアントForm.dateカレンダー._My選択日リスト Is Nothing = False AndAlso Me.クライアントForm.dateカレンダー._My選択日リスト(i) = Me.m提供票日付リスト(i) Then
 
-                ElseIf Me.クライアントForm.dateカレンダー._My選択日リスト Is Nothing = False AndAlso Me.クライアントForm.dateカレンダー._My選択日リスト(i) = Me.m提供票日付リスト(i) Then
                 Else
 
                     Me.クライアントForm.dateカレンダー._My無効日付リスト = is無効日付
