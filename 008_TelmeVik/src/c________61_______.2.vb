@@ -121,7 +121,7 @@ Public Class c月間スケジュール61_予防訪問介護
           Exit Sub
         End If
         If wIsエラー要介護状態区分と日割りの関係 Then
-          If wIsエラー予防訪問介護間保険_要介護度_限度額 = False Then
+          If i訪問介護費区分 = "" Then
             ErrMsg = "訪問介護費区分を選択してください"
           Else
             ErrMsg = "訪問介護費区分と要介護度の関係が不正です"
