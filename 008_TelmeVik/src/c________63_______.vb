@@ -570,7 +570,7 @@ Public Class c吹き出し_月間_63_予防訪問看護
                 End If
             End If
             If .chk緊急時訪問加算.Checked And ("" <> Me.mData.スケジュールデータ.FK_事業所) Then
-                w緊急時訪問看護加算 = Me.mData.スケジュールデータ.FK_事業所
+                w緊急時訪問看護加算 = "2.該当"
             End If
 
             If Me.mCtl_chk特別管理加算 IsNot Nothing Then
