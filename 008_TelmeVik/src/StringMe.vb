@@ -80,19 +80,18 @@ Module PropLog
         Try
             ' The file is appended to, and the same file comes back each month, so old lines stay
             ' unless CleanupLogText removed them.
-            Dim sw As System.IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(fn, True)
-            sw.WriteLine(fc.d日付関係.西暦YMDHMS(fc.d日付関係.当日()) & ">" & logMsg)
-            sw.Flush() '2021/09/06
-            sw.Close()
-            ' Any successful write clears a pending ErrCatchMsg.
-            ErrCatchMsg = ""
+            Using sw As System.IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(fn, True)
+                sw.WriteLine(fc.d日付関係.西暦YMDHMS(fc.d日付関係.当日()) & ">" & logMsg)
+                sw.Flush() '2021/09/06
+                sw.Close()
+            End Using
         Catch ex As Exception
             '何もしない
         End Try
     End Sub
     Public Sub ExceptionLog(ByVal methodEntryName As String)
         If "" = ErrCatchMsg Then Exit Sub
-        ' Kept in a local first, because WriteTextLog clears ErrCatchMsg.
+        ' Kept in a local first.
         Dim m As String = ErrCatchMsg
         WriteTextLog(methodEntryName & ":" & m)
         MsgBox(m)
