@@ -211,11 +211,10 @@ Partial Module Ver4対応_サービスコード
         End Select
 
         ' Any value mentioning "減算" becomes 5. An empty value takes the first character of the
-        ' facility setting only when that setting names 加算 or 減算; otherwise it stays empty.
+        ' facility setting when that setting is set; otherwise it stays empty.
         If 0 < InStr(iYakan, "減算") Then iYakan = "5.減算型"
         If "" = iYakan Then
-            If 0 < InStr(jjV2_詳細_介護予防短期医療_夜間勤務条件, "加算") OrElse _
-                0 < InStr(jjV2_詳細_介護予防短期医療_夜間勤務条件, "減算") Then
+            If "" <> jjV2_詳細_介護予防短期医療_夜間勤務条件 Then
                 'このブロックは、iYakanのデフォルト設定　以上
                 iYakan = Mid(jjV2_詳細_介護予防短期医療_夜間勤務条件, 1, 1)
             End If
