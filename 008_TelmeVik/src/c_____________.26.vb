@@ -115,7 +115,7 @@ Public Class c集金代行業者_ゆうちょ銀行
     Public Overrides Function f_IsDataOK_自社情報_委託者名_下() As Boolean
         With Me.mデータ_Cash_自社情報
             ' The lower name may be empty. Only its characters are checked.
-            If mIsエラーチェック時にメッセージ非表示 AndAlso "" = .委託者名下 Then Return False
+            If mIsエラーチェック時にメッセージ非表示 AndAlso "" = .委託者名下 Then Return True
             '先頭チェックが求められていない
             If "" = .委託者名下 Then
             End If
