@@ -143,7 +143,7 @@ Public Class c記録系データ_日常業務_報告連絡
             Next
 
             '誤差補正
-            If maxGyoukaisuu <= 2 Then
+            If maxGyoukaisuu <= 3 Then
                 maxGyoukaisuu = 3
             Else
                 maxGyoukaisuu = maxGyoukaisuu - 1
