@@ -574,7 +574,7 @@ Public Class c利用者_医療保険_被保画面
                     , DB_TBL_NAME, mAdo.AdoMakeSqlWhere("", False) _
                     , Replace(.FK_利用者, "'", "''"), Replace(.保険者番号, "'", "''"), Replace(.記号_番号, "'", "''")))
             If (obj_ADO.EOF = False) Then
-                If (PropMsg.Show("3340", MsgBoxStyle.YesNo, クライアントForm.My利用者パネル1._My氏名_姓 & " " & クライアントForm.My利用者パネル1._My氏名_名) = MsgBoxResult.No) Then
+                If (PropMsg.Show("3340", MsgBoxStyle.YesNo, mCashManager.Get利用者情報(obj_ADO.GetString("FK_利用者")).simei) = MsgBoxResult.No) Then
                     Return False
                 End If
             End If
