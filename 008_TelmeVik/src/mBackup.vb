@@ -81,7 +81,7 @@ Module mBackup
         Dim execStr As String
 
         '▽実行Strの作成
-        execStr = String.Format("{0}\yz2.exe -e {0}\{1}", fc.aシステム関係.実行時のEXEパス, BACKUP_FOLDER_NAME)
+        execStr = String.Format("""{0}\yz2.exe"" -e ""{0}\{1}""", fc.aシステム関係.実行時のEXEパス, BACKUP_FOLDER_NAME)
         '△実行Strの作成
 
         '▽圧縮処理
@@ -343,7 +343,7 @@ Module mBackup
 
 
         '▽圧縮されたファイルを解凍する
-        execStr = String.Format("{0}\yz2.exe -d {1}", fc.aシステム関係.実行時のEXEパス, backupFolderName)
+        execStr = String.Format("""{0}\yz2.exe"" -d ""{1}""", fc.aシステム関係.実行時のEXEパス, backupFolderName)
 
         If Not fc.aシステム関係.プログラムの起動(execStr, True, AppWinStyle.Hide) Then
             MsgBox("プログラムの起動に失敗しました。- 1")
