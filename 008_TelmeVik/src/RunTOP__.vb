@@ -710,7 +710,7 @@ Module RunTOP画面
                 Call fファイル関係.ファイルの変名(fpath, TmpExeFileName)
 
                 '- Downloadまでの処理を行う
-                cmd = String.Format("{0}\yz2.exe -d {0}\{1}", _
+                cmd = String.Format("""{0}\yz2.exe"" -d ""{0}\{1}""", _
                                     aシステム関係.実行時のEXEパス, _
                                     "download")
 
