@@ -448,7 +448,7 @@ Module mローカルのEXE自動アップデート
             fc.fファイル関係.ファイルを削除(exeFile)
         End If
         fc.fファイル関係.ファイルの変名(最新のFC圧縮EXE_パス, exeFile)
-        cmdLine = String.Format("{0}\yz2.exe -d {0}\{1}", fc.aシステム関係.実行時のEXEパス, "download")
+        cmdLine = String.Format("""{0}\yz2.exe"" -d ""{0}\{1}""", fc.aシステム関係.実行時のEXEパス, "download")
 
         If fc.aシステム関係.プログラムの起動(cmdLine, True, AppWinStyle.Hide) = False Then
             MsgBox("プログラムの起動に失敗しました。")
