@@ -27,7 +27,7 @@ Friend Module mBackup
 				Return False
 			End If
 		End If
-		Dim exeString As String = String.Format("{0}\yz2.exe -e {0}\{1}", fc.aシステム関係.実行時のEXEパス(), BACKUP_FOLDER_NAME)
+		Dim exeString As String = String.Format("""{0}\yz2.exe"" -e ""{0}\{1}""", fc.aシステム関係.実行時のEXEパス(), BACKUP_FOLDER_NAME)
 		If fc.aシステム関係.プログラムの起動(exeString, True, AppWinStyle.MinimizedNoFocus) = False Then
 			MsgBox("プログラムの起動に失敗しました。")
 			Return False
@@ -131,7 +131,7 @@ Friend Module mBackup
 				fc.fファイル関係.ファイルを削除(fname)
 			End If
 		Next
-		Dim exeString As String = String.Format("{0}\yz2.exe -d {1}", fc.aシステム関係.実行時のEXEパス(), backupFolder)
+		Dim exeString As String = String.Format("""{0}\yz2.exe"" -d ""{1}""", fc.aシステム関係.実行時のEXEパス(), backupFolder)
 		If fc.aシステム関係.プログラムの起動(exeString, True, AppWinStyle.MinimizedNoFocus) = False Then
 			MsgBox("プログラムの起動に失敗しました。- 1")
 			Return False
