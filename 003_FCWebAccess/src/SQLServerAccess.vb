@@ -1315,7 +1315,7 @@ Public Class SQLServerAccess
         Next
         'add end ' 2009/08/10
 
-        YZ2 = String.Format("{0}\yz2.exe -d {0}\{1}", 実行時のEXEパス, UPDATE_EXPANTION)  'add '2009/08/10
+        YZ2 = String.Format("""{0}\yz2.exe"" -d ""{0}\{1}""", 実行時のEXEパス, UPDATE_EXPANTION)  'add '2009/08/10
 
         If (プログラムの起動(YZ2, True, AppWinStyle.Hide) = False) Then
             Call logger.WriteTraceLog("プログラムの起動に失敗しました。", Nothing, "", False)
