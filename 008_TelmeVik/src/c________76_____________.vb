@@ -1455,9 +1455,9 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
                 End If
             End If
 
-            ' Warns when an add-on above index 1 is chosen while the office default is 1 or less.
-            ' For example, default "1" with index 2 warns.
-            If sender.Equals(.cmb市町村独自加算) AndAlso 1 < .cmb市町村独自加算.SelectedIndex AndAlso 1 >= ToInt(m市町村独自加算_デフォルト値, False) Then
+            ' Warns when an add-on (index 1 or above) is chosen while the office default is 1 or less.
+            ' For example, default "1" with index 1 warns.
+            If sender.Equals(.cmb市町村独自加算) AndAlso 0 < .cmb市町村独自加算.SelectedIndex AndAlso 1 >= ToInt(m市町村独自加算_デフォルト値, False) Then
                 If "" <> mData.スケジュールデータ.FK_事業所 Then
                     ShowMsg("事業所情報の「市町村独自加算(" & m市町村独自加算_デフォルト値 & ")」と異なる値を設定しました", MsgBoxStyle.OkOnly)
                 End If
