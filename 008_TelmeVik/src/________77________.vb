@@ -1129,8 +1129,8 @@ Public Class c吹き出し_月間_77_複合型サービス
                         End With
                     End If
                 End If
-                ' Warns when an index above 1 is chosen while the provider's setting is 1 or less.
-                If sender.Equals(.cmb市町村独自加算) AndAlso 1 < .cmb市町村独自加算.SelectedIndex AndAlso 1 >= fc.ToInt(m市町村独自加算_デフォルト値, False) Then
+                ' Warns when an index above 0 is chosen while the provider's setting is 1 or less.
+                If sender.Equals(.cmb市町村独自加算) AndAlso 0 < .cmb市町村独自加算.SelectedIndex AndAlso 1 >= fc.ToInt(m市町村独自加算_デフォルト値, False) Then
                     If "" <> mData.スケジュールデータ.FK_事業所 Then
                         ShowMsg("事業所情報の「市町村独自加算(" & m市町村独自加算_デフォルト値 & ")」と異なる値を設定しました", MsgBoxStyle.OkOnly)
                     End If
