@@ -296,14 +296,12 @@ Public MustInherit Class Abstractアセスメント_ガイドライン
             Dim isCancel As Boolean = False
             カテゴリ別共通リスト_Clicking(isCancel)
             ' When the pending-change check cancels, the previous item is put back. If there was
-            ' no previous item, the new selection goes ahead.
+            ' no previous item, the list goes back to no selection.
             If isCancel Then
-                If mOldObj IsNot Nothing Then
-                    mIsIgnoreEvent = True
-                    画面_アセスメントSelectList.SelectedItem = mOldObj
-                    mIsIgnoreEvent = False
-                    Exit Sub
-                End If
+                mIsIgnoreEvent = True
+                画面_アセスメントSelectList.SelectedItem = mOldObj
+                mIsIgnoreEvent = False
+                Exit Sub
             End If
             mOldObj = 画面_アセスメントSelectList.SelectedItem
 
