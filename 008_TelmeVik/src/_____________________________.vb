@@ -165,7 +165,7 @@ Partial Public Class Myサービス計画_提供サービス計画書_福祉用�
 
 
     Private Sub EventHandlerPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
-        Me.CreateGraphics.Clear(Me.BackColor)
+        e.Graphics.Clear(Me.BackColor)
         If mSelected Then
             FcColeredRectangleCreater.Draw(e.Graphics, New Rectangle(0, 0, Me.Width, Me.Height))
         End If
