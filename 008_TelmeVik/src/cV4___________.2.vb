@@ -837,6 +837,7 @@ Public Class cV4_吹き出し_予約_部屋
             ' The key has to be set after the name text, because that text change runs
             ' クライアントForm_Change予約者氏名, which clears FK_利用者 and the insurance fields.
             mData.FK_利用者 = riyosyaInfo.PK_Key
+            mOld_PK_Key = PK_Key
             If InStr(riyosyaInfo.seibetu, "男") > 0 Then
                 .cmb性別.SelectedIndex = 1
             ElseIf InStr(riyosyaInfo.seibetu, "女") > 0 Then
