@@ -142,8 +142,9 @@ Public Class c計画書_居宅_計画書3
                 mData.主な日常生活上の活動 = String.Join(vbCr, Array.ConvertAll(lines, Function(s) fc.s文字関係.Null2String(s)))
                 mData.週単位以外のサービス = .txt週単位以外のサービス.Text
             End With
+            Return True
         End If
-        Return True
+        Return False
     End Function
 
     Public Overrides Function InvokeClearData() As Boolean
