@@ -495,4 +495,19 @@ Public Class DailyWorkTests
         Dim v = C(Of DataGridView)(s, "view日付別利用者一覧")
         GetType(c日常業務_サービス提供_通所系日付別設定).GetMethod("クライアントForm_DataGridView1_CellMouseEnter", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, {v, New DataGridViewCellEventArgs(v.Columns("入浴記録").Index, -1)})
     End Sub
+
+
+    ''' <summary>The FAX sheet search by recipient kind and recipient text keeps the sheets sent to that kind whose recipient holds the text.</summary>
+    <Fact>
+    Public Sub FaxSheetSearch_ByRecipientKindAndText()
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [T_日常業務_FAX連絡票] ([年月日],[区分],[宛先_種類],[宛先_内容],[表題]) Values ('2016/04/05','なし','事業者','訪問ケア南','予定変更');Insert Into [T_日常業務_FAX連絡票] ([年月日],[区分],[宛先_種類],[宛先_内容],[表題]) Values ('2016/04/06','なし','利用者','訪問ケア南様','請求書')")
+        End Using
+        Dim s = Started(Of c日常業務_FAX連絡票)()
+        C(Of ComboBox)(s, "cmb検索_作成者").SelectedIndex = -1
+        C(Of ComboBox)(s, "cmb検索_宛先").Text = "事業者"
+        C(Of MyHistoryCombo)(s, "cmb検索_宛先文字列")._Myデータ取得または設定 = "ケア南"
+        s.クライアントForm_検索(Nothing, EventArgs.Empty)
+        Assert.Equal(1, C(Of Panel)(s, "Panel検索行").Controls.Count)
+    End Sub
 End Class
