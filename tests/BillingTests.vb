@@ -286,4 +286,11 @@ Public Class BillingTests
             Xunit.Assert.Equal(#6/1/2016#, list.Single().有効期間_開始)
         Next
     End Sub
+
+    ''' <summary>A psychiatric medical nursing visit of 70 minutes in the weekly plan takes the code for 30 minutes or more: the whole span counts, not its minutes past the hour.</summary>
+    <Xunit.Fact>
+    Public Sub WeeklyMedicalNursingVisitCodeCountsTheWholeSpan()
+        Dim m As New TelmeVik.c医療_週間DB_データ With {.曜日 = "月", .療養費区分 = "精神療養費Ⅰ", .資格者区分 = "看護師", .サービス開始日時 = #4/4/2016 10:00:00 AM#, .サービス終了日時 = #4/4/2016 11:10:00 AM#}
+        Xunit.Assert.Equal("A612", TelmeVik.c医療_週間DB_データ.Make仮の介護訪問看護スケジュール(m).対象_サービスコード)
+    End Sub
 End Class
