@@ -243,4 +243,54 @@ Public Class BillingTests
             _fx.Sql("Delete From [T_利用者情報_負担額]")
         End Try
     End Sub
+
+    ''' <summary>Day-care (15) rules: a 療養通所介護 code name gives its hour range (3 to 6), and a daily-flagged visit of 12 hours or more is refused, not coded as the 11-hour extension.</summary>
+    <Xunit.Fact>
+    Public Sub DayCareHourRules()
+        Dim kaigo As String = "", kesson As String = "", ijo As Integer, miman As Integer
+        TelmeVik.Ver4対応_サービスコード.s_Get_15_プロパティ(15, "療養通所介護１", kaigo, kesson, ijo, miman)
+        Xunit.Assert.Equal({3, 6}, {ijo, miman})
+        Dim name As String = "", code As String = "", msg As String = ""
+        TelmeVik.Ver4対応_サービスコード.Get_15_ServiceCode("1.なし", True, "要介護３", #6/1/2015 8:00:00 AM#, #6/1/2015 8:30:00 PM#, name, code, msg, "3", "")
+        Xunit.Assert.Equal("指定可能な時間数は２時間以上、１２時間未満です", msg)
+    End Sub
+
+    ''' <summary>Medical nursing counts: a base fee of the linked list (A311) loses only the days already billed by earlier linked records; an earlier unlinked record (基本療養費Ⅱ, A210) on the same days takes none of them.</summary>
+    <Xunit.Fact>
+    Public Sub MedicalBaseFeeCountKeepsDaysOfUnlinkedRecords()
+        Dim rows As New List(Of TelmeVik.c請求_基本)
+        For Each code In {"A210", "A311"}
+            Dim r As New TelmeVik.c請求_基本("", "J13", "1370000013", "1級地", "", "", "", "", "", "", "", "", 0, "", False, False, False, "", False, "", False, False, "", "13")
+            r.サービスコード = code
+            For Each d In {5, 12, 19} : r.日付リスト.サービス日(8, d) = 1 : Next
+            rows.Add(r)
+        Next
+        TelmeVik.c画面_請求_医療保険請求.Calc_医療_本体の保険分回数(rows)
+        Xunit.Assert.Equal(3, rows(1).公費含む回数(0))
+    End Sub
+
+    ''' <summary>
+    ''' Two overlapping 社会福祉法人軽減 certificates in 平成28年6月: the older one (from 4月1日, 25%) keeps priority over the newer
+    ''' (from 6月15日, 50%) whichever is read first, and the kept one counts from the month's first day.
+    ''' </summary>
+    <Xunit.Fact>
+    Public Sub OlderOfTwoOverlappingReductionCertificatesIsKept()
+        Dim kinds(99) As Boolean
+        kinds(12) = True
+        For Each olderFirst In {True, False}
+            Dim list As New List(Of TelmeVik.c請求_負担額減額)
+            Dim older = Sub() TelmeVik.c請求_負担額減額.Add(list, #6/1/2016#, "2.社会福祉法人軽減", #4/1/2016#, #3/31/2017#, "", Date.MinValue, 25, kinds, "", 0, 0, "")
+            Dim newer = Sub() TelmeVik.c請求_負担額減額.Add(list, #6/1/2016#, "2.社会福祉法人軽減", #6/15/2016#, #6/30/2017#, "", Date.MinValue, 50, kinds, "", 0, 0, "")
+            If olderFirst Then older() : newer() Else newer() : older()
+            Xunit.Assert.Equal(25.0, list.Single().率)
+            Xunit.Assert.Equal(#6/1/2016#, list.Single().有効期間_開始)
+        Next
+    End Sub
+
+    ''' <summary>A psychiatric medical nursing visit of 70 minutes in the weekly plan takes the code for 30 minutes or more: the whole span counts, not its minutes past the hour.</summary>
+    <Xunit.Fact>
+    Public Sub WeeklyMedicalNursingVisitCodeCountsTheWholeSpan()
+        Dim m As New TelmeVik.c医療_週間DB_データ With {.曜日 = "月", .療養費区分 = "精神療養費Ⅰ", .資格者区分 = "看護師", .サービス開始日時 = #4/4/2016 10:00:00 AM#, .サービス終了日時 = #4/4/2016 11:10:00 AM#}
+        Xunit.Assert.Equal("A612", TelmeVik.c医療_週間DB_データ.Make仮の介護訪問看護スケジュール(m).対象_サービスコード)
+    End Sub
 End Class
