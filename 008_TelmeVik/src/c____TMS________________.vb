@@ -812,7 +812,7 @@ Public Class cデータ_TMS_アップロード用_売上情報データ
 
 
         For w行 = 1 To iBuf.Length - 1
-            wStr = f_SplitCSV行(iBuf(w行))
+            wStr = cCsvFile.MakeCsvToDBFieldList(iBuf(w行), True).ToArray()
             wTMP = New cTMS_売上情報データ
 
             wExists項目 = False
@@ -872,23 +872,6 @@ Public Class cデータ_TMS_アップロード用_売上情報データ
         Return wTMS_売上情報データ_リスト
     End Function
 
-
-    ''' <summary>Splits one CSV line on commas outside double quotes. Quotes are kept.</summary>
-    Private Shared Function f_SplitCSV行(ByVal i行 As String) As String()
-        Dim wList As New List(Of String)
-        Dim wStart As Integer = 0
-        Dim wInQuote As Boolean = False
-        For wI As Integer = 0 To i行.Length - 1
-            If i行(wI) = """"c Then
-                wInQuote = Not wInQuote
-            ElseIf i行(wI) = ","c AndAlso Not wInQuote Then
-                wList.Add(i行.Substring(wStart, wI - wStart))
-                wStart = wI + 1
-            End If
-        Next
-        wList.Add(i行.Substring(wStart))
-        Return wList.ToArray()
-    End Function
 
 #Region "各保険サービスデータ毎の作成処理"
 #Region "特定入所者サービス費(施設等入所者ﾕﾆｯﾄ)"
