@@ -54,12 +54,10 @@ Public Class cデータ_祝祭日
 
         ' Current year and next, plus 2013–2016. Years outside 2005–2016 have no built-in list, so
         ' for them only database rows count.
-        If (nen = 0 OrElse nen = d日付関係.西暦Y_Int(d日付関係.当日())) Then initialYear(d日付関係.西暦Y_Int(d日付関係.当日()))
-        If (nen = 0 OrElse nen = d日付関係.西暦Y_Int(d日付関係.当日()) + 1) Then initialYear(d日付関係.西暦Y_Int(d日付関係.当日()) + 1)
-        If (nen = 0 OrElse nen = 2013) Then initialYear(2013)
-        If (nen = 0 OrElse nen = 2014) Then initialYear(2014)
-        If (nen = 0 OrElse nen = 2015) Then initialYear(2015)
-        If (nen = 0 OrElse nen = 2016) Then initialYear(2016)
+        Dim 当年 As Integer = d日付関係.西暦Y_Int(d日付関係.当日())
+        For Each yyyy As Integer In New Integer() {当年, 当年 + 1, 2013, 2014, 2015, 2016}
+            If nen = 0 OrElse nen = yyyy Then initialYear(yyyy)
+        Next
     End Sub
 
     ''' <summary>
