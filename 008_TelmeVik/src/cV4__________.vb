@@ -743,19 +743,12 @@ Public Class cV4_日常業務_苦情処理
 
 
     Private Sub List2MySelectList()
-        Dim chkFlag As Boolean = False
-        ' With 全表示 checked, hidden entries are listed too, drawn grey by editLine.
-        If クライアントForm.chk全表示.Checked Then chkFlag = True
-
         Dim i As Integer
         With Me.クライアントForm.lst問合せ
             .ListClear()
 
             For i = 0 To Me.mViewList.Length - 1
-                If chkFlag = True Then
-                ElseIf mViewList(i).非表示 = True Then
-                    Continue For
-                End If
+                If Not Is一覧表示(mViewList(i)) Then Continue For
                 .ListAdd(editLine(mViewList(i)))
             Next
             ' Scrolls back to the first row after the rebuild.
@@ -766,11 +759,16 @@ Public Class cV4_日常業務_苦情処理
 
     End Sub
 
-    ' Maps a row of lst問合せ to its position in mViewList, using the same rule as List2MySelectList.
+    ' With 全表示 checked, hidden entries are listed too, drawn grey by editLine.
+    Private Function Is一覧表示(ByVal d As cデータ_苦情処理) As Boolean
+        Return クライアントForm.chk全表示.Checked OrElse d.非表示 = False
+    End Function
+
+    ' Maps a row of lst問合せ to its position in mViewList, counting the entries List2MySelectList lists.
     Private Function ToViewIndex(ByVal listIndex As Integer) As Integer
         Dim n As Integer = -1
         For i As Integer = 0 To mViewList.Length - 1
-            If クライアントForm.chk全表示.Checked OrElse mViewList(i).非表示 = False Then
+            If Is一覧表示(mViewList(i)) Then
                 n += 1
                 If n = listIndex Then Return i
             End If
