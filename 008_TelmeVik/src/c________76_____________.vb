@@ -807,9 +807,11 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
                 End If
 
 
-                ' The combo must have a selection here. The value stored is the item's internal
+                ' With no selection the value stays 0. The value stored is the item's internal
                 ' key, not its index.
-                iシ市町村独自加算_Index = ToInt(CType(.cmb市町村独自加算.SelectedItem, cComboData).内部キー, False)
+                If .cmb市町村独自加算.SelectedItem IsNot Nothing Then
+                    iシ市町村独自加算_Index = ToInt(CType(.cmb市町村独自加算.SelectedItem, cComboData).内部キー, False)
+                End If
 
 
                 If .cmb資格者区分.SelectedItem IsNot Nothing Then
@@ -2596,6 +2598,7 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
                     Me._EnableControlEvent()
                 End If
             End With
+            dlg.Dispose()
         End If
     End Sub
 
@@ -2815,6 +2818,7 @@ Public Class c吹き出し_月間_76_定期巡回随時訪問介護看護
 
         Dim dlg As New MsgBox_FC(msg, MsgBoxStyle.OkOnly, Me.クライアントForm.lblサービス種類タイトル.Text + " (介護保険情報)", "", "", "閉じる", False)
         dlg.ShowDialog(Me.クライアントForm)
+        dlg.Dispose()
 
     End Sub
 
