@@ -373,7 +373,7 @@ Public Class c月間スケジュール77_複合型サービス
                         End If
                     End If
                     '特別管理加算(二か三)
-                    If 2 <= ToInt(._p13看護系_特別管理加算_月単位情報_FK_事業所, False) Then
+                    If 2 <= ToInt(._p13看護系_特別管理加算_区分, False) Then
                         If FK_事業所 = ._p13看護系_特別管理加算_月単位情報_FK_事業所 Then
                             strCode = Code特別管理加算Ⅰ ''1.1:小数点　通常　１　0.1　２　0.25　３
                             If ToInt(._p13看護系_特別管理加算_区分, False) = 3 Then strCode = Code特別管理加算Ⅱ
