@@ -529,7 +529,7 @@ Public Class c吹き出し_月間_99_保険外
                 nowsa = CLng(Fix(nowsa / 15))
             ElseIf fc.ToInt(i刻み単位, False) = 30 Then
                 nowsa = CLng(Fix(nowsa / 30))
-            ElseIf fc.ToInt(i刻み単位, False) = 60 Then
+            ElseIf fc.ToInt(i刻み単位, False) = 0 OrElse fc.ToInt(i刻み単位, False) = 60 Then
                 nowsa = CLng(Fix(nowsa / 60))
             End If
 
