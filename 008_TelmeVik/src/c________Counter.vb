@@ -29,6 +29,7 @@ Public Class c医療請求_実日数Counter
     Dim i同一日数() As Integer
     ' Indices run 0 to 31, so each day of the month is its own index and index 0 stays zero.
     ReDim Preserve i同一日数(31)
+    Dim b同一日_加算済(31) As Boolean
 
     For Each 処理中_スケジュール As c医療_月間DB_データ In スケジュールList
       '推定　同一日の複数提供数で数えるが、以下の場合は１日として数える。
@@ -59,10 +60,11 @@ Public Class c医療請求_実日数Counter
       If 同一日_個別カウント = True Then
         i同一日数(処理中_スケジュール.サービス開始日時.Day) += 1
       Else
-        ' A visit that shares its day with another listed-code visit adds 1 only if the day is
-        ' still zero. For example, two such visits on day 5 give 1 for that day, not 2.
-        If i同一日数(処理中_スケジュール.サービス開始日時.Day) = 0 Then
+        ' A visit that shares its day with another listed-code visit adds 1 only if no such visit
+        ' has been counted for that day yet. For example, two such visits on day 5 give 1 for that day, not 2.
+        If Not b同一日_加算済(処理中_スケジュール.サービス開始日時.Day) Then
           i同一日数(処理中_スケジュール.サービス開始日時.Day) += 1
+          b同一日_加算済(処理中_スケジュール.サービス開始日時.Day) = True
         End If
       End If
 
