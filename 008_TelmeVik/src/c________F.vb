@@ -522,6 +522,7 @@ Partial Public Class c請求_月単位情報
     Dim w月単位情報 As c請求_月単位情報
     For Each w月単位情報 In inList
       With w月単位情報
+        outList(j) = w月単位情報
         j += 1
         If .XX_対象年月 = XX_対象年月 Then
           outList(j) = Me
