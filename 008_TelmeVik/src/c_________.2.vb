@@ -189,7 +189,7 @@ Public Class c日常業務_業務日誌
         With クライアントForm
             .My日常業務_日誌_パネル1.行ClearData()
         End With
-        MyBase.InvokeClearData()
+        Return MyBase.InvokeClearData()
     End Function
 
     Public Overloads Overrides Sub InvokeEnabledControls(ByRef itemList As System.Collections.Generic.List(Of cItemData), ByVal isEnabled As Boolean)
@@ -446,12 +446,10 @@ Public Class c日常業務_業務日誌
     Public Overrides Sub カテゴリ別共通リスト_Click(ByVal 更新キー As String)
 
         Dim louser As cデータ_ログイン = mCashManager.Get職員情報(更新キー)
-        mFirstCare_共通情報.Selected職員Key = louser.SyokuinCode
-
-
-        If mFirstCare_共通情報.Selected職員Key = "" Then
+        If louser.SyokuinCode = "" Then
             Exit Sub
         End If
+        mFirstCare_共通情報.Selected職員Key = louser.SyokuinCode
         If Old_Selected職員Key = mFirstCare_共通情報.Selected職員Key Then
         Else
             Old_Selected職員Key = mFirstCare_共通情報.Selected職員Key
