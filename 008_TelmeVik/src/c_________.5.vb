@@ -62,7 +62,7 @@ Public Class c印刷_実績集計印刷
 
         ' Each group becomes one page: a target month × service type, and also × insurer when
         ' Is保険者毎 is set. The array grows one slot at a time, so index 0 holds the first group.
-        Dim mlistGroup(0) As i集計データ
+        Dim mlistGroup(-1) As i集計データ
         Dim idx As Integer = 0
 
         Dim mlist対象Table As New List(Of Integer)
@@ -1711,7 +1711,8 @@ Public Class c印刷_実績集計印刷
         ' 2時間06分.
         Dim mMinites As Double = mTime - Fix(mTime)
         Dim mNum As Integer = 60 * mMinites
-        Return Fix(mTime) & "時間" & Format(mNum, "0#") & "分"
+        Dim mHours As Double = Fix(mTime) + mNum \ 60
+        Return mHours & "時間" & Format(mNum Mod 60, "0#") & "分"
     End Function
 
     ''' <summary>
