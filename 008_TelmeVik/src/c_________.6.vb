@@ -54,7 +54,7 @@ Public Class cデータ_様式第十一
                             .明細行番号 = i行
                             Exit For
                         End If
-                        If iサービス提供事業所番号 = .明細行(i行, 1) _
+                        If Right("0000000000" & iサービス提供事業所番号, 10) = .明細行(i行, 1) _
                             AndAlso fc.ToInt(iサービス種類, False) = fc.ToInt(.明細行(i行, 4), False) Then
                             '同じサービス提供事業所、サービス種類の行
                             .明細行番号 = i行
