@@ -37,7 +37,7 @@ Public Class cデータ_請求手順定義
         End Set
     End Property
 
-    Private m請求JOB_利用者List() As cデータ_請求手順_利用者別
+    Private m請求JOB_利用者List() As cデータ_請求手順_利用者別 = New cデータ_請求手順_利用者別() {}
     Public Property 請求JOB_利用者List() As cデータ_請求手順_利用者別()
         Get
             Return Me.m請求JOB_利用者List
