@@ -221,7 +221,7 @@ Public Class c医療_月単位情報_入力値Checker
             If Not d日付関係.Isお互いの期間が重なっている(i指示日_開始２, i指示日_終了２, d日付関係.西暦YM_Int2Date月初(i対象年月), d日付関係.西暦YM_Int2Date月末(i対象年月), True) Then
                 b通常Before = True
                 If b通常After Then
-                    errMsg.Add(String.Format("　{0}を確認してください。", kikan特))
+                    errMsg.Add(String.Format("　{0}(２行目)を確認してください。", kikan通常))
                 Else
                     errMsg.Add(String.Format("{0}・{1}に当月(" & d日付関係.和暦YM(d日付関係.西暦YM_Int2Date月初(i対象年月), False) & ")が含まれていません。" & vbCrLf & "　{0}(２行目)を確認してください。", kikan通常, kikan特))
                 End If
