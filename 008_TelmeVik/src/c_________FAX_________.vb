@@ -128,14 +128,15 @@ Public Class cデータ_日常業務_FAX連絡票_検索印刷用
             .FontName = "ＭＳ ゴシック"
             .Fontsize = 18
             .TextAlignH = en.印刷セル_テキスト印刷位置.左寄せ
-            ' With no contact persons, the honorific goes on the recipient instead. This changes
-            ' the field itself, so each further call adds it again.
+            ' With no contact persons, the honorific goes on the recipient instead. Only the
+            ' printed copy changes, so the field keeps its stored value.
+            Dim 送信先表示 As String = 送信先
             If 担当者1 = "" And 担当者2 = "" Then
-                送信先 &= " 様"
+                送信先表示 &= " 様"
             End If
             ' Only elements 1 and 2 are printed. ReDim Preserve makes both exist for short text
             ' and drops anything past the second wrapped line.
-            Dim AAA() As String = MakeSentence(送信先, 25, vbCrLf, False)
+            Dim AAA() As String = MakeSentence(送信先表示, 25, vbCrLf, False)
             ReDim Preserve AAA(2)
             .Text1 = AAA(1)
             .Text2 = AAA(2)
