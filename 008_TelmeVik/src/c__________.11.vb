@@ -1572,7 +1572,7 @@ Public MustInherit Class c吹き出し_画面_共通
                     Me.加算_短期_日帰りショート = "2.チェックのみ"
                     If 画面_短期_日帰り_4H未満.Checked Then Me.加算_短期_日帰りショート = "4.4H未満"
                     If 画面_短期_日帰り_6H未満.Checked Then Me.加算_短期_日帰りショート = "6.6H未満"
-                    If 画面_短期_日帰り_8H未満.Checked Then Me.加算_短期_日帰りショート = "8.6H未満"
+                    If 画面_短期_日帰り_8H未満.Checked Then Me.加算_短期_日帰りショート = "8.8H未満"
                 End If
                 If TypeOf sc Is c月間スケジュール23_短期医療 Then CType(sc, c月間スケジュール23_短期医療).有無_日帰りショート = Me.加算_短期_日帰りショート
                 If TypeOf sc Is cNew月間スケジュール22_短期老健 Then CType(sc, cNew月間スケジュール22_短期老健).有無_日帰りショート = Me.加算_短期_日帰りショート
