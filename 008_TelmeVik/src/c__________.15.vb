@@ -76,6 +76,7 @@ Public Class cデータ_登録_保険者
         r = MyBase.LoadData_Ado(adoObj)
         'この後はrs---は使用禁止
         '-----------------------
+        Return r
     End Function
 
     Overrides Function Is保存時に新規追加確認必要( _
