@@ -656,6 +656,7 @@ Public Class cデータ_登録_事業所
         Me.m更新チェック用_事業所番号 = ""
         Me.m更新チェック用_名称 = ""
         If MyBase.LoadData_Ado(adoObj) Then
+            r = True
             ' Snapshot of the number and name as loaded. Changing either one later makes the save
             ' ask for confirmation.
             Me.m更新チェック用_事業所番号 = Me.事業所番号
