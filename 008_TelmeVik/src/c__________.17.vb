@@ -249,7 +249,7 @@ Public Class c登録_初期値情報画面
         End If
         ' Positions must line up with mサービス種類List. The search below stops at the first match, so
         ' repeated codes at later positions all get the flag found at the first position of that
-        ' code. With 複合型, the 77 flag is appended at position 12.
+        ' code. With 複合型, the 77 flag is appended at position 12 and also placed at position 11.
         Dim boleans() As Boolean = {hd.種類11_訪問介護, _
                                     hd.種類12_訪問入浴, _
                                     hd.種類13_訪問看護, _
@@ -265,6 +265,7 @@ Public Class c登録_初期値情報画面
         If Is複合型サービス版_認証済み() Then
             ReDim Preserve boleans(boleans.Length)
             boleans(boleans.Length - 1) = hd.種類77_複合型サービス
+            boleans(11) = hd.種類77_複合型サービス
         End If
         For ii As Integer = 0 To mサービス種類List.Length - 1
             If syurui = mサービス種類List(ii) Then
@@ -2402,6 +2403,7 @@ Public Class c登録_初期値情報画面
     Private Sub btn_Click(ByVal sender As Object, ByVal e As System.EventArgs, ByVal koumoku As String, ByVal hyoji As String, ByVal strLength As Integer, ByVal isHistoryContain As Boolean)
         Dim frm As New dlg初期値情報_選択肢_設定(koumoku, hyoji, "", strLength, isHistoryContain)
         frm.ShowDialog()
+        frm.Dispose()
         disp選択方式()
     End Sub
 
@@ -2449,6 +2451,7 @@ Public Class c登録_初期値情報画面
         Dim selectKey As String = DirectCast(sender, System.Windows.Forms.DataGridView).Item(1, e.RowIndex).Value.ToString
         Dim frm As New dlg初期値情報_選択肢_設定(koumoku, hyoji, selectKey, strLength, isHistoryContain)
         frm.ShowDialog()
+        frm.Dispose()
         disp選択方式()
     End Sub
 #End Region
