@@ -1353,9 +1353,9 @@ Public MustInherit Class c一覧表示_基本クラス
                     End If
 
                 Else
-                    ' With none of the boxes checked, a row stays only when it has a care level
+                    ' With none of the boxes checked and 経過介護 unchecked, a row stays only when it has a care level
                     ' and a category starting with "4" or "5". Is居住モード keeps every row instead.
-                    If Not Me.画面_無効Check.Checked AndAlso Not Me.画面_要支援1Check.Checked AndAlso Not Me.画面_要支援2Check.Checked AndAlso Not Me.画面_要介護1Check.Checked AndAlso Not Me.画面_要介護2Check.Checked AndAlso Not Me.画面_要介護3Check.Checked AndAlso Not Me.画面_要介護4Check.Checked AndAlso Not Me.画面_要介護5Check.Checked Then
+                    If Not Me.Option経過介護 AndAlso Not Me.画面_無効Check.Checked AndAlso Not Me.画面_要支援1Check.Checked AndAlso Not Me.画面_要支援2Check.Checked AndAlso Not Me.画面_要介護1Check.Checked AndAlso Not Me.画面_要介護2Check.Checked AndAlso Not Me.画面_要介護3Check.Checked AndAlso Not Me.画面_要介護4Check.Checked AndAlso Not Me.画面_要介護5Check.Checked Then
                         '経過介護にチェックが入っていない場合の処理
                         If Not id.被保険者証データ.Yokaigodo = "" AndAlso
                             (Mid(id.被保険者証データ.SinseiKubun, 1, 1) = "4" OrElse Mid(id.被保険者証データ.SinseiKubun, 1, 1) = "5") Then
