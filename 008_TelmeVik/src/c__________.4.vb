@@ -900,7 +900,7 @@ OK:
 
             wRec = wRec.CellCopy(pdList, en.印刷セル_コピー方向.右)
             With wRec
-                .Text1 = fc.d日付関係.__和暦YMD_MyDate内部用(wData_利用者.birth, "")
+                .Text1 = m印刷処理.ConvertSecretString(CType(PropRes.IsDlgPrintSecretType, en.印刷_セキュリティ考慮), fc.d日付関係.__和暦YMD_MyDate内部用(wData_利用者.birth, ""), 0)
                 .FontSet(10, "ＭＳ ゴシック", False)
             End With
 
