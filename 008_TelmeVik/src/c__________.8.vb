@@ -369,7 +369,6 @@ Partial Public Class cデータ_サービス計画_サービス利用申込み :
 
         '主治医師名
         c = c.CellCopy(ct, pdList, en.印刷セル_コピー方向.下, 1)
-        pdList.Add(c)
         With c
             .FontName = "ＭＳ ゴシック"
             .Fontsize = 11
@@ -404,7 +403,6 @@ Partial Public Class cデータ_サービス計画_サービス利用申込み :
 
         '主治医住所
         c = c.CellCopy(ct, pdList, en.印刷セル_コピー方向.下, 1)
-        pdList.Add(c)
         With c
             .FontName = "ＭＳ ゴシック"
             .Fontsize = 11
@@ -442,7 +440,6 @@ Partial Public Class cデータ_サービス計画_サービス利用申込み :
 
         '主治医TEL
         c = c.CellCopy(ct, pdList, en.印刷セル_コピー方向.下, 1)
-        pdList.Add(c)
         With c
             .FontName = "ＭＳ ゴシック"
             .Fontsize = 11
