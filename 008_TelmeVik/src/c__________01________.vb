@@ -828,7 +828,7 @@ Public Class cデータ_ガイドライン01_フェースシート
             .FontName = "ＭＳ ゴシック" : .Fontsize = 9 : .FontBold = False : .Text1 = "済　　　　　⇒" : .TextAlignH = en.印刷セル_テキスト印刷位置.左寄せ : .NoFrame = True : .left = 290 : .top = wk_top + 100 : .height = 20
         End With
 
-        wkCell = wkCell.CellCopy(wkCell, pdList, en.印刷セル_コピー方向.下, 1) : wkCell.Text1 = "末（見込み）⇒" : wkCell.top = wk_top + 160
+        wkCell = wkCell.CellCopy(wkCell, pdList, en.印刷セル_コピー方向.下, 1) : wkCell.Text1 = "未（見込み）⇒" : wkCell.top = wk_top + 160
 
         wkCell = New c印刷_Cell
         pdList.Add(wkCell)
