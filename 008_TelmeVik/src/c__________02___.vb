@@ -62,7 +62,9 @@ Public Class cデータ_機能訓練記録02_詳細
         If Nothing Is Cash機能訓練マスター Then
             s &= " <<機能訓練マスター Dictionary未初期化>>"
         Else
-            Dim o As cデータ_登録情報_機能訓練_訓練内容 = Me._p機能訓練マスター
+            Dim oCash As cCashData = Cash機能訓練マスター.Find(CStr(Me.FK_訓練内容))
+            Dim o As cデータ_登録情報_機能訓練_訓練内容 = Nothing
+            If oCash IsNot Nothing Then o = CType(oCash.mData, cデータ_登録情報_機能訓練_訓練内容)
             If o Is Nothing Then
                 s &= " <<機能訓練マスター Not Found " & FK_訓練内容 & "?>>"
             Else
