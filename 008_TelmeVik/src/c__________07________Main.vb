@@ -62,7 +62,9 @@ Public Class cデータ_ガイドライン07_全体のまとめ_Main
 
                 Next
             End If
+            Return True
         End If
+        Return False
     End Function
 
     Public Sub SaveSequences(ByVal NewDataList As System.Collections.Generic.List(Of cデータ_ガイドライン07_全体のまとめ_Seq), Optional ByVal IsNot複写 As Boolean = True)
