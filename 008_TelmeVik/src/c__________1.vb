@@ -292,9 +292,14 @@ Public Class c予防計画書_基本情報1
         End With
     End Sub
     Public Overrides Function InovkeSave利用者リスト更新前(isNew As Boolean) As Boolean
-        ' Copies are written only for a new plan and before the client list is refreshed; this
+        ' Copies are written only for a new plan and before the client list is refreshed; a plan
+        ' made without the copy step gets blank documents, not those of an earlier copy. This
         ' always returns True.
         If isNew Then
+            If Not Is複写 Then
+                mData2 = New cデータ_予防計画書_基本情報2 : mData3 = New cデータ_予防_基本チェックリスト
+                mData4 = New cデータ_予防計画書_支援計画表 : mData5 = New cデータ_予防計画書_サービス評価表
+            End If
             SaveCopyYobouData()
         End If
         Return True
