@@ -475,14 +475,15 @@ Public Class cデータ_ガイドラインN0602_生活機能
         Dim pri1text() As String
         Dim pri1width As Integer() = New Integer() {100, 200, 150, 200, 100, 400}
         ' An empty place note still prints an empty pair of brackets 20 spaces wide. A filled one
-        ' is bracketed. Either way the bracketed text is written back into this field, not into a
-        ' local.
+        ' is bracketed. Either way the bracketed text is kept in a local, and this field is left
+        ' as it is.
+        Dim 食事場所_その他_表示 As String
         If Me.食事場所_その他_内容 = "" Then
-            Me.食事場所_その他_内容 = "（" & Space(20) & "）"
+            食事場所_その他_表示 = "（" & Space(20) & "）"
         Else
-            Me.食事場所_その他_内容 = "（" & Me.食事場所_その他_内容 & "）"
+            食事場所_その他_表示 = "（" & Me.食事場所_その他_内容 & "）"
         End If
-        pri1text = New String() {"食堂", "居室ベッド上", "布団上", "その他居室内", "その他", Me.食事場所_その他_内容}
+        pri1text = New String() {"食堂", "居室ベッド上", "布団上", "その他居室内", "その他", 食事場所_その他_表示}
         ' Options 0, 1 and 3 go to the right. Options 2 and 4 wrap to a new line indented 40 from
         ' the label. Item 5 is the free "other" text beside option 4 and gets no checkbox.
         For jj As Integer = 0 To 5
