@@ -260,7 +260,7 @@ Public Class c予定表_職員行動予定表
                     If mAdo.isNullDate(m日別_全職員データ_リスト(i).対象年月日) Then m日別_全職員データ_リスト(i) = iData
 
                     If iData.対象年月日 < m対象年月日 Then
-                        m日別_全職員データ_リスト(i)("") = iData.色
+                        m日別_全職員データ_リスト(i).前日_色("") = iData.色
                         iData.色 = ""
 
                         m日別_全職員データ_リスト(i).前日_行動内容("") = iData.内容
