@@ -198,9 +198,9 @@ Partial Public Class c医療_請求_利用者情報
                                         If "正" <> w_前月データ.資格者区分 AndAlso "理" <> w_前月データ.資格者区分 AndAlso "作" <> w_前月データ.資格者区分 AndAlso "准" <> w_前月データ.資格者区分 Then
                                         Else
 
-                                            ' This looks only at the current first visit's own
-                                            ' long-visit request.
-                                            If b長時間訪問看護加算を算定 = False And .長時間訪問看護加算 = True Then
+                                            ' Previous-month long visits are counted whatever the
+                                            ' current first visit requests.
+                                            If b長時間訪問看護加算を算定 = False Then
                                                 If w_前月データ.長時間訪問看護加算 = True Then
                                                     Dim w訪問回数 As Integer = 1
                                                     ' Clients under 15 on the visit date may have up to
@@ -209,7 +209,6 @@ Partial Public Class c医療_請求_利用者情報
                                                         w訪問回数 = 長時間訪問看護の算定_訪問回数制限
                                                     End If
                                                     If w訪問回数 > count長時間訪問看護加算 Then
-                                                        .長時間訪問看護加算 = True
                                                         ._長時間訪問看護加算 = True
                                                         count長時間訪問看護加算 = count長時間訪問看護加算 + 1
                                                     Else
