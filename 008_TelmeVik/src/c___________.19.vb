@@ -65,7 +65,7 @@ Partial Public Class c医療_請求_利用者情報
             Dim index公費 As Integer
             Dim index2 As Integer
             For index公費 = 0 To q公費List.Count - 2
-                For index2 = 1 To q公費List.Count - 1
+                For index2 = index公費 + 1 To q公費List.Count - 1
                     '同じ制度名のとき、カウントひとつダウン //2024.04.11
                     If q公費List(index公費).制度 = q公費List(index2).制度 Then
                         ' Example: two funds with the same 制度. The outer index 0 meets inner index
@@ -2185,7 +2185,7 @@ Partial Public Class c医療_請求_利用者情報
                                 If fc.d日付関係.西暦YM_Int2Date月末(.出力対象年月) <= st期間幅_終了 Then st期間幅_終了 = fc.d日付関係.西暦YM_Int2Date月末(.出力対象年月)
 
                                 '第一公費と期間が重なる場合
-                                If (d公費１_有効期間_開始 <= st期間幅_開始 And st期間幅_開始 <= d公費１_有効期間_終了) Or (d公費１_有効期間_開始 <= k公費.有効期間_終了 And k公費.有効期間_終了 <= d公費１_有効期間_終了) Then
+                                If (d公費１_有効期間_開始 <= st期間幅_開始 And st期間幅_開始 <= d公費１_有効期間_終了) Or (d公費１_有効期間_開始 <= k公費.有効期間_終了 And k公費.有効期間_終了 <= d公費１_有効期間_終了) Or (st期間幅_開始 <= d公費１_有効期間_開始 And d公費１_有効期間_開始 <= st期間幅_終了) Then
                                     b重複時期有り = True
                                     ' A fund-2 visit outside fund 1 (in the example, day 20) adds
                                     ' its units to the overlap claim. The first such visit seeds
