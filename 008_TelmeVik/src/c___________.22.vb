@@ -147,6 +147,9 @@ Public Class c印刷_データ_カレンダ
                     If seikeiFlg = True Then Exit Do
                     rensaNo += 1
                 Loop While rensaNo <= 16
+                If rensaNo > 16 Then
+                    Exit Sub
+                End If
             End If
         Else
             ' Unordered mode takes the first slot with type 0. When all 16 are used, the entry
