@@ -334,10 +334,12 @@ Partial Public Class c印刷_利用提供票_別表
                     .Text = "[ " & csr.simei & " ] さんを計算中です... (" & cnt & "/" & lngTotalCount & ")"
                     .Refresh()
                 End With
-                With pBar
-                    .Value = cnt
-                    .Refresh()
-                End With
+                If pBar IsNot Nothing Then
+                    With pBar
+                        .Value = cnt
+                        .Refresh()
+                    End With
+                End If
             End If
 
             ' Plans read only tentative or confirmed plans. Actuals read all tentative or
@@ -562,7 +564,7 @@ Partial Public Class c印刷_利用提供票_別表
                                     ' With the one-copy option, the single provision sheet
                                     ' gets a fixed zero prefix instead of the first provider's
                                     ' number.
-                                    idx_事業所番号 = "000000000"
+                                    idx_事業所番号 = "0000000000"
                                 End If
                                 idx = idx_事業所番号
                             End If
