@@ -53,8 +53,8 @@ Partial Public Class c印刷_利用提供票_別表
 
                 ' Rows are skipped when neither the plan side nor the actual side belongs to that
                 ' office.
-                If Me.印刷オプション_事業所_時間順_事業所番号 <> w提供票.予定_提供票.事業所番号 AndAlso _
-                    Me.印刷オプション_事業所_時間順_事業所番号 <> w提供票.実績_提供票.事業所番号 Then Continue For
+                If (w提供票.予定_提供票 Is Nothing OrElse Me.印刷オプション_事業所_時間順_事業所番号 <> w提供票.予定_提供票.事業所番号) AndAlso _
+                    (w提供票.実績_提供票 Is Nothing OrElse Me.印刷オプション_事業所_時間順_事業所番号 <> w提供票.実績_提供票.事業所番号) Then Continue For
 
                 Dim wintサービス種類 As Integer = 0
                 Dim mFK_事業所 As String = ""
@@ -155,20 +155,20 @@ Partial Public Class c印刷_利用提供票_別表
         Dim lngPrevサービス種類_ As Integer = 0
         Dim strPrevFK事業所_ As String = ""
         For Each 表示用リスト行 In m利用票印刷用リスト
-            Dim int表示用リスト行サービス種類 As Integer = IIf(表示用リスト行.予定_提供票 IsNot Nothing, 表示用リスト行.予定_提供票.intサービス種類, IIf(表示用リスト行.実績_提供票 IsNot Nothing, 表示用リスト行.実績_提供票.intサービス種類, 0))
-            Dim str表示用リスト行事業所 As String = IIf(表示用リスト行.予定_提供票 IsNot Nothing, 表示用リスト行.予定_提供票.FK_事業所, IIf(表示用リスト行.実績_提供票 IsNot Nothing, 表示用リスト行.実績_提供票.FK_事業所, ""))
-            Dim b30日超 As Boolean = IIf(m利用票印刷用リスト IsNot Nothing, (0 < InStr(表示用リスト行.予定_提供票.サービス名称, "30日超")), IIf(表示用リスト行.実績_提供票 IsNot Nothing, (0 < InStr(表示用リスト行.実績_提供票.サービス名称, "30日超")), False))
+            Dim int表示用リスト行サービス種類 As Integer = If(表示用リスト行.予定_提供票 IsNot Nothing, 表示用リスト行.予定_提供票.intサービス種類, If(表示用リスト行.実績_提供票 IsNot Nothing, 表示用リスト行.実績_提供票.intサービス種類, 0))
+            Dim str表示用リスト行事業所 As String = If(表示用リスト行.予定_提供票 IsNot Nothing, 表示用リスト行.予定_提供票.FK_事業所, If(表示用リスト行.実績_提供票 IsNot Nothing, 表示用リスト行.実績_提供票.FK_事業所, ""))
+            Dim b30日超 As Boolean = If(表示用リスト行.予定_提供票 IsNot Nothing, (0 < InStr(表示用リスト行.予定_提供票.サービス名称, "30日超")), If(表示用リスト行.実績_提供票 IsNot Nothing, (0 < InStr(表示用リスト行.実績_提供票.サービス名称, "30日超")), False))
             If int表示用リスト行サービス種類 <> lngPrevサービス種類_ OrElse str表示用リスト行事業所 <> strPrevFK事業所_ Then
 
                 If 0 <> lngPrevサービス種類_ Then
                     '同一グループでもっとも上の枝番の行を格納する。
                     For Each w候補表示用リスト行 In m表示用リスト
 
-                        Dim int候補表示用リスト行サービス種類 As Integer = IIf(w候補表示用リスト行.予定_提供票 IsNot Nothing, w候補表示用リスト行.予定_提供票.intサービス種類, IIf(w候補表示用リスト行.実績_提供票 IsNot Nothing, w候補表示用リスト行.実績_提供票.intサービス種類, 0))
-                        Dim str候補表示用リストサービスコード As String = IIf(w候補表示用リスト行.予定_提供票 IsNot Nothing, w候補表示用リスト行.予定_提供票.サービスコード, IIf(w候補表示用リスト行.実績_提供票 IsNot Nothing, 表示用リスト行.実績_提供票.サービスコード, ""))
-                        Dim str候補表示用リスト行事業所 As String = IIf(w候補表示用リスト行.予定_提供票 IsNot Nothing, w候補表示用リスト行.予定_提供票.FK_事業所, IIf(w候補表示用リスト行.実績_提供票 IsNot Nothing, w候補表示用リスト行.実績_提供票.FK_事業所, ""))
-                        Dim b30日超候補 As Boolean = IIf(w候補表示用リスト行 IsNot Nothing, (0 < InStr(w候補表示用リスト行.予定_提供票.サービス名称, "30日超")), IIf(w候補表示用リスト行.実績_提供票 IsNot Nothing, (0 < InStr(w候補表示用リスト行.実績_提供票.サービス名称, "30日超")), False))
-                        If c介護職員処遇改善_加算率.f_Is介護職員処遇改善加算(int表示用リスト行サービス種類, str候補表示用リストサービスコード) Then
+                        Dim int候補表示用リスト行サービス種類 As Integer = If(w候補表示用リスト行.予定_提供票 IsNot Nothing, w候補表示用リスト行.予定_提供票.intサービス種類, If(w候補表示用リスト行.実績_提供票 IsNot Nothing, w候補表示用リスト行.実績_提供票.intサービス種類, 0))
+                        Dim str候補表示用リストサービスコード As String = If(w候補表示用リスト行.予定_提供票 IsNot Nothing, w候補表示用リスト行.予定_提供票.サービスコード, If(w候補表示用リスト行.実績_提供票 IsNot Nothing, w候補表示用リスト行.実績_提供票.サービスコード, ""))
+                        Dim str候補表示用リスト行事業所 As String = If(w候補表示用リスト行.予定_提供票 IsNot Nothing, w候補表示用リスト行.予定_提供票.FK_事業所, If(w候補表示用リスト行.実績_提供票 IsNot Nothing, w候補表示用リスト行.実績_提供票.FK_事業所, ""))
+                        Dim b30日超候補 As Boolean = If(w候補表示用リスト行.予定_提供票 IsNot Nothing, (0 < InStr(w候補表示用リスト行.予定_提供票.サービス名称, "30日超")), If(w候補表示用リスト行.実績_提供票 IsNot Nothing, (0 < InStr(w候補表示用リスト行.実績_提供票.サービス名称, "30日超")), False))
+                        If c介護職員処遇改善_加算率.f_Is介護職員処遇改善加算(int候補表示用リスト行サービス種類, str候補表示用リストサービスコード) Then
                             If int候補表示用リスト行サービス種類 = lngPrevサービス種類_ AndAlso
                             str候補表示用リスト行事業所 = strPrevFK事業所_ AndAlso
                             b30日超 = b30日超候補 Then
@@ -177,9 +177,9 @@ Partial Public Class c印刷_利用提供票_別表
                             End If
                         End If
                     Next
-                    lngPrevサービス種類_ = int表示用リスト行サービス種類
-                    strPrevFK事業所_ = str表示用リスト行事業所
                 End If
+                lngPrevサービス種類_ = int表示用リスト行サービス種類
+                strPrevFK事業所_ = str表示用リスト行事業所
                 m表示用リスト_改良本番_同一事業所連続.Add(表示用リスト行)
             End If
         Next
