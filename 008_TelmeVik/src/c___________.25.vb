@@ -622,6 +622,10 @@ Partial Public Class c印刷_利用提供票_別表
                         End If
                     End With
 
+                Else
+                    With currentCell.CellCopy(pageDataList, en.印刷セル_コピー方向.同位置)
+                        .NoFrame = True
+                    End With
                 End If
 
             End With
