@@ -254,7 +254,6 @@ Partial Public Class c印刷_利用提供票_別表
             ' This puts 様 at 2620, 40 before the right edge of the name box.
             .left = iy - 40  '2010/9/14 ﾌﾙﾈｰﾑ対応 変更
         End With
-        pageDataList.Add(c印刷セル)
 
         '区分支給限度管理・利用者負担計算
         c印刷セル = New TelmeVik.c印刷_Cell()
