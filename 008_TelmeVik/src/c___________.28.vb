@@ -85,9 +85,12 @@ Partial Public Class c印刷_利用提供票_別表
 
     ' Fallback order is plan row, plan parent, actual row, actual parent. The first non-empty name
     ' wins, and "" is returned if all are empty.
-    Dim retrunvalue As String = 予定と実績_マージ後の１行.予定_提供票.提供票や別表用_サービス種類用_事業所名
+    Dim retrunvalue As String = ""
+    If Not 予定と実績_マージ後の１行.予定_提供票 Is Nothing Then
+      retrunvalue = 予定と実績_マージ後の１行.予定_提供票.提供票や別表用_サービス種類用_事業所名
+    End If
 
-    If "" = retrunvalue AndAlso Not 予定と実績_マージ後の１行.予定_提供票.親データ Is Nothing Then
+    If "" = retrunvalue AndAlso Not 予定と実績_マージ後の１行.予定_提供票 Is Nothing AndAlso Not 予定と実績_マージ後の１行.予定_提供票.親データ Is Nothing Then
       retrunvalue = 予定と実績_マージ後の１行.予定_提供票.親データ.提供票や別表用_サービス種類用_事業所名
     End If
 
