@@ -142,7 +142,7 @@ Public Class c予防計画書_支援計画表
 
         End With
 
-        MyBase.InvokeClearData()
+        Return MyBase.InvokeClearData()
 
     End Function
 
