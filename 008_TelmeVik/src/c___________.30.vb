@@ -839,6 +839,7 @@ Public Class cデータ_登録_自社情報
         ElseIf fc.Is老健版 Then
             ' A type of 0 means the default type, 52.
             If 0 = iSyurui Then iSyurui = 52
+            サービス種類 = iSyurui
             Dim サービス種類_out As Integer = iSyurui
             Dim jigyosyoNo As String = PropDB.FC_認証時の事業所番号
             Dim OUT_FK_サービス事業者上3桁 As String = ""
@@ -848,6 +849,7 @@ Public Class cデータ_登録_自社情報
         ElseIf fc.Is特養版 Then
             ' A type of 0 means the default type, 51.
             If 0 = iSyurui Then iSyurui = 51
+            サービス種類 = iSyurui
             Dim サービス種類_out As Integer = iSyurui
             Dim jigyosyoNo As String = PropDB.FC_認証時の事業所番号
             Dim OUT_FK_サービス事業者上3桁 As String = ""
