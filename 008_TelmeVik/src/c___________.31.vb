@@ -55,6 +55,7 @@ Public Class cデータ_登録_用具貸与
 
     Public Overrides Function LoadData_Ado(ByVal adoObj As cAdo) As Boolean
         Dim bResult As Boolean = MyBase.LoadData_Ado(adoObj)
+        Return bResult
     End Function
 
 #Region "データの検証                              ---------------------------------------------------"
