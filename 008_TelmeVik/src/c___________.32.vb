@@ -59,6 +59,9 @@ Public Class c維持管理_データクリア
             Else
                 クライアントForm.lblMsg.Text = "削除中"
                 If DeleteData() = False Then
+                    クライアントForm.PanelUser.Enabled = True
+                    クライアントForm.btnキャンセル.Enabled = True
+                    クライアントForm.btn初期化.Enabled = True
                     Exit Sub
                 End If
 
