@@ -108,6 +108,7 @@ Public Class cデータ_介護支援経過
             End If
             ' Both arrays are resized to upper bound 行数 because the body reads indices 1 to 行数
             ' from each. The shorter one is padded with Nothing instead of going out of range.
+            sc.行数 = Math.Max(sc.見出し.Length, sc.本文.Length) - 1
             ReDim Preserve sc.見出し(sc.行数)
             ReDim Preserve sc.本文(sc.行数)
             data.Add(sc)
