@@ -141,18 +141,18 @@ Public Class c吹き出し_データ_共通
                             iSchedule.対象_11_生活機能向上連携加算,
                             iSchedule.対象_11_生活機能向上連携加算,
                             iSchedule.hi,
-                            iSchedule.対象_13_退院時共同指導加算,
-                            iSchedule.対象_13_退院時共同指導加算,
                             iSchedule.対象_14_訪問介護連携加算,
-                            iSchedule.対象_64_訪問介護連携加算}
+                            iSchedule.対象_64_訪問介護連携加算,
+                            iSchedule.対象_13_退院時共同指導加算,
+                            iSchedule.対象_13_退院時共同指導加算}
 
                 Dim dtList() As Date = {Date.MinValue,
                             Date.MinValue,
                             iSchedule.対象_13_介護連携強化加算_出席日,
-                            iSchedule.対象_13_退院時共同指導加算_指導日,
-                            iSchedule.対象_13_退院時共同指導加算_指導日,
                             Date.MinValue,
-                            Date.MinValue}
+                            Date.MinValue,
+                            iSchedule.対象_13_退院時共同指導加算_指導日,
+                            iSchedule.対象_13_退院時共同指導加算_指導日}
 
                 If TypeOf i加算_Control Is System.Windows.Forms.CheckBox Then
 
