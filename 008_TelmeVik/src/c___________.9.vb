@@ -34,9 +34,9 @@ Public Class cデータ_プラン_メイン
     '==========================================================================================
     ' コンストラクタ
     Sub New()
-        ' The parameterless form always targets the monthly home-care schedule table and
+        ' The parameterless form always targets the monthly-unit table the schedule screen uses and
         ' passes no item list.
-        MyClass.New(Nothing, "T_予定管理_居宅月間")
+        MyClass.New(Nothing, "T_予定管理_月単位情報")
     End Sub
 
     Sub New(ByVal itemList As List(Of cItemData), ByVal tblName As String)
