@@ -200,7 +200,8 @@ Public Class cデータ_計画書_計画書1
                     ' InvalidCastException.
                     For Each dItem As cデータ_計画書2_詳細 In Me._削除行データ
                         ' A row with an empty key was never stored, so there is nothing to delete.
-                        If dItem.更新キー <> "" Then dItem.DeleteData()
+                        ' A new header has no stored rows of its own, so any keys belong to another plan.
+                        If Not isNew AndAlso dItem.更新キー <> "" Then dItem.DeleteData()
                     Next
                     ' Cleared so that a second save does not delete the same rows again.
                     Me._削除行データ.Clear()
