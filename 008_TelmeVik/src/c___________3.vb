@@ -672,7 +672,7 @@ Public Class cデータ_計画書_計画書3
                 .Fontsize = 10
                 .FontBold = False
             End If
-            .Text1 = i利用者_氏名
+            .Text1 = m印刷処理.ConvertSecretString(PropIni.PrintOption個人情報印刷抑止_計画書_アセスメント等, i利用者_氏名, 0)
             .TextAlignH = en.印刷セル_テキスト印刷位置.左寄せ
             .left = 280
             .width = 0
@@ -1006,7 +1006,7 @@ Public Class cデータ_計画書_計画書3
         For ii = 1 To 23
             With pCell
                 .FontColor = GrayColor
-                If ii = 2 OrElse ii = 4 OrElse ii = 14 OrElse ii = 18 Then
+                If ii = 2 OrElse ii = 4 OrElse ii = 8 OrElse ii = 14 OrElse ii = 18 Then
                     .FontColor = Color.Black
                 End If
                 .AttrLine = True
