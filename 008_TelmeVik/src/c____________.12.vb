@@ -440,7 +440,7 @@ Partial Public Class c画面_請求_医療保険請求
                 .radio個別.Checked = True
             End If
 
-            .MySelectYomi1.Enabled = .radio個別.Enabled
+            .MySelectYomi1.Enabled = .radio個別.Checked
 
             Dim rBln前3 As Boolean = mIsIgnoreComboEvent
             mIsIgnoreComboEvent = True
@@ -570,6 +570,12 @@ Partial Public Class c画面_請求_医療保険請求
             ' mIs起動_初回 is already False here, so the restart below neither deletes again nor
             ' reloads the default controls.
             mData.DeleteAllJob()
+
+            Call make請求JOBリスト("", "", "", "", "", "")
+            If .cmb請求対象年月.SelectedItem IsNot Nothing Then
+                Call disp請求JOBリスト(True, fc.ToInt(CType(.cmb請求対象年月.SelectedItem, cComboData).内部キー, False))
+            End If
+            .lst請求JOB.Refresh()
 
             クライアントForm_Myプログラム開始()
 
