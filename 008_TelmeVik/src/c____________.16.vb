@@ -494,7 +494,7 @@ Partial Public Class c画面_請求_医療保険請求
             iStation住所(1) = Mid(iData.訪問看護ステーションの住所地2, 1, 一行あたりの文字数_ステーション住所)
         Else
             '２行目が無い場合は、文字数が多い場合は、2行目に表示する。
-            If fc.s文字関係.LenB(iData.訪問看護ステーションの住所地) > 一行あたりの文字数_ステーション住所 * 2 Then
+            If fc.s文字関係.LenB(sStationAddress) > 一行あたりの文字数_ステーション住所 * 2 Then
                 iStation住所(0) = m印刷処理.MakeSentence(sStationAddress, 一行あたりの文字数_ステーション住所, vbNewLine)(1)
                 iStation住所(1) = m印刷処理.MakeSentence(sStationAddress, 一行あたりの文字数_ステーション住所, vbNewLine)(2)
             Else
