@@ -130,7 +130,7 @@ Public Class cサービス計画_サービス利用申込み
     Public Overrides Function InvokeClearData() As Boolean
 
         Dim result As Boolean
-        MyBase.InvokeClearData()
+        result = MyBase.InvokeClearData()
         With クライアントForm
             Dim ctl As Control
 
