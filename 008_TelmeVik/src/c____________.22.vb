@@ -845,7 +845,7 @@ Partial Public Class c画面_請求_医療保険請求
             With s
                 .FontName = "ＭＳ ゴシック"
                 .Text1 = "　" & stmp(i)
-                .TextAlignH = en.印刷セル_テキスト印刷位置.下寄せ
+                .TextAlignH = en.印刷セル_テキスト印刷位置.左寄せ
                 .width = 790
                 ' Integer division: 72 \ 3 = 24.
                 .height = 72 \ dd
