@@ -411,14 +411,14 @@ Partial Public Class c画面_請求_医療保険請求
                         ' in mark slots 一 to 六, in slot order. So the configured slots decide
                         ' which symbol wins under rule 一.
                         If sList_Value.Contains(iData.訪問日_特別複数回(sVal(item))) Then sList_Date.Add(iData.訪問日_特別複数回(sVal(item)))
-                        If sList_Value.Contains(iData.訪問日_緊急訪問(sVal(item))) Then sList_Date.Add(iData.訪問日_緊急訪問(sVal(item)))
+                        If sList_Value.Contains(iData.訪問日_緊急訪問(sVal(item))) AndAlso Not sList_Date.Contains(iData.訪問日_緊急訪問(sVal(item))) Then sList_Date.Add(iData.訪問日_緊急訪問(sVal(item)))
 
                         For Each sVal_Mark As String In {.医療看護_訪問日記号_一, .医療看護_訪問日記号_二, .医療看護_訪問日記号_三, .医療看護_訪問日記号_四, .医療看護_訪問日記号_五, .医療看護_訪問日記号_六}
                             For Each sVal_Date As String In sList_Value
                                 ' Binary InStr is a case- and width-sensitive substring test. A
                                 ' value matches a slot when it appears anywhere in that slot's
                                 ' string.
-                                If 0 < InStr(sVal_Mark, sVal_Date, CompareMethod.Binary) Then sList_Date.Add(sVal_Date)
+                                If 0 < InStr(sVal_Mark, sVal_Date, CompareMethod.Binary) AndAlso Not sList_Date.Contains(sVal_Date) Then sList_Date.Add(sVal_Date)
                             Next
                         Next
 
