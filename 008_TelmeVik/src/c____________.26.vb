@@ -210,8 +210,9 @@ Public Class c施設利用管理_問合せ画面
           ' The saved data is copied into a new object, so later edits to the reused mData do not
           ' change the list entry.
           cデータ_基本.CopyTo(Me.mData, data)
-          Me.mViewList(.lst問合せ.ListIndex) = data
-          .lst問合せ.List(.lst問合せ.ListIndex) = editLine(Me.mViewList(.lst問合せ.ListIndex))
+          Dim idx As Integer = Array.FindIndex(Me.mViewList, Function(v) v.更新キー = data.更新キー)
+          If idx >= 0 Then Me.mViewList(idx) = data
+          .lst問合せ.List(.lst問合せ.ListIndex) = editLine(data)
         End If
       End If
 
