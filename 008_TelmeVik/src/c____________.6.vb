@@ -881,12 +881,12 @@ Public Class c表示用スケジュール_共通
                     ' y 100 and pointer y 95, dy is 5, so top becomes 95 and height becomes 25.
                     ' The height must stay above 6 pixels.
                     If IsInDrag = en.Mouseドラッグ状態.DragTop Then
+                        dy = mDragPoint.Y - y
                         For Each sd As c表示用スケジュール_共通 In 選択中スケジュールリスト
                             With sd
                                 cur = sd
-                                dy = mDragPoint.Y - y
                                 If .height + dy > 6 Then
-                                    .top = y
+                                    .top -= dy
                                     .height += dy
                                     pic表示画面.Refresh()
                                     mDragPoint.X = x
