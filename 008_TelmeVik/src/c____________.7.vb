@@ -415,6 +415,8 @@ Public Class c予定表_事業所と自己行動
 #Region "  日付関係  "
        Private Sub クライアントForm_btn色変更Click(ByVal sender As Object, ByVal e As System.EventArgs)
            With クライアントForm
+               ' While set色情報 checks a radio from code the panel is hidden, and nothing is written.
+               If Not .radio黒色.Parent.Visible Then Return
                Dim index As Integer = -1
                ' Only one list holds a selection, because each Clicking handler clears the other
                ' list's ListIndex.
@@ -835,6 +837,13 @@ Public Class c予定表_事業所と自己行動
                index = mクリック日付_行Index
                If 1 <= index Then
                    Dim color As System.Drawing.Color = System.Drawing.Color.Black
+                   If "赤" = m日付別_予定表データ(index).色 Then
+                       color = System.Drawing.Color.FromArgb(192, 0, 0)
+                   ElseIf "青" = m日付別_予定表データ(index).色 Then
+                       color = System.Drawing.Color.Blue
+                   ElseIf "緑" = m日付別_予定表データ(index).色 Then
+                       color = System.Drawing.Color.Green
+                   End If
                    If .radio公開する.Checked Then
                        ' Public is stored as an empty string. edit一日分の行 and set公開モード情報 treat any
                        ' mode without "グループ" or "非公開" as public.
