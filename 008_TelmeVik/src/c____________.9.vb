@@ -316,7 +316,21 @@ Public Class c印刷_特定集中減算一覧表
                         報告書用_サービス種類別_月別_件数List(サービス種類_index, 月Idx) = 報告書用_サービス種類別_月別_件数List(サービス種類_index, 月Idx) + 単一表示運営状況_リスト(j).利用者_件数
                         ' The corporation's distinct users are added to the report's
                         ' per-corporation monthly counts.
-                        c報告書用_法人事業所情報.Add(報告書用_サービス種類別_月別_最高法人事業所List(サービス種類_index), 月Idx, 単一表示運営状況_リスト(j))
+                        ' The office number and name come from the corporation's first row here,
+                        ' its busiest office.
+                        Dim j先頭 As Integer = j
+                        Do While j先頭 > 1 AndAlso Trim(単一表示運営状況_リスト(j).法人事業所名) <> "" AndAlso
+                                単一表示運営状況_リスト(j先頭 - 1).法人事業所名 = 単一表示運営状況_リスト(j).法人事業所名
+                            j先頭 = j先頭 - 1
+                        Loop
+                        Dim 報告用データ As New 運営状況_データ
+                        With 報告用データ
+                            .事業所番号 = 単一表示運営状況_リスト(j先頭).事業所番号
+                            .事業所名 = 単一表示運営状況_リスト(j先頭).事業所名
+                            .法人事業所名 = 単一表示運営状況_リスト(j).法人事業所名
+                            .利用者_件数 = 単一表示運営状況_リスト(j).利用者_件数
+                        End With
+                        c報告書用_法人事業所情報.Add(報告書用_サービス種類別_月別_最高法人事業所List(サービス種類_index), 月Idx, 報告用データ)
 
                         ' A subtotal line is printed only when the group has at least two rows and
                         ' the previous row names the same corporation, i.e. the corporation has
@@ -874,15 +888,15 @@ Public Class c印刷_特定集中減算一覧表
 
         Dim tt As Integer = 0
 
-        ' Builds one total per month, service and corporation name. A slot whose name is Nothing
-        ' or "" counts as free, since VB compares Nothing equal to "". tt ends one past the last
+        ' Builds one total per month, service and corporation name. A slot at or past tt counts
+        ' as free. tt ends one past the last
         ' slot used.
         For k As Integer = 0 To 運営状況数 - 1
             For j As Integer = 0 To 運営状況_合計_リスト.Length - 1
                 If 運営状況_合計_リスト(j) Is Nothing Then 運営状況_合計_リスト(j) = New 運営状況_データ
 
                 With 運営状況_合計_リスト(j)
-                    If "" = .法人事業所名 Then
+                    If j >= tt Then
                         .対象年月_1日 = 運営状況_リスト(k).対象年月_1日
                         .サービス種類 = 運営状況_リスト(k).サービス種類
                         .法人事業所名 = 運営状況_リスト(k).法人事業所名
@@ -1614,7 +1628,7 @@ Public Class c印刷_特定集中減算一覧表
                 .BackColor = Color.White
                 Dim 割合 As Double = 0
                 If w数字 > 0 Then
-                    割合 = Fix(((w最高法人件数 / w数字) + 0.009) * 100)
+                    割合 = Math.Ceiling(w最高法人件数 * 100.0 / w数字)
                     If 90 < 割合 Then .BackColor = 地の色
                 End If
                 .Text1 = CStr(割合) & "％ "
@@ -2062,9 +2076,9 @@ Public Class c印刷_特定集中減算一覧表
                 top = .top
                 .left = 列幅ID + w最高割合 + 50
                 Dim 割合 As String = "0"
-                ' Same rounding as the statistics page. w数字 is (A) from the loop above.
+                ' Rounded up to a whole percent, as the label states. w数字 is (A) from the loop above.
                 If w数字 > 0 Then
-                    割合 = CStr(Fix(((w_年別最高法人件数 / w数字) + 0.009) * 100))
+                    割合 = CStr(Math.Ceiling(w_年別最高法人件数 * 100.0 / w数字))
                 End If
                 .Text1 = "Ｂ：" & fc.s文字関係.To全角ひらがな(CStr(w_年別最高法人件数)) & _
                     "件 ÷ Ａ：" & fc.s文字関係.To全角ひらがな(CStr(w数字)) & "件" & _
