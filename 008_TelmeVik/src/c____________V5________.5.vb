@@ -144,8 +144,8 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
                 Dim b76 As Boolean = If(76 <> w.月間スケジュール.Intサービス種類, False, True)
                 If b13 OrElse b76 Then
                     ' For the row being edited, the new value is used, because its schedule may
-                    ' not reflect the new choice yet. Other rows are judged by their stored
-                    ' 対象_13_資格者区分.
+                    ' not reflect the new choice yet. Other rows are judged by the stored
+                    ' 資格者区分 field of their own service type.
                     If fr._pInt処理中Index = データ絶対位置_Index Then
                         '今これから選択した行
                         If 0 < InStr(セット値, "准看") Then
@@ -153,7 +153,7 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
                             Exit For
                         End If
                     Else
-                        If 1 = ToInt(w.月間スケジュール.対象_13_資格者区分) Then
+                        If 1 = ToInt(If(b76, w.月間スケジュール.対象_76_訪問介護看護_資格者区分, w.月間スケジュール.対象_13_資格者区分)) Then
                             i_行Indexは准看を選択する = True
                             Exit For
                         End If
@@ -620,6 +620,7 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
         Next
 
 
+        Dim 保存結果 As Boolean = True
         ' With nothing flagged, neither the lock nor the bill recalculation runs.
         If Not Me.m更新キーList.IsEmpty OrElse _
            Not Me.m更新キーList_月単位情報.IsEmpty Then
@@ -640,11 +641,12 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
                     Me.IsUpdate = False
                 End If
             End If
+            保存結果 = b
         End If
 
 
-        ' True is returned whatever the save outcome.
-        Return True
+        ' The save outcome is returned; with nothing flagged, True is returned.
+        Return 保存結果
     End Function
 
 
