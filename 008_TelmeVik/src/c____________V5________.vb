@@ -525,10 +525,10 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
         Next i
 
         r_サービス種類 = fc.ToInt(i利用者データ.月間スケジュール.対象_サービス種類, False)
-        ' The extra date cell is chosen by each row's own service type (14, 16, 64, 66), while the
-        ' header adds that column only when the selected type is 14 or 16. Types 64 and 14 share
-        ' the 対象_14 date. Type 66 gets a cell but no date.
-        If Run.PageNo = 0 Then
+        ' The extra date cell is added only when the header has that column (selected type 14 or
+        ' 16), and its content follows each row's own service type (14, 16, 64, 66). Types 64 and
+        ' 14 share the 対象_14 date. Type 66 gets a cell but no date.
+        If Run.PageNo = 0 AndAlso Is死亡日_退院日あり(f_get選択中_サービス種類()) Then
             Select Case r_サービス種類
                 Case 14, 16, 64, 66
                     r_cell = r_cell.CellCopy(r_cell, PrintDataList, en.印刷セル_コピー方向.右, 1)
