@@ -199,6 +199,7 @@ Partial Public Class c予定管理_スケジュール画面
         Dim updTime As DateTime = Nothing
         If Me.Is他のユーザにすでに更新されているかのチェック(msg, updTime) Then
             PropMsg.Show("1811", MsgBoxStyle.OkOnly, String.Format("更新したPC[ {0} ], 更新時間：{1}", msg, fc.d日付関係.和暦YMDHM(updTime)))
+            isCancel = True
             Exit Sub
         End If
         sts = sender._My文字列
@@ -289,6 +290,7 @@ Partial Public Class c予定管理_スケジュール画面
                             bIsRecLocked = True
                         Catch ex As Exception
                             PropLog.ErrCatchMsg = "DBエラー発生 - " & ex.Message & vbCr & vbCr & ex.StackTrace
+                            isCancel = True
                         Finally
                             ' bIsRecLocked is set only after every delete has run, so the lock is
                             ' released normally only when all deletes succeeded. Any failure
@@ -300,9 +302,9 @@ Partial Public Class c予定管理_スケジュール画面
                                 PropLog.ExceptionLog("プラン状態Clicking()：P=" & del_XXメイン.PK_XXメイン & ", FK_利用者=" & del_XXメイン.FK_利用者 & " ")
                             End If
                         End Try
-                        ' Returning here leaves isCancel False. The click handler then goes on to
-                        ' turn this trial plan into the provisional one, and skips the normal
-                        ' yes/no question further down.
+                        ' After the deletes succeed, returning here leaves isCancel False. The
+                        ' click handler then goes on to turn this trial plan into the provisional
+                        ' one, and skips the normal yes/no question further down.
                         Return
                     End If
                 End If
@@ -578,7 +580,7 @@ Partial Public Class c予定管理_スケジュール画面
                                         "「試算」のプランの直後に同一対象年月の「(なし)」行が存在しない - " & _
                                         fc.d日付関係.西暦YMD(Me.mCmb対象年月リスト(i).XX_対象年月_Date) & " <> " & _
                                         fc.d日付関係.西暦YMD(Me.mCmb対象年月リスト(i + 1).XX_対象年月_Date))
-                                Me.mCmb対象年月リスト.RemoveAt(i + 0)
+                                Me.mCmb対象年月リスト.RemoveAt(i + 1)
                                 .cmb対象年月.Items.RemoveAt(i + 1)
                                 .cmb対象年月.SelectedIndex = i
                             End If
