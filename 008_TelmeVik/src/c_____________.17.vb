@@ -289,7 +289,7 @@ Partial Public Class c予定管理_スケジュール画面
         If is前月保険外情報あり Then isダイアログ表示 = True
 
         If isダイアログ表示 Then
-            Dim dlg As New dlgプランの新規作成
+            Using dlg As New dlgプランの新規作成
             With dlg
                 .当月 = m請求計算情報.請求年月_月初
                 ' Each copy option is offered only when the care level also matches from the
@@ -342,6 +342,7 @@ Partial Public Class c予定管理_スケジュール画面
                 oCopyManager.mIs前月週間あり_医療 = .Is前月週間あり_医療
                 oCopyManager.mIs前月情報提供療養費_医療 = .Is前月情報提供療養費あり_医療
             End With
+            End Using
         End If
 
         list週間 = New List(Of c週間DB_データ)
