@@ -637,7 +637,7 @@ Lbl_最大限度超え対象外:
         If orderStr <> "" Then mOrderStr = orderStr
 
         '------------------------
-        Me.mData.LoadData("", String.Format(mFindStr, key1, key2, key3, key4), "")
+        Me.mData.LoadData("", String.Format(mFindStr, mKey1, mKey2, mKey3, mKey4), "")
 
     End Sub
 End Class
