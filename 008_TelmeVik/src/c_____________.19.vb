@@ -59,6 +59,7 @@ Partial Public Class c予定管理_スケジュール画面
                     End If
                     Dim frmPrint As New c印刷プレビュー(en.印刷_方向.よこ, mTitle)
                     frmPrint.Show(0, m印刷処理.PrintDataListOfList.Count - 1)
+                    Return True
                 Catch ex As Exception
                     ' Print errors are shown to the user and do not reach the caller.
                     MsgBox("印刷でエラーが発生しました - " & ex.Message & vbCr & ex.StackTrace)
