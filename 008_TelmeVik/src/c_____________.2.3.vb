@@ -89,7 +89,9 @@ Public Class c集金代行業者_りそなネット
         Get
             Dim str As String
             ' The customer key is the text from "KY" onward, trimmed.
-            str = Trim(Mid(mF26D_顧客番号, InStr(mF26D_顧客番号, "KY")))
+            Dim pos As Integer = InStr(mF26D_顧客番号, "KY")
+            If pos = 0 Then Return ""
+            str = Trim(Mid(mF26D_顧客番号, pos))
             Return str
         End Get
     End Property
