@@ -183,6 +183,7 @@ Partial Public Class c予定管理_スケジュール画面
                     Try
                         calc請求計算(True)
                     Catch ex As Exception
+                        Throw
                     Finally
                         mLock.UnLockDB(全体Lock, "", Nothing)
                     End Try
