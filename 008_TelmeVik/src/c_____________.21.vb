@@ -226,9 +226,6 @@ Partial Public Class c予定管理_スケジュール画面 : Inherits c画面_�
             End If
         End If
 
-        m前回取り込み_最終時刻_Str = スケジュール_max更新情報_str
-        m前回取り込み_最新レコード更新情報_Str = fc.d日付関係.和暦YMDHMS(fc.d日付関係.当日())
-
         If Is実績 Then
             For Each 単位数管理DB In 単位数管理_REF
                 Dim 単位数管理 As c単位数管理DB_データ = 単位数管理DB
