@@ -141,6 +141,7 @@ Public Class cケア記録_データ_検索条件
             Return list
         End Function
         Public Function get個別分類(ByVal bunrui As String) As String()
+            If Me.分類 Is Nothing Then Return New String() {"", "2"}
             For Each c分類 As コントロール情報 In Me.分類
                 If c分類.名称 = bunrui Then
                     Return New String() {c分類.名称, c分類.選択.ToString}
