@@ -136,11 +136,11 @@ Public Class c予防計画書_サービス評価表
 #End Region
 #Region "条件により処理の変わる画面遷移"
     Public Overrides Function InvokeClearData() As Boolean
-        MyBase.InvokeClearData()
+        Dim result As Boolean = MyBase.InvokeClearData()
         With (クライアントForm)
             .Myサービス評価表パネル1.行ClearData()
         End With
-
+        Return result
     End Function
 
 #End Region
