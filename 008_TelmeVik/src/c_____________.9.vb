@@ -227,9 +227,9 @@ Partial Public Class c予定管理_スケジュール画面 : Inherits c画面_�
 				Case 27, 28, 38, 39
 					iC += i種類件数(38)
 					i単位数合計 += mサービス種類別単位数リスト(38)
-					If (39 = iUKind) Then
-						iC += i種類件数(iUKind)
-						i単位数合計 += mサービス種類別単位数リスト(iUKind)
+					If (0 < i種類件数(39)) Then
+						iC += i種類件数(39)
+						i単位数合計 += mサービス種類別単位数リスト(39)
 					End If
 					iC += i種類件数(27)
 					i単位数合計 += mサービス種類別単位数リスト(27)
@@ -433,6 +433,7 @@ Partial Public Class c予定管理_スケジュール画面 : Inherits c画面_�
 												If (.算定単位 <> en.スケジュール_算定単位.一回につき AndAlso .算定単位 <> en.スケジュール_算定単位.一日につき) Then
 													Continue For
 												End If
+												b見つかった = False
 												If (b福祉用具) Then
 													'同一商品の場合見つけてよい
 													If (i貸与品の価格 = .福祉用具用_単価) AndAlso (i連番 = .福祉用具用_連番) Then
