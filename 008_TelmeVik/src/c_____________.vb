@@ -1423,8 +1423,8 @@ Partial Public Class c利用者_医療保険_公費画面
             adoUpd.GetRs_SelectAll("M_利用者_個人", sSql, "")
 
             Dim arrayHaken0() As String = {}
-            If Not adoUpd.EOF OrElse adoUpd.GetString("医療保険_公費優先度") Is Nothing _
-                OrElse "" = adoUpd.GetString("医療保険_公費優先度") Then
+            If Not adoUpd.EOF AndAlso adoUpd.GetString("医療保険_公費優先度") IsNot Nothing _
+                AndAlso "" <> adoUpd.GetString("医療保険_公費優先度") Then
                 ReDim arrayHaken0(Split(adoUpd.GetString("医療保険_公費優先度"), ",").Length + 1)
                 arrayHaken0 = Split(fc.s文字関係.DecodeChar(adoUpd.GetString("医療保険_公費優先度"), True), ",")
             End If
@@ -1492,7 +1492,7 @@ Partial Public Class c利用者_医療保険_公費画面
                     End If
                 End If
                 '法別番号ごとの名称 テキストボックス情報
-                If 0 < InStr(buf2, arrays(buf1)) AndAlso "" <> arrays(buf1) AndAlso arrays(buf1) IsNot Nothing Then
+                If 0 < InStr("," & arrays(buf1), "," & buf2 & ",") AndAlso "" <> arrays(buf1) AndAlso arrays(buf1) IsNot Nothing Then
                 Else
                     arrays(buf1) += buf2 & ","
                 End If
