@@ -397,6 +397,7 @@ Public Class cデータ_居住利用
 
     Public Overrides Function LoadData_Ado(adoObj As cAdo) As Boolean
         課金コード = adoObj.GetString("課金コード")
+        対象年月 = fc.ToInt(adoObj.GetString("対象年月"), False)
         If "" <> 課金コード Then
             Me.load有料サービス情報()
 
