@@ -96,16 +96,18 @@ Public Class cデータ_日常業務_報告と連絡
 
         Dim rtn_Write As Boolean
 
+        If isNew Then
         With fc.AdoObj_Seq
             .GetRs(String.Format("Select Max([Seq番号]) As Cnt From [{0}] {1} [年月日] ='{2}'", _
                                  defaultTblName, mAdo.AdoMakeSqlWhere("", False), fc.d日付関係.西暦YMD(年月日)))
 
 
-            ' Numbering is recomputed on every save, updates included: the highest number for that
+            ' Numbering is computed only when a new entry is saved: the highest number for that
             ' day plus one, so entries 1 to 3 give 4. A day with no entries yields a NULL maximum,
             ' which Null2Int converts.
             Me.Seq番号 = mAdo.Null2Int(.GetInt("Cnt")) + 1
         End With
+        End If
 
         rtn_Write = MyBase.SaveData(isNew, defaultTblName, defaultUniqueKey)
 
