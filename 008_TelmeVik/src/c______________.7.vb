@@ -404,7 +404,9 @@ Public Class c実績管理_事業者_推移グラフ
             For Each c As c集計リスト_Data In 利用者別集計_リスト
                 ' fc.ToInt of the stored service type is used directly as the index, so it must
                 ' fall within 0..100.
-                chks(fc.ToInt(c.サービス種類, False)).Enabled = True
+                ' Codes with no mapped box leave the slot Nothing and are skipped.
+                Dim chk As CheckBox = chks(fc.ToInt(c.サービス種類, False))
+                If chk IsNot Nothing Then chk.Enabled = True
             Next
             addHandler_chkサービス種類()
         End With
@@ -605,7 +607,7 @@ Public Class c実績管理_事業者_推移グラフ
                 chks(16) = .chk小規模多
 
                 chks(17) = .chk定期巡回随時訪問介護看護
-                chks(18) = .chk小規模多
+                chks(18) = .chk複合型サービス
             End With
 
             ' Each row pairs a standard service code with its prevention code and matches chks row
@@ -811,7 +813,9 @@ Public Class c実績管理_事業者_推移グラフ
                         Else
                             ' The colour list is indexed directly by service code, following the
                             ' slot layout built in initControls.
-                            Colors(i) = mサービス種類色_リスト(サービス種類(i)).BackColor
+                            If mサービス種類色_リスト(サービス種類(i)) IsNot Nothing Then
+                                Colors(i) = mサービス種類色_リスト(サービス種類(i)).BackColor
+                            End If
                         End If
 
                         For k As Integer = 0 To 11
