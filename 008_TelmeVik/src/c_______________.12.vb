@@ -125,7 +125,8 @@ Partial Public Class cデータ_利用者情報_認定調査票
     ''' 要介護度数(理解及び記憶)を取得します
     ''' </summary>
     Public Function 理解及び記憶() As Integer
-        ' The result is a level from 0 to 6, or -1 when D2 is "4" and D4 is neither "1" nor "2".
+        ' The result is a level from 0 to 6, or -1 when D2 is not "1" to "4", or when D2 is "4"
+        ' and D4 is neither "1" nor "2".
         Select Case D2_日常の意思決定
             Case "1", "2", "3"
                 Select Case 理解及び記憶_障害度数()
@@ -146,6 +147,7 @@ Partial Public Class cデータ_利用者情報_認定調査票
                     Case "2" : Return 6
                     Case Else : Return -1
                 End Select
+            Case Else : Return -1
         End Select
     End Function
 
