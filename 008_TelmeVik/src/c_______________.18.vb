@@ -4074,9 +4074,9 @@ Public Class cデータ_予防計画書_支援計画表
             End If
         Next
         ' Shorter blocks get Nothing pages up to PCountMax, and the loop below skips Nothing
-        ' pages. With a maximum of one page no padding runs, so each block must then have an
-        ' entry for page 1.
-        If PCountMax > 1 Then
+        ' pages. Padding runs whenever any block has a page, so every block has an entry for
+        ' each page.
+        If PCountMax > 0 Then
             For i0 As Integer = 0 To lstListList_KmMbPi.Length - 1
                 Dim a7() As List(Of List(Of m印刷処理.c複数行)) = lstListList_KmMbPi(i0).ToArray
                 ReDim Preserve a7(PCountMax - 1)
