@@ -1028,7 +1028,7 @@ Partial Public Class cデータ_利用者情報_認定調査票
         With mainCell
             .top = .top - 50
             .FrameBold = 7
-            .height = 650
+            .height = 700
             .width = printWidth - .left - rei1
         End With
 
