@@ -109,9 +109,11 @@ Public Class cダイアログ_バックアップと復旧
 						.GetRs_Update("K_管理情報", "")
 						If .EOF Then
 							.Append()
-							For idx = 0 To 退避対象項目.Length - 1
-								.SetString(退避対象項目(idx), d退避用配列(idx))
-							Next
+							If d退避用配列.Count > 0 Then
+								For idx = 0 To 退避対象項目.Length - 1
+									.SetString(退避対象項目(idx), d退避用配列(idx))
+								Next
+							End If
 							.SetInt("登録番号", 0)
 							.SetDate("前回標準バックアップ日時", fc.d日付関係.当日)
 							.Update()
