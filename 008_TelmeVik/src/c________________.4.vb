@@ -320,7 +320,7 @@ Public Class cデータ_提供サービス計画書_基本
         ' Only categories 11, 13 and 15 have per-service tables removed. Any other value removes
         ' just the three 利用者状況記録 tables.
         If 13 = Me.サービス区分 Then
-            f_Delete関連帳票_看護(adoObj)
+            If f_Delete関連帳票_看護(adoObj) = False Then Return False
         ElseIf 11 = Me.サービス区分 Then
             For Each _adoK11 As cAdo In New SelectUpdate("T_サービス計画_提供_訪問介護計画書", uniqueString, adoObj)
                 _adoK11.Delete()
