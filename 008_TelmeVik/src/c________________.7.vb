@@ -2087,6 +2087,12 @@ Partial Public Class cデータ_療養管理_在宅医療計画書
             .Text1 = "（" & Space(36) & "）"
         End With
 
+        C1 = C1.CellCopy(C1, pdList, en.印刷セル_コピー方向.同位置, 1)
+        With C1
+            .left = .left + 40
+            .Text1 = Me.介護サービス_その他_内容
+        End With
+
         '1行目
         C1 = C2.CellCopy(C2, pdList, en.印刷セル_コピー方向.右, 1)
         With C1
