@@ -11,7 +11,7 @@ Public Class c集金代行業者_浜銀ファイナンス株式会社
         ' 8-character code fills 19 and is followed by one zero. A 4-character code leaves room
         ' for 5 zeros.
         Const p方式 As String = "{0}-??KY######00000"
-        Dim key As String = String.Format(p方式, mデータ_Cash_自社情報.委託者コード)
+        Dim key As String = String.Format(p方式, If(8 > Len(mデータ_Cash_自社情報.委託者コード), f_Right(Me._pF04H_委託者コード, 4, "0"), mデータ_Cash_自社情報.委託者コード))
         key = Mid(key, 1, 20)
         Return (Trim(iデータ_顧客番号20桁)) Like key
     End Function
