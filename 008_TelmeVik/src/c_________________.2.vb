@@ -566,7 +566,7 @@ Public Class c提供サービス計画書_訪問看護報告書 : Inherits c提�
 
             mIsH26年度版様式で作成 = mData.IsH26年度版様式 '2016(H28年4月改訂版)
 
-            ' Only 介護 and 医療 are matched here. Under 医療, the psychiatric type is told apart by
+            ' 介護, 医療 and 精神 are matched here. The psychiatric type is told apart by 精神 or by
             ' Is精神.
             If "介護" = mData.保険区分 Then
                 .rdo介護_報告書区分.Checked = True
@@ -574,9 +574,9 @@ Public Class c提供サービス計画書_訪問看護報告書 : Inherits c提�
                 クライアントForm_報告書区分Changed(Nothing)
                 s_Disable区分s()
                 .lbl区分.Text = "報告書（介護保険）"
-            ElseIf "医療" = mData.保険区分 Then
+            ElseIf "医療" = mData.保険区分 OrElse "精神" = mData.保険区分 Then
                 .rdo医療_報告書区分.Checked = True
-                If mData.Is精神 Then
+                If mData.Is精神 OrElse "精神" = mData.保険区分 Then
                     .chk精神_報告書.Checked = True
                     クライアントForm_報告書区分Changed(Nothing)
                     s_Disable区分s()
