@@ -671,7 +671,7 @@ Public Class c提供サービス計画書_訪問看護指示書
             .lbl4_2用法.Left = .Ttxt4_2用法.Left + 1
             .lbl4_2用法.Size = New Size(.Ttxt4_2用法.Width - 2, .Ttxt4_2用法.Height - 2)
 
-            .lbl4_3期間.Top = .Ttxt4_2用法.Top + 1
+            .lbl4_3期間.Top = .Ttxt4_3期間.Top + 1
             .lbl4_3期間.Left = .Ttxt4_3期間.Left + 1
             .lbl4_3期間.Size = New Size(.Ttxt4_3期間.Width - 2, .Ttxt4_3期間.Height - 2)
 
@@ -1108,7 +1108,7 @@ Public Class c提供サービス計画書_訪問看護指示書
                         .lbl4_2用法.Left = .Ttxt4_2用法.Left + 1
                         .lbl4_2用法.Size = New Size(.Ttxt4_2用法.Width - 2, .Ttxt4_2用法.Height - 2)
 
-                        .lbl4_3期間.Top = .Ttxt4_2用法.Top + 1
+                        .lbl4_3期間.Top = .Ttxt4_3期間.Top + 1
                         .lbl4_3期間.Left = .Ttxt4_3期間.Left + 1
                         .lbl4_3期間.Size = New Size(.Ttxt4_3期間.Width - 2, .Ttxt4_3期間.Height - 2)
 
