@@ -1351,7 +1351,9 @@ Public Class c利用管理_居住利用_共通_全利用者
 			dlg利用管理詳細設定.個数 = Aum.個数
 			dlg利用管理詳細設定.コメント = Aum.コメント
 
-			If frm.ShowDialog(クライアントForm) = DialogResult.Cancel Then
+			Dim ARet As DialogResult = frm.ShowDialog(クライアントForm)
+			frm.Dispose()
+			If ARet = DialogResult.Cancel Then
 				isCancel = True
 				Exit Sub
 			End If
