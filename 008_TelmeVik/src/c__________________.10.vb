@@ -243,12 +243,14 @@ Public Class c利用管理_居住利用_月別日付毎_一覧
                     sch_data_for_yuko_by_month = New cデータ_利用者_スケジュール情報.cスケジュール情報()
                 Else
                     Dim day1 As Integer
+                    Dim sch_found As cデータ_利用者_スケジュール情報.cスケジュール情報 = Nothing
                     For day1 = minDay To maxDay
                         ' Scans the month day by day and stops at the first schedule with a
-                        ' non-empty floor. If no day has one, the variable keeps whatever the last
-                        ' day returned, which may be Nothing.
-                        sch_data_for_yuko_by_month = schDataCashMonth.Find利用者(aRiyosya.PK_Key, fc.d日付関係.西暦YM_Int2Date日指定(fc.d日付関係.西暦YM_Int(年月), day1), False, False)
-                        If sch_data_for_yuko_by_month IsNot Nothing Then
+                        ' non-empty floor. If no day has one, the variable keeps the last schedule
+                        ' found in the month, or Nothing when there is none.
+                        sch_found = schDataCashMonth.Find利用者(aRiyosya.PK_Key, fc.d日付関係.西暦YM_Int2Date日指定(fc.d日付関係.西暦YM_Int(年月), day1), False, False)
+                        If sch_found IsNot Nothing Then
+                            sch_data_for_yuko_by_month = sch_found
                             If "" <> sch_data_for_yuko_by_month.フロア情報 Then
                                 Exit For
                             End If
