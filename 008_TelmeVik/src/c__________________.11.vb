@@ -218,10 +218,10 @@ Partial Public Class c請求_月単位情報
             End If
             For Each fld As System.Reflection.FieldInfo In MyPublicFields
                 If 0 < InStr(fld.Name, "_給付単位_日割有無") Then
-                    ' -1, or a Nothing element, resets the matching fields of every service type,
-                    ' not only iサービス種類. The flag becomes False and the days become
+                    ' -1, a Nothing Value, or a Nothing element, resets the matching fields of every
+                    ' service type, not only iサービス種類. The flag becomes False and the days become
                     ' Integer.MinValue.
-                    If -1 = iサービス種類 OrElse Value(0) Is Nothing Then
+                    If -1 = iサービス種類 OrElse Value Is Nothing OrElse Value(0) Is Nothing Then
                         fld.SetValue(Me, False)
                     Else
                         If CStr(iサービス種類) = Mid(fld.Name, 4, 2) Then
@@ -232,7 +232,7 @@ Partial Public Class c請求_月単位情報
                     End If
                 End If
                 If 0 < InStr(fld.Name, "_給付単位_日割1_開始日") Then
-                    If -1 = iサービス種類 OrElse Value(0) Is Nothing Then
+                    If -1 = iサービス種類 OrElse Value Is Nothing OrElse Value(0) Is Nothing Then
                         fld.SetValue(Me, Integer.MinValue)
                     Else
                         If CStr(iサービス種類) = Mid(fld.Name, 4, 2) Then
@@ -241,7 +241,7 @@ Partial Public Class c請求_月単位情報
                     End If
                 End If
                 If 0 < InStr(fld.Name, "_給付単位_日割1_終了日") Then
-                    If -1 = iサービス種類 OrElse Value(0) Is Nothing Then
+                    If -1 = iサービス種類 OrElse Value Is Nothing OrElse Value(0) Is Nothing Then
                         fld.SetValue(Me, Integer.MinValue)
                     Else
                         If CStr(iサービス種類) = Mid(fld.Name, 4, 2) Then
@@ -251,7 +251,7 @@ Partial Public Class c請求_月単位情報
                 End If
 
                 If 0 < InStr(fld.Name, "_給付単位_日割2_開始日") Then
-                    If -1 = iサービス種類 OrElse Value(1) Is Nothing Then
+                    If -1 = iサービス種類 OrElse Value Is Nothing OrElse Value(1) Is Nothing Then
                         fld.SetValue(Me, Integer.MinValue)
                     Else
                         If CStr(iサービス種類) = Mid(fld.Name, 4, 2) Then
@@ -260,7 +260,7 @@ Partial Public Class c請求_月単位情報
                     End If
                 End If
                 If 0 < InStr(fld.Name, "_給付単位_日割2_終了日") Then
-                    If -1 = iサービス種類 OrElse Value(1) Is Nothing Then
+                    If -1 = iサービス種類 OrElse Value Is Nothing OrElse Value(1) Is Nothing Then
                         fld.SetValue(Me, Integer.MinValue)
                     Else
                         If CStr(iサービス種類) = Mid(fld.Name, 4, 2) Then
@@ -273,7 +273,7 @@ Partial Public Class c請求_月単位情報
                 ' 1's day count here. The next block must stay after this one so that it
                 ' overwrites them with period 2's count.
                 If 0 < InStr(fld.Name, "_給付単位_日割日数") Then
-                    If -1 = iサービス種類 OrElse Value(0) Is Nothing Then
+                    If -1 = iサービス種類 OrElse Value Is Nothing OrElse Value(0) Is Nothing Then
                         fld.SetValue(Me, Integer.MinValue)
                     Else
                         If CStr(iサービス種類) = Mid(fld.Name, 4, 2) Then
@@ -282,7 +282,7 @@ Partial Public Class c請求_月単位情報
                     End If
                 End If
                 If 0 < InStr(fld.Name, "_給付単位_日割日数_2") Then
-                    If -1 = iサービス種類 OrElse Value(1) Is Nothing Then
+                    If -1 = iサービス種類 OrElse Value Is Nothing OrElse Value(1) Is Nothing Then
                         fld.SetValue(Me, Integer.MinValue)
                     Else
                         If CStr(iサービス種類) = Mid(fld.Name, 4, 2) Then
