@@ -41,10 +41,13 @@ Public Class DataSourceComparer(Of T)
         Dim yvalobj As Object = yobj.GetValue(y, Nothing)
 
         Dim xval As IComparable = CType(xvalobj, IComparable)
-        ' Only x's value is checked: when it is Nothing the pair counts as equal, whatever y
-        ' holds.
+        ' When x's value is Nothing it sorts before any value; two Nothing values count as
+        ' equal.
         If xval Is Nothing Then
-            Return 0 '通常有り得ない
+            If yvalobj Is Nothing Then
+                Return 0 '通常有り得ない
+            End If
+            Return -1 * IIf(_Ascending, 1, -1)
         End If
 
         ' Flips the sign for descending order: CompareTo giving 1 returns -1.
