@@ -234,6 +234,7 @@ Public Class c吹き出し_画面_計画書_クライアント
                 Else
                     '現状
                     .grp保険外サービス.Visible = False
+                    .hist保険外サービス_名称._Myデータ取得または設定 = w0.対象_サービス事業所名
                 End If
             Else
                 .grp保険外サービス.Visible = True
