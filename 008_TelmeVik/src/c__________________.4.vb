@@ -1138,6 +1138,7 @@ Public Class c提供サービス計画書_訪問看護記録書Ⅰ : Inherits c�
 			IsUpdate = True
 			s_公費リスト更新()
 		End If
+		dlg.Dispose()
 	End Sub
 	Private Sub s_公費_編集Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 		With クライアントForm
@@ -1177,6 +1178,7 @@ Public Class c提供サービス計画書_訪問看護記録書Ⅰ : Inherits c�
 				IsUpdate = True
 				s_公費リスト更新()
 			End If
+			dlg.Dispose()
 		End With
 	End Sub
 	Private Sub s_公費_削除Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
