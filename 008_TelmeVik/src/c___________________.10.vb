@@ -86,6 +86,7 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
 
             ' Empty dates are dropped and the rest are kept in date order.
             Dim idx2 As Integer = -1
+            ReDim m月別表示_日付毎用List(-1)
             For Each work月別 As c一覧_実績_加減算_月別表示_日付毎用 In work日付毎List
                 If work月別 Is Nothing Then
                 Else
