@@ -557,7 +557,7 @@ Public Class c提供サービス計画書_訪問看護情報提供書
             .grp2_2服薬.Height = .Ttxt2_2服薬.Top + .Ttxt2_2服薬.Height + 10
             .grp2_3作業.Top = .grp2_2服薬.Top + .grp2_2服薬.Height
             .grp2_3作業.Height = .Ttxt2_3作業.Top + .Ttxt2_3作業.Height + 10
-            .grp2日常生活.Height = .grp2_1食生活他.Top + .grp2_3作業.Top + .grp2_3作業.Height + 10
+            .grp2日常生活.Height = .grp2_3作業.Top + .grp2_3作業.Height + 10
 
         End With
     End Sub
