@@ -389,7 +389,7 @@ Public Class c提供サービス計画書_通所リハビリ計画書
                 fieldKadaiTop = .gb本人及び家族の希望.Top + .gb本人及び家族の希望.Height + (tb間隔 \ 2)
             End If
 
-            .gb援助目標.Height = .gb解決すべき課題.Top + fieldKadaiTop + (tb間隔 \ 2)
+            .gb援助目標.Height = fieldKadaiTop + (tb間隔 \ 2)
 
         End With
 
