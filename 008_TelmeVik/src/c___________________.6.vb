@@ -140,6 +140,8 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
 				' A zero count leaves the cell blank instead of printing "計 0 件".
 				If a加算毎件数(i) <> 0 Then
 					.Text1 = "計 " & a加算毎件数(i) & " 件"
+				Else
+					.Text1 = ""
 				End If
 				.TextAlignH = en.印刷セル_テキスト印刷位置.センター
 				If i = 0 Then
