@@ -390,7 +390,7 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
 
         カテゴリ別共通リスト_Clicking(isCancel)
         If isCancel Then
-            If クライアントForm.MyBtn居宅._MyIs選択状態 = True Then
+            If クライアントForm.MyBtn居宅._MyIs選択状態 = False Then
                 With クライアントForm.MyBtn居宅
                     ._MyIs選択状態 = False
                     .Refresh()
