@@ -13,7 +13,9 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
                 ' it blank.
                 For Each i伝言 As cデータ_バイタル In New cFor(Of cデータ_バイタル)(Me.f_Findバイタル記録リスト(Me.利用者キャッシュ.PK_Key, , True), cFor(Of cデータ_バイタル).en処理順.最後から)
                     If "" <> i伝言.体温 Then
-                        Return String.Format("{0:#0.0}", i伝言.体温)
+                        Dim d体温 As Double
+                        If Double.TryParse(i伝言.体温, d体温) Then Return String.Format("{0:#0.0}", d体温)
+                        Return i伝言.体温
                     End If
                 Next
                 Return ""
@@ -80,9 +82,9 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
                 ' IIf evaluates both arguments, so 時間HM runs on 入浴時刻 even when 時間帯 is the one
                 ' used.
                 Dim i時刻 As String = IIf("" <> data.時間帯, data.時間帯, fc.d日付関係.時間HM(data.入浴時刻))
-                ' Any 入浴実施 containing 未実施 qualifies. The memo text up to its first vbCr then
+                ' An empty 入浴実施 or any 入浴実施 containing 未実施 qualifies. The memo text up to its first vbCr then
                 ' replaces the bathing method.
-                If 0 < InStr(data.入浴実施, "未実施") Then
+                If "" = data.入浴実施 OrElse 0 < InStr(data.入浴実施, "未実施") Then
                     ret = fc.s文字関係.Mid_半角文字数指定(fc.s文字関係.Mid_指定文字直前まで(data.メモ, vbCr), i文字数, is文末に三点リーダーあり) & vbCr & "未実施" & vbCr & i時刻
                 Else
                     ret = fc.s文字関係.Mid_半角文字数指定(data.入浴方法, i文字数, is文末に三点リーダーあり) & vbCr & "実施" & vbCr & i時刻
