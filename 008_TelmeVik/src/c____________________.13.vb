@@ -322,13 +322,13 @@ Public Class cデータ_月別利用者毎一覧_グリッド表示用
                         row_(u.課金コード & Const単価) = ""
                     End If
                     '集計
-                    row_(u.課金コード & Const金額) = u._金額
-                    ' A 居住日数 of zero or less leaves 個数 blank, and the grid then shows the amount
-                    ' without a day count.
+                    row_(u.課金コード & Const金額) = ToAllInt(row_(u.課金コード & Const金額).ToString) + u._金額
+                    ' A 居住日数 of zero or less adds nothing to 個数, which stays blank when no record
+                    ' has days, and the grid then shows the amount without a day count.
                     If u.居住日数 > 0 Then
-                        row_(u.課金コード & Const個数) = u.居住日数
+                        row_(u.課金コード & Const個数) = ToAllInt(row_(u.課金コード & Const個数).ToString) + u.居住日数
                     Else
-                        row_(u.課金コード & Const個数) = ""
+                        row_(u.課金コード & Const個数) = row_(u.課金コード & Const個数).ToString
                     End If
                 End If
                 sumKin += u._金額
