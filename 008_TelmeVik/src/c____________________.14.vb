@@ -241,8 +241,8 @@ Public Class c集金代行業者_汎用の集金代行会社
         ' folder is stripped. The bare name, extension included, must then be at most 20 bytes,
         ' e.g. 16 characters + ".txt".
         If "" = iファイル名 Then Return True
-        If 0 = InStrRev(iファイル名, ".") Then iファイル名 = iファイル名 & ".txt"
         If 0 < InStrRev(iファイル名, "\") Then iファイル名 = Mid(iファイル名, InStrRev(iファイル名, "\") + 1)
+        If 0 = InStrRev(iファイル名, ".") Then iファイル名 = iファイル名 & ".txt"
         If 20 < fc.s文字関係.ByteLengthFromString(iファイル名) Then
             MsgBox("ファイル名は『.txt』を含め20バイト以内で指定してください。 (" & fc.s文字関係.ByteLengthFromString(iファイル名) & " バイト)")
             Return False
