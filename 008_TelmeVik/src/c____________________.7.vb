@@ -23,6 +23,7 @@ Partial Public Class c日常業務_サービス提供_通所系日付別設定
         s_doおたより帳印刷(.表示利用者_リスト)
       End If
     End With
+    idlg.Dispose()
     idlg = Nothing
   End Sub
 
