@@ -646,7 +646,7 @@ Partial Public Class cデータ_サービス計画_サービス利用申込み
         fixNam = fixNam & m印刷処理.ConvertSecretString(PropIni.PrintOption個人情報印刷抑止_計画書_アセスメント等, kaigo.yubinNo & " " & kaigo.jusyo, 0)
 
         ' This array is not padded, so only fixStr(1) is read unconditionally. The second line
-        ' prints only when UBound exceeds 2, which adds 40 to the cursor and enlarges the row to
+        ' prints only when UBound is at least 2, which adds 40 to the cursor and enlarges the row to
         ' 90.
         fixStr = m印刷処理.MakeSentence(fixNam, 32, vbCrLf, False)
 
@@ -658,7 +658,7 @@ Partial Public Class cデータ_サービス計画_サービス利用申込み
             ' The first address line is appended to the text the copy carried, not assigned over
             ' it.
             .Text1 = .Text1 & fixStr(1)
-            If UBound(fixStr) > 2 Then
+            If UBound(fixStr) >= 2 Then
                 .Text2 = "　　　     " & fixStr(2)
                 .height = 90
                 高さ基準変数 = 高さ基準変数 + 40
