@@ -81,9 +81,9 @@ Public Class c居宅療養管理指導計画書_訪問記録簿
             l_旧行Ctl.Dispose()
         Next
 
-        ' 行データ_リスト is reached through the class, not through mData. When it is empty, four blank
-        ' rows are shown so a new log has space to fill in.
-        If cデータ_居宅療養管理指導計画書_訪問記録簿.行データ_リスト.Count = 0 Then
+        ' When mData's 行データ_リスト is empty, four blank rows are shown so a new log has space to
+        ' fill in.
+        If Me.mData.行データ_リスト.Count = 0 Then
             For i As Integer = 1 To 4
                 Dim l_クライアント行Ctl As New My居宅療養管理指導_訪問記録簿
                 AddHandle行Ctl(l_クライアント行Ctl)
@@ -93,7 +93,7 @@ Public Class c居宅療養管理指導計画書_訪問記録簿
                 Me.クライアントForm.Pnl行.Controls.Add(l_クライアント行Ctl)
             Next
         Else
-            For Each l_クライアント行 As cデータ_居宅療養管理指導計画書_訪問記録簿_行 In cデータ_居宅療養管理指導計画書_訪問記録簿.行データ_リスト
+            For Each l_クライアント行 As cデータ_居宅療養管理指導計画書_訪問記録簿_行 In Me.mData.行データ_リスト
                 Dim l_クライアント行Ctl As New My居宅療養管理指導_訪問記録簿
                 AddHandle行Ctl(l_クライアント行Ctl)
                 Get行データ(l_クライアント行, l_クライアント行Ctl)
@@ -121,7 +121,7 @@ Public Class c居宅療養管理指導計画書_訪問記録簿
 
         ' A new list replaces the old one, so rows deleted on screen are left out. Saved order
         ' follows Pnl行.Controls order.
-        cデータ_居宅療養管理指導計画書_訪問記録簿.行データ_リスト = New System.Collections.Generic.List(Of cデータ_居宅療養管理指導計画書_訪問記録簿_行)
+        Me.mData.行データ_リスト = New System.Collections.Generic.List(Of cデータ_居宅療養管理指導計画書_訪問記録簿_行)
         ' Each control in Pnl行 is cast to the row type, so Pnl行 must hold row controls only.
         For Each l_クライアント行Ctl As My居宅療養管理指導_訪問記録簿 In Me.クライアントForm.Pnl行.Controls
             Dim l_クライアント行 As New cデータ_居宅療養管理指導計画書_訪問記録簿_行
@@ -130,7 +130,7 @@ Public Class c居宅療養管理指導計画書_訪問記録簿
             With l_クライアント行
                 If isNullDate(.訪問日) AndAlso "" = .健康状態 & .動作 & .食欲 & .排泄状態 & .皮膚状態 & .睡眠 & .特記事項 & .服薬状況 & .服薬指導 & .保管状況 & .指導事項 Then Continue For
             End With
-            cデータ_居宅療養管理指導計画書_訪問記録簿.行データ_リスト.Add(l_クライアント行)
+            Me.mData.行データ_リスト.Add(l_クライアント行)
         Next
 
         Return bln正常終了

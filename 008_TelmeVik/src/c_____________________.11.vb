@@ -21,10 +21,10 @@ Public Class cデータ_居宅療養管理指導計画書_訪問記録簿
 
 
     ''' <summary>
-    ''' This list is Shared, so one list serves every instance. Each LoadData replaces it, and
-    ''' SaveData_Ado and PrintKeikakusyo work on whatever was loaded last.
+    ''' Each instance holds its own list. LoadData replaces it, and SaveData_Ado and
+    ''' PrintKeikakusyo work on the rows of this instance.
     ''' </summary>
-    Public Shared 行データ_リスト As List(Of cデータ_居宅療養管理指導計画書_訪問記録簿_行)
+    Public 行データ_リスト As List(Of cデータ_居宅療養管理指導計画書_訪問記録簿_行)
 
     Private mSqlText As String
 
@@ -202,7 +202,7 @@ Public Class cデータ_居宅療養管理指導計画書_訪問記録簿
         GyoNo = 0
 
         ' With no visits, the log still prints four blank visit blocks. These rows are added
-        ' to the shared list, so a later save sees them, but their unset FK_利用者 keeps them
+        ' to the list, so a later save sees them, but their unset FK_利用者 keeps them
         ' from being inserted.
         If 行データ_リスト.Count = 0 Then
             For i As Integer = 1 To 4
