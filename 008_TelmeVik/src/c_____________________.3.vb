@@ -29,10 +29,10 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護指示�
         ' This first cell is the template that every later cell is copied from.
         pdC = New c印刷_Cell
         pdList.Add(pdC)
-        ' Only the first item's body is checked, and it must have at least two elements because no
-        ' resize is done before this index. When the marker matches, every row is drawn two lines
+        ' Only the first item's body is checked; an empty list or a body with fewer than two
+        ' elements carries no marker. When the marker matches, every row is drawn two lines
         ' high and the first column's first body line is left blank.
-        If StrList(0).本文(1) = "dummy" Then
+        If StrList.Count > 0 AndAlso StrList(0).本文.Length > 1 AndAlso StrList(0).本文(1) = "dummy" Then
             TureruNow = True
         End If
         ' Items are taken in groups of five, one table row per group. Items beyond the last full
