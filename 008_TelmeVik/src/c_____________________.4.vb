@@ -368,7 +368,7 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護指示�
         With pd
             sサイズ = ""
             If 留置カテーテル Then sサイズ = 留置カテーテル_サイズ
-            .Text1 = "８．留置カテーテル（部位 " & Mid(ドレーン_部位 & fc.s文字関係.RepeatString(10, "  "), 1, 10) & " サイズ " & Mid(sサイズ & fc.s文字関係.RepeatString(5, "  "), 1, 5) & "、"
+            .Text1 = "８．留置カテーテル（部位 " & Mid(If(留置カテーテル, ドレーン_部位, "") & fc.s文字関係.RepeatString(10, "  "), 1, 10) & " サイズ " & Mid(sサイズ & fc.s文字関係.RepeatString(5, "  "), 1, 5) & "、"
             If 留置カテーテル AndAlso 0 <> Null2Int(留置カテーテル_交換頻度) Then
                 .Text1 &= Mid(Null2Int(留置カテーテル_交換頻度) & fc.s文字関係.RepeatString(2, "  "), 1, 2) & "日に１回交換）"
             Else
