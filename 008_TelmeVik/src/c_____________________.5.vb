@@ -61,7 +61,7 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護指示�
             If PropIni.訪問看護計画報告_指示書の発行元医師情報は印刷しない Then
                 .Text1 = ""
             End If
-            If Len(主治医_病院名2) > 4 Then
+            If Len(主治医_病院名1) > 4 Then
                 .FontSet(8, "ＭＳ ゴシック", False)
             End If
             .top = .top
@@ -401,7 +401,7 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護指示�
 
         Dim iPage As Integer
         Dim Int書き込み可能行数_当該Page As Integer = Int書き込み可能行数(Page数)
-        Dim Int書き込み可能行数_次Page As Integer = Int書き込み可能行数(Page数 + 1)
+        Dim Int書き込み可能行数_次Page As Integer = Math.Max(0, Me.Int2ページ目以降行数)
         Dim GyoList As List(Of List(Of m印刷処理.c複数行)) = m印刷処理.f_Make看護計画書_薬剤などXXリスト_改ページ対応(iGyoList, Page数, Int書き込み可能行数_当該Page, Int書き込み可能行数_次Page, 項目数)
 
         iPage = 0
@@ -447,8 +447,8 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護指示�
                 For Each tGyoList As List(Of m印刷処理.c複数行) In gg '行ごとのリスト
                     ip += 1
                     '行リスト・・1行
-                    For iPage = 0 To tGyoList.Count - 1 Step 項目数
-                        Int1ページ目書き込み行 += tGyoList(iPage).行数
+                    For iItem As Integer = 0 To tGyoList.Count - 1 Step 項目数
+                        Int1ページ目書き込み行 += tGyoList(iItem).行数
                     Next
                     '見出し
                     top = RefTop
