@@ -35,7 +35,7 @@ ByRef RefTop As Integer, ByVal StrList As List(Of m印刷処理.c複数行), ByV
         pdList.Add(Cell1)
         ' A first 本文 line of "dummy" blanks only the 薬剤名 column text in every row. The other four
         ' columns and all frames still print.
-        If StrList(0).本文(1) = "dummy" Then i外枠表示しない = True
+        If StrList(0).本文.Length > 1 AndAlso StrList(0).本文(1) = "dummy" Then i外枠表示しない = True
         ' Steps one row at a time. For example, 10 entries give inn = 0 and 5.
         For inn = 0 To StrList.Count - 5 Step 5
             ' The gray header row prints only on the first row. The flag is set after the 備考
