@@ -52,8 +52,8 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護指示�
 
             For Each subDataItem In item
                 p += 1
-                ' This adds iGoukeiGyosu for each item, whatever the item's own size.
-                Int1ページ目書き込み行 += iGoukeiGyosu
+                ' This adds iGoukeiGyosu once per page chunk, on its first item.
+                If p = 1 Then Int1ページ目書き込み行 += iGoukeiGyosu
                 ' ppp tells the callee which page chunk the item belongs to.
                 PrintShizisyoBody4(ppp, printDataList, RefTop, subDataItem, p, printWidth, ioBottom)
             Next
