@@ -492,7 +492,7 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護指示�
         ReDim Preserve t2.本文(t2.行数)
 
         If "" = t2.本文(t2.本文.Length - 1) Then
-            ReDim Preserve t2.本文(t2.本文.Length - 1)
+            ReDim Preserve t2.本文(t2.本文.Length - 2)
         End If
         T1.Add(t2)
         tList.Add(T1)
