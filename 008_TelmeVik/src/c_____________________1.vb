@@ -133,7 +133,7 @@ Public Class cデータ_提供サービス計画書_利用者状況記録1
 
     ''' <summary>
     ''' Lines already used on the current page. It is reset to 0 on each page break and read by
-    ''' Int書き込み可能行数 to size the space left. It starts at 0 only when the object is created.
+    ''' Int書き込み可能行数 to size the space left. It is set to 0 at the start of each PrintKeikakusyo call.
     ''' </summary>
     Dim Int1ページ目書き込み行 As Integer = 0
     ''' <summary>
@@ -168,6 +168,7 @@ Public Class cデータ_提供サービス計画書_利用者状況記録1
         ReDim LineWidth(0)
         maxLine = 0
         i = 0
+        Int1ページ目書き込み行 = 0
 
         List01_見出し = New List(Of m印刷処理.c複数行)
         LineData = New m印刷処理.c複数行
