@@ -1965,7 +1965,7 @@ Public Class cデータ_提供サービス計画書_訪問看護記録書Ⅰ
             strList = MakeSentence(バイタル_メモ, 14 * 2, vbCrLf, False)
             ' The memo wraps at 28 half-width characters. Only elements 1 to 3 are printed, and
             ' any further lines are dropped.
-            If 2 < strList.Length Then
+            If 1 < strList.Length Then
                 'n文字目
                 p.top = .top + 1 * 10
                 p.Text1 = strList(1)
@@ -2915,6 +2915,7 @@ Public Class cデータ_提供サービス計画書_訪問看護記録書Ⅰ
         If f_ChangePage_複数行対応でない項目(kaigyo, Me.Int1ページ目書き込み行, printDataList, ThisBlockPdList, RefTop, Page数) Then
             ' A break also resets RefTop to 200, like the break path inside the check.
             RefTop = 200
+            Me.Int1ページ目書き込み行 = 0
         Else
             Me.Int1ページ目書き込み行 = sav1Int1ページ目書き込み行
         End If
