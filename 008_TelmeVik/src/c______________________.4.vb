@@ -283,7 +283,8 @@ Public Class c予定管理_提供モード_利用者_事業者別_一覧
 
 
         SelRet = create一覧表示_データリスト(.GetString("利用者"), .GetString("FK_サービス提供事業所番号"), .GetString("サービス種類コード"))
-        If "" = SelRet.内部キー_FK_事業者 AndAlso "" = SelRet.内部キー_FK_利用者 Then
+        Dim Is新規 As Boolean = ("" = SelRet.内部キー_FK_事業者 AndAlso "" = SelRet.内部キー_FK_利用者)
+        If Is新規 Then
           ' Active月Adr starts at -1, so the first new row gets index 0.
           Active月Adr += 1
 
@@ -335,7 +336,7 @@ Public Class c予定管理_提供モード_利用者_事業者別_一覧
           SelRet.内部キー_実績単位数TBL_更新キー = .GetString("計画単位数TBL_更新キー")
         End If
 
-        m一覧表示_データリスト.Add(SelRet)
+        If Is新規 Then m一覧表示_データリスト.Add(SelRet)
 
         .MoveNext()
       Loop
@@ -554,9 +555,9 @@ Public Class c予定管理_提供モード_利用者_事業者別_一覧
     Call Me.Reload画面上のリスト(True)
   End Sub
   Private Sub クライアントForm_一覧リストCheckBoxClick(ByVal Index As Integer, ByRef obj As c一覧ComboData)
-    If Index < 0 OrElse Index >= Me.一覧データリスト.Count Then Return
+    If Index < 0 OrElse Index >= 表示データリスト.Count Then Return
 
-    Dim keys As String = Me.一覧データリスト(Index).内部キー_実績単位数TBL_更新キー
+    Dim keys As String = 表示データリスト(Index).内部キー_実績単位数TBL_更新キー
     Debug.Print("key=" & keys)
 
     Dim RiyosyaAdo As cAdo
@@ -567,7 +568,7 @@ Public Class c予定管理_提供モード_利用者_事業者別_一覧
     Try
       With RiyosyaAdo
         ' Single quotes are doubled so the key stays a valid SQL literal.
-        .GetRs_Update("T_予定管理_単位数管理", $"[更新キー] = '{Replace(Me.一覧データリスト(Index).内部キー_実績単位数TBL_更新キー, "'", "''")}'")
+        .GetRs_Update("T_予定管理_単位数管理", $"[更新キー] = '{Replace(表示データリスト(Index).内部キー_実績単位数TBL_更新キー, "'", "''")}'")
         If Not RiyosyaAdo.EOF Then
           .SetBoolean("プラン受取", obj.IsChecked)
           .Update()
