@@ -307,11 +307,13 @@ Public Class cデータ_提供サービス計画書_訪問看護情報提供書
             ' piece and are never split across pages.
             Me.Int1ページ目書き込み行 += 5
             f_ChangePageResult = Me.f_ChangePage_複数行対応でない項目(Me.Int1ページ目書き込み行, printDataList, ThisBlockPdList, RefTop, Int現在の行数)
+            If f_ChangePageResult Then Me.Int1ページ目書き込み行 += 5
             Me.m_Print固定行_市町村宛(printDataList, RefTop, printWidth, kd)
 
             currentReftop = RefTop '現在の位置を確保
             Me.Int1ページ目書き込み行 += 2
             f_ChangePageResult = Me.f_ChangePage_複数行対応でない項目(Me.Int1ページ目書き込み行, printDataList, ThisBlockPdList, RefTop, Int現在の行数)
+            If f_ChangePageResult Then Me.Int1ページ目書き込み行 += 2
             Me.m_Print要介護度(printDataList, RefTop, printWidth, kd)
 
             iGyoList = New List(Of List(Of m印刷処理.c複数行))()
@@ -376,12 +378,14 @@ Public Class cデータ_提供サービス計画書_訪問看護情報提供書
             currentReftop = RefTop '現在の位置を確保
             Me.Int1ページ目書き込み行 += 2
             f_ChangePageResult = Me.f_ChangePage_複数行対応でない項目(Me.Int1ページ目書き込み行, printDataList, ThisBlockPdList, RefTop, Int現在の行数)
+            If f_ChangePageResult Then Me.Int1ページ目書き込み行 += 2
             Me.m_Print要介護度(printDataList, RefTop, printWidth, kd)
         End If
         '5****************************************************
         currentReftop = RefTop '現在の位置を確保
         Me.Int1ページ目書き込み行 += 2
         f_ChangePageResult = Me.f_ChangePage_複数行対応でない項目(Me.Int1ページ目書き込み行, printDataList, ThisBlockPdList, RefTop, Int現在の行数)
+        If f_ChangePageResult Then Me.Int1ページ目書き込み行 += 2
         Me.m_Print訪問日数(printDataList, RefTop, printWidth, kd)
 
         '*****************************************************
