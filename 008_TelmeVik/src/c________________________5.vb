@@ -882,7 +882,7 @@ Public Class cデータ_包括的自立支援プログラム_ケアチェック�
             .FontName = "ＭＳ ゴシック"
             .TextAlignH = en.印刷セル_テキスト印刷位置.左寄せ
             .Fontsize = 10
-            .height = 35
+            .height = ((高さ + 10) * 11 - 10) \ 16
             .top = WK + 80 + (高さ * HM3) + 90
             ' 540 + 80 + 120 = 740 is where the detail column starts, and the extra 10 indents the
             ' text inside its frame.
