@@ -190,8 +190,8 @@ Partial Public Class cデータ_サービス計画_提供サービス計画書_�
     End Function
 
     ''' <summary>
-    ''' Setting an empty fraction when the field has a dot clears the whole field, integer part
-    ''' included, e.g. "165.5" becomes "". With no dot, "165" set to "3" becomes "165.3", and an
+    ''' Setting an empty fraction when the field has a dot removes the dot and the fraction and
+    ''' keeps the integer part, e.g. "165.5" becomes "165". With no dot, "165" set to "3" becomes "165.3", and an
     ''' empty value leaves the field unchanged.
     ''' </summary>
     Private Sub Set小数(ByRef m変数 As String, ByVal value As String)
@@ -199,7 +199,7 @@ Partial Public Class cデータ_サービス計画_提供サービス計画書_�
         Dim dot As Integer = wStr.IndexOf(".")
         If -1 < dot Then
             If value = "" Then
-                m変数 = ""
+                m変数 = wStr.Substring(0, dot)
             Else
                 m変数 = wStr.Substring(0, dot) & "." & value
             End If
