@@ -55,7 +55,7 @@ Public Class c提供サービス計画書_基本情報_通所介護計画書
     ''' </summary>
     Public Overrides Sub Click_削除ボタン(ByVal sender As Object, ByVal e As System.EventArgs)
         If is機能訓練計画書が存在し記録も存在する() Then
-            If MsgBox("機能訓練記録が存在します。続行しますか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question) = MsgBoxResult.No Then
+            If MsgBox("機能訓練記録が存在します。続行しますか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.No Then
                 Return
             End If
         End If
