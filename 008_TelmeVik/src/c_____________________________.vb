@@ -46,6 +46,7 @@ Public Class c実績管理_小規模多機能_加算設定と表示
         m全体ページ数 = 0
         '------------------------------------------------
 
+        Selectedサービス種類 = selectedサービス種類ボタン番号()
         wid利用者名 = 240
         wid月日 = 140
         wid開始終了 = 200
@@ -1201,6 +1202,7 @@ Public Class c実績管理_小規模多機能_加算設定と表示
             ' This must be set before createRiyosyaList, which loads the month from this field.
             mクリック直前_Cmb対象年月日 = mFirstCare_共通情報.Selected付帯サービス_基準年月日
 
+            setCombo加減算()
             createRiyosyaList()
 
             Dim d対象日 As Date = fc.d日付関係.月初(mFirstCare_共通情報.Selected付帯サービス_基準年月日)
@@ -2064,10 +2066,12 @@ Public Class c実績管理_小規模多機能_加算設定と表示
                     Else
                         ' Cancelling the dialog returns before any label, record or user is
                         ' changed.
+                        dlg.Dispose()
                         Return
                     End If
 
                 End With
+                dlg.Dispose()
 
 
         End Select
@@ -2162,12 +2166,18 @@ Public Class c実績管理_小規模多機能_加算設定と表示
     ''' <summary>
     ''' Applies the option to the given row, then copies the resulting service code, name and add-on
     ''' fields to every all-users entry with the same service type and user. Those entries are
-    ''' flagged Is更新あり so that InvokeSaveData writes them. The return value is isSet passed straight
-    ''' through.
+    ''' flagged Is更新あり so that InvokeSaveData writes them. The return value is False when the option
+    ''' could not be applied, otherwise isSet.
     ''' </summary>
     Private Function set加減算オプション(ByRef o一覧利用者データ As c一覧_実績_加減算_FK_利用者ごとの月別, ByVal i加減算コード As String, ByVal isSet As Boolean) As Boolean
 
+        Dim Is更新あり_前 As Boolean = o一覧利用者データ.Is更新あり
+        o一覧利用者データ.Is更新あり = False
         o一覧利用者データ.Do加減算オプション設定(i加減算コード, isSet)
+        If Not o一覧利用者データ.Is更新あり Then
+            o一覧利用者データ.Is更新あり = Is更新あり_前
+            Return False
+        End If
 
 
         Dim i利用者データ As c一覧_実績_加減算_FK_利用者ごとの月別
@@ -2978,6 +2988,8 @@ Public Class c実績管理_小規模多機能_加算設定と表示
 
         End Try
         mCashManager.自動キャッシュ更新()
+
+        If Not DestAdoObjection Then Return False
 
         SetForm保存ボタン(False)
 
