@@ -332,9 +332,10 @@ Partial Public Class cデータ_サービス計画_提供サービス計画書_�
     End Function
 
     Public Overrides Function SaveData_Ado(ByVal adoObj As cAdo, ByVal isNew As Boolean) As Boolean
-        ' A deleted item that was never stored has no row to remove, so it just reports success.
+        ' A deleted item that was never stored, or is being saved as new, has no row to remove, so it
+        ' just reports success.
         If Me.m削除 Then
-            If Me.更新キー = "" Then Return True
+            If isNew OrElse Me.更新キー = "" Then Return True
             ' Doubling single quotes keeps a quote inside 更新キー from ending the SQL literal.
             adoObj.GetRs_Update(Me.SQL_TblName, String.Format("[更新キー] = '{0}'", Replace(Me.更新キー, "'", "''")))
             Return MyBase.DeleteData_Ado(adoObj)
