@@ -167,6 +167,7 @@ Public Class cデータ_サービス計画_提供サービス計画書_福祉用
             Me.myList.Add(dt)
         Next
 
+        ret = True
         Return ret
     End Function
 
