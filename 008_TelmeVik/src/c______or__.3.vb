@@ -50,6 +50,9 @@ Partial Public Class c画面_国保連or包括
                 is請求計算成功 = False
             Else
                 is請求計算成功 = Me.write請求CSV
+                If is請求計算成功 = False Then
+                    Exit Sub
+                End If
                 Me.クライアントForm.btn請求データ印刷_様式.Enabled = True
                 Me.クライアントForm.btn請求データ印刷_一覧.Enabled = True
                 Me.クライアントForm.grp請求データ出力先の状態.Enabled = True
@@ -213,6 +216,7 @@ Partial Public Class c画面_国保連or包括
         m請求計算結果_利用者リスト = New List(Of c請求_利用者情報)
         m請求計算エラー_利用者リスト = New List(Of cデータ_請求手順_利用者別)
         m国保連データ_リスト = New List(Of cデータ_請求_国保連)
+        請求計算エラーメッセージ_リスト = New List(Of String)
         Dim dlg As d請求計算_進行状況 = Nothing
         Dim is終了OK As Boolean = False
         Try
@@ -303,8 +307,6 @@ Partial Public Class c画面_国保連or包括
                 cV4_データ_様式_共通.Add利用者氏名_被保険者番号_対応表(.保険者番号, .被保険者番号, .氏名)
             End With
         Next
-
-        請求計算エラーメッセージ_リスト = New List(Of String)
 
         With dlg.pbar進行状況
             .Value = .Minimum
