@@ -33,6 +33,7 @@ Partial Public Class c画面_国保連or包括
                 ' dialog; cancelling empties them so earlier picks are not output later.
                 d給付管理票の結合1.三月以前分_でんそう君用_計画費や明細書_リスト = New List(Of String)
                 d給付管理票の結合1.三月以前_給付管理データ_ファイル名_リスト = New List(Of String)
+                f.Dispose()
                 Exit Sub
         End Select
 
@@ -51,6 +52,7 @@ Partial Public Class c画面_国保連or包括
         ElseIf f.radioでんそう君ソフトへ引き継ぎ.Checked = True Then
             クライアントForm.radioでんそう君ソフトへ引き継ぎ.Checked = True
         End If
+        f.Dispose()
 
         ' sender is Nothing when called directly, so the cast runs only for a real click.
         If mIs包括支援_データ出力 = False AndAlso sender IsNot Nothing Then
