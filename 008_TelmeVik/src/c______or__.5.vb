@@ -428,6 +428,10 @@ Partial Public Class c画面_国保連or包括
             For Each d伝送 As String In フォルダ名
                 If "" = d伝送 Then Continue For
 
+                ext第二 = 0
+                ext第一 = 0
+                is国保連伝送データだけ存在した = False
+
                 Dim is存在した As Boolean = False
                 For Each d伝送データ As c画面_国保連or包括.c伝送データ_フォーマット In m伝送データ_リスト
 
