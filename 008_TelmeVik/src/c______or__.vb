@@ -496,7 +496,7 @@ Partial Public Class c画面_国保連or包括
             Else
                 .radio個別.Checked = True
             End If
-            .MySelectYomi1.Enabled = .radio個別.Enabled
+            .MySelectYomi1.Enabled = .radio個別.Checked
 
             Dim isOldIgnoreCombo As Boolean = mIsIgnoreComboEvent
             ' Selecting the job's month must not trigger the month-change handler, which would
