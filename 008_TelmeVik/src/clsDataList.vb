@@ -114,8 +114,8 @@ Public Class cCashList
 		Dim iKeyのワイルドカード As String
 		Dim d As Date = fc.d日付関係.西暦YM_Int2Date月初(i年月YYYYMM_Int)
 		' Builds "FK_year-MM-*" with the month padded to two digits. For example, FK "A01",
-		' year 2024 and month 3 give "A01_2024-03-*". iFK_利用者 is not upper-cased here.
-		iKeyのワイルドカード = String.Format("{0}_{1}-{2:D2}-*", iFK_利用者, fc.d日付関係.西暦Y_Int(d), fc.d日付関係.西暦M_Int(d))
+		' year 2024 and month 3 give "A01_2024-03-*". iFK_利用者 is upper-cased here.
+		iKeyのワイルドカード = String.Format("{0}_{1}-{2:D2}-*", UCase(iFK_利用者), fc.d日付関係.西暦Y_Int(d), fc.d日付関係.西暦M_Int(d))
 		Return GetCashデータ_リスト(iKeyのワイルドカード)
 	End Function
 
