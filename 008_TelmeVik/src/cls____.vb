@@ -144,6 +144,7 @@ Partial Public Class c請求_利用者情報
                         Else
                             L1.Add(x)
                         End If
+                        Exit For
                     End If
                 Next
 
