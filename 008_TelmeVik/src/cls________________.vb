@@ -58,12 +58,12 @@ Public Class cデータ_利用者_スケジュール情報
         ' The end is the last moment of the final month, so whole months are covered.
         Dim d対象年月_終了 As Date = fc.d日付関係.月末_最終時間(fc.d日付関係.西暦YM_Int2Date月初(i対象年月_終了))
 
-        init(d対象年月_開始, d対象年月_終了, intサービス種類, True)
+        init(d対象年月_開始, d対象年月_終了, intサービス種類, is提供票月間データは読み込まない)
     End Sub
 
     Public Sub New(ByVal i対象年月日_開始 As DateTime, ByVal i対象年月日_終了 As DateTime, Optional intサービス種類 As Integer = 0, Optional ByVal is提供票月間データは読み込まない As Boolean = False)
 
-        init(i対象年月日_開始, i対象年月日_終了, intサービス種類, True)
+        init(i対象年月日_開始, i対象年月日_終了, intサービス種類, is提供票月間データは読み込まない)
     End Sub
 
     Private Sub init( _
