@@ -928,7 +928,7 @@ Partial Public Class cデータ_提供サービス計画書_訪問看護記録�
         CellLine = New List(Of m印刷処理.c複数行)
         c0 = New m印刷処理.c複数行
         c0.見出し = m印刷処理.MakeSentence("処置内容", 2, vbCrLf, False)
-        c0.本文 = mBrivariaModule.行指定MakeSentence(記録事項_人体図部分_処置内容, 36, 15)
+        c0.本文 = mBrivariaModule.行指定MakeSentence(記録事項_人体図部分_処置内容, 35, 15)
         ReDim Preserve c0.見出し(c0.行数)
         ReDim Preserve c0.本文(c0.行数)
         CellLine.Add(c0)
