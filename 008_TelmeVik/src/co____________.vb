@@ -92,12 +92,14 @@ Partial Public Class c医療_請求_利用者情報
 
     Private Sub Get期間内の開始日終了日(ByVal i対象年月 As Date, ByVal i開始日 As Date, ByVal i終了日 As Date, ByRef o月内_開始日 As Integer, ByRef o月内_終了日 As Integer)
 
-        ' Both outputs stay 0 unless the start or end date falls in the target month.
+        ' Both outputs stay 0 unless the period overlaps the target month.
         o月内_開始日 = 0
         o月内_終了日 = 0
 
         If (fc.d日付関係.西暦YM_Int(i対象年月) <> fc.d日付関係.西暦YM_Int(i開始日)) And _
-            (fc.d日付関係.西暦YM_Int(i対象年月) <> fc.d日付関係.西暦YM_Int(i終了日)) Then
+            (fc.d日付関係.西暦YM_Int(i対象年月) <> fc.d日付関係.西暦YM_Int(i終了日)) And _
+            ((fc.d日付関係.西暦YM_Int(i終了日) < fc.d日付関係.西暦YM_Int(i対象年月)) Or _
+             (fc.d日付関係.西暦YM_Int(i開始日) > fc.d日付関係.西暦YM_Int(i対象年月))) Then
             Exit Sub
         End If
 
