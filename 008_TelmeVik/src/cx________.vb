@@ -275,7 +275,7 @@ Partial Public Class c登録_事業所画面
 		Return en.XXリスト表示.事業所情報リスト
 	End Function
 	
-	Private Sub Isサービス種類エラーチェック_Welnolio(ByRef errMsg As List(Of String), ByVal wMsgPtn As String, ByVal wServiceName As String, ByVal syurui As Integer)
+	Private Sub Isサービス種類エラーチェック_Welnolio(ByRef errMsg As List(Of String), ByVal wMsgPtn As String, ByVal wServiceName As String, ByRef syurui As Integer)
 		
 		With mData
 			
