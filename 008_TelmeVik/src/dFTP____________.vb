@@ -42,7 +42,7 @@ Public Class dFTP自動バージョンアップ実行
         Dim メッセージ中 As String = My.Computer.FileSystem.ReadAllText(パスmessageTxt, System.Text.Encoding.Default)
 
         '文字列を行で分ける
-        Dim KB_aryDIR() As String = Split(Replace(メッセージ中, vbLf, vbCr), vbCr)
+        Dim KB_aryDIR() As String = Split(Replace(Replace(メッセージ中, vbCrLf, vbCr), vbLf, vbCr), vbCr)
 
         '行がない場合、処理を抜ける
         If KB_aryDIR Is Nothing OrElse KB_aryDIR.Length = 0 Then Exit Sub
