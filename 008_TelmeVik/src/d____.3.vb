@@ -456,6 +456,12 @@ Public Class d外出外泊
         If is外出() Then
             date外出日付._My日付 = CDate(fc.d日付関係.西暦YMD(fc.d日付関係.当日()))
             time外出_開始時間.TextBox1.Text = fc.d日付関係.時間HM(fc.d日付関係.当日(), False)
+        ElseIf is受診() Then
+            MyDate1._My日付 = CDate(fc.d日付関係.西暦YMD(fc.d日付関係.当日()))
+            MyTime1.TextBox1.Text = fc.d日付関係.時間HM(fc.d日付関係.当日(), False)
+        ElseIf is面会() Then
+            MyDate2._My日付 = CDate(fc.d日付関係.西暦YMD(fc.d日付関係.当日()))
+            MyTime3.TextBox1.Text = fc.d日付関係.時間HM(fc.d日付関係.当日(), False)
         Else
             date外泊_開始日付._My日付 = CDate(fc.d日付関係.西暦YMD(fc.d日付関係.当日()))
             time外泊_開始時間.TextBox1.Text = fc.d日付関係.時間HM(fc.d日付関係.当日(), False)
@@ -471,6 +477,12 @@ Public Class d外出外泊
         If is外出() Then
             date外出日付._My日付 = CDate(fc.d日付関係.西暦YMD(fc.d日付関係.当日()))
             time外出_終了時間.TextBox1.Text = fc.d日付関係.時間HM(fc.d日付関係.当日(), False)
+        ElseIf is受診() Then
+            MyDate1._My日付 = CDate(fc.d日付関係.西暦YMD(fc.d日付関係.当日()))
+            MyTime2.TextBox1.Text = fc.d日付関係.時間HM(fc.d日付関係.当日(), False)
+        ElseIf is面会() Then
+            MyDate2._My日付 = CDate(fc.d日付関係.西暦YMD(fc.d日付関係.当日()))
+            MyTime4.TextBox1.Text = fc.d日付関係.時間HM(fc.d日付関係.当日(), False)
         Else
             date外泊_終了日付._My日付 = CDate(fc.d日付関係.西暦YMD(fc.d日付関係.当日()))
             time外泊_終了時間.TextBox1.Text = fc.d日付関係.時間HM(fc.d日付関係.当日(), False)
