@@ -586,7 +586,7 @@ Public Class dログイン
     End Sub
 
     Private Sub makeComboログインユーザー名()
-        ' Any error is swallowed; the user list stays as far as it was filled.
+        ' Any error is shown in a message; the user list stays as far as it was filled.
         Try
             With cmbユーザ名
                 With .Items
@@ -611,6 +611,7 @@ Public Class dログイン
                 End With
             End With
         Catch ex As Exception
+            MsgBox("ユーザー名の取得に失敗しました。" & vbCr & "詳細：" & ex.Message)
         End Try
     End Sub
 
