@@ -333,9 +333,9 @@ Public Class dバイタル_利用者
         '体温
         '-------------------------------
 
-        For i As Double = CDbl(体温_基準_上限値) To CDbl(体温_基準_下限値) Step -0.1
+        For i As Integer = CInt(Math.Round(CDbl(体温_基準_上限値) * 10)) To CInt(Math.Round(CDbl(体温_基準_下限値) * 10)) Step -1
             ' "00.0" pads to two integer digits, so 9.5 shows as "09.5" and 36.9 as "36.9".
-            cmb体温.Items.Add(Format(i, "00.0"))
+            cmb体温.Items.Add(Format(i / 10, "00.0"))
         Next
 
         '酸素
