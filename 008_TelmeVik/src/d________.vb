@@ -15,7 +15,9 @@ Public Class d連絡票_ロゴ変更
             fc.fファイル関係.フォルダを作成(fc.aシステム関係.実行時のEXEパス & "\連絡票ロゴ")
         End If
         ' The copy is always named logo.bmp, whether the chosen file was .bmp or .jpg.
-        fc.fファイル関係.ファイルを複写(Me._FileName, fc.aシステム関係.実行時のEXEパス & "\連絡票ロゴ\logo.bmp")
+        If Not String.IsNullOrEmpty(Me._FileName) Then
+            fc.fファイル関係.ファイルを複写(Me._FileName, fc.aシステム関係.実行時のEXEパス & "\連絡票ロゴ\logo.bmp")
+        End If
 
     End Sub
 
@@ -58,6 +60,7 @@ Public Class d連絡票_ロゴ変更
             g.DrawString("未設定", f, System.Drawing.Brushes.Black, 40.0F, 60.0F)     '文字描画
 
             g.Dispose() 'Graphicsオブジェクトを破棄
+            f.Dispose()
 
             Me.PictureBox1.BackColor = Color.White
         End If
@@ -77,12 +80,17 @@ Public Class d連絡票_ロゴ変更
 
                 Dim pLogo As New Bitmap(.FileName)
 
+                If Me.PictureBox2.Image IsNot Nothing Then Me.PictureBox2.Image.Dispose()
                 Me.PictureBox2.Image = pLogo
                 Me._FileName = .FileName
             End If
 
         End With
 
+    End Sub
+
+    Private Sub d連絡票_ロゴ変更_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        If Me.PictureBox2.Image IsNot Nothing Then Me.PictureBox2.Image.Dispose()
     End Sub
 
     Private Sub btn削除_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn削除.Click
