@@ -160,11 +160,13 @@ Public Class d給付管理票の結合1
             ' Repeats until the selected drive reports ready. OK on the prompt rescans the drives;
             ' Cancel empties the shared list and aborts.
             Do Until isフロッピィにセットされた = True
+                Dim isドライブ一致 As Boolean = False
                 For Each dd As IO.DriveInfo In IO.DriveInfo.GetDrives
 
                     ' Only the drive letter is compared, case-insensitively, so "e:\" matches
                     ' "E:\".
                     If LCase(Mid(fd_Drive, 1, 1)) = LCase(Mid(dd.Name, 1, 1)) Then
+                        isドライブ一致 = True
                         If dd.IsReady Then
                             isフロッピィにセットされた = True
 
@@ -190,6 +192,11 @@ Public Class d給付管理票の結合1
                         End If
                     End If
                 Next dd
+                If Not isドライブ一致 AndAlso vbCancel = MsgBox("ドライブ " & Mid(fd_Drive, 1, 1) & " にフロッピィをセットしてください", vbOKCancel) Then
+                    MsgBox("キャンセルします")
+                    三月以前分_でんそう君用_計画費や明細書_リスト.Clear()
+                    Exit Sub
+                End If
             Loop
 
             Dim strSfile_Fullpath給付管理ファイル_見つかる As String
@@ -401,7 +408,7 @@ Public Class d給付管理票の結合1
         Dim strコマンドライン As String
         ' The leading space is needed because this string is appended straight after the tool's
         ' path.
-        strコマンドライン = " 5 " & str六月以降_ファイル & " "
+        strコマンドライン = " 5 """ & str六月以降_ファイル & """ "
 
         Dim str不正FileName As String = ""
         Dim str以前事業所番号 As String = ""
@@ -673,7 +680,7 @@ Public Class d給付管理票の結合1
             s事業所番号 = OneLine_CSV(7)
 
             If Not fc.s文字関係.Is数値(s事業所番号, True, True) _
-                AndAlso 10 <> Len(s事業所番号) Then
+                OrElse 10 <> Len(s事業所番号) Then
 
                 oエラー情報 = "フォーマットエラー：ヘッダ情報の事業所番号が不正：" & s事業所番号
                 Exit Sub
@@ -930,6 +937,7 @@ Public Class d給付管理票の結合1
                         Case IO.DriveType.Fixed
                             add_str = "ディスク " & d.VolumeLabel
                             If My.Computer.Keyboard.CtrlKeyDown AndAlso My.Computer.Keyboard.ShiftKeyDown Then
+                                add可能 = True
                             Else
                                 Continue For
                             End If
