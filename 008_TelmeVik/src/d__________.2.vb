@@ -18,7 +18,9 @@ Public Class dディスケジュール印刷
         終了日 = date終了日._My日付
         ' Settings are saved only once both date checks pass.
         PropIni.PrintOption日常業務_デイスケジュール_タイトル = TextBox1.Text
-        PropIni.PrintOption日常業務_デイスケジュール_印刷開始時間 = CType(cmb開始時間.SelectedItem, cComboData).内部キー
+        If cmb開始時間.SelectedItem IsNot Nothing Then
+            PropIni.PrintOption日常業務_デイスケジュール_印刷開始時間 = CType(cmb開始時間.SelectedItem, cComboData).内部キー
+        End If
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
