@@ -115,14 +115,13 @@ Public Class c伝送データ_履歴管理
                     ElseIf ("8124" = TrimD(.Item(2)) OrElse "8125" = TrimD(.Item(2))) Then
                         s1 = s1 & "_" & .Item(8) & "_" & .Item(17)
                     ElseIf ("8222" = TrimD(.Item(2))) Then
-                        s保険者 = TrimD(.Item(9))
-                        If (o1.Count < 20) Then
-                            s1 = s1
+                        If (o1.Count > 20) Then
+                            s保険者 = TrimD(.Item(9))
+                            If ("99" <> s保険者) Then s保険者 = "00"
+                            ' Any insurer code but "99" counts as "00", so only 99 versus the rest
+                            ' affects order.
+                            s1 = s1 & "_" & .Item(10) & "_" & s保険者 & "_" & .Item(18) & "_" & .Item(20)
                         End If
-                        If ("99" <> s保険者) Then s保険者 = "00"
-                        ' Any insurer code but "99" counts as "00", so only 99 versus the rest
-                        ' affects order.
-                        s1 = s1 & "_" & .Item(10) & "_" & s保険者 & "_" & .Item(18) & "_" & .Item(20)
                     End If
                 End With
             Else
@@ -144,12 +143,11 @@ Public Class c伝送データ_履歴管理
                     ElseIf ("8124" = TrimD(.Item(2)) OrElse "8125" = TrimD(.Item(2))) Then
                         s2 = s2 & "_" & .Item(8) & "_" & .Item(17)
                     ElseIf ("8222" = TrimD(.Item(2))) Then
-                        s保険者 = TrimD(.Item(9))
-                        If (o2.Count < 20) Then
-                            s2 = s2
+                        If (o2.Count > 20) Then
+                            s保険者 = TrimD(.Item(9))
+                            If ("99" <> s保険者) Then s保険者 = "00"
+                            s2 = s2 & "_" & .Item(10) & "_" & s保険者 & "_" & .Item(18) & "_" & .Item(20)
                         End If
-                        If ("99" <> s保険者) Then s保険者 = "00"
-                        s2 = s2 & "_" & .Item(10) & "_" & s保険者 & "_" & .Item(18) & "_" & .Item(20)
                     End If
                 End With
             Else
