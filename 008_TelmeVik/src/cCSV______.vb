@@ -425,7 +425,7 @@ Public Class cCSV_実績データ
                         .保険外サービス_名称 = dataグループ.課金名称
                         .保険外サービス_回数 = 1
                         ' For unit 2 the count is the whole number of steps in the service
-                        ' minutes. A step of 0 is treated as 1 to avoid dividing by zero. For
+                        ' minutes. A step of 0 counts hours, as on the pop-up. For
                         ' example, 100 minutes with a 30 minute step gives Fix(3.33) = 3, so the
                         ' amount is 3 times 金額.
                         If 2 = fc.ToInt(dataグループ.料金計算単位, False) Then
@@ -433,7 +433,7 @@ Public Class cCSV_実績データ
                             Dim 刻み単位_分 As Integer
                             刻み単位_分 = fc.ToInt(dataグループ.刻み単位, False)
                             If 0 = 刻み単位_分 Then
-                                刻み単位_分 = 1
+                                刻み単位_分 = 60
                             End If
                             Dim lng開始終了分 As Long =
                                 DateDiff(DateInterval.Minute, 月間DB.サービス開始日時, 月間DB.サービス終了日時)
