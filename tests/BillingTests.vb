@@ -293,4 +293,13 @@ Public Class BillingTests
         Dim m As New TelmeVik.c医療_週間DB_データ With {.曜日 = "月", .療養費区分 = "精神療養費Ⅰ", .資格者区分 = "看護師", .サービス開始日時 = #4/4/2016 10:00:00 AM#, .サービス終了日時 = #4/4/2016 11:10:00 AM#}
         Xunit.Assert.Equal("A612", TelmeVik.c医療_週間DB_データ.Make仮の介護訪問看護スケジュール(m).対象_サービスコード)
     End Sub
+
+    ''' <summary>A non-insured service charged by time (料金計算単位 2) with a step of 0, which its pop-up shows per hour: 10:00 to 12:00 at 1,000 yen counts 2 hours, 2,000 yen.</summary>
+    <Xunit.Fact>
+    Public Sub NonInsuredTimeServiceWithNoStepCountsHours()
+        Dim amount, count As Integer
+        TelmeVik.c吹き出し_月間_99_保険外.Calc金額(#4/4/2016 10:00:00 AM#, #4/4/2016 12:00:00 PM#, 1000, "2", "0", amount, count)
+        Xunit.Assert.Equal(2, count)
+        Xunit.Assert.Equal(2000, amount)
+    End Sub
 End Class
