@@ -377,4 +377,21 @@ Public Class CarePlanTests
             Assert.True(g("lbl要介護合計3").Height >= g("lbl要介護合計3").Font.Height)
         End Using
     End Sub
+
+    ''' <summary>A new prevention plan made after a copied one in the same screen gets a blank checklist, not the copy's (the copy's sheets were saved under the new plan too).</summary>
+    <Fact>
+    Public Sub PreventionPlan1_NewPlanAfterCopyGetsBlankChecklist()
+        Dim s = NewBasicChecklist("KY予防_4")
+        C(Of MaskedTextBox)(s, "mtb身長").Text = "160"
+        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(False))
+        Dim p As New c予防計画書_基本情報1
+        p.クライアントForm_Myプログラム開始()
+        p.Is複写 = True : p.Getデータ_基本().更新キー = "" : p.新規作成のデータ複写後の処理()
+        Assert.True(p.InvokeScreen2Data() AndAlso p.InvokeSaveData(True))
+        p.InvokeClearData()
+        p.Invoke新規作成時DataSet(#9/1/2024#, Nothing, "", Nothing)
+        Assert.True(p.InvokeScreen2Data() AndAlso p.InvokeSaveData(True))
+        Dim rows = cデータ_基本.MakeList(Of cデータ_予防_基本チェックリスト)("T_サービス計画_予防_基本チェックリスト", "[FK_利用者] = 'KY予防_4'", "[計画書番号]", "")
+        Assert.Equal("160|160|", String.Join("|", rows.Select(Function(r) r.身長)))
+    End Sub
 End Class
