@@ -443,4 +443,19 @@ Public Class PrintJobTests
         t.Stop()
         Xunit.Assert.Equal(2, printed)
     End Sub
+
+    ''' <summary>The provision slip's provider boxes stand in one column on each of its 13 rows, the empty rows under the month's one service too (an empty row left out the name's overlay cell, so the next row's box was copied under the planned-count label).</summary>
+    <Xunit.Fact>
+    Public Sub ProvisionSlip_ProviderBoxesStandInOneColumn()
+        Month()
+        Dim k As New TelmeVik.c請求_利用者情報(TelmeVik.en.請求計算方式.利用提供票別表_方式)
+        k.InitLoad("KY印刷_1", #5/1/2024#, TelmeVik.en.請求_初期DB読込み_オプション.暫定または確定の全てのデータ, True)
+        _請求viewer.PropRes.DlgPrintRiyohyo = 0 : _請求viewer.PropRes.DlgPrintRiyoBepyo = 0
+        _請求viewer.PropRes.DlgPrintTeikyohyo = 1 : _請求viewer.PropRes.DlgPrintTeikyoBepyo = 0
+        TelmeVik.m印刷処理.PrintDataListOfList = New List(Of List(Of TelmeVik.c印刷_Cell))
+        Call New TelmeVik.c印刷_利用提供票_別表().個別_オプション指定による印刷処理(TelmeVik.en.プランまたは実績.プラン, TelmeVik.en.印刷_ソート順.氏名順, k, Nothing)
+        Dim page = TelmeVik.m印刷処理.PrintDataListOfList.Single()
+        Dim box = page.First(Function(c) c.Text1 = "入浴ステーション")
+        Xunit.Assert.Equal(13, page.Where(Function(c) c.left = box.left AndAlso c.width = box.width AndAlso c.height = box.height).Count())
+    End Sub
 End Class
