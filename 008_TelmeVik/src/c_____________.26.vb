@@ -75,7 +75,7 @@ Public Class c集金代行業者_ゆうちょ銀行
         ' A valid code also overwrites the company bank fields with fixed values. A non-empty
         ' account number is zero-filled to 7 digits, for example 12345 becomes "0012345".
         If isNum(Me.mデータ_Cash_自社情報.委託者コード) AndAlso 8 = Len(Me.mデータ_Cash_自社情報.委託者コード) Then
-            If "0000000000" <> Me.mデータ_Cash_自社情報.委託者コード Then
+            If "00000000" <> Me.mデータ_Cash_自社情報.委託者コード Then
                 Me.mデータ_Cash_自社情報.取引銀行番号 = "9900"
                 Me.mデータ_Cash_自社情報.取引銀行名 = "ﾕｳﾁﾖｷﾞﾝｺｳ"
                 Me.mデータ_Cash_自社情報.取引支店名 = ""
