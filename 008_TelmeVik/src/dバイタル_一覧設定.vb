@@ -48,8 +48,8 @@ Partial Public Class dバイタル_一覧設定
         Fill(cmb血圧_高, 血圧_基準_上限値, 血圧_基準_下限値, 血圧_高)
         Fill(cmb血圧_低, 血圧低_基準_上限値, 血圧低_基準_下限値, 血圧_低)
         Fill(cmb酸素, 酸素_基準_上限値, 酸素_基準_下限値, 酸素)
-        For i As Double = CDbl(体温_基準_上限値) To CDbl(体温_基準_下限値) Step -0.1
-            cmb体温.Items.Add(Format(i, "00.0"))
+        For i As Integer = CInt(Math.Round(CDbl(体温_基準_上限値) * 10)) To CInt(Math.Round(CDbl(体温_基準_下限値) * 10)) Step -1
+            cmb体温.Items.Add(Format(i / 10, "00.0"))
         Next
         cmb体温.Text = 体温
         txtコメント.Text = コメント
