@@ -127,4 +127,18 @@ Public Class ResidenceTests
             Next
         Next
     End Sub
+
+    ''' <summary>A doctor's visit (受診) entered on 外出外泊管理: 出る, its question answered, puts the current date and time into the visit's own start boxes.</summary>
+    <Fact>
+    Public Sub DoctorVisit_LeavingSetsTheStartToNow()
+        Using d As New d外出外泊("受診", New cデータ_外出外泊("R1"), New List(Of cデータ_外出外泊), New List(Of cデータ_外出外泊), New List(Of cデータ_予約情報), False, #4/10/2016#)
+            d.Show()
+            TelmeVikClientScreenTests.Answered(Function()
+                                                   DirectCast(d.Controls.Find("radio出る", True)(0), RadioButton).Checked = True
+                                                   Return True
+                                               End Function)
+            Assert.Equal(fc.d日付関係.当日().Date, DirectCast(d.Controls.Find("MyDate1", True)(0), MyDate)._My日付)
+            Assert.True(IsDate(d.Controls.Find("MyTime1", True)(0).Text))
+        End Using
+    End Sub
 End Class
