@@ -173,7 +173,7 @@ Public Class cデータ_提供サービス計画書_基本情報_訪問看護
             Return False
         End If
 
-        f_Delete関連帳票_看護(adoObj)
+        If f_Delete関連帳票_看護(adoObj) = False Then Return False
 
         '再設定
         mCashManager.Update管理情報_利用者基本(adoObj, FK_利用者, False)
