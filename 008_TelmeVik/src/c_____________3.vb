@@ -1153,7 +1153,9 @@ Public Class c利用管理_居住利用_個人別
                 End If
                 dlg利用管理詳細設定.個数 = d.個数
                 dlg利用管理詳細設定.コメント = d.コメント
-                If dlg.ShowDialog(クライアントForm) = Windows.Forms.DialogResult.Cancel Then
+                Dim ARet As DialogResult = dlg.ShowDialog(クライアントForm)
+                dlg.Dispose()
+                If ARet = Windows.Forms.DialogResult.Cancel Then
                     isCancel = True
                     Exit Sub
 
