@@ -536,8 +536,9 @@ Public Class c利用管理_居住利用_共通_全利用者
 					End日 = Stt日
 				End If
 				For i As Integer = Stt日 To End日
-					スケジュール情報 = Me.m居住情報.Find利用者(Riyosya.PK_Key, fc.d日付関係.西暦YM_Int2Date日指定(fc.d日付関係.西暦YM_Int(A対象年月日), i), False, False)
-					If スケジュール情報 IsNot Nothing Then
+					Dim Aスケジュール As cデータ_利用者_スケジュール情報.cスケジュール情報 = Me.m居住情報.Find利用者(Riyosya.PK_Key, fc.d日付関係.西暦YM_Int2Date日指定(fc.d日付関係.西暦YM_Int(A対象年月日), i), False, False)
+					If Aスケジュール IsNot Nothing Then
+						スケジュール情報 = Aスケジュール
 						If スケジュール情報.フロア情報 <> "" Then Exit For
 					End If
 				Next
