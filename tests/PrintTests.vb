@@ -458,4 +458,16 @@ Public Class PrintJobTests
         Dim box = page.First(Function(c) c.Text1 = "入浴ステーション")
         Xunit.Assert.Equal(13, page.Where(Function(c) c.left = box.left AndAlso c.width = box.width AndAlso c.height = box.height).Count())
     End Sub
+
+    ''' <summary>The prevention support plan's A3 print (通常) of a plan with an assessment row and no goal or point row: one page with the assessment (a block with no row had no page 1, and the print ended in an index error).</summary>
+    <Xunit.Fact>
+    Public Sub PreventionSupportPlanA3_PrintsAPlanWithoutGoals()
+        Dim plan As New TelmeVik.cデータ_予防計画書_支援計画表 With {
+            .詳細_アセスメント行データ = {New TelmeVik.cデータ_予防支援計画_アセスメント行 With {.アセスメント = "歩行が不安定"}},
+            .詳細_目標行データ = {}, .詳細_ポイント行データ = {}}
+        Dim pages As New List(Of List(Of TelmeVik.c印刷_Cell))
+        plan.PrintA3_通常(0, pages, New TelmeVik.cデータ_予防計画書_基本情報1 With {.FK_利用者 = "K0001"})
+        Xunit.Assert.Equal(1, pages.Count)
+        Xunit.Assert.Contains(pages(0), Function(c) c.Text1 IsNot Nothing AndAlso c.Text1.Contains("歩行が不安定"))
+    End Sub
 End Class
