@@ -417,14 +417,14 @@ Public Class c提供サービス計画書_通所介護計画書
             .gbお願い.Top = 上
             .gbお願い.Height = .tbお願い.Top + .tbお願い.Height + 10
             Dim 親_下 As Integer
-            ' The lower bottom of the two boxes plus 5 sets the outer box. With 解決すべき課題 Top 20 and
-            ' the lower bottom at 400, 親_下 is 405 and gb援助目標 becomes 430 high.
+            ' The lower bottom of the two boxes plus 5 sets the outer box. With the lower bottom at
+            ' 400, 親_下 is 405 and gb援助目標 becomes 410 high.
             If .gbお願い.Top + .gbお願い.Height > .gb本人及び家族の希望.Top + .gb本人及び家族の希望.Height Then
                 親_下 = .gbお願い.Top + .gbお願い.Height + 5
             Else
                 親_下 = .gb本人及び家族の希望.Top + .gb本人及び家族の希望.Height + 5
             End If
-            .gb援助目標.Height = .gb解決すべき課題.Top + 親_下 + 5
+            .gb援助目標.Height = 親_下 + 5
         End With
     End Sub
 
