@@ -1611,6 +1611,7 @@ Public Class c付帯サービス設定と表示
 			Next
 
 			Dim index As Integer = -1
+			ReDim m月別表示_日付毎用List(-1)
 			For Each 日付 As c一覧_日常業務_月別表示_日付毎用 In array日付毎
 				If 日付 IsNot Nothing Then
 					index += 1
