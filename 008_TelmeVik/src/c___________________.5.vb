@@ -266,6 +266,8 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
 				' Zero totals leave the cell empty rather than printing "計 0件".
 				If a加算毎件数(i) <> 0 Then
 					.Text1 = "計 " & a加算毎件数(i) & "件"
+				Else
+					.Text1 = ""
 				End If
 				.TextAlignH = en.印刷セル_テキスト印刷位置.センター
 				
@@ -458,6 +460,8 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
             With TmpCell
                 If a加算毎件数(i) <> 0 Then
                     .Text1 = "計 " & a加算毎件数(i) & " 件"
+                Else
+                    .Text1 = ""
                 End If
                 .TextAlignH = en.印刷セル_テキスト印刷位置.センター
                 If i = 0 Then
