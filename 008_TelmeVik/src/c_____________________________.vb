@@ -547,6 +547,8 @@ Public Class c実績管理_小規模多機能_加算設定と表示
             With pc
                 If 0 <> a加算毎件数(i) Then
                     .Text1 = "計 " & a加算毎件数(i) & "件"
+                Else
+                    .Text1 = ""
                 End If
                 .TextAlignH = en.印刷セル_テキスト印刷位置.センター
                 If i = 0 Then
