@@ -1353,7 +1353,7 @@ Public Class c実績管理_小規模多機能_加算設定と表示
         カテゴリ別共通リスト_Clicking(isCancel)
         If isCancel Then
 
-            If クライアントForm.MyBtn居宅._MyIs選択状態 Then
+            If クライアントForm.MyBtn居宅._MyIs選択状態 = False Then
                 With クライアントForm.MyBtn居宅
                     ._MyIs選択状態 = False
                     .Refresh()
