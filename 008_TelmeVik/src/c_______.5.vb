@@ -1181,7 +1181,7 @@ Public Class c実績管理_一覧
                     '------------------------------------------
                 End If
                 'ここでリストに追加
-                m一覧表示_データリスト.Add(wj)
+                If Not m一覧表示_データリスト.Contains(wj) Then m一覧表示_データリスト.Add(wj)
                 .MoveNext()
 
             End While
