@@ -1449,7 +1449,7 @@ Public Class c吹き出し_月間_13_訪問看護 : Inherits c吹き出し_画�
                                                                   fc.d日付関係.和暦YMD(sj.サービス開始日時, False), _
                                                                   fc.d日付関係.時間HM(sj.サービス開始日時, False))
                                 If MsgBox(msg, _
-                                          MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question) _
+                                          MsgBoxStyle.YesNo Or MsgBoxStyle.Question) _
                                 = MsgBoxResult.No Then
                                     Return True
                                 End If
@@ -1478,7 +1478,7 @@ Public Class c吹き出し_月間_13_訪問看護 : Inherits c吹き出し_画�
                                 Dim msg As String = String.Format("既存の【{0} {1}】の「リハビリ２超」" & vbCr & "がクリアされますが、続行しますか？", _
                                 曜日_String, _
                                 fc.d日付関係.時間HM(sj.サービス開始日時, False))
-                                If MsgBox(msg, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question) _
+                                If MsgBox(msg, MsgBoxStyle.YesNo Or MsgBoxStyle.Question) _
                                 = MsgBoxResult.No Then
                                     Return True
                                 End If
