@@ -62,7 +62,7 @@ Public Class dlg本日の〆処理
                         If My.Forms.d請求計算_進行状況.Is強制終了 Then
                             ' Answering Yes skips billing for the remaining users only. Records
                             ' already written stay, and the dialog still closes with OK.
-                            If MsgBox("キャンセルしますか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
+                            If MsgBox("キャンセルしますか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
                                 MsgBox("キャンセルしました。", MsgBoxStyle.Exclamation)
                                 Exit For
                             End If
