@@ -290,7 +290,7 @@ Public Class cV4_吹き出し_New予約_部屋
         msg &= "の期間中の" & vbCr
         msg &= CType(IIf(fc.Is居住モード, "　　・居住サービス", ""), String)
         msg &= vbCr & vbCr & "の全てが削除されます。" & vbCr & vbCr & "続行しますか？"
-        If (mData.予約確定フラグ) AndAlso (MsgBoxResult.No = MsgBox(msg, MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question)) Then
+        If (mData.予約確定フラグ) AndAlso (MsgBoxResult.No = MsgBox(msg, MsgBoxStyle.YesNo + MsgBoxStyle.Question)) Then
             Exit Sub
         End If
 
