@@ -270,7 +270,7 @@ t_key, fc.d日付関係.西暦YMD(mData.開始日), fc.d日付関係.西暦YMD(m
             For Each ado機能訓練記録_詳細 As cAdo In New SelectAll(cデータ_機能訓練記録02_詳細._TBL名, String.Format("[FK_利用者] = '{0}' And [FK_機能訓練記録_基本] = '{1}' And [FK_機能訓練計画書_詳細] = '{2}'", Replace(mData.FK_利用者, "'", "''"), i機能訓練記録_基本, mData.mListデータ_詳細(i行Index).PK_機能訓練計画書_詳細), "", ado機能訓練記録)
                 ' Answering No sets isCancel and stops the deletion. Otherwise isCancel stays
                 ' False and the row is removed.
-                If MsgBox("削除しようとしている行に対する記録が存在します。続行しますか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question) = MsgBoxResult.No Then
+                If MsgBox("削除しようとしている行に対する記録が存在します。続行しますか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.No Then
                     isCancel = True
                     Exit Sub
                 End If
