@@ -112,10 +112,10 @@ Public Class cデータ_サービス計画_提供サービス計画書_福祉用
         Return True
     End Function
     Public Overrides Function SaveData_Ado(ByVal adoObj As cAdo, ByVal isNew As Boolean) As Boolean
-        ' A deleted row with an empty update key was never stored, so there is nothing to remove
-        ' and the save still succeeds.
+        ' A deleted row with an empty update key was never stored, or is being saved as new, so there
+        ' is nothing to remove and the save still succeeds.
         If Me.m削除 = True Then
-            If Me.更新キー = "" Then
+            If isNew OrElse Me.更新キー = "" Then
                 Return True
             End If
             ' Quotes are doubled so the key stays one valid SQL string literal.
