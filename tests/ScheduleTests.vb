@@ -439,4 +439,22 @@ Public Class ScheduleTests
         Dim shown As New c月間DB_データ With {.対象_サービス種類 = "13", ._医療_月間DB_データ = New c医療_月間DB_データ}
         Assert.False(c月間DB_データ.IsUpdate(stored, shown))
     End Sub
+    ''' <summary>利用者・事業者別一覧 in provider mode with 提供票未受取のみ ticked: ticking 受取 on a shown row marks that client's unit row (the display index was read in the unfiltered list, so another client's row was written).</summary>
+    <Fact>
+    Public Sub ProviderScheduleListByOffice_ReceivedTickOnTheFilteredListMarksItsClient()
+        Dim rows As New List(Of String) From {"Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[地域区分],[有効フラグ],[種類43_サービス計画]) Values ('JT45','1370000945','他社ケアプラン２','1級地','1','1')"}
+        For Each c In {"2", "3"}
+            rows.Add(String.Format("Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[名_ﾌﾘｶﾞﾅ],[性別],[生年月日],[有効フラグ]) Values ('KYT{0}','受取','{0}郎','ｱ{0}','ｼﾞﾛｳ','男','1940/02/03','1')", c))
+            rows.Add(String.Format("Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[PK_被保険者証],[保険者番号],[被保険者番号],[要介護状態区分等],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了],[支援事業者_番号1],[支援事業者_名称1_届出年月日]) Values ('KYT{0}','HT{0}','131011','000008888{0}','要介護１','2024/04/01','2027/03/31','2024/04/01','2027/03/31','1370000945','2024/04/01')", c))
+            rows.Add(String.Format("Insert Into [T_予定管理_月単位情報] ([FK_利用者],[PK_プラン_メイン],[ケアプラン_対象年月],[ケアプラン_状態]) Values ('KYT{0}','KYT{0}_202612_0','202612','暫定')", c))
+            rows.Add(String.Format("Insert Into [T_予定管理_単位数管理] ([更新キー],[FK_利用者],[FK_メイン],[年月],[サービス種類コード],[FK_サービス提供事業所番号],[訪通_当月単位数],[訪通_保険対象_当月単位数],[プラン受取]) Values ('00000000-0000-0000-0000-00000000000{0}','KYT{0}','KYT{0}_202612_0','202612','12.訪問入浴','J12',1250,1250,{1})", c, If(c = "2", "'1'", "Null")))
+        Next
+        ProviderMonth(_fx, rows.ToArray())
+        GetType(fc).Assembly.GetType("TelmeVik.Run").GetField("PageNo").SetValue(Nothing, 1)
+        Dim s As New c予定管理_提供モード_利用者_事業者別_一覧
+        CarePlanTests.C(Of CheckBox)(s, "chk提供票未受取のみ").Checked = True
+        Dim i = s.表示データリスト.FindIndex(Function(d) d.内部キー_FK_利用者 = "KYT3")
+        GetType(c予定管理_提供モード_利用者_事業者別_一覧).GetMethod("クライアントForm_一覧リストCheckBoxClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, {i, New c一覧ComboData(True, "", "", "")})
+        Assert.True(New c予定管理_提供モード_利用者_事業者別_一覧().一覧データリスト.Single(Function(d) d.内部キー_FK_利用者 = "KYT3").表示用_実施チェック)
+    End Sub
 End Class
