@@ -362,7 +362,7 @@ Partial Public Class rpt訪問看護療養費明細書H26
                 If (List全てのマーク.Contains(.訪問日_特別複数回(I))) Then
                     listマーク.Add(.訪問日_特別複数回(I))
                 End If
-                If (List全てのマーク.Contains(.訪問日_緊急訪問(I))) Then
+                If (List全てのマーク.Contains(.訪問日_緊急訪問(I))) AndAlso Not listマーク.Contains(.訪問日_緊急訪問(I)) Then
                     listマーク.Add(.訪問日_緊急訪問(I))
                 End If
 
@@ -374,13 +374,12 @@ Partial Public Class rpt訪問看護療養費明細書H26
                                          Me.初期値情報.医療看護_訪問日記号_六}
 
                 ' Marks are added in the order of the six configured symbols, not the order they
-                ' were collected. A mark that also matched above, or matches more than one symbol,
-                ' is added more than once.
+                ' were collected. A mark already in the list is not added again.
                 For Each str記号 As String In str記号一覧
                     For Each e As String In List全てのマーク
                         ' This is a substring test against the configured entry, so "○" matches
                         ' "01.○". A Nothing entry gives 0 and adds nothing.
-                        If (0 < InStr(str記号, e)) Then
+                        If (0 < InStr(str記号, e)) AndAlso Not listマーク.Contains(e) Then
                             listマーク.Add(e)
                         End If
                     Next
