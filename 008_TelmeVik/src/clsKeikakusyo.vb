@@ -152,9 +152,9 @@ Public Class cデータ_予防計画書_サービス評価表
             '削除データ処理
             If _削除行データ IsNot Nothing Then
                 ' Rows with an empty key were never stored, so there is nothing to delete for
-                ' them.
+                ' them. A new sheet has no stored rows of its own, so any keys belong to another sheet.
                 For Each d As cデータ_基本 In _削除行データ
-                    If d.更新キー <> "" Then
+                    If Not isNew AndAlso d.更新キー <> "" Then
                         d.DeleteData()
                     End If
                 Next
