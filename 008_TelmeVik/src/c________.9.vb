@@ -188,7 +188,8 @@ Public Class cデータ_照会内容
         '------------------------------
         If Not Me._削除行データ Is Nothing Then
             For Each idata In Me._削除行データ
-                idata.DeleteData() ' ここでは項目スルーにしてもよい
+                ' A new header has no stored rows of its own, so any keys belong to another one.
+                If Not isNew Then idata.DeleteData() ' ここでは項目スルーにしてもよい
             Next
             Me._削除行データ.Clear()
         End If
