@@ -394,4 +394,19 @@ Public Class CarePlanTests
         Dim rows = cデータ_基本.MakeList(Of cデータ_予防_基本チェックリスト)("T_サービス計画_予防_基本チェックリスト", "[FK_利用者] = 'KY予防_4'", "[計画書番号]", "")
         Assert.Equal("160|160|", String.Join("|", rows.Select(Function(r) r.身長)))
     End Sub
+
+    ''' <summary>A new plan copied from a saved one, with a copied need row removed before it is saved: the saved plan keeps its row (the removed copy still held that row's key).</summary>
+    <Fact>
+    Public Sub CarePlan2_RowRemovedFromCopyStaysInTheSavedPlan()
+        Dim plan = AddPlan1("KY計画_8")
+        plan.計画書2_詳細行データ = {New cデータ_計画書2_詳細 With {.課題 = "一人で入浴できない"}}
+        Assert.True(plan.SaveData(False))
+        Dim copy = cデータ_基本.MakeList(Of cデータ_計画書_計画書1)("T_サービス計画_居宅_計画書1", "[FK_利用者] = 'KY計画_8'", "", "")(0)
+        copy.Load計画書2_詳細行データ()
+        copy.削除行データ = New List(Of cデータ_基本) From {copy.計画書2_詳細行データ(0)}
+        copy.計画書2_詳細行データ = {}
+        Assert.True(copy.SaveData(True))
+        plan.Load計画書2_詳細行データ()
+        Assert.Equal("一人で入浴できない", plan.計画書2_詳細行データ.Single().課題)
+    End Sub
 End Class
