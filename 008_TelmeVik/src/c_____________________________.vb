@@ -46,6 +46,7 @@ Public Class c実績管理_小規模多機能_加算設定と表示
         m全体ページ数 = 0
         '------------------------------------------------
 
+        Selectedサービス種類 = selectedサービス種類ボタン番号()
         wid利用者名 = 240
         wid月日 = 140
         wid開始終了 = 200
@@ -546,6 +547,8 @@ Public Class c実績管理_小規模多機能_加算設定と表示
             With pc
                 If 0 <> a加算毎件数(i) Then
                     .Text1 = "計 " & a加算毎件数(i) & "件"
+                Else
+                    .Text1 = ""
                 End If
                 .TextAlignH = en.印刷セル_テキスト印刷位置.センター
                 If i = 0 Then
@@ -1201,6 +1204,7 @@ Public Class c実績管理_小規模多機能_加算設定と表示
             ' This must be set before createRiyosyaList, which loads the month from this field.
             mクリック直前_Cmb対象年月日 = mFirstCare_共通情報.Selected付帯サービス_基準年月日
 
+            setCombo加減算()
             createRiyosyaList()
 
             Dim d対象日 As Date = fc.d日付関係.月初(mFirstCare_共通情報.Selected付帯サービス_基準年月日)
@@ -1349,7 +1353,7 @@ Public Class c実績管理_小規模多機能_加算設定と表示
         カテゴリ別共通リスト_Clicking(isCancel)
         If isCancel Then
 
-            If クライアントForm.MyBtn居宅._MyIs選択状態 Then
+            If クライアントForm.MyBtn居宅._MyIs選択状態 = False Then
                 With クライアントForm.MyBtn居宅
                     ._MyIs選択状態 = False
                     .Refresh()
@@ -2064,10 +2068,12 @@ Public Class c実績管理_小規模多機能_加算設定と表示
                     Else
                         ' Cancelling the dialog returns before any label, record or user is
                         ' changed.
+                        dlg.Dispose()
                         Return
                     End If
 
                 End With
+                dlg.Dispose()
 
 
         End Select
@@ -2162,12 +2168,18 @@ Public Class c実績管理_小規模多機能_加算設定と表示
     ''' <summary>
     ''' Applies the option to the given row, then copies the resulting service code, name and add-on
     ''' fields to every all-users entry with the same service type and user. Those entries are
-    ''' flagged Is更新あり so that InvokeSaveData writes them. The return value is isSet passed straight
-    ''' through.
+    ''' flagged Is更新あり so that InvokeSaveData writes them. The return value is False when the option
+    ''' could not be applied, otherwise isSet.
     ''' </summary>
     Private Function set加減算オプション(ByRef o一覧利用者データ As c一覧_実績_加減算_FK_利用者ごとの月別, ByVal i加減算コード As String, ByVal isSet As Boolean) As Boolean
 
+        Dim Is更新あり_前 As Boolean = o一覧利用者データ.Is更新あり
+        o一覧利用者データ.Is更新あり = False
         o一覧利用者データ.Do加減算オプション設定(i加減算コード, isSet)
+        If Not o一覧利用者データ.Is更新あり Then
+            o一覧利用者データ.Is更新あり = Is更新あり_前
+            Return False
+        End If
 
 
         Dim i利用者データ As c一覧_実績_加減算_FK_利用者ごとの月別
@@ -2978,6 +2990,8 @@ Public Class c実績管理_小規模多機能_加算設定と表示
 
         End Try
         mCashManager.自動キャッシュ更新()
+
+        If Not DestAdoObjection Then Return False
 
         SetForm保存ボタン(False)
 
