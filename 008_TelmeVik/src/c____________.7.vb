@@ -836,14 +836,6 @@ Public Class c予定表_事業所と自己行動
            With クライアントForm
                index = mクリック日付_行Index
                If 1 <= index Then
-                   Dim color As System.Drawing.Color = System.Drawing.Color.Black
-                   If "赤" = m日付別_予定表データ(index).色 Then
-                       color = System.Drawing.Color.FromArgb(192, 0, 0)
-                   ElseIf "青" = m日付別_予定表データ(index).色 Then
-                       color = System.Drawing.Color.Blue
-                   ElseIf "緑" = m日付別_予定表データ(index).色 Then
-                       color = System.Drawing.Color.Green
-                   End If
                    If .radio公開する.Checked Then
                        ' Public is stored as an empty string. edit一日分の行 and set公開モード情報 treat any
                        ' mode without "グループ" or "非公開" as public.
@@ -853,9 +845,8 @@ Public Class c予定表_事業所と自己行動
                    ElseIf .radio非公開.Checked Then
                        m日付別_予定表データ(index).公開モード = "非公開"
                    End If
-                   If .txt内容入力行.Visible Then
-                       .txt内容入力行.ForeColor = color
-                   End If
+                   ' The input box keeps the day's colour, which the day click and the colour
+                   ' change already set.
 
                    m日付別_予定表データ(index).Is更新あり = True
                    Dim item As cComboData = edit一日分の行(m日付別_予定表データ(index))
