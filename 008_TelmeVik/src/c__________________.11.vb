@@ -210,18 +210,21 @@ Partial Public Class c請求_月単位情報
         End Get
         Set(ByVal Value As c請求_月単位情報.c日割り_情報())
             ' Value must be Nothing or have exactly two elements, one for period 1 and one for
-            ' period 2. A wrong length asserts and changes nothing.
+            ' period 2. A wrong length asserts and changes nothing. Nothing counts as two Nothing
+            ' elements.
             If Not Value Is Nothing Then
                 If Value.Length <> 2 Then
                     Call fc._Assert(False, "_p日割り_情報：Set エラー") : Exit Property
                 End If
+            Else
+                Value = New c請求_月単位情報.c日割り_情報(1) {}
             End If
             For Each fld As System.Reflection.FieldInfo In MyPublicFields
                 If 0 < InStr(fld.Name, "_給付単位_日割有無") Then
-                    ' -1, a Nothing Value, or a Nothing element, resets the matching fields of every
-                    ' service type, not only iサービス種類. The flag becomes False and the days become
+                    ' -1, or a Nothing element, resets the matching fields of every service type,
+                    ' not only iサービス種類. The flag becomes False and the days become
                     ' Integer.MinValue.
-                    If -1 = iサービス種類 OrElse Value Is Nothing OrElse Value(0) Is Nothing Then
+                    If -1 = iサービス種類 OrElse Value(0) Is Nothing Then
                         fld.SetValue(Me, False)
                     Else
                         If CStr(iサービス種類) = Mid(fld.Name, 4, 2) Then
@@ -232,7 +235,7 @@ Partial Public Class c請求_月単位情報
                     End If
                 End If
                 If 0 < InStr(fld.Name, "_給付単位_日割1_開始日") Then
-                    If -1 = iサービス種類 OrElse Value Is Nothing OrElse Value(0) Is Nothing Then
+                    If -1 = iサービス種類 OrElse Value(0) Is Nothing Then
                         fld.SetValue(Me, Integer.MinValue)
                     Else
                         If CStr(iサービス種類) = Mid(fld.Name, 4, 2) Then
@@ -241,7 +244,7 @@ Partial Public Class c請求_月単位情報
                     End If
                 End If
                 If 0 < InStr(fld.Name, "_給付単位_日割1_終了日") Then
-                    If -1 = iサービス種類 OrElse Value Is Nothing OrElse Value(0) Is Nothing Then
+                    If -1 = iサービス種類 OrElse Value(0) Is Nothing Then
                         fld.SetValue(Me, Integer.MinValue)
                     Else
                         If CStr(iサービス種類) = Mid(fld.Name, 4, 2) Then
@@ -251,7 +254,7 @@ Partial Public Class c請求_月単位情報
                 End If
 
                 If 0 < InStr(fld.Name, "_給付単位_日割2_開始日") Then
-                    If -1 = iサービス種類 OrElse Value Is Nothing OrElse Value(1) Is Nothing Then
+                    If -1 = iサービス種類 OrElse Value(1) Is Nothing Then
                         fld.SetValue(Me, Integer.MinValue)
                     Else
                         If CStr(iサービス種類) = Mid(fld.Name, 4, 2) Then
@@ -260,7 +263,7 @@ Partial Public Class c請求_月単位情報
                     End If
                 End If
                 If 0 < InStr(fld.Name, "_給付単位_日割2_終了日") Then
-                    If -1 = iサービス種類 OrElse Value Is Nothing OrElse Value(1) Is Nothing Then
+                    If -1 = iサービス種類 OrElse Value(1) Is Nothing Then
                         fld.SetValue(Me, Integer.MinValue)
                     Else
                         If CStr(iサービス種類) = Mid(fld.Name, 4, 2) Then
@@ -273,7 +276,7 @@ Partial Public Class c請求_月単位情報
                 ' 1's day count here. The next block must stay after this one so that it
                 ' overwrites them with period 2's count.
                 If 0 < InStr(fld.Name, "_給付単位_日割日数") Then
-                    If -1 = iサービス種類 OrElse Value Is Nothing OrElse Value(0) Is Nothing Then
+                    If -1 = iサービス種類 OrElse Value(0) Is Nothing Then
                         fld.SetValue(Me, Integer.MinValue)
                     Else
                         If CStr(iサービス種類) = Mid(fld.Name, 4, 2) Then
@@ -282,7 +285,7 @@ Partial Public Class c請求_月単位情報
                     End If
                 End If
                 If 0 < InStr(fld.Name, "_給付単位_日割日数_2") Then
-                    If -1 = iサービス種類 OrElse Value Is Nothing OrElse Value(1) Is Nothing Then
+                    If -1 = iサービス種類 OrElse Value(1) Is Nothing Then
                         fld.SetValue(Me, Integer.MinValue)
                     Else
                         If CStr(iサービス種類) = Mid(fld.Name, 4, 2) Then
