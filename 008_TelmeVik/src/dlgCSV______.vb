@@ -209,6 +209,7 @@ Public Class dlgCSV_データ一覧
             ' The summary dialog gets the same list instance, not a separate copy.
             .TMSデータ_CSVリスト = Me.TMSデータ_CSVリスト
             .ShowDialog(Me)
+            .Dispose()
         End With
     End Sub
 
