@@ -680,6 +680,7 @@ Public Class dlgFAX送信履歴
         End If
 
         Dim table As DataView = DirectCast(Me.dgvHistory.DataSource, DataView)
+        If table Is Nothing Then Return
         table.RowFilter = sb_where.ToString()
 
         '枚数を集計表示
