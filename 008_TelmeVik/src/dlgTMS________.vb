@@ -312,6 +312,12 @@ Public Class dlgTMSデータ_集計情報
         s_view再表示()
     End Sub
 
+    Private m合計行Font As New System.Drawing.Font("Times New Roman", 11.0!, System.Drawing.FontStyle.Bold)
+
+    Private Sub dlgTMSデータ_集計情報_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
+        m合計行Font.Dispose()
+    End Sub
+
     Private Sub s_view再表示()
         ' Each call builds one entry per name in m行List, the total row included. Grid row i
         ' therefore always matches m行List(i), and the header painting depends on this.
@@ -367,7 +373,7 @@ Public Class dlgTMSデータ_集計情報
             ' last row 費用欄計
             With .Rows(.Rows.Count - 1).DefaultCellStyle
                 .BackColor = Color.AliceBlue
-                .Font = New System.Drawing.Font("Times New Roman", 11.0!, System.Drawing.FontStyle.Bold)
+                .Font = m合計行Font
             End With
         End With
     End Sub
