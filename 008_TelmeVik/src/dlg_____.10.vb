@@ -26,8 +26,8 @@ Partial Public Class dlg利用者追加
             ' dlg may be Nothing. Then no progress is shown, but recipients are still created.
             If Not dlg Is Nothing Then
                 .pbar進行状況.Value = 0
-                ' The maximum is the product of all four array lengths, 2×2×3×3 = 36.
-                .Total利用者数 = fild行.Length * fild列.Length * fild時間帯.Length * fild回数.Length
+                ' The maximum is the recipient count, fild列 × fild時間帯 = 2×3 = 6.
+                .Total利用者数 = fild列.Length * fild時間帯.Length
                 .pbar進行状況.Maximum = .Total利用者数
             End If
         End With
@@ -140,6 +140,7 @@ Partial Public Class dlg利用者追加
                     ' ここに入る．「商業」を表現できていない
                     '--------------------------------------
                     fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & i名)
+                    Continue For
                 End If
 
 
@@ -328,8 +329,8 @@ Partial Public Class dlg利用者追加
         With dlg
             If Not dlg Is Nothing Then
                 .pbar進行状況.Value = 0
-                ' The maximum is the product of all seven array lengths, 2×4×2×2×3×3×2 = 576.
-                .Total利用者数 = fild行.Length * fild列.Length * fild行２.Length * fild行３.Length * fild時間帯.Length * fild回数.Length * fild長.Length
+                ' The maximum is the recipient count, fild行 × fild行３ × fild回数 = 2×2×3 = 12.
+                .Total利用者数 = fild行.Length * fild行３.Length * fild回数.Length
                 .pbar進行状況.Maximum = .Total利用者数
             End If
         End With
@@ -430,6 +431,7 @@ Partial Public Class dlg利用者追加
                         ' ここに入る．「商業」を表現できていない
                         '--------------------------------------
                         fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & i名)
+                        Continue For
                     End If
 
 
