@@ -148,6 +148,7 @@ Partial Public Class dlg利用者追加
                     Else
 
                         fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & sTen)
+                        Continue For
                     End If
                     Dim x_月単位情報 As New c請求_月単位情報(x利用者.PK_利用者, i作成年月)
 
@@ -450,6 +451,7 @@ Partial Public Class dlg利用者追加
                         Else
 
                             fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & sTen)
+                            Continue For
                         End If
 
                         Dim x_月単位情報 As New c請求_月単位情報(x利用者.PK_利用者, i作成年月)
