@@ -96,6 +96,7 @@ Partial Public Class dlg利用者追加
                 Else
                     '存在している場合
                     Call fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & s名)
+                    Continue For
                 End If
 
                 '########################################################################################################################
@@ -185,9 +186,9 @@ Partial Public Class dlg利用者追加
 
         If dlg IsNot Nothing Then
             dlg.pbar進行状況.Value = 0
-            ' Maximum is the full product, 5×3×5×7 = 525. Time bands add plans, not recipients,
+            ' Maximum is the recipient count. Time bands add plans, not recipients,
             ' and 療 keeps only 介護度１. So 4×3×5 + 3 = 63 recipients are created.
-            dlg.Total利用者数 = s回数.Length * S超.Length * s介護度.Length * S時.Length
+            dlg.Total利用者数 = (s回数.Length - 1) * S超.Length * s介護度.Length + S超.Length
             dlg.pbar進行状況.Maximum = dlg.Total利用者数
         End If
 
@@ -261,6 +262,7 @@ Partial Public Class dlg利用者追加
                     Else
                         '存在している場合
                         Call fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & s名)
+                        Continue For
                     End If
 
                     '########################################################################################################################
