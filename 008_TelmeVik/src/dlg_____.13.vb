@@ -111,6 +111,7 @@ Partial Public Class dlg利用者追加
 
                     Else
                         _Assert(False, "同一利用者が存在 - " & i姓 & " " & NowRiyou_Simei)
+                        Continue For
                     End If
 
                     '請求_月単位情報作成
@@ -321,6 +322,7 @@ Partial Public Class dlg利用者追加
                         End If
                     Else
                         _Assert(False, "同一利用者が存在 - " & i姓 & " " & NowRiyou_Simei)
+                        Continue For
                     End If
 
                     '請求_月単位情報作成
