@@ -80,7 +80,7 @@ Partial Public Class dlg利用者追加
                             連続登録時の利用者名 &= "ｼﾞｭﾝ" & iFor_准看護._pInt処理中Index
 
                             ' The given name encodes the combination and must be unique per
-                            ' surname, because a match already in place only raises the assert.
+                            ' surname, because a match already in place is skipped after the assert.
                             ' Example: level ３, 日割, Ⅰ, class ２, 准看 gives "３日Ⅰ２准".
                             PK_利用者 &= x1利用者表示(iFor_処理パターン._pInt処理中Index)
                             If Not x4訪問曜日_処理中Val = "" Then PK_利用者 &= New String() {"", "日"}(iFor_訪問曜日._pInt処理中Index)
@@ -134,6 +134,7 @@ Partial Public Class dlg利用者追加
 
                             Else
                                 Call fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & PK_利用者)
+                                Continue For
                             End If
 
                             Dim i請求_月単位用 As New c請求_月単位情報(i利用者_.PK_利用者, i作成年月)
