@@ -109,6 +109,7 @@ Partial Public Class dlg利用者追加
                         ' Names are unique per combination, so a match means this surname was
                         ' already used for demo clients.
                         _Assert(False, "同一利用者が存在 - " & i姓 & " " & メインサービス種類なし_名前)
+                        Continue For
                     End If
                     '月単位情報
                     Dim 月単位情報 As New c請求_月単位情報(利用者.PK_利用者, i作成年月)
@@ -222,9 +223,9 @@ Partial Public Class dlg利用者追加
                             Iスケジュール += 1 : .FK_利用者 = 利用者.PK_利用者 : .FK_プラン_メイン = 月単位情報.PK_XXメイン : .PK_プラン_居宅週間 = .FK_プラン_メイン & "_" & Format(Iスケジュール, "0000")
                             .FK_サービス事業所 = i事業所情報List(xチェックそれぞれ_業務._pInt処理中Index).PK_サービス事業者
 
-                            .対象_71_夜間訪問_市町村独自加算 = ToInt(i事業所情報List(0).詳細_夜間対応型訪問介護_市町村独自加算, False)
-                            .対象_XX_サービス提供体制強化加算 = i事業所情報List(0).詳細_夜間対応型訪問介護_サービス提供体制強化加算
-                            .対象_XX_介護職員処遇改善加算 = i事業所情報List(0).詳細_夜間対応型訪問介護_介護職員処遇改善加算
+                            .対象_71_夜間訪問_市町村独自加算 = ToInt(i事業所情報List(xチェックそれぞれ_業務._pInt処理中Index).詳細_夜間対応型訪問介護_市町村独自加算, False)
+                            .対象_XX_サービス提供体制強化加算 = i事業所情報List(xチェックそれぞれ_業務._pInt処理中Index).詳細_夜間対応型訪問介護_サービス提供体制強化加算
+                            .対象_XX_介護職員処遇改善加算 = i事業所情報List(xチェックそれぞれ_業務._pInt処理中Index).詳細_夜間対応型訪問介護_介護職員処遇改善加算
 
                             .対象_サービス種類 = xサービス種類名 : Dim サービスコード名称 As String = "夜間訪問介護" & xItem_業務 : Dim Iサービス名称追記 As String = ""
                             Iサービス名称追記 &= xItem_曜日
