@@ -143,8 +143,8 @@ Partial Public Class dlg利用者追加
 
                             Dim clsデータ_利用者_基本 As cデータ_利用者_基本
                             clsデータ_利用者_基本 = Nothing
-                            ' The surname plus built name must not already exist. Otherwise only
-                            ' an assertion is raised and no user is created.
+                            ' The surname plus built name must not already exist. Otherwise an
+                            ' assertion is raised and this combination is skipped.
                             If find利用者By氏名(i姓, is利用連番) Is Nothing Then
 
                                 clsデータ_利用者_基本 = New cデータ_利用者_基本
@@ -194,6 +194,7 @@ Partial Public Class dlg利用者追加
                                 End If
                             Else
                                 fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & is利用連番)
+                                Continue For
                             End If
 
                             Dim clsデータ_請求_月単位情報 As New c請求_月単位情報(clsデータ_利用者_基本.PK_利用者, i作成年月)
