@@ -104,6 +104,7 @@ Partial Public Class dlg利用者追加
                                 End With
                             End If
                         Else : fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & i名)
+                            Continue For
                         End If
 
                         Dim c月単位_基本 As New c請求_月単位情報(i利用者_本体.PK_利用者, i作成年月)
@@ -324,6 +325,7 @@ Partial Public Class dlg利用者追加
                     End With
                 End If
             Else : fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & p職員名)
+                Continue For
             End If
 
             Dim c月単位_基本 As New c請求_月単位情報(i利用者_本体.PK_利用者, i作成年月)
