@@ -276,6 +276,7 @@ Partial Public Class dlg利用者追加
 									' attach to it.
 									.FK_XXメイン = i後登録利用者.PK_利用者 & "_" & i作成年月 & "_" & "0"
 									.PK_XX居宅月間 = .FK_XXメイン & "_" & Format(単位_区分_要介護, "0000")
+									単位_区分_要介護 += 1
 									.FK_利用者 = i後登録利用者.PK_利用者
 									' The facility list is indexed by facility-type position, so
 									' it needs at least 18 entries in the same order as 療養_経過型.
@@ -297,7 +298,7 @@ Partial Public Class dlg利用者追加
 									Dim サービス開始位置 As Integer = 1
 									Dim サービス終了位置 As Integer = 1
 
-									If "ⅱ" = f4 Then
+									If 1 = 因子_ⅠⅱFor._pInt処理中Index Then
 										サービス開始位置 += 14
 										サービス終了位置 += 14
 									End If
