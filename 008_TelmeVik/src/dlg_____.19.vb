@@ -118,6 +118,7 @@ Partial Public Class dlg利用者追加
 
             Else
                _Assert(False, "同一利用者が存在 - " & i姓 & " " & (s利用者氏名))
+               Continue For
             End If
 
 
@@ -159,6 +160,7 @@ Partial Public Class dlg利用者追加
                      .FK_XXメイン = daved利用者_基本.PK_利用者 & "_" & i作成年月 & "_0"
                      'PK
                      .PK_XX居宅月間 = .FK_XXメイン & "_" & Format(i利用者連続登録時の追加基数, "0000")
+                     i利用者連続登録時の追加基数 += 1
 
                      .FK_利用者 = daved利用者_基本.PK_利用者
                      .FK_サービス事業所 = i事業所情報List(0).PK_サービス事業者
@@ -325,6 +327,7 @@ Partial Public Class dlg利用者追加
 
          Else
             _Assert(False, "同一利用者が存在 - " & i姓 & " " & (s利用者氏名))
+            Continue For
          End If
 
 
@@ -356,6 +359,7 @@ Partial Public Class dlg利用者追加
                   .FK_XXメイン = daved利用者_基本.PK_利用者 & "_" & i作成年月 & "_0"
                   'PK
                   .PK_XX居宅月間 = .FK_XXメイン & "_" & Format(i利用者連続登録時の追加基数, "0000")
+                  i利用者連続登録時の追加基数 += 1
 
 
                   .FK_利用者 = daved利用者_基本.PK_利用者
