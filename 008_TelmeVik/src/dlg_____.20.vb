@@ -105,6 +105,7 @@ Partial Public Class dlg利用者追加
 
                 Else
                     fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & 氏名)
+                    Continue For
                 End If
 
                 With New c請求_月単位情報(d利用者.PK_利用者, i作成年月)
@@ -268,6 +269,7 @@ Partial Public Class dlg利用者追加
 
                 Else
                     fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & 氏名)
+                    Continue For
                 End If
 
                 With New c請求_月単位情報(d利用者.PK_利用者, i作成年月)
@@ -459,6 +461,7 @@ Partial Public Class dlg利用者追加
 
                         Else
                             fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & 氏名)
+                            Continue For
                         End If
 
                         With New c請求_月単位情報(d利用者.PK_利用者, i作成年月)
