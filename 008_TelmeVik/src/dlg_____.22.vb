@@ -923,9 +923,10 @@ Partial Public Class dlg利用者追加
             mLock.UnLockDB(wCn, "", Date.MinValue)
 
         Catch ex As Exception
-            ' The exception is shown but not rethrown, so execution carries on past the Try.
+            ' The exception is shown but not rethrown, and nothing after the Try runs.
             mLock.CancelLockDB(wCn)
             MsgBox("エラーあり " & ex.Message)
+            Exit Sub
         Finally
             ' wWork is created before the Try, so it is never Nothing here and closes on both
             ' paths.
@@ -933,7 +934,7 @@ Partial Public Class dlg利用者追加
         End Try
 
 
-        ' This runs whether the Try succeeded or failed, and so does the prompt below.
+        ' This runs only when the Try succeeded, and so does the prompt below.
         Call s_doデータ登録後の処理(wCn)
 
         ' Any answer other than No continues, which with YesNo means Yes. The month is shown in
