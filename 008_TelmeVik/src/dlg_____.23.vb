@@ -98,6 +98,7 @@ Partial Public Class dlg利用者追加
             End If
             mLock.UnLockDB(adoObj, "", Nothing)
         Catch e As Exception
+            MsgBox("create実績スケジュールを予定から作成()：エラー発生！ " & e.Message)
             mLock.CancelLockDB(adoObj)
         End Try
     End Sub
@@ -179,6 +180,7 @@ Partial Public Class dlg利用者追加
             End If
             mLock.UnLockDB(adoObj, "", Nothing)
         Catch e As Exception
+            MsgBox("create実績月単位情報を予定から作成()：エラー発生！ " & e.Message)
             mLock.CancelLockDB(adoObj)
         End Try
     End Sub
@@ -326,7 +328,7 @@ Partial Public Class dlg利用者追加
 
             mLock.UnLockDB(adoObj, "", Nothing)
         Catch e As Exception
-            ' Unlike the copy steps, this step shows the error before cancelling the lock.
+            ' Like the copy steps, this step shows the error before cancelling the lock.
             MsgBox("do請求計算()：エラー発生！ " & e.Message)
             mLock.CancelLockDB(adoObj)
         End Try
