@@ -47,7 +47,7 @@ Partial Public Class dlg利用者追加
 						.pbar進行状況.Minimum = 0
 						.pbar進行状況.Value = Math.Min(.pbar進行状況.Value + 1, .pbar進行状況.Maximum)
 						.pbar進行状況.Refresh()
-						.lblMsg.Text = "【" & fc.d日付関係.和暦YM(fc.d日付関係.西暦YM_Int2Date月初(i翌月), False) & "分】月間スケジュールを複写しています... (" & .pbar進行状況.Value + 1 & "/" & .pbar進行状況.Maximum & ")  " & 利用者info.simei & " さん"
+						.lblMsg.Text = "【" & fc.d日付関係.和暦YM(fc.d日付関係.西暦YM_Int2Date月初(i翌月), False) & "分】月間スケジュールを複写しています... (" & .pbar進行状況.Value & "/" & .pbar進行状況.Maximum & ")  " & 利用者info.simei & " さん"
 						.lblMsg.Refresh()
 					End With
 					fc._DoEvents()
@@ -195,7 +195,7 @@ Partial Public Class dlg利用者追加
 						.pbar進行状況.Minimum = 0
 						.pbar進行状況.Value = Math.Min(.pbar進行状況.Value + 1, .pbar進行状況.Maximum)
 						.pbar進行状況.Refresh()
-						.lblMsg.Text = "【" & fc.d日付関係.和暦YM(fc.d日付関係.西暦YM_Int2Date月初(i翌月), False) & "分】週間プランを複写しています... (" & .pbar進行状況.Value + 1 & "/" & .pbar進行状況.Maximum & ")  " & 利用者info.simei & " さん"
+						.lblMsg.Text = "【" & fc.d日付関係.和暦YM(fc.d日付関係.西暦YM_Int2Date月初(i翌月), False) & "分】週間プランを複写しています... (" & .pbar進行状況.Value & "/" & .pbar進行状況.Maximum & ")  " & 利用者info.simei & " さん"
 						.lblMsg.Refresh()
 					End With
 					fc._DoEvents()
