@@ -336,8 +336,12 @@ Partial Public Class dlg利用者追加
         Next
 
         ' No matching office means the client and insurance rows already saved stay as they are.
-        ' The company, office, charge and counter steps below are then skipped.
+        ' The counter is stored here, and the company, office and charge steps below are skipped.
         If "" = u_事業所.PK_サービス事業者 Then
+            For Each ado As cAdo In New SelectUpdate("K_管理情報", "", adoObj)
+                ado.SetInt("登録番号", act_主キー)
+                ado.Update()
+            Next
             MsgBox("自社の事業所情報なし")
             Return True
         End If
