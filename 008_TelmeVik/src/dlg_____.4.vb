@@ -229,7 +229,7 @@ Partial Public Class dlg利用者追加
         Dim b事業所未登録 As Boolean = True
         For Each jigyo As cCashJigyosyo In mCashManager.mJigyosyoJoho_V2
             If jigyo Is Nothing Then
-            ElseIf "" = jigyo.事業所番号 Then
+            ElseIf "" <> jigyo.事業所番号 AndAlso d被保険者証新規作成.Prefix仮事業所番号_自己作成 <> jigyo.事業所番号 Then
                 b事業所未登録 = False
                 Exit For
             End If
