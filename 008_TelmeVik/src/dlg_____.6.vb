@@ -364,26 +364,26 @@ Partial Public Class dlg利用者追加
         Dim regObj_保険外サービス As New cデータ_登録_保険外サービス
         With regObj_保険外サービス
 
-            Dim t課金コード昼食 As String = ""
-            Dim t課金コード宿泊 As String = ""
+            Dim t課金コード昼食 As String = "770003"
+            Dim t課金コード宿泊 As String = "770101"
 
-            Dim t課金コード夜パンツ As String = ""
+            Dim t課金コード夜パンツ As String = "773301"
 
-            Dim t分類_昼食 As String = ""
-            Dim t分類_おむつ通い昼用 As String = ""
-            Dim t課金コード_おむつ通い昼用 As String = ""
-
-
-            Dim t分類_宿泊 As String = ""
-            Dim t分類_おむつ訪問昼用 As String = ""
-            Dim t課金コード_おむつ訪問昼用 As String = ""
+            Dim t分類_昼食 As String = "食費"
+            Dim t分類_おむつ通い昼用 As String = "日用品費"
+            Dim t課金コード_おむつ通い昼用 As String = "773305"
 
 
-            Dim t分類_夜パンツ As String = ""
+            Dim t分類_宿泊 As String = "居住費"
+            Dim t分類_おむつ訪問昼用 As String = "日用品費"
+            Dim t課金コード_おむつ訪問昼用 As String = "773305"
 
 
-            Dim t分類_ガーぜ As String = ""
-            Dim t課金コード_ガーゼ As String = ""
+            Dim t分類_夜パンツ As String = "日用品費"
+
+
+            Dim t分類_ガーぜ As String = "日用品費"
+            Dim t課金コード_ガーゼ As String = "773411"
 
 
             '==========================================
@@ -432,9 +432,8 @@ Partial Public Class dlg利用者追加
                     rs.Append()
                     rs.Save_1レコード(regObj_保険外サービス, Nothing)
 
-                    ' These holders are filled only when this run inserts the code. If the code
-                    ' already exists, they stay "", and the default entry written below holds just
-                    ' the tab and separator.
+                    ' These holders start with the standard code and category, and are set
+                    ' again here when this run inserts the code.
                     t課金コード昼食 = .課金コード
                     t分類_昼食 = .分類
 
@@ -742,10 +741,10 @@ Partial Public Class dlg利用者追加
         If adoObj.LockありのDB更新(AddressOf Me.s_create_77複合型サービス_データ) Then
             s_doデータ登録後の処理(adoObj)
             mCashManager.ReloadCashData(True)
+            MsgBox("登録しました。")
+            ' Records in firstCare.ini that the 複合型サービス sample has been generated.
+            PropIni.SetString("Debug", "複合型サービス", "1", "firstCare.ini")
         End If
-        MsgBox("登録しました。")
-        ' Records in firstCare.ini that the 複合型サービス sample has been generated.
-        PropIni.SetString("Debug", "複合型サービス", "1", "firstCare.ini")
 
         Cancel_Button_Click(sender, e)
     End Sub
@@ -838,8 +837,8 @@ Partial Public Class dlg利用者追加
         If adoObj.LockありのDB更新(AddressOf Me.s_create_13訪問看護_定期巡回_データ) Then
             s_doデータ登録後の処理(adoObj)
             mCashManager.ReloadCashData(True)
+            MsgBox("登録しました。")
         End If
-        MsgBox("登録しました。")
 
         Cancel_Button_Click(sender, e)
 
