@@ -27,6 +27,8 @@ Partial Public Class dlg利用者追加
                         ' Keeps the suffix from 生 onward and puts the current 身 prefix before it:
                         ' 身１生２ with index 4 gives 身４生２.
                         key身 = 身体生活keys(i身) & Mid(key身, 1 + InStr(key身, "生") - 1)
+                    Else
+                        key身 = 身体生活keys(i身)
                     End If
                     Dim sサービスコード As String = ""
                     Dim sサービス名 As String = ""
@@ -193,8 +195,8 @@ Partial Public Class dlg利用者追加
                             If "" = s名 Then s名 = "無"
                             '1)　利用者作成-----------------------------------------------------------------------------
                             Dim cli利用者 As cデータ_利用者_基本 = Nothing
-                            ' The name must be new; an existing recipient with the same name only
-                            ' raises an assert.
+                            ' The name must be new; an existing recipient with the same name raises
+                            ' an assert and the combination is skipped.
                             If find利用者By氏名(i姓, s名) Is Nothing Then
                                 cli利用者 = New cデータ_利用者_基本
                                 With cli利用者
@@ -229,6 +231,7 @@ Partial Public Class dlg利用者追加
                                 End If
                             Else
                                 _Assert(False, "同一利用者が存在 - " & i姓 & " " & s名)
+                                Continue For
                             End If
 
 #Region "T_予定管理_月単位情報"
