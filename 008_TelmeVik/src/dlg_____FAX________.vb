@@ -5,21 +5,25 @@ Public Class dlg日常業務_FAX連絡票_ロゴ設定
 
     '＝＝＝＝＝＝＝以下、初期処理関連(コンストラクタ等)を記述＝＝＝＝＝＝＝
     Public Shared Sub Set設定状況(ByVal label1 As Label)
-        If dlg日常業務_FAX連絡票_ロゴ設定.Get連絡票ロゴ(Nothing) Is Nothing Then
+        Dim img As Image = dlg日常業務_FAX連絡票_ロゴ設定.Get連絡票ロゴ(Nothing)
+        If img Is Nothing Then
             label1.Text = "未設定"
             label1.ForeColor = Color.Red
         Else
             label1.Text = "設定済"
             label1.ForeColor = Color.Blue
+            img.Dispose()
         End If
     End Sub
 
     Public Sub New()
         InitializeComponent()
         ' Delete stays disabled when no logo is found.
-        If Get連絡票ロゴ(Me.MyImage1) Is Nothing Then
+        Dim img As Image = Get連絡票ロゴ(Me.MyImage1)
+        If img Is Nothing Then
             btn削除.Enabled = False
-        Else
+        ElseIf img IsNot Me.MyImage1._MyOrgImage Then
+            img.Dispose()
         End If
     End Sub
 
