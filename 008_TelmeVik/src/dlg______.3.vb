@@ -49,7 +49,7 @@ Partial Public Class dlg利用者追加
             String.Format("[PK_サービス事業者] = '{0}'", Replace(自社により既存_複合型サービス事業所PK, "'", "''")), , _
             Nothing _
         )
-            adoObj.Load_1レコード(Data複合)
+            adoData事業所.Load_1レコード(Data複合)
         Next adoData事業所
 
         ' These flags are set on the loaded object before the existence check, so they are present
@@ -189,7 +189,7 @@ Partial Public Class dlg利用者追加
             String.Format("[PK_サービス事業者] = '{0}'", Replace(PK_事業所, "'", "''")), , _
             Nothing _
         )
-            adoObj.Load_1レコード(Data複合)
+            adoData事業所.Load_1レコード(Data複合)
         Next adoData事業所
 
         Data複合(43) = True
@@ -542,6 +542,20 @@ Partial Public Class dlg利用者追加
                     Data自社.自己_事業所番号_34 = Mid(Data自社.自己_PK_事業所_31, 1, 10)
             End Select
         Next
+
+        Dim adoM自社情報_更新 As cAdo
+        For Each adoM自社情報_更新 In New SelectUpdate("M_登録情報_自社", , adoObj)
+            adoM自社情報_更新.Save_1レコード(Data自社データ)
+        Next adoM自社情報_更新
+
+        Dim adoM事業所情報_更新 As cAdo
+        For Each adoM事業所情報_更新 In New SelectUpdate("M_登録情報_サービス事業者", mV4_Ado.SQL_検索_FK_事業所(PK_事業所, False), adoObj)
+            adoM事業所情報_更新.Save_1レコード(Data事業所複合利用者)
+            Dim isUpdate As Boolean = False
+            Data事業所複合利用者.SaveData_Extra(adoM事業所情報_更新, isUpdate)
+            If isUpdate Then adoM事業所情報_更新.Update()
+            Exit For
+        Next adoM事業所情報_更新
     End Sub
 
 #End Region
