@@ -188,7 +188,7 @@ Public Class dlgおたより帳印刷
         Next
 
         Me.My一覧SelectList1.Refresh()
-        Me.My一覧SelectList1_MyCheckBoxClick(0, Nothing)
+        Me.My一覧SelectList1_MyCheckBoxClick(-1, Nothing)
     End Sub
 
     Private Sub btn最初に戻すClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn最初に戻す.Click
@@ -207,7 +207,7 @@ Public Class dlgおたより帳印刷
         Next
 
         Me.My一覧SelectList1.Refresh()
-        Me.My一覧SelectList1_MyCheckBoxClick(0, Nothing)
+        Me.My一覧SelectList1_MyCheckBoxClick(-1, Nothing)
     End Sub
 
     Private Function is選択可能データ(ByVal item As c日常業務_サービス提供_通所系日付別設定.c通所系日付別設定DataSet) As Boolean
