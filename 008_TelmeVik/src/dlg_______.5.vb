@@ -126,6 +126,8 @@ Public Class dlg保険者県別設定
 
             .BeginUpdate()
 
+            .Items.Clear()
+
             '県別データ保険者テーブルに読込んだデータを追加
             If ComboBox1.SelectedIndex > 0 Then
                 For ii As Integer = 0 To UBound(m保険者_初期データ.保険者_初期データリスト, 1)
@@ -223,9 +225,9 @@ Public Class dlg保険者県別設定
                             '存在した場合
                             If "" = .GetString("保険者名_フリガナ") Then
                                 .SetString("保険者名_フリガナ", item.表示テキスト情報(3).表示テキスト)
-                                .SetBoolean("有効フラグ", True)
-                                .Update()
                             End If
+                            .SetBoolean("有効フラグ", True)
+                            .Update()
 
                             lst.Remove(item)
                             Exit For
@@ -253,7 +255,7 @@ Public Class dlg保険者県別設定
             ret = True
 
         Catch ex As Exception
-
+            MsgBox("登録できませんでした" & vbCrLf & ex.Message)
         Finally
             ' Any exception leaves ret False, so the lock is cancelled and the dialog returns
             ' Cancel.
