@@ -74,8 +74,8 @@ Public Class dlg利用管理詳細設定
         Me.hist金額._Myデータ読込み("有料サービス_" & 課金名称)
         Me.hist金額.Enabled = Not Is金額_入力不可
         ' Format with "#" turns 0 into an empty string, so a zero amount shows blank and must be
-        ' typed again before OK is accepted.
-        Me.hist金額._Myデータ取得または設定 = Format(金額, "#")
+        ' typed again before OK is accepted; when amount entry is disabled, "0" is shown instead.
+        Me.hist金額._Myデータ取得または設定 = Format(金額, If(Is金額_入力不可, "0", "#"))
 
         ' A count of 0 marks a new item.
         If 0 = 個数 Then
