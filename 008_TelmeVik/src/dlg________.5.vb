@@ -56,7 +56,11 @@ Public Class dlg制限給付値の設定
             ' fire the recalculation.
             AddHandler .MyNumeric1.TextBox1.TextChanged, AddressOf MyNumeric1_TextChanged
 
-            .lbl自費単位数.Text = Format((給付管理_入力可能最大単位数 - mAdo.Null2Int(Dlg制限給付値_制限給付単位数)), "##,##0")
+            If mAdo.isNullInt(Dlg制限給付値_制限給付単位数) Then
+                .lbl自費単位数.Text = "0"
+            Else
+                .lbl自費単位数.Text = Format((給付管理_入力可能最大単位数 - mAdo.Null2Int(Dlg制限給付値_制限給付単位数)), "##,##0")
+            End If
 
             .MyNumeric1.TextBox1.Focus()
         End With
