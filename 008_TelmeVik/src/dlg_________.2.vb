@@ -11,6 +11,21 @@ Public Class dlg試算の時の要介護度
 
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
+        If Me.radio要支援１.Checked Then
+            Me.選択_要介護度 = "要支援１"
+        ElseIf Me.radio要支援２.Checked Then
+            Me.選択_要介護度 = "要支援２"
+        ElseIf Me.radio要介護１.Checked Then
+            Me.選択_要介護度 = "要介護１"
+        ElseIf Me.radio要介護２.Checked Then
+            Me.選択_要介護度 = "要介護２"
+        ElseIf Me.radio要介護３.Checked Then
+            Me.選択_要介護度 = "要介護３"
+        ElseIf Me.radio要介護４.Checked Then
+            Me.選択_要介護度 = "要介護４"
+        ElseIf Me.radio要介護５.Checked Then
+            Me.選択_要介護度 = "要介護５"
+        End If
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
