@@ -404,8 +404,8 @@ Public Class dlgサービス開始終了設定
         Next
 
         Me.My一覧SelectList1.Refresh()
-        ' Passing 0 re-checks item 0, which passes because only selectable users were set checked.
-        Me.My一覧SelectList1_MyCheckBoxClick(0, Nothing)
+        ' Passing -1 only recounts, since only selectable users were set checked.
+        Me.My一覧SelectList1_MyCheckBoxClick(-1, Nothing)
 
     End Sub
 
@@ -425,7 +425,7 @@ Public Class dlgサービス開始終了設定
         Next
 
         Me.My一覧SelectList1.Refresh()
-        Me.My一覧SelectList1_MyCheckBoxClick(0, Nothing)
+        Me.My一覧SelectList1_MyCheckBoxClick(-1, Nothing)
 
     End Sub
 
