@@ -555,11 +555,13 @@ Public Class dlg医療費控除額_チェック
             For Each chk As cデータ_利用者請求書_医療費控除額チェック.c医療費控除額_計算結果 In chk_Lst
                 Dim chk_data As cデータ_利用者請求書_医療費控除額チェック.c医療費控除額_計算結果 = chk
                 cnt += 1
+                Dim wkMSG As String = ""
+                If 0 < chk_data.メッセージ_リスト.Count Then wkMSG = chk_data.メッセージ_リスト.Item(0)
                 ' Name, formatted amount and message are quoted because they can hold commas, as
                 ' in "12,345 円"; the year-month text and the plain amount are not.
                 CsvData(cnt) = fc.d日付関係.和暦YM(chk_data.利用者計算結果_データ.請求年月_月初, False) & ",""" & chk_data.請求書_データ.氏名 & """," & _
                                               Format(chk_data.請求書_データ.医療費控除額, "####0") & ",""" & _
-                                              Format(chk_data.請求書_データ.医療費控除額, "##,##0") & " 円"",""" & chk_data.メッセージ_リスト.Item(0) & """"
+                                              Format(chk_data.請求書_データ.医療費控除額, "##,##0") & " 円"",""" & wkMSG & """"
             Next
 
             ' Encoding.Default is the system ANSI code page, so the file has no BOM; an existing
