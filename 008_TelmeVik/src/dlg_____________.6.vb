@@ -137,6 +137,7 @@ Public Class dlg訪問介護初回加算_チェック
             End If
         Catch ex As Exception
             MsgBox("チェック中にエラーが発生しました。- " & ex.Message)
+            Me.Cancel_Button.Text = buf_CancelButtonText
         End Try
 
         Me.enabledControls(True)
