@@ -17,6 +17,11 @@ Public Class dlg被保険者証_記載期間_設定
                 MsgBox("開始日付が、終了日付よりも未来になっています")
                 Exit Sub
             End If
+            '終了日は月末のみ
+            If fc.d日付関係.日付D_Int(date有効期間_終了._My日付) <> fc.d日付関係.日付D_Int(fc.d日付関係.月末(date有効期間_終了._My日付)) Then
+                MsgBox("終了日付には「月末」を指定してください")
+                Exit Sub
+            End If
         Else
             '片方のみ入力されている場合
             If mAdo.isNullDate(date有効期間_開始._My日付) OrElse IsDate(date有効期間_開始._My日付) = False Then
