@@ -212,8 +212,8 @@ Public Class dlg支援モード_制限給付値の設定
         Public Class cソート_優先順位
             Implements System.Collections.Generic.IComparer(Of c優先順位)
             ''' <summary>
-            ''' Sorts in descending order. Rank 1 maps to "8", rank 2 to "7", and so on, and rank 0
-            ''' maps to "0". So ranked rows come first in rank order, then unranked rows with the
+            ''' Sorts in descending order. Rank 1 maps to the highest fixed-width prefix, rank 2 to the
+            ''' next, and so on, and rank 0 maps to all zeros. So ranked rows come first in rank order, then unranked rows with the
             ''' most covered units first. The zero padding keeps string order equal to numeric order
             ''' only while units fit in five digits.
             ''' </summary>
@@ -226,9 +226,9 @@ Public Class dlg支援モード_制限給付値の設定
                     Return 1
                 End If
 
-                Dim tX As String = Format(CInt(IIf(0 = x.優先順位, 0, 9 - x.優先順位)), "0") _
+                Dim tX As String = Format(CInt(IIf(0 = x.優先順位, 0, Integer.MaxValue - x.優先順位)), "0000000000") _
                                            & "_" & Format(x.単位数管理DB_給付管理単位数, "00000")
-                Dim tY As String = Format(CInt(IIf(0 = y.優先順位, 0, 9 - y.優先順位)), "0") _
+                Dim tY As String = Format(CInt(IIf(0 = y.優先順位, 0, Integer.MaxValue - y.優先順位)), "0000000000") _
                                            & "_" & Format(y.単位数管理DB_給付管理単位数, "00000")
 
                 If tX > tY Then
@@ -601,7 +601,7 @@ Public Class dlg支援モード_制限給付値の設定
             If obj IsNot Nothing Then
                 Dim c As Integer = fc.ToInt(MyNumeric1.Text, False)
                 Dim i最小単位数 As Integer = Math.Max(0, obj.単位数管理DB_給付管理単位数 - i累積単位数)
-                Dim i最大単位数 As Integer = obj.単位数管理DB_給付管理単位数 - calc超過分_最大単位数(obj2.内部キー)
+                Dim i最大単位数 As Integer = Math.Max(0, obj.単位数管理DB_給付管理単位数 - calc超過分_最大単位数(obj2.内部キー))
 
                 ' Empty input skips the range check and clears the row.
                 If "" = MyNumeric1.Text OrElse (i最小単位数 <= c AndAlso c <= i最大単位数) Then
