@@ -94,9 +94,8 @@ Public Class dlg_居宅介護支援_支援費自動計算
                 Dim is2 As Boolean = 給付管理_延べ件数 >= 40 AndAlso 給付管理平均_件数 >= 40
 
                 .lbl適用_常勤換算算定員数.Text = 常勤換算値_現在値
-                ' The warning is hidden only when some staff are set and either none are unset or
-                ' the two counts are equal.
-                .lbl未設定者あり.Visible = Not (職員_設定済み_人数 <> 0 AndAlso (職員_未設定_人数 = 0 OrElse 職員_設定済み_人数 = 職員_未設定_人数))
+                ' The warning is hidden only when some staff are set and none are unset.
+                .lbl未設定者あり.Visible = Not (職員_設定済み_人数 <> 0 AndAlso 職員_未設定_人数 = 0)
                 '###################
 
                 .lbl利用者数_居宅_申請中.Text = 利用者数_居宅_申請中 & " 名"
