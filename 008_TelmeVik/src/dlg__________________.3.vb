@@ -204,7 +204,7 @@ Public Class dlg提供サービス計画_訪問看護_新規作成
                         AddHandler cmb作成日1.SelectedIndexChanged, AddressOf s_指示書SelectedChanged
                         s_指示書SelectedChanged(cmb作成日1, Nothing)
 
-                        If InStr(DirectCast(cmb作成日1.SelectedItem, cComboData).ToString, "介") > 0 Then
+                        If InStr(Convert.ToString(cmb作成日1.SelectedItem), "介") > 0 Then
                             chk平成24年度版の旧様式で作成する.Visible = False
                             lbl平成24年度版の旧様式で作成する.Visible = False
                         Else
@@ -233,7 +233,7 @@ Public Class dlg提供サービス計画_訪問看護_新規作成
                         AddHandler cmb作成日1.SelectedIndexChanged, AddressOf s_指示書SelectedChanged
                         s_指示書SelectedChanged(cmb作成日1, Nothing)
 
-                        If InStr(DirectCast(cmb作成日1.SelectedItem, cComboData).ToString, "介") > 0 Then
+                        If InStr(Convert.ToString(cmb作成日1.SelectedItem), "介") > 0 Then
                             chk平成24年度版の旧様式で作成する.Visible = False
                             lbl平成24年度版の旧様式で作成する.Visible = False
                         Else
@@ -274,12 +274,12 @@ Public Class dlg提供サービス計画_訪問看護_新規作成
     ''' <remarks></remarks>
     Private Sub s_指示書SelectedChanged(sender As Object, e As EventArgs)
         ' Only a special order (suffix "特") shows the category choice.
-        If InStr(DirectCast(cmb作成日1.SelectedItem, cComboData).ToString, "特") > 0 Then
+        If InStr(Convert.ToString(cmb作成日1.SelectedItem), "特") > 0 Then
             grp区分選択.Visible = True
         Else
             grp区分選択.Visible = False
         End If
-        If InStr(DirectCast(cmb作成日1.SelectedItem, cComboData).ToString, "介") > 0 Then
+        If InStr(Convert.ToString(cmb作成日1.SelectedItem), "介") > 0 Then
             chk平成24年度版の旧様式で作成する.Visible = False
             lbl平成24年度版の旧様式で作成する.Visible = False
         Else
@@ -333,14 +333,16 @@ Public Class dlg提供サービス計画_訪問看護_新規作成
                         ' The lookup is by key, not by index, because orders without a matching
                         ' basic record and drip-only orders are left out of the combo. Combo
                         ' positions therefore do not line up with list positions.
-                        Dim key As Integer = fc.ToInt(DirectCast(cmb作成日1.SelectedItem, cComboData).内部キー, False)
+                        If cmb作成日1.SelectedItem IsNot Nothing Then
+                            Dim key As Integer = fc.ToInt(DirectCast(cmb作成日1.SelectedItem, cComboData).内部キー, False)
 
-                        For Each m As cデータ_提供サービス計画書_訪問看護指示書 In m指示書List
-                            If m.PK_指示書基準 = key Then
-                                p紐付け元_指示書データ = m
-                                Exit For
-                            End If
-                        Next
+                            For Each m As cデータ_提供サービス計画書_訪問看護指示書 In m指示書List
+                                If m.PK_指示書基準 = key Then
+                                    p紐付け元_指示書データ = m
+                                    Exit For
+                                End If
+                            Next
+                        End If
 
                         If Me.grp区分選択.Visible AndAlso btn複写.Checked = False Then
                             Me.mSelected区分 = DirectCast(cmb区分選択.SelectedItem, cComboData).内部キー
