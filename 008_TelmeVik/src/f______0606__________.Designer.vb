@@ -1602,7 +1602,7 @@ Partial Class fガイドライン0606_コミュニケーション
         Me.GroupBox4.Size = New System.Drawing.Size(297, 262)
         Me.GroupBox4.TabIndex = 0
         Me.GroupBox4.TabStop = False
-        Me.GroupBox4.Text = "第５群　身の回り"
+        Me.GroupBox4.Text = "第６群　意思疎通"
         '
         'lbl6_5オ
         '
