@@ -707,7 +707,7 @@ Partial Class f利用者_医療保険_被保画面
         Me.txt保険者名.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txt保険者名.ImeMode = System.Windows.Forms.ImeMode.[On]
         Me.txt保険者名.Location = New System.Drawing.Point(12, 14)
-        Me.txt保険者名.MaxLength = 10
+        Me.txt保険者名.MaxLength = 50
         Me.txt保険者名.Name = "txt保険者名"
         Me.txt保険者名.Size = New System.Drawing.Size(257, 20)
         Me.txt保険者名.TabIndex = 52
