@@ -655,7 +655,7 @@ Private Sub InitializeComponentPart2()
         Me.TransTextbox4._MyText = ""
         Me.TransTextbox4._ReadOnly = False
         Me.TransTextbox4.Location = New System.Drawing.Point(34, 39)
-        Me.TransTextbox4.MaxLength = 30
+        Me.TransTextbox4.MaxLength = 32767
         Me.TransTextbox4.Name = "TransTextbox4"
         Me.TransTextbox4.Size = New System.Drawing.Size(215, 36)
         Me.TransTextbox4.TabIndex = 0
