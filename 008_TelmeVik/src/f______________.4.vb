@@ -118,14 +118,14 @@ Partial Public Class c予定管理_スケジュール画面
 
 
                 ' The type 76 office is unusable here when its category is 2 or its terminal
-                ' care is not 2. The claim then moves to type 13.
+                ' care is not 2. The claim then moves to type 13 when a type 13 office is registered.
                 If 2 = fc.ToInt(jigyosyo.f_Get事象優先_事業所体制_施設区分(s種類, fc.d日付関係.西暦YM_Int(m請求計算情報.請求年月_月初)), False) _
                         OrElse 2 <> fc.ToInt(jigyosyo.f_Get事象優先_事業所体制_訪問看護_ターミナルケア体制(s種類, fc.d日付関係.西暦YM_Int(m請求計算情報.請求年月_月初)), False) Then
 
 
-                    s種類 = 13
-                    Dim temp事業所ID = mCashManager.認証適用後のサービス種類別自社FK_事業所List(s種類)
+                    Dim temp事業所ID = mCashManager.認証適用後のサービス種類別自社FK_事業所List(13)
                     If "" <> temp事業所ID Then '未登録ならチェックしない。
+                        s種類 = 13
 
                         jigyosyo = mCashManager.Get_サービス事業所情報_PK_Key(temp事業所ID)
                         If 2 <> fc.ToInt(jigyosyo.f_Get事象優先_事業所体制_訪問看護_ターミナルケア体制(s種類, fc.d日付関係.西暦YM_Int(m請求計算情報.請求年月_月初)), False) Then
