@@ -369,7 +369,7 @@ Partial Public Class c予定管理_スケジュール画面
                     If .FK_サービス提供事業所番号 = m事業所別_表示用単位数リスト(index).FK_事業所番号 _
                         AndAlso ToInt(.サービス種類コード, False) = m事業所別_表示用単位数リスト(index).サービス種類 Then
 
-                        Dim d制限給付 As New dlg制限給付値の設定
+                        Using d制限給付 As New dlg制限給付値の設定
                         With d制限給付
                             .Dlg制限給付値_当月単位数 = data.訪通_当月単位数
                             .Dlg区分支給限度 = m請求計算情報.保険証情報.月内_最高支給限度額
@@ -388,6 +388,7 @@ Partial Public Class c予定管理_スケジュール画面
                             wb.サービス種類別_制限給付値(ToInt(data.サービス種類コード, False)) = .Dlg制限給付値_制限給付単位数
                             data.自費分振分け単位数 = .Dlg制限給付値_自費分単位数
                         End With
+                        End Using
 
                         Dim s As String = ""
                         Dim wScDb As c表示用_事業所別単位数
