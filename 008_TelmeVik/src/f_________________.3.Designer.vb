@@ -2389,7 +2389,7 @@ Partial Class f提供サービス計画書_訪問看護指示書
         'txt留置カテーテル_サイズ
         '
         Me.txt留置カテーテル_サイズ.Location = New System.Drawing.Point(174, 122)
-        Me.txt留置カテーテル_サイズ.MaxLength = 15
+        Me.txt留置カテーテル_サイズ.MaxLength = 10
         Me.txt留置カテーテル_サイズ.Name = "txt留置カテーテル_サイズ"
         Me.txt留置カテーテル_サイズ.Size = New System.Drawing.Size(74, 19)
         Me.txt留置カテーテル_サイズ.TabIndex = 16
@@ -2526,7 +2526,7 @@ Partial Class f提供サービス計画書_訪問看護指示書
         'txt人工呼吸器_設定
         '
         Me.txt人工呼吸器_設定.Location = New System.Drawing.Point(273, 150)
-        Me.txt人工呼吸器_設定.MaxLength = 30
+        Me.txt人工呼吸器_設定.MaxLength = 24
         Me.txt人工呼吸器_設定.Name = "txt人工呼吸器_設定"
         Me.txt人工呼吸器_設定.Size = New System.Drawing.Size(149, 19)
         Me.txt人工呼吸器_設定.TabIndex = 20
