@@ -843,7 +843,7 @@ Partial Class f包括的自立支援プログラム_ケアチェック表5
         Me.GroupBox13.Size = New System.Drawing.Size(343, 398)
         Me.GroupBox13.TabIndex = 10
         Me.GroupBox13.TabStop = False
-        Me.GroupBox13.Text = "移乗移動用具4_補装具"
+        Me.GroupBox13.Text = "移乗・移動用具 "
         '
         'CheckBox129
         '
