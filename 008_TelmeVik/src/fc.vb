@@ -511,6 +511,9 @@ Public Module fc
                 AdoObj_Upd.SetDate("初期インストール日時", d日付関係.当日)
                 AdoObj_Upd.Update()
             End If
+            If Not mAdoObj_Seq Is Nothing Then
+                mAdoObj_Seq.CloseAll()
+            End If
             mAdoObj_Seq = New cAdo(False)
             mAdoObj_Seq.OpenAdo(Ds, Db)
             If "" = PropRes.SQL_DbName Then
@@ -1092,9 +1095,10 @@ Public Module fc
     End Sub
 
     Public Function _Is二重起動_復旧(Optional ByVal isNoMessage As Boolean = False) As Boolean
-        _mutex_復旧 = New System.Threading.Mutex(False, aシステム関係.実行時のEXE名())
+        Dim createdNew_復旧 As Boolean = False
+        _mutex_復旧 = New System.Threading.Mutex(False, aシステム関係.実行時のEXE名(), createdNew_復旧)
         ' A timeout of zero tests the mutex without blocking. It uses the same name as _Is二重起動.
-        If Not _mutex_復旧.WaitOne(0, False) Then
+        If Not createdNew_復旧 OrElse Not _mutex_復旧.WaitOne(0, False) Then
             If Not isNoMessage Then
                 System.Windows.Forms.MessageBox.Show("FirstCare：終了していません。", "確認")
             End If
