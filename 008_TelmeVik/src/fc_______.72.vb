@@ -181,8 +181,8 @@ Private Delegate Function bankListProc( ByVal iCode As String ) As String
 
       itemiLine = Split(tmp_支店, vbTab)
       ReDim Preserve itemiLine(3)
-      o支店名 = itemiLine(2)
-      o支店名カナ = itemiLine(1)
+      o支店名 = itemiLine(1)
+      o支店名カナ = itemiLine(0)
    End Sub
 
    ''' <summary>
