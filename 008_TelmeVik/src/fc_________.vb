@@ -158,6 +158,8 @@ Partial Public Class cV4_データ_売掛入金
                 Else
                     Return False
                 End If
+            Else
+                Return False
             End If
         End If
 
