@@ -84,7 +84,7 @@ Public Class c伝送データ_様式第十一_給付管理票
         miKey名 &= cV4_データ_様式_共通.Get利用者氏名_被保険者番号Dicから(項番03_保険者番号, 項番09_被保険者番号)
 
         If "" = 項番01_交換情報識別番号 Then
-            mエラー情報.Add(miKey名 & miKey名 & _
+            mエラー情報.Add(miKey名 & _
                Ver4対応_伝送エラーコード表.Get伝送エラーメッセージ("BF"))
         End If
 
