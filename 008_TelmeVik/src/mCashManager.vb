@@ -406,10 +406,11 @@ Public Module mCashManager
                     IsCash更新あり_自社情報 = en.キャッシュ更新状態.更新あり
                 Else
                     ' Only this branch raises the cached date to the stamp before loading. The
-                    ' incremental office query therefore starts at the K_管理情報 stamp, while the
-                    ' other tables start at the newest record already loaded.
+                    ' incremental office query still starts at the newest record already loaded,
+                    ' as for the other tables.
+                    Dim from事業所Date As DateTime = mJigyosyoJohoDate
                     If mJigyosyoJohoDate < compareDate Then mJigyosyoJohoDate = compareDate
-                    Loadサービス事業所情報(mIsRefresh, mJigyosyoJohoDate)         '削除、依頼された事業所の情報が残っていた場合
+                    Loadサービス事業所情報(mIsRefresh, from事業所Date)         '削除、依頼された事業所の情報が残っていた場合
                     is事業所初期データ更新 = True
                 End If
             End If
@@ -1157,7 +1158,7 @@ End_Of_line:
                 cntRec += 1
                 ' After more than 50 rows a progress window is shown. mx is the cached array's
                 ' upper bound, not the number of changed rows.
-                If 50 < cntRec Then
+                If 50 < cntRec AndAlso Not isReconfirmDialog Then
                     isReconfirmDialog = True
                     mx = UBound(mHokensyaJoho)
                     prg = New cProgress
@@ -1418,7 +1419,7 @@ End_Of_line:
                 End If
                 adoObj.MoveNext()
                 cntRec += 1
-                If 50 < cntRec Then
+                If 50 < cntRec AndAlso Not isReconfirmDialog Then
                     isReconfirmDialog = True
                     mx = UBound(mSyokuinJoho)
                     prg = New cProgress
@@ -1604,7 +1605,7 @@ End_Of_line:
                 End If
                 adoObj.MoveNext()
                 ii利用者数 += 1
-                If 50 < ii利用者数 Then
+                If 50 < ii利用者数 AndAlso Not isReconfirmDialog Then
                     isReconfirmDialog = True
                     mx = UBound(mRiyosya)
                     prg = New cProgress
@@ -2015,7 +2016,7 @@ End_Of_line:
                 End If
                 adoObj.MoveNext()
                 cntRec += 1
-                If 50 < cntRec Then
+                If 50 < cntRec AndAlso Not isReconfirmDialog Then
                     isReconfirmDialog = True
                     mx = UBound(mHokengaiService)
 
@@ -2197,7 +2198,7 @@ End_Of_line:
                 End If
                 adoObj.MoveNext()
                 cntRec += 1
-                If 50 < cntRec Then
+                If 50 < cntRec AndAlso Not isReconfirmDialog Then
                     isReconfirmDialog = True
                     mx = UBound(m用具貸与List)
                     prg = New cProgress
@@ -2847,7 +2848,7 @@ End_Of_line:
                 End If
                 adoObj.MoveNext()
                 cntRec += 1
-                If 50 < cntRec Then
+                If 50 < cntRec AndAlso Not isReconfirmDialog Then
                     isReconfirmDialog = True
                     mx = UBound(mRoom)
                     prg = New cProgress
