@@ -12,12 +12,12 @@ Module mFTPによる自動バージョンアップ
         If fc.Is期間限定の体験版 = False AndAlso fc.Is体験版モード Then Exit Sub 'トライアル中は行わない
         If PropIni.IsFTPによる自動バージョンアップを行わない Then Exit Sub
 
-        ' This branch only writes a log line; the check goes on to the confirmation below either
-        ' way.
+        ' Outside the maintenance tab with the notice hidden, this branch logs the skip and ends
+        ' the check.
         If Run.MajorNo <> en.タブボタン_番号.維持管理 Then
             If isDlgご案内非表示 Then
                 PropLog.WriteTextLog("ログイン時の自動バージョンアップ回避 理由：ご案内非表示")
-
+                Exit Sub
             End If
         End If
         If isDlgご案内非表示 = False Then
