@@ -545,9 +545,9 @@ aa:
         Dim 対象日Start時刻 As Date = CDate(fc.d日付関係.西暦YMD(対象日) & " " & Me.mビュー_開始時間 & ":0:0")        'ビューの開始時間
         Dim IAA_時刻 As Integer = Me.mビュー_開始時間 - 1
         If IAA_時刻 < 0 Then IAA_時刻 = 23
-        ' For a start hour h above 0 the end is the next day at h − 1:59:59. DateSerial carries
-        ' day + 1 past the month end.
-        Dim 対象日終了時刻 As Date = CDate(DateSerial(Year(対象日Start時刻), Month(対象日Start時刻), fc.d日付関係.日付D_Int(対象日Start時刻) + 1) & " " & IAA_時刻 & ":59:59")       '翌日の開始時間の直前
+        ' For a start hour h above 0 the end is the next day at h − 1:59:59. The end is always
+        ' one second short of 24 hours after the start.
+        Dim 対象日終了時刻 As Date = 対象日Start時刻.AddDays(1).AddSeconds(-1)       '翌日の開始時間の直前
 
         If 対象日Start時刻 > i指定時刻 OrElse i指定時刻 > 対象日終了時刻 Then
             Me.pic時間軸.Visible = False
@@ -643,9 +643,9 @@ bbb:
 					.Value = 0
 					.LargeChange = Me.m表示利用者数
 					.Maximum = System.Math.Max(.Minimum, Value.Count - 1)
-					' Scrolling is enabled only when Count − 1 exceeds m表示利用者数, i.e. 29 or more
+					' Scrolling is enabled only when Count exceeds m表示利用者数, i.e. 28 or more
 					' residents. E.g. 40 residents gives Maximum 39.
-					.Enabled = .LargeChange < .Maximum
+					.Enabled = .LargeChange <= .Maximum
 				End With
 			End If
 
