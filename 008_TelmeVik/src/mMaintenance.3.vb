@@ -187,6 +187,7 @@ Partial Module mMaintenance
 			fc._DoEvents()
 
 			Dim sKoushinKey As String = ""
+			Dim bFound As Boolean = False
 			Dim mkO As cAdo
 			Dim s保険者番号 As String = "", s被保険者番号 As String = "", s認定申請_状態 As String = ""
 			Dim d認定申請_期間開始 As Date = Nothing
@@ -210,11 +211,12 @@ Partial Module mMaintenance
 				End If
 				s要介護度等 = mkO.GetString("要介護状態区分等")
 				s認定申請_状態 = mkO.GetString("認定申請_状態")
+				bFound = True
 				Exit For
 			Next
 
-			' A client with no certificate row still gets updated, with empty strings and the
-			' default Date value.
+			' A client with no certificate row is skipped and keeps its current values.
+			If bFound = False Then Continue For
 			Dim kihon As cAdo
 			For Each kihon In New SelectUpdate("M_利用者_個人", String.Format("[PK_利用者] = '{0}'", Replace(sNinsei_Kaisi, "'", "''")), adoDb)
 				kihon.SetString("保険者番号", s保険者番号)
@@ -296,6 +298,8 @@ Partial Module mMaintenance
 		Dim adoDb As cAdo = fc.AdoObj_Upd
 		' 更新済の場合は、抜ける。
 		If Mid(PropDB.Patch_ヘルパー休暇情報月末重複削除, 1, 1) = "済" Then Return
+
+		adoDb = mLock.LockDB(en.LOCK_TYPE.LOCK_RIYOSYA)
 
 		' The run starts at 2008/10/31, and the five passes cover the month ends of Oct, Nov and
 		' Dec 2008 and Jan and Feb 2009.
