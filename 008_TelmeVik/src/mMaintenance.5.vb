@@ -243,6 +243,7 @@ Partial Module mMaintenance
 
         ' Only evaluation rows whose レコード作成情報 is not null are split.
         Dim l = cデータ_基本.MakeList(Of cデータ_モニタリング_目標別評価行)("T_サービス計画_居宅_モニタリング評価_03評価詳細", "[レコード作成情報] is Not Null", "", "")
+        i = 0
         db = LockDB(en.LOCK_TYPE.LOCK_RIYOSYA)
         For Each r As cデータ_モニタリング_目標別評価行 In l
             i += 1
