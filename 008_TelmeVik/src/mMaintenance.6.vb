@@ -177,21 +177,28 @@ Partial Module mMaintenance
 
 
         Dim cLast As New mMaintenance.cRiyosyaKeySet
+        Dim 列リスト As New List(Of mMaintenance.cRiyosyaKeySet)
+        Dim 済利用者 As New List(Of String)
         cdb.GetRs("Select * From [T_サービス計画_居宅_計画書1] " _
             & AdoMakeSqlWhere("", True) & " Order by [計画基準日] desc")
-        If cdb.EOF = False Then
+        Do Until cdb.EOF
+            If Not 済利用者.Contains(cdb.GetString(Field_モニタリング_FK_利用者)) Then
 
-            cLast = New mMaintenance.cRiyosyaKeySet()
-            cLast.PK_計画_基準 = cdb.GetInt("FK_計画_基準") '2012/07/17 FK_計画_基準取得
+                cLast = New mMaintenance.cRiyosyaKeySet()
+                cLast.PK_計画_基準 = cdb.GetInt("FK_計画_基準") '2012/07/17 FK_計画_基準取得
 
-            cLast.FK_利用者 = cdb.GetString(Field_モニタリング_FK_利用者)
-            cLast.利用者_氏名 = cdb.GetString("利用者_氏名")
-            cLast.計画基準日 = cdb.GetDate("計画基準日")
-        End If
+                cLast.FK_利用者 = cdb.GetString(Field_モニタリング_FK_利用者)
+                cLast.利用者_氏名 = cdb.GetString("利用者_氏名")
+                cLast.計画基準日 = cdb.GetDate("計画基準日")
+                済利用者.Add(cLast.FK_利用者)
+                列リスト.Add(cLast)
+            End If
+            cdb.MoveNext()
+        Loop
 
         cdb = LockDB(en.LOCK_TYPE.LOCK_RIYOSYA)
 
-        If Not cLast Is Nothing Then
+        For Each cLast In 列リスト
             ' Nothing is written when the plan date is null.
             If Not isNullDate(cLast.計画基準日) Then
                 cdb.ExecCmd(String.Format("update [{0}] set [{1}] = '{2}' Where [PK_利用者] = '{3}'", _
@@ -200,7 +207,7 @@ Partial Module mMaintenance
                                                 cLast.計画基準日, _
                                                 cLast.FK_利用者), False)
             End If
-        End If
+        Next
         UnLockDB(cdb, "", DateTime.MinValue)
         PropDB.Patch_島村_計画書_最新作成日セット = "済," + d日付関係.西暦YMDHMS(d日付関係.当日())
     End Sub
