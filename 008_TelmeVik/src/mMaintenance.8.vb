@@ -75,6 +75,7 @@ Public Partial Module mMaintenance
             Dim fs As New System.IO.StreamWriter(fc.aシステム関係.実行時のEXEパスを追加した完全パスを作成("v5移行時_計画書関連_不要データ削除レコード数.txt"), False)
             fs.WriteLine(mV5移行後_計画書系_親テーブル削除)
             fs.Flush()
+            fs.Close()
         End If
         ' Each patch checks only the first character, so any value starting with 済 skips it. The
         ' timestamp after the comma is informational.
