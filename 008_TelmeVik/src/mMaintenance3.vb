@@ -160,7 +160,7 @@ Partial Module mMaintenance
 
         For Each datas As List(Of c記録系_基本) In allDatas
 
-            SetProgressBarProp(lblMsg, pbar, cnt, datas.Count, "支援経過TBLを変換中(" & ptCnt & "/" & total & ")")
+            SetProgressBarProp(lblMsg, pbar, ptCnt + 1, allDatas.Count, "支援経過TBLを変換中(" & (ptCnt + 1) & "/" & allDatas.Count & ")")
 
             ptCnt += 1
             total = allDatas.Count
@@ -181,10 +181,10 @@ Partial Module mMaintenance
                 sb.Append(String.Format("Insert Into [{0}] (", "T_サービス計画_介護支援経過"))
                 sb.Append("[更新ユーザー情報],[レコード作成情報],[レコード更新情報],[FK_利用者],[Seq番号],[サービス名称],[年月日],[時刻],[強調印字オプション],[印刷オプション],[分類],[支援経過内容]")
                 sb.Append(") values (")
-                ' Only the content text has its single quotes doubled before it goes inside the
-                ' quoted literal. Dates are written in the default string form of Date.
+                ' Text values have their single quotes doubled before they go inside the
+                ' quoted literals. Dates are written in the default string form of Date.
                 sb.Append(String.Format("'{0}','{1}','{2}','{3}','{4}','{5}','{6}','{7}','{8}','{9}','{10}','{11}')",
-                                        data.更新ユーザー情報,
+                                        Replace(data.更新ユーザー情報, "'", "''"),
                                         data.レコード作成情報,
                                         data.レコード更新情報,
                                         data.FK_利用者,
@@ -192,9 +192,9 @@ Partial Module mMaintenance
                                         data.サービス名称,
                                         data.年月日,
                                         data.時刻,
-                                        data.強調印字オプション,
-                                        data.印刷オプション,
-                                        data.分類,
+                                        Replace(data.強調印字オプション, "'", "''"),
+                                        Replace(data.印刷オプション, "'", "''"),
+                                        Replace(data.分類, "'", "''"),
                                         Replace(data.内容, "'", "''")))
 
                 ado.ExecCmd(sb.ToString, False)
