@@ -35,9 +35,10 @@ Public Module mSQLServerサービス開始確認
       ' the service is Running.
       Dim isFirst As Boolean = True
       Dim msgSt As String = ""
-      Dim service As System.ServiceProcess.ServiceController
+      Dim service As System.ServiceProcess.ServiceController = Nothing
       Try
          Do While True
+            If service IsNot Nothing Then service.Dispose()
             service = New System.ServiceProcess.ServiceController(serviceName)
             If isFirst = False Then
                Const 最大秒数 As Integer = 5
@@ -51,6 +52,7 @@ Public Module mSQLServerサービス開始確認
                   fc._DoEvents()    'イベント・キューに入っているイベントを処理
                   ' A new controller is built on each poll so the status is read afresh instead of
                   ' reused from an earlier instance.
+                  service.Dispose()
                   service = New System.ServiceProcess.ServiceController(serviceName)
                   If service.Status = ServiceProcess.ServiceControllerStatus.Running Then
                      MsgBox("サービス[ " & serviceName & " ]を、" & msgSt & "しました")
@@ -63,6 +65,7 @@ Public Module mSQLServerサービス開始確認
                If serviceName = "MSSQL$FIRSTCAREV3" Then
                   MsgBox(msg)
                End If
+               Return False
 
             End If
             isFirst = False
@@ -71,14 +74,16 @@ Public Module mSQLServerサービス開始確認
                   MsgBox("サービス[ " & serviceName & " ]を開始します" & vbCr & _
                          "　※ ファーストケアでは、このサービスが開始されている必要があります")
                End If
-               ' A Stopped service needs Start. Any other non-running state, such as Paused, is
-               ' resumed with Continue. msgSt records which word the success message uses.
+               ' A Stopped service needs Start. A Paused service is resumed with Continue; a pending
+               ' state is left to finish while polling. msgSt records which word the success message uses.
                If service.Status = ServiceProcess.ServiceControllerStatus.Stopped Then
                   service.Start()
                   msgSt = "開始"
-               Else
+               ElseIf service.Status = ServiceProcess.ServiceControllerStatus.Paused Then
                   service.Continue()
                   msgSt = "再開"
+               Else
+                  msgSt = "開始"
                End If
             Else
                isInService = True
@@ -93,6 +98,8 @@ Public Module mSQLServerサービス開始確認
                 " - " & vbCr & msg)
          PropLog.SqlLogPut("エラー詳細：" & ex.Message, True)
          isInService = False
+      Finally
+         If service IsNot Nothing Then service.Dispose()
       End Try
 
    End Function
