@@ -144,7 +144,7 @@ Module m職員リスト
                 Dim only色 As Color
                 only色 = Color.FromArgb(247, 250, 254)
                 Dim 文字色 As Color = Color.Black
-                Select Case Status
+                Select Case statusBtn
                     Case en.ボタン_表示状態.通常
                     Case en.ボタン_表示状態.選択
                         only色 = Color.FromArgb(192, 192, 192)      'たぶん、選択されたスタイルを処理する必要あり。
@@ -688,6 +688,7 @@ Module m職員リスト
             ReDim SyokuinList(-1)
             Dim isNoInsertOk As Boolean = True
             For jj As Integer = 0 To hList.Count - 1
+                isNoInsertOk = True
                 If Not SyokuinList Is Nothing Then
                     For Each w As cデータ_ログイン In SyokuinList
                         If w IsNot Nothing AndAlso "" = w.SyokuinCode Then Exit For
@@ -703,7 +704,7 @@ Module m職員リスト
                 End If
             Next
 
-            head = hList.Count
+            head = SyokuinList.Length
 
             ReDim Preserve SyokuinList(UBound(SyokuinList) + SyokuinListたし.Length)
             hList = Nothing
