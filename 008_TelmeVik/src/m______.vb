@@ -306,11 +306,11 @@ Module m保険者リスト
 
 		If mCashManager.IsCash更新あり_保険者情報 = en.キャッシュ更新状態.更新あり Then
 			If isNoUpdate = False Then
+				Dim OldCount As Integer = If(HokensyaList Is Nothing, 0, UBound(HokensyaList) + 1)
 				make保険者リスト()
 				'<<============　アプリケーション依存　============>>
 				RefreshHokensyaList()
 
-				Dim OldCount As Integer = UBound(HokensyaList) + 1
 				make保険者リスト()
 				' A different entry count forces a full rebuild.
 				If OldCount <> UBound(HokensyaList) + 1 Then
