@@ -305,7 +305,7 @@ Module m利用者パネル情報
                     .Image = aicon(MajorNo, i)
                     .Visible = True
                 Else
-                    .Visible = True
+                    .Visible = False
                 End If
             End With
         End If
