@@ -698,9 +698,9 @@ Module m保険外サービスリスト
         Dim iコード名無適用件数 As Integer = 0
         '各行ごとに
         For i As Integer = UBound(wHokengaiList) To 0 Step -1
-            If Chr(9) = Mid(wHokengaiList(i).課金コード, 1, 1) Then
+            If Chr(9) = Mid(wHokengaiList(i).更新キー, 1, 1) Then
                 With wHokengaiList(i)
-                    .課金コード = .課金コード & " " & CStr(iコード名無適用件数) & "件"
+                    .更新キー = .更新キー & " " & CStr(iコード名無適用件数) & "件"
                 End With
                 iコード名無適用件数 = 0
             Else
