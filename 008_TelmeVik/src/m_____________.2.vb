@@ -310,7 +310,7 @@ RUBICON:
                     Case en.タブシート_番号.利用者情報_医療保険
                         Select Case Run.PageNo
                             Case 0
-                                If Not mAdo.isNullDate(i医療_被保険者証.有効期間_終了) Then
+                                If i医療_被保険者証 IsNot Nothing AndAlso Not mAdo.isNullDate(i医療_被保険者証.有効期間_終了) Then
                                     Dim session As String = ""
                                     Set保険証期限切れ情報(col, session, i医療_被保険者証.有効期間_終了)
                                     s文字列 = fc.d日付関係.和暦簡略Dot表示YMD(i医療_被保険者証.有効期間_終了) & session
