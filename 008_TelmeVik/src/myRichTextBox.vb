@@ -71,11 +71,13 @@ Public Class myRichTextBox
 
             '1文字を全角1、半角0.5として数える
             intByte = System.Text.Encoding.GetEncoding("shift-jis").GetByteCount(strChar)
-            ' Only LF counts as an existing break; it is written as Environment.NewLine and the
-            ' count restarts.
+            ' Only LF counts as an existing break; a CR just before it is dropped, the LF is
+            ' written as Environment.NewLine and the count restarts.
             If strChar = vbLf Then
                 strSaveText.Append(Environment.NewLine)
                 intLen = 0
+            ElseIf strChar = vbCr AndAlso i + 1 < strData.Length AndAlso strData.Substring(i + 1, 1) = vbLf Then
+                'CRLFのCRは次のLFで改行するので読み飛ばす
             ElseIf intLen + intByte > intBytes Then
                 strSaveText.Append(Environment.NewLine)
                 strSaveText.Append(strChar)
