@@ -132,7 +132,7 @@ Partial Public Class c予定管理_スケジュール画面
                 ' Everything after the Select runs only for the monthly and 提供票 views.
                 If clickObjサービス種類 = 73 OrElse 75 = clickObjサービス種類 Then
                     If Not fc.Is小規模多機能版_認証済み Then
-                        Dim dlg As New dlg地域密着型サービス種類選択
+                        Using dlg As New dlg地域密着型サービス種類選択
                         With dlg
                             .radio72_認知症対応型通所介護.Checked = True
                             If clickObjサービス種類 = 71 Then
@@ -164,6 +164,7 @@ Partial Public Class c予定管理_スケジュール画面
                                 sd.対象_サービス種類 = c請求_基本.Getサービス種類名称(77, en.Getサービス種類名称_オプション.番号つき)
                             End If
                         End With
+                        End Using
                     End If
                 ElseIf 13 = clickObjサービス種類 OrElse 63 = clickObjサービス種類 Then
                     Dim buka As c表示用スケジュール_共通.en吹き出し_訪問看護_サービス別 = f_select訪問看護サービスBy選択ダイアログ(sd)
@@ -215,7 +216,7 @@ Partial Public Class c予定管理_スケジュール画面
 
         If 73 = clickObjサービス種類 OrElse 75 = clickObjサービス種類 Then
             If Not fc.Is小規模多機能版_認証済み Then
-                Dim dlg月間 As New dlg地域密着型サービス種類選択
+                Using dlg月間 As New dlg地域密着型サービス種類選択
                 With dlg月間
                     .radio72_認知症対応型通所介護.Checked = True
                     Dim wk月間 As Integer
@@ -242,9 +243,10 @@ Partial Public Class c予定管理_スケジュール画面
                         sd.対象_サービス種類 = c請求_基本.Getサービス種類名称(77, en.Getサービス種類名称_オプション.番号つき)
                     End If
                 End With
+                End Using
             End If
         ElseIf 38 = clickObjサービス種類 OrElse 39 = clickObjサービス種類 Then
-            Dim dlg短期 As New dlg短期利用サービス種類選択
+            Using dlg短期 As New dlg短期利用サービス種類選択
             With dlg短期
                 .radio38_GH.Checked = True
                 If 39 = clickObjサービス種類 Then
@@ -270,6 +272,7 @@ Partial Public Class c予定管理_スケジュール画面
                     sd.対象_サービス種類 = c請求_基本.Getサービス種類名称(28, en.Getサービス種類名称_オプション.番号つき)
                 End If
             End With
+            End Using
         ElseIf 13 = clickObjサービス種類 OrElse 63 = clickObjサービス種類 Then
             Dim buka月間 As c表示用スケジュール_共通.en吹き出し_訪問看護_サービス別 = f_select訪問看護サービスBy選択ダイアログ(sd)
             If buka月間 = c表示用スケジュール_共通.en吹き出し_訪問看護_サービス別.キャンセル Then
@@ -351,7 +354,8 @@ Partial Public Class c予定管理_スケジュール画面
             End If
         End If
 
-        With New dlg訪問看護サービス選択_介護と医療
+        Using dlgKango As New dlg訪問看護サービス選択_介護と医療
+        With dlgKango
             .is定期巡回 = is定期巡回利用者
             If .ShowDialog(Me.クライアントForm) = Windows.Forms.DialogResult.Cancel Then
                 Return c表示用スケジュール_共通.en吹き出し_訪問看護_サービス別.キャンセル
@@ -387,6 +391,7 @@ Partial Public Class c予定管理_スケジュール画面
             End If
             Return c表示用スケジュール_共通.en吹き出し_訪問看護_サービス別.介護保険用
         End With
+        End Using
     End Function
 
     Private Sub btnドラッグ中サービス種類_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles btnドラッグ中サービス種類.Paint
