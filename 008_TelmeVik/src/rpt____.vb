@@ -569,7 +569,7 @@ Public Class rptケア記録
                 page印刷行数 = 0
                 Row(列名.PageBreak) = "True"
                 rpt._AddRowデータ(Row)
-                Row = New String() {"", "", "", "", "", "", ""}
+                Row = New String() {"", "", "", "", "", Row(列名.強調表示), ""}
             End If
 
             ' One entry spans several ps lines. Each line is appended to the same row with a
