@@ -55,6 +55,9 @@ Partial Public Class rptモニタリング評価
             .txt生活環境の変化.Height = h生活環境
             .txt生活環境の変化状況.Height = h生活環境
             '---------------新しいニーズ----------------
+            .txt新しいニーズ.Top = lTmp + h本人 + h家族 + h生活環境
+            .txt新しいニーズ変化状況.Top = lTmp + h本人 + h家族 + h生活環境
+            .txt新しいニーズ変化内容.Top = lTmp + h本人 + h家族 + h生活環境
             h新しいニーズ = .txt新しいニーズ変化内容.Height
             .txt新しいニーズ.Height = h新しいニーズ
             .txt新しいニーズ変化状況.Height = h新しいニーズ
@@ -74,6 +77,11 @@ Partial Public Class rptモニタリング評価
             .lbl介護負担の変化_2.Top = .txt介護負担の変化.Top
             .lbl介護負担の変化_2_1.Top = .txt介護負担の変化.Top
             .lbl介護負担の変化_2_2.Top = .txt介護負担の変化.Top
+
+            .lbl生活環境の変化_1.Top = .txt生活環境の変化.Top
+            .lbl生活環境の変化_2.Top = .txt生活環境の変化.Top
+            .lbl生活環境の変化_2_1.Top = .txt生活環境の変化.Top
+            .lbl生活環境の変化_2_2.Top = .txt生活環境の変化.Top
 
             .lbl新しいニーズ_1.Top = .txt新しいニーズ.Top
             .lbl新しいニーズ_2.Top = .txt新しいニーズ.Top
