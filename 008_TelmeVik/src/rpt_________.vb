@@ -146,6 +146,7 @@ Public Class rpt週間サービス計画表
                 Dim ii As Integer
 
                 ayData = Split(.主な日常生活上の活動, vbCr)
+                ReDim Preserve ayData(47)
                 ' Each hour row holds two lines of the activity text. ii / 2 is the number of
                 ' hours after 4:00, so the pair at ii = 2 starts at the 5:00 line. The text is
                 ' split on vbCr only, and the 24 pairs read indexes 0 to 47.
@@ -157,7 +158,7 @@ Public Class rpt週間サービス計画表
 
                     Atext.Left = Me.txt日常生活.Left
                     Atext.Top = l0400.Top + sp1 * ii
-                    Atext.Height = sp1 * ii
+                    Atext.Height = sp1 * 2
                     Atext.Width = Me.txt日常生活.Width
                     Atext.Text = ayData(ii) & " " & vbNewLine & ayData(ii + 1) & " "
                     Me.Detail.Controls.Add(Atext)
