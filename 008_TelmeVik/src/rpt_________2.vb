@@ -6,6 +6,8 @@ Public Class rpt居宅サービス計画書2
     Inherits FcReports.AbstractRptFc標準フォーマット_横_HF無し
     Private コントロールリスト_Detail As New List(Of DataDynamics.ActiveReports.ARControl)
     Private mIs署名捺印欄計画書1のみ As Boolean = False
+    Private mIs同意欄非表示 As Boolean = False
+    Private mSr同意欄_高さ As Single
     ''' <summary>
     ''' This is the height of one line in inches. 30 lines use 4.71 in. Landscape A4 height 8.268
     ''' minus margins 0.591, header 1.457 and footer 0.925 leaves about 5.295 in.
@@ -20,6 +22,7 @@ Public Class rpt居宅サービス計画書2
         InitializeComponent()
 
         mIs署名捺印欄計画書1のみ = Is署名捺印欄計画書1のみ
+        mSr同意欄_高さ = sr_同意欄.Height
         ' Without a plan, only the fixed layout and the sheet-1-only flag are set.
         If c計画書1 Is Nothing Then Exit Sub
         Dim c As c複数行, 複数行集 As List(Of List(Of c複数行)), i行数 As Integer, 複数行(3) As String, x As List(Of c複数行)
@@ -282,6 +285,7 @@ Public Class rpt居宅サービス計画書2
                     sr_同意欄.Report = sr
                 Case 1, 3
                     sr_同意欄.Visible = False
+                    mIs同意欄非表示 = True
             End Select
         End If
 
@@ -336,10 +340,10 @@ Public Class rpt居宅サービス計画書2
                 コントロールリスト.Add(罫線生成(印字開始位置_左, Detail_Height, txt長期目標H.Width, テキストボックスの高さ - 高さ_1行 * 2))
                 コントロールリスト.Add(罫線生成(印字開始位置_左, Detail_Height + テキストボックスの高さ - 高さ_1行 * 2, txt長期目標H.Width, 高さ_1行 * 2))
             ElseIf 行(1).本文.Length > 2 AndAlso 行(1).本文(行(1).本文.Length - 1) IsNot Nothing AndAlso 行(1).本文(行(1).本文.Length - 1).Contains(vbCr) Then
-                Dim Ary_line As String() = New String(行(1).本文.Length - 3) {}
+                Dim Ary_line As String() = New String(行(1).本文.Length - 2) {}
                 Dim Ary_item As String() = New String(1) {}
                 Array.Copy(行(1).本文, Ary_line, Ary_line.Length)
-                Array.Copy(行(1).本文, Ary_line.Length, Ary_item, 0, 2)
+                Array.Copy(行(1).本文, Ary_line.Length - 1, Ary_item, 0, 2)
                 コントロールリスト.Add(テキスト生成(Ary_line, 印字開始位置_左, Detail_Height, txt長期目標H.Width, テキストボックスの高さ - 高さ_1行))
                 コントロールリスト.Add(テキスト生成(Ary_item, 印字開始位置_左, Detail_Height + テキストボックスの高さ - 高さ_1行, txt長期目標H.Width, 高さ_1行))
                 コントロールリスト.Add(罫線生成(印字開始位置_左, Detail_Height, txt長期目標H.Width, テキストボックスの高さ - 高さ_1行))
@@ -361,10 +365,10 @@ Public Class rpt居宅サービス計画書2
                 コントロールリスト.Add(罫線生成(印字開始位置_左, Detail_Height, txt短期目標H.Width, テキストボックスの高さ - 高さ_1行 * 2))
                 コントロールリスト.Add(罫線生成(印字開始位置_左, Detail_Height + テキストボックスの高さ - 高さ_1行 * 2, txt短期目標H.Width, 高さ_1行 * 2))
             ElseIf 行(1).本文.Length > 2 AndAlso 行(2).本文(行(2).本文.Length - 1) IsNot Nothing AndAlso 行(2).本文(行(2).本文.Length - 1).Contains(vbCr) Then
-                Dim Ary_line As String() = New String(行(2).本文.Length - 3) {}
+                Dim Ary_line As String() = New String(行(2).本文.Length - 2) {}
                 Dim Ary_item As String() = New String(1) {}
                 Array.Copy(行(2).本文, Ary_line, Ary_line.Length)
-                Array.Copy(行(2).本文, Ary_line.Length, Ary_item, 0, 2)
+                Array.Copy(行(2).本文, Ary_line.Length - 1, Ary_item, 0, 2)
                 コントロールリスト.Add(テキスト生成(Ary_line, 印字開始位置_左, Detail_Height, txt短期目標H.Width, テキストボックスの高さ - 高さ_1行))
                 コントロールリスト.Add(テキスト生成(Ary_item, 印字開始位置_左, Detail_Height + テキストボックスの高さ - 高さ_1行, txt短期目標H.Width, 高さ_1行))
                 コントロールリスト.Add(罫線生成(印字開始位置_左, Detail_Height, txt短期目標H.Width, テキストボックスの高さ - 高さ_1行))
@@ -445,9 +449,10 @@ Public Class rpt居宅サービス計画書2
         Return s
     End Function
     Private Sub PageFooter1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageFooter1.Format
-        ' The subreport is made visible each time the footer is laid out. BeforePrint then decides
-        ' its height per page.
-        sr_同意欄.Visible = True
+        ' Unless the signature option hid it, the subreport is made visible with its designed height
+        ' each time the footer is laid out. BeforePrint then decides its height per page.
+        sr_同意欄.Visible = Not mIs同意欄非表示
+        sr_同意欄.Height = mSr同意欄_高さ
 
     End Sub
     Private Sub PageFooter1_BeforePrint(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageFooter1.BeforePrint
