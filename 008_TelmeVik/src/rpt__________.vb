@@ -170,6 +170,7 @@ Public Class rpt居宅サービス照会内容
       End If
       If pagenowGyo < 0 Then
         mTxt理由行数 = ページ行数 + 3
+        pagenowGyo = 0
       End If
 
       Dim PageList0 As List(Of System.Collections.Generic.List(Of System.Collections.Generic.List(Of m印刷処理.c複数行))) = ChangePageList_項目中の改ページ無効(gyoList0, pagenowGyo, ページ行数)
@@ -181,12 +182,11 @@ Public Class rpt居宅サービス照会内容
         For Each OneLine As List(Of m印刷処理.c複数行) In PageList0(PageList0.Count - 1)
           Page3行数 = Page3行数 + OneLine(0).行数
         Next
-        ' Only the last page is re-split. Just its first two resulting pages are kept.
+        ' Only the last page is re-split. All its resulting pages are kept.
         If Page3行数 > 最終ページ行数 Then
           Dim tmpPageList0 As List(Of List(Of List(Of m印刷処理.c複数行))) = ChangePageList_項目中の改ページ無効(PageList0(PageList0.Count - 1), 最終ページ行数, 最終ページ行数)
           PageList0.RemoveAt(PageList0.Count - 1)
-          PageList0.Add(tmpPageList0(0))
-          PageList0.Add(tmpPageList0(1))
+          PageList0.AddRange(tmpPageList0)
         End If
       Else
         ' With no footer, no space is reserved at the end.
@@ -315,8 +315,8 @@ Public Class rpt居宅サービス照会内容
               With tmpRow
                 ReDim Preserve .見出し(j)
                 ReDim Preserve .本文(j)
-                .見出し(j) = gyo(i).見出し(j)
-                .本文(j) = gyo(i).本文(j)
+                .見出し(j) = gyo(i).見出し(j + 内の何行目を印刷中)
+                .本文(j) = gyo(i).本文(j + 内の何行目を印刷中)
 
 
                 .強調表示 = gyo(i).強調表示
