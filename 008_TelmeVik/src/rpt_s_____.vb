@@ -73,6 +73,9 @@ Public Class rpt_sケア記録表
                     Shape3.Height = txtV記録日時.Height + 0.012
                     Shape4.Height = txtV記録日時.Height + 0.012
                 Else
+                    Shape1.Height = txtV記録日時.Height
+                    Shape2.Height = txtV記録日時.Height
+                    Shape3.Height = txtV記録日時.Height
                     Shape4.Height = txtV記録日時.Height
                 End If
 
@@ -137,7 +140,7 @@ Public Class rpt_sケア記録表
 
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
 
-        ' Needs a 内容_img column; an empty or DBNull value leaves the picture as it is.
+        ' Needs a 内容_img column; an empty or DBNull value clears the picture back to its designed 2 mm height.
         If mデータ.Rows(mDetail_FormatCount)("内容_img").ToString <> "" Then
             Dim oMyImage As New MyImage
 
@@ -148,6 +151,9 @@ Public Class rpt_sケア記録表
 
             ' 2.44094491 in is 62 mm.
             picV内容.Height = 2.44094491
+        Else
+            picV内容.Image = Nothing
+            picV内容.Height = 0.07874016
         End If
 
         '-- 改ページ条件判定
