@@ -637,8 +637,8 @@ skip1:
         Next
 
         My一覧SelectList1.Refresh()
-        ' Passing 0 re-validates row 0 before the recount.
-        Me.My一覧SelectList1_MyCheckBoxClick(0, Nothing)
+        ' Passing -1 only recounts, since only selectable rows were set checked.
+        Me.My一覧SelectList1_MyCheckBoxClick(-1, Nothing)
     End Sub
 
     Private Sub btn最初に戻すClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn最初に戻す.Click
@@ -658,7 +658,7 @@ skip1:
         Next
 
         My一覧SelectList1.Refresh()
-        Me.My一覧SelectList1_MyCheckBoxClick(0, Nothing)
+        Me.My一覧SelectList1_MyCheckBoxClick(-1, Nothing)
     End Sub
 
 
