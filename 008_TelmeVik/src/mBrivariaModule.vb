@@ -390,8 +390,9 @@ Module mBrivariaModule
                 Exit For
             End If
         Next
-        ' After Exit For, i is the last filled slot, so trimming to i keeps entries 0 to i.
-        ReDim Preserve cData(i)
+        ' After Exit For, i is the last filled slot, so trimming to i keeps entries 0 to i. A
+        ' loop that runs out leaves i at 100, one past the last filled slot 99.
+        ReDim Preserve cData(Math.Min(i, 99))
         Return cData
     End Function
 
