@@ -510,4 +510,15 @@ Public Class DailyWorkTests
         s.クライアントForm_検索(Nothing, EventArgs.Empty)
         Assert.Equal(1, C(Of Panel)(s, "Panel検索行").Controls.Count)
     End Sub
+
+    ''' <summary>通所日付別 on a day without clients: 本日の終わり's 全員を選択 counts no one (it checked the first row of the empty list and failed).</summary>
+    <Fact>
+    Public Sub DayServiceByDate_SelectAllOnADayWithoutClients()
+        Dim s = Started(Of c日常業務_サービス提供_通所系日付別設定)()
+        Using d As New dlgサービス開始終了設定 With {.対象年月日 = Date.Today, .表示利用者_リスト = s._p表示用_利用者データ_リスト}
+            d.Show()
+            GetType(dlgサービス開始終了設定).GetMethod("btn全員を選択Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d, {Nothing, EventArgs.Empty})
+            Assert.Equal("0名 / 全 0名", CType(PrintJobTests.Friendly(d, "lbl件数"), Label).Text)
+        End Using
+    End Sub
 End Class
