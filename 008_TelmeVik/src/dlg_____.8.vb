@@ -98,6 +98,7 @@ Partial Public Class dlg利用者追加
                         ' with the same surname hits this assertion instead of adding a user.
                         If Me.find利用者By氏名(i姓, データ列) IsNot Nothing Then
                             fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & データ列)
+                            Continue For
                         Else
 
 
@@ -341,6 +342,7 @@ Partial Public Class dlg利用者追加
         Const i利用者名 = "一郎"
         If Me.find利用者By氏名(i姓, i利用者名) IsNot Nothing Then
             fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & i利用者名)
+            Exit Sub
         Else
             b利用者追加クラス = New cデータ_利用者_基本
             With b利用者追加クラス
