@@ -134,4 +134,15 @@ Public Class ActualsTests
         GetType(fc).Assembly.GetType("TelmeVik.mFirstCare_共通情報").GetField("Selected実績一覧用_基準年月日").SetValue(Nothing, month)
         Return DailyWorkTests.Started(Of c実績管理_居宅介護支援_New加算設定と表示)()
     End Function
+
+    ''' <summary>居宅介護支援費の自動計算 warns of staff without weekly hours when as many are set as unset (one of each hid 【未設定者あり】).</summary>
+    <Fact>
+    Public Sub SupportFeeAutoCalc_WarnsOfStaffWithoutHours()
+        dlg_居宅介護支援_支援費自動計算.職員_設定済み_人数 = 1
+        dlg_居宅介護支援_支援費自動計算.職員_未設定_人数 = 1
+        Using d As New dlg_居宅介護支援_支援費自動計算
+            d.Show()
+            Assert.True(d.Controls.Find("lbl未設定者あり", True)(0).Visible)
+        End Using
+    End Sub
 End Class
