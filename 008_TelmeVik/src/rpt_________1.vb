@@ -220,6 +220,7 @@ Public Class rpt居宅サービス計画書1
                 同意欄_表示_調整()
             Case 3
         End Select
+        m同意欄_高さ = Me.sr_同意欄.Height
 
     End Sub
     Private Sub 同意欄_表示_調整()
@@ -315,6 +316,12 @@ Public Class rpt居宅サービス計画書1
         Return retValue
     End Function
     Private PageFooter_beforePrint_count As Integer = 0
+    Private m同意欄_高さ As Single
+    Private Sub PageFooter1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageFooter1.Format
+        ' BeforePrint collapses the consent subreport on every page but the last, so each page starts from its set height.
+        Me.sr_同意欄.Height = m同意欄_高さ
+        Me.sr_同意欄.CanGrow = True
+    End Sub
     Private Sub PageFooter1_BeforePrint(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageFooter1.BeforePrint
         Me.PageFooter_beforePrint_count += 1
 
