@@ -409,4 +409,15 @@ Public Class CarePlanTests
         plan.Load計画書2_詳細行データ()
         Assert.Equal("一人で入浴できない", plan.計画書2_詳細行データ.Single().課題)
     End Sub
+
+    ''' <summary>Sheet 2 of a plan whose second goal row runs onto the next page just after its period line still prints the goal's last line on the first page.</summary>
+    <Fact>
+    Public Sub CarePlan2_GoalLastLineKeptWhereRowBreaksAtPeriod()
+        Dim plan = AddPlan1("KY計画_9")
+        Dim lines = Function(n As Integer, head As String) String.Join(vbCrLf, Enumerable.Range(1, n).Select(Function(k) head & k))
+        plan.計画書2_詳細行データ = {New cデータ_計画書2_詳細 With {.長期目標 = lines(10, "前")}, New cデータ_計画書2_詳細 With {.長期目標 = lines(17, "目標")}}
+        Dim rpt As New rpt居宅サービス計画書2(plan)
+        rpt.Run()
+        Assert.Contains(rpt.Document.Pages(0).Items, Function(i) i.Text IsNot Nothing AndAlso i.Text.Contains("目標17"))
+    End Sub
 End Class
