@@ -353,7 +353,11 @@ Module mローカルのEXE自動アップデート
             With wAdo
 
                 .GetRs_SelectAll("K_管理情報", "", "")
-                wVer = .GetString("居宅版_最新バージョン番号")
+                If fc.Is施設系 = True Then
+                    wVer = .GetString("施設系_最新バージョン番号")
+                Else
+                    wVer = .GetString("居宅版_最新バージョン番号")
+                End If
                 '最新のバージョンを作成
 
                 最新のFC圧縮EXE_パス = System.IO.Path.Combine(fc.aシステム関係.実行時のEXEパス, "fc_k_") _
@@ -507,7 +511,7 @@ Module mローカルのEXE自動アップデート
                 End If
 
                 updaterExe = updaterExe & " " & WaitSec & " -u" & PropRes.LoginUserId & " -fc4649"
-                DownloadAfterupdater = fc.aシステム関係.実行時のEXEパスを追加した完全パスを作成("fcUpdater.exe") & " " & updaterExe   'ファーストケア_Updater.exe  -fc4649  2006以降は副は「4649」固定
+                DownloadAfterupdater = """" & fc.aシステム関係.実行時のEXEパスを追加した完全パスを作成("fcUpdater.exe") & """" & " " & updaterExe   'ファーストケア_Updater.exe  -fc4649  2006以降は副は「4649」固定
 
                 fc.aシステム関係.プログラムの起動(DownloadAfterupdater, False, AppWinStyle.NormalFocus)
                 fc.aシステム関係.強制終了()
