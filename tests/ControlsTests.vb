@@ -288,6 +288,14 @@ Public Class ControlsTests
         End Using
     End Sub
 
+    ' The excretion list shows 27 residents at a time; with 28 the scroll bar reaches the last one.
+    <Fact>
+    Public Sub 排泄一覧は表示行を超える利用者をスクロールで出す()
+        Dim v As New Myビュー_日常業務_排泄一覧
+        v.Items = Enumerable.Range(1, 28).Select(Function(i) New Myビュー_日常業務_排泄一覧.排泄一覧_パラメータ With {.FK_利用者 = "K" & i}).ToList()
+        Assert.True(v.Controls.Find("VScrollBar1", True)(0).Enabled)
+    End Sub
+
 End Class
 
 ' 008: controls that read and keep their choices in the 008 database.
