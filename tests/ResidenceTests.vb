@@ -141,4 +141,18 @@ Public Class ResidenceTests
             Assert.True(IsDate(d.Controls.Find("MyTime1", True)(0).Text))
         End Using
     End Sub
+
+    ''' <summary>A fixed-price residence item whose amount is 0 is confirmed with OK (its locked amount box showed blank, so OK asked for an amount that could not be typed).</summary>
+    <Fact>
+    Public Sub FixedPriceItemOfZero_ConfirmedWithOK()
+        dlg利用管理詳細設定.課金名称 = "固定テスト" : dlg利用管理詳細設定.Is金額_入力不可 = True : dlg利用管理詳細設定.金額 = 0 : dlg利用管理詳細設定.個数 = 1
+        Using d As New dlg利用管理詳細設定
+            d.Show()
+            TelmeVikClientScreenTests.Answered(Function()
+                                                   DirectCast(d.Controls.Find("OK_Button", True)(0), Button).PerformClick()
+                                                   Return True
+                                               End Function)
+            Assert.Equal(DialogResult.OK, d.DialogResult)
+        End Using
+    End Sub
 End Class
