@@ -475,9 +475,11 @@ Public Class dlg経過記録_設定
                     ' The top row gets the highest number and counts down. For 3 rows this gives
                     ' 3, 2, 1, which the DESC load order reads back as the same order.
                     x.登録seq番号 = cnt '日付降順のため登録件数の逆順としてmax数値を設定
-                    ' The category is reassigned from the combo item at the same index, relying on
+                    ' The category is reassigned from the keyed combo item at the same index, relying on
                     ' the alignment set up in Load.
-                    x.選択項目 = CType(cmb分類.ComboBox1.Items(i), cComboData).内部キー
+                    If CType(cmb分類.ComboBox1.Items(i), cComboData).内部キー IsNot Nothing Then
+                        x.選択項目 = CType(cmb分類.ComboBox1.Items(i), cComboData).内部キー
+                    End If
                     x.SaveData(isInsert, "M_記録設定_経過記録", "")
                     cnt = cnt - 1
                 Next
