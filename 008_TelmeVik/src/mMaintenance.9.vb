@@ -67,6 +67,7 @@ Partial Module mMaintenance
 
             For Each DtrGroupBy In DtGroupBy.Rows
                 max = fc.ToInt(DtrGroupBy("最大値").ToString, False)
+                adoObj = LockDB(en.LOCK_TYPE.LOCK_RIYOSYA)
                 ' Rows at the lowest number and the next one are read in update order. With more
                 ' than two rows, the first two keep their numbers and every later row moves above
                 ' the maximum. Example: min 1, max 5, rows numbered 1, 1, 2 give the third row
