@@ -523,4 +523,14 @@ Public Class ProviderPlanTests
             Assert.InRange(padded, bare * 2, bare * 3)
         End Using
     End Sub
+
+    ''' <summary>The visiting-nursing plan's tables with 5 lines or fewer left on the first page: they start on the next page, and a record longer than the room there is cut to the lines that fit, its rest going on (the cut looked at the empty first page and the print ended in a null reference).</summary>
+    <Fact>
+    Public Sub VisitingNursingPlan_TableStartingOnTheNextPageSplitsALongRecord()
+        Dim record As New m印刷処理.c複数行 With {.本文 = Enumerable.Range(0, 11).Select(Function(i) If(i = 0, "", "行" & i)).ToArray()}
+        Dim pages = m印刷処理.f_Make看護計画書_薬剤などXXリスト_改ページ対応(New List(Of List(Of m印刷処理.c複数行)) From {New List(Of m印刷処理.c複数行) From {record}}, 0, 3, 8, 1)
+        Assert.Null(pages(0))
+        Assert.Equal({"行1", "行2", "行3", "行4"}, pages(1)(0).本文.Skip(1).ToArray())
+        Assert.Equal("行5", pages(2)(0).本文(1))
+    End Sub
 End Class
