@@ -470,4 +470,14 @@ Public Class PrintJobTests
         Xunit.Assert.Equal(1, pages.Count)
         Xunit.Assert.Contains(pages(0), Function(c) c.Text1 IsNot Nothing AndAlso c.Text1.Contains("歩行が不安定"))
     End Sub
+
+    ''' <summary>The inquiry sheet (照会内容) with an inquiry of 40 lines: the row runs on over the next page with its lines 31 to 40 (each page's part began again at line 1, and the last ten lines were lost).</summary>
+    <Xunit.Fact>
+    Public Sub InquirySheet_LongInquiryGoesOnWithItsLaterLines()
+        Dim text = String.Join(vbCrLf, Enumerable.Range(1, 40).Select(Function(i) "照会" & i))
+        Dim rpt As New TelmeVik.rpt居宅サービス照会内容(New TelmeVik.cデータ_計画書_計画書1, New TelmeVik.cデータ_照会内容 With {.FK_利用者 = "K0001", .詳細行データ = {New TelmeVik.cデータ_照会内容_詳細 With {.照会内容 = text}}})
+        rpt.Run()
+        Dim texts = rpt.Document.Pages.Cast(Of DataDynamics.ActiveReports.Document.Page).SelectMany(Function(pg) pg.Items).Select(Function(i) i.Text).ToList()
+        Xunit.Assert.Contains(texts, Function(t) t IsNot Nothing AndAlso t.StartsWith("照会31") AndAlso t.EndsWith("照会40"))
+    End Sub
 End Class
