@@ -39,7 +39,7 @@ Partial Public Class dlg利用者追加
         Dim t姓 As String = "二郎"
 
         ' Recipients are matched by family and given name; if one already exists, nothing is
-        ' created and an assertion is raised.
+        ' created, an assertion is raised and the schedule is skipped.
         If find利用者By氏名(i姓, t姓) Is Nothing Then
             u利用者_基本 = New cデータ_利用者_基本
             With u利用者_基本
@@ -71,6 +71,7 @@ Partial Public Class dlg利用者追加
             End If
         Else
             _Assert(False, "同一利用者が存在 - " & i姓 & " " & t姓)
+            Exit Sub
         End If
 
         Dim up請求月情報 As New c請求_月単位情報(u利用者_基本.PK_利用者, i作成年月)
@@ -297,6 +298,7 @@ Partial Public Class dlg利用者追加
                         End If
                     Else
                         _Assert(False, "同一利用者が存在 - " & i姓 & " " & 対象1)
+                        Continue For
                     End If
 
                     Dim up請求月情報 As New c請求_月単位情報(u利用者_基本.PK_利用者, i作成年月)
