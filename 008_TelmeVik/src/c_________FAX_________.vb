@@ -159,7 +159,9 @@ Public Class cデータ_日常業務_FAX連絡票_検索印刷用
 
             ' The logo is scaled to fit within 120 by 120, and the cell size follows the
             ' thumbnail.
-            .img_data = GG.createThumbnail(dlg日常業務_FAX連絡票_ロゴ設定.Get連絡票ロゴ(Nothing), 120, 120, True)
+            Dim ロゴ As Image = dlg日常業務_FAX連絡票_ロゴ設定.Get連絡票ロゴ(Nothing)
+            .img_data = GG.createThumbnail(ロゴ, 120, 120, True)
+            If ロゴ IsNot Nothing Then ロゴ.Dispose()
             ' The position is given from the page edge, then shifted by the printable-area origin
             ' that the other cells are measured from.
             .left = fc.gグラフィック関係.Inch2Mili(280) - m印刷処理.PrintableSize.Left
