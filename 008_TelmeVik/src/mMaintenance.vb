@@ -233,6 +233,7 @@ L_010:
         Catch ex As Exception
             ' The error is shown and not rethrown, so startup continues with a partly updated
             ' database.
+            If cAdo.Isロック中 Then mLock.CancelLockDB(AdoObj_Upd)
             MsgBox("データベース関連のエラーです。" & ex.Message & vbCr & vbCr & ex.StackTrace)
             If fc._IsDebug() Then Diagnostics.Debugger.Break()
         End Try
