@@ -260,9 +260,8 @@ Partial Public Class dlg利用者追加
 
         If dlg IsNot Nothing Then
             dlg.pbar進行状況.Value = 0
-            ' This evaluates to 7 × 2 × 2 = 28. The bar advances once per profession, so at most 7
-            ' steps are taken.
-            dlg.Total利用者数 = i名_全角.Length * i名_記号.Length * 2
+            ' The bar advances once per profession, so 7 steps are taken.
+            dlg.Total利用者数 = i名_全角.Length
             dlg.pbar進行状況.Maximum = dlg.Total利用者数
         End If
 
