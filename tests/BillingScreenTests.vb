@@ -99,6 +99,16 @@ Public Class BillingScreenTests
         Xunit.Assert.Equal({"R1", "202611", "4223", "4223", "2026/12/15"},
                            {back.FK_利用者, CStr(back.対象年月), CStr(back.当月請求金額_保険内), CStr(back.合計_当月請求金額), back.請求年月日.ToString("yyyy/MM/dd")})
     End Sub
+
+    ''' <summary>The benefit-limit dialog opened on a service with no limit stored and closed with OK unchanged hands back no self-pay units, as an emptied field does.</summary>
+    <Xunit.Fact>
+    Public Sub ServiceWithoutALimitKeepsNoSelfPayUnits()
+        Using d As New TelmeVik.dlg制限給付値の設定 With {.Dlg制限給付値_当月単位数 = 20000, .Dlg区分支給限度 = 16765, .Dlg制限給付値_制限給付単位数 = Integer.MinValue}
+            d.Show()
+            DirectCast(d.Controls.Find("OK_Button", True)(0), Windows.Forms.Button).PerformClick()
+            Xunit.Assert.Equal(0, d.Dlg制限給付値_自費分単位数)
+        End Using
+    End Sub
 End Class
 
 ''' <summary>The 国保連 claim screen built off-screen on 008's database, as the 請求管理 tab opens it.</summary>
