@@ -104,6 +104,7 @@ Partial Public Class dlg利用者追加
                                 End With
                             End If
                         Else : fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & i名)
+                            Continue For
                         End If
 
                         Dim c月単位_基本 As New c請求_月単位情報(i利用者_本体.PK_利用者, i作成年月)
@@ -259,9 +260,8 @@ Partial Public Class dlg利用者追加
 
         If dlg IsNot Nothing Then
             dlg.pbar進行状況.Value = 0
-            ' This evaluates to 7 × 2 × 2 = 28. The bar advances once per profession, so at most 7
-            ' steps are taken.
-            dlg.Total利用者数 = i名_全角.Length * i名_記号.Length * 2
+            ' The bar advances once per profession, so 7 steps are taken.
+            dlg.Total利用者数 = i名_全角.Length
             dlg.pbar進行状況.Maximum = dlg.Total利用者数
         End If
 
@@ -324,6 +324,7 @@ Partial Public Class dlg利用者追加
                     End With
                 End If
             Else : fc._Assert(False, "同一利用者が存在 - " & i姓 & " " & p職員名)
+                Continue For
             End If
 
             Dim c月単位_基本 As New c請求_月単位情報(i利用者_本体.PK_利用者, i作成年月)
