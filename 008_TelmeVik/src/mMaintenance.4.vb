@@ -133,8 +133,6 @@ Partial Module mMaintenance
         If Mid(PropDB.Patch_fennezo_通所施設区分など, 1, 1) = "済" Then Exit Sub
 
         Adoupd = mLock.LockDB(en.LOCK_TYPE.LOCK_RIYOSYA)
-        Dim bOK As Boolean = False
-        Try
         Dim Cnt As Integer
         Dim s1 As String
         Dim sKubun As String
@@ -201,16 +199,9 @@ Partial Module mMaintenance
             Loop
 
         End With
-        bOK = True
-        Finally
         ' The done flag is written only after the whole loop has finished and the lock is
         ' released.
-        If bOK Then
-            mLock.UnLockDB(Adoupd)
-        Else
-            mLock.CancelLockDB(Adoupd)
-        End If
-        End Try
+        mLock.UnLockDB(Adoupd)
 
         PropDB.Patch_fennezo_通所施設区分など = "済," & fc.d日付関係.西暦YMDHMS(fc.d日付関係.当日)
 
@@ -225,8 +216,6 @@ Partial Module mMaintenance
         If Mid(PropDB.Patch_fennezo_事業所情報Ver4移行, 1, 1) = "済" Then Exit Sub
 
         Adoupd = mLock.LockDB(en.LOCK_TYPE.LOCK_RIYOSYA)
-        Dim bOK As Boolean = False
-        Try
         Dim Cnt As Integer
         Dim s1 As String
         With Adoupd
@@ -700,16 +689,9 @@ Partial Module mMaintenance
                 End If
             Loop
         End With
-        bOK = True
-        Finally
         ' The lock is released only after both passes have finished. The done flag is written
         ' after that.
-        If bOK Then
-            mLock.UnLockDB(Adoupd)
-        Else
-            mLock.CancelLockDB(Adoupd)
-        End If
-        End Try
+        mLock.UnLockDB(Adoupd)
 
         PropDB.Patch_fennezo_事業所情報Ver4移行 = "済," & fc.d日付関係.西暦YMDHMS(fc.d日付関係.当日)
 
