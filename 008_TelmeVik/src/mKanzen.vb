@@ -543,8 +543,6 @@ aa:
     Public Sub Set時間軸(ByVal i指定時刻 As Date)
         'ビューの開始時刻から24時間の範囲内にある場合のみ
         Dim 対象日Start時刻 As Date = CDate(fc.d日付関係.西暦YMD(対象日) & " " & Me.mビュー_開始時間 & ":0:0")        'ビューの開始時間
-        Dim IAA_時刻 As Integer = Me.mビュー_開始時間 - 1
-        If IAA_時刻 < 0 Then IAA_時刻 = 23
         ' For a start hour h above 0 the end is the next day at h − 1:59:59. The end is always
         ' one second short of 24 hours after the start.
         Dim 対象日終了時刻 As Date = 対象日Start時刻.AddDays(1).AddSeconds(-1)       '翌日の開始時間の直前
