@@ -511,12 +511,13 @@ Public Module m印刷処理
                     ' The entries in the page just added are the same objects as in the source
                     ' lists. Shortening them by iCount lines leaves the split row with only the
                     ' lines that fit on its page.
-                    For iRow As Integer = (m(m.Count - 1).Count - 1) To (m(m.Count - 1).Count - i列数) Step -1
-                        Dim 要素数 As Integer = m(m.Count - 1)(iRow).本文.Length - 1
+                    Dim 前ページ As List(Of c複数行) = m(m.Count - 1)
+                    For iRow As Integer = (前ページ.Count - 1) To (前ページ.Count - i列数) Step -1
+                        Dim 要素数 As Integer = 前ページ(iRow).本文.Length - 1
                         If 要素数 > iCount Then
 
-                            ReDim Preserve m(m.Count - 1)(iRow).本文(要素数 - iCount), m(m.Count - 1)(iRow).見出し(要素数 - iCount)
-                            Dim 行数XX As Integer = m(m.Count - 1)(iRow).行数
+                            ReDim Preserve 前ページ(iRow).本文(要素数 - iCount), 前ページ(iRow).見出し(要素数 - iCount)
+                            Dim 行数XX As Integer = 前ページ(iRow).行数
                         End If
                     Next
                     iCordCount = i次ページ以降の印刷可能行数
