@@ -1281,7 +1281,7 @@ Public Class SQLServerAccess
 
             While dr.Read
                 Dim UpfileData() As Byte
-                Dim UpdateFileVArtwK As String
+                Dim UpdateFileHex As String
 
 
                 UpfileData = New Byte(2048 - 1) {}    'ファイルを格納する配列
@@ -1289,11 +1289,11 @@ Public Class SQLServerAccess
                 Dim k As Integer = -1
                 Dim si As Integer
 
-                UpdateFileVArtwK = dr.Item("データ情報")
-                UpfileData = New Byte((Fix((UpdateFileVArtwK.Length) / 2)) - 1) {}
-                For si = 0 To UpdateFileVArtwK.Length - 1 Step 2
+                UpdateFileHex = dr.Item("データ情報")
+                UpfileData = New Byte((Fix((UpdateFileHex.Length) / 2)) - 1) {}
+                For si = 0 To UpdateFileHex.Length - 1 Step 2
                     k = k + 1
-                    UpfileData(k) = Convert.ToByte(Mid(UpdateFileVArtwK, si + 1, 2), 16)
+                    UpfileData(k) = Convert.ToByte(Mid(UpdateFileHex, si + 1, 2), 16)
                 Next
 
                 bw.Write(UpfileData)   'ファイル書き込み
@@ -1470,17 +1470,17 @@ Public Class SQLServerAccess
                 If ("" = AdoTempVar) Then
                     retFlg = False
                 Else
-                    Dim AdoTempVa_ As String() = Split(lastUpdateVar, ".")
-                    Dim AdoTempV__ As String() = Split(AdoTempVar, ".")
+                    Dim lastUpdateVarParts As String() = Split(lastUpdateVar, ".")
+                    Dim AdoTempVarParts As String() = Split(AdoTempVar, ".")
 
                     Dim index As Integer
-                    For index = 0 To AdoTempV__.Length - 1 Step 1
+                    For index = 0 To AdoTempVarParts.Length - 1 Step 1
 
-                        If (CInt(AdoTempVa_(index)) = CInt(AdoTempV__(index))) Then
+                        If (CInt(lastUpdateVarParts(index)) = CInt(AdoTempVarParts(index))) Then
                             Continue For
                         End If
 
-                        If (CInt(AdoTempVa_(index)) < CInt(AdoTempV__(index))) Then
+                        If (CInt(lastUpdateVarParts(index)) < CInt(AdoTempVarParts(index))) Then
                             nextUpdateVar = AdoTempVar
                             retFlg = True
                             Exit For
