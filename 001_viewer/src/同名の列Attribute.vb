@@ -8,9 +8,9 @@ Friend Class 同名の列Attribute
         For Each f As Reflection.FieldInfo In obj.GetType().GetFields()
             If Not f.IsDefined(GetType(同名の列Attribute), False) Then Continue For
             If f.FieldType Is GetType(Date) Then
-                f.SetValue(obj, CObj(ado.GetDate(f.Name)))
+                f.SetValue(obj, ado.GetDate(f.Name))
             ElseIf f.FieldType Is GetType(Boolean) Then
-                f.SetValue(obj, CObj(ado.GetBoolean(f.Name)))
+                f.SetValue(obj, ado.GetBoolean(f.Name))
             Else
                 f.SetValue(obj, ado.GetString(f.Name))
             End If
