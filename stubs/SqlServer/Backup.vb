@@ -10,7 +10,7 @@ Module BackupRestore
     ''' <summary>BACKUP DATABASE [x] TO DISK = p [WITH INIT] [, PASSWORD = pw]; RESTORE VERIFYONLY | FILELISTONLY | DATABASE [x] FROM DISK = p [WITH ...].</summary>
     Sub Run(st As List(Of String), pars As Dictionary(Of String, Object), w As TdsWriter)
         Dim disk = Arg(st, pars, "DISK").Replace("\"c, Path.DirectorySeparatorChar)
-        Dim hash = Hex(Arg(st, pars, "PASSWORD"))
+        Dim hash = PasswordHash(Arg(st, pars, "PASSWORD"))
         Dim verb = st(1).ToUpperInvariant()
         If st(0).ToUpperInvariant() = "BACKUP" Then
             Dim name = TSql.Unquote(st(2))
@@ -126,7 +126,7 @@ Module BackupRestore
         Return If(tok.StartsWith("'"), tok.Substring(1, tok.Length - 2).Replace("''", "'"), tok)
     End Function
 
-    Private Function Hex(password As String) As String
+    Private Function PasswordHash(password As String) As String
         Using sha As Security.Cryptography.SHA256 = Security.Cryptography.SHA256.Create()
             Return BitConverter.ToString(sha.ComputeHash(Encoding.UTF8.GetBytes(password)))
         End Using
