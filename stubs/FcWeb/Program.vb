@@ -101,7 +101,7 @@ Module Program
                 Else
                     Dim answer As String
                     SyncLock Lock
-                        answer = Answer_(page, req)
+                        answer = PageAnswer(page, req)
                     End SyncLock
                     Dim status As String = If(answer Is Nothing, "404 Not Found", "200 OK")
                     Send(ssl, "HTTP/1.0 " & status & vbCrLf & "Content-Type: text/plain" & vbCrLf & vbCrLf & If(answer, status) & vbCrLf)
@@ -120,7 +120,7 @@ Module Program
     End Sub
 
     ''' <summary>The one-line answer of a page, or Nothing for a page this server does not have.</summary>
-    Private Function Answer_(page As String, req As Request) As String
+    Private Function PageAnswer(page As String, req As Request) As String
         ' The first request and the facility registration (005 sends it first, also after a reset) open a new account.
         Dim acct As Account = Account.Open(req.Field("jn"), req.Field("ci"), page = "getlatestdate.php" OrElse page = "faclinfoset.php")
         Select Case page
