@@ -250,7 +250,7 @@ Public Class ScheduleTests
         GetType(fc).Assembly.GetType("TelmeVik.Run").GetField("PageNo").SetValue(Nothing, 1)
         Dim s As New c予定管理_提供モード_利用者_事業者別_一覧
         Dim row = s.一覧データリスト.Single(Function(d) d.内部キー_FK_利用者 = "KYT1")
-        Assert.Equal("12", CStr(row.表示用_サービス種類))
+        Assert.Equal("12", row.表示用_サービス種類)
         Assert.Equal(1250, row.表示用_利用単位数)
     End Sub
 
