@@ -53,8 +53,8 @@ Public Class ReportTests
         Dim rpt As New FcReports.rpt_sテーブル_細線用(Rows({longText, "1", ""}, {"短い", "2", ""}), Layout("氏名", "点数"))
         rpt.Run()
         Dim items = rpt.Document.Pages(0).Items
-        Dim rowTop = Function(s As String) items.First(Function(i) i.Text = s).Bounds
-        Dim tall = rowTop(longText), beside = rowTop("1"), nextRow = rowTop("短い")
+        Dim boundsOf = Function(s As String) items.First(Function(i) i.Text = s).Bounds
+        Dim tall = boundsOf(longText), beside = boundsOf("1"), nextRow = boundsOf("短い")
         Xunit.Assert.True(tall.Height > 0.5F)
         Xunit.Assert.Equal(tall.Height, beside.Height, 3)
         Xunit.Assert.Equal(tall.Bottom, nextRow.Top, 2)
