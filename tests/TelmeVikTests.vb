@@ -81,7 +81,7 @@ Public Class TelmeVikTests
 
 End Class
 
-''' <summary>008's SQL written since the first commit hands its values to cAdo.パラメータ.</summary>
+''' <summary>008's SQL that hands its values to cAdo.パラメータ.</summary>
 <Xunit.Collection("008 database")>
 Public Class TelmeVikParameterTests
     ''' <summary>A new preventive plan (第１表) takes the next number among the selected client's own, undeleted plans; a quote in the key (client keys start KY) is a plain character.</summary>
