@@ -42,7 +42,7 @@ Public MustInherit Class Abstract画面_居宅療養管理指導計画書_薬剤
 
     ''' <summary>This page's records of the selected client, newest month first, shown as a month list.</summary>
     Public Overrides Sub InvokeMakeList(Optional ByVal findStr As String = "", Optional ByVal key1 As String = "", Optional ByVal key2 As String = "", Optional ByVal key3 As String = "", Optional ByVal key4 As String = "", Optional ByVal orderStr As String = "")
-        fc.AdoObj_Seq.パラメータ("@利用者", CStr(mFirstCare_共通情報.Selected利用者Key))    'MakeListOfNew reads through AdoObj_Seq
+        fc.AdoObj_Seq.パラメータ("@利用者", mFirstCare_共通情報.Selected利用者Key)    'MakeListOfNew reads through AdoObj_Seq
         mViewList = MakeListOfNew(PropData.SQL_TblName, "[FK_利用者] = @利用者", "[対象年月] desc")
         make基準年月コンボ(画面_DataSelectList, Nothing, mViewList)
         With 画面_DataSelectList
@@ -81,7 +81,7 @@ Public MustInherit Class Abstract画面_居宅療養管理指導計画書_薬剤
     End Sub
 
     Public Overrides Sub クライアントForm_DataListSelected(ByVal sender As Object, ByVal e As System.EventArgs)
-        mFindKey = String.Format("[FK_利用者] = '{0}' And ", Replace(CStr(mFirstCare_共通情報.Selected利用者Key), "'", "''")) & "[対象年月] = '{0}'"
+        mFindKey = String.Format("[FK_利用者] = '{0}' And ", Replace(mFirstCare_共通情報.Selected利用者Key, "'", "''")) & "[対象年月] = '{0}'"
         MyBase.クライアントForm_DataListSelected(sender, e)
         mBrivariaModule.m居宅療養管理指導SelIndex = mSelIndex
         Dim sel As cComboData = CType(画面_DataSelectList.SelectedItem, cComboData)
