@@ -135,14 +135,14 @@ Public Class My印刷用紙
             .Text1 = c._文字列1, .Text2 = c._文字列2, .Text3 = c._文字列3, .FontName = c._フォント名, .Fontsize = CInt(c._フォントサイズ), _
             .FontBold = 飾り >= 4, .WithUnderLine = CShort(If(飾り Mod 4 < 3, 飾り Mod 4, 0)), .FontColor = c._文字色, .BackColor = c._背景色, _
             .TextAlignH = c._文字列の左右マージン調整, .TextAlignV = c._文字列の上下マージン調整, .noShow = c._Is印刷しない, _
-            .secretPrint = c._Is墨消し印刷, .Tag = CStr(c.Tag), .Name = c.Name, .NoFrame = (t >= 10), .FrameBold = 1 + t Mod 10 Mod 3}
+            .secretPrint = c._Is墨消し印刷, .Tag = CStr(c.Tag), .Name = c.Name, .NoFrame = (t >= My印刷_Cell.enum印刷Cell_タイプ.枠なし), .FrameBold = 1 + t Mod 10 Mod 3}
         If 飾り Mod 4 = 3 Then p.WithCircle = c.Height \ 2
         Select Case t
-            Case 100 To 102 : p.AttrLine = True : p.width = 0
-            Case 110 To 112 : p.AttrLine = True : p.height = 0
-            Case 200 : p.AttrCircle = True
-            Case 210, 211 : p.AttrHardCopy = True : p.img_data = c._イメージ_データ
-                If t = 210 AndAlso c._イメージ_データ IsNot Nothing Then p.width = 0 : p.height = 0
+            Case My印刷_Cell.enum印刷Cell_タイプ.直線_たて_極細 To My印刷_Cell.enum印刷Cell_タイプ.直線_たて_太線 : p.AttrLine = True : p.width = 0
+            Case My印刷_Cell.enum印刷Cell_タイプ.直線_よこ_極細 To My印刷_Cell.enum印刷Cell_タイプ.直線_よこ_太線 : p.AttrLine = True : p.height = 0
+            Case My印刷_Cell.enum印刷Cell_タイプ.円_太線 : p.AttrCircle = True
+            Case My印刷_Cell.enum印刷Cell_タイプ.イメージ_実寸, My印刷_Cell.enum印刷Cell_タイプ.イメージ_伸縮あり : p.AttrHardCopy = True : p.img_data = c._イメージ_データ
+                If t = My印刷_Cell.enum印刷Cell_タイプ.イメージ_実寸 AndAlso c._イメージ_データ IsNot Nothing Then p.width = 0 : p.height = 0
         End Select
         Return p
     End Function
