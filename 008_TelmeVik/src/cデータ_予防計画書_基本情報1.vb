@@ -186,7 +186,7 @@ Public Class cデータ_予防計画書_基本情報1
             .TextAlignV = en.印刷セル_テキスト印刷位置.上寄せ
         End With
         y += 高さ
-        セル(pd, 0, y, w, 行高, Get事業所名称_サービス種別(支援事業所_番号, 43) & "　" & 包括_名称).NoFrame = True
+        セル(pd, 0, y, w, 行高, Get事業所名称_サービス種別(支援事業所_番号, en_ServiceSyubetu.居宅介護支援) & "　" & 包括_名称).NoFrame = True
         PrintDataListOfList.Add(pd)
     End Sub
 
