@@ -121,7 +121,7 @@ Public Class c計画書_居宅_計画書3
         ' A plan without a weekly record gets one at once (cデータ_計画書_計画書3.LoadData), under this number.
         Dim sel As cComboData = TryCast(画面_DataSelectList.SelectedItem, cComboData)
         mData.計画書番号 = 0
-        If sel IsNot Nothing AndAlso m計画書番号.ContainsKey(CStr(sel.内部キー)) Then mData.計画書番号 = m計画書番号(CStr(sel.内部キー))
+        If sel IsNot Nothing AndAlso m計画書番号.ContainsKey(sel.内部キー) Then mData.計画書番号 = m計画書番号(sel.内部キー)
         mData.LoadData("", findStr, "")
     End Sub
 
