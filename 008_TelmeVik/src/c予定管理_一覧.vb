@@ -131,8 +131,7 @@ Public Class c予定管理_一覧
       "{2} M.[ケアプラン_状態] <> '試算' And M.[ケアプラン_対象年月] = @対象年月 Order By M.[FK_利用者]",
       "T_予定管理_月単位情報", "T_予定管理_単位数管理", mAdo.AdoMakeSqlWhere("M", False))
 
-    Dim ado As cAdo = fc.AdoObj_Seq
-    With ado
+    With fc.AdoObj_Seq
       .パラメータ("@対象年月", CStr(fc.d日付関係.西暦YM_Int(Me.Option基準年月))).GetRs(sSql)
       Dim row As c一覧表示_データクラス = Nothing
       Do While .EOF = False

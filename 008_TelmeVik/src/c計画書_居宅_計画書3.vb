@@ -265,8 +265,7 @@ Public Class c計画書_居宅_計画書3
         If Run.サービス種類吹き出し_戻り値 = en.吹き出し_戻り値.削除 Then
             週間リスト.Remove(元)
             For Each w As c週間DB_計画書 In iスケジュールデータ_基本
-                Dim 削除対象 As c週間DB_計画書 = w
-                週間リスト.RemoveAll(Function(r) r.Equals_スケジュール一致(削除対象))
+                週間リスト.RemoveAll(Function(r) r.Equals_スケジュール一致(w))
             Next
         Else
             Dim 曜日 As New List(Of String)
