@@ -37,7 +37,7 @@ Public Class Dlg経過記録_内容
         Get
             If m選択 Is Nothing OrElse m選択.選択項目 = "" Then Return Nothing
             For Each item As cComboData In Me.cmb分類.ComboBox1.Items
-                If item.内部キー IsNot Nothing AndAlso CStr(item.内部キー) = m選択.選択項目 Then Return item
+                If item.内部キー IsNot Nothing AndAlso item.内部キー = m選択.選択項目 Then Return item
             Next
             Return Nothing
         End Get
@@ -57,7 +57,7 @@ Public Class Dlg経過記録_内容
 
     Private Sub make文例List()
         Dim 分類 As cComboData = TryCast(Me.cmb分類.ComboBox1.SelectedItem, cComboData)
-        Dim 分類キー As String = If(分類 Is Nothing OrElse 分類.内部キー Is Nothing, "", CStr(分類.内部キー))
+        Dim 分類キー As String = If(分類 Is Nothing OrElse 分類.内部キー Is Nothing, "", 分類.内部キー)
         m表示中List.Clear()
         Me.List文例.Rows.Clear()
         For Each rec As cデータ_記録設定_経過記録 In m文例List
