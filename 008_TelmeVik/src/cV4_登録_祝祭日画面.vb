@@ -24,8 +24,7 @@ Public Class cV4_登録_祝祭日画面
         Run.クライアントForm = クライアントForm
         Run.クライアントFormLoadCompeted = True
 
-        Dim controlList As List(Of cItemData) = MyBase.CreateControlList()
-        mData = New cデータ_登録_祝祭日(controlList, DB_TBL_NAME)
+        mData = New cデータ_登録_祝祭日(MyBase.CreateControlList(), DB_TBL_NAME)
     End Sub
 
     Public Overrides ReadOnly Property 画面_背景Picture() As System.Windows.Forms.PictureBox

@@ -22,8 +22,7 @@ Public Class c登録_保険外サービス画面
         Run.クライアントForm = クライアントForm
         Run.クライアントFormLoadCompeted = True
 
-        Dim ctlList As List(Of cItemData) = MyBase.CreateControlList()
-        mData = New cデータ_登録_保険外サービス(ctlList, DB_TBL_NAME)
+        mData = New cデータ_登録_保険外サービス(MyBase.CreateControlList(), DB_TBL_NAME)
     End Sub
 
     Public Overrides ReadOnly Property 画面_背景Picture() As System.Windows.Forms.PictureBox
