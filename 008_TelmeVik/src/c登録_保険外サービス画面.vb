@@ -77,9 +77,9 @@ Public Class c登録_保険外サービス画面
                 Return False
             End If
             ' A code already held by another record cannot be saved again.
-            Dim sim As cデータ_登録_保険外サービス = mCashManager.Get保険外サービス情報(.課金コード)
-            If Not ("" = sim.更新キー OrElse sim.更新キー = .更新キー) Then
-                PropMsg.Show("8101", MsgBoxStyle.OkOnly, "名称[" & sim.課金名称 & "]")
+            Dim 登録済み As cデータ_登録_保険外サービス = mCashManager.Get保険外サービス情報(.課金コード)
+            If Not ("" = 登録済み.更新キー OrElse 登録済み.更新キー = .更新キー) Then
+                PropMsg.Show("8101", MsgBoxStyle.OkOnly, "名称[" & 登録済み.課金名称 & "]")
                 クライアントForm.txt課金コード.Focus()
                 Return False
             End If

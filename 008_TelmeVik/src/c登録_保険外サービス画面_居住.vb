@@ -95,8 +95,8 @@ Public Class c登録_保険外サービス画面_居住
     Public Shared Function Check入力(ByVal d As cデータ_登録_有料サービス) As String
         If "" = Trim(d.課金コード) Then Return "コードを入力してください"
         If d._Is家賃 Then Return "コード[" & d.課金コード & "]は家賃に使われているので、登録できません"
-        Dim sim As cデータ_登録_有料サービス = cデータ_登録_有料サービス.Find(d.課金コード)
-        If "" <> sim.課金コード AndAlso sim.更新キー <> d.更新キー Then Return "コード[" & d.課金コード & "]は、「" & sim.課金名称 & "」で登録済みです"
+        Dim 登録済み As cデータ_登録_有料サービス = cデータ_登録_有料サービス.Find(d.課金コード)
+        If "" <> 登録済み.課金コード AndAlso 登録済み.更新キー <> d.更新キー Then Return "コード[" & d.課金コード & "]は、「" & 登録済み.課金名称 & "」で登録済みです"
         If "" = Trim(d.課金名称) Then Return "名称を入力してください"
         Return ""
     End Function
