@@ -71,14 +71,14 @@ Public Class cデータ_様式第七
         Dim s名称 As String = "", sコード As String = ""
         Dim r As New cデータ_様式第七
         If h.Is予防 Then
-            r.intサービス種類 = 46
+            r.intサービス種類 = EnumサービスKind.予防居宅介護支援
             Ver4対応_サービスコード.Get_46_ServiceCode(d, s名称, sコード)
             If "" = sコード Then Return
             r.Add明細(d, "46" & sコード, 1)
             If 2 = fc.ToInt(i初回加算, False) Then r.Add明細(d, "43" & Code初回加算, 1)
             If 2 = fc.ToInt(i小規模多機能連携加算, False) Then r.Add明細(d, "43" & Code小規模多機能連携加算, 1)
         Else
-            r.intサービス種類 = 43
+            r.intサービス種類 = EnumサービスKind.居宅介護支援
             Dim s特別地域 As String = mCashManager.Get_サービス事業所情報_PK_Key(mCashManager.認証適用後のサービス種類別自社FK_事業所List(EnumサービスKind.居宅介護支援)).詳細_サービス計画_特別地域
             Ver4対応_サービスコード.Get_43_ServiceCode(d, i居宅介護支援費, h.月末の要介護度, i運営基準減算, i中山間事業所加算区分, i中山間地域_サービス提供加算, i集中減算区分, s名称, sコード, s特別地域)
             If "" = sコード Then Return
