@@ -1,5 +1,3 @@
-Imports System.Drawing
-
 ''' <summary>
 ''' Draws a pie graph on PictureBox1, the pie sibling of My折れ線グラフ: one sector per item, clockwise
 ''' from twelve o'clock in the order added, each sized by its share of the total.

@@ -1,6 +1,3 @@
-Imports System.Drawing
-Imports System.Windows.Forms
-
 ''' <summary>
 ''' Shows one date in a pattern chosen by _My表示パターン, on the colour of its screen group
 ''' (_MyMajorNo, the colours of My利用者パネル).

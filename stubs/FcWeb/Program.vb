@@ -1,7 +1,4 @@
 ' Stand-in for the vendor's web server (HTTPS pages under /<folder>/*.php) that 003_FCWebAccess talks to.
-Imports System.Net.Security
-Imports System.Security.Authentication
-Imports System.Security.Cryptography.X509Certificates
 
 ''' <summary>
 ''' usage: FcWeb.exe DATA_FOLDER [PORT [FLAGS [ADMIN_ID ADMIN_PW]]]

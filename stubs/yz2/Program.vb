@@ -1,6 +1,4 @@
 ' Stand-in for the yz2.exe archiver: "-e FOLDER" packs FOLDER into FOLDER.yz2a6, "-d FOLDER" unpacks FOLDER.yz2a6 into FOLDER.
-Imports System.IO
-Imports System.IO.Compression
 
 Module Program
     Function Main(args As String()) As Integer

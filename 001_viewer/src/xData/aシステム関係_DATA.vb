@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 Namespace xData
     ''' <summary>
     ''' Program-level helpers used through fc.aシステム関係: paths and version of the running

@@ -1,5 +1,3 @@
-Imports System.Globalization
-
 Namespace xData
     ''' <summary>
     ''' Date helpers used through fc.d日付関係: Western (西暦) and Japanese-era (和暦) text, month

@@ -1,5 +1,3 @@
-Imports System.IO
-
 Namespace xData
     ''' <summary>
     ''' File and folder helpers used through fc.fファイル関係. Failures return False, 0 or Nothing

@@ -1,5 +1,3 @@
-Imports System.Drawing.Drawing2D
-
 Namespace xData
     ''' <summary>
     ''' Drawing helpers used through fc.gグラフィック関係 (screens) and fc.gグラフィック関係_印刷専用

@@ -1,5 +1,3 @@
-Imports System.Net
-
 Namespace xData
     ''' <summary>Network information used through fc.nネットワーク関係; GetNetworkInfo fills it.</summary>
     Public Structure nネットワーク関係_Data

@@ -1,5 +1,3 @@
-Imports System.Text
-
 Namespace xData
     ''' <summary>
     ''' String helpers used through fc.s文字関係 (a value-type field, so no instance is created).

@@ -1,5 +1,3 @@
-Imports System.Runtime.CompilerServices
-
 Namespace xData
     ''' <summary>The date and string helpers that callers write as methods of the value itself.</summary>
     Public Module 拡張
