@@ -121,7 +121,7 @@ Public Class c計画書_居宅_計画書3
         ' A plan without a weekly record gets one at once (cデータ_計画書_計画書3.LoadData), under this number.
         Dim sel As cComboData = TryCast(画面_DataSelectList.SelectedItem, cComboData)
         mData.計画書番号 = 0
-        If sel IsNot Nothing AndAlso m計画書番号.ContainsKey(CStr(sel.内部キー)) Then mData.計画書番号 = m計画書番号(CStr(sel.内部キー))
+        If sel IsNot Nothing AndAlso m計画書番号.ContainsKey(sel.内部キー) Then mData.計画書番号 = m計画書番号(sel.内部キー)
         mData.LoadData("", findStr, "")
     End Sub
 
@@ -265,8 +265,7 @@ Public Class c計画書_居宅_計画書3
         If Run.サービス種類吹き出し_戻り値 = en.吹き出し_戻り値.削除 Then
             週間リスト.Remove(元)
             For Each w As c週間DB_計画書 In iスケジュールデータ_基本
-                Dim 削除対象 As c週間DB_計画書 = w
-                週間リスト.RemoveAll(Function(r) r.Equals_スケジュール一致(削除対象))
+                週間リスト.RemoveAll(Function(r) r.Equals_スケジュール一致(w))
             Next
         Else
             Dim 曜日 As New List(Of String)
