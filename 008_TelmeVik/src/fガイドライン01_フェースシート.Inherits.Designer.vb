@@ -1,4 +1,0 @@
-Partial Class fガイドライン01_フェースシート
-    Inherits System.Windows.Forms.Form
-
-End Class
