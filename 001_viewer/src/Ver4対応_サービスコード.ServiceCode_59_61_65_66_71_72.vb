@@ -216,9 +216,17 @@ Partial Module Ver4対応_サービスコード
     ''========================================================================================
     Public Sub Get_66_ServiceCode(ByVal iYokaigodo As String, ByVal iGenzanKubun As String, ByVal iHiwariNissu As Integer, _
                        ByVal iStartTime As Date, ByVal iEndTime As Date, _
-                       ByRef oMeisyo As String, ByRef oCode As String, ByRef oMsg As String)
+                       ByRef oMeisyo As String, ByRef oCode As String, ByRef oMsg As String, _
+                       ByVal jjV2_詳細_介護予防通所リハ_施設区分_病院または老健 As String)
         oMeisyo = "" : oCode = "" : oMsg = ""
         Dim vStr As String : vStr = "予防通所リハビリ"
+        ' The facility class digit comes before the support level digit, so class 2 with 要支援１
+        ' gives "予防通所リハビリ２１".
+        Select Case fc.ToInt(jjV2_詳細_介護予防通所リハ_施設区分_病院または老健)
+            Case 1 : vStr = vStr & "１"
+            Case 2 : vStr = vStr & "２"
+            Case Else : oMsg = "施設区分が不正 - " & jjV2_詳細_介護予防通所リハ_施設区分_病院または老健 : Exit Sub
+        End Select
         Select Case iYokaigodo
             Case "要支援１" : vStr = vStr & "１"
             Case "要支援２" : vStr = vStr & "２"
