@@ -22,10 +22,9 @@ Partial Public Class cListRecord
         Dim 緊急時傷病名情報 As New List(Of String())
         Dim 所定疾患傷病名情報 As New List(Of String())
         If perPageNo <> 1 Then
-            ' RecordList is ByVal and this ReDim has no Preserve, so a new three-slot array of
-            ' Nothing replaces it here. The caller's array is left as it was, and the loop below
-            ' turns each slot into a new cRecord.
-            ReDim RecordList(2) '3つに制限
+            ' RecordList is ByVal, so only this copy is cut or padded to three slots; the records
+            ' passed in are kept, and the loop below turns each empty slot into a new cRecord.
+            ReDim Preserve RecordList(2) '3つに制限
         End If
 
         Dim lst = New List(Of cRecord)(RecordList)
