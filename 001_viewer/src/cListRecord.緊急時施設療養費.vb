@@ -17,11 +17,10 @@ Partial Public Class cListRecord
         Dim T2_cell As c印刷_Cell
         Dim t_緊急時施設療養情報 As New cRecord
         Dim list緊急時傷病名1 As New List(Of String())
-        ' On any page but the first, the records passed in are discarded. ReDim without Preserve
-        ' leaves three Nothing slots, so only the blank frame is drawn. The caller's array is
-        ' untouched because it is passed ByVal.
+        ' On any page but the first, the records passed in are cut or padded to three slots. The
+        ' caller's array is untouched because it is passed ByVal.
         If perPageNo <> 1 Then
-            ReDim RecordList(2)
+            ReDim Preserve RecordList(2)
         End If
         Dim list As New List(Of cRecord)(RecordList)
         ' The list is sorted with cRecord's own ordering before scanning. This makes "last 99
