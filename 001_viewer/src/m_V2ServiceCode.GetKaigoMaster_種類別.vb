@@ -14,10 +14,9 @@ Partial Module m_V2ServiceCode
         Dim i As Integer
         Dim tanni As Long = 0
 
-        ' Index 0 is never searched. The code from its third character on must equal a row's first
-        ' four characters, so only six-character codes can match. With no match the outputs stay
-        ' "" and 0.
-        For i = 1 To UBound(serviceCodeTable_11)
+        ' The code from its third character on must equal a row's first four characters, so only
+        ' six-character codes can match. With no match the outputs stay "" and 0.
+        For i = 0 To UBound(serviceCodeTable_11)
             If Mid(code, 3) = Mid(serviceCodeTable_11(i), 1, 4) Then
                 ' Row layout: units in characters 26 to 29, name from character 31, flags at 18,
                 ' 20, 22 and 24. Val gives 0 for a blank unit field.
@@ -78,7 +77,7 @@ Partial Module m_V2ServiceCode
 
         Dim i As Integer
 
-        For i = 1 To UBound(serviceCodeTable_61)
+        For i = 0 To UBound(serviceCodeTable_61)
             If Mid(code, 3) = Mid(serviceCodeTable_61(i), 1, 4) Then
                 ' NULL_INT means no day count, so the row's units are used. Otherwise units are
                 ' multiplied by days, so 100 units for 3 days gives 300.
@@ -101,7 +100,7 @@ Partial Module m_V2ServiceCode
 
         Dim i As Integer
 
-        For i = 1 To UBound(serviceCodeTable_65)
+        For i = 0 To UBound(serviceCodeTable_65)
             If Mid(code, 3) = Mid(serviceCodeTable_65(i), 1, 4) Then
                 If mAdo.isNullInt(iHiwariNissu) Then
                     oTanniSu = CInt(Val(Mid(serviceCodeTable_65(i), 12, 4)))
@@ -122,7 +121,7 @@ Partial Module m_V2ServiceCode
 
         Dim i As Integer
 
-        For i = 1 To UBound(serviceCodeTable_66)
+        For i = 0 To UBound(serviceCodeTable_66)
             If Mid(code, 3) = Mid(serviceCodeTable_66(i), 1, 4) Then
                 If mAdo.isNullInt(iHiwariNissu) Then
                     oTanniSu = CInt(Val(Mid(serviceCodeTable_66(i), 12, 4)))
@@ -146,7 +145,7 @@ Partial Module m_V2ServiceCode
 
         Dim i As Integer
 
-        For i = 1 To UBound(serviceCodeTable_71)
+        For i = 0 To UBound(serviceCodeTable_71)
             If Mid(code, 3) = Mid(serviceCodeTable_71(i), 1, 4) Then
                 If mAdo.isNullInt(iHiwariNissu) Then
                     oTanniSu = CInt(Val(Mid(serviceCodeTable_71(i), 14, 4)))
@@ -170,7 +169,7 @@ Partial Module m_V2ServiceCode
 
         Dim i As Integer
 
-        For i = 1 To UBound(serviceCodeTable_73)
+        For i = 0 To UBound(serviceCodeTable_73)
             If Mid(code, 3) = Mid(serviceCodeTable_73(i), 1, 4) Then
                 If mAdo.isNullInt(iHiwariNissu) Then
                     oTanniSu = CInt(Val(Mid(serviceCodeTable_73(i), 12, 5)))
@@ -191,7 +190,7 @@ Partial Module m_V2ServiceCode
 
         Dim i As Integer
 
-        For i = 1 To UBound(serviceCodeTable_75)
+        For i = 0 To UBound(serviceCodeTable_75)
             If Mid(code, 3) = Mid(serviceCodeTable_75(i), 1, 4) Then
                 If mAdo.isNullInt(iHiwariNissu) Then
                     oTanniSu = CInt(Val(Mid(serviceCodeTable_75(i), 12, 5)))
