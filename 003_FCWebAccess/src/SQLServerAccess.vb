@@ -1874,7 +1874,7 @@ Public Class SQLServerAccess
                     About_DateField = "提供_支援経過_最終更新日"
                     About_NoField = "提供_支援経過_回数"
                 Else
-                    sql_where = "[サービス名称] = '43' Or [サービス名称] = ''"
+                    sql_where = "([サービス名称] = '43' Or [サービス名称] = '')"
                     About_DateField = "サービス計画書_支援経過_最終更新日"
                     About_NoField = "サービス計画書_支援経過_回数"
                 End If
