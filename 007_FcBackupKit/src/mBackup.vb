@@ -86,7 +86,7 @@ Public Module mBackup
       End If
     End If
     'yz2 [e:圧縮][d:解凍] アーカイブファイル 対象ファイル/フォルダ
-    cmd_line = String.Format("{0}\yz2.exe -e {0}\{1}", aシステム関係.実行時のEXEパス(), FOLDER_NAME)
+    cmd_line = String.Format("""{0}\yz2.exe"" -e ""{0}\{1}""", aシステム関係.実行時のEXEパス(), FOLDER_NAME)
     If Not aシステム関係.プログラムの起動(cmd_line, True, AppWinStyle.Hide) Then
       aシステム関係._アウトプット("プログラムの起動に失敗しました。")
       Return False
