@@ -344,10 +344,16 @@ Partial Public Class レポート_base
         End If
     End Sub
     Public Overridable Function 最大値自動設定() As Integer
-        ' This requires dFormインジケータ to be set; 自動インジケータ = True guarantees that. It uses the page
-        ' count that exists at the moment of the call.
-        Me.dFormインジケータ.最大値更新(Me.Document.Pages.Count, 0)
-        Return Me.Document.Pages.Count
+        ' This requires dFormインジケータ to be set; 自動インジケータ = True guarantees that. No page exists
+        ' yet when the report starts, so the records of DataSource give the maximum where it has them.
+        Dim 最大値 As Integer = Me.Document.Pages.Count
+        If TypeOf Me.DataSource Is DataTable Then
+            最大値 = CType(Me.DataSource, DataTable).Rows.Count
+        ElseIf TypeOf Me.DataSource Is ICollection Then
+            最大値 = CType(Me.DataSource, ICollection).Count
+        End If
+        Me.dFormインジケータ.最大値更新(最大値, 0)
+        Return 最大値
     End Function
     Protected Overridable Sub レポート_base_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         ' The indicator maximum is set before the layout is applied, and both happen before any
