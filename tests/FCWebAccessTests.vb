@@ -111,6 +111,22 @@ Public Class FCWebAccessTests
         Assert.Empty(Directory.GetFiles(_fx.Account("inbox")))
     End Sub
 
+    ''' <summary>A server row for one user recounts that user's care-plan records only, not another user's blank-service rows.</summary>
+    <Fact>
+    Public Sub SyncCountsOnlyThatUsersProgressRecords()
+        _fx.Fresh()
+        _fx.Sql("Delete From [T_サービス計画_介護支援経過]; Delete From [M_利用者_個人] Where [PK_利用者] = 'U0001'; Insert Into [M_利用者_個人] ([更新キー], [PK_利用者]) Values (NewID(), 'U0001'); Insert Into [T_サービス計画_介護支援経過] ([更新キー], [FK_利用者], [サービス名称], [年月日]) Values (NewID(), 'U0002', '', '2026-12-20')")
+        Directory.CreateDirectory(_fx.Account("inbox"))
+        File.WriteAllText(_fx.Account("inbox/kkkkkkkk-0000-0000-0000-000000000002.kif"), """kkkkkkkk-0000-0000-0000-000000000002"",""2026-12-14 10:00:00"",""2026-12-14 10:00:00"",""web"","""",""U0001"",""1"",""1"",""43"",""43"","""","""",""電話"","""",""S01"",""自宅"",""山田 花子"",""2026-12-14 00:00:00"","""","""",""web record"",""2026-12-14 10:00:00"",""""")
+        Assert.StartsWith("001", _fx.Run("pnn"))
+        Dim n As String
+        Using c = _fx.Open(SqlServerFixture.Db)
+            n = SqlServerFixture.Rows(c, "Select [サービス計画書_支援経過_回数] From [M_利用者_個人] Where [PK_利用者] = 'U0001'").Rows(0)(0).ToString()
+        End Using
+        _fx.Sql("Delete From [M_利用者_個人] Where [PK_利用者] = 'U0001'")
+        Assert.Equal("1", n)
+    End Sub
+
     ''' <summary>fcc copies the server's service flags into the database; gsv prints them with the office key.</summary>
     <Fact>
     Public Sub ServiceFlagsComeFromTheServer()
