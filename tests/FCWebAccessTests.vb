@@ -174,6 +174,19 @@ Public Class FCWebAccessTests
         Assert.Equal("81000000", _fx.Run("mbk", """" & archive & """", "0"))
     End Sub
 
+    ''' <summary>mbk from a program folder whose path holds spaces still packs the backup.</summary>
+    <Fact>
+    Public Sub BackupIsMadeInAFolderWithSpaces()
+        Dim dir = Path.Combine(_fx.DataDir, "my  exe")
+        Directory.CreateDirectory(dir)
+        For Each f In Directory.GetFiles(_fx.ExeDir)
+            File.Copy(f, Path.Combine(dir, Path.GetFileName(f)), True)
+        Next
+        Using p = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(dir, "FCWebAccess.exe") & """ mbk * 0") With {.UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = dir})
+            Assert.StartsWith("00000000 ", p.StandardOutput.ReadToEnd())
+        End Using
+    End Sub
+
     ''' <summary>mbk with a .SB_ path backs the database up through the server's BACKUP into that file.</summary>
     <Fact>
     Public Sub ServerBackupGoesToTheNamedFile()
