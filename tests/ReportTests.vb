@@ -47,6 +47,14 @@ Public Class ReportTests
         Xunit.Assert.Equal({"二", "三"}, Texts(rpt.Document.Pages(1)).Where(Function(s) s = "二" OrElse s = "三").ToArray())
     End Sub
 
+    ''' <summary>A report run with its automatic indicator sets the indicator's maximum from its data rows, known before any page.</summary>
+    <Xunit.Fact>
+    Public Sub AutoIndicator_MaximumIsTheRowCount()
+        Dim rpt As New FcReports.レポート_base With {.DataSource = Rows({"一", "1", ""}, {"二", "2", ""}), .自動インジケータ = True}
+        rpt.Run()
+        Xunit.Assert.Equal(2, rpt.dFormインジケータ.Controls.OfType(Of ProgressBar)().Single().Maximum)
+    End Sub
+
     <Xunit.Fact>
     Public Sub ThinLineTable_LongTextStretchesEveryCellOfItsRowOnly()
         Dim longText = String.Concat(Enumerable.Repeat("長い文章です。", 12))
