@@ -225,6 +225,9 @@ Public MustInherit Class Abstract提供サービス計画書_印刷_訪問看護
 
     Protected Overrides Sub doPrint各計画書毎の印刷(ByVal arg印刷データ As System.Collections.Generic.List(Of System.Collections.Generic.List(Of c印刷_Cell)))
         Me.printWidth = m印刷処理.PrintableSize.Width
+        ' Rebuilt on every print; a single instruction target keys the following forms to that instruction.
+        m指示書キーList = New List(Of Integer)
+        If TypeOf Me.PrintTargetData Is cデータ_提供サービス計画書_訪問看護指示書 Then m指示書キーList.Add(CType(Me.PrintTargetData, cデータ_提供サービス計画書_訪問看護指示書).PK_指示書基準)
         If Me.Is印刷対象_利用者状況記録 Then
             MyBase.doPrint各計画書毎の印刷(arg印刷データ)
         End If
