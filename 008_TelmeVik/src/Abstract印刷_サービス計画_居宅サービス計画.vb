@@ -41,16 +41,14 @@ Public MustInherit Class Abstract印刷_サービス計画_居宅サービス計
         Dim ドキュメント名 = 印刷ドキュメント名
 
 #Region "計画書１（２）共通の処理"
-        Dim is第三表の署名欄計画書1以外対象 As Boolean = False
+        Dim is第三表の署名欄計画書1以外対象 As Boolean = PropIni.計画書_居宅_署名欄計画書1のみ
 
-        ' When printing from sheet 1 with its detail rows not yet loaded, they are loaded and the
-        ' "signature only on sheet 1" setting is applied. Otherwise, and for every other target
-        ' type, is第三表の署名欄計画書1以外対象 stays False.
+        ' The "signature only on sheet 1" setting applies to every print. When printing from
+        ' sheet 1 with its detail rows not yet loaded, they are loaded first.
         If TypeOf Me.PrintTargetData Is cデータ_計画書_計画書1 Then
             mデータ_計画書1 = CType(Me.PrintTargetData, cデータ_計画書_計画書1)
             If mデータ_計画書1.計画書2_詳細行データ Is Nothing Then
                 mデータ_計画書1.Load計画書2_詳細行データ()
-                is第三表の署名欄計画書1以外対象 = PropIni.計画書_居宅_署名欄計画書1のみ
             Else
                 If Dlg印刷_居宅サービス計画.chkサービス計画書1.Checked Then
                     ドキュメント名 = "計画書（１）"
