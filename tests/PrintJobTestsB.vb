@@ -17,7 +17,7 @@ Public Class PrintJobTestsB
             Next
             SqlServerFixture.Run(c, "Update [M_登録情報_サービス事業者] Set [FAX] = '03-1111-2222', [FAX送信対象フラグ] = '1' Where [PK_サービス事業者] = 'J43'")
             SqlServerFixture.Run(c, "Insert Into [M_登録情報_自社] ([自己_PK_事業所_12],[自己_PK_事業所_15],[自己_PK_事業所_31]) Values ('J12','J15','J31')")
-            For Each k In {"KYB1", "KYB2", "KYB3", "KYB4", "KYB5"}
+            For Each k In {"KYB1", "KYB2", "KYB3", "KYB4", "KYB5", "KYB6"}
                 SqlServerFixture.Run(c, "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[名_ﾌﾘｶﾞﾅ],[性別],[生年月日],[有効フラグ]) Values ('" & k & "','印刷','" & k & "','ｲﾝｻﾂ','ﾀﾛｳ','男','1938/07/08','1')")
             Next
             SqlServerFixture.Run(c, "Update [K_管理情報] Set [サービス事業所情報_更新日] = GetDate(), [利用者_基本_更新日] = GetDate(), [自社情報_更新日] = GetDate()")
@@ -158,6 +158,22 @@ Public Class PrintJobTestsB
         CarePlanTests.C(Of Control)(s, "Ttxt3病状治療状態").Text = "病状は安定している"
         Xunit.Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True))
         Xunit.Assert.Contains(Preview(Sub() s.InvokePrintData()), Function(t) t.Contains("病状は安定している"))
+    End Sub
+
+    ''' <summary>The visiting-nursing instruction printed with the plan box ticked too: the plan saved under it prints as well (the plans were filtered by an instruction key list never built).</summary>
+    <Xunit.Fact>
+    Public Sub NursingInstruction_PrintsWithThePlanBoxTicked()
+        NewSaved(GetType(TelmeVik.c提供サービス計画書_基本情報_訪問看護), "KYB6")
+        Dim s = Open(Of TelmeVik.c提供サービス計画書_訪問看護指示書)("KYB6")
+        s.InvokeClearData()
+        s.NewDate = Date.Today
+        s.pBase基本情報 = TelmeVik.cデータ_基本.MakeList(Of TelmeVik.cデータ_提供サービス計画書_基本)("T_サービス計画_提供_基本情報", "[FK_利用者] = 'KYB6'", "", "")(0)
+        s.InvokeData2Screen()
+        Xunit.Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True))
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [T_サービス計画_提供_訪問看護計画書] ([FK_利用者],[PK_計画書基準],[FK_指示書基準],[計画書番号Renew],[看護リハ目標]) Select 'KYB6', 96, [PK_指示書基準], 1, '自宅で入浴できる' From [T_サービス計画_提供_訪問看護指示書] Where [FK_利用者] = 'KYB6'")
+        End Using
+        Xunit.Assert.Contains(Preview(Sub() s.InvokePrintData(), "chk計画書"), Function(t) t.Contains("自宅で入浴できる"))
     End Sub
 
     ''' <summary>The FAX contact sheet printed from its screen's row: the page holds the sheet's recipient, subject and text.</summary>
