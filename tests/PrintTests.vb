@@ -137,6 +137,19 @@ Public Class PrintJobTests
         Xunit.Assert.Contains(texts, Function(s) s.Contains("自宅で暮らしたい"))
     End Sub
 
+    ''' <summary>Sheet 2 printed from an open sheet 1 (its rows loaded) with the signatures set for sheet 1 only: sheet 2 holds no signature field.</summary>
+    <Xunit.Fact>
+    Public Sub CarePlan2_FromAnOpenSheet1_SignaturesStayOnSheet1()
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [T_サービス計画_居宅_計画書1] ([FK_利用者],[FK_計画_基準],[計画書番号],[利用者_氏名],[S計画変更日]) Values ('K0001','7','7','佐藤 久子','2024/05/01')")
+        End Using
+        Dim p As New TelmeVik.cデータ_計画書_計画書1
+        p.LoadData("", "[FK_計画_基準] = 7", "")
+        Dim texts = Preview(Sub() Call New TelmeVik.c印刷_サービス計画_居宅サービス計画_1_2_3(Nothing, "K0001", {p}, 0, TelmeVik.en.印刷_方向.よこ, p, 7).DoPrint(), "chk利用者同意署名", "chk署名捺印欄計画書1のみ", "chkサービス計画書2")
+        Xunit.Assert.Contains("居宅サービス計画書（２）", texts)
+        Xunit.Assert.DoesNotContain("利用者署名・捺印", texts)
+    End Sub
+
     <Xunit.Fact>
     Public Sub ProgressRecord_PagesHoldTheClientAndTheMarkedEntry()
         Dim rows As New List(Of TelmeVik.c記録系_基本) From {
