@@ -183,7 +183,7 @@ Partial Public Class c予定管理_スケジュール画面
 
             ' The slot for 63 is fixed to False, so preventive visit nursing never takes part in
             ' this pair check.
-            Dim wターミナルケア加算List() As Boolean = New Boolean() {i月単位情報_医療._flg特別管理加算, _
+            Dim wターミナルケア加算List() As Boolean = New Boolean() {i月単位情報_医療._Isターミナル算定済, _
                                                                 i月単位情報._13_Isターミナル算定済, False, _
                                                                 i月単位情報._76_Isターミナル算定済, i月単位情報._77_Isターミナル算定済}
 
