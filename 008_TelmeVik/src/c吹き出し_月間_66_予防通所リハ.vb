@@ -500,6 +500,11 @@ Public Class c吹き出し_月間_66_予防通所リハ
         End If
         mIsScreen2Dataの処理中 = True
 
+        ' Runs while the flag is still True and before the controls are read below, so the
+        ' schedule and units take the add-ons as this exclusion leaves them on screen. The
+        ' checkbox and radio changes it makes reach the handlers, which return at once.
+        Call s_set選択的サービス関連()
+
         MyBase.InvokeScreen2Data()
 
         '------------------------------------------------------------------------------
@@ -608,10 +613,6 @@ Public Class c吹き出し_月間_66_予防通所リハ
             End If
 
         End With
-
-        ' Runs while the flag is still True. The checkbox and radio changes it makes reach the
-        ' handlers, which return without a second recompute in this pass.
-        Call s_set選択的サービス関連()
 
         ' Cleared last, after every control change in this method. Clearing it earlier lets those
         ' changes recurse into InvokeScreen2Data.
