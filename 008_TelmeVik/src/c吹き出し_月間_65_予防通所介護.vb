@@ -502,11 +502,11 @@ Public Class c吹き出し_月間_65_予防通所介護
         ' raise events whose handlers test this flag and return. One user action therefore
         ' recalculates once. The flag is cleared again at the end.
         mIsScreen2Dataの処理中 = True
-        MyBase.InvokeScreen2Data()
 
-        ' Runs before the checkboxes are read below, so the coded values stored on the
-        ' schedule already reflect these exclusions.
+        ' Runs before the base reads the 選択的 radios and before the checkboxes are read below,
+        ' so the coded values stored on the schedule already reflect these exclusions.
         Call s_set選択的サービス関連()
+        MyBase.InvokeScreen2Data()
 
         Dim Msg01 As String = ""
         Dim Is日割 As Boolean = False
