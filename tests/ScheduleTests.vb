@@ -239,6 +239,16 @@ Public Class ScheduleTests
         End Using
         Assert.Equal(0, changes)
     End Sub
+    ''' <summary>The schedule screen's add-on overlap check of a month takes the medical side's ターミナルケア療養費 for its terminal-care pair: medical 特別管理加算 with 訪問看護's ターミナルケア加算 passes, medical with care terminal care is refused (it took the special-management flag).</summary>
+    <Fact>
+    Public Sub AddOnOverlapCheck_PairsTheMedicalTerminalCare()
+        Dim check = GetType(c予定管理_スケジュール画面).GetMethod("f_Check加算重複_訪問看護", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+        Dim care = DirectCast(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(c請求_月単位情報)), c請求_月単位情報)
+        care._13_Isターミナル算定済 = True
+        Dim ok = Function(med As c医療_請求_月単位情報) TelmeVikClientScreenTests.Answered(Function() CBool(check.Invoke(Nothing, {care, med})))
+        Assert.True(ok(New c医療_請求_月単位情報 With {._flg特別管理加算 = True}))
+        Assert.False(ok(New c医療_請求_月単位情報 With {._Isターミナル算定済 = True}))
+    End Sub
     ''' <summary>予定管理 → 一覧表示, 利用者・事業者別一覧 in provider mode: a client whose plan another office makes shows the own office's service kind and units of the month from the unit table (the month table's own columns must not hide them).</summary>
     <Fact>
     Public Sub ProviderScheduleListByOffice_ShowsTheUnitTablesKindAndUnits()
