@@ -378,6 +378,27 @@ Public Class ScheduleTests
         Assert.Equal(#10/10/2016#, sd.サービス開始日時.Date)
         Assert.Equal(sd.サービス開始日時, sd.サービス終了日時)
     End Sub
+    ''' <summary>月間個人予定, the 予防通所リハ pop-up with 選択的サービス複数実施加算Ⅰ１ chosen: ticking 運動器機能向上加算 resets the choice to なし on screen and in the add-ons its units are computed from (they kept Ⅰ１, as the choice was reset after the recompute).</summary>
+    <Fact>
+    Public Sub PreventiveDayRehabPopup_SingleAddOnDropsTheMultipleServiceChoice()
+        Dim s = NewDatabaseSchedule("KYS66", #12/1/2026#)
+        Dim info = DirectCast(PrintJobTests.Friendly(s, "m請求計算情報"), c請求_利用者情報)
+        Dim d As New c月間スケジュール66_予防通所リハ(66, True, "", mCashManager.Get_サービス事業所情報_PK_Key(""), info.公費リスト, "要支援２", #12/3/2026 10:00:00 AM#, #12/3/2026 4:00:00 PM#, "1.なし",
+                                                  "1.非該当", "1.非該当", "1.非該当", "1.非該当", False, 0, 0, Nothing, False, "1.なし", False, "1.なし", "1", "1.なし")
+        Dim p = TelmeVikClientScreenTests.Answered(Function() New c吹き出し_月間_66_予防通所リハ(d, info, Nothing, New List(Of String), New List(Of String)))
+        Dim ctl = Function(n As String) p.クライアントForm.Controls.Find(n, True)(0)
+        TelmeVikClientScreenTests.Answered(Function()
+                                               p.クライアントForm_Myプログラム開始()
+                                               p.クライアントForm.Show()
+                                               DirectCast(ctl("RadioButton6"), RadioButton).Checked = True
+                                               ctl("chk運動器機能向上加算").Focus()
+                                               DirectCast(ctl("chk運動器機能向上加算"), CheckBox).Checked = True
+                                               Return True
+                                           End Function)
+        Assert.True(DirectCast(ctl("RadioButton5"), RadioButton).Checked)
+        Assert.Equal("1.なし", p.加算_選択的サービス複数実施加算)
+        p.クライアントForm.Close()
+    End Sub
 
     ''' <summary>The office list a 短期特定 (27) pop-up shows in 予定管理 lists the offices registered with that kind, as 28's does (the office cache did not read the 27, 38 and 39 flags, so those lists stayed empty).</summary>
     <Fact>
