@@ -102,6 +102,9 @@ Public MustInherit Class Abstractデータ_計画書系_新規_複写_関連デ�
         'まずは基本的な保存を行う
         SaveData_Ado = MyBase.SaveData_Ado(adoObj, isNew)
         Me.OutPutDebugPrint("新規", SaveData_Ado, Me.GetType.FullName, Me.SQL_TblName, Me.SQL_Find)
+        If SaveData_Ado = False Then
+            Return False
+        End If
 
         If isNew Then
             For Each data As cデータ_基本 In Me.List新規作成時関連データ
@@ -156,6 +159,9 @@ Public MustInherit Class Abstractデータ_計画書系_新規_複写_関連デ�
         DeleteData_Ado = MyBase.DeleteData_Ado(adoObj)
 
         Me.OutPutDebugPrint("新規", DeleteData_Ado, Me.GetType.FullName, Me.SQL_TblName, Me.SQL_Find)
+        If DeleteData_Ado = False Then
+            Return False
+        End If
 
         Dim listF As New List(Of cデータ_基本)
         If Me.Load関連データリストAt削除時(listF, adoObj) = False Then
