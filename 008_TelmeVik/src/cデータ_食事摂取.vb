@@ -301,16 +301,16 @@ Public Class cデータ_食事摂取
     Public Shared Sub Saveデータ(ByVal adoObj As cAdo, ByVal iリスト As List(Of cデータ_食事摂取))
         Dim aW As New cSqlString()
         Dim TBL名 As String = ""
-        ' Only records with a key join the update filter. TBL名 stays empty unless at least one
-        ' such record exists, and both passes below run only when it is set.
+        ' Only records with a key join the update filter, and the update pass runs only when there
+        ' is one. TBL名 is set by any record, so the append pass runs even when every record is new.
         For Each aデータ As cデータ_食事摂取 In iリスト
+            TBL名 = aデータ.SQL_TblName
             If "" <> aデータ.更新キー Then
                 aW.Add(aデータ.更新キー, True, "'", ",", "")
-                TBL名 = aデータ.SQL_TblName
             End If
         Next
-        If "" <> TBL名 Then
-            For Each aAdo As cAdo In New SelectUpdate(TBL名, aW.Text("更新キー", True, False), adoObj)
+        If Not aW.IsEmpty Then
+            For Each aAdo As cAdo In New SelectUpdate(TBL名, aW.Text("更新キー", False, False), adoObj)
                 For Each aデータ As cデータ_食事摂取 In iリスト
                     ' Matches the fetched row back to its record by update key. Exit For stops at
                     ' the first record with that key.
@@ -321,7 +321,9 @@ Public Class cデータ_食事摂取
                     End If
                 Next
             Next
-
+        End If
+        If "" <> TBL名 Then
+            adoObj.GetRs_Update(TBL名, "[更新キー] Is Null")
             For Each aデータ As cデータ_食事摂取 In iリスト
                 If "" = aデータ.更新キー Then
                     ' The new key is assigned before the row is written, so the stored row carries
