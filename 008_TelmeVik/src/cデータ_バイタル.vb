@@ -438,14 +438,14 @@ Public Class  cデータ_バイタル
     Dim tblName As String = ""
 
     For Each cData In iリスト
+      tblName = cData.SQL_TblName
       If "" <> cData.更新キー Then
         sqlString.Add(cData.更新キー, True)
-        tblName = cData.SQL_TblName
 
       End If
     Next
 
-    If "" <> tblName Then
+    If Not sqlString.IsEmpty Then
       For Each cAdo As cAdo In New SelectUpdate(tblName, sqlString.Text("更新キー", False), adoObj)
 
         For Each cData In iリスト
@@ -462,7 +462,10 @@ Public Class  cデータ_バイタル
         Next
 
       Next
+    End If
 
+    If "" <> tblName Then
+      adoObj.GetRs_Update(tblName, "[更新キー] Is Null")
       For Each cData In iリスト
         If "" = cData.更新キー Then
           cData.更新キー = System.Guid.NewGuid.ToString
