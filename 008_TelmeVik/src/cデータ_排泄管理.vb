@@ -264,13 +264,13 @@ Public Class cデータ_排泄管理
         Dim sqlKeys As New cSqlString
         Dim sqlTblName As String = ""
         For Each data As cデータ_排泄管理 In iリスト
+            sqlTblName = data.SQL_TblName
             If "" <> data.更新キー Then
                 sqlKeys.Add(data.更新キー, True, "'", ",", "")
-                sqlTblName = data.SQL_TblName
             End If
         Next
-        If "" <> sqlTblName Then
-            For Each ado As cAdo In New SelectUpdate(sqlTblName, sqlKeys.Text("更新キー", True, False), adoObj)
+        If Not sqlKeys.IsEmpty Then
+            For Each ado As cAdo In New SelectUpdate(sqlTblName, sqlKeys.Text("更新キー", False, False), adoObj)
                 For Each data As cデータ_排泄管理 In iリスト
                     If data.更新キー = ado.GetString("[更新キー]") Then
                         ado.Save_1レコード(data, MyPublicFieldList)
@@ -279,6 +279,9 @@ Public Class cデータ_排泄管理
                     End If
                 Next
             Next
+        End If
+        If "" <> sqlTblName Then
+            adoObj.GetRs_Update(sqlTblName, "[更新キー] Is Null")
             For Each data As cデータ_排泄管理 In iリスト
                 If "" = data.更新キー Then
                     data.更新キー = Guid.NewGuid.ToString
