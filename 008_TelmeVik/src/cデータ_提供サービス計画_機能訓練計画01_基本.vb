@@ -122,10 +122,10 @@ Public Class cデータ_提供サービス計画_機能訓練計画01_基本
         Me.mListデータ_詳細.利用者_氏名 = Me.利用者_氏名
 
         ' The plan row is saved, removed details are deleted, then the remaining details are
-        ' saved. All three run even if one fails.
+        ' saved. A failed step stops the ones after it.
         Return MyBase.SaveData_Ado(adoObj, isNew) _
-                And Me.mList削除データ.DeleteData(adoObj) _
-                And Me.mListデータ_詳細.SaveData(adoObj)
+                AndAlso Me.mList削除データ.DeleteData(adoObj) _
+                AndAlso Me.mListデータ_詳細.SaveData(adoObj)
     End Function
 
     Overloads Shared Function get_max_PK_機能訓練計画書_基本(ByVal adoObj As cAdo) As Integer
@@ -144,9 +144,9 @@ Public Class cデータ_提供サービス計画_機能訓練計画01_基本
 #Region "DeleteData"
     Overrides Function DeleteData_Ado(ByVal adoObj As cAdo) As Boolean
 
-        ' The detail rows are deleted with their plan.
+        ' The detail rows are deleted with their plan, only once the plan row is deleted.
         Return MyBase.DeleteData_Ado(adoObj) _
-                And Me.mListデータ_詳細.DeleteData(adoObj)
+                AndAlso Me.mListデータ_詳細.DeleteData(adoObj)
     End Function
 #End Region
 
