@@ -410,6 +410,44 @@ Public Class CarePlanTests
         Assert.Equal("一人で入浴できない", plan.計画書2_詳細行データ.Single().課題)
     End Sub
 
+    ''' <summary>A sheet that deletes one related record along with itself (the base of the sheets that copy their related tables).</summary>
+    Private Class SheetWithRelated
+        Inherits Abstractデータ_計画書系_新規_複写_関連データ有
+        Private ReadOnly rel As cデータ_基本
+        Public Sub New(related As cデータ_基本)
+            MyBase.New(Nothing, "T_サービス計画_予防_基本情報1")
+            rel = related
+        End Sub
+        Public Overrides Function GetDataClassType() As Type
+            Return Me.GetType()
+        End Function
+        Public Overrides Sub Create関連データリストインスタンス(argList As List(Of cデータ_基本))
+        End Sub
+        Public Overrides Function Load関連データリストAt複写時(argList As List(Of cデータ_基本), adoObj As cAdo) As Boolean
+            Return True
+        End Function
+        Public Overrides Function Load関連データリストAt削除時(argList As List(Of cデータ_基本), adoObj As cAdo) As Boolean
+            argList.Add(rel)
+            Return True
+        End Function
+        Public Overrides Function 新規作成時の処理AtSaveDataLocked(adoObj As cAdo) As Boolean
+            Return True
+        End Function
+    End Class
+
+    ''' <summary>Deleting a sheet whose own row is already gone fails and leaves its related record in place.</summary>
+    <Fact>
+    Public Sub SheetWithRelated_FailedDeleteKeepsRelatedRecord()
+        Dim ado = fc.AdoObj_Upd
+        ado.ExecCmd("Insert Into [T_日常業務_食事摂取記録] ([更新キー],[FK_利用者]) Values ('22222222-0000-0000-0000-000000000022','KY関連_1')")
+        Dim sheet As New SheetWithRelated(New cデータ_食事摂取 With {.SQL_Find = "[更新キー] = '22222222-0000-0000-0000-000000000022'"})
+        ado.GetRs_Update(sheet.SQL_TblName, "[更新キー] = '00000000-0000-0000-0000-000000000000'")
+        Assert.False(TelmeVikClientScreenTests.Answered(Function() sheet.DeleteData_Ado(ado)))
+        Dim left As List(Of cデータ_食事摂取) = Nothing
+        cデータ_食事摂取.Loadデータ(left, "KY関連_1")
+        Assert.Single(left)
+    End Sub
+
     ''' <summary>Sheet 2 of a plan whose second goal row runs onto the next page just after its period line still prints the goal's last line on the first page.</summary>
     <Fact>
     Public Sub CarePlan2_GoalLastLineKeptWhereRowBreaksAtPeriod()
