@@ -311,6 +311,16 @@ Public Class DailyWorkTests
                  End Function)
         Assert.IsType(Of GroupBox)(C(Of Control)(s, "MyComboButton1").Parent)
     End Sub
+
+    ''' <summary>A meal-intake list of new records only (no update key yet) is written by its save and read back.</summary>
+    <Fact>
+    Public Sub MealIntake_ListOfNewRecordsSaved()
+        cデータ_食事摂取.Saveデータ(fc.AdoObj_Upd, New List(Of cデータ_食事摂取) From {New cデータ_食事摂取 With {.FK_利用者 = "KY食事_1", .対象年月日 = #4/1/2024#}})
+        Dim back As List(Of cデータ_食事摂取) = Nothing
+        cデータ_食事摂取.Loadデータ(back, "KY食事_1")
+        Assert.Equal(#4/1/2024#, back.Single().対象年月日)
+    End Sub
+
     ''' <summary>A mail one staff member writes to another is stored, listed in the sender's sent box and in the recipient's inbox, and opening it there shows its text and marks it read.</summary>
     <Fact>
     Public Sub Mail_SentAndReceived()
