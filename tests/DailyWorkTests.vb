@@ -321,6 +321,14 @@ Public Class DailyWorkTests
         Assert.Equal(#4/1/2024#, back.Single().対象年月日)
     End Sub
 
+    ''' <summary>A vital list of new records only (no update key yet) is written by its save and read back.</summary>
+    <Fact>
+    Public Sub Vital_ListOfNewRecordsSaved()
+        cデータ_バイタル.Saveデータ(fc.AdoObj_Upd, New List(Of cデータ_バイタル) From {New cデータ_バイタル With {.FK_利用者 = "KY体温_1", .訪問看護記録書Ⅱキー = "V25", .記録日時 = #4/1/2024 9:30:00 AM#}})
+        Dim back As List(Of cデータ_バイタル) = Nothing
+        cデータ_バイタル.Loadデータ(back, "V25")
+        Assert.Equal("KY体温_1", back.Single().FK_利用者)
+    End Sub
     ''' <summary>A mail one staff member writes to another is stored, listed in the sender's sent box and in the recipient's inbox, and opening it there shows its text and marks it read.</summary>
     <Fact>
     Public Sub Mail_SentAndReceived()
