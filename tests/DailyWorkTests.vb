@@ -321,6 +321,21 @@ Public Class DailyWorkTests
         Assert.Equal(#4/1/2024#, back.Single().対象年月日)
     End Sub
 
+    ''' <summary>A saved meal-intake record changed and saved again is rewritten in place (the update's filter was an SQL error, which ends the program).</summary>
+    <Fact>
+    Public Sub MealIntake_SavedRecordUpdatedOnNextSave()
+        Dim l As New List(Of cデータ_食事摂取) From {New cデータ_食事摂取 With {.FK_利用者 = "KY食事_2", .対象年月日 = #4/1/2024#}}
+        cデータ_食事摂取.Saveデータ(fc.AdoObj_Upd, l)
+        l(0).対象年月日 = #4/2/2024#
+        TelmeVikClientScreenTests.Answered(Function()
+                                               cデータ_食事摂取.Saveデータ(fc.AdoObj_Upd, l)
+                                               Return 0
+                                           End Function)
+        Dim back As List(Of cデータ_食事摂取) = Nothing
+        cデータ_食事摂取.Loadデータ(back, "KY食事_2")
+        Assert.Equal(#4/2/2024#, back.Single().対象年月日)
+    End Sub
+
     ''' <summary>A vital list of new records only (no update key yet) is written by its save and read back.</summary>
     <Fact>
     Public Sub Vital_ListOfNewRecordsSaved()
