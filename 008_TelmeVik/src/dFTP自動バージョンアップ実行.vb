@@ -2,7 +2,7 @@ Public Class dFTP自動バージョンアップ実行
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         RunTOP画面.FTP_最新EXEのDownload開始日時 = fc.d日付関係.当日()
-        If DownloadFile("http://update.example/customer_download/v5/", Mid$(最新のFC圧縮EXE_パス, InStrRev(最新のFC圧縮EXE_パス, "\") + 1), "<DOWNLOAD_USER>", "<DOWNLOAD_PASSWORD>", 最新のFC圧縮EXE_パス) = True Then
+        If DownloadFile("https://update.example/customer_download/v5/", Mid$(最新のFC圧縮EXE_パス, InStrRev(最新のFC圧縮EXE_パス, "\") + 1), "<DOWNLOAD_USER>", "<DOWNLOAD_PASSWORD>", 最新のFC圧縮EXE_パス) = True Then
             RunTOP画面.FTP_最新EXEのDownload終了日時 = fc.d日付関係.当日()
             Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Else
@@ -31,7 +31,7 @@ Public Class dFTP自動バージョンアップ実行
 
         Dim Dlダウンロード先 As String = fc.aシステム関係.実行時のEXEパス() & "\" & "download"
         空のDownloadフォルダを作成(Dlダウンロード先)
-        If DownloadFile("http://update.example/customer_download/v5/", "message.txt", "<DOWNLOAD_USER>", "<DOWNLOAD_PASSWORD>", Dlダウンロード先 & "\" & "message.txt") = False Then
+        If DownloadFile("https://update.example/customer_download/v5/", "message.txt", "<DOWNLOAD_USER>", "<DOWNLOAD_PASSWORD>", Dlダウンロード先 & "\" & "message.txt") = False Then
             '取得に失敗
             Exit Sub
         End If
