@@ -311,6 +311,39 @@ Public Class DailyWorkTests
                  End Function)
         Assert.IsType(Of GroupBox)(C(Of Control)(s, "MyComboButton1").Parent)
     End Sub
+
+    ''' <summary>A meal-intake list of new records only (no update key yet) is written by its save and read back.</summary>
+    <Fact>
+    Public Sub MealIntake_ListOfNewRecordsSaved()
+        cデータ_食事摂取.Saveデータ(fc.AdoObj_Upd, New List(Of cデータ_食事摂取) From {New cデータ_食事摂取 With {.FK_利用者 = "KY食事_1", .対象年月日 = #4/1/2024#}})
+        Dim back As List(Of cデータ_食事摂取) = Nothing
+        cデータ_食事摂取.Loadデータ(back, "KY食事_1")
+        Assert.Equal(#4/1/2024#, back.Single().対象年月日)
+    End Sub
+
+    ''' <summary>A saved meal-intake record changed and saved again is rewritten in place (the update's filter was an SQL error, which ends the program).</summary>
+    <Fact>
+    Public Sub MealIntake_SavedRecordUpdatedOnNextSave()
+        Dim l As New List(Of cデータ_食事摂取) From {New cデータ_食事摂取 With {.FK_利用者 = "KY食事_2", .対象年月日 = #4/1/2024#}}
+        cデータ_食事摂取.Saveデータ(fc.AdoObj_Upd, l)
+        l(0).対象年月日 = #4/2/2024#
+        TelmeVikClientScreenTests.Answered(Function()
+                                               cデータ_食事摂取.Saveデータ(fc.AdoObj_Upd, l)
+                                               Return 0
+                                           End Function)
+        Dim back As List(Of cデータ_食事摂取) = Nothing
+        cデータ_食事摂取.Loadデータ(back, "KY食事_2")
+        Assert.Equal(#4/2/2024#, back.Single().対象年月日)
+    End Sub
+
+    ''' <summary>A vital list of new records only (no update key yet) is written by its save and read back.</summary>
+    <Fact>
+    Public Sub Vital_ListOfNewRecordsSaved()
+        cデータ_バイタル.Saveデータ(fc.AdoObj_Upd, New List(Of cデータ_バイタル) From {New cデータ_バイタル With {.FK_利用者 = "KY体温_1", .訪問看護記録書Ⅱキー = "V25", .記録日時 = #4/1/2024 9:30:00 AM#}})
+        Dim back As List(Of cデータ_バイタル) = Nothing
+        cデータ_バイタル.Loadデータ(back, "V25")
+        Assert.Equal("KY体温_1", back.Single().FK_利用者)
+    End Sub
     ''' <summary>A mail one staff member writes to another is stored, listed in the sender's sent box and in the recipient's inbox, and opening it there shows its text and marks it read.</summary>
     <Fact>
     Public Sub Mail_SentAndReceived()

@@ -111,6 +111,22 @@ Public Class FCWebAccessTests
         Assert.Empty(Directory.GetFiles(_fx.Account("inbox")))
     End Sub
 
+    ''' <summary>A server row for one user recounts that user's care-plan records only, not another user's blank-service rows.</summary>
+    <Fact>
+    Public Sub SyncCountsOnlyThatUsersProgressRecords()
+        _fx.Fresh()
+        _fx.Sql("Delete From [T_サービス計画_介護支援経過]; Delete From [M_利用者_個人] Where [PK_利用者] = 'U0001'; Insert Into [M_利用者_個人] ([更新キー], [PK_利用者]) Values (NewID(), 'U0001'); Insert Into [T_サービス計画_介護支援経過] ([更新キー], [FK_利用者], [サービス名称], [年月日]) Values (NewID(), 'U0002', '', '2026-12-20')")
+        Directory.CreateDirectory(_fx.Account("inbox"))
+        File.WriteAllText(_fx.Account("inbox/kkkkkkkk-0000-0000-0000-000000000002.kif"), """kkkkkkkk-0000-0000-0000-000000000002"",""2026-12-14 10:00:00"",""2026-12-14 10:00:00"",""web"","""",""U0001"",""1"",""1"",""43"",""43"","""","""",""電話"","""",""S01"",""自宅"",""山田 花子"",""2026-12-14 00:00:00"","""","""",""web record"",""2026-12-14 10:00:00"",""""")
+        Assert.StartsWith("001", _fx.Run("pnn"))
+        Dim n As String
+        Using c = _fx.Open(SqlServerFixture.Db)
+            n = SqlServerFixture.Rows(c, "Select [サービス計画書_支援経過_回数] From [M_利用者_個人] Where [PK_利用者] = 'U0001'").Rows(0)(0).ToString()
+        End Using
+        _fx.Sql("Delete From [M_利用者_個人] Where [PK_利用者] = 'U0001'")
+        Assert.Equal("1", n)
+    End Sub
+
     ''' <summary>fcc copies the server's service flags into the database; gsv prints them with the office key.</summary>
     <Fact>
     Public Sub ServiceFlagsComeFromTheServer()
@@ -156,6 +172,19 @@ Public Class FCWebAccessTests
             Assert.Contains(z.Entries, Function(e) e.Name = "K_管理情報.TBL")
         End Using
         Assert.Equal("81000000", _fx.Run("mbk", """" & archive & """", "0"))
+    End Sub
+
+    ''' <summary>mbk from a program folder whose path holds spaces still packs the backup.</summary>
+    <Fact>
+    Public Sub BackupIsMadeInAFolderWithSpaces()
+        Dim dir = Path.Combine(_fx.DataDir, "my  exe")
+        Directory.CreateDirectory(dir)
+        For Each f In Directory.GetFiles(_fx.ExeDir)
+            File.Copy(f, Path.Combine(dir, Path.GetFileName(f)), True)
+        Next
+        Using p = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(dir, "FCWebAccess.exe") & """ mbk * 0") With {.UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = dir})
+            Assert.StartsWith("00000000 ", p.StandardOutput.ReadToEnd())
+        End Using
     End Sub
 
     ''' <summary>mbk with a .SB_ path backs the database up through the server's BACKUP into that file.</summary>

@@ -239,6 +239,16 @@ Public Class ScheduleTests
         End Using
         Assert.Equal(0, changes)
     End Sub
+    ''' <summary>The schedule screen's add-on overlap check of a month takes the medical side's ターミナルケア療養費 for its terminal-care pair: medical 特別管理加算 with 訪問看護's ターミナルケア加算 passes, medical with care terminal care is refused (it took the special-management flag).</summary>
+    <Fact>
+    Public Sub AddOnOverlapCheck_PairsTheMedicalTerminalCare()
+        Dim check = GetType(c予定管理_スケジュール画面).GetMethod("f_Check加算重複_訪問看護", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+        Dim care = DirectCast(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(c請求_月単位情報)), c請求_月単位情報)
+        care._13_Isターミナル算定済 = True
+        Dim ok = Function(med As c医療_請求_月単位情報) TelmeVikClientScreenTests.Answered(Function() CBool(check.Invoke(Nothing, {care, med})))
+        Assert.True(ok(New c医療_請求_月単位情報 With {._flg特別管理加算 = True}))
+        Assert.False(ok(New c医療_請求_月単位情報 With {._Isターミナル算定済 = True}))
+    End Sub
     ''' <summary>予定管理 → 一覧表示, 利用者・事業者別一覧 in provider mode: a client whose plan another office makes shows the own office's service kind and units of the month from the unit table (the month table's own columns must not hide them).</summary>
     <Fact>
     Public Sub ProviderScheduleListByOffice_ShowsTheUnitTablesKindAndUnits()
@@ -367,6 +377,27 @@ Public Class ScheduleTests
         Dim sd = view._My表示ViewManager.表示用スケジュールリスト.Single()
         Assert.Equal(#10/10/2016#, sd.サービス開始日時.Date)
         Assert.Equal(sd.サービス開始日時, sd.サービス終了日時)
+    End Sub
+    ''' <summary>月間個人予定, the 予防通所リハ pop-up with 選択的サービス複数実施加算Ⅰ１ chosen: ticking 運動器機能向上加算 resets the choice to なし on screen and in the add-ons its units are computed from (they kept Ⅰ１, as the choice was reset after the recompute).</summary>
+    <Fact>
+    Public Sub PreventiveDayRehabPopup_SingleAddOnDropsTheMultipleServiceChoice()
+        Dim s = NewDatabaseSchedule("KYS66", #12/1/2026#)
+        Dim info = DirectCast(PrintJobTests.Friendly(s, "m請求計算情報"), c請求_利用者情報)
+        Dim d As New c月間スケジュール66_予防通所リハ(66, True, "", mCashManager.Get_サービス事業所情報_PK_Key(""), info.公費リスト, "要支援２", #12/3/2026 10:00:00 AM#, #12/3/2026 4:00:00 PM#, "1.なし",
+                                                  "1.非該当", "1.非該当", "1.非該当", "1.非該当", False, 0, 0, Nothing, False, "1.なし", False, "1.なし", "1", "1.なし")
+        Dim p = TelmeVikClientScreenTests.Answered(Function() New c吹き出し_月間_66_予防通所リハ(d, info, Nothing, New List(Of String), New List(Of String)))
+        Dim ctl = Function(n As String) p.クライアントForm.Controls.Find(n, True)(0)
+        TelmeVikClientScreenTests.Answered(Function()
+                                               p.クライアントForm_Myプログラム開始()
+                                               p.クライアントForm.Show()
+                                               DirectCast(ctl("RadioButton6"), RadioButton).Checked = True
+                                               ctl("chk運動器機能向上加算").Focus()
+                                               DirectCast(ctl("chk運動器機能向上加算"), CheckBox).Checked = True
+                                               Return True
+                                           End Function)
+        Assert.True(DirectCast(ctl("RadioButton5"), RadioButton).Checked)
+        Assert.Equal("1.なし", p.加算_選択的サービス複数実施加算)
+        p.クライアントForm.Close()
     End Sub
 
     ''' <summary>The office list a 短期特定 (27) pop-up shows in 予定管理 lists the offices registered with that kind, as 28's does (the office cache did not read the 27, 38 and 39 flags, so those lists stayed empty).</summary>
