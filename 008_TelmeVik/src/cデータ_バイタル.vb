@@ -368,7 +368,7 @@ Public Class  cデータ_バイタル
     Dim cAdo As cAdo
 
     For Each cAdo In New SelectAll("T_日常業務_バイタル", _
-                                                 mV4_Ado.SQL_検索_任意のキー("", i設定画面ID) & _
+                                                 mV4_Ado.SQL_検索_任意のキー("設定画面ID", i設定画面ID) & _
                                                  " And " & _
                                                  mV4_Ado.SQL_検索_任意のキー("記録日時", fc.d日付関係.西暦YMDHM(i記録日時)), _
                                                 "[FK_利用者]" _
