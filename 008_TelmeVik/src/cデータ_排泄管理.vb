@@ -249,7 +249,7 @@ Public Class cデータ_排泄管理
             ioリスト.Clear()
         End If
 
-        Dim sql As String = mV4_Ado.SQL_検索_任意のキー("", i設定画面ID, False) _
+        Dim sql As String = mV4_Ado.SQL_検索_任意のキー("設定画面ID", i設定画面ID, False) _
                    & " And " & mV4_Ado.SQL_検索_任意のキー("記録日時", fc.d日付関係.西暦YMDHM(i記録日時), False)
         Dim data As cデータ_排泄管理
         For Each ado As cAdo In New SelectAll("T_日常業務_排泄記録", sql, "[FK_利用者]", Nothing)
