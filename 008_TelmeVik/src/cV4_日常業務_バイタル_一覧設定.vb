@@ -1277,8 +1277,9 @@ Public Class cV4_日常業務_バイタル_一覧設定
         Dim iSelectedIndex As Integer
         With Me.クライアントForm
             If .cmb記録日時.SelectedItem Is Nothing Then Exit Sub
-            ' The session time to delete comes from the data rows, not from the list entry.
-            day1 = Me.m全利用者分_バイタルデータリスト(0).記録日時
+            ' The session time to delete comes from the data rows; with no rows, from the list entry.
+            day1 = CDate(CType(.cmb記録日時.SelectedItem, cComboData).内部キー)
+            If 0 < Me.m全利用者分_バイタルデータリスト.Count Then day1 = Me.m全利用者分_バイタルデータリスト(0).記録日時
             If Not mAdo.isNullDate(day1) Then
                 If MsgBox("【" & fc.d日付関係.和暦YY年MM月DD日空白HH_colon_MM(day1) & "】のデータを全て削除しますか？", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
                 '-------------------------------------------------------------
@@ -1293,7 +1294,11 @@ Public Class cV4_日常業務_バイタル_一覧設定
 
                 '------------------------------------------------
                 iSelectedIndex = .cmb記録日時.SelectedIndex
+                ' Events are ignored while the selected entry is removed, as the selection it
+                ' leaves has no time to reload.
+                Me.mIsIgnoreEvent = True
                 .cmb記録日時.Items.RemoveAt(.cmb記録日時.SelectedIndex)
+                Me.mIsIgnoreEvent = False
                 ' After removing the entry, the new first entry is selected if the removed one was
                 ' first. Otherwise the entry above it is selected, which is the next newer
                 ' session, limited to the last index. If no entries are left, the vitals page is
