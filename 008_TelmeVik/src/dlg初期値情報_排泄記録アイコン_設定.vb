@@ -279,6 +279,8 @@ Public Class dlg初期値情報_排泄記録アイコン_設定
                 If (ans = MsgBoxResult.Yes) Then
                     SaveData()
                     If btn保存.Enabled Then Exit Sub
+                ElseIf ans = MsgBoxResult.Cancel Then
+                    Exit Sub
                 End If
             End If
         End If
