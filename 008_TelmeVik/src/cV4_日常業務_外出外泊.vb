@@ -739,12 +739,13 @@ Public Class cV4_日常業務_外出外泊
         d外出外泊.連絡メール_グループ_リスト = cデータ_連絡メール_グループ.Get連絡メール_グループ_リスト()
         With fc.AdoObj_Upd
             If .LockありのDB更新(AddressOf dbUpdateProc) Then
-                ' IsUpdate is cleared only when the locked update reports success. The method
-                ' returns True either way.
+                ' IsUpdate is cleared only when the locked update reports success, and the method
+                ' returns whether it did.
                 IsUpdate = False
+                Return True
             End If
         End With
-        Return True
+        Return False
     End Function
     Public Overrides Sub bc保存成功()
         Renew外出外泊_ビュー()
