@@ -165,7 +165,7 @@ Public MustInherit Class c日常業務吹き出し_共通
                 End If
 
                 ' A record without an update key has nothing stored to delete.
-                If .更新キー = "" Then
+                If .更新キー = "" AndAlso 画面_削除_ボタン IsNot Nothing Then
                     画面_削除_ボタン.Enabled = False
                 End If
 
