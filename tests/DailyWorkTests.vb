@@ -174,6 +174,19 @@ Public Class DailyWorkTests
         Assert.Equal("全 0 件", C(Of Label)(care, "lbl表示件数").Text)
     End Sub
 
+    ''' <summary>The care-record search dialog opened without conditions and closed with its cancel button gives its defaults: a period up to today and the category rows (it gave what the form held before the defaults were set).</summary>
+    <Fact>
+    Public Sub CareRecordSearch_CancelledWithoutConditionsGivesTheDefaults()
+        Dim k As cケア記録_データ_検索条件.検索条件 = Nothing
+        Using tm As New Timer With {.Interval = 300}
+            AddHandler tm.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(f) TypeOf f Is fケア記録_検索条件指定).ToList().ForEach(Sub(f) CType(f.Controls.Find("btnキャンセル", True)(0), Button).PerformClick())
+            tm.Start()
+            k = New cケア記録_画面制御_検索条件(True, Nothing, False).get検索条件セット
+        End Using
+        Assert.Equal(Date.Today, k.終了日.Date)
+        Assert.True(k.分類 IsNot Nothing AndAlso k.分類.Length > 1)
+    End Sub
+
     ''' <summary>The day-service list by date opens on its day with the attendance records of that day read (the list it clears at start exists).</summary>
     <Fact>
     Public Sub DayServiceByDate_Opens()
@@ -336,6 +349,18 @@ Public Class DailyWorkTests
         Assert.Equal(#4/2/2024#, back.Single().対象年月日)
     End Sub
 
+    ''' <summary>With an unsaved change, cancel on the excretion-icon dialog answered Cancel in its save prompt keeps the dialog open (it closed and dropped the change).</summary>
+    <Fact>
+    Public Sub ExcretionIcons_CancelInTheSavePromptKeepsTheDialogOpen()
+        _請求viewer.PropRes.LoginUserId = "admin"
+        Using d As New dlg初期値情報_排泄記録アイコン_設定
+            d.Show()
+            d.Controls.Find("btn保存", True)(0).Enabled = True ' as an edit leaves it
+            TelmeVikClientScreenTests.Answered(Function() GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d.Controls.Find("btnキャンセル", True)(0), {EventArgs.Empty}))
+            Assert.False(d.IsDisposed)
+        End Using
+    End Sub
+
     ''' <summary>A vital list of new records only (no update key yet) is written by its save and read back.</summary>
     <Fact>
     Public Sub Vital_ListOfNewRecordsSaved()
@@ -344,6 +369,38 @@ Public Class DailyWorkTests
         cデータ_バイタル.Loadデータ(back, "V25")
         Assert.Equal("KY体温_1", back.Single().FK_利用者)
     End Sub
+
+    ''' <summary>A session's vital and excretion records are read by screen ID and time (the screen-ID column was named empty, an SQL error that ends the program).</summary>
+    <Fact>
+    Public Sub VitalAndExcretion_SessionRecordsRead()
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [T_日常業務_バイタル] ([更新キー],[設定画面ID],[記録日時],[FK_利用者]) Values ('7a1d2c3b-0000-4000-8000-000000000003','1','2031/02/03 10:00:00','KY体温_8');Insert Into [T_日常業務_排泄記録] ([更新キー],[設定画面ID],[記録日時],[FK_利用者]) Values ('7a1d2c3b-0000-4000-8000-000000000004','1','2031/02/03 10:00:00','KY排泄_8')")
+        End Using
+        Dim v As List(Of cデータ_バイタル) = Nothing, e As List(Of cデータ_排泄管理) = Nothing
+        TelmeVikClientScreenTests.Answered(Function()
+                     cデータ_バイタル.Loadデータ(v, "1", #2/3/2031 10:00:00 AM#)
+                     cデータ_排泄管理.Loadデータ(e, "1", #2/3/2031 10:00:00 AM#)
+                     Return True
+                 End Function)
+        Assert.Equal("KY体温_8|KY排泄_8", v.Single().FK_利用者 & "|" & e.Single().FK_利用者)
+    End Sub
+
+    ''' <summary>Delete on the vitals list for a stored session at which no resident is scheduled (its list is empty) takes that session off the list (the first row of the empty list was read for its time).</summary>
+    <Fact>
+    Public Sub Vital_DeleteASessionWithoutResidents()
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [T_日常業務_バイタル] ([更新キー],[設定画面ID],[記録日時],[FK_利用者]) Values ('7a1d2c3b-0000-4000-8000-000000000001','1','2030/01/01 08:00:00','KY体温_9');Insert Into [T_日常業務_バイタル] ([更新キー],[設定画面ID],[記録日時],[FK_利用者]) Values ('7a1d2c3b-0000-4000-8000-000000000002','1','2030/01/01 09:30:00','KY体温_9')")
+        End Using
+        Dim s = Started(Of cV4_日常業務_バイタル_一覧設定)()
+        Dim cmb = C(Of ComboBox)(s, "cmb記録日時")
+        Dim n = cmb.Items.Count
+        TelmeVikClientScreenTests.Answered(Function()
+                     s.Click_削除ボタン(Nothing, EventArgs.Empty)
+                     Return True
+                 End Function)
+        Assert.Equal(n - 1, cmb.Items.Count)
+    End Sub
+
     ''' <summary>A mail one staff member writes to another is stored, listed in the sender's sent box and in the recipient's inbox, and opening it there shows its text and marks it read.</summary>
     <Fact>
     Public Sub Mail_SentAndReceived()
