@@ -206,13 +206,13 @@ Partial Public Class c医療_請求_利用者情報
                                 If DateTime.Compare(a利用者別.医療_公費_当月開始日, wk公費.有効期間_開始) > 0 AndAlso _
                                     DateTime.Compare(dt開始日, wk公費.有効期間_開始) < 0 Then
                                     a利用者別.医療_公費_当月開始日 = wk公費.有効期間_開始
-                                Else
+                                ElseIf DateTime.Compare(a利用者別.医療_公費_当月開始日, wk公費.有効期間_開始) > 0 Then
                                     a利用者別.医療_公費_当月開始日 = dt開始日
                                 End If
                                 If DateTime.Compare(a利用者別.医療_公費_当月終了日, wk公費.有効期間_終了) < 0 AndAlso _
                                     DateTime.Compare(dt終了日, wk公費.有効期間_終了) > 0 Then
                                     a利用者別.医療_公費_当月終了日 = wk公費.有効期間_終了
-                                Else
+                                ElseIf DateTime.Compare(a利用者別.医療_公費_当月終了日, wk公費.有効期間_終了) < 0 Then
                                     a利用者別.医療_公費_当月終了日 = dt終了日
                                 End If
                             End If
