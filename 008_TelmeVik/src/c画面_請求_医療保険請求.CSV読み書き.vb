@@ -208,11 +208,10 @@ Partial Public Class c画面_請求_医療保険請求
 
         For i As Integer = 1 To lines.Length - 1
             ' A quoted cell holding a line break spans several physical lines, so following lines
-            ' are appended with CRLF while is行が継続中 reports an open quote. Each appended line is
-            ' tested on its own, not the joined record.
+            ' are appended with CRLF while is行が継続中 reports an open quote in the joined record.
             rec = lines(i)
             '継続行のチェック
-            Do While is行が継続中(lines(i))
+            Do While is行が継続中(rec)
                 i += 1
                 rec &= vbCrLf & lines(i)
             Loop
