@@ -109,6 +109,15 @@ Public Class BillingScreenTests
             Xunit.Assert.Equal(0, d.Dlg制限給付値_自費分単位数)
         End Using
     End Sub
+
+    ''' <summary>The medical claim CSV read back on restore: a quoted cell holding a line break is one record and the next row its own (the line closing the cell was taken as opening another, swallowing the next row).</summary>
+    <Xunit.Fact>
+    Public Sub MedicalClaimCsvCellWithALineBreakIsReadBack()
+        Dim f = IO.Path.Combine(_fx.DataDir, "medical-claim.csv")
+        IO.File.WriteAllLines(f, {"""請求金額"",""保険種類"",""特記_その他""", "100,""社保"",""一行目", "二行目""", "200,""国保"",""なし"""}, Text.Encoding.Default)
+        Dim rows = DirectCast(GetType(TelmeVik.c画面_請求_医療保険請求).GetMethod("readCSV", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, {f}), List(Of TelmeVik.cデータ_医療_保険請求))
+        Xunit.Assert.Equal({"社保", "一行目" & vbCrLf & "二行目", "国保", "なし"}, {rows(0).保険種類, rows(0).特記_その他, rows(1).保険種類, rows(1).特記_その他})
+    End Sub
 End Class
 
 ''' <summary>The 国保連 claim screen built off-screen on 008's database, as the 請求管理 tab opens it.</summary>

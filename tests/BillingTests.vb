@@ -269,6 +269,20 @@ Public Class BillingTests
         Xunit.Assert.Equal(3, rows(1).公費含む回数(0))
     End Sub
 
+    ''' <summary>A client without a medical card whose medical subsidies of May overlap (5日–20日, 10日–25日, 12日–18日) gets one public-expense entry from 5日 to 25日 (a merged subsidy reset the range's ends to the month's first and last day).</summary>
+    <Xunit.Fact>
+    Public Sub OverlappingMedicalSubsidiesMergeIntoTheirOwnPeriod()
+        _fx.Sql("Insert Into [M_利用者情報_公費_医療] ([FK_利用者],[PK_資格証明等],[制度],[有効期間_開始],[有効期間_終了]) Values ('R1','KH1','12','2024/05/05','2024/05/20'),('R1','KH2','12','2024/05/10','2024/05/25'),('R1','KH3','12','2024/05/12','2024/05/18')")
+        _fx.Reload()
+        Try
+            Dim e = TelmeVik.c医療_請求_利用者情報.get対象保険証(TelmeVik.mCashManager.Get利用者情報("R1"), #5/1/2024#, New TelmeVik.cデータ_利用者_医療保険_被保).Single()
+            Xunit.Assert.Equal({#5/5/2024#, #5/25/2024#}, {e.医療_公費_当月開始日, e.医療_公費_当月終了日})
+        Finally
+            _fx.Sql("Delete From [M_利用者情報_公費_医療]")
+            _fx.Reload()
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Two overlapping 社会福祉法人軽減 certificates in 平成28年6月: the older one (from 4月1日, 25%) keeps priority over the newer
     ''' (from 6月15日, 50%) whichever is read first, and the kept one counts from the month's first day.

@@ -400,6 +400,20 @@ Public Class ScheduleTests
         p.クライアントForm.Close()
     End Sub
 
+    ''' <summary>A 予防訪問介護 (61) entry built from stored data (no assert) on a day of 要介護１ or of no level carries the care-level error, as the pop-up refuses it (it was built as valid).</summary>
+    <Theory>
+    <InlineData("要介護１")>
+    <InlineData("")>
+    Public Sub PreventiveHomeHelpOfAnotherCareLevelCarriesTheLevelError(level As String)
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Delete From [M_登録情報_サービス事業者] Where [PK_サービス事業者] = 'J61L';Insert Into [M_登録情報_サービス事業者] ([PK_サービス事業者],[事業所番号],[名称],[地域区分],[有効フラグ],[種類61_介護予防訪問介護]) Values ('J61L','1370000611','予防訪問六一','1級地','1','1');Update [K_管理情報] Set [サービス事業所情報_更新日] = GetDate()")
+        End Using
+        mCashManager.ReloadCashData(True)
+        Dim d As New c月間スケジュール61_予防訪問介護(61, False, "", mCashManager.Get_サービス事業所情報_PK_Key("J61L"), New List(Of c請求_公費情報), level, #12/3/2014 10:00:00 AM#, #12/3/2014 11:00:00 AM#,
+                                                  "1.Ⅰ", "1.なし", False, 0, 0, Nothing, False, False, "1.なし", "1.なし", "1.なし", False)
+        Assert.Equal(en.請求_基本_エラーコード.エラー_要介護度, d.エラーコード)
+    End Sub
+
     ''' <summary>The office list a 短期特定 (27) pop-up shows in 予定管理 lists the offices registered with that kind, as 28's does (the office cache did not read the 27, 38 and 39 flags, so those lists stayed empty).</summary>
     <Fact>
     Public Sub ShortStayPopupOfficeList_ListsTheOfficesOfKind27()
