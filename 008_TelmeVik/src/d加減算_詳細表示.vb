@@ -32,10 +32,11 @@ Public Class d加減算_詳細表示
             cr = 加減算情報_月別利用者毎.cr
             年月 = 加減算情報_月別利用者毎.サービス年月_1日
         ElseIf Not 加減算情報_日付別 Is Nothing Then
+            年月 = 加減算情報_日付別.サービス年月日
         End If
 
         '利用者名をセット
-        Me.lbl利用者名.Text = cr.simei
+        If Not cr Is Nothing Then Me.lbl利用者名.Text = cr.simei
         Me.lbl対象年月.Text = fc.d日付関係.和暦YM(年月, False) & "分"
 
         Dim i As Integer
