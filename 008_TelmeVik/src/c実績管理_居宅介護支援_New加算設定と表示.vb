@@ -2193,6 +2193,7 @@ Public Class c実績管理_居宅介護支援_New加算設定と表示
             End If
         End Try
 
+        If Not IsSuccess Then Return False
         SetForm保存ボタン(False)
         IsUpdate = False
         Return True
