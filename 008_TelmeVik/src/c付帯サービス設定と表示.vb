@@ -1858,6 +1858,7 @@ Public Class c付帯サービス設定と表示
 			End If
 		End Try
 
+		If Not succeed Then Return False
 		SetForm保存ボタン(False)
 
 		Return True
