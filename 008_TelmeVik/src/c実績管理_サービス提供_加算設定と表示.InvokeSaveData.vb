@@ -5,8 +5,8 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
 
   ''' <summary>
   ''' Saves the edited per-day addition settings for the target month under a user-record lock. It
-  ''' then reruns billing for the changed clients and stores the month-wide settings. The only False
-  ''' result is page 1 with no month chosen; errors inside the save are logged rather than returned.
+  ''' then reruns billing for the changed clients and stores the month-wide settings. False is
+  ''' returned for page 1 with no month chosen, and for an error inside the save, which is logged.
   ''' </summary>
   Public Overrides Function InvokeSaveData(ByVal isNew As Boolean) As Boolean
     Dim b保存成功 As Boolean = False
@@ -589,9 +589,10 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
     'キャッシュデータの整合性をチェック
     mCashManager.自動キャッシュ更新()
 
+    If Not b保存成功 Then Return False
     SetForm保存ボタン(False)
     Me.IsUpdate = False
-    ' The update mode is reset to none whether or not the save succeeded.
+    ' The update mode is reset to none once the save succeeded.
     mスケジュールの更新方法 = enスケジュール更新方法.なし
 
     Return True
