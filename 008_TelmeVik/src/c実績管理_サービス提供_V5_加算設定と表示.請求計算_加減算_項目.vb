@@ -300,7 +300,7 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
 
                 m_訓練記録 = cデータ_機能訓練記録01_基本.f_Make利用者_機能訓練記録_基本と詳細リスト(iFK_利用者, Date.MinValue)
                 For Each recRec As cデータ_機能訓練記録01_基本 In m_訓練記録
-                    If fc.d日付関係.西暦YM_Int(recRec.対象年月日) = fc.d日付関係.西暦YM_Int(i対象年月日) Then
+                    If fc.d日付関係.西暦YM_Int(recRec.対象年月日) = fc.d日付関係.西暦YM_Int(i対象年月日) AndAlso cs対象年月日.IsFind(fc.d日付関係.西暦YMD(recRec.対象年月日)) Then
                         ret.Add(recRec)
                     End If
                 Next
