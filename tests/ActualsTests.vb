@@ -134,6 +134,28 @@ Public Class ActualsTests
         Return DailyWorkTests.Started(Of c実績管理_居宅介護支援_New加算設定と表示)()
     End Function
 
+    ''' <summary>加減算詳細表示 opened for a day of the month-by-date list shows that day's month (only the per-client data was read, so the dialog ended in a null reference).</summary>
+    <Fact>
+    Public Sub AddOnDetail_OpensForADay()
+        Using d As New d加減算_詳細表示 With {.加減算情報_日付別 = New c実績管理_サービス提供_加算設定と表示.c一覧_実績_加減算_月別表示_日付毎用 With {.サービス年月日 = #12/3/2026#}}
+            GetType(d加減算_詳細表示).GetMethod("d付帯サービス詳細表示_Load", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d, {d, EventArgs.Empty})
+            Assert.Equal(fc.d日付関係.和暦YM(#12/1/2026#, False) & "分", d.Controls.Find("lbl対象年月", True)(0).Text)
+        End Using
+    End Sub
+
+    ''' <summary>加減算設定 (V5) by client: a month's training records are those of the days the client's service was closed (〆), not every day of the month.</summary>
+    <Fact>
+    Public Sub AddOnsByClient_TrainingRecordsOfClosedDaysOnly()
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [T_日常業務_サービス開始終了記録] ([FK_利用者],[対象年月日],[記録区分]) Values ('KYK73','2026/11/03','6.〆')")
+            SqlServerFixture.Run(c, "Insert Into [T_日常業務_機能訓練記録01_基本] ([FK_利用者],[PK_機能訓練記録_基本],[対象年月日]) Values ('KYK73',7301,'2026/11/03'),('KYK73',7302,'2026/11/10')")
+        End Using
+        Dim t = GetType(c実績管理_サービス提供_V5_加算設定と表示)
+        Dim oneMonth = [Enum].ToObject(t.GetNestedType("en記録読込みオプション", Reflection.BindingFlags.NonPublic), 1)
+        Dim records = DirectCast(t.GetMethod("f_make訓練記録リストByサービス〆記録の日付に限定", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(New c実績管理_サービス提供_V5_加算設定と表示, {oneMonth, "KYK73", #11/1/2026#}), List(Of cデータ_機能訓練記録01_基本))
+        Assert.Equal({#11/3/2026#}, records.Select(Function(r) r.対象年月日))
+    End Sub
+
     ''' <summary>居宅介護支援費の自動計算 warns of staff without weekly hours when as many are set as unset (one of each hid 【未設定者あり】).</summary>
     <Fact>
     Public Sub SupportFeeAutoCalc_WarnsOfStaffWithoutHours()
