@@ -1344,9 +1344,9 @@ ToolTip非表示:
                     ' callers then skip marking days.
                     ReDim .ベッド_予約日List(-1)
                 Else
-                    ' The upper bound is the days to the cut-off plus 1, so 10 days give bounds 0
-                    ' to 11 (12 elements).
-                    ReDim .ベッド_予約日List(DateDiff(DateInterval.Day, i対象日, #4/30/2017#) + 1)
+                    ' Indexes count from the month's first day, so the upper bound is the days from
+                    ' it to the cut-off plus 1: 10 days give bounds 0 to 11 (12 elements).
+                    ReDim .ベッド_予約日List(DateDiff(DateInterval.Day, fc.d日付関係.月初(i対象日), #4/30/2017#) + 1)
                 End If
 
                 ' Without a user key, only a named reservation fills the bed. Unconfirmed gives
