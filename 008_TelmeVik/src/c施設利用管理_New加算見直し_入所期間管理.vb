@@ -300,7 +300,7 @@ Public Class c施設利用管理_New加算見直し_入所期間管理
                                     ByVal i介護施設_日数 As Integer, _
                                     ByVal iショート_日数 As Integer, _
                                     ByRef o介護施設_ベッド数 As Integer, _
-                                    ByVal oショート_空きベッド数 As Integer)
+                                    ByRef oショート_空きベッド数 As Integer)
 
         o介護施設_ベッド数 = 0
         oショート_空きベッド数 = 0
