@@ -234,7 +234,7 @@ Partial Public Class c施設利用管理_床部屋状況表示
 
     Private Sub count空きベッド数(ByVal i対象日 As Date, ByVal i介護施設_日数 As Integer, ByVal iショート_日数 As Integer, _
                                 ByRef o介護施設_ベッド数 As Integer, _
-                                                   ByVal oショート_空きベッド数 As Integer)
+                                                   ByRef oショート_空きベッド数 As Integer)
         i対象日 = fc.d日付関係.西暦YMD(i対象日)
 
         o介護施設_ベッド数 = 0
