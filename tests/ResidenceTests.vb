@@ -35,6 +35,17 @@ Public Class ResidenceTests
         Assert.Contains("窓側", beds) : Assert.Contains("廊下側", beds)
     End Sub
 
+    ''' <summary>日別入居状況 lists a room on 20 April 2017 clicked on its calendar (each bed's day list was sized from that day, not from the month's first day its marks count from, so the day's mark ran past its end).</summary>
+    <Fact>
+    Public Sub DailyRoomStatus_ListsARoomOnALateAprilDay()
+        SavedRoom("303")
+
+        Dim s = DailyWorkTests.Started(Of c施設利用管理_床部屋状況表示)()
+        GetType(c施設利用管理_床部屋状況表示).GetMethod("クライアントForm_対象日Change", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, {Nothing, #4/20/2017#, Nothing})
+        Dim view = TelmeVikClientScreenTests.C(Of Myビュー_施設利用管理_対象日の部屋別)(s, "Myビュー_予約管理_ベッド単位1")
+        Assert.Equal(2, view.Items.Single(Function(d) d.部屋 = "303").ベッド情報リスト.Count)
+    End Sub
+
     ''' <summary>A room entered on 部屋情報 (3rd floor, two beds) as the user saves it, the cache reloaded; returns its code.</summary>
     Private Shared Function SavedRoom(name As String) As String
         Dim room As New c登録_NewType_部屋情報画面
