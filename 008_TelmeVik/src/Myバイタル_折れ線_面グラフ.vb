@@ -11,8 +11,8 @@ Public Class Myバイタル_折れ線_面グラフ
     End Sub
 
     ''' <summary>
-    ''' drawコメント reads this many comment entries from the first item, so that item's コメント array
-    ''' needs at least this many elements.
+    ''' drawコメント reads up to this many comment entries from the first item; columns past the end of
+    ''' that item's コメント array get no comment.
     ''' </summary>
     Private m列数 As Integer = 6
     Property _My列数() As Integer
@@ -743,7 +743,7 @@ Public Class Myバイタル_折れ線_面グラフ
         Dim sz文字 As SizeF
         Dim str出力 As String
         Dim i上位置 As Double
-        For iコメ行 = 0 To _My列数 - 1
+        For iコメ行 = 0 To Math.Min(_My列数, mグラフ_パラメータ(0).コメント.Length) - 1
             astr出力 = New List(Of String)
             i行高さ = 0
             str出力 = ""
