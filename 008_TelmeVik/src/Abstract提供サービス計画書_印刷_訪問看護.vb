@@ -407,7 +407,7 @@ Public MustInherit Class Abstract提供サービス計画書_印刷_訪問看護
         '指示書の内容を印刷する。
         Me.データ_指示書_訪問看護用.PrintShizisyo(Me.データ_基本情報_訪問看護用, Me.printWidth, pdList, Me.RefTop, 0, Me.Is印刷オプション_ヘッダー印刷無し)
         If 0 = pdList.Count Then
-            m印刷処理.PrintDataListOfList.Clear()
+            m印刷処理.PrintDataListOfList.Remove(pdList)
         Else
             arg印刷データ.Add(pdList)
         End If
@@ -467,7 +467,7 @@ Public MustInherit Class Abstract提供サービス計画書_印刷_訪問看護
                                Me.データ_指示書_訪問看護用)
         '空だった場合のケア
         If 0 = pdList.Count Then
-            m印刷処理.PrintDataListOfList.Clear()
+            m印刷処理.PrintDataListOfList.Remove(pdList)
             Return True
         Else
             arg印刷データ.Add(pdList)
@@ -568,7 +568,7 @@ Public MustInherit Class Abstract提供サービス計画書_印刷_訪問看護
                                             argRefTop, 印刷タイプ, Me.Is印刷オプション_国指定書式に無いデータ印刷無し, Me.Is印刷オプション_ヘッダー印刷無し, False, 0)
         target.Print訪問看護報告書(Me.データ_基本情報_訪問看護用, argPrintWidth, pdList, argRefTop, 印刷タイプ, Me.データ_指示書_訪問看護用.指示書番号, Me.Is印刷オプション_ヘッダー印刷無し, Me.Is印刷オプション_国指定書式に無いデータ印刷無し, Me.データ_指示書_訪問看護用)
         If 0 = pdList.Count Then
-            m印刷処理.PrintDataListOfList.Clear()
+            m印刷処理.PrintDataListOfList.Remove(pdList)
             Return True
         Else
             arg印刷データ.Add(pdList)
