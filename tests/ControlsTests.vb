@@ -37,6 +37,16 @@ Public Class ControlsTests
         Assert.Equal(0.0, g.Items(0).パーセンテージ)
     End Sub
 
+    ' A vital chart of three days on its six columns paints: the comment band read a comment for every column and threw.
+    <Fact>
+    Public Sub バイタルグラフは列数より少ない日数でも描ける()
+        Dim g As New Myバイタル_折れ線_面グラフ
+        g.Add({Myバイタル_折れ線_面グラフ.enグラフ_タイプ.脈拍_折れ線グラフ}, {"70", "72", "75"}, {"朝", "", "夕"}, Color.Red)
+        Using bmp As New Bitmap(461, 292), gr = Graphics.FromImage(bmp)
+            Raise(g.Controls.OfType(Of System.Windows.Forms.PictureBox).Single, "OnPaint", New System.Windows.Forms.PaintEventArgs(gr, New Rectangle(0, 0, 461, 292)))
+        End Using
+    End Sub
+
     ' Only the 本日 pattern marks today; the month patterns drop the day.
     <Fact>
     Public Sub 日付表示パネルの本日表示()
