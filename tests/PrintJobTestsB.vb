@@ -17,7 +17,7 @@ Public Class PrintJobTestsB
             Next
             SqlServerFixture.Run(c, "Update [M_登録情報_サービス事業者] Set [FAX] = '03-1111-2222', [FAX送信対象フラグ] = '1' Where [PK_サービス事業者] = 'J43'")
             SqlServerFixture.Run(c, "Insert Into [M_登録情報_自社] ([自己_PK_事業所_12],[自己_PK_事業所_15],[自己_PK_事業所_31]) Values ('J12','J15','J31')")
-            For Each k In {"KYB1", "KYB2", "KYB3", "KYB4", "KYB5", "KYB6"}
+            For Each k In {"KYB1", "KYB2", "KYB3", "KYB4", "KYB5", "KYB6", "KYB7"}
                 SqlServerFixture.Run(c, "Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[名_ﾌﾘｶﾞﾅ],[性別],[生年月日],[有効フラグ]) Values ('" & k & "','印刷','" & k & "','ｲﾝｻﾂ','ﾀﾛｳ','男','1938/07/08','1')")
             Next
             SqlServerFixture.Run(c, "Update [K_管理情報] Set [サービス事業所情報_更新日] = GetDate(), [利用者_基本_更新日] = GetDate(), [自社情報_更新日] = GetDate()")
@@ -30,6 +30,13 @@ Public Class PrintJobTestsB
 
     ''' <summary>Runs a print as the user does: ticks the named boxes and presses OK on each print dialog (after the click, as a button does), takes the text of the preview's pages, presses its FAX button where it has one, OK on the fax dialog, and closes the send history; a message box fails the test.</summary>
     Friend Shared Function Preview(start As Action, ParamArray checks As String()) As List(Of String)
+        Dim texts = PreviewWithMessages(start, checks)
+        Xunit.Assert.DoesNotContain(texts, Function(s) s.StartsWith("MsgBox"))
+        Return texts
+    End Function
+
+    ''' <summary>Preview, with each message box's text among the texts ("MsgBox " and its text) instead of failing the test.</summary>
+    Friend Shared Function PreviewWithMessages(start As Action, ParamArray checks As String()) As List(Of String)
         Dim texts As New List(Of String), done As New HashSet(Of Form)
         Dim t As New Timer With {.Interval = 300}
         AddHandler t.Tick, Sub()
@@ -67,7 +74,6 @@ Public Class PrintJobTestsB
         t.Start()
         start()
         t.Stop()
-        Xunit.Assert.DoesNotContain(texts, Function(s) s.StartsWith("MsgBox"))
         Return texts
     End Function
 
@@ -174,6 +180,28 @@ Public Class PrintJobTestsB
             SqlServerFixture.Run(c, "Insert Into [T_サービス計画_提供_訪問看護計画書] ([FK_利用者],[PK_計画書基準],[FK_指示書基準],[計画書番号Renew],[看護リハ目標]) Select 'KYB6', 96, [PK_指示書基準], 1, '自宅で入浴できる' From [T_サービス計画_提供_訪問看護指示書] Where [FK_利用者] = 'KYB6'")
         End Using
         Xunit.Assert.Contains(Preview(Sub() s.InvokePrintData(), "chk計画書"), Function(t) t.Contains("自宅で入浴できる"))
+    End Sub
+
+    ''' <summary>The visiting-nursing instruction printed with the plan box ticked, its plan's problem list too long to print: the plan is refused with a message and the instruction's page, queued before it, still prints (the refused plan cleared the whole print list).</summary>
+    <Xunit.Fact>
+    Public Sub NursingInstruction_PrintsWhenItsPlanIsRefused()
+        NewSaved(GetType(TelmeVik.c提供サービス計画書_基本情報_訪問看護), "KYB7")
+        Dim s = Open(Of TelmeVik.c提供サービス計画書_訪問看護指示書)("KYB7")
+        s.InvokeClearData()
+        s.NewDate = Date.Today
+        s.pBase基本情報 = TelmeVik.cデータ_基本.MakeList(Of TelmeVik.cデータ_提供サービス計画書_基本)("T_サービス計画_提供_基本情報", "[FK_利用者] = 'KYB7'", "", "")(0)
+        s.InvokeData2Screen()
+        CarePlanTests.C(Of Control)(s, "Ttxt3病状治療状態").Text = "病状は落ち着いている"
+        Xunit.Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True))
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [T_サービス計画_提供_訪問看護計画書] ([FK_利用者],[PK_計画書基準],[FK_指示書基準],[計画書番号Renew]) Select 'KYB7', 97, [PK_指示書基準], 1 From [T_サービス計画_提供_訪問看護指示書] Where [FK_利用者] = 'KYB7'")
+            For i = 1 To 10
+                SqlServerFixture.Run(c, String.Format("Insert Into [T_サービス計画_提供_訪問看護計画書_問題点解決策] ([FK_利用者],[FK_計画書基準],[PK_問題点解決策],[問題点]) Values ('KYB7', 97, {0}, '{1}')", i, New String("痛"c, 120)))
+            Next
+        End Using
+        Dim texts = PreviewWithMessages(Sub() s.InvokePrintData(), "chk計画書")
+        Xunit.Assert.Contains(texts, Function(t) t.StartsWith("MsgBox 行数が多すぎる"))
+        Xunit.Assert.Contains(texts, Function(t) t.Contains("病状は落ち着いている"))
     End Sub
 
     ''' <summary>The FAX contact sheet printed from its screen's row: the page holds the sheet's recipient, subject and text.</summary>
