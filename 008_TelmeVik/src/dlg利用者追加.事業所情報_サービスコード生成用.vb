@@ -31,11 +31,11 @@ Partial Public Class dlg利用者追加
         Dim lt_事業所(i事業所数) As cデータ_登録_事業所
 
         '事業所情報を取得
-        For i事業所ID As Integer = 1 To (i事業所数 - 1)
+        For i事業所ID As Integer = 1 To i事業所数
             Dim pk_サービス事業者 As String = "14" & Format(i事業所ID, "00") & "000000_0"
 
             Dim objSave事業所 As cデータ_登録_事業所 = Nothing
-            For Each objAdo As cAdo In New SelectUpdate("M_登録情報_サービス事業者", mV4_Ado.SQL_検索_任意のキー("", pk_サービス事業者, False), adoObj)
+            For Each objAdo As cAdo In New SelectUpdate("M_登録情報_サービス事業者", mV4_Ado.SQL_検索_任意のキー("PK_サービス事業者", pk_サービス事業者, False), adoObj)
                 objSave事業所 = New cデータ_登録_事業所
                 objSave事業所.LoadData_Ado(objAdo)
             Next objAdo
