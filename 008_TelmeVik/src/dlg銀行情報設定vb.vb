@@ -238,12 +238,12 @@ Public Class dlg銀行情報設定vb
     Private Sub DataGridView1_RowEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles view銀行一覧.RowEnter
         Dim l銀行情報 As fc銀行コード辞書.c銀行情報 = CType(view銀行一覧.DataSource, fc銀行コード辞書.c銀行情報())(e.RowIndex)
 
-        ' Clearing the filter raises TextChanged, which reloads the branches itself.
+        ' Clearing the filter raises TextChanged, which reloads the branches of the row still
+        ' current (this row is not current yet); the branches of this row are loaded after it.
         If "" <> txt支店ヨミ.Text Then
             txt支店ヨミ.Text = ""
-        Else
-            s_show支店View(e.RowIndex)
         End If
+        s_show支店View(e.RowIndex)
     End Sub
 
     Private Sub txt支店ヨミ_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt支店ヨミ.TextChanged
