@@ -1725,7 +1725,7 @@ Public Class SQLServerAccess
                     Cmd.CommandText = sql_wheres
                     既存データCount = DBGetInt(Cmd.ExecuteScalar)
                     '同じ項目名の最大Seqキーを新しいキーとする
-                    sql_wheres = String.Format("SELECT MAX([登録Seq番号]) AS [MaxKey] FROM {0} WHERE [項目名] = '{1}'", TBL_SELECTION, 項目名)
+                    sql_wheres = String.Format("SELECT ISNULL(MAX([登録Seq番号]),0) AS [MaxKey] FROM {0} WHERE [項目名] = '{1}'", TBL_SELECTION, 項目名)
                     Cmd.CommandText = sql_wheres
                     最大SeqNo = DBGetInt(Cmd.ExecuteScalar) + 1
                     CSVData(.Columns.IndexOf("登録Seq番号")) = """" & 最大SeqNo.ToString & """"
