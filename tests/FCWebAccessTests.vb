@@ -127,6 +127,19 @@ Public Class FCWebAccessTests
         Assert.Equal("1", n)
     End Sub
 
+    ''' <summary>A server history row (.hif) for an item name with no choice yet is written as its first choice, numbered 1.</summary>
+    <Fact>
+    Public Sub SyncNumbersTheFirstChoiceOfAnItemOne()
+        _fx.Fresh()
+        _fx.Sql("Delete From [M_記録設定_選択項目] Where [項目名] = '経過記録_場所'")
+        Directory.CreateDirectory(_fx.Account("inbox"))
+        File.WriteAllText(_fx.Account("inbox/hhhhhhhh-0000-0000-0000-000000000001.hif"), """"",""2026-12-14 10:00:00"",""hhhhhhhh-0000-0000-0000-000000000001"",""経過記録_場所"","""",""公民館"",""web"",""2026-12-14 10:00:00""")
+        Assert.StartsWith("001", _fx.Run("pnn"))
+        Using c = _fx.Open(SqlServerFixture.Db)
+            Assert.Equal("1", SqlServerFixture.Rows(c, "Select [登録Seq番号] From [M_記録設定_選択項目] Where [項目名] = '経過記録_場所'").Rows(0)(0).ToString())
+        End Using
+    End Sub
+
     ''' <summary>fcc copies the server's service flags into the database; gsv prints them with the office key.</summary>
     <Fact>
     Public Sub ServiceFlagsComeFromTheServer()

@@ -497,6 +497,13 @@ Public Class TelmeVikClientScreenTests
         Assert.Equal(" ケアプラン室", row.表示テキスト情報(0).表示テキスト)
     End Sub
 
+    ''' <summary>The test-data builder's offices (事業所01…): asked for three, it loads or creates all three (the third was left Nothing).</summary>
+    <Fact>
+    Public Sub TestDataOffices_AllAskedForAreMade()
+        Dim l = DirectCast(GetType(dlg利用者追加).GetMethod("s_createサービス事業所_Forサービスコード生成用", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(New dlg利用者追加, {TelmeVik.fc.AdoObj_Upd, 3}), cデータ_登録_事業所())
+        Assert.Equal({"1401000000_0", "1402000000_0", "1403000000_0"}, l.Take(3).Select(Function(o) If(o Is Nothing, "", o.PK_サービス事業者)))
+    End Sub
+
     ''' <summary>A training item entered on the functional-training master is saved and listed when the screen reopens.</summary>
     <Fact>
     Public Sub TrainingMenu_SavedAndListedAgain()
