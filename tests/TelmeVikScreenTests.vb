@@ -182,6 +182,29 @@ Public Class TelmeVikClientScreenTests
         Assert.True(mCashManager.Get利用者情報(key).Is中山間地域に居住)
     End Sub
 
+    ''' <summary>The basic screen's bank button opens the bank dialog with the banks listed, and a bank's branches once its row is entered (the bank table was never filled, so the dialog ended the program as it opened).</summary>
+    <Fact>
+    Public Sub ClientBasic_BankDialogListsBanksAndBranches()
+        Dim s As New c利用者_基本画面
+        s.InvokeClearData()
+        Dim banks As String() = Nothing, branches As String() = Nothing
+        Using tm As New Timer With {.Interval = 300}
+            AddHandler tm.Tick, Sub()
+                                    For Each d In Application.OpenForms.OfType(Of dlg銀行情報設定vb)().Where(Function(x) x.Visible).ToList()
+                                        Dim v = DirectCast(d.Controls.Find("view銀行一覧", True)(0), DataGridView)
+                                        banks = CType(v.DataSource, fc銀行コード辞書.c銀行情報()).Select(Function(b) b.コード).ToArray()
+                                        v.CurrentCell = v.Rows(Array.IndexOf(banks, "9900")).Cells(0)
+                                        branches = CType(DirectCast(d.Controls.Find("view支店一覧", True)(0), DataGridView).DataSource, fc銀行コード辞書.c銀行情報()).Select(Function(b) b.名称).ToArray()
+                                        d.Close()
+                                    Next
+                                End Sub
+            tm.Start()
+            GetType(c利用者_基本画面).GetMethod("クライアントForm_btn銀行マスターClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, {Nothing, EventArgs.Empty})
+        End Using
+        Assert.Contains("0009", banks)
+        Assert.Contains("〇〇八", branches)
+    End Sub
+
     ''' <summary>Adds an insurer through the insurer master screen's save path; returns its record key.</summary>
     Private Shared Function AddInsurer(no As String, name As String) As String
         Dim s As New c登録_保険者画面
