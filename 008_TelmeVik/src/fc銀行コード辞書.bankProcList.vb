@@ -8,10 +8,10 @@ Partial Public Class fc銀行コード辞書
 
     Public Sub New()
         ReDim bankProcList(9999)
+        Dim noBank As bankListProc = AddressOf bankListProc0000
         For i As Integer = 0 To 9999
             Dim m As System.Reflection.MethodInfo = Me.GetType.GetMethod("bankListProc" & i.ToString("0000"), System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.NonPublic)
-            If m Is Nothing Then m = Me.GetType.GetMethod("bankListProc0000", System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.NonPublic)
-            bankProcList(i) = CType([Delegate].CreateDelegate(GetType(bankListProc), Me, m), bankListProc)
+            bankProcList(i) = If(m Is Nothing, noBank, CType([Delegate].CreateDelegate(GetType(bankListProc), Me, m), bankListProc))
         Next
     End Sub
 
