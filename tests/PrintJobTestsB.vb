@@ -152,30 +152,30 @@ Public Class PrintJobTestsB
         Xunit.Assert.DoesNotContain(texts, Function(t) t.Contains("前日の記録"))
     End Sub
 
+    ''' <summary>A visiting-nursing instruction saved from its screen for a new client with its basic information, holding the condition typed when one is given.</summary>
+    Private Shared Function SavedInstruction(key As String, Optional condition As String = Nothing) As TelmeVik.c提供サービス計画書_訪問看護指示書
+        NewSaved(GetType(TelmeVik.c提供サービス計画書_基本情報_訪問看護), key)
+        Dim s = Open(Of TelmeVik.c提供サービス計画書_訪問看護指示書)(key)
+        s.InvokeClearData()
+        s.NewDate = Date.Today
+        s.pBase基本情報 = TelmeVik.cデータ_基本.MakeList(Of TelmeVik.cデータ_提供サービス計画書_基本)("T_サービス計画_提供_基本情報", "[FK_利用者] = '" & key & "'", "", "")(0)
+        s.InvokeData2Screen()
+        If condition IsNot Nothing Then CarePlanTests.C(Of Control)(s, "Ttxt3病状治療状態").Text = condition
+        Xunit.Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True))
+        Return s
+    End Function
+
     ''' <summary>The visiting-nursing instruction printed from its screen after a save: its page holds the condition typed on the screen (the print read a field nothing sets).</summary>
     <Xunit.Fact>
     Public Sub NursingInstruction_PageHoldsTheCondition()
-        NewSaved(GetType(TelmeVik.c提供サービス計画書_基本情報_訪問看護), "KYB5")
-        Dim s = Open(Of TelmeVik.c提供サービス計画書_訪問看護指示書)("KYB5")
-        s.InvokeClearData()
-        s.NewDate = Date.Today
-        s.pBase基本情報 = TelmeVik.cデータ_基本.MakeList(Of TelmeVik.cデータ_提供サービス計画書_基本)("T_サービス計画_提供_基本情報", "[FK_利用者] = 'KYB5'", "", "")(0)
-        s.InvokeData2Screen()
-        CarePlanTests.C(Of Control)(s, "Ttxt3病状治療状態").Text = "病状は安定している"
-        Xunit.Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True))
+        Dim s = SavedInstruction("KYB5", "病状は安定している")
         Xunit.Assert.Contains(Preview(Sub() s.InvokePrintData()), Function(t) t.Contains("病状は安定している"))
     End Sub
 
     ''' <summary>The visiting-nursing instruction printed with the plan box ticked too: the plan saved under it prints as well (the plans were filtered by an instruction key list never built).</summary>
     <Xunit.Fact>
     Public Sub NursingInstruction_PrintsWithThePlanBoxTicked()
-        NewSaved(GetType(TelmeVik.c提供サービス計画書_基本情報_訪問看護), "KYB6")
-        Dim s = Open(Of TelmeVik.c提供サービス計画書_訪問看護指示書)("KYB6")
-        s.InvokeClearData()
-        s.NewDate = Date.Today
-        s.pBase基本情報 = TelmeVik.cデータ_基本.MakeList(Of TelmeVik.cデータ_提供サービス計画書_基本)("T_サービス計画_提供_基本情報", "[FK_利用者] = 'KYB6'", "", "")(0)
-        s.InvokeData2Screen()
-        Xunit.Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True))
+        Dim s = SavedInstruction("KYB6")
         Using c = _fx.Open(SqlServerFixture.Db)
             SqlServerFixture.Run(c, "Insert Into [T_サービス計画_提供_訪問看護計画書] ([FK_利用者],[PK_計画書基準],[FK_指示書基準],[計画書番号Renew],[看護リハ目標]) Select 'KYB6', 96, [PK_指示書基準], 1, '自宅で入浴できる' From [T_サービス計画_提供_訪問看護指示書] Where [FK_利用者] = 'KYB6'")
         End Using
@@ -185,14 +185,7 @@ Public Class PrintJobTestsB
     ''' <summary>The visiting-nursing instruction printed with the plan box ticked, its plan's problem list too long to print: the plan is refused with a message and the instruction's page, queued before it, still prints (the refused plan cleared the whole print list).</summary>
     <Xunit.Fact>
     Public Sub NursingInstruction_PrintsWhenItsPlanIsRefused()
-        NewSaved(GetType(TelmeVik.c提供サービス計画書_基本情報_訪問看護), "KYB7")
-        Dim s = Open(Of TelmeVik.c提供サービス計画書_訪問看護指示書)("KYB7")
-        s.InvokeClearData()
-        s.NewDate = Date.Today
-        s.pBase基本情報 = TelmeVik.cデータ_基本.MakeList(Of TelmeVik.cデータ_提供サービス計画書_基本)("T_サービス計画_提供_基本情報", "[FK_利用者] = 'KYB7'", "", "")(0)
-        s.InvokeData2Screen()
-        CarePlanTests.C(Of Control)(s, "Ttxt3病状治療状態").Text = "病状は落ち着いている"
-        Xunit.Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(True))
+        Dim s = SavedInstruction("KYB7", "病状は落ち着いている")
         Using c = _fx.Open(SqlServerFixture.Db)
             SqlServerFixture.Run(c, "Insert Into [T_サービス計画_提供_訪問看護計画書] ([FK_利用者],[PK_計画書基準],[FK_指示書基準],[計画書番号Renew]) Select 'KYB7', 97, [PK_指示書基準], 1 From [T_サービス計画_提供_訪問看護指示書] Where [FK_利用者] = 'KYB7'")
             For i = 1 To 10
