@@ -389,18 +389,17 @@ Err0:
               End If
             Next
             If isFind Then
-              ' Found field values are joined with single spaces. A record with none of the Tag
-              ' fields is not added, and the last entry whose key matches becomes selected.
+              ' Found field values are joined with single spaces. A record with no text still gets
+              ' a (blank) entry, so entries line up with the list, and the last entry whose key
+              ' matches becomes selected.
               If workStr.Length > 0 Then workStr.Append(" ")
               workStr.Append(CStr(item.FI_項目.GetValue(view)))
             End If
           Next
-          If workStr.Length > 0 Then
-            Dim v As New cComboData(workStr.ToString, view.更新キー)
-            .Add(v)
-            If view.更新キー = selecting更新キー Then
-              Combo.SelectedIndex = .Count - 1
-            End If
+          Dim v As New cComboData(workStr.ToString, view.更新キー)
+          .Add(v)
+          If view.更新キー = selecting更新キー Then
+            Combo.SelectedIndex = .Count - 1
           End If
         Next
       End With
@@ -429,18 +428,17 @@ Err0:
               End If
             Next
             If isFind Then
-              ' Found field values are joined with single spaces. A record with none of the Tag
-              ' fields is not added, and the last entry whose key matches becomes selected.
+              ' Found field values are joined with single spaces. A record with no text still gets
+              ' a (blank) entry, so entries line up with the list, and the last entry whose key
+              ' matches becomes selected.
               If workStr.Length > 0 Then workStr.Append(" ")
               workStr.Append(CStr(item.FI_項目.GetValue(view)))
             End If
           Next
-          If workStr.Length > 0 Then
-            Dim v As New cComboData(workStr.ToString, view.更新キー)
-            .Add(v)
-            If view.更新キー = selecting更新キー Then
-              ListBox1.SelectedIndex = .Count - 1
-            End If
+          Dim v As New cComboData(workStr.ToString, view.更新キー)
+          .Add(v)
+          If view.更新キー = selecting更新キー Then
+            ListBox1.SelectedIndex = .Count - 1
           End If
         Next
       End With
