@@ -534,9 +534,9 @@ Public MustInherit Class cデータ_基本
     ''' <summary>
     ''' Row text comes from List2Combo_1行編集 when an override returns True. Otherwise the Tag columns
     ''' found in ItemList are joined with spaces. The loop stops at the first Nothing element, such
-    ''' as MakeList's error result. Rows with no text are skipped, so Combo2Data's SelectedIndex
-    ''' lines up with the array only while every row produced text. When several rows share the
-    ''' selected key, the last one stays selected.
+    ''' as MakeList's error result. A row with no text still gets a (blank) entry, so Combo2Data's
+    ''' SelectedIndex lines up with the array. When several rows share the selected key, the last
+    ''' one stays selected.
     ''' </summary>
     Public Shared Function List2Combo(Of T)(ByVal dataList() As T, ByVal Combo As ComboBox, ByVal selecting更新キー As String) As Boolean
         Dim b As Boolean = Nothing
@@ -576,13 +576,11 @@ Public MustInherit Class cデータ_基本
                     Next
                 End If
 
-                If tmp.Length > 0 Then
-                    Dim add As New cComboData(tmp.ToString, d.更新キー)
-                    .Items.Add(add)
+                Dim add As New cComboData(tmp.ToString, d.更新キー)
+                .Items.Add(add)
 
-                    If d.更新キー = selecting更新キー Then
-                        .SelectedIndex = .Items.Count - 1
-                    End If
+                If d.更新キー = selecting更新キー Then
+                    .SelectedIndex = .Items.Count - 1
                 End If
             Next
         End With
@@ -628,13 +626,11 @@ Public MustInherit Class cデータ_基本
                     Next
                 End If
 
-                If tmp.Length > 0 Then
-                    Dim add As New cComboData(tmp.ToString, d.更新キー)
-                    .Items.Add(add)
+                Dim add As New cComboData(tmp.ToString, d.更新キー)
+                .Items.Add(add)
 
-                    If d.更新キー = selecting更新キー Then
-                        .SelectedIndex = .Items.Count - 1
-                    End If
+                If d.更新キー = selecting更新キー Then
+                    .SelectedIndex = .Items.Count - 1
                 End If
             Next
         End With
