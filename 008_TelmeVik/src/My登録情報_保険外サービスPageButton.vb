@@ -66,7 +66,6 @@ Public Class My登録情報_保険外サービスPageButton
     ''' <param name="isCancel"></param>
     ''' <remarks></remarks>
     Private Sub 画面遷移ボタン_MyClicking(ByVal sender As MyButton, ByRef isCancel As Boolean) Handles btn提供モード._MyClicking, btn居住モード._MyClicking
-        RaiseEvent _MyButtonsClicking(sender, isCancel)
         ' The flag is True while カテゴリ別共通リスト_Clicking runs. isCancel is passed ByRef, so that call
         ' can cancel the click.
         Run.クライアントClass.Is他の画面へ移ろうとしているとき = True
