@@ -706,8 +706,7 @@ Public Class cV4_日常業務_バイタル_一覧設定
     ''' </summary>
     Private Function is保存確認_OK() As Boolean
         If Me.IsUpdate = True Then
-            ' When the prompt is not cancelled, this flag is left set. Callers must clear it
-            ' themselves, as 検索コントロールChange does.
+            ' The flag is set while the prompt runs and cleared again whether or not it is cancelled.
             Me.mIsIgnoreEvent = True
             '--------------------------------------------------
             Dim isCancel As Boolean = False
@@ -729,6 +728,7 @@ Public Class cV4_日常業務_バイタル_一覧設定
                 Me.mIsIgnoreEvent = False
                 Return False
             End If
+            Me.mIsIgnoreEvent = False
             '--------------------------------------------------
         End If
         Return True
