@@ -414,7 +414,7 @@ Public Class  cデータ_バイタル
       Else
         cData.更新キー = System.Guid.NewGuid.ToString
         cData.記録日時 = fc.d日付関係.西暦YMDHM(cData.記録日時)
-        cData.訪問看護記録書Ⅱキー = cData.FK_利用者 & "_" & (adoObj.GetRs_SelectCount(iTBLName) + 1).ToString
+        cData.訪問看護記録書Ⅱキー = cData.FK_利用者 & "_" & cData.更新キー
 
         cData.体重 = Format(Val(cData.体重), "000.0")
 
