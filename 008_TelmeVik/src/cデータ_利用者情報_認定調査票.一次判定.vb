@@ -41,20 +41,20 @@ Partial Public Class cデータ_利用者情報_認定調査票
     End Function
     '判定項目・要素
     Function 主治医_認知症自立度_自立() As Boolean
-        Return 自立度判定(D5_認知症高齢者の日常生活自立度, "")
+        Return 自立度判定(D5_認知症高齢者の日常生活自立度, "自立またはⅠ")
     End Function
     Function 主治医_認知症自立度_Ⅱ以上() As Boolean
-        Return 自立度判定(D5_認知症高齢者の日常生活自立度, "")
+        Return 自立度判定(D5_認知症高齢者の日常生活自立度, "Ⅱ以上")
     End Function
     Function 主治医_認知症自立度_記載なし() As Boolean
-        Return 自立度判定(D5_認知症高齢者の日常生活自立度, "")
+        Return 自立度判定(D5_認知症高齢者の日常生活自立度, "記載なし")
     End Function
 
     Function 認定_認知症自立度_自立() As Boolean
-        Return 自立度判定(K7_2_認知症高齢者の日常生活自立度, "")
+        Return 自立度判定(K7_2_認知症高齢者の日常生活自立度, "自立またはⅠ")
     End Function
     Function 認定_認知症自立度_Ⅱ以上() As Boolean
-        Return 自立度判定(K7_2_認知症高齢者の日常生活自立度, "")
+        Return 自立度判定(K7_2_認知症高齢者の日常生活自立度, "Ⅱ以上")
     End Function
 
     Function 給付区分_蓋然性_結果() As String
@@ -112,7 +112,7 @@ Partial Public Class cデータ_利用者情報_認定調査票
         aClass(10) = New c中間評価(K5_3_日常の意思決定, New Double() {0.0, 0.338, 0.618, 1.445})
         aClass(11) = New c中間評価(K5_2_金銭の管理, New Double() {0.0, 0.32, 0.771})
         aClass(12) = New c中間評価(K5_1_薬の内服, New Double() {0.0, 0.482, 1.079})
-        Return -1.047 + sum中間評価項目(aClass)
+        Return 1 / (1 + Math.Exp(-(-1.047 + sum中間評価項目(aClass))))
     End Function
 
     Function 基準時間合計() As Double
