@@ -236,6 +236,8 @@ Public Class cデータ_提供サービス計画書_基本情報_訪問看護
                     帳票計Title = "特別訪問看護指示書" & vbCrLf & "在宅患者訪問点滴注射指示書"
                 Case CInt(en訪問看護帳票.指示書_精神)
                     帳票計Title = "精神訪問看護指示書"
+                Case CInt(en訪問看護帳票.指示書_点滴)
+                    帳票計Title = "在宅患者訪問点滴注射指示書"
 
                 Case CInt(en訪問看護帳票.情報提供書_市町村)
                     帳票計Title = "訪問看護の情報提供書"
@@ -357,7 +359,7 @@ Public Class cデータ_提供サービス計画書_基本情報_訪問看護
                     With pd
                         .FontName = "ＭＳ ゴシック" : .Fontsize = 12 : .FontBold = False
                         .top += 50
-                        .Text1 = m印刷処理.append敬称_様など(mCashManager.Get利用者情報(FK_利用者).simei, "様", True)
+                        .Text1 = m印刷処理.append敬称_様など(m印刷処理.ConvertSecretString(PropIni.PrintOption個人情報印刷抑止_計画書_アセスメント等, mCashManager.Get利用者情報(FK_利用者).simei, 0), "様", True)
                     End With
 
                  '------------------------------
