@@ -397,6 +397,8 @@ Public Class cデータ_提供サービス計画書_基本
                 .Text1 = "特別訪問看護指示書" & vbCrLf & "在宅患者訪問点滴注射指示書"
             ElseIf printType = en訪問看護帳票.指示書_精神 Then
                 .Text1 = "精神訪問看護指示書"
+            ElseIf printType = en訪問看護帳票.指示書_点滴 Then
+                .Text1 = "在宅患者訪問点滴注射指示書"
             ElseIf printType = en訪問看護帳票.情報提供書_市町村 Then
                 .Text1 = "訪問看護の情報提供書"
             ElseIf printType = en訪問看護帳票.情報提供書_保健所 Then
