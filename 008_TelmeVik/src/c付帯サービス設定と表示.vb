@@ -1549,7 +1549,7 @@ Public Class c付帯サービス設定と表示
 						If 0 <= 表示行頭Idx AndAlso 表示行頭Idx <= .My一覧SelectList1.MyGradSelectList1._My行数 - 1 Then
 							Left1 = 2000
 							For iボタン As Integer = 0 To m一行当りのボタン数 - 1
-								Create表示項目(cd, m利用者日付別_画面表示用List(表示行頭Idx).付帯_サービスコードList(iボタン), Left1, Color.Black, False, , 9)
+								Create表示項目(cd, m利用者日付別_画面表示用List(i).付帯_サービスコードList(iボタン), Left1, Color.Black, False, , 9)
 								Left1 += 50
 							Next
 						End If
@@ -1804,17 +1804,22 @@ Public Class c付帯サービス設定と表示
 
 							Dim 課金情報一行s() As String = Split(Replace(.GetString("課金情報_リスト"), "&r_", vbCr), vbCr)
 							課金情報一行s = fc.s文字関係.RedimPreserve(課金情報一行s, 8)
+							' The list holds only the extra-service charges, in stored order: slot j is the
+							' j-th line that is not another charge, and other charges keep their lines.
+							Dim j As Integer = -1
 							For i As Integer = 0 To 課金情報一行s.Length - 1
 								Dim 課金情報1s() As String = Split(課金情報一行s(i), vbTab)
 								課金情報1s = fc.s文字関係.RedimPreserve(課金情報1s, 1)
-								If "---" = 一覧利用者データ.付帯_サービスコードList(i) _
+								If "" <> 課金情報1s(1) AndAlso 2 <> fc.ToInt(mCashManager.Get保険外サービス情報(課金情報1s(1)).介護保険サービス種類との関連) Then Continue For
+								j += 1
+								If "---" = 一覧利用者データ.付帯_サービスコードList(j) _
 								AndAlso "" <> 課金情報1s(1) Then
 									'Aは削除されてしまった
 									変更があった = True
 									Exit For
 								End If
-								If "---" <> 一覧利用者データ.付帯_サービスコードList(i) _
-								AndAlso 一覧利用者データ.付帯_サービスコードList(i) <> 課金情報1s(1) Then
+								If "---" <> 一覧利用者データ.付帯_サービスコードList(j) _
+								AndAlso 一覧利用者データ.付帯_サービスコードList(j) <> 課金情報1s(1) Then
 									'B違うものに変わってしまった
 									変更があった = True
 									Exit For
@@ -1822,14 +1827,20 @@ Public Class c付帯サービス設定と表示
 							Next
 							If 変更があった Then
 								Dim SaveString As String = ""
+								j = -1
 								For i As Integer = 0 To 課金情報一行s.Length - 1
 									Dim 課金情報1s() As String = Split(課金情報一行s(i), vbTab)
 									課金情報1s = fc.s文字関係.RedimPreserve(課金情報1s, 1)
 
-									If UBound(一覧利用者データ.付帯_サービスコードList) < i OrElse "---" = 一覧利用者データ.付帯_サービスコードList(i) Then
+									If "" <> 課金情報1s(1) AndAlso 2 <> fc.ToInt(mCashManager.Get保険外サービス情報(課金情報1s(1)).介護保険サービス種類との関連) Then
+										SaveString &= 課金情報一行s(i) & vbCr
+										Continue For
+									End If
+									j += 1
+									If UBound(一覧利用者データ.付帯_サービスコードList) < j OrElse "---" = 一覧利用者データ.付帯_サービスコードList(j) Then
 										SaveString &= vbTab & vbCr
 									Else
-										SaveString &= 課金情報1s(0) & vbTab & 一覧利用者データ.付帯_サービスコードList(i) & vbCr
+										SaveString &= 課金情報1s(0) & vbTab & 一覧利用者データ.付帯_サービスコードList(j) & vbCr
 									End If
 
 								Next
@@ -2016,7 +2027,7 @@ Public Class c付帯サービス設定と表示
 		Next
 		If m利用者List.Length <> 0 Then
 			PrintFooter利用者日付別(Top, PrintDataList, PrintWidth, m利用者List.Length, mSelected付帯サービスコードList, mSelected付帯サービス件数List)
-			m印刷処理.PrintDataListOfList.Add(PrintDataList)
+			If CountPerPage <> 1 Then m印刷処理.PrintDataListOfList.Add(PrintDataList)
 		End If
 	End Sub
 	Private Function Is付帯サービスコード存在(ByVal iCode As String) As Boolean
@@ -2516,7 +2527,7 @@ Public Class c付帯サービス設定と表示
 		Next
 		If m利用者List.Length <> 0 Then
 			PrintFooter利用者基準年月別(Top, PrintDataList, PrintWidth, m利用者List.Length, mSelected付帯サービスコードList, mSelected付帯サービス件数List)
-			m印刷処理.PrintDataListOfList.Add(PrintDataList)
+			If CountPerPage <> 1 Then m印刷処理.PrintDataListOfList.Add(PrintDataList)
 		End If
 	End Sub
 
@@ -2998,7 +3009,7 @@ Public Class c付帯サービス設定と表示
 		Next
 		If m利用者List.Length <> 0 Then
 			PrintFooter月別表示利用者毎(Top, PrintDataList, PrintWidth, m利用者List.Length, mSelected付帯サービスコードList, mSelected付帯サービス件数List)
-			m印刷処理.PrintDataListOfList.Add(PrintDataList)
+			If CountPerPage <> 1 Then m印刷処理.PrintDataListOfList.Add(PrintDataList)
 		End If
 	End Sub
 
