@@ -262,8 +262,8 @@ Partial Public Class c実績管理_サービス提供_V5_加算設定と表示
         '最後のページがDEFAULT_行数のときはすでにPrintDataListがAddされており空なので、無条件にフッターを印刷するとエラー
         If pageNo > 0 Then
             Me.PrintFooter月別表示利用者毎(印刷CellTop, PrintDataList, PrintWidth, i一覧データ_リスト.Count)
-            ' The last page is queued together with its footer.
-            m印刷処理.PrintDataListOfList.Add(PrintDataList)
+            ' The last page is queued together with its footer; one closed at DEFAULT_行数 rows is queued already.
+            If PageCount <> 1 Then m印刷処理.PrintDataListOfList.Add(PrintDataList)
         End If
     End Sub
 
