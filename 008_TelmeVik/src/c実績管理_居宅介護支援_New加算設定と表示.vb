@@ -104,7 +104,7 @@ Public Class c実績管理_居宅介護支援_New加算設定と表示
             Next
             If renketuNo > 0 Then
                 PrintFooter利用者別(pageHeaderTop, PrintDataList, PrintWidth, 表示データリスト.Count)
-                m印刷処理.PrintDataListOfList.Add(PrintDataList)
+                If RowCount <> 1 Then m印刷処理.PrintDataListOfList.Add(PrintDataList)
             End If
             p.Show(0, m印刷処理.PrintDataListOfList.Count - 1)
         Return XX
@@ -2042,7 +2042,7 @@ Public Class c実績管理_居宅介護支援_New加算設定と表示
                     ji1 = d
                     Exit For
                 End If
-                If fc.d日付関係.西暦YM_Int(.TaisyoBi) < 比べる Then
+                If fc.d日付関係.西暦YM_Int(.TaisyoBi) < 比べる AndAlso 3 = fc.ToInt(.Jisyo, False) Then
                     '対象年月日にぴったりが居なかったら直近の前を入れる
                     If ji2 Is Nothing Then
                         ji2 = d
