@@ -61,10 +61,11 @@ Public Class c担当職員管理
         Next
 
         ' The footer goes onto the last open page. When there are no rows, that page holds only
-        ' the footer and has no header.
+        ' the footer and has no header. A last page closed at 30 rows is already added and is not
+        ' added again.
         Me.PrintFooter(RefTop, PrintDataList, PrintWidth, m日付別List.Length, mNow件数List)
 
-        m印刷処理.PrintDataListOfList.Add(PrintDataList)
+        If i日付 <> 1 OrElse m日付別List.Length = 0 Then m印刷処理.PrintDataListOfList.Add(PrintDataList)
 
     End Sub
     Private Sub PrintHeader(ByRef RefTop As Integer, ByVal PrintDataList As List(Of c印刷_Cell), _
