@@ -1984,8 +1984,10 @@ Public Class c画面_利用者請求
                             MsgBox("売掛入金管理へ反映: 保存でエラー？")
                             Debugger.Break()
                         End If
+                        MsgBox("売掛入金管理へ反映できませんでした")
+                    Else
+                        isSaved = True
                     End If
-                    isSaved = True
                 End If
                 If isSaved Then
                     Dim msg As String = ""
