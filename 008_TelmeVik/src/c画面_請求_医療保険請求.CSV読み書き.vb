@@ -360,7 +360,7 @@ Partial Public Class c画面_請求_医療保険請求
                     If Quot = Mid(line, j, 1) Then
                         '２番目の"文字が見つかったのでペア確定
                         result = False '継続中フラグが偽
-                        i = j + 1
+                        i = j
                         Exit For
                     End If
                 Next
