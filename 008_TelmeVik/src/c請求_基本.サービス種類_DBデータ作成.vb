@@ -116,10 +116,10 @@ Partial Public Class c請求_基本
 
     Public Shared Function Is予防サービス種類(ByVal syurui As Integer) As Boolean
         Dim w結果 As Boolean
-        ' A type counts as preventive only when Get居宅To予防_サービス種類 leaves it unchanged and it is not
-        ' one of the listed exceptions. For example, 11 maps to 61, so 11 is False; 61 stays 61,
-        ' so 61 is True.
-        If 71 = syurui OrElse 99 = syurui OrElse syurui <> Get居宅To予防_サービス種類(syurui) OrElse 27 = syurui OrElse 28 = syurui OrElse 76 = syurui OrElse 77 = syurui Then
+        ' A type counts as preventive only when Get予防To居宅_サービス種類 maps it to another type and it is
+        ' not one of the listed exceptions. For example, 61 maps to 11, so 61 is True; 11 and 51
+        ' stay unchanged, so they are False.
+        If 71 = syurui OrElse 99 = syurui OrElse syurui = Get予防To居宅_サービス種類(syurui) OrElse 27 = syurui OrElse 28 = syurui OrElse 76 = syurui OrElse 77 = syurui Then
             w結果 = False
         Else
             w結果 = True
@@ -156,7 +156,7 @@ Partial Public Class c請求_基本
 
     ''' <summary>
     ''' For example 11→61, 21→24, 31→34, 33→35, 32→37, 38→39, 43→46, 72→74 and 73→75. Is予防サービス種類
-    ''' depends on which values this leaves unchanged.
+    ''' depends on which values the inverse, Get予防To居宅_サービス種類, maps.
     ''' </summary>
     Public Shared Function Get居宅To予防_サービス種類(ByVal syurui As Integer) As Integer
         Dim w種類 As Integer = syurui
