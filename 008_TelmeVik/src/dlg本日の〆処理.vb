@@ -267,11 +267,11 @@ Skip1:
                                 sTime = d日付関係.西暦YMD(対象年月日) & " " & l帰所.Item(l帰所.Count - 1).時間変更_終了時間
                                 i月間データ.サービス終了日時 = CDate(sTime)
 
-                                ' Appends "・延１" when daily-life care applies. Otherwise all three
-                                ' "・延" suffixes are stripped before the service code is
-                                ' recalculated.
+                                ' Sets a single "・延１" when daily-life care applies, after stripping
+                                ' any "・延" suffix already there. Otherwise all three "・延" suffixes
+                                ' are stripped before the service code is recalculated.
                                 If l帰所.Item(l帰所.Count - 1).時間変更_日常生活上の世話 Then
-                                    i月間データ.対象_サービスコード名称 &= "・延１"
+                                    i月間データ.対象_サービスコード名称 = Replace(Replace(Replace(i月間データ.対象_サービスコード名称, "・延１", ""), "・延２", ""), "・延３", "") & "・延１"
                                 Else
                                     i月間データ.対象_サービスコード名称 = Replace(i月間データ.対象_サービスコード名称, "・延１", "")
                                     i月間データ.対象_サービスコード名称 = Replace(i月間データ.対象_サービスコード名称, "・延２", "")
