@@ -113,6 +113,65 @@ Public Class ActualsTests
         Assert.Equal({"1件", "1件"}, {label("Label43"), label("Label44")})
     End Sub
 
+    ''' <summary>加減算設定 opened on a month without its own 居宅介護支援 row shows the 特定事業所加算 of the latest earlier 居宅介護支援 row, not the empty slots of a later 訪問介護 row (the fallback took the latest earlier row of any kind).</summary>
+    <Fact>
+    Public Sub CareManagerAddOns_EarlierMonthOfItsOwnKind()
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [T_実績管理_月単位_加減算情報] ([事象],[対象日],[種類43_サービス計画_特定事業所加算],[種類11_訪問介護]) Values ('3.居宅介護支援','2014/01/01','2.加算（Ⅰ）',Null),('2.加算Ⅰ','2014/03/01',Null,'1');Update [K_管理情報] Set [実績事象_更新日] = GetDate()")
+        End Using
+        Dim s = CareManagerAddOns(ThisMonth)
+        Dim cmb = TelmeVikClientScreenTests.C(Of ComboBox)(s, "cmb基準年月")
+        cmb.SelectedItem = cmb.Items.Cast(Of _請求viewer.cComboData)().First(Function(i) CDate(i.内部キー) = #5/1/2014#)
+        Assert.True(TelmeVikClientScreenTests.C(Of RadioButton)(s, "RadioButton4").Checked)
+    End Sub
+
+    ''' <summary>加減算設定's list of exactly 28 rows prints as one page with its footer (the full last page was queued again with the footer, printing it twice).</summary>
+    <Fact>
+    Public Sub CareManagerAddOns_FullPagePrintsOnce()
+        Using c = _fx.Open(SqlServerFixture.Db)
+            For Each r In {"Insert Into [M_利用者_個人] ([PK_利用者],[姓],[名],[姓_ﾌﾘｶﾞﾅ],[名_ﾌﾘｶﾞﾅ],[性別],[生年月日],[有効フラグ]) Values ('KYP1','印刷','一郎','ｲﾝｻﾂ','ｲﾁﾛｳ','男','1936/05/06','1')",
+                           "Insert Into [M_利用者情報_被保険者証] ([FK_利用者],[PK_被保険者証],[保険者番号],[被保険者番号],[要介護状態区分等],[認定申請_状態],[認定の有効期間_開始],[認定の有効期間_終了],[表示_有効期間_開始],[表示_有効期間_終了],[支援事業者_番号1],[支援事業者_名称1_届出年月日]) Values ('KYP1','HP1','131011','0000055511','要介護１','4.認定済（新規）','2016/04/01','2018/03/31','2016/04/01','2018/03/31','1370000043','2016/04/01')",
+                           "Insert Into [T_実績管理_月単位情報] ([FK_利用者],[PK_実績_メイン],[実績_対象年月],[実績_状態]) Values ('KYP1','KYP1_201702','201702','確定')",
+                           "Update [K_管理情報] Set [利用者_基本_更新日] = GetDate()"}
+                SqlServerFixture.Run(c, r)
+            Next
+        End Using
+        Dim s = CareManagerAddOns(ThisMonth)
+        Dim cmb = TelmeVikClientScreenTests.C(Of ComboBox)(s, "cmb基準年月")
+        cmb.SelectedItem = cmb.Items.Cast(Of _請求viewer.cComboData)().First(Function(i) CDate(i.内部キー) = #2/1/2017#)
+        s.表示データリスト = Enumerable.Repeat(s.表示データリスト.First(), 28).ToList()
+        Dim pages As List(Of List(Of c印刷_Cell)) = Nothing
+        Using t As New Timer With {.Interval = 300}
+            AddHandler t.Tick, Sub() Application.OpenForms.OfType(Of _請求viewer.d印刷プレビュー)().ToList().ForEach(Sub(f)
+                                                                                                               pages = m印刷処理.PrintDataListOfList.ToList()
+                                                                                                               f.Close()
+                                                                                                           End Sub)
+            t.Start()
+            s.InvokePrintData()
+        End Using
+        Assert.Equal(1, pages.Count)
+        Assert.Contains(pages(0), Function(cell) cell.Text1 IsNot Nothing AndAlso cell.Text1.StartsWith("表示件数：28件"))
+    End Sub
+
+    ''' <summary>加算設定 (V5) month by client: a list of exactly 30 clients prints as one page with its footer (the full last page was queued again with the footer, printing it twice).</summary>
+    <Fact>
+    Public Sub AddOnsMonthByClient_FullPagePrintsOnce()
+        Dim s = DailyWorkTests.Started(Of c実績管理_サービス提供_V5_加算設定と表示)()
+        GetType(fc).Assembly.GetType("TelmeVik.Run").GetField("PageNo").SetValue(Nothing, 3)
+        s.表示データリスト = Enumerable.Range(0, 30).Select(Function(n) New c一覧表示_データクラス With {.利用者キャッシュデータ = New cCashRiyosya, .Dic一行分の月間スケジュール = New Dictionary(Of String, c月間DB_データ)}).ToList()
+        Dim pages As List(Of List(Of c印刷_Cell)) = Nothing
+        Using t As New Timer With {.Interval = 300}
+            AddHandler t.Tick, Sub() Application.OpenForms.OfType(Of _請求viewer.d印刷プレビュー)().ToList().ForEach(Sub(f)
+                                                                                                               pages = m印刷処理.PrintDataListOfList.ToList()
+                                                                                                               f.Close()
+                                                                                                           End Sub)
+            t.Start()
+            s.InvokePrintData()
+        End Using
+        Assert.Equal(1, pages.Count)
+        Assert.Contains(pages(0), Function(cell) cell.Text1 = "上段：延べ")
+    End Sub
+
     ''' <summary>The month the screen opens with.</summary>
     Private Shared ReadOnly ThisMonth As Date = New Date(Today.Year, Today.Month, 1)
 

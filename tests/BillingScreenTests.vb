@@ -118,6 +118,57 @@ Public Class BillingScreenTests
         Dim rows = DirectCast(GetType(TelmeVik.c画面_請求_医療保険請求).GetMethod("readCSV", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, {f}), List(Of TelmeVik.cデータ_医療_保険請求))
         Xunit.Assert.Equal({"社保", "一行目" & vbCrLf & "二行目", "国保", "なし"}, {rows(0).保険種類, rows(0).特記_その他, rows(1).保険種類, rows(1).特記_その他})
     End Sub
+
+    ''' <summary>The medical claim CSV read back on restore: a cell with a doubled quote ("a""b") ends its record, and the next row is its own (the escaped quote was taken as opening a cell, so the record ran on).</summary>
+    <Xunit.Fact>
+    Public Sub MedicalClaimCsvCellWithAnEscapedQuoteIsReadBack()
+        Dim f = IO.Path.Combine(_fx.DataDir, "medical-claim-quote.csv")
+        IO.File.WriteAllLines(f, {"""請求金額"",""保険種類"",""特記_その他""", "100,""社保"",""a""""b""", "200,""国保"",""なし"""}, Text.Encoding.Default)
+        Dim rows = DirectCast(GetType(TelmeVik.c画面_請求_医療保険請求).GetMethod("readCSV", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, {f}), List(Of TelmeVik.cデータ_医療_保険請求))
+        Xunit.Assert.Equal({"社保", "a""b", "国保", "なし"}, {rows(0).保険種類, rows(0).特記_その他, rows(1).保険種類, rows(1).特記_その他})
+    End Sub
+
+    ''' <summary>The client invoices posted to the receivables (売掛入金管理へ反映) when their save fails: the screen says the posting failed and lists no one as posted (the failure was followed by the success message).</summary>
+    <Xunit.Fact>
+    Public Sub FailedPostingToReceivablesIsNotShownAsDone()
+        _fx.Sql("Delete From [T_請求管理_売掛入金管理]")
+        Dim ini = IO.Path.Combine(_fx.DataDir, "Color.Ini") ' the colour table the screen's client list reads, as in BillingClaimScreenTests
+        IO.File.WriteAllText(ini, CStr(GetType(TelmeVik.fc).Assembly.GetType("TelmeVik.My.Resources.Resources").GetProperty("Color_Ini", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)))
+        TelmeVik.fc.IniColor = New _請求viewer.cIniFile(ini)
+        Dim s As New TelmeVik.c画面_利用者請求
+        s.クライアントForm_Myプログラム開始()
+        Const flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        GetType(TelmeVik.c画面_利用者請求).GetField("mIs売掛入金管理へ反映可能", flags).SetValue(s, True)
+        TelmeVikClientScreenTests.C(Of TelmeVik.MyDate)(s, "date請求日")._My日付 = #6/10/2024#
+        Dim cmb = TelmeVikClientScreenTests.C(Of Windows.Forms.ComboBox)(s, "cmb請求対象年月")
+        cmb.SelectedItem = cmb.Items.Cast(Of _請求viewer.cComboData)().First(Function(i) i.内部キー = "202405")
+        TelmeVik.c印刷_利用者請求書.請求計算結果_利用者リスト = New List(Of TelmeVik.c請求_利用者情報) From {New TelmeVik.c請求_利用者情報(TelmeVik.en.請求計算方式.国保連請求_方式) With {.FK_利用者 = "R1"}}
+        TelmeVik.c印刷_利用者請求書.請求書データ_リスト = New List(Of TelmeVik.cデータ_請求_利用者請求書) From {New TelmeVik.cデータ_請求_利用者請求書 With {.FK_利用者 = "R1", .保険者番号 = "131011", .被保険者番号 = "0000012345"}}
+        ' OK on the posting dialog and Yes on its question; the save then fails (the update connection refuses it).
+        Dim texts As New List(Of String), upd = TelmeVik.fc.AdoObj_Upd
+        Dim t As New Windows.Forms.Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               For Each f In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).Where(Function(x) x.Visible).ToList()
+                                   If TypeOf f Is TelmeVik.dlg売掛入金管理への反映 AndAlso upd.Is更新モード Then
+                                       upd.Is更新モード = False
+                                       f.BeginInvoke(New Action(AddressOf DirectCast(PrintJobTests.Friendly(f, "OK_Button"), Windows.Forms.Button).PerformClick))
+                                   ElseIf f.GetType().Name = "MessageBoxForm" Then
+                                       texts.Add(CStr(PrintJobTests.Friendly(f, "msgbox_text")))
+                                       Dim yes = f.Controls.OfType(Of Windows.Forms.Button)().FirstOrDefault(Function(b) b.DialogResult = Windows.Forms.DialogResult.Yes)
+                                       If yes IsNot Nothing Then yes.PerformClick() Else f.Close()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            GetType(TelmeVik.c画面_利用者請求).GetMethod("クライアントForm_btn売掛入金管理へ反映", flags).Invoke(s, {Nothing, EventArgs.Empty})
+        Finally
+            t.Dispose()
+            upd.Is更新モード = True
+        End Try
+        Xunit.Assert.Equal("売掛入金管理へ反映できませんでした", texts.Last())
+        Xunit.Assert.DoesNotContain(texts, Function(x) x.Contains("売掛入金管理に出力しました"))
+    End Sub
 End Class
 
 ''' <summary>The 国保連 claim screen built off-screen on 008's database, as the 請求管理 tab opens it.</summary>

@@ -316,4 +316,10 @@ Public Class BillingTests
         Xunit.Assert.Equal(2, count)
         Xunit.Assert.Equal(2000, amount)
     End Sub
+
+    ''' <summary>A facility type without a preventive counterpart (51, 介護老人福祉施設) is not preventive; 61 (介護予防訪問介護) is.</summary>
+    <Xunit.Fact>
+    Public Sub FacilityTypeIsNotPreventive()
+        Xunit.Assert.Equal({False, True}, {TelmeVik.c請求_基本.Is予防サービス種類(51), TelmeVik.c請求_基本.Is予防サービス種類(61)})
+    End Sub
 End Class

@@ -611,4 +611,38 @@ Public Class DailyWorkTests
             Assert.Equal("0名 / 全 0名", CType(PrintJobTests.Friendly(d, "lbl件数"), Label).Text)
         End Using
     End Sub
+
+    ''' <summary>The vitals list with unsaved edits: New, the save prompt answered No and the new-time dialog cancelled; a session chosen afterwards shows its date (the prompt left events ignored, so later time and filter choices did nothing).</summary>
+    <Fact>
+    Public Sub VitalList_SessionChosenAfterACancelledNewShowsItsDate()
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [T_日常業務_バイタル] ([更新キー],[設定画面ID],[記録日時],[FK_利用者]) Values ('7a1d2c3b-0000-4000-8000-000000000006','1','2032/05/01 08:00:00','KY体温_5');Insert Into [T_日常業務_バイタル] ([更新キー],[設定画面ID],[記録日時],[FK_利用者]) Values ('7a1d2c3b-0000-4000-8000-000000000007','1','2032/05/02 08:00:00','KY体温_5')")
+        End Using
+        Dim s = Started(Of cV4_日常業務_バイタル_一覧設定)()
+        s.IsUpdate = True
+        Using tm As New Timer With {.Interval = 200}
+            AddHandler tm.Tick, Sub() Application.OpenForms.Cast(Of Form)().ToList().ForEach(Sub(f) f.DialogResult = If(TypeOf f Is dバイタル_記録日時設定, DialogResult.Cancel, DialogResult.No))
+            tm.Start()
+            s.Click_新規ボタン(Nothing, EventArgs.Empty)
+        End Using
+        Dim cmb = C(Of ComboBox)(s, "cmb記録日時")
+        cmb.SelectedIndex = 1
+        Assert.Equal(CDate(CType(cmb.SelectedItem, _請求viewer.cComboData).内部キー).Date, C(Of MyDate)(s, "date記録日時")._My日付)
+    End Sub
+
+    ''' <summary>Two vital records saved from the nursing record II for a resident, a row deleted from the table between them, get different record-II keys (the key was the row count plus one, so it repeated and a later update rewrote both).</summary>
+    <Fact>
+    Public Sub Vital_RecordIIKeysDifferAfterADelete()
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [T_日常業務_バイタル] ([更新キー],[設定画面ID],[記録日時],[FK_利用者]) Values ('7a1d2c3b-0000-4000-8000-000000000008','5','2032/06/01 09:00:00','KY体温_6')")
+        End Using
+        Dim a As New List(Of cデータ_バイタル) From {New cデータ_バイタル With {.FK_利用者 = "KY体温_7", .記録日時 = #6/2/2032 9:00:00 AM#}}
+        cデータ_バイタル.Saveデータ_SpeciFyTBL(fc.AdoObj_Upd, a, "T_日常業務_バイタル")
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Delete From [T_日常業務_バイタル] Where [更新キー] = '7a1d2c3b-0000-4000-8000-000000000008'")
+        End Using
+        Dim b As New List(Of cデータ_バイタル) From {New cデータ_バイタル With {.FK_利用者 = "KY体温_7", .記録日時 = #6/3/2032 9:00:00 AM#}}
+        cデータ_バイタル.Saveデータ_SpeciFyTBL(fc.AdoObj_Upd, b, "T_日常業務_バイタル")
+        Assert.NotEqual(a(0).訪問看護記録書Ⅱキー, b(0).訪問看護記録書Ⅱキー)
+    End Sub
 End Class

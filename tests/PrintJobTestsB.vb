@@ -236,4 +236,26 @@ Public Class PrintJobTestsB
         Xunit.Assert.Equal(1, rpt.Document.Pages.Count)
         Xunit.Assert.Contains(rpt.Document.Pages(0).Items, Function(i) i.Text = "段差に注意する")
     End Sub
+
+    ''' <summary>The visiting-nursing plan's header for the client's window envelope with the personal-data suppression on: the client's name is masked like the postcode and address (it printed in full).</summary>
+    <Xunit.Fact>
+    Public Sub NursingPlanEnvelope_NameMaskedWhenSuppressed()
+        Dim cells As New List(Of TelmeVik.c印刷_Cell), d As New TelmeVik.cデータ_提供サービス計画書_基本情報_訪問看護
+        d.ClearData() : d.FK_利用者 = "KYB1" ' as a record read from the table
+        TelmeVik.fc.IniFc.PutString("印刷オプション", "個人情報印刷抑止_計画書_アセスメント等", "1") ' 一部虫食い, as the print dialog writes it
+        Try
+            d.PrintKeikakusyoHeader(1820, TelmeVik.cデータ_提供サービス計画書_基本情報_訪問看護.en訪問看護帳票.計画書_通常, cells, 0, TelmeVik.en介護計画書印刷部分.訪問看護)
+        Finally
+            TelmeVik.fc.IniFc.PutString("印刷オプション", "個人情報印刷抑止_計画書_アセスメント等", "")
+        End Try
+        Xunit.Assert.DoesNotContain(cells, Function(c) ("" & c.Text1).Contains("KYB1"))
+    End Sub
+
+    ''' <summary>The visiting-nursing header of the drip-infusion instruction is titled as that instruction (it took the 利用者状況記録 title).</summary>
+    <Xunit.Fact>
+    Public Sub DripInstructionHeader_HasItsTitle()
+        Dim cells As New List(Of TelmeVik.c印刷_Cell), d As New TelmeVik.cデータ_提供サービス計画書_基本情報_訪問看護 With {.FK_利用者 = "KYB1"}
+        d.PrintKeikakusyoHeader(1820, TelmeVik.cデータ_提供サービス計画書_基本情報_訪問看護.en訪問看護帳票.指示書_点滴, cells, 0)
+        Xunit.Assert.Equal("在宅患者訪問点滴注射指示書", cells(0).Text1)
+    End Sub
 End Class

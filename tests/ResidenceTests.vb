@@ -166,4 +166,54 @@ Public Class ResidenceTests
             Assert.Equal(DialogResult.OK, d.DialogResult)
         End Using
     End Sub
+    ''' <summary>付帯サービス by date, its list scrolled down one row: a row's codes are those of its own day (the codes of the row drawn first on the list were taken).</summary>
+    <Fact>
+    Public Sub AncillaryServices_ScrolledRowDrawsItsOwnCodes()
+        Dim s = DailyWorkTests.Started(Of c付帯サービス設定と表示)()
+        Const f = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        GetType(c付帯サービス設定と表示).GetField("mPageNo", f).SetValue(s, 1)
+        Dim grid = CType(PrintJobTests.Friendly(PrintJobTests.Friendly(TelmeVikClientScreenTests.C(Of Control)(s, "My一覧SelectList_日常業務_付帯1"), "My一覧SelectList1"), "MyGradSelectList1"), MyGradSelectList)
+        Dim days = Enumerable.Range(0, grid._My行数 + 1).ToArray() ' one day more than the list shows
+        GetType(c付帯サービス設定と表示).GetField("m利用者日付別_画面表示用List", f).SetValue(s, days.Select(Function(k) Day("K" & k, "051" & k.ToString("000"))).ToArray())
+        For Each k In days : grid.ListAdd(New c一覧ComboData(False, "", "", "K" & k)) : Next
+        grid._My行頭Index = 1
+        Dim cd As c一覧ComboData = Nothing
+        s.Display1行分(cd, New c一覧表示_データクラス With {.利用者キャッシュデータ = New cCashRiyosya, .内部キー_更新キー = "K1", .表示用_サービス日 = #4/1/2024#})
+        Dim texts = cd.表示テキスト情報.Select(Function(t) t.表示テキスト).ToList()
+        Assert.Contains("051001", texts) : Assert.DoesNotContain("051000", texts)
+    End Sub
+
+    ''' <summary>付帯サービス's 保存 keeps a day's stand-alone charge stored before its extra-service charge (the list's slots were matched to the stored lines by position, so the extra charge was written over the other one).</summary>
+    <Fact>
+    Public Sub AncillaryServices_SaveKeepsTheOtherCharges()
+        Dim s = DailyWorkTests.Started(Of c付帯サービス設定と表示)()
+        mCashManager.mDicHokengaiService("063001") = New cデータ_登録_保険外サービス With {.課金コード = "063001", .介護保険サービス種類との関連 = "1.なし"}
+        mCashManager.mDicHokengaiService("063002") = New cデータ_登録_保険外サービス With {.課金コード = "063002", .介護保険サービス種類との関連 = "2.あり"}
+        Dim key As String
+        Using c = _fx.Open(SqlServerFixture.Db)
+            SqlServerFixture.Run(c, "Insert Into [T_実績管理_居宅_月間] ([FK_利用者],[PK_実績_居宅月間],[課金情報_リスト]) Values ('R1','F63','1" & vbTab & "063001&r_1" & vbTab & "063002')")
+            key = SqlServerFixture.Rows(c, "Select [更新キー] From [T_実績管理_居宅_月間] Where [PK_実績_居宅月間] = 'F63'").Rows(0)(0).ToString()
+        End Using
+        GetType(c付帯サービス設定と表示).GetField("m利用者日付別_画面表示用List", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(s, {Day(key, "063002")})
+        Assert.True(TelmeVikClientScreenTests.Answered(Function() s.InvokeSaveData(False)))
+        Using c = _fx.Open(SqlServerFixture.Db)
+            Assert.Contains("063001", CStr(SqlServerFixture.Rows(c, "Select [課金情報_リスト] From [T_実績管理_居宅_月間] Where [PK_実績_居宅月間] = 'F63'").Rows(0)(0)))
+        End Using
+    End Sub
+
+    ''' <summary>A day of the 付帯サービス list: its first extra-service slot holds code, the other eight are empty.</summary>
+    Private Shared Function Day(key As String, code As String) As c付帯サービス設定と表示.c一覧_日常業務_日付別
+        Return New c付帯サービス設定と表示.c一覧_日常業務_日付別 With {.更新キー = key, .付帯_サービスコードList = {code, "---", "---", "---", "---", "---", "---", "---", "---"}}
+    End Function
+
+    ''' <summary>A press on a 保険外サービス page button asks the page's listeners once (the button's own handler and the common one both asked).</summary>
+    <Fact>
+    Public Sub PaidServicePageButton_AsksItsListenersOnce()
+        GetType(fc).Assembly.GetType("TelmeVik.Run").GetField("クライアントClass").SetValue(Nothing, New c登録_保険外サービス画面_居住)
+        Dim bar As New My登録情報_保険外サービスPageButton With {.変更フラグ = True}
+        Dim asked = 0
+        AddHandler bar._MyButtonsClicking, Sub(b As MyButton, ByRef c As Boolean) asked += 1
+        ControlsTests.Press(CType(bar.Controls.Find("btn居住モード", True).Single, MyButton))
+        Assert.Equal(1, asked)
+    End Sub
 End Class

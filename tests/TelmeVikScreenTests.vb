@@ -85,6 +85,32 @@ Public Class TelmeVikScreenTests
         Xunit.Assert.False(TelmeVik.m認証.Is認証_通所系サービスあり)
     End Sub
 
+    ''' <summary>The assessment's state stability is judged on the logistic probability: a score a little above 0 is already unstable.</summary>
+    <Fact>
+    Public Sub Assessment_StabilityIsJudgedOnTheProbability()
+        Dim d As New cデータ_利用者情報_認定調査票 With {.K1_7_歩行 = "3", .K1_11_つめ切り = "2", .K1_10_洗身 = "2"}
+        Assert.Equal("不安定", d.給付区分_状態安定性)
+    End Sub
+
+    ''' <summary>The doctor's and the surveyor's dementia levels both Ⅱ or above give care benefits.</summary>
+    <Fact>
+    Public Sub Assessment_DementiaLevelsBothIIOrAboveGiveCareBenefits()
+        Dim d As New cデータ_利用者情報_認定調査票 With {.D5_認知症高齢者の日常生活自立度 = "3", .K7_2_認知症高齢者の日常生活自立度 = "4"}
+        Assert.Equal("介護給付", d.給付区分評価)
+    End Sub
+
+    ''' <summary>A row with no text in the combo's columns still takes its place, so picking a later row gives that row.</summary>
+    <Fact>
+    Public Sub ComboRowWithoutText_KeepsTheLaterRowsInPlace()
+        Dim rows = {New cデータ_登録_有料サービス With {.課金名称 = "管理費", .更新キー = "A"}, New cデータ_登録_有料サービス With {.課金名称 = "", .更新キー = "B"}, New cデータ_登録_有料サービス With {.課金名称 = "食費", .更新キー = "C"}}
+        Using combo As New System.Windows.Forms.ComboBox With {.Tag = "課金名称"}
+            cデータ_基本.List2Combo(rows, combo, "C")
+            Dim picked As New cデータ_登録_有料サービス
+            picked.Combo2Data(combo, rows)
+            Assert.Equal("食費", picked.課金名称)
+        End Using
+    End Sub
+
 End Class
 
 ''' <summary>008 on the SQL stand-in: a database holding every table of its CreateTable text, reached through 008's own ini reader and connections, with its cache loaded and an admin logged in.</summary>
