@@ -387,7 +387,7 @@ Module MainAction
                         If 50000 <= fileindex Then
                             WriteTraceLog(tempFolder & tempindex & "移動完了→圧縮開始", Nothing, "デバッグ", True)
                             'Zip圧縮
-                            isError = MakeZip(jigyosho_num, cloud_id, tempFolder & tempindex, dtStarttime)
+                            If Not MakeZip(jigyosho_num, cloud_id, tempFolder & tempindex, dtStarttime) Then Throw New Exception("Zipファイルの作成に失敗しました。")
                             WriteTraceLog(tempFolder & tempindex & "圧縮完了", Nothing, "デバッグ", True)
                             tempindex += 1
                             fileindex = 0
@@ -404,7 +404,7 @@ Module MainAction
                         WriteTraceLog(tempFolder & tempindex & "移動完了→圧縮開始", Nothing, "デバッグ", True)
                         'Zip圧縮
                         'ループを抜けてなのでそのまま圧縮
-                        isError = MakeZip(jigyosho_num, cloud_id, tempFolder & tempindex, dtStarttime)
+                        If Not MakeZip(jigyosho_num, cloud_id, tempFolder & tempindex, dtStarttime) Then Throw New Exception("Zipファイルの作成に失敗しました。")
                         WriteTraceLog(tempFolder & tempindex & "圧縮完了", Nothing, "デバッグ", True)
                     End If
 #End Region
@@ -553,7 +553,7 @@ Module MainAction
             ' The zip is built in the application folder, outside srcFolder, so it cannot include
             ' itself. It is then moved into the folder it was made from.
             fz.CreateZip(zipfile_srcpath, srcFolder, True, CStr(Nothing), CStr(Nothing))
-            fファイル関係.ファイルを移動(zipfile_srcpath, zipfile_dstpath)
+            File.Move(zipfile_srcpath, zipfile_dstpath)
             '送信済みとしてzipフォルダ名を保持しておく
             strSendFileNames.Add(zipfile_dstpath)
             retint = 0
