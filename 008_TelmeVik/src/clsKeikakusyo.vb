@@ -28,7 +28,8 @@ Public Class cデータ_予防計画書_サービス評価表
 
     Private _詳細行データ() As cデータ_予防サービス評価表_行
     ''' <summary>
-    ''' These rows are queued for deletion. SaveData processes them and then empties the list.
+    ''' These rows are queued for deletion. SaveData processes them and then keeps only the rows
+    ''' whose delete failed.
     ''' </summary>
     Private _削除行データ As List(Of cデータ_基本)
 
@@ -130,7 +131,7 @@ Public Class cデータ_予防計画書_サービス評価表
         Dim データ As cデータ_予防サービス評価表_行
         ret = MyBase.SaveData(isNew, defaultTblName, defaultUniqueKey)
         ' Rows are saved only after the header save succeeds, and they receive the header's key
-        ' fields first. ret reflects the header save alone.
+        ' fields first. A failed row save or delete makes ret False.
         If ret = True AndAlso 詳細行データ IsNot Nothing Then
 
             For Each データ In 詳細行データ
@@ -143,9 +144,9 @@ Public Class cデータ_予防計画書_サービス評価表
                     If isNew Then データ.更新キー = ""
                     ' An empty 更新キー means insert; any other value means update.
                     If データ.更新キー <> "" Then
-                        データ.SaveData(False)
+                        If データ.SaveData(False) = False Then ret = False
                     Else
-                        データ.SaveData(True)
+                        If データ.SaveData(True) = False Then ret = False
                     End If
                 End If
             Next
@@ -153,13 +154,17 @@ Public Class cデータ_予防計画書_サービス評価表
             If _削除行データ IsNot Nothing Then
                 ' Rows with an empty key were never stored, so there is nothing to delete for
                 ' them. A new sheet has no stored rows of its own, so any keys belong to another sheet.
+                Dim 削除失敗行 As New List(Of cデータ_基本)
                 For Each d As cデータ_基本 In _削除行データ
                     If Not isNew AndAlso d.更新キー <> "" Then
-                        d.DeleteData()
+                        If d.DeleteData() = False Then 削除失敗行.Add(d)
                     End If
                 Next
-                ' The list is emptied so the same rows are not deleted again on the next save.
+                ' The list is emptied so the same rows are not deleted again on the next save; rows
+                ' whose delete failed stay queued for it, and the save is reported as failed.
                 _削除行データ.Clear()
+                _削除行データ.AddRange(削除失敗行)
+                If 削除失敗行.Count > 0 Then ret = False
             End If
         End If
         Return ret
@@ -202,11 +207,9 @@ Public Class cデータ_予防計画書_サービス評価表
             maxLine(2) = mKomoku.本文.Length
             MvLine.Add(mKomoku)
             mKomoku = New m印刷処理.c複数行
-            ' This overwrites 達成 on the row object itself, so the padded text stays in the data
-            ' after printing. The six-character value fills exactly two lines at the width of 3
-            ' used below.
-            If DD.達成 = "一部達成" Then DD.達成 = "一部　達成　"
-            mKomoku.本文 = m印刷処理.MakeSentence(DD.達成, 3, vbCrLf, False)
+            ' Only the printed text is padded; 達成 on the row keeps the stored choice value. The
+            ' six-character value fills exactly two lines at the width of 3 used below.
+            mKomoku.本文 = m印刷処理.MakeSentence(If(DD.達成 = "一部達成", "一部　達成　", DD.達成), 3, vbCrLf, False)
             maxLine(3) = mKomoku.本文.Length
             MvLine.Add(mKomoku)
             mKomoku = New m印刷処理.c複数行
