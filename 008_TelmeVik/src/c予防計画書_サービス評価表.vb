@@ -204,16 +204,8 @@ Public Class c予防計画書_サービス評価表
             '*** １）サービス評価表の行データを削除データに追加 ***
             '行追加でやってる処理と同じ
             mData.削除行データ = クライアントForm.Myサービス評価表パネル1.削除行データ
-            '上の処理でDeleteしたほうがいいが、構造が異なる
-            If Not (mData.削除行データ Is Nothing) Then
-                ' Pending deleted rows get DeleteData here, as soon as the copy is confirmed and
-                ' before any save. The list is then cleared so the same rows are not handled
-                ' again.
-                For Each zenkai_data As cデータ_基本 In mData.削除行データ
-                    zenkai_data.DeleteData("", "")
-                Next
-                mData.削除行データ.Clear()
-            End If
+            ' The removed rows stay queued and are deleted by SaveData, so leaving without saving
+            ' keeps them.
 
             '*** ２）【支援計画表】「支援計画表」の内容を読み込む ***
             Dim dataSiennkeikaku As New cデータ_予防計画書_支援計画表
