@@ -230,11 +230,10 @@ Public Class cデータ_予防計画書_支援計画表
                 ' An empty 更新キー means the row was never stored, so it is inserted; otherwise
                 ' it is updated.
                 If dltAsesu.更新キー <> "" Then
-                    ' Detail save results are not checked. The value SaveData returns reflects
-                    ' only the base row.
-                    dltAsesu.SaveData(False, "", "")
+                    ' A failed detail save makes SaveData return False.
+                    If dltAsesu.SaveData(False, "", "") = False Then SaveData = False
                 Else
-                    dltAsesu.SaveData(True, "", "")
+                    If dltAsesu.SaveData(True, "", "") = False Then SaveData = False
                 End If
             Next
         End If
@@ -249,9 +248,9 @@ Public Class cデータ_予防計画書_支援計画表
                     dltMoku.更新キー = ""
                 End If
                 If dltMoku.更新キー <> "" Then
-                    dltMoku.SaveData(False, "", "")
+                    If dltMoku.SaveData(False, "", "") = False Then SaveData = False
                 Else
-                    dltMoku.SaveData(True, "", "")
+                    If dltMoku.SaveData(True, "", "") = False Then SaveData = False
                 End If
             Next
         End If
@@ -266,9 +265,9 @@ Public Class cデータ_予防計画書_支援計画表
                     dltPoint.更新キー = ""
                 End If
                 If dltPoint.更新キー <> "" Then
-                    dltPoint.SaveData(False, "", "")
+                    If dltPoint.SaveData(False, "", "") = False Then SaveData = False
                 Else
-                    dltPoint.SaveData(True, "", "")
+                    If dltPoint.SaveData(True, "", "") = False Then SaveData = False
                 End If
             Next
         End If
@@ -277,31 +276,41 @@ Public Class cデータ_予防計画書_支援計画表
         If Me._削除_アセスメント評価行データ Is Nothing = False Then
             ' Deletes run after the saves. Queued rows without 更新キー were never stored and are
             ' only dropped.
+            Dim 削除失敗行 As New List(Of cデータ_基本)
             For Each dltDel1 In Me._削除_アセスメント評価行データ
                 If dltDel1.更新キー <> "" Then
-                    dltDel1.DeleteData("", "")
+                    If dltDel1.DeleteData("", "") = False Then 削除失敗行.Add(dltDel1)
                 End If
             Next
-            ' Clearing the queue keeps a later save from deleting the same rows again.
+            ' Clearing the queue keeps a later save from deleting the same rows again; rows whose
+            ' delete failed stay queued, and SaveData returns False.
             Me._削除_アセスメント評価行データ.Clear()
+            Me._削除_アセスメント評価行データ.AddRange(削除失敗行)
+            If 削除失敗行.Count > 0 Then SaveData = False
         End If
 
         If Me._削除_目標行データ Is Nothing = False Then
+            Dim 削除失敗行 As New List(Of cデータ_基本)
             For Each dltDel2 In Me._削除_目標行データ
                 If dltDel2.更新キー <> "" Then
-                    dltDel2.DeleteData("", "")
+                    If dltDel2.DeleteData("", "") = False Then 削除失敗行.Add(dltDel2)
                 End If
             Next
             Me._削除_目標行データ.Clear()
+            Me._削除_目標行データ.AddRange(削除失敗行)
+            If 削除失敗行.Count > 0 Then SaveData = False
         End If
 
         If Me._削除_ポイント行データ Is Nothing = False Then
+            Dim 削除失敗行 As New List(Of cデータ_基本)
             For Each dltDel3 In Me._削除_ポイント行データ
                 If dltDel3.更新キー <> "" Then
-                    dltDel3.DeleteData("", "")
+                    If dltDel3.DeleteData("", "") = False Then 削除失敗行.Add(dltDel3)
                 End If
             Next
             Me._削除_ポイント行データ.Clear()
+            Me._削除_ポイント行データ.AddRange(削除失敗行)
+            If 削除失敗行.Count > 0 Then SaveData = False
         End If
 
     End Function
