@@ -186,8 +186,8 @@ Public Class cデータ_計画書_計画書1
         Return True
     End Function
     ''' <summary>
-    ''' Details are saved only after the header save succeeded. The returned value is the header's
-    ''' result; detail save results are not checked.
+    ''' Details are saved only after the header save succeeded. A failed detail save or delete
+    ''' makes the result False.
     ''' </summary>
     Public Overrides Function SaveData(ByVal isNew As Boolean, Optional ByVal defaultTblName As String = "", Optional ByVal defaultUniqueKey As String = "") As Boolean
         Dim isOk As Boolean = MyBase.SaveData(isNew, defaultTblName, defaultUniqueKey)
@@ -198,13 +198,17 @@ Public Class cデータ_計画書_計画書1
                 If Me._削除行データ IsNot Nothing Then
                     ' Every item in 削除行データ must be a cデータ_計画書2_詳細, or this typed For Each throws
                     ' InvalidCastException.
+                    Dim 削除失敗行 As New List(Of cデータ_基本)
                     For Each dItem As cデータ_計画書2_詳細 In Me._削除行データ
                         ' A row with an empty key was never stored, so there is nothing to delete.
                         ' A new header has no stored rows of its own, so any keys belong to another plan.
-                        If Not isNew AndAlso dItem.更新キー <> "" Then dItem.DeleteData()
+                        If Not isNew AndAlso dItem.更新キー <> "" AndAlso dItem.DeleteData() = False Then 削除失敗行.Add(dItem)
                     Next
-                    ' Cleared so that a second save does not delete the same rows again.
+                    ' Cleared so that a second save does not delete the same rows again; rows whose
+                    ' delete failed stay queued, and the save is reported as failed.
                     Me._削除行データ.Clear()
+                    Me._削除行データ.AddRange(削除失敗行)
+                    If 削除失敗行.Count > 0 Then isOk = False
                 End If
 
                 Dim idx As Integer = 0
@@ -220,9 +224,9 @@ Public Class cデータ_計画書_計画書1
                     ' that plan.
                     If isNew Then subItem.更新キー = ""
                     If subItem.更新キー <> "" Then
-                        subItem.SaveData(False)
+                        If subItem.SaveData(False) = False Then isOk = False
                     Else
-                        subItem.SaveData(True)
+                        If subItem.SaveData(True) = False Then isOk = False
 
                     End If
 
