@@ -207,19 +207,26 @@ Public Class cデータ_モニタリング評価
         Rtn = MyBase.SaveData(isNew, defaultTblName, defaultUniqueKey)
         If Rtn = True Then
             ' Queued deletions run before the current rows are saved, and the lists are
-            ' emptied so a second save does not delete again.
+            ' emptied so a second save does not delete again. A stored row whose delete failed
+            ' stays queued, and the save is reported as failed.
             If _削除_サービス評価行データ IsNot Nothing Then
+                Dim 削除失敗行 As New List(Of cデータ_基本)
                 For Each aaa As cデータ_基本 In _削除_サービス評価行データ
-                    aaa.DeleteData("", "")
+                    If aaa.DeleteData("", "") = False AndAlso aaa.更新キー <> "" Then 削除失敗行.Add(aaa)
                 Next
                 _削除_サービス評価行データ.Clear()
+                _削除_サービス評価行データ.AddRange(削除失敗行)
+                If 削除失敗行.Count > 0 Then Rtn = False
 
             End If
             If _削除_目標別評価行データ IsNot Nothing Then
+                Dim 削除失敗行 As New List(Of cデータ_基本)
                 For Each aaa As cデータ_基本 In _削除_目標別評価行データ
-                    aaa.DeleteData("", "")
+                    If aaa.DeleteData("", "") = False AndAlso aaa.更新キー <> "" Then 削除失敗行.Add(aaa)
                 Next
                 _削除_目標別評価行データ.Clear()
+                _削除_目標別評価行データ.AddRange(削除失敗行)
+                If 削除失敗行.Count > 0 Then Rtn = False
 
             End If
 
@@ -238,12 +245,11 @@ Public Class cデータ_モニタリング評価
                     dd.更新キー = ""
                 End If
 
-                ' Results of the row saves are not checked. The return value reflects only the
-                ' parent save.
+                ' A failed row save makes the return value False.
                 If dd.更新キー <> "" Then
-                    dd.SaveData(False, "", "")
+                    If dd.SaveData(False, "", "") = False Then Rtn = False
                 Else
-                    dd.SaveData(True, "", "")
+                    If dd.SaveData(True, "", "") = False Then Rtn = False
                 End If
             Next
 
@@ -258,9 +264,9 @@ Public Class cデータ_モニタリング評価
                 End If
 
                 If dd.更新キー <> "" Then
-                    dd.SaveData(False, "", "")
+                    If dd.SaveData(False, "", "") = False Then Rtn = False
                 Else
-                    dd.SaveData(True, "", "")
+                    If dd.SaveData(True, "", "") = False Then Rtn = False
                 End If
             Next
 
