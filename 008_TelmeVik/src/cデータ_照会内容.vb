@@ -187,11 +187,15 @@ Public Class cデータ_照会内容
         '単一行データ（３行以上）の保存処理(新方式optionは新規登録のみなのでほぼ全て上書き登録をする)
         '------------------------------
         If Not Me._削除行データ Is Nothing Then
+            Dim 削除失敗行 As New List(Of cデータ_基本)
             For Each idata In Me._削除行データ
                 ' A new header has no stored rows of its own, so any keys belong to another one.
-                If Not isNew Then idata.DeleteData() ' ここでは項目スルーにしてもよい
+                ' A stored row whose delete failed stays queued, and the save is reported as failed.
+                If Not isNew AndAlso idata.DeleteData() = False AndAlso idata.更新キー <> "" Then 削除失敗行.Add(idata) ' ここでは項目スルーにしてもよい
             Next
             Me._削除行データ.Clear()
+            Me._削除行データ.AddRange(削除失敗行)
+            If 削除失敗行.Count > 0 Then ret = False
         End If
 
         ' Each row gets the header's keys before saving, so it matches the filter LoadData uses to
@@ -208,12 +212,12 @@ Public Class cデータ_照会内容
 
             'オプション選択的に既存の更新キーを残して置きそこにマージするかどうか・・
             If 行データ.更新キー <> "" Then
-                行データ.SaveData(False)
+                If 行データ.SaveData(False) = False Then ret = False
             Else
-                行データ.SaveData(True)
+                If 行データ.SaveData(True) = False Then ret = False
             End If
         Next
-        ' Returns the header's save result.
+        ' Returns False when the header, a row save or a row delete failed.
         Return ret
     End Function
 
