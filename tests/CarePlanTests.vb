@@ -458,4 +458,69 @@ Public Class CarePlanTests
         rpt.Run()
         Assert.Contains(rpt.Document.Pages(0).Items, Function(i) i.Text IsNot Nothing AndAlso i.Text.Contains("目標17"))
     End Sub
+
+    ''' <summary>The evaluation sheet (予防計画書) of a client's new prevention plan of 2024/8/1, saved with the given rows.</summary>
+    Private Shared Function EvaluationSheet(key As String, ParamArray rows As cデータ_予防サービス評価表_行()) As cデータ_予防計画書_サービス評価表
+        SelectClient(key)
+        Dim p As New c予防計画書_基本情報1
+        p.クライアントForm_Myプログラム開始()
+        p.InvokeClearData()
+        p.Invoke新規作成時DataSet(#8/1/2024#, Nothing, "", Nothing)
+        Assert.True(p.InvokeScreen2Data() AndAlso p.InvokeSaveData(True))
+        EvaluationSheet = New cデータ_予防計画書_サービス評価表
+        EvaluationSheet.LoadData("", String.Format("[FK_計画_基準] = '{0}'", DirectCast(p.Getデータ_基本(), cデータ_予防計画書_基本情報1).PK_計画_基準), "")
+        EvaluationSheet.詳細行データ = rows
+        Assert.True(EvaluationSheet.SaveData(False))
+    End Function
+
+    ''' <summary>The stored goal rows of an evaluation sheet, as 目標|達成.</summary>
+    Private Shared Function EvaluationRows(sheet As cデータ_予防計画書_サービス評価表) As String
+        Return String.Join(",", cデータ_基本.MakeList(Of cデータ_予防サービス評価表_行)("T_サービス計画_予防_サービス評価表02_詳細", String.Format("[FK_計画_基準] = '{0}'", sheet.FK_計画_基準), "", "").Select(Function(r) r.目標 & "|" & r.達成))
+    End Function
+
+    ''' <summary>Goals copied from the support plan onto the evaluation sheet after its rows are removed: the removed rows stay stored while the sheet is left unsaved, and go with its save (they were deleted as soon as the copy was confirmed).</summary>
+    <Fact>
+    Public Sub EvaluationSheet_GoalCopyRemovesOldRowsOnlyOnSave()
+        Dim sheet = EvaluationSheet("KY評価_1", New cデータ_予防サービス評価表_行 With {.目標 = "前の目標"})
+        Dim support As New cデータ_予防計画書_支援計画表
+        support.LoadData("T_サービス計画_予防_支援計画表01_基本", String.Format("[FK_計画_基準] = '{0}'", sheet.FK_計画_基準), "")
+        support.詳細_目標行データ = {New cデータ_予防支援計画_目標行 With {.目標 = "新しい目標"}}
+        Assert.True(support.SaveData(False))
+        Dim s As New c予防計画書_サービス評価表
+        s.クライアントForm_Myプログラム開始()
+        Dim panel = C(Of Myサービス評価表パネル)(s, "Myサービス評価表パネル1")
+        panel.選択行 = CType(panel.画面_Pnl追加行.Controls(0), My詳細行_基本)
+        s.btn行削除Click(C(Of Control)(s, "btn行削除"), EventArgs.Empty)
+        Using t As New Timer With {.Interval = 200} ' Yes on the copy's question
+            AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(m) m.GetType().Name = "MessageBoxForm").ToList().ForEach(Sub(m) m.DialogResult = DialogResult.Yes)
+            t.Start()
+            GetType(c予防計画書_サービス評価表).GetMethod("クライアントForm_btn目標複写Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, {Nothing, EventArgs.Empty})
+        End Using
+        Assert.Equal("前の目標|", EvaluationRows(sheet))
+        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(False))
+        Assert.Equal("新しい目標|", EvaluationRows(sheet))
+    End Sub
+
+    ''' <summary>Printing the evaluation sheet of a row marked 一部達成 and then saving it keeps 一部達成 stored (the print's padded text was written into the row and saved).</summary>
+    <Fact>
+    Public Sub EvaluationSheet_PrintThenSaveKeepsPartlyAchieved()
+        Dim sheet = EvaluationSheet("KY評価_2", New cデータ_予防サービス評価表_行 With {.目標 = "買い物に行く", .達成 = "一部達成"})
+        Dim plan = cデータ_基本.MakeList(Of cデータ_予防計画書_基本情報1)("T_サービス計画_予防_基本情報1", "[FK_利用者] = 'KY評価_2'", "", "")(0)
+        sheet.PrintKeikakusyo(1, New List(Of List(Of c印刷_Cell)), plan)
+        Assert.True(sheet.SaveData(False))
+        Assert.Equal("買い物に行く|一部達成", EvaluationRows(sheet))
+    End Sub
+
+    ''' <summary>Saving the evaluation sheet when the records of an edited row and of a removed row are already gone (removed from another PC) reports failure and keeps the removed row queued (the save reported success and dropped the queue).</summary>
+    <Fact>
+    Public Sub EvaluationSheet_FailedRowSaveOrDeleteReported()
+        Dim sheet = EvaluationSheet("KY評価_3", New cデータ_予防サービス評価表_行 With {.目標 = "一"}, New cデータ_予防サービス評価表_行 With {.目標 = "二"})
+        Dim edited = sheet.詳細行データ(0), removed = sheet.詳細行データ(1)
+        fc.AdoObj_Seq.ExecCmd(String.Format("Delete From [T_サービス計画_予防_サービス評価表02_詳細] Where [FK_計画_基準] = '{0}'", sheet.FK_計画_基準))
+        edited.目標 = "一の改"
+        sheet.詳細行データ = {edited}
+        sheet.削除行データ = New List(Of cデータ_基本) From {removed}
+        Assert.False(TelmeVikClientScreenTests.Answered(Function() sheet.SaveData(False)))
+        Assert.Same(removed, sheet.削除行データ.Single())
+    End Sub
 End Class
