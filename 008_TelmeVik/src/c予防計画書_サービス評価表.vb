@@ -237,6 +237,8 @@ Public Class c予防計画書_サービス評価表
 
             Else
                 MsgBox("支援計画表で「目標」が入力されていません。")
+                ' The rows as last loaded or saved are shown again below, so none stays queued for deletion.
+                mData.削除行データ.Clear()
             End If
 
             '↓これをしないと、更新されたサービス評価表が読み込めない
