@@ -478,6 +478,21 @@ Public Class CarePlanTests
         Return String.Join(",", cデータ_基本.MakeList(Of cデータ_予防サービス評価表_行)("T_サービス計画_予防_サービス評価表02_詳細", String.Format("[FK_計画_基準] = '{0}'", sheet.FK_計画_基準), "", "").Select(Function(r) r.目標 & "|" & r.達成))
     End Function
 
+    ''' <summary>The evaluation sheet screen of the selected client with its one row removed and, Yes on its question, the support plan's goals copied.</summary>
+    Private Shared Function RemoveRowAndCopyGoals() As c予防計画書_サービス評価表
+        Dim s As New c予防計画書_サービス評価表
+        s.クライアントForm_Myプログラム開始()
+        Dim panel = C(Of Myサービス評価表パネル)(s, "Myサービス評価表パネル1")
+        panel.選択行 = CType(panel.画面_Pnl追加行.Controls(0), My詳細行_基本)
+        s.btn行削除Click(C(Of Control)(s, "btn行削除"), EventArgs.Empty)
+        Using t As New Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(m) m.GetType().Name = "MessageBoxForm").ToList().ForEach(Sub(m) m.DialogResult = DialogResult.Yes)
+            t.Start()
+            GetType(c予防計画書_サービス評価表).GetMethod("クライアントForm_btn目標複写Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, {Nothing, EventArgs.Empty})
+        End Using
+        Return s
+    End Function
+
     ''' <summary>Goals copied from the support plan onto the evaluation sheet after its rows are removed: the removed rows stay stored while the sheet is left unsaved, and go with its save (they were deleted as soon as the copy was confirmed).</summary>
     <Fact>
     Public Sub EvaluationSheet_GoalCopyRemovesOldRowsOnlyOnSave()
@@ -486,19 +501,19 @@ Public Class CarePlanTests
         support.LoadData("T_サービス計画_予防_支援計画表01_基本", String.Format("[FK_計画_基準] = '{0}'", sheet.FK_計画_基準), "")
         support.詳細_目標行データ = {New cデータ_予防支援計画_目標行 With {.目標 = "新しい目標"}}
         Assert.True(support.SaveData(False))
-        Dim s As New c予防計画書_サービス評価表
-        s.クライアントForm_Myプログラム開始()
-        Dim panel = C(Of Myサービス評価表パネル)(s, "Myサービス評価表パネル1")
-        panel.選択行 = CType(panel.画面_Pnl追加行.Controls(0), My詳細行_基本)
-        s.btn行削除Click(C(Of Control)(s, "btn行削除"), EventArgs.Empty)
-        Using t As New Timer With {.Interval = 200} ' Yes on the copy's question
-            AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(m) m.GetType().Name = "MessageBoxForm").ToList().ForEach(Sub(m) m.DialogResult = DialogResult.Yes)
-            t.Start()
-            GetType(c予防計画書_サービス評価表).GetMethod("クライアントForm_btn目標複写Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, {Nothing, EventArgs.Empty})
-        End Using
+        Dim s = RemoveRowAndCopyGoals()
         Assert.Equal("前の目標|", EvaluationRows(sheet))
         Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(False))
         Assert.Equal("新しい目標|", EvaluationRows(sheet))
+    End Sub
+
+    ''' <summary>A row removed from the evaluation sheet before a goal copy that finds no goals in the support plan is shown again and stays stored after the save (it stayed queued and the save deleted it).</summary>
+    <Fact>
+    Public Sub EvaluationSheet_GoalCopyWithoutGoalsKeepsRow()
+        Dim sheet = EvaluationSheet("KY評価_4", New cデータ_予防サービス評価表_行 With {.目標 = "前の目標"})
+        Dim s = RemoveRowAndCopyGoals()
+        Assert.True(s.InvokeScreen2Data() AndAlso s.InvokeSaveData(False))
+        Assert.Equal("前の目標|", EvaluationRows(sheet))
     End Sub
 
     ''' <summary>Printing the evaluation sheet of a row marked 一部達成 and then saving it keeps 一部達成 stored (the print's padded text was written into the row and saved).</summary>
