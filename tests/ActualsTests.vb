@@ -140,15 +140,7 @@ Public Class ActualsTests
         Dim cmb = TelmeVikClientScreenTests.C(Of ComboBox)(s, "cmb基準年月")
         cmb.SelectedItem = cmb.Items.Cast(Of _請求viewer.cComboData)().First(Function(i) CDate(i.内部キー) = #2/1/2017#)
         s.表示データリスト = Enumerable.Repeat(s.表示データリスト.First(), 28).ToList()
-        Dim pages As List(Of List(Of c印刷_Cell)) = Nothing
-        Using t As New Timer With {.Interval = 300}
-            AddHandler t.Tick, Sub() Application.OpenForms.OfType(Of _請求viewer.d印刷プレビュー)().ToList().ForEach(Sub(f)
-                                                                                                               pages = m印刷処理.PrintDataListOfList.ToList()
-                                                                                                               f.Close()
-                                                                                                           End Sub)
-            t.Start()
-            s.InvokePrintData()
-        End Using
+        Dim pages = PrintedPages(AddressOf s.InvokePrintData)
         Assert.Equal(1, pages.Count)
         Assert.Contains(pages(0), Function(cell) cell.Text1 IsNot Nothing AndAlso cell.Text1.StartsWith("表示件数：28件"))
     End Sub
@@ -159,6 +151,13 @@ Public Class ActualsTests
         Dim s = DailyWorkTests.Started(Of c実績管理_サービス提供_V5_加算設定と表示)()
         GetType(fc).Assembly.GetType("TelmeVik.Run").GetField("PageNo").SetValue(Nothing, 3)
         s.表示データリスト = Enumerable.Range(0, 30).Select(Function(n) New c一覧表示_データクラス With {.利用者キャッシュデータ = New cCashRiyosya, .Dic一行分の月間スケジュール = New Dictionary(Of String, c月間DB_データ)}).ToList()
+        Dim pages = PrintedPages(AddressOf s.InvokePrintData)
+        Assert.Equal(1, pages.Count)
+        Assert.Contains(pages(0), Function(cell) cell.Text1 = "上段：延べ")
+    End Sub
+
+    ''' <summary>The pages a print queues, read when its preview opens (the preview is then closed).</summary>
+    Private Shared Function PrintedPages(print As Func(Of Boolean)) As List(Of List(Of c印刷_Cell))
         Dim pages As List(Of List(Of c印刷_Cell)) = Nothing
         Using t As New Timer With {.Interval = 300}
             AddHandler t.Tick, Sub() Application.OpenForms.OfType(Of _請求viewer.d印刷プレビュー)().ToList().ForEach(Sub(f)
@@ -166,11 +165,10 @@ Public Class ActualsTests
                                                                                                                f.Close()
                                                                                                            End Sub)
             t.Start()
-            s.InvokePrintData()
+            print()
         End Using
-        Assert.Equal(1, pages.Count)
-        Assert.Contains(pages(0), Function(cell) cell.Text1 = "上段：延べ")
-    End Sub
+        Return pages
+    End Function
 
     ''' <summary>The month the screen opens with.</summary>
     Private Shared ReadOnly ThisMonth As Date = New Date(Today.Year, Today.Month, 1)

@@ -335,14 +335,20 @@ Public Class CarePlanTests
         Assert.Equal("|", d.身長 & "|" & d.体重)
     End Sub
 
-    ''' <summary>The basic checklist of a client whose 予防計画書 of 2024/8/1 is saved first.</summary>
-    Private Shared Function NewBasicChecklist(key As String) As c予防_基本チェックリスト
+    ''' <summary>A client's new 予防計画書 of 2024/8/1, saved.</summary>
+    Private Shared Function SavedPreventionPlan(key As String) As c予防計画書_基本情報1
         SelectClient(key)
         Dim p As New c予防計画書_基本情報1
         p.クライアントForm_Myプログラム開始()
         p.InvokeClearData()
         p.Invoke新規作成時DataSet(#8/1/2024#, Nothing, "", Nothing)
         Assert.True(p.InvokeScreen2Data() AndAlso p.InvokeSaveData(True))
+        Return p
+    End Function
+
+    ''' <summary>The basic checklist of a client whose 予防計画書 of 2024/8/1 is saved first.</summary>
+    Private Shared Function NewBasicChecklist(key As String) As c予防_基本チェックリスト
+        SavedPreventionPlan(key)
         Dim s As New c予防_基本チェックリスト
         s.クライアントForm_Myプログラム開始()
         Return s
@@ -461,12 +467,7 @@ Public Class CarePlanTests
 
     ''' <summary>The evaluation sheet (予防計画書) of a client's new prevention plan of 2024/8/1, saved with the given rows.</summary>
     Private Shared Function EvaluationSheet(key As String, ParamArray rows As cデータ_予防サービス評価表_行()) As cデータ_予防計画書_サービス評価表
-        SelectClient(key)
-        Dim p As New c予防計画書_基本情報1
-        p.クライアントForm_Myプログラム開始()
-        p.InvokeClearData()
-        p.Invoke新規作成時DataSet(#8/1/2024#, Nothing, "", Nothing)
-        Assert.True(p.InvokeScreen2Data() AndAlso p.InvokeSaveData(True))
+        Dim p = SavedPreventionPlan(key)
         EvaluationSheet = New cデータ_予防計画書_サービス評価表
         EvaluationSheet.LoadData("", String.Format("[FK_計画_基準] = '{0}'", DirectCast(p.Getデータ_基本(), cデータ_予防計画書_基本情報1).PK_計画_基準), "")
         EvaluationSheet.詳細行データ = rows
