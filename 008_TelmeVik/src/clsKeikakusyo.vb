@@ -152,19 +152,13 @@ Public Class cデータ_予防計画書_サービス評価表
             Next
             '削除データ処理
             If _削除行データ IsNot Nothing Then
-                ' Rows with an empty key were never stored, so there is nothing to delete for
-                ' them. A new sheet has no stored rows of its own, so any keys belong to another sheet.
-                Dim 削除失敗行 As New List(Of cデータ_基本)
-                For Each d As cデータ_基本 In _削除行データ
-                    If Not isNew AndAlso d.更新キー <> "" Then
-                        If d.DeleteData() = False Then 削除失敗行.Add(d)
-                    End If
-                Next
-                ' The list is emptied so the same rows are not deleted again on the next save; rows
-                ' whose delete failed stay queued for it, and the save is reported as failed.
-                _削除行データ.Clear()
-                _削除行データ.AddRange(削除失敗行)
-                If 削除失敗行.Count > 0 Then ret = False
+                ' A new sheet has no stored rows of its own, so any keys belong to another sheet and
+                ' the queue is only emptied. Rows whose delete failed stay queued for the next save.
+                If isNew Then
+                    _削除行データ.Clear()
+                ElseIf Not Delete削除行データ(_削除行データ) Then
+                    ret = False
+                End If
             End If
         End If
         Return ret

@@ -210,24 +210,10 @@ Public Class cデータ_モニタリング評価
             ' emptied so a second save does not delete again. A stored row whose delete failed
             ' stays queued, and the save is reported as failed.
             If _削除_サービス評価行データ IsNot Nothing Then
-                Dim 削除失敗行 As New List(Of cデータ_基本)
-                For Each aaa As cデータ_基本 In _削除_サービス評価行データ
-                    If aaa.DeleteData("", "") = False AndAlso aaa.更新キー <> "" Then 削除失敗行.Add(aaa)
-                Next
-                _削除_サービス評価行データ.Clear()
-                _削除_サービス評価行データ.AddRange(削除失敗行)
-                If 削除失敗行.Count > 0 Then Rtn = False
-
+                If Not Delete削除行データ(_削除_サービス評価行データ) Then Rtn = False
             End If
             If _削除_目標別評価行データ IsNot Nothing Then
-                Dim 削除失敗行 As New List(Of cデータ_基本)
-                For Each aaa As cデータ_基本 In _削除_目標別評価行データ
-                    If aaa.DeleteData("", "") = False AndAlso aaa.更新キー <> "" Then 削除失敗行.Add(aaa)
-                Next
-                _削除_目標別評価行データ.Clear()
-                _削除_目標別評価行データ.AddRange(削除失敗行)
-                If 削除失敗行.Count > 0 Then Rtn = False
-
+                If Not Delete削除行データ(_削除_目標別評価行データ) Then Rtn = False
             End If
 
             ' Both row arrays must be set, by ClearData or LoadData, before saving. For Each

@@ -206,9 +206,6 @@ Public Class cデータ_予防計画書_支援計画表
         Dim dltAsesu As cデータ_予防支援計画_アセスメント行
         Dim dltMoku As cデータ_予防支援計画_目標行
         Dim dltPoint As cデータ_予防支援計画_ポイント行
-        Dim dltDel1 As cデータ_基本
-        Dim dltDel2 As cデータ_基本
-        Dim dltDel3 As cデータ_基本
 
         ' The base row is saved first. If that fails, no detail row is saved or deleted.
         SaveData = MyBase.SaveData(isNew, defaultTblName, defaultUniqueKey)
@@ -274,43 +271,16 @@ Public Class cデータ_予防計画書_支援計画表
 
         '削除処理
         If Me._削除_アセスメント評価行データ Is Nothing = False Then
-            ' Deletes run after the saves. Queued rows without 更新キー were never stored and are
-            ' only dropped.
-            Dim 削除失敗行 As New List(Of cデータ_基本)
-            For Each dltDel1 In Me._削除_アセスメント評価行データ
-                If dltDel1.更新キー <> "" Then
-                    If dltDel1.DeleteData("", "") = False Then 削除失敗行.Add(dltDel1)
-                End If
-            Next
-            ' Clearing the queue keeps a later save from deleting the same rows again; rows whose
-            ' delete failed stay queued, and SaveData returns False.
-            Me._削除_アセスメント評価行データ.Clear()
-            Me._削除_アセスメント評価行データ.AddRange(削除失敗行)
-            If 削除失敗行.Count > 0 Then SaveData = False
+            ' Deletes run after the saves. A failed delete makes SaveData return False.
+            If Not Delete削除行データ(Me._削除_アセスメント評価行データ) Then SaveData = False
         End If
 
         If Me._削除_目標行データ Is Nothing = False Then
-            Dim 削除失敗行 As New List(Of cデータ_基本)
-            For Each dltDel2 In Me._削除_目標行データ
-                If dltDel2.更新キー <> "" Then
-                    If dltDel2.DeleteData("", "") = False Then 削除失敗行.Add(dltDel2)
-                End If
-            Next
-            Me._削除_目標行データ.Clear()
-            Me._削除_目標行データ.AddRange(削除失敗行)
-            If 削除失敗行.Count > 0 Then SaveData = False
+            If Not Delete削除行データ(Me._削除_目標行データ) Then SaveData = False
         End If
 
         If Me._削除_ポイント行データ Is Nothing = False Then
-            Dim 削除失敗行 As New List(Of cデータ_基本)
-            For Each dltDel3 In Me._削除_ポイント行データ
-                If dltDel3.更新キー <> "" Then
-                    If dltDel3.DeleteData("", "") = False Then 削除失敗行.Add(dltDel3)
-                End If
-            Next
-            Me._削除_ポイント行データ.Clear()
-            Me._削除_ポイント行データ.AddRange(削除失敗行)
-            If 削除失敗行.Count > 0 Then SaveData = False
+            If Not Delete削除行データ(Me._削除_ポイント行データ) Then SaveData = False
         End If
 
     End Function

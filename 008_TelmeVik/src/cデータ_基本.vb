@@ -1089,6 +1089,21 @@ Public MustInherit Class cデータ_基本
         adoObj.Update()
         Return True
     End Function
+
+    ''' <summary>
+    ''' Deletes the stored rows (those with a 更新キー) of a sheet's queue of removed rows. The queue
+    ''' then keeps only the rows whose delete failed, for the next save; rows never stored are
+    ''' dropped. Returns False when a delete failed.
+    ''' </summary>
+    Protected Shared Function Delete削除行データ(ByVal 削除行データ As List(Of cデータ_基本)) As Boolean
+        Dim 削除失敗行 As New List(Of cデータ_基本)
+        For Each d As cデータ_基本 In 削除行データ
+            If d.更新キー <> "" AndAlso d.DeleteData() = False Then 削除失敗行.Add(d)
+        Next
+        削除行データ.Clear()
+        削除行データ.AddRange(削除失敗行)
+        Return 削除失敗行.Count = 0
+    End Function
 #End Region
 
 #Region "オブジェクト操作系"

@@ -197,19 +197,7 @@ Public Class cデータ_日常業務_日誌_基本
         '--------------------------------------------------------------------
         If Me._削除行データ IsNot Nothing Then
 
-            Dim 削除失敗行 As New List(Of cデータ_基本)
-            For Each oneData As cデータ_基本 In Me.削除行データ
-                ' Rows with an empty 更新キー were never stored, so there is nothing to delete for
-                ' them.
-                If oneData.更新キー <> "" Then
-                    If oneData.DeleteData("", "") = False Then 削除失敗行.Add(oneData)
-                End If
-            Next
-            ' Cleared so a later save does not delete the same rows again; rows whose delete
-            ' failed stay queued, and the save is reported as failed.
-            Me._削除行データ.Clear()
-            Me._削除行データ.AddRange(削除失敗行)
-            If 削除失敗行.Count > 0 Then rtn = False
+            If Not Delete削除行データ(Me._削除行データ) Then rtn = False
         End If
 
         For Each d As cデータ_日常業務_日誌_詳細 In Me.詳細_日常業務_日誌行データ

@@ -187,15 +187,13 @@ Public Class cデータ_照会内容
         '単一行データ（３行以上）の保存処理(新方式optionは新規登録のみなのでほぼ全て上書き登録をする)
         '------------------------------
         If Not Me._削除行データ Is Nothing Then
-            Dim 削除失敗行 As New List(Of cデータ_基本)
-            For Each idata In Me._削除行データ
-                ' A new header has no stored rows of its own, so any keys belong to another one.
-                ' A stored row whose delete failed stays queued, and the save is reported as failed.
-                If Not isNew AndAlso idata.DeleteData() = False AndAlso idata.更新キー <> "" Then 削除失敗行.Add(idata) ' ここでは項目スルーにしてもよい
-            Next
-            Me._削除行データ.Clear()
-            Me._削除行データ.AddRange(削除失敗行)
-            If 削除失敗行.Count > 0 Then ret = False
+            ' A new header has no stored rows of its own, so any keys belong to another one and
+            ' the queue is only emptied. Rows whose delete failed stay queued for the next save.
+            If isNew Then
+                Me._削除行データ.Clear()
+            ElseIf Not Delete削除行データ(Me._削除行データ) Then ' ここでは項目スルーにしてもよい
+                ret = False
+            End If
         End If
 
         ' Each row gets the header's keys before saving, so it matches the filter LoadData uses to

@@ -196,19 +196,13 @@ Public Class cデータ_計画書_計画書1
             ' Pending deletions are only processed when a detail array exists.
             If Me._計画書2_詳細行データ IsNot Nothing Then
                 If Me._削除行データ IsNot Nothing Then
-                    ' Every item in 削除行データ must be a cデータ_計画書2_詳細, or this typed For Each throws
-                    ' InvalidCastException.
-                    Dim 削除失敗行 As New List(Of cデータ_基本)
-                    For Each dItem As cデータ_計画書2_詳細 In Me._削除行データ
-                        ' A row with an empty key was never stored, so there is nothing to delete.
-                        ' A new header has no stored rows of its own, so any keys belong to another plan.
-                        If Not isNew AndAlso dItem.更新キー <> "" AndAlso dItem.DeleteData() = False Then 削除失敗行.Add(dItem)
-                    Next
-                    ' Cleared so that a second save does not delete the same rows again; rows whose
-                    ' delete failed stay queued, and the save is reported as failed.
-                    Me._削除行データ.Clear()
-                    Me._削除行データ.AddRange(削除失敗行)
-                    If 削除失敗行.Count > 0 Then isOk = False
+                    ' A new header has no stored rows of its own, so any keys belong to another plan
+                    ' and the queue is only emptied. Rows whose delete failed stay queued for the next save.
+                    If isNew Then
+                        Me._削除行データ.Clear()
+                    ElseIf Not Delete削除行データ(Me._削除行データ) Then
+                        isOk = False
+                    End If
                 End If
 
                 Dim idx As Integer = 0
