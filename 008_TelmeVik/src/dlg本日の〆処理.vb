@@ -267,15 +267,13 @@ Skip1:
                                 sTime = d日付関係.西暦YMD(対象年月日) & " " & l帰所.Item(l帰所.Count - 1).時間変更_終了時間
                                 i月間データ.サービス終了日時 = CDate(sTime)
 
-                                ' Sets a single "・延１" when daily-life care applies, after stripping
-                                ' any "・延" suffix already there. Otherwise all three "・延" suffixes
-                                ' are stripped before the service code is recalculated.
+                                ' All three "・延" suffixes are stripped, then a single "・延１" is appended
+                                ' when daily-life care applies, before the service code is recalculated.
+                                i月間データ.対象_サービスコード名称 = Replace(i月間データ.対象_サービスコード名称, "・延１", "")
+                                i月間データ.対象_サービスコード名称 = Replace(i月間データ.対象_サービスコード名称, "・延２", "")
+                                i月間データ.対象_サービスコード名称 = Replace(i月間データ.対象_サービスコード名称, "・延３", "")
                                 If l帰所.Item(l帰所.Count - 1).時間変更_日常生活上の世話 Then
-                                    i月間データ.対象_サービスコード名称 = Replace(Replace(Replace(i月間データ.対象_サービスコード名称, "・延１", ""), "・延２", ""), "・延３", "") & "・延１"
-                                Else
-                                    i月間データ.対象_サービスコード名称 = Replace(i月間データ.対象_サービスコード名称, "・延１", "")
-                                    i月間データ.対象_サービスコード名称 = Replace(i月間データ.対象_サービスコード名称, "・延２", "")
-                                    i月間データ.対象_サービスコード名称 = Replace(i月間データ.対象_サービスコード名称, "・延３", "")
+                                    i月間データ.対象_サービスコード名称 &= "・延１"
                                 End If
 
                                 '再度サービスコードを算出する
