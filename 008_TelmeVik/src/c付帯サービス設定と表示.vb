@@ -1806,11 +1806,12 @@ Public Class c付帯サービス設定と表示
 							課金情報一行s = fc.s文字関係.RedimPreserve(課金情報一行s, 8)
 							' The list holds only the extra-service charges, in stored order: slot j is the
 							' j-th line that is not another charge, and other charges keep their lines.
+							Dim is他の課金 = Function(code As String) "" <> code AndAlso 2 <> fc.ToInt(mCashManager.Get保険外サービス情報(code).介護保険サービス種類との関連)
 							Dim j As Integer = -1
 							For i As Integer = 0 To 課金情報一行s.Length - 1
 								Dim 課金情報1s() As String = Split(課金情報一行s(i), vbTab)
 								課金情報1s = fc.s文字関係.RedimPreserve(課金情報1s, 1)
-								If "" <> 課金情報1s(1) AndAlso 2 <> fc.ToInt(mCashManager.Get保険外サービス情報(課金情報1s(1)).介護保険サービス種類との関連) Then Continue For
+								If is他の課金(課金情報1s(1)) Then Continue For
 								j += 1
 								If "---" = 一覧利用者データ.付帯_サービスコードList(j) _
 								AndAlso "" <> 課金情報1s(1) Then
@@ -1832,7 +1833,7 @@ Public Class c付帯サービス設定と表示
 									Dim 課金情報1s() As String = Split(課金情報一行s(i), vbTab)
 									課金情報1s = fc.s文字関係.RedimPreserve(課金情報1s, 1)
 
-									If "" <> 課金情報1s(1) AndAlso 2 <> fc.ToInt(mCashManager.Get保険外サービス情報(課金情報1s(1)).介護保険サービス種類との関連) Then
+									If is他の課金(課金情報1s(1)) Then
 										SaveString &= 課金情報一行s(i) & vbCr
 										Continue For
 									End If
