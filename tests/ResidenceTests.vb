@@ -201,6 +201,21 @@ Public Class ResidenceTests
         End Using
     End Sub
 
+    ''' <summary>付帯サービス by client and month with the 居宅 filter on: the month's count covers the shown clients alone (the hidden clients' services were counted too).</summary>
+    <Fact>
+    Public Sub AncillaryServices_MonthTotalsLeaveOutHiddenClients()
+        Dim s = DailyWorkTests.Started(Of c付帯サービス設定と表示)()
+        mCashManager.mDicHokengaiService("076001") = New cデータ_登録_保険外サービス With {.課金コード = "076001", .金額 = 100}
+        Const f = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim client = Function() New c付帯サービス設定と表示.c一覧_日常業務_月別表示_利用者毎用 With {.付帯サービスリスト = New List(Of String) From {"076001"}, .付帯サービス件数 = New List(Of Integer) From {1}}
+        Dim shown = client()
+        GetType(c付帯サービス設定と表示).GetField("mPageNo", f).SetValue(s, 3)
+        GetType(c付帯サービス設定と表示).GetField("m月別表示_利用者毎_全利用者分List", f).SetValue(s, {shown, client()})
+        GetType(c付帯サービス設定と表示).GetField("m月別表示_利用者毎_表示用List", f).SetValue(s, {shown})
+        GetType(c付帯サービス設定と表示).GetMethod("show合計_金額と件数", f).Invoke(s, Nothing)
+        Assert.Equal("対象月件数 1 件", TelmeVikClientScreenTests.C(Of Label)(s, "lbl画面別_対象XX件数").Text)
+    End Sub
+
     ''' <summary>A day of the 付帯サービス list: its first extra-service slot holds code, the other eight are empty.</summary>
     Private Shared Function Day(key As String, code As String) As c付帯サービス設定と表示.c一覧_日常業務_日付別
         Return New c付帯サービス設定と表示.c一覧_日常業務_日付別 With {.更新キー = key, .付帯_サービスコードList = {code, "---", "---", "---", "---", "---", "---", "---", "---"}}

@@ -1762,10 +1762,10 @@ Public Class c付帯サービス設定と表示
 				count合計 += count1
 			Next
 		ElseIf 3 = mPageNo Then
-			For i As Integer = 0 To m月別表示_利用者毎_全利用者分List.Length - 1
+			For i As Integer = 0 To m月別表示_利用者毎_表示用List.Length - 1
 				Dim QTY1 As Integer = 0
 				Dim count1 As Integer = 0
-				m月別表示_利用者毎_全利用者分List(i).Calc利用者単位の合計(count1, QTY1)
+				m月別表示_利用者毎_表示用List(i).Calc利用者単位の合計(count1, QTY1)
 				QTY合計 += QTY1
 				count合計 += count1
 			Next
