@@ -242,16 +242,14 @@ Partial Public Class c実績管理_サービス提供_加算設定と表示
             End If
         ElseIf 3 = mPageNo Then
 
-            ' The page 3 totals use the full client list, not the filtered display list that the
-            ' per-combo counts use.
-            For i = 0 To m月別表示_利用者毎_全利用者分List.Length - 1
+            For i = 0 To m月別表示_利用者毎_表示用List.Length - 1
                 Dim wCalc利用回数計 As Integer = 0
-                m月別表示_利用者毎_全利用者分List(i).Calc利用者単位の合計(wCalc利用回数計)
+                m月別表示_利用者毎_表示用List(i).Calc利用者単位の合計(wCalc利用回数計)
                 c += wCalc利用回数計
 
             Next i
             Dim 回数計 As Integer = 0
-            For Each work月別 As c一覧_実績_加減算_月別表示_利用者毎用 In m月別表示_利用者毎_全利用者分List
+            For Each work月別 As c一覧_実績_加減算_月別表示_利用者毎用 In m月別表示_利用者毎_表示用List
                 回数計 += work月別.利用回数
             Next
             If mLbl月別表示用_回数合計 Is Nothing Then
