@@ -201,7 +201,7 @@ Public Class ResidenceTests
         End Using
     End Sub
 
-    ''' <summary>付帯サービス by client and month with the 居宅 filter on: the month's count covers the shown clients alone (the hidden clients' services were counted too).</summary>
+    ''' <summary>付帯サービス by client and month, 居宅 pressed: the filter is on, and the month's count covers the shown clients alone (the 居宅 and 予防 buttons raised no click, and the hidden clients' services were counted too).</summary>
     <Fact>
     Public Sub AncillaryServices_MonthTotalsLeaveOutHiddenClients()
         Dim s = DailyWorkTests.Started(Of c付帯サービス設定と表示)()
@@ -210,6 +210,8 @@ Public Class ResidenceTests
         Dim client = Function() New c付帯サービス設定と表示.c一覧_日常業務_月別表示_利用者毎用 With {.付帯サービスリスト = New List(Of String) From {"076001"}, .付帯サービス件数 = New List(Of Integer) From {1}}
         Dim shown = client()
         GetType(c付帯サービス設定と表示).GetField("mPageNo", f).SetValue(s, 3)
+        ControlsTests.Press(TelmeVikClientScreenTests.C(Of MyButton)(s, "MyBtn居宅"))
+        Assert.Equal(1, s.Option居宅予防)
         GetType(c付帯サービス設定と表示).GetField("m月別表示_利用者毎_全利用者分List", f).SetValue(s, {shown, client()})
         GetType(c付帯サービス設定と表示).GetField("m月別表示_利用者毎_表示用List", f).SetValue(s, {shown})
         GetType(c付帯サービス設定と表示).GetMethod("show合計_金額と件数", f).Invoke(s, Nothing)

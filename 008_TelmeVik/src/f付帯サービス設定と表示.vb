@@ -209,6 +209,7 @@ Partial Class f付帯サービス設定と表示
         Me.MyBtn居宅.Size = New System.Drawing.Size(51, 20)
         Me.MyBtn居宅.TabIndex = 15
         Me.MyBtn居宅._My文字列 = "居宅"
+        Me.MyBtn居宅._Myボタンタイプ = TelmeVik.en.ButtonType.トグル_ボタン動作
         '
         'MyBtn予防
         '
@@ -218,6 +219,7 @@ Partial Class f付帯サービス設定と表示
         Me.MyBtn予防.Size = New System.Drawing.Size(51, 20)
         Me.MyBtn予防.TabIndex = 16
         Me.MyBtn予防._My文字列 = "予防"
+        Me.MyBtn予防._Myボタンタイプ = TelmeVik.en.ButtonType.トグル_ボタン動作
         '
         'cmb付帯サービス一覧
         '
